@@ -1,0 +1,311 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CalcEidSkop5
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+		Me.MdiParent = Main
+		Main.Show
+	End Sub
+	'Form overrides dispose to clean up the component list.
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Public ToolTip1 As System.Windows.Forms.ToolTip
+	Public WithEvents Ccode2 As System.Windows.Forms.TextBox
+	Public WithEvents Find1 As System.Windows.Forms.PictureBox
+	Public WithEvents Ccode1 As System.Windows.Forms.TextBox
+	Public WithEvents Find0 As System.Windows.Forms.PictureBox
+	Public WithEvents Ccode0 As System.Windows.Forms.TextBox
+	Public WithEvents ImgLst As System.Windows.Forms.ImageList
+	Public WithEvents Probar As System.Windows.Forms.ProgressBar
+	Public WithEvents Cepon1 As System.Windows.Forms.Label
+	Public WithEvents Cepon0 As System.Windows.Forms.Label
+	Public WithEvents Lbl2 As System.Windows.Forms.Label
+	Public WithEvents Lbl1 As System.Windows.Forms.Label
+	Public WithEvents Lbl0 As System.Windows.Forms.Label
+	Public WithEvents Ccode As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents Cepon As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents Find As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+	Public WithEvents Lbl As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents UpdBut As System.Windows.Forms.Button
+    Public WithEvents ExitBut As System.Windows.Forms.Button
+    Public WithEvents Warn0 As System.Windows.Forms.Label
+    Public WithEvents Mon As System.Windows.Forms.TextBox
+    Public WithEvents Lbl3 As System.Windows.Forms.Label
+    Public WithEvents DXrist As System.Windows.Forms.CheckBox
+    Public WithEvents Warn1 As System.Windows.Forms.Label
+    'NOTE: The following procedure is required by the Windows Form Designer
+	'It can be modified using the Windows Form Designer.
+	'Do not modify it using the code editor.
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+Me.components = New System.ComponentModel.Container
+Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CalcEidSkop5))
+Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+Me.Ccode2 = New System.Windows.Forms.TextBox
+Me.Find1 = New System.Windows.Forms.PictureBox
+Me.Ccode1 = New System.Windows.Forms.TextBox
+Me.Find0 = New System.Windows.Forms.PictureBox
+Me.Ccode0 = New System.Windows.Forms.TextBox
+Me.ImgLst = New System.Windows.Forms.ImageList(Me.components)
+Me.Probar = New System.Windows.Forms.ProgressBar
+Me.Cepon1 = New System.Windows.Forms.Label
+Me.Cepon0 = New System.Windows.Forms.Label
+Me.Lbl2 = New System.Windows.Forms.Label
+Me.Lbl1 = New System.Windows.Forms.Label
+Me.Lbl0 = New System.Windows.Forms.Label
+Me.Ccode = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
+Me.Cepon = New Microsoft.VisualBasic.Compatibility.VB6.LabelArray(Me.components)
+Me.Find = New Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray(Me.components)
+Me.Lbl = New Microsoft.VisualBasic.Compatibility.VB6.LabelArray(Me.components)
+Me.UpdBut = New System.Windows.Forms.Button
+Me.ExitBut = New System.Windows.Forms.Button
+Me.Warn0 = New System.Windows.Forms.Label
+Me.Mon = New System.Windows.Forms.TextBox
+Me.Lbl3 = New System.Windows.Forms.Label
+Me.DXrist = New System.Windows.Forms.CheckBox
+Me.Warn1 = New System.Windows.Forms.Label
+CType(Me.Find1, System.ComponentModel.ISupportInitialize).BeginInit()
+CType(Me.Find0, System.ComponentModel.ISupportInitialize).BeginInit()
+CType(Me.Ccode, System.ComponentModel.ISupportInitialize).BeginInit()
+CType(Me.Cepon, System.ComponentModel.ISupportInitialize).BeginInit()
+CType(Me.Find, System.ComponentModel.ISupportInitialize).BeginInit()
+CType(Me.Lbl, System.ComponentModel.ISupportInitialize).BeginInit()
+Me.SuspendLayout()
+Me.Ccode2.AcceptsReturn = True
+Me.Ccode2.BackColor = System.Drawing.SystemColors.Window
+Me.Ccode2.BorderStyle = System.Windows.Forms.BorderStyle.None
+Me.Ccode2.Cursor = System.Windows.Forms.Cursors.IBeam
+Me.Ccode2.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Ccode.SetIndex(Me.Ccode2, CType(2, Short))
+Me.Ccode2.Location = New System.Drawing.Point(174, 46)
+Me.Ccode2.MaxLength = 10
+Me.Ccode2.Name = "Ccode2"
+Me.Ccode2.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Ccode2.Size = New System.Drawing.Size(99, 15)
+Me.Ccode2.TabIndex = 2
+Me.Find1.BackColor = System.Drawing.SystemColors.Control
+Me.Find1.Cursor = System.Windows.Forms.Cursors.Default
+Me.Find1.ForeColor = System.Drawing.SystemColors.ControlText
+Me.Find1.Image = CType(resources.GetObject("Find1.Image"), System.Drawing.Image)
+Me.Find.SetIndex(Me.Find1, CType(1, Short))
+Me.Find1.Location = New System.Drawing.Point(155, 25)
+Me.Find1.Name = "Find1"
+Me.Find1.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Find1.Size = New System.Drawing.Size(16, 16)
+Me.Find1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+Me.Find1.TabIndex = 6
+Me.Find1.TabStop = False
+Me.Ccode1.AcceptsReturn = True
+Me.Ccode1.BackColor = System.Drawing.SystemColors.Window
+Me.Ccode1.BorderStyle = System.Windows.Forms.BorderStyle.None
+Me.Ccode1.Cursor = System.Windows.Forms.Cursors.IBeam
+Me.Ccode1.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Ccode.SetIndex(Me.Ccode1, CType(1, Short))
+Me.Ccode1.Location = New System.Drawing.Point(174, 25)
+Me.Ccode1.MaxLength = 10
+Me.Ccode1.Name = "Ccode1"
+Me.Ccode1.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Ccode1.Size = New System.Drawing.Size(99, 15)
+Me.Ccode1.TabIndex = 1
+Me.Find0.BackColor = System.Drawing.SystemColors.Control
+Me.Find0.Cursor = System.Windows.Forms.Cursors.Default
+Me.Find0.ForeColor = System.Drawing.SystemColors.ControlText
+Me.Find0.Image = CType(resources.GetObject("Find0.Image"), System.Drawing.Image)
+Me.Find.SetIndex(Me.Find0, CType(0, Short))
+Me.Find0.Location = New System.Drawing.Point(155, 4)
+Me.Find0.Name = "Find0"
+Me.Find0.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Find0.Size = New System.Drawing.Size(16, 16)
+Me.Find0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+Me.Find0.TabIndex = 5
+Me.Find0.TabStop = False
+Me.Ccode0.AcceptsReturn = True
+Me.Ccode0.BackColor = System.Drawing.SystemColors.Window
+Me.Ccode0.BorderStyle = System.Windows.Forms.BorderStyle.None
+Me.Ccode0.Cursor = System.Windows.Forms.Cursors.IBeam
+Me.Ccode0.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Ccode.SetIndex(Me.Ccode0, CType(0, Short))
+Me.Ccode0.Location = New System.Drawing.Point(174, 4)
+Me.Ccode0.MaxLength = 10
+Me.Ccode0.Name = "Ccode0"
+Me.Ccode0.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Ccode0.Size = New System.Drawing.Size(99, 15)
+Me.Ccode0.TabIndex = 0
+Me.ImgLst.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+Me.ImgLst.ImageSize = New System.Drawing.Size(32, 32)
+Me.ImgLst.TransparentColor = System.Drawing.Color.FromARGB(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+Me.Probar.Location = New System.Drawing.Point(0, 91)
+Me.Probar.Name = "Probar"
+Me.Probar.Size = New System.Drawing.Size(671, 20)
+Me.Probar.TabIndex = 14
+Me.Cepon1.BackColor = System.Drawing.SystemColors.Window
+Me.Cepon1.Cursor = System.Windows.Forms.Cursors.Default
+Me.Cepon1.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Cepon.SetIndex(Me.Cepon1, CType(1, Short))
+Me.Cepon1.Location = New System.Drawing.Point(276, 25)
+Me.Cepon1.Name = "Cepon1"
+Me.Cepon1.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Cepon1.Size = New System.Drawing.Size(393, 18)
+Me.Cepon1.TabIndex = 12
+Me.Cepon0.BackColor = System.Drawing.SystemColors.Window
+Me.Cepon0.Cursor = System.Windows.Forms.Cursors.Default
+Me.Cepon0.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Cepon.SetIndex(Me.Cepon0, CType(0, Short))
+Me.Cepon0.Location = New System.Drawing.Point(276, 4)
+Me.Cepon0.Name = "Cepon0"
+Me.Cepon0.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Cepon0.Size = New System.Drawing.Size(393, 18)
+Me.Cepon0.TabIndex = 11
+Me.Lbl2.BackColor = System.Drawing.SystemColors.Window
+Me.Lbl2.Cursor = System.Windows.Forms.Cursors.Default
+Me.Lbl2.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Lbl.SetIndex(Me.Lbl2, CType(2, Short))
+Me.Lbl2.Location = New System.Drawing.Point(3, 46)
+Me.Lbl2.Name = "Lbl2"
+Me.Lbl2.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Lbl2.Size = New System.Drawing.Size(149, 18)
+Me.Lbl2.TabIndex = 10
+Me.Lbl2.Text = "Μάσκα:"
+Me.Lbl1.BackColor = System.Drawing.SystemColors.Window
+Me.Lbl1.Cursor = System.Windows.Forms.Cursors.Default
+Me.Lbl1.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Lbl.SetIndex(Me.Lbl1, CType(1, Short))
+Me.Lbl1.Location = New System.Drawing.Point(3, 25)
+Me.Lbl1.Name = "Lbl1"
+Me.Lbl1.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Lbl1.Size = New System.Drawing.Size(149, 18)
+Me.Lbl1.TabIndex = 9
+Me.Lbl1.Text = "Έως Εταιρεία:"
+Me.Lbl0.BackColor = System.Drawing.SystemColors.Window
+Me.Lbl0.Cursor = System.Windows.Forms.Cursors.Default
+Me.Lbl0.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Lbl.SetIndex(Me.Lbl0, CType(0, Short))
+Me.Lbl0.Location = New System.Drawing.Point(3, 4)
+Me.Lbl0.Name = "Lbl0"
+Me.Lbl0.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Lbl0.Size = New System.Drawing.Size(149, 18)
+Me.Lbl0.TabIndex = 8
+Me.Lbl0.Text = "Από Εταιρεία:"
+Me.UpdBut.BackColor = System.Drawing.SystemColors.Control
+Me.UpdBut.Cursor = System.Windows.Forms.Cursors.Default
+Me.UpdBut.ForeColor = System.Drawing.SystemColors.ControlText
+Me.UpdBut.Location = New System.Drawing.Point(1, 67)
+Me.UpdBut.Name = "UpdBut"
+Me.UpdBut.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.UpdBut.Size = New System.Drawing.Size(88, 22)
+Me.UpdBut.TabIndex = 4
+Me.UpdBut.Text = "Ενημέρωση"
+Me.UpdBut.UseVisualStyleBackColor = False
+Me.ExitBut.BackColor = System.Drawing.SystemColors.Control
+Me.ExitBut.Cursor = System.Windows.Forms.Cursors.Default
+Me.ExitBut.ForeColor = System.Drawing.SystemColors.ControlText
+Me.ExitBut.Location = New System.Drawing.Point(89, 67)
+Me.ExitBut.Name = "ExitBut"
+Me.ExitBut.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.ExitBut.Size = New System.Drawing.Size(82, 22)
+Me.ExitBut.TabIndex = 5
+Me.ExitBut.Text = "Έξοδος"
+Me.ExitBut.UseVisualStyleBackColor = False
+Me.Warn0.BackColor = System.Drawing.Color.FromARGB(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+Me.Warn0.Cursor = System.Windows.Forms.Cursors.Default
+Me.Warn0.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Warn0.Location = New System.Drawing.Point(2, 115)
+Me.Warn0.Name = "Warn0"
+Me.Warn0.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Warn0.Size = New System.Drawing.Size(665, 85)
+Me.Warn0.TabIndex = 25
+Me.Warn0.Text = resources.GetString("Warn0.Text")
+Me.Mon.AcceptsReturn = True
+Me.Mon.BackColor = System.Drawing.SystemColors.Window
+Me.Mon.BorderStyle = System.Windows.Forms.BorderStyle.None
+Me.Mon.Cursor = System.Windows.Forms.Cursors.IBeam
+Me.Mon.Enabled = False
+Me.Mon.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Mon.Location = New System.Drawing.Point(345, 46)
+Me.Mon.MaxLength = 2
+Me.Mon.Name = "Mon"
+Me.Mon.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Mon.Size = New System.Drawing.Size(20, 15)
+Me.Mon.TabIndex = 3
+Me.Mon.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+Me.Lbl3.BackColor = System.Drawing.SystemColors.Window
+Me.Lbl3.Cursor = System.Windows.Forms.Cursors.Default
+Me.Lbl3.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Lbl3.Location = New System.Drawing.Point(279, 46)
+Me.Lbl3.Name = "Lbl3"
+Me.Lbl3.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Lbl3.Size = New System.Drawing.Size(60, 18)
+Me.Lbl3.TabIndex = 34
+Me.Lbl3.Text = "Μήνας:"
+Me.DXrist.BackColor = System.Drawing.SystemColors.Control
+Me.DXrist.Cursor = System.Windows.Forms.Cursors.Default
+Me.DXrist.ForeColor = System.Drawing.SystemColors.ControlText
+Me.DXrist.Location = New System.Drawing.Point(344, 67)
+Me.DXrist.Name = "DXrist"
+Me.DXrist.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.DXrist.Size = New System.Drawing.Size(320, 18)
+Me.DXrist.TabIndex = 4
+Me.DXrist.Text = "Υπολογισμός ΜΟΝΟ Δ.Χ. ειδικού σκοπού"
+Me.DXrist.UseVisualStyleBackColor = False
+Me.Warn1.BackColor = System.Drawing.Color.LightCoral
+Me.Warn1.Cursor = System.Windows.Forms.Cursors.Default
+Me.Warn1.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Warn1.Location = New System.Drawing.Point(3, 203)
+Me.Warn1.Name = "Warn1"
+Me.Warn1.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Warn1.Size = New System.Drawing.Size(665, 67)
+Me.Warn1.TabIndex = 35
+Me.Warn1.Text = resources.GetString("Warn1.Text")
+Me.AutoScaleDimensions = New System.Drawing.SizeF(8, 16)
+Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+Me.BackColor = System.Drawing.SystemColors.Control
+Me.ClientSize = New System.Drawing.Size(671, 271)
+Me.Controls.Add(Me.Warn1)
+Me.Controls.Add(Me.DXrist)
+Me.Controls.Add(Me.Mon)
+Me.Controls.Add(Me.Lbl3)
+Me.Controls.Add(Me.Warn0)
+Me.Controls.Add(Me.ExitBut)
+Me.Controls.Add(Me.UpdBut)
+Me.Controls.Add(Me.Ccode2)
+Me.Controls.Add(Me.Find1)
+Me.Controls.Add(Me.Ccode1)
+Me.Controls.Add(Me.Find0)
+Me.Controls.Add(Me.Ccode0)
+Me.Controls.Add(Me.Probar)
+Me.Controls.Add(Me.Cepon1)
+Me.Controls.Add(Me.Cepon0)
+Me.Controls.Add(Me.Lbl2)
+Me.Controls.Add(Me.Lbl1)
+Me.Controls.Add(Me.Lbl0)
+Me.Cursor = System.Windows.Forms.Cursors.Default
+Me.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(161, Byte))
+Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+Me.KeyPreview = True
+Me.Location = New System.Drawing.Point(3, 22)
+Me.MaximizeBox = False
+Me.Name = "CalcEidSkop5"
+Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+Me.Text = "Υπολογισμός Αναστολής Μαΐου-Δεκεμβρίου 2020"
+CType(Me.Find1, System.ComponentModel.ISupportInitialize).EndInit()
+CType(Me.Find0, System.ComponentModel.ISupportInitialize).EndInit()
+CType(Me.Ccode, System.ComponentModel.ISupportInitialize).EndInit()
+CType(Me.Cepon, System.ComponentModel.ISupportInitialize).EndInit()
+CType(Me.Find, System.ComponentModel.ISupportInitialize).EndInit()
+CType(Me.Lbl, System.ComponentModel.ISupportInitialize).EndInit()
+Me.ResumeLayout(False)
+Me.PerformLayout()
+
+End Sub
+#End Region
+End Class

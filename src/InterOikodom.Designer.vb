@@ -1,0 +1,159 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class InterOikodom
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+	End Sub
+	'Form overrides dispose to clean up the component list.
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Public ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents FileName As System.Windows.Forms.TextBox
+    Public WithEvents Lbl As System.Windows.Forms.Label
+	'NOTE: The following procedure is required by the Windows Form Designer
+	'It can be modified using the Windows Form Designer.
+	'Do not modify it using the code editor.
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(InterOikodom))
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.EktBut = New System.Windows.Forms.Button
+        Me.FrstBut = New System.Windows.Forms.Button
+        Me.PrtBut = New System.Windows.Forms.Button
+        Me.FileName = New System.Windows.Forms.TextBox
+        Me.Lbl = New System.Windows.Forms.Label
+        Me.WebBr1 = New AxSHDocVw.AxWebBrowser
+        Me.WebBr0 = New AxSHDocVw.AxWebBrowser
+        CType(Me.WebBr1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.WebBr0, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'EktBut
+        '
+        Me.EktBut.BackColor = System.Drawing.SystemColors.Control
+        Me.EktBut.Cursor = System.Windows.Forms.Cursors.Default
+        Me.EktBut.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.EktBut.Location = New System.Drawing.Point(174, 357)
+        Me.EktBut.Name = "EktBut"
+        Me.EktBut.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.EktBut.Size = New System.Drawing.Size(90, 22)
+        Me.EktBut.TabIndex = 677
+        Me.EktBut.Text = "Εκτ.Αναγ."
+        Me.ToolTip1.SetToolTip(Me.EktBut, "Εκτύπωση αναγγελίας αποχώρησης")
+        Me.EktBut.UseVisualStyleBackColor = False
+        '
+        'FrstBut
+        '
+        Me.FrstBut.BackColor = System.Drawing.SystemColors.Control
+        Me.FrstBut.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FrstBut.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.FrstBut.Location = New System.Drawing.Point(88, 357)
+        Me.FrstBut.Name = "FrstBut"
+        Me.FrstBut.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.FrstBut.Size = New System.Drawing.Size(82, 22)
+        Me.FrstBut.TabIndex = 676
+        Me.FrstBut.Text = "Αρχική"
+        Me.ToolTip1.SetToolTip(Me.FrstBut, "Εκτύπωση αναγγελίας")
+        Me.FrstBut.UseVisualStyleBackColor = False
+        '
+        'PrtBut
+        '
+        Me.PrtBut.BackColor = System.Drawing.SystemColors.Control
+        Me.PrtBut.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PrtBut.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PrtBut.Location = New System.Drawing.Point(3, 357)
+        Me.PrtBut.Name = "PrtBut"
+        Me.PrtBut.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.PrtBut.Size = New System.Drawing.Size(82, 22)
+        Me.PrtBut.TabIndex = 675
+        Me.PrtBut.Text = "Εκτύπωση"
+        Me.ToolTip1.SetToolTip(Me.PrtBut, "Εκτύπωση αποδεικτικού αποστολής ΑΠΔ")
+        Me.PrtBut.UseVisualStyleBackColor = False
+        '
+        'FileName
+        '
+        Me.FileName.AcceptsReturn = True
+        Me.FileName.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.FileName.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.FileName.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.FileName.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.FileName.Location = New System.Drawing.Point(446, 360)
+        Me.FileName.MaxLength = 0
+        Me.FileName.Name = "FileName"
+        Me.FileName.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.FileName.Size = New System.Drawing.Size(217, 15)
+        Me.FileName.TabIndex = 1
+        '
+        'Lbl
+        '
+        Me.Lbl.BackColor = System.Drawing.SystemColors.Control
+        Me.Lbl.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Lbl.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Lbl.Location = New System.Drawing.Point(268, 360)
+        Me.Lbl.Name = "Lbl"
+        Me.Lbl.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Lbl.Size = New System.Drawing.Size(182, 18)
+        Me.Lbl.TabIndex = 3
+        Me.Lbl.Text = "Αρχείο προς Αποστολή:"
+        '
+        'WebBr1
+        '
+        Me.WebBr1.Enabled = True
+        Me.WebBr1.Location = New System.Drawing.Point(0, 0)
+        Me.WebBr1.OcxState = CType(resources.GetObject("WebBr1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.WebBr1.Size = New System.Drawing.Size(547, 337)
+        Me.WebBr1.TabIndex = 674
+        '
+        'WebBr0
+        '
+        Me.WebBr0.Enabled = True
+        Me.WebBr0.Location = New System.Drawing.Point(3, 4)
+        Me.WebBr0.OcxState = CType(resources.GetObject("WebBr0.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.WebBr0.Size = New System.Drawing.Size(547, 337)
+        Me.WebBr0.TabIndex = 678
+        '
+        'InterOikodom
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.ClientSize = New System.Drawing.Size(666, 379)
+        Me.Controls.Add(Me.WebBr0)
+        Me.Controls.Add(Me.EktBut)
+        Me.Controls.Add(Me.FrstBut)
+        Me.Controls.Add(Me.PrtBut)
+        Me.Controls.Add(Me.WebBr1)
+        Me.Controls.Add(Me.FileName)
+        Me.Controls.Add(Me.Lbl)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(161, Byte))
+        Me.KeyPreview = True
+        Me.Location = New System.Drawing.Point(8, 30)
+        Me.MaximizeBox = False
+        Me.Name = "InterOikodom"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "Ηλεκτρονική Αποστολή  Αναγγελίας "
+        CType(Me.WebBr1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WebBr0, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents WebBr1 As AxSHDocVw.AxWebBrowser
+    Public WithEvents EktBut As System.Windows.Forms.Button
+    Public WithEvents FrstBut As System.Windows.Forms.Button
+    Public WithEvents PrtBut As System.Windows.Forms.Button
+    Friend WithEvents WebBr0 As AxSHDocVw.AxWebBrowser
+#End Region
+End Class

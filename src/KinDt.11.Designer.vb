@@ -1,0 +1,57 @@
+Partial Class KinDt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Iweek As System.Windows.Forms.ComboBox
+    Friend WithEvents Ihours As System.Windows.Forms.ComboBox
+    Friend WithEvents IeidAsf As System.Windows.Forms.TextBox
+    Friend WithEvents Find11 As System.Windows.Forms.PictureBox
+    Friend WithEvents Find12 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ksyntax As System.Windows.Forms.ComboBox
+    Friend WithEvents KanaTyp As System.Windows.Forms.ComboBox
+    Friend WithEvents IapolTyp As System.Windows.Forms.ComboBox
+    Friend WithEvents Itsmede As System.Windows.Forms.ComboBox
+    Friend WithEvents Ifor As System.Windows.Forms.ComboBox
+    Friend WithEvents IeisfAll As System.Windows.Forms.ComboBox
+    Friend WithEvents IwrkArg As System.Windows.Forms.CheckBox
+    Friend WithEvents ReloadTam As System.Windows.Forms.Button
+    Friend WithEvents ExodaBut As System.Windows.Forms.Button
+    Friend WithEvents TraceBut As System.Windows.Forms.Button
+    Friend WithEvents KinTabTabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents KposAxia111 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia211 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia110 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia210 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia19 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia29 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia18 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia28 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia27 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia17 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia26 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia16 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia25 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia15 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia24 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia14 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia23 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia13 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia22 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia12 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia21 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia11 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia20 As System.Windows.Forms.TextBox
+    Friend WithEvents KposAxia10 As System.Windows.Forms.TextBox
+    Friend WithEvents KtamLekt23 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt22 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt21 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt20 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt19 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt18 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt17 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt16 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt15 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt14 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt13 As System.Windows.Forms.Label
+    Friend WithEvents KtamLekt12 As System.Windows.Forms.Label
+    Friend WithEvents Lbl206 As System.Windows.Forms.Label
+End Class

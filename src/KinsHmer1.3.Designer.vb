@@ -1,0 +1,35 @@
+Partial Class KinsHmer1
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Xhmer14 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer13 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer12 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer11 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer10 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer9 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer8 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer7 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer6 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer5 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer4 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer3 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer2 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer1 As System.Windows.Forms.CheckBox
+    Public WithEvents Xhmer0 As System.Windows.Forms.CheckBox
+    Public WithEvents DetLbl As System.Windows.Forms.Label
+    Public WithEvents Lbl7 As System.Windows.Forms.Label
+    Public WithEvents Lbl6 As System.Windows.Forms.Label
+    Public WithEvents Lbl5 As System.Windows.Forms.Label
+    Public WithEvents Lbl4 As System.Windows.Forms.Label
+    Public WithEvents Lbl1 As System.Windows.Forms.Label
+    Public WithEvents Lbl2 As System.Windows.Forms.Label
+    Public WithEvents Lbl3 As System.Windows.Forms.Label
+    Public WithEvents Lbl0 As System.Windows.Forms.Label
+    Public WithEvents ApotLbl As System.Windows.Forms.Label
+    Public WithEvents Lbl As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Xhmer As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
+    Public WithEvents Xora1 As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents Xora2 As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents Xora3 As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents Xora4 As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+End Class

@@ -1,0 +1,4 @@
+Partial Class LogsDt
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,591 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class PrtErgEkt
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+		Me.MdiParent = Main
+		Main.Show()
+	End Sub
+	'Form overrides dispose to clean up the component list.
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Public ToolTip1 As System.Windows.Forms.ToolTip
+	Public WithEvents Etos1 As System.Windows.Forms.TextBox
+	Public WithEvents Etos0 As System.Windows.Forms.TextBox
+	Public WithEvents Mon0 As System.Windows.Forms.TextBox
+	Public WithEvents Mon1 As System.Windows.Forms.TextBox
+	Public WithEvents Epilbut As System.Windows.Forms.Button
+	Public WithEvents Ecode2 As System.Windows.Forms.TextBox
+	Public WithEvents Ecode1 As System.Windows.Forms.TextBox
+	Public WithEvents Ecode0 As System.Windows.Forms.TextBox
+	Public WithEvents Find4 As System.Windows.Forms.PictureBox
+	Public WithEvents Find3 As System.Windows.Forms.PictureBox
+	Public WithEvents Find0 As System.Windows.Forms.PictureBox
+	Public WithEvents Ccode As System.Windows.Forms.TextBox
+	Public WithEvents Find1 As System.Windows.Forms.PictureBox
+	Public WithEvents Find2 As System.Windows.Forms.PictureBox
+	Public WithEvents Ycode0 As System.Windows.Forms.TextBox
+	Public WithEvents Ycode1 As System.Windows.Forms.TextBox
+	Public WithEvents Ycode2 As System.Windows.Forms.TextBox
+	Public WithEvents SelEkt As System.Windows.Forms.ComboBox
+	Public WithEvents ImgLst As System.Windows.Forms.ImageList
+	Public WithEvents Tools As System.Windows.Forms.ToolStrip
+	Public WithEvents Lbl1 As System.Windows.Forms.Label
+	Public WithEvents Eepon1 As System.Windows.Forms.Label
+	Public WithEvents Eepon0 As System.Windows.Forms.Label
+	Public WithEvents Lbl10 As System.Windows.Forms.Label
+	Public WithEvents Lbl7 As System.Windows.Forms.Label
+	Public WithEvents Lbl5 As System.Windows.Forms.Label
+	Public WithEvents Cepon As System.Windows.Forms.Label
+	Public WithEvents Lbl0 As System.Windows.Forms.Label
+	Public WithEvents Lbl6 As System.Windows.Forms.Label
+	Public WithEvents Lbl8 As System.Windows.Forms.Label
+	Public WithEvents Lbl9 As System.Windows.Forms.Label
+	Public WithEvents Yaddr0 As System.Windows.Forms.Label
+	Public WithEvents Yaddr1 As System.Windows.Forms.Label
+	Public WithEvents Lbl3 As System.Windows.Forms.Label
+	Public WithEvents Ecode As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents Eepon As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents Etos As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents Find As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+	Public WithEvents Lbl As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents Mon As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	Public WithEvents Yaddr As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+	Public WithEvents Ycode As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	'NOTE: The following procedure is required by the Windows Form Designer
+	'It can be modified using the Windows Form Designer.
+	'Do not modify it using the code editor.
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+		Me.components = New System.ComponentModel.Container
+		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PrtErgEkt))
+		Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+		Me.Epilbut = New System.Windows.Forms.Button
+		Me.Etos1 = New System.Windows.Forms.TextBox
+		Me.Etos0 = New System.Windows.Forms.TextBox
+		Me.Mon0 = New System.Windows.Forms.TextBox
+		Me.Mon1 = New System.Windows.Forms.TextBox
+		Me.Ecode2 = New System.Windows.Forms.TextBox
+		Me.Ecode1 = New System.Windows.Forms.TextBox
+		Me.Ecode0 = New System.Windows.Forms.TextBox
+		Me.Find4 = New System.Windows.Forms.PictureBox
+		Me.Find3 = New System.Windows.Forms.PictureBox
+		Me.Find0 = New System.Windows.Forms.PictureBox
+		Me.Ccode = New System.Windows.Forms.TextBox
+		Me.Find1 = New System.Windows.Forms.PictureBox
+		Me.Find2 = New System.Windows.Forms.PictureBox
+		Me.Ycode0 = New System.Windows.Forms.TextBox
+		Me.Ycode1 = New System.Windows.Forms.TextBox
+		Me.Ycode2 = New System.Windows.Forms.TextBox
+		Me.SelEkt = New System.Windows.Forms.ComboBox
+		Me.ImgLst = New System.Windows.Forms.ImageList(Me.components)
+		Me.Tools = New System.Windows.Forms.ToolStrip
+		Me.Button1 = New System.Windows.Forms.ToolStripButton
+		Me.Button2 = New System.Windows.Forms.ToolStripButton
+		Me.Button3 = New System.Windows.Forms.ToolStripButton
+		Me.Lbl1 = New System.Windows.Forms.Label
+		Me.Eepon1 = New System.Windows.Forms.Label
+		Me.Eepon0 = New System.Windows.Forms.Label
+		Me.Lbl10 = New System.Windows.Forms.Label
+		Me.Lbl7 = New System.Windows.Forms.Label
+		Me.Lbl5 = New System.Windows.Forms.Label
+		Me.Cepon = New System.Windows.Forms.Label
+		Me.Lbl0 = New System.Windows.Forms.Label
+		Me.Lbl6 = New System.Windows.Forms.Label
+		Me.Lbl8 = New System.Windows.Forms.Label
+		Me.Lbl9 = New System.Windows.Forms.Label
+		Me.Yaddr0 = New System.Windows.Forms.Label
+		Me.Yaddr1 = New System.Windows.Forms.Label
+		Me.Lbl3 = New System.Windows.Forms.Label
+		Me.Ecode = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
+		Me.Eepon = New Microsoft.VisualBasic.Compatibility.VB6.LabelArray(Me.components)
+		Me.Etos = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
+		Me.Find = New Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray(Me.components)
+		Me.Lbl = New Microsoft.VisualBasic.Compatibility.VB6.LabelArray(Me.components)
+		Me.Mon = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
+		Me.Yaddr = New Microsoft.VisualBasic.Compatibility.VB6.LabelArray(Me.components)
+		Me.Ycode = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
+		CType(Me.Find4, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Find3, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Find0, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Find1, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Find2, System.ComponentModel.ISupportInitialize).BeginInit()
+		Me.Tools.SuspendLayout()
+		CType(Me.Ecode, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Eepon, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Etos, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Find, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Lbl, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Mon, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Yaddr, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Ycode, System.ComponentModel.ISupportInitialize).BeginInit()
+		Me.SuspendLayout()
+		Me.Epilbut.BackColor = System.Drawing.SystemColors.Control
+		Me.Epilbut.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Epilbut.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Epilbut.Location = New System.Drawing.Point(588, 193)
+		Me.Epilbut.Name = "Epilbut"
+		Me.Epilbut.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Epilbut.Size = New System.Drawing.Size(82, 22)
+		Me.Epilbut.TabIndex = 12
+		Me.Epilbut.Text = "Επιλογή"
+		Me.ToolTip1.SetToolTip(Me.Epilbut, "Επιλογή εργαζομένων")
+		Me.Epilbut.UseVisualStyleBackColor = False
+		Me.Etos1.AcceptsReturn = True
+		Me.Etos1.BackColor = System.Drawing.SystemColors.Window
+		Me.Etos1.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Etos1.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Etos1.Enabled = False
+		Me.Etos1.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Etos.SetIndex(Me.Etos1, CType(1, Short))
+		Me.Etos1.Location = New System.Drawing.Point(472, 108)
+		Me.Etos1.MaxLength = 4
+		Me.Etos1.Name = "Etos1"
+		Me.Etos1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Etos1.Size = New System.Drawing.Size(40, 15)
+		Me.Etos1.TabIndex = 6
+		Me.Etos1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Etos0.AcceptsReturn = True
+		Me.Etos0.BackColor = System.Drawing.SystemColors.Window
+		Me.Etos0.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Etos0.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Etos0.Enabled = False
+		Me.Etos0.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Etos.SetIndex(Me.Etos0, CType(0, Short))
+		Me.Etos0.Location = New System.Drawing.Point(391, 108)
+		Me.Etos0.MaxLength = 4
+		Me.Etos0.Name = "Etos0"
+		Me.Etos0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Etos0.Size = New System.Drawing.Size(40, 15)
+		Me.Etos0.TabIndex = 4
+		Me.Etos0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Mon0.AcceptsReturn = True
+		Me.Mon0.BackColor = System.Drawing.SystemColors.Window
+		Me.Mon0.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Mon0.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Mon0.Enabled = False
+		Me.Mon0.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Mon.SetIndex(Me.Mon0, CType(0, Short))
+		Me.Mon0.Location = New System.Drawing.Point(437, 108)
+		Me.Mon0.MaxLength = 2
+		Me.Mon0.Name = "Mon0"
+		Me.Mon0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Mon0.Size = New System.Drawing.Size(20, 15)
+		Me.Mon0.TabIndex = 5
+		Me.Mon0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Mon1.AcceptsReturn = True
+		Me.Mon1.BackColor = System.Drawing.SystemColors.Window
+		Me.Mon1.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Mon1.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Mon1.Enabled = False
+		Me.Mon1.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Mon.SetIndex(Me.Mon1, CType(1, Short))
+		Me.Mon1.Location = New System.Drawing.Point(518, 108)
+		Me.Mon1.MaxLength = 2
+		Me.Mon1.Name = "Mon1"
+		Me.Mon1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Mon1.Size = New System.Drawing.Size(20, 15)
+		Me.Mon1.TabIndex = 7
+		Me.Mon1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+		Me.Ecode2.AcceptsReturn = True
+		Me.Ecode2.BackColor = System.Drawing.SystemColors.Window
+		Me.Ecode2.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Ecode2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Ecode2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Ecode.SetIndex(Me.Ecode2, CType(2, Short))
+		Me.Ecode2.Location = New System.Drawing.Point(174, 171)
+		Me.Ecode2.MaxLength = 10
+		Me.Ecode2.Name = "Ecode2"
+		Me.Ecode2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Ecode2.Size = New System.Drawing.Size(99, 15)
+		Me.Ecode2.TabIndex = 10
+		Me.Ecode1.AcceptsReturn = True
+		Me.Ecode1.BackColor = System.Drawing.SystemColors.Window
+		Me.Ecode1.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Ecode1.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Ecode1.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Ecode.SetIndex(Me.Ecode1, CType(1, Short))
+		Me.Ecode1.Location = New System.Drawing.Point(174, 150)
+		Me.Ecode1.MaxLength = 10
+		Me.Ecode1.Name = "Ecode1"
+		Me.Ecode1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Ecode1.Size = New System.Drawing.Size(99, 15)
+		Me.Ecode1.TabIndex = 9
+		Me.Ecode0.AcceptsReturn = True
+		Me.Ecode0.BackColor = System.Drawing.SystemColors.Window
+		Me.Ecode0.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Ecode0.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Ecode0.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Ecode.SetIndex(Me.Ecode0, CType(0, Short))
+		Me.Ecode0.Location = New System.Drawing.Point(174, 129)
+		Me.Ecode0.MaxLength = 10
+		Me.Ecode0.Name = "Ecode0"
+		Me.Ecode0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Ecode0.Size = New System.Drawing.Size(99, 15)
+		Me.Ecode0.TabIndex = 8
+		Me.Find4.BackColor = System.Drawing.SystemColors.Control
+		Me.Find4.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Find4.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Find4.Image = CType(resources.GetObject("Find4.Image"), System.Drawing.Image)
+		Me.Find.SetIndex(Me.Find4, CType(4, Short))
+		Me.Find4.Location = New System.Drawing.Point(155, 150)
+		Me.Find4.Name = "Find4"
+		Me.Find4.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Find4.Size = New System.Drawing.Size(16, 16)
+		Me.Find4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+		Me.Find4.TabIndex = 16
+		Me.Find4.TabStop = False
+		Me.Find3.BackColor = System.Drawing.SystemColors.Control
+		Me.Find3.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Find3.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Find3.Image = CType(resources.GetObject("Find3.Image"), System.Drawing.Image)
+		Me.Find.SetIndex(Me.Find3, CType(3, Short))
+		Me.Find3.Location = New System.Drawing.Point(155, 129)
+		Me.Find3.Name = "Find3"
+		Me.Find3.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Find3.Size = New System.Drawing.Size(16, 16)
+		Me.Find3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+		Me.Find3.TabIndex = 15
+		Me.Find3.TabStop = False
+		Me.Find0.BackColor = System.Drawing.SystemColors.Control
+		Me.Find0.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Find0.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Find0.Image = CType(resources.GetObject("Find0.Image"), System.Drawing.Image)
+		Me.Find.SetIndex(Me.Find0, CType(0, Short))
+		Me.Find0.Location = New System.Drawing.Point(155, 45)
+		Me.Find0.Name = "Find0"
+		Me.Find0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Find0.Size = New System.Drawing.Size(16, 16)
+		Me.Find0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+		Me.Find0.TabIndex = 14
+		Me.Find0.TabStop = False
+		Me.Ccode.AcceptsReturn = True
+		Me.Ccode.BackColor = System.Drawing.SystemColors.Window
+		Me.Ccode.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Ccode.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Ccode.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Ccode.Location = New System.Drawing.Point(174, 45)
+		Me.Ccode.MaxLength = 10
+		Me.Ccode.Name = "Ccode"
+		Me.Ccode.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Ccode.Size = New System.Drawing.Size(99, 15)
+		Me.Ccode.TabIndex = 0
+		Me.Find1.BackColor = System.Drawing.SystemColors.Control
+		Me.Find1.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Find1.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Find1.Image = CType(resources.GetObject("Find1.Image"), System.Drawing.Image)
+		Me.Find.SetIndex(Me.Find1, CType(1, Short))
+		Me.Find1.Location = New System.Drawing.Point(155, 66)
+		Me.Find1.Name = "Find1"
+		Me.Find1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Find1.Size = New System.Drawing.Size(16, 16)
+		Me.Find1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+		Me.Find1.TabIndex = 13
+		Me.Find1.TabStop = False
+		Me.Find2.BackColor = System.Drawing.SystemColors.Control
+		Me.Find2.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Find2.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Find2.Image = CType(resources.GetObject("Find2.Image"), System.Drawing.Image)
+		Me.Find.SetIndex(Me.Find2, CType(2, Short))
+		Me.Find2.Location = New System.Drawing.Point(155, 87)
+		Me.Find2.Name = "Find2"
+		Me.Find2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Find2.Size = New System.Drawing.Size(16, 16)
+		Me.Find2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+		Me.Find2.TabIndex = 12
+		Me.Find2.TabStop = False
+		Me.Ycode0.AcceptsReturn = True
+		Me.Ycode0.BackColor = System.Drawing.SystemColors.Window
+		Me.Ycode0.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Ycode0.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Ycode0.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Ycode.SetIndex(Me.Ycode0, CType(0, Short))
+		Me.Ycode0.Location = New System.Drawing.Point(174, 66)
+		Me.Ycode0.MaxLength = 4
+		Me.Ycode0.Name = "Ycode0"
+		Me.Ycode0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Ycode0.Size = New System.Drawing.Size(40, 15)
+		Me.Ycode0.TabIndex = 1
+		Me.Ycode1.AcceptsReturn = True
+		Me.Ycode1.BackColor = System.Drawing.SystemColors.Window
+		Me.Ycode1.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Ycode1.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Ycode1.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Ycode.SetIndex(Me.Ycode1, CType(1, Short))
+		Me.Ycode1.Location = New System.Drawing.Point(174, 87)
+		Me.Ycode1.MaxLength = 4
+		Me.Ycode1.Name = "Ycode1"
+		Me.Ycode1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Ycode1.Size = New System.Drawing.Size(40, 15)
+		Me.Ycode1.TabIndex = 2
+		Me.Ycode2.AcceptsReturn = True
+		Me.Ycode2.BackColor = System.Drawing.SystemColors.Window
+		Me.Ycode2.BorderStyle = System.Windows.Forms.BorderStyle.None
+		Me.Ycode2.Cursor = System.Windows.Forms.Cursors.IBeam
+		Me.Ycode2.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Ycode.SetIndex(Me.Ycode2, CType(2, Short))
+		Me.Ycode2.Location = New System.Drawing.Point(174, 108)
+		Me.Ycode2.MaxLength = 4
+		Me.Ycode2.Name = "Ycode2"
+		Me.Ycode2.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Ycode2.Size = New System.Drawing.Size(40, 15)
+		Me.Ycode2.TabIndex = 3
+		Me.SelEkt.BackColor = System.Drawing.SystemColors.Window
+		Me.SelEkt.Cursor = System.Windows.Forms.Cursors.Default
+		Me.SelEkt.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+		Me.SelEkt.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.SelEkt.Items.AddRange(New Object() {"Εξέλιξη Αποδοχών", "Αναλυση Κόστους", "Καρτέλα", "Καρτέλα Εισφορών", "Ημερολόγιο", "Μισθοδοτικά Στοιχεία", "Συγκ.Μισθοδ.Στοιχεία", "Καρτέλα Ασθενειων"})
+		Me.SelEkt.Location = New System.Drawing.Point(174, 191)
+		Me.SelEkt.Name = "SelEkt"
+		Me.SelEkt.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.SelEkt.Size = New System.Drawing.Size(191, 24)
+		Me.SelEkt.TabIndex = 11
+		Me.ImgLst.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+		Me.ImgLst.ImageSize = New System.Drawing.Size(32, 32)
+		Me.ImgLst.TransparentColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.Tools.ImageList = Me.ImgLst
+		Me.Tools.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Button1, Me.Button2, Me.Button3})
+		Me.Tools.Location = New System.Drawing.Point(0, 0)
+		Me.Tools.Name = "Tools"
+		Me.Tools.Size = New System.Drawing.Size(672, 25)
+		Me.Tools.TabIndex = 18
+		Me.Button1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+		Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
+		Me.Button1.ImageTransparentColor = System.Drawing.Color.Magenta
+		Me.Button1.Name = "Button1"
+		Me.Button1.Size = New System.Drawing.Size(23, 22)
+		Me.Button1.Text = "ToolStripButton1"
+		Me.Button1.ToolTipText = "Οθόνη"
+		Me.Button2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+		Me.Button2.Image = CType(resources.GetObject("Button2.Image"), System.Drawing.Image)
+		Me.Button2.ImageTransparentColor = System.Drawing.Color.Magenta
+		Me.Button2.Name = "Button2"
+		Me.Button2.Size = New System.Drawing.Size(23, 22)
+		Me.Button2.Text = "ToolStripButton2"
+		Me.Button2.ToolTipText = "Εκτύπωση"
+		Me.Button3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+		Me.Button3.Image = CType(resources.GetObject("Button3.Image"), System.Drawing.Image)
+		Me.Button3.ImageTransparentColor = System.Drawing.Color.Magenta
+		Me.Button3.Name = "Button3"
+		Me.Button3.Size = New System.Drawing.Size(23, 22)
+		Me.Button3.Text = "ToolStripButton3"
+		Me.Button3.ToolTipText = "Εξοδος"
+		Me.Lbl1.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl1.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl1.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl1, CType(1, Short))
+		Me.Lbl1.Location = New System.Drawing.Point(276, 108)
+		Me.Lbl1.Name = "Lbl1"
+		Me.Lbl1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl1.Size = New System.Drawing.Size(109, 18)
+		Me.Lbl1.TabIndex = 32
+		Me.Lbl1.Text = "Έτος/Μήνες:"
+		Me.Eepon1.BackColor = System.Drawing.SystemColors.Window
+		Me.Eepon1.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Eepon1.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Eepon.SetIndex(Me.Eepon1, CType(1, Short))
+		Me.Eepon1.Location = New System.Drawing.Point(276, 150)
+		Me.Eepon1.Name = "Eepon1"
+		Me.Eepon1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Eepon1.Size = New System.Drawing.Size(393, 18)
+		Me.Eepon1.TabIndex = 31
+		Me.Eepon1.UseMnemonic = False
+		Me.Eepon0.BackColor = System.Drawing.SystemColors.Window
+		Me.Eepon0.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Eepon0.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Eepon.SetIndex(Me.Eepon0, CType(0, Short))
+		Me.Eepon0.Location = New System.Drawing.Point(276, 129)
+		Me.Eepon0.Name = "Eepon0"
+		Me.Eepon0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Eepon0.Size = New System.Drawing.Size(393, 18)
+		Me.Eepon0.TabIndex = 30
+		Me.Eepon0.UseMnemonic = False
+		Me.Lbl10.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl10.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl10.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl10, CType(10, Short))
+		Me.Lbl10.Location = New System.Drawing.Point(3, 171)
+		Me.Lbl10.Name = "Lbl10"
+		Me.Lbl10.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl10.Size = New System.Drawing.Size(149, 18)
+		Me.Lbl10.TabIndex = 29
+		Me.Lbl10.Text = "Μάσκα:"
+		Me.Lbl7.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl7.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl7.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl7, CType(7, Short))
+		Me.Lbl7.Location = New System.Drawing.Point(3, 150)
+		Me.Lbl7.Name = "Lbl7"
+		Me.Lbl7.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl7.Size = New System.Drawing.Size(149, 18)
+		Me.Lbl7.TabIndex = 28
+		Me.Lbl7.Text = "Έως Εργαζόμενο:"
+		Me.Lbl5.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl5.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl5.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl5, CType(5, Short))
+		Me.Lbl5.Location = New System.Drawing.Point(3, 129)
+		Me.Lbl5.Name = "Lbl5"
+		Me.Lbl5.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl5.Size = New System.Drawing.Size(149, 18)
+		Me.Lbl5.TabIndex = 27
+		Me.Lbl5.Text = "Από Εργαζόμενο:"
+		Me.Cepon.BackColor = System.Drawing.SystemColors.Window
+		Me.Cepon.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Cepon.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Cepon.Location = New System.Drawing.Point(276, 45)
+		Me.Cepon.Name = "Cepon"
+		Me.Cepon.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Cepon.Size = New System.Drawing.Size(393, 18)
+		Me.Cepon.TabIndex = 26
+		Me.Cepon.UseMnemonic = False
+		Me.Lbl0.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl0.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl0.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl0, CType(0, Short))
+		Me.Lbl0.Location = New System.Drawing.Point(3, 45)
+		Me.Lbl0.Name = "Lbl0"
+		Me.Lbl0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl0.Size = New System.Drawing.Size(149, 18)
+		Me.Lbl0.TabIndex = 25
+		Me.Lbl0.Text = "Εταιρεία:"
+		Me.Lbl6.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl6.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl6.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl6, CType(6, Short))
+		Me.Lbl6.Location = New System.Drawing.Point(3, 66)
+		Me.Lbl6.Name = "Lbl6"
+		Me.Lbl6.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl6.Size = New System.Drawing.Size(149, 18)
+		Me.Lbl6.TabIndex = 24
+		Me.Lbl6.Text = "Από Υποκατάστημα:"
+		Me.Lbl8.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl8.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl8.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl8, CType(8, Short))
+		Me.Lbl8.Location = New System.Drawing.Point(3, 87)
+		Me.Lbl8.Name = "Lbl8"
+		Me.Lbl8.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl8.Size = New System.Drawing.Size(149, 18)
+		Me.Lbl8.TabIndex = 23
+		Me.Lbl8.Text = "Έως Υποκατάστημα:"
+		Me.Lbl9.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl9.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl9.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl9, CType(9, Short))
+		Me.Lbl9.Location = New System.Drawing.Point(3, 108)
+		Me.Lbl9.Name = "Lbl9"
+		Me.Lbl9.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl9.Size = New System.Drawing.Size(149, 18)
+		Me.Lbl9.TabIndex = 22
+		Me.Lbl9.Text = "Μάσκα:"
+		Me.Yaddr0.BackColor = System.Drawing.SystemColors.Window
+		Me.Yaddr0.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Yaddr0.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Yaddr.SetIndex(Me.Yaddr0, CType(0, Short))
+		Me.Yaddr0.Location = New System.Drawing.Point(216, 66)
+		Me.Yaddr0.Name = "Yaddr0"
+		Me.Yaddr0.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Yaddr0.Size = New System.Drawing.Size(296, 18)
+		Me.Yaddr0.TabIndex = 21
+		Me.Yaddr0.UseMnemonic = False
+		Me.Yaddr1.BackColor = System.Drawing.SystemColors.Window
+		Me.Yaddr1.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Yaddr1.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Yaddr.SetIndex(Me.Yaddr1, CType(1, Short))
+		Me.Yaddr1.Location = New System.Drawing.Point(216, 87)
+		Me.Yaddr1.Name = "Yaddr1"
+		Me.Yaddr1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Yaddr1.Size = New System.Drawing.Size(296, 18)
+		Me.Yaddr1.TabIndex = 20
+		Me.Yaddr1.UseMnemonic = False
+		Me.Lbl3.BackColor = System.Drawing.SystemColors.Window
+		Me.Lbl3.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Lbl3.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.Lbl.SetIndex(Me.Lbl3, CType(3, Short))
+		Me.Lbl3.Location = New System.Drawing.Point(3, 194)
+		Me.Lbl3.Name = "Lbl3"
+		Me.Lbl3.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Lbl3.Size = New System.Drawing.Size(149, 18)
+		Me.Lbl3.TabIndex = 19
+		Me.Lbl3.Text = "Εκτύπωση:"
+		Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+		Me.BackColor = System.Drawing.SystemColors.Control
+		Me.ClientSize = New System.Drawing.Size(672, 217)
+		Me.Controls.Add(Me.Etos1)
+		Me.Controls.Add(Me.Etos0)
+		Me.Controls.Add(Me.Mon0)
+		Me.Controls.Add(Me.Mon1)
+		Me.Controls.Add(Me.Epilbut)
+		Me.Controls.Add(Me.Ecode2)
+		Me.Controls.Add(Me.Ecode1)
+		Me.Controls.Add(Me.Ecode0)
+		Me.Controls.Add(Me.Find4)
+		Me.Controls.Add(Me.Find3)
+		Me.Controls.Add(Me.Find0)
+		Me.Controls.Add(Me.Ccode)
+		Me.Controls.Add(Me.Find1)
+		Me.Controls.Add(Me.Find2)
+		Me.Controls.Add(Me.Ycode0)
+		Me.Controls.Add(Me.Ycode1)
+		Me.Controls.Add(Me.Ycode2)
+		Me.Controls.Add(Me.SelEkt)
+		Me.Controls.Add(Me.Tools)
+		Me.Controls.Add(Me.Lbl1)
+		Me.Controls.Add(Me.Eepon1)
+		Me.Controls.Add(Me.Eepon0)
+		Me.Controls.Add(Me.Lbl10)
+		Me.Controls.Add(Me.Lbl7)
+		Me.Controls.Add(Me.Lbl5)
+		Me.Controls.Add(Me.Cepon)
+		Me.Controls.Add(Me.Lbl0)
+		Me.Controls.Add(Me.Lbl6)
+		Me.Controls.Add(Me.Lbl8)
+		Me.Controls.Add(Me.Lbl9)
+		Me.Controls.Add(Me.Yaddr0)
+		Me.Controls.Add(Me.Yaddr1)
+		Me.Controls.Add(Me.Lbl3)
+		Me.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(161, Byte))
+		Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+		Me.KeyPreview = True
+		Me.Location = New System.Drawing.Point(3, 23)
+		Me.MaximizeBox = False
+		Me.Name = "PrtErgEkt"
+		Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+		Me.Text = "Εκτυπώσεις Εργαζομένων"
+		CType(Me.Find4, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Find3, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Find0, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Find1, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Find2, System.ComponentModel.ISupportInitialize).EndInit()
+		Me.Tools.ResumeLayout(False)
+		Me.Tools.PerformLayout()
+		CType(Me.Ecode, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Eepon, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Etos, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Find, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Lbl, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Mon, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Yaddr, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Ycode, System.ComponentModel.ISupportInitialize).EndInit()
+		Me.ResumeLayout(False)
+		Me.PerformLayout()
+
+	End Sub
+	Friend WithEvents Button1 As System.Windows.Forms.ToolStripButton
+	Friend WithEvents Button2 As System.Windows.Forms.ToolStripButton
+	Friend WithEvents Button3 As System.Windows.Forms.ToolStripButton
+#End Region 
+End Class

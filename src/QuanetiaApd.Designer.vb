@@ -1,0 +1,263 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class QuanetiaApd
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+		Me.MdiParent = Main
+		Main.Show()
+	End Sub
+	'Form overrides dispose to clean up the component list.
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Public ToolTip1 As System.Windows.Forms.ToolTip
+	Public WithEvents Mon1 As System.Windows.Forms.TextBox
+	Public WithEvents Find0 As System.Windows.Forms.PictureBox
+	Public WithEvents Ccode As System.Windows.Forms.TextBox
+    Public WithEvents Mon0 As System.Windows.Forms.TextBox
+    Public WithEvents Etos As System.Windows.Forms.TextBox
+	Public WithEvents ImgLst As System.Windows.Forms.ImageList
+	Public WithEvents Tools As System.Windows.Forms.ToolStrip
+	Public WithEvents Cepon As System.Windows.Forms.Label
+	Public WithEvents Lbl0 As System.Windows.Forms.Label
+    Public WithEvents Lbl3 As System.Windows.Forms.Label
+    Public WithEvents Find As Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray
+    Public WithEvents Lbl As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Mon As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+	'NOTE: The following procedure is required by the Windows Form Designer
+	'It can be modified using the Windows Form Designer.
+	'Do not modify it using the code editor.
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(QuanetiaApd))
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.Mon1 = New System.Windows.Forms.TextBox
+        Me.Find0 = New System.Windows.Forms.PictureBox
+        Me.Ccode = New System.Windows.Forms.TextBox
+        Me.Mon0 = New System.Windows.Forms.TextBox
+        Me.Etos = New System.Windows.Forms.TextBox
+        Me.ImgLst = New System.Windows.Forms.ImageList(Me.components)
+        Me.Tools = New System.Windows.Forms.ToolStrip
+        Me.Button1 = New System.Windows.Forms.ToolStripButton
+        Me.Button2 = New System.Windows.Forms.ToolStripButton
+        Me.Button3 = New System.Windows.Forms.ToolStripButton
+        Me.Cepon = New System.Windows.Forms.Label
+        Me.Lbl0 = New System.Windows.Forms.Label
+        Me.Lbl3 = New System.Windows.Forms.Label
+        Me.Find = New Microsoft.VisualBasic.Compatibility.VB6.PictureBoxArray(Me.components)
+        Me.Lbl = New Microsoft.VisualBasic.Compatibility.VB6.LabelArray(Me.components)
+        Me.Mon = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
+        CType(Me.Find0, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Tools.SuspendLayout()
+        CType(Me.Find, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Lbl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Mon, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Mon1
+        '
+        Me.Mon1.AcceptsReturn = True
+        Me.Mon1.BackColor = System.Drawing.SystemColors.Window
+        Me.Mon1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Mon1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Mon1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Mon.SetIndex(Me.Mon1, CType(1, Short))
+        Me.Mon1.Location = New System.Drawing.Point(260, 65)
+        Me.Mon1.MaxLength = 2
+        Me.Mon1.Name = "Mon1"
+        Me.Mon1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Mon1.Size = New System.Drawing.Size(20, 15)
+        Me.Mon1.TabIndex = 3
+        Me.Mon1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Find0
+        '
+        Me.Find0.BackColor = System.Drawing.SystemColors.Control
+        Me.Find0.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Find0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Find0.Image = CType(resources.GetObject("Find0.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find0, CType(0, Short))
+        Me.Find0.Location = New System.Drawing.Point(168, 45)
+        Me.Find0.Name = "Find0"
+        Me.Find0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Find0.Size = New System.Drawing.Size(16, 16)
+        Me.Find0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.Find0.TabIndex = 25
+        Me.Find0.TabStop = False
+        '
+        'Ccode
+        '
+        Me.Ccode.AcceptsReturn = True
+        Me.Ccode.BackColor = System.Drawing.SystemColors.Window
+        Me.Ccode.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Ccode.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Ccode.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Ccode.Location = New System.Drawing.Point(188, 45)
+        Me.Ccode.MaxLength = 10
+        Me.Ccode.Name = "Ccode"
+        Me.Ccode.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Ccode.Size = New System.Drawing.Size(99, 15)
+        Me.Ccode.TabIndex = 0
+        '
+        'Mon0
+        '
+        Me.Mon0.AcceptsReturn = True
+        Me.Mon0.BackColor = System.Drawing.SystemColors.Window
+        Me.Mon0.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Mon0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Mon0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Mon.SetIndex(Me.Mon0, CType(0, Short))
+        Me.Mon0.Location = New System.Drawing.Point(234, 65)
+        Me.Mon0.MaxLength = 2
+        Me.Mon0.Name = "Mon0"
+        Me.Mon0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Mon0.Size = New System.Drawing.Size(20, 15)
+        Me.Mon0.TabIndex = 2
+        Me.Mon0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Etos
+        '
+        Me.Etos.AcceptsReturn = True
+        Me.Etos.BackColor = System.Drawing.SystemColors.Window
+        Me.Etos.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Etos.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Etos.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Etos.Location = New System.Drawing.Point(188, 65)
+        Me.Etos.MaxLength = 4
+        Me.Etos.Name = "Etos"
+        Me.Etos.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Etos.Size = New System.Drawing.Size(40, 15)
+        Me.Etos.TabIndex = 1
+        Me.Etos.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'ImgLst
+        '
+        Me.ImgLst.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImgLst.ImageSize = New System.Drawing.Size(32, 32)
+        Me.ImgLst.TransparentColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        '
+        'Tools
+        '
+        Me.Tools.ImageList = Me.ImgLst
+        Me.Tools.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Button1, Me.Button2, Me.Button3})
+        Me.Tools.Location = New System.Drawing.Point(0, 0)
+        Me.Tools.Name = "Tools"
+        Me.Tools.Size = New System.Drawing.Size(686, 25)
+        Me.Tools.TabIndex = 29
+        '
+        'Button1
+        '
+        Me.Button1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
+        Me.Button1.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(23, 22)
+        Me.Button1.Text = "ToolStripButton1"
+        Me.Button1.ToolTipText = "Οθόνη"
+        '
+        'Button2
+        '
+        Me.Button2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.Button2.Image = CType(resources.GetObject("Button2.Image"), System.Drawing.Image)
+        Me.Button2.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(23, 22)
+        Me.Button2.Text = "ToolStripButton2"
+        Me.Button2.ToolTipText = "Εκτυπωτής"
+        '
+        'Button3
+        '
+        Me.Button3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.Button3.Image = CType(resources.GetObject("Button3.Image"), System.Drawing.Image)
+        Me.Button3.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(23, 22)
+        Me.Button3.Text = "ToolStripButton3"
+        Me.Button3.ToolTipText = "Εξοδος"
+        '
+        'Cepon
+        '
+        Me.Cepon.BackColor = System.Drawing.SystemColors.Window
+        Me.Cepon.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Cepon.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Cepon.Location = New System.Drawing.Point(290, 45)
+        Me.Cepon.Name = "Cepon"
+        Me.Cepon.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Cepon.Size = New System.Drawing.Size(393, 18)
+        Me.Cepon.TabIndex = 40
+        Me.Cepon.UseMnemonic = False
+        '
+        'Lbl0
+        '
+        Me.Lbl0.BackColor = System.Drawing.SystemColors.Window
+        Me.Lbl0.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Lbl0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Lbl.SetIndex(Me.Lbl0, CType(0, Short))
+        Me.Lbl0.Location = New System.Drawing.Point(3, 45)
+        Me.Lbl0.Name = "Lbl0"
+        Me.Lbl0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Lbl0.Size = New System.Drawing.Size(161, 18)
+        Me.Lbl0.TabIndex = 37
+        Me.Lbl0.Text = "Από Εταιρεία:"
+        '
+        'Lbl3
+        '
+        Me.Lbl3.BackColor = System.Drawing.SystemColors.Window
+        Me.Lbl3.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Lbl3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Lbl.SetIndex(Me.Lbl3, CType(3, Short))
+        Me.Lbl3.Location = New System.Drawing.Point(3, 65)
+        Me.Lbl3.Name = "Lbl3"
+        Me.Lbl3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Lbl3.Size = New System.Drawing.Size(163, 18)
+        Me.Lbl3.TabIndex = 30
+        Me.Lbl3.Text = "Διάστημα Yποβολής:"
+        '
+        'QuanetiaApd
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.ClientSize = New System.Drawing.Size(686, 85)
+        Me.Controls.Add(Me.Mon1)
+        Me.Controls.Add(Me.Find0)
+        Me.Controls.Add(Me.Ccode)
+        Me.Controls.Add(Me.Mon0)
+        Me.Controls.Add(Me.Etos)
+        Me.Controls.Add(Me.Tools)
+        Me.Controls.Add(Me.Cepon)
+        Me.Controls.Add(Me.Lbl0)
+        Me.Controls.Add(Me.Lbl3)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(161, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.Location = New System.Drawing.Point(3, 22)
+        Me.MaximizeBox = False
+        Me.Name = "QuanetiaApd"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "Αναλυτική Περιοδική Δήλωση"
+        CType(Me.Find0, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Tools.ResumeLayout(False)
+        Me.Tools.PerformLayout()
+        CType(Me.Find, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Lbl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Mon, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Button1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button3 As System.Windows.Forms.ToolStripButton
+#End Region
+End Class

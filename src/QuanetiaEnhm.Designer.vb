@@ -1,0 +1,248 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class QuanetiaEnhm
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+		MdiParent = Main
+		Main.Show
+	End Sub
+	'Form overrides dispose to clean up the component list.
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Public ToolTip1 As System.Windows.Forms.ToolTip
+  Public WithEvents Apod As System.Windows.Forms.ComboBox
+	Public WithEvents Ccode As System.Windows.Forms.TextBox
+	Public WithEvents Mon As System.Windows.Forms.TextBox
+	Public WithEvents Etos As System.Windows.Forms.TextBox
+  Public WithEvents Progbar As System.Windows.Forms.ProgressBar
+  Public WithEvents ImgLst As System.Windows.Forms.ImageList
+  Public WithEvents Tools As System.Windows.Forms.ToolStrip
+  Public WithEvents Lbl1 As System.Windows.Forms.Label
+  Public WithEvents Cepon As System.Windows.Forms.Label
+  Public WithEvents Lbl0 As System.Windows.Forms.Label
+  Public WithEvents Lbl3 As System.Windows.Forms.Label
+  Public WithEvents Lbl As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+  'NOTE: The following procedure is required by the Windows Form Designer
+  'It can be modified using the Windows Form Designer.
+  'Do not modify it using the code editor.
+  <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+    Me.components = New System.ComponentModel.Container()
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(QuanetiaEnhm))
+    Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+    Me.Apod = New System.Windows.Forms.ComboBox()
+    Me.Ccode = New System.Windows.Forms.TextBox()
+    Me.Mon = New System.Windows.Forms.TextBox()
+    Me.Etos = New System.Windows.Forms.TextBox()
+    Me.Progbar = New System.Windows.Forms.ProgressBar()
+    Me.ImgLst = New System.Windows.Forms.ImageList(Me.components)
+    Me.Tools = New System.Windows.Forms.ToolStrip()
+    Me.Button1 = New System.Windows.Forms.ToolStripButton()
+    Me.Button2 = New System.Windows.Forms.ToolStripButton()
+    Me.Lbl1 = New System.Windows.Forms.Label()
+    Me.Cepon = New System.Windows.Forms.Label()
+    Me.Lbl0 = New System.Windows.Forms.Label()
+    Me.Lbl3 = New System.Windows.Forms.Label()
+    Me.Lbl = New Microsoft.VisualBasic.Compatibility.VB6.LabelArray(Me.components)
+    Me.Tools.SuspendLayout()
+    CType(Me.Lbl, System.ComponentModel.ISupportInitialize).BeginInit()
+    Me.SuspendLayout()
+    '
+    'Apod
+    '
+    Me.Apod.BackColor = System.Drawing.SystemColors.Window
+    Me.Apod.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Apod.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+    Me.Apod.ForeColor = System.Drawing.SystemColors.WindowText
+    Me.Apod.Items.AddRange(New Object() {"Τακτικές", "Δώρο Πάσχα", "Δώρο Χριστουγέννων", "Επίδομα Αδείας"})
+    Me.Apod.Location = New System.Drawing.Point(103, 87)
+    Me.Apod.Name = "Apod"
+    Me.Apod.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Apod.Size = New System.Drawing.Size(177, 24)
+    Me.Apod.TabIndex = 3
+    '
+    'Ccode
+    '
+    Me.Ccode.AcceptsReturn = True
+    Me.Ccode.BackColor = System.Drawing.SystemColors.Window
+    Me.Ccode.BorderStyle = System.Windows.Forms.BorderStyle.None
+    Me.Ccode.Cursor = System.Windows.Forms.Cursors.IBeam
+    Me.Ccode.Enabled = False
+    Me.Ccode.ForeColor = System.Drawing.SystemColors.WindowText
+    Me.Ccode.Location = New System.Drawing.Point(103, 45)
+    Me.Ccode.MaxLength = 10
+    Me.Ccode.Name = "Ccode"
+    Me.Ccode.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Ccode.Size = New System.Drawing.Size(94, 15)
+    Me.Ccode.TabIndex = 0
+    '
+    'Mon
+    '
+    Me.Mon.AcceptsReturn = True
+    Me.Mon.BackColor = System.Drawing.SystemColors.Window
+    Me.Mon.BorderStyle = System.Windows.Forms.BorderStyle.None
+    Me.Mon.Cursor = System.Windows.Forms.Cursors.IBeam
+    Me.Mon.ForeColor = System.Drawing.SystemColors.WindowText
+    Me.Mon.Location = New System.Drawing.Point(149, 67)
+    Me.Mon.MaxLength = 4
+    Me.Mon.Name = "Mon"
+    Me.Mon.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Mon.Size = New System.Drawing.Size(20, 15)
+    Me.Mon.TabIndex = 2
+    Me.Mon.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+    '
+    'Etos
+    '
+    Me.Etos.AcceptsReturn = True
+    Me.Etos.BackColor = System.Drawing.SystemColors.Window
+    Me.Etos.BorderStyle = System.Windows.Forms.BorderStyle.None
+    Me.Etos.Cursor = System.Windows.Forms.Cursors.IBeam
+    Me.Etos.ForeColor = System.Drawing.SystemColors.WindowText
+    Me.Etos.Location = New System.Drawing.Point(103, 67)
+    Me.Etos.MaxLength = 4
+    Me.Etos.Name = "Etos"
+    Me.Etos.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Etos.Size = New System.Drawing.Size(40, 15)
+    Me.Etos.TabIndex = 1
+    Me.Etos.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+    '
+    'Progbar
+    '
+    Me.Progbar.Dock = System.Windows.Forms.DockStyle.Bottom
+    Me.Progbar.Location = New System.Drawing.Point(0, 113)
+    Me.Progbar.Name = "Progbar"
+    Me.Progbar.Size = New System.Drawing.Size(598, 20)
+    Me.Progbar.TabIndex = 4
+    '
+    'ImgLst
+    '
+    Me.ImgLst.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+    Me.ImgLst.ImageSize = New System.Drawing.Size(32, 32)
+    Me.ImgLst.TransparentColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+    '
+    'Tools
+    '
+    Me.Tools.ImageList = Me.ImgLst
+    Me.Tools.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Button1, Me.Button2})
+    Me.Tools.Location = New System.Drawing.Point(0, 0)
+    Me.Tools.Name = "Tools"
+    Me.Tools.Size = New System.Drawing.Size(598, 43)
+    Me.Tools.TabIndex = 5
+    '
+    'Button1
+    '
+    Me.Button1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+    Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
+    Me.Button1.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+    Me.Button1.ImageTransparentColor = System.Drawing.Color.Magenta
+    Me.Button1.Name = "Button1"
+    Me.Button1.Size = New System.Drawing.Size(40, 40)
+    Me.Button1.Text = "ToolStripButton1"
+    Me.Button1.ToolTipText = "Υπολογισμός"
+    '
+    'Button2
+    '
+    Me.Button2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+    Me.Button2.Image = CType(resources.GetObject("Button2.Image"), System.Drawing.Image)
+    Me.Button2.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+    Me.Button2.ImageTransparentColor = System.Drawing.Color.Magenta
+    Me.Button2.Name = "Button2"
+    Me.Button2.Size = New System.Drawing.Size(40, 40)
+    Me.Button2.Text = "ToolStripButton2"
+    Me.Button2.ToolTipText = "Εξοδος"
+    '
+    'Lbl1
+    '
+    Me.Lbl1.BackColor = System.Drawing.SystemColors.Window
+    Me.Lbl1.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Lbl1.ForeColor = System.Drawing.SystemColors.WindowText
+    Me.Lbl.SetIndex(Me.Lbl1, CType(1, Short))
+    Me.Lbl1.Location = New System.Drawing.Point(3, 90)
+    Me.Lbl1.Name = "Lbl1"
+    Me.Lbl1.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Lbl1.Size = New System.Drawing.Size(96, 18)
+    Me.Lbl1.TabIndex = 9
+    Me.Lbl1.Text = "Aποδοχή:"
+    '
+    'Cepon
+    '
+    Me.Cepon.BackColor = System.Drawing.SystemColors.Window
+    Me.Cepon.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Cepon.ForeColor = System.Drawing.SystemColors.ControlText
+    Me.Cepon.Location = New System.Drawing.Point(200, 45)
+    Me.Cepon.Name = "Cepon"
+    Me.Cepon.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Cepon.Size = New System.Drawing.Size(395, 18)
+    Me.Cepon.TabIndex = 8
+    '
+    'Lbl0
+    '
+    Me.Lbl0.BackColor = System.Drawing.SystemColors.Window
+    Me.Lbl0.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Lbl0.ForeColor = System.Drawing.SystemColors.ControlText
+    Me.Lbl.SetIndex(Me.Lbl0, CType(0, Short))
+    Me.Lbl0.Location = New System.Drawing.Point(3, 45)
+    Me.Lbl0.Name = "Lbl0"
+    Me.Lbl0.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Lbl0.Size = New System.Drawing.Size(96, 18)
+    Me.Lbl0.TabIndex = 7
+    Me.Lbl0.Text = "Εταιρεία:  "
+    '
+    'Lbl3
+    '
+    Me.Lbl3.BackColor = System.Drawing.SystemColors.Window
+    Me.Lbl3.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Lbl3.ForeColor = System.Drawing.SystemColors.WindowText
+    Me.Lbl.SetIndex(Me.Lbl3, CType(3, Short))
+    Me.Lbl3.Location = New System.Drawing.Point(3, 67)
+    Me.Lbl3.Name = "Lbl3"
+    Me.Lbl3.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Lbl3.Size = New System.Drawing.Size(96, 18)
+    Me.Lbl3.TabIndex = 6
+    Me.Lbl3.Text = "Έτος/Μηνας:"
+    '
+    'QuanetiaEnhm
+    '
+    Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.BackColor = System.Drawing.SystemColors.Control
+    Me.ClientSize = New System.Drawing.Size(598, 133)
+    Me.Controls.Add(Me.Apod)
+    Me.Controls.Add(Me.Ccode)
+    Me.Controls.Add(Me.Mon)
+    Me.Controls.Add(Me.Etos)
+    Me.Controls.Add(Me.Progbar)
+    Me.Controls.Add(Me.Tools)
+    Me.Controls.Add(Me.Lbl1)
+    Me.Controls.Add(Me.Cepon)
+    Me.Controls.Add(Me.Lbl0)
+    Me.Controls.Add(Me.Lbl3)
+    Me.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(161, Byte))
+    Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+    Me.KeyPreview = True
+    Me.Location = New System.Drawing.Point(3, 22)
+    Me.MaximizeBox = False
+    Me.Name = "QuanetiaEnhm"
+    Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+    Me.Text = "Ενημέρωση Μισθοδοσίας"
+    Me.Tools.ResumeLayout(False)
+    Me.Tools.PerformLayout()
+    CType(Me.Lbl, System.ComponentModel.ISupportInitialize).EndInit()
+    Me.ResumeLayout(False)
+    Me.PerformLayout()
+
+  End Sub
+  Friend WithEvents Button1 As System.Windows.Forms.ToolStripButton
+  Friend WithEvents Button2 As System.Windows.Forms.ToolStripButton
+#End Region
+End Class
