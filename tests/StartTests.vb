@@ -1,0 +1,6 @@
+Public Class StartTests
+    <Fact>
+    Public Sub MainFormTypeExists()
+        Assert.NotNull(GetType(Global.Norneto.Main))
+    End Sub
+End Class
