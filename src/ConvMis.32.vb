@@ -1,6 +1,6 @@
 Imports ADODB
 
-Module ConvMis
+Partial Module ConvMis
 
 #Region "Convs"
 

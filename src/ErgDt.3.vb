@@ -107,7 +107,7 @@ Partial Public Class ErgDt
 		Edoy.Text = Replace(Edoy.Text, "'", "`", 1, Len(Edoy.Text), CompareMethod.Binary)
 	End Sub
 	
-	Private Sub Eamk_Leave() 
+	Private Sub Eamk_Leave() Handles Eamk.Leave
 		If Len(Eamk.Text) < 2 Then Exit Sub
 		If Mid(Eamk.Text, Len(Eamk.Text) - 1, 2) = vbCrLf Then Eamk.Text = VB.Left(Eamk.Text, Len(Eamk.Text) - 2)
 	End Sub

@@ -69,10 +69,6 @@ Partial Public Class ErgDt
   Private Sub EamoibTekm_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EamoibTekm.SelectedIndexChanged
     If Eoikodom.SelectedIndex = 1 Then EamoibTekm.SelectedIndex = 0
   End Sub
-  Private Sub Edoy_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Edoy.Leave
-    ' Count = Len covers the whole text, so no apostrophe is left in the field.
-    Edoy.Text = Replace(Edoy.Text, "'", "`", 1, Len(Edoy.Text))
-  End Sub
   Private Sub Eeee_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Eeee.SelectedIndexChanged
     If Eoikodom.SelectedIndex = 1 Then Eeee.SelectedIndex = 0
   End Sub

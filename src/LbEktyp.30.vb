@@ -4,13 +4,10 @@ Imports excel = Microsoft.Office.Interop.Excel
 Imports VB = Microsoft.VisualBasic
 Imports ADODB
 
-Module LbEktyp
+Partial Module LbEktyp
     Public PosEisf As Single
     '
-    Private I, J As Short
     '
-    Private Wstr As String
-    Private Lin() As String
     ''' <summary>
     ''' Each bound must match the corresponding LogArth array dimension. EisfNoPlhr is cleared once
     ''' for every J, which has no further effect.

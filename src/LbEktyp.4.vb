@@ -1,11 +1,10 @@
 Option Strict Off
 Option Explicit On
 
-Module LbEktyp
+Partial Module LbEktyp
 	
 	Private I, J As Short
 	Private Wstr As String
-	Private Lin() As String
 	
 	
     ''' <summary>

@@ -1,4 +1,4 @@
-Module LbEktyp
+Partial Module LbEktyp
 
     ''' <summary>
     ''' Writes one statement file per company for year Etos, then zips it and passes it to

@@ -1,9 +1,7 @@
 Imports ADODB
-Module LbEktyp
+Partial Module LbEktyp
 	
     Public Eafm As String
-    Dim Wstr As String
-    Dim Lin() As String
 
     ''' <summary>
     ''' For one company, sums each employee's ErgAuto amounts for the given year and month. ErgNo

@@ -1,9 +1,4 @@
 Partial Module LbEktyp
-    Public CompCode As String
-    Public Lafm As String
-    Private I As Short, Wstr As String
-    Private GetFile As Boolean
-    Private Lin() As String
     ''' <summary>
     ''' Writes the header, company and totals records to file number 1, each padded to 148
     ''' characters. File 1 must be open and Rslt(0) must be on the company row.

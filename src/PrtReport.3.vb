@@ -5,31 +5,6 @@ Imports Threading
 Partial Public Class PrtReport
     Inherits System.Windows.Forms.Form
 
-    Private RepRslt As Recordset
-    Dim I As Short
-    Private KeyPr As Short
-    Dim KinData As Boolean
-    Private FldLen() As Byte
-    Private FldTit() As String
-    Dim Prtlen As Short
-    ''' <summary>
-    ''' Synt is the share applied to the current row; it stays 1 unless a cost-centre split sets it.
-    ''' </summary>
-    Private Tsum() As Integer, Ksum() As Integer, Ysum() As Integer, Synt As Single
-    Public WithEvents Synola As System.Windows.Forms.CheckBox
-    Public WithEvents PrtRest As System.Windows.Forms.CheckBox
-    Public WithEvents PerYpo As System.Windows.Forms.CheckBox
-    Public WithEvents PerKk As System.Windows.Forms.CheckBox
-    Public WithEvents ChngPg As System.Windows.Forms.CheckBox
-    Public WithEvents Etos As System.Windows.Forms.TextBox
-    Public WithEvents Ccode As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-    Public WithEvents Cepon As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
-    Public WithEvents Ecode As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-    Public WithEvents Eepon As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
-    Public WithEvents Mon As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-    Public WithEvents Pperiod As Microsoft.VisualBasic.Compatibility.VB6.CheckBoxArray
-    Public WithEvents Ycode As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
-    Public WithEvents OikEpil As System.Windows.Forms.CheckBox
 
     Private Sub PrtData()
         Dim Kk As New Recordset, Erg As New Recordset, Prt As New Lbprint

@@ -65,6 +65,9 @@ Partial Public Class PrtReport
     Private Ksum(19) As Integer 'Άθρ.-> Κατ.
     Private Ysum(19) As Integer 'Άθρ. Υποκαταστ. ή Σαμείων
     Private Decs(19) As Byte 'Δεκαδικά ψηφία Αθροίσματος
+    ''' <summary>
+    ''' Synt is the share applied to the current row; it stays 1 unless a cost-centre split sets it.
+    ''' </summary>
     Private Synt As Single
 
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -3,8 +3,8 @@ Imports ADODB
 Partial Public Class PrtTam
     Inherits System.Windows.Forms.Form
 
-    Dim Sql$, SqlComp$, E$(), Y$(), C$()
-    Dim Lin$, Wstr$
+    Dim Sql$
+    Dim Lin$
 
     Private Sub WrtTAISYT()
         Dim MyKin As Lbprog.Kinrec, ArMhtrErg$
