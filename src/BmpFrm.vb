@@ -8,7 +8,7 @@ Public Class BmpFrm
 
 		Img.Width = Me.Width : Img.Height = Me.Height
         ' Themes up to 16 have PNG pictures, later ones JPG: theme 3 loads Images\NornetoIntro3.png.
-        Img.Image = System.Drawing.Image.FromFile(CStr(My.Application.Info.DirectoryPath & "\Images\" & "NornetoIntro" & CStr(ThemeNumber) & IIf(ThemeNumber <= 16, ".png", ".jpg")))
+        Img.Image = System.Drawing.Image.FromFile(CStr(My.Application.Info.DirectoryPath & "/Images/" & "NornetoIntro" & CStr(ThemeNumber) & IIf(ThemeNumber <= 16, ".png", ".jpg")))
         Img.SizeMode = PictureBoxSizeMode.StretchImage
 		Me.SendToBack()
 	End Sub

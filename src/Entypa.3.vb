@@ -167,105 +167,105 @@ Partial Public Class Entypa
         ' Image.FromFile raises an error, which ErrHand reports before closing the form. Pg(0) to
         ' Pg(2) are shown only for the three-page notices, and Pg(0) and Pg(1) for 45 and 46.
         Select Case Lsel
-            Case 0 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Pros.jpg") : Me.Text = "Προσωρινή Δήλωση Φόρου"
+            Case 0 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Pros.jpg") : Me.Text = "Προσωρινή Δήλωση Φόρου"
             Case 1
                 Select Case Lkin
-                    Case 1 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Orist.jpg")
-                    Case 2 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E20.jpg")
-                    Case 3 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E21.jpg")
+                    Case 1 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Orist.jpg")
+                    Case 2 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E20.jpg")
+                    Case 3 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E21.jpg")
                 End Select
                 Me.Text = "Οριστική Δήλωση Φορου"
-            Case 2 : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\A4Pnew.jpg")
+            Case 2 : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/A4Pnew.jpg")
                 If Lprokat = True Then
                     If LchgPg = True Then
-                        Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ProkBig.jpg")
+                        Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ProkBig.jpg")
                     Else
-                        Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ProkTwo.jpg")
+                        Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ProkTwo.jpg")
                     End If
                 Else
                     If Lanal = False And LchgPg = False Then
-                        Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodTwo.jpg")
-                        Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodTwoE.jpg")
+                        Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodTwo.jpg")
+                        Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodTwoE.jpg")
                     Else
                         If Lanal = True Then
-                            Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodBig.jpg")
-                            Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodBigE.jpg")
+                            Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodBig.jpg")
+                            Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodBigE.jpg")
                         Else
                             If LchgPg = True Then
-                                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodOne.jpg")
-                                Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodOneE.jpg")
+                                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodOne.jpg")
+                                Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodOneE.jpg")
                             End If
                         End If
                     End If
                 End If
                 Me.Text = "Αποδείξεις Πληρωμών"
             Case 3
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Apol1.jpg")
-                Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Apol2.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Apol1.jpg")
+                Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Apol2.jpg")
                 Me.Text = "Απόδοση Φόρου Απολυομένων"
             Case 4
                 If Letos(0) <= 2017 Then
-                    Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\BebApod.jpg")
+                    Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/BebApod.jpg")
                 Else
-                    Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\BebApodNew.jpg")
+                    Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/BebApodNew.jpg")
                 End If
-                Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\BebRst.jpg")
+                Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/BebRst.jpg")
                 Me.Text = "Βεβαιώσεις Αποδοχών"
             Case 5
                 If LchgPg = True Then
-                    Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodOikOne.jpg")
+                    Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodOikOne.jpg")
                 Else
-                    Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodOik.jpg")
+                    Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodOik.jpg")
                 End If
                 Me.Text = "Αποδείξεις Πληρωμών Οικοδομικών Εργων"
-            Case 6 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\PinPros.jpg")
+            Case 6 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/PinPros.jpg")
                 Me.Text = "Πίνακας Προσωπικού"
-            Case 7, 36 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Epid.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\EpidB.jpg")
+            Case 7, 36 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Epid.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/EpidB.jpg")
                 Me.Text = "Κατάσταση Επιδοτήσεων Εισφορών"
-            Case 8 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Yperor.jpg")
+            Case 8 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Yperor.jpg")
                 Me.Text = "Eιδικό Βιβλίο Υπερωριών"
-            Case 9 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\EpidHm.jpg")
+            Case 9 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/EpidHm.jpg")
                 Me.Text = "Κατάσταση Επιδοτήσεων Ημερομισθίου"
             Case 10, 20
                 Pg(0).Visible = True : Pg(1).Visible = True : Pg(2).Visible = True
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E71.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E72.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E73.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E71.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E72.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E73.jpg")
                 Me.Text = "Βεβαίωση Απόλυσης Ορισμένου Χρόνου"
-            Case 11, 21 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AtomSymb.jpg")
+            Case 11, 21 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AtomSymb.jpg")
                 Me.Text = "Γνωστοποίηση Ορων Ατομικής Σύμβασης Εργασίας"
             Case 12, 22
                 Pg(0).Visible = True : Pg(1).Visible = True : Pg(2).Visible = True
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E51.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E52.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E53.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E51.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E52.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E53.jpg")
                 Me.Text = "Αναγγελια Οικειοθελούς Αποχώρησης"
             Case 13, 23
                 Pg(0).Visible = True : Pg(1).Visible = True : Pg(2).Visible = True
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E31.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E32.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E33.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E31.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E32.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E33.jpg")
                 Me.Text = "Αναγγελία Πρόσληψης"
             Case 14, 24
                 Pg(0).Visible = True : Pg(1).Visible = True : Pg(2).Visible = True
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E61.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E62.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E63.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E61.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E62.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E63.jpg")
                 Me.Text = "Καταγγελία Σύμβασης Εργασίας"
-            Case 18, 28 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Meriki.jpg")
+            Case 18, 28 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Meriki.jpg")
                 Me.Text = "Οροι ατομικής σύμβασης εργασίας μερικής απασχόλησης"
-            Case 19 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogAsf1.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogAsf2.jpg")
+            Case 19 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogAsf1.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogAsf2.jpg")
                 Me.Text = "Αίτηση Απογραφής Ασφαλισμένου"
-            Case 30 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\BebNoOf.jpg")
+            Case 30 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/BebNoOf.jpg")
                 Me.Text = "Αίτηση για χορήγηση βεβαίωσης μη οφειλής"
-            Case 31 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogErg1.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogErg2.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogErg3.jpg") : Temp(3).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogErg4.jpg")
+            Case 31 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogErg1.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogErg2.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogErg3.jpg") : Temp(3).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogErg4.jpg")
                 Me.Text = "Αίτηση Απογραφή Εργοδότη"
-            Case 32 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Quanetia.jpg")
+            Case 32 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Quanetia.jpg")
                 Me.Text = "Αποδείξεις Πληρωμών"
-            Case 33 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\MazPros.jpg")
+            Case 33 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/MazPros.jpg")
                 Me.Text = "Μαζική Γνωστοποίηση Προσλήψεων"
-            Case 34 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\MazApol.jpg")
+            Case 34 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/MazApol.jpg")
                 Me.Text = "Μαζική Γνωστοποίηση Απολύσεων"
-            Case 35 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\XartOga.jpg")
+            Case 35 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/XartOga.jpg")
                 Me.Text = "Απόδοση Τελών Χαρτοσημου-ΟΓΑ"
-            Case 37 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AnagSyg.jpg")
+            Case 37 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AnagSyg.jpg")
                 Me.Text = "Αναγγελία Απασχόλησης Συγγενών"
-            Case 38 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Epoxikot.jpg")
+            Case 38 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Epoxikot.jpg")
                 Me.Text = "Βεβαίωση Εποχικότητας"
             Case 39
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Teayfe.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Teayfe.jpg")
                 Me.Text = "Αίτηση Καταβολής Εισφορών"
                 ' Lpar(0) is split into three 4-character parts: characters 1 to 4, characters 5
                 ' to 8, and the last four. For "AAAABBBBCCCC" this gives "AAAA", "BBBB" and
@@ -277,7 +277,7 @@ Partial Public Class Entypa
                 aCtrlNm(2) = Microsoft.VisualBasic.Right(Lpar(0), 4)
                 GetTameia(Tcod, Tpers, Tnum, Tsum, Trim(Microsoft.VisualBasic.Right(Lpar(1), Len(Lpar(1)) - 1)), aCtrlNm)
             Case 40
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Tayfe.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Tayfe.jpg")
                 Me.Text = "Αίτηση Καταβολής Εισφορών"
                 aCtrlNm(0) = Microsoft.VisualBasic.Left(Lpar(0), 4)
                 aCtrlNm(1) = Mid(Lpar(0), 5, 4)
@@ -285,22 +285,22 @@ Partial Public Class Entypa
                 GetTameia(Tcod, Tpers, Tnum, Tsum, Trim(Microsoft.VisualBasic.Right(Lpar(1), Len(Lpar(1)) - 1)), aCtrlNm)
             ' This form has no background image.
             Case 41 : Me.Text = "Αποδειξεις Πληρωμών EXAMPLE TRADING"
-            Case 42 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\MetErg1.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\MetErg2.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\MetErg3.jpg") : Temp(3).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\MetErg4.jpg")
+            Case 42 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/MetErg1.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/MetErg2.jpg") : Temp(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/MetErg3.jpg") : Temp(3).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/MetErg4.jpg")
                 Me.Text = "Αίτηση Μεταβολής Στοιχείων Εργοδότη"
-            Case 43, 143 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E121Oik.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E122Oik.jpg")
+            Case 43, 143 : Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E121Oik.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E122Oik.jpg")
                 Me.Text = "Αναγγελία Απασχολουμένων Οικοδομικών Εργων"
             Case 44
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E351.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E352.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E351.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E352.jpg")
                 Me.Text = "Αναγγελία Πρακτικής Ασκησης"
             Case 45, 46
                 Pg(0).Visible = True : Pg(1).Visible = True
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AtomSymb1.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AtomSymb2.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AtomSymb1.jpg") : Temp(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AtomSymb2.jpg")
                 Me.Text = "Γνωστοποίηση Ορων Ατομικής Σύμβασης Εργασίας"
             Case 47
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\OikSymb.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/OikSymb.jpg")
                 Me.Text = "Σύμβαση Ορισμένου Χρόνου Οικοδόμων"
             Case 48
-                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\N105Oiko.jpg")
+                Temp(0).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/N105Oiko.jpg")
                 Me.Text = "Υπεύθυνες Δηλώσεις"
             Case 15
             Case 16

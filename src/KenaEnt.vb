@@ -60,136 +60,136 @@ Public Class KenaEnt
 			Case 0 'Προσωρυηνή Δήλωση Φόρου
 				' The images are read from the application folder. Image.FromFile keeps the file
 				' locked while the image is in use.
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Pros.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Pros.jpg")
 				
 			Case 1 'Οριστική Δήλωση Μισθωτών - Επιχειρημ
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Orist.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Orist.jpg")
 				
 			Case 2 'Οριστική Δήλωση Ελευθ. Επαγγελ.
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E20.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E20.jpg")
 				
 			Case 3 'Οριστική Δήλωση Εμπ-Επιχ
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E21.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E21.jpg")
 				
 			Case 4 'Αποδείξεις Πληρωμών με αναλυση
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodBig.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodBig.jpg")
 				
 			Case 5
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodOne.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodOne.jpg")
 				
 			Case 6
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodTwo.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodTwo.jpg")
 				
 			Case 7 'Απόδοση Φόρου Απολυομένων
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Apol1.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Apol1.jpg")
 				
 			Case 8 'Απόδοση Φόρου Απολυομένων Σελ2
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Apol2.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Apol2.jpg")
 				
 			Case 9
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\BebApod.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/BebApod.jpg")
 				
 			Case 10 'Βεβαιώσεις Αποδοχών Λοιπων
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\BebRst.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/BebRst.jpg")
 				
 			Case 11 'Αποδείξεις Πληρωμών Οικοδομικών εργων
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApodOik.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApodOik.jpg")
 				
 			Case 12 'Πίνακας Προσωπικού ΙΚΑ
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\PinPros.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/PinPros.jpg")
 				
 			Case 13 'Κατάσταση Επιδοτήσεων
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Epid.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Epid.jpg")
 				
 			Case 14 'Βεβαιωση Απόλυσης Ορισμένου
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E71.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E71.jpg")
 				
 			Case 15 'Βεβαιωση Απόλυσης Ορισμένου Σελ - 2
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E72.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E72.jpg")
 				
 			Case 16 'Βεβαιωση Απόλυσης Ορισμένου τρίτεροφο
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E73.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E73.jpg")
 				
 			Case 17 'Γνωστοποίηση Όρων Ατομικής Συμβάσεως Εργασίας
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AtomSymb.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AtomSymb.jpg")
 				
 			Case 18 'Αναγγελία Οικειοθελούς Αποχώρησης
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E51.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E51.jpg")
 				
 			Case 19 'Αναγγελία Οικειοθελούς Αποχώρησης 2
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E52.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E52.jpg")
 				
 			Case 20 'Αναγγελία Οικειοθελούς Αποχώρησης 3
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E53.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E53.jpg")
 				
 			Case 21 'Καταγγελία Συμβάσεως Εργασίας
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E61.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E61.jpg")
 				
 			Case 22 'Καταγγελία Συμβάσεως Εργασίας 2
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E62.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E62.jpg")
 				
 			Case 23 'Καταγγελία Συμβάσεως Εργασίας 3
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E63.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E63.jpg")
 				
 			Case 24 'Αναγγελία Πρόσληψης / Match Bion
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E31.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E31.jpg")
 				
 			Case 25 'Αναγγελία Πρόσληψης / Match Bion 2
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E32.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E32.jpg")
 				
 			Case 26 'Αναγγελία Πρόσληψης / Match Bion  Ξενοδοχείων
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E33.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E33.jpg")
 				
 			Case 27 'Όροι Ατομικής Σύμβασης Εργασίας Μερικής Απασχόλησης
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Meriki.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Meriki.jpg")
 				
 			Case 28 'Αίτηση Απογραφή Ασφαλισμένου Σελ1
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogAsf1.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogAsf1.jpg")
 				
 			Case 29 'Αίτηση Απογραφή Ασφαλισμένου Σελ2
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogAsf2.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogAsf2.jpg")
 				
 			Case 30 'Αίτηση Βεβαίωσης Μή Οφειλής
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\BebNoOf.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/BebNoOf.jpg")
 				
 			Case 31
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogErg1.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogErg1.jpg")
 				
 			Case 32
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogErg2.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogErg2.jpg")
 				
 			Case 33
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogErg3.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogErg3.jpg")
 				
 			Case 34
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\ApogErg4.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/ApogErg4.jpg")
 				
 			Case 35 'Ειδικό Βιβλίο Υπερωριών
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Yperor.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Yperor.jpg")
 				
 			Case 36 'Επιδότηση Ημερομισθίου
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\EpidHm.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/EpidHm.jpg")
 				
 			Case 37 'Βιβλίο Αδειών1
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E11.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E11.jpg")
 				
 			Case 38 'Βιβλίο Αδειών2
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E12.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E12.jpg")
 				
 			Case 39 'Βεβαίωση Εποχικότητας
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Epoxikot.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Epoxikot.jpg")
 				
 			Case 40 'Αναγγελία Απασχόλησης Συγγενών
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\AnagSyg.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/AnagSyg.jpg")
 				
 			Case 41 'Πρακτική Σπουδαστών Σελ1
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E351.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E351.jpg")
 				
 			Case 42 'Πρακτική Σπουδαστών Σελ2
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E352.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E352.jpg")
 				
 			Case 43 'Ημερήσια Απασχόληση Οικοδόμων
-				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\E12Oik.jpg")
+				Pict.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/E12Oik.jpg")
 				
 		End Select
 		

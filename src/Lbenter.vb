@@ -82,11 +82,11 @@ Partial Public Class Lbenter
             Main.IntTmr0.Enabled = True
             News.NewsTmr.Interval = 30000
             News.NewsTmr.Enabled = True
-            News.IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\IntRun.png")
+            News.IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/IntRun.png")
         Else
             Main.IntTmr0.Enabled = False
             News.NewsTmr.Enabled = False
-            News.IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\IntStop.png")
+            News.IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/IntStop.png")
             News.IntImg.Refresh()
         End If
         News.IntImg.Enabled = (InterEnable.CheckState = System.Windows.Forms.CheckState.Checked)

@@ -160,27 +160,27 @@ Partial Module Lbmodule
     End Sub
     Public Sub LoadImages(ByRef Frm As Windows.Forms.Form, ByRef ImgLst As ImageList, ByRef Tools As ToolStrip)
         Dim Img As System.Drawing.Image
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Select.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Select.png")
         ImgLst.Images.Add("Sel", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\New.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/New.png")
         ImgLst.Images.Add("New", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Upd.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Upd.png")
         ImgLst.Images.Add("Upd", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Delete.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Delete.png")
         ImgLst.Images.Add("Del", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Print.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Print.png")
         ImgLst.Images.Add("Prt", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Copy.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Copy.png")
         ImgLst.Images.Add("Cpy", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\PgUp.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/PgUp.png")
         ImgLst.Images.Add("PUp", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\RowUp.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/RowUp.png")
         ImgLst.Images.Add("Rup", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\RowDn.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/RowDn.png")
         ImgLst.Images.Add("Rdn", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\PgDn.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/PgDn.png")
         ImgLst.Images.Add("Pdn", Img)
-        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Exit.png")
+        Img = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Exit.png")
         ImgLst.Images.Add("Ext", Img)
         Img = Nothing
         ImgLst.ImageSize = New Size(36, 36)
@@ -194,36 +194,36 @@ Partial Module Lbmodule
 
         Select Case LoadType
             Case 0
-                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Screen.png")
-                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Print.png")
-                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Exit.png")
+                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Screen.png")
+                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Print.png")
+                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Exit.png")
             Case 1
-                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Save.png")
+                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Save.png")
                 Tools.Items(0).ToolTipText = "Αρχείο"
-                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Internet.png")
+                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Internet.png")
                 Tools.Items(1).ToolTipText = "Ηλεκτρονική Αποστολή"
-                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Exit.png")
+                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Exit.png")
             Case 2
-                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Screen.png")
-                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Save.png")
+                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Screen.png")
+                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Save.png")
                 Tools.Items(1).ToolTipText = "Αρχείο Εισφορών"
-                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Exit.png")
+                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Exit.png")
             Case 3
-                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Screen.png")
-                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Print.png")
-                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Save.png")
-                Tools.Items(3).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Exit.png")
+                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Screen.png")
+                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Print.png")
+                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Save.png")
+                Tools.Items(3).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Exit.png")
             Case 4
-                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Screen.png")
-                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Internet.png")
+                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Screen.png")
+                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Internet.png")
                 Tools.Items(1).ToolTipText = "Ηλεκτρονική Αποστολή"
-                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Exit.png")
+                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Exit.png")
             Case 5
-                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Screen.png")
-                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Print.png")
-                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Save.png")
-                Tools.Items(3).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Internet.png")
-                Tools.Items(4).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Exit.png")
+                Tools.Items(0).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Screen.png")
+                Tools.Items(1).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Print.png")
+                Tools.Items(2).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Save.png")
+                Tools.Items(3).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Internet.png")
+                Tools.Items(4).Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Exit.png")
             Case Else
 
         End Select

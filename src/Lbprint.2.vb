@@ -120,7 +120,7 @@ Partial Public Class Lbprint
         FlLen = Plen
         ZoomNo = 0
         If PrtIcon <> "" Then
-            PrtIcon = My.Application.Info.DirectoryPath + "\" + PrtIcon
+            PrtIcon = My.Application.Info.DirectoryPath + "/" + PrtIcon
             Ipict.Image = Image.FromFile(PrtIcon)
         End If
         For I = 0 To PrtTit - 1
@@ -265,7 +265,7 @@ L4:
             Else
                 Me.Height = MainClHei - 2 * Me.Top
             End If
-            Pict.Load(My.Application.Info.DirectoryPath & "\Images\A4Pnew.Jpg")
+            Pict.Load(My.Application.Info.DirectoryPath & "/Images/A4Pnew.Jpg")
         Else
             If MainClWid > 1090 + Vert.Width + 2 * Me.Left + 16 Then
                 Me.Width = CInt(1090 + Vert.Width + 16)
@@ -277,7 +277,7 @@ L4:
             Else
                 Me.Height = MainClHei - Me.Top * 2
             End If
-            Pict.Load(My.Application.Info.DirectoryPath & "\Images\A4Lnew.Jpg")
+            Pict.Load(My.Application.Info.DirectoryPath & "/Images/A4Lnew.Jpg")
         End If
         ' The form always stays at least 20 smaller than the main client area.
         If Me.Width >= MainClWid Then

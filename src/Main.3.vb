@@ -210,7 +210,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub FixMnuLekt()
         For I = 1 To 14
-            MainMnu.Items(I).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\VerticalMenu\" & CStr(I) & "V.png")
+            MainMnu.Items(I).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/VerticalMenu/" & CStr(I) & "V.png")
         Next
         MainMnu.Items(1).Text = "Κύριες Εργασίες            ›"
         MainMnu.Items(2).Text = "Εκτυπώσεις                   ›"
@@ -314,18 +314,18 @@ Partial Public Class Main
                 My.Forms.News.Show()
                 My.Forms.News.Dock = DockStyle.Bottom
                 Control.Text = "Disable News"
-                Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\hidephoto.png")
+                Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/hidephoto.png")
             Else
                 My.Forms.News.Visible = False
                 Control.Text = "Enable News"
-                Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\viewphoto.png")
+                Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/viewphoto.png")
             End If
             Exit Sub
         End If
         If Control.Name = "Mn1200" Then
             If My.Forms.BmpFrm.Visible = True Then
                 Control.Text = "Enable Photo"
-                Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\viewphoto.png")
+                Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/viewphoto.png")
                 For Each Control1 As Control In Me.Controls
                     If TypeOf Control1 Is MdiClient Then
                         Exit For
@@ -336,7 +336,7 @@ Partial Public Class Main
                 SaveParam()
             Else
                 Control.Text = "Disable Photo"
-                Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\hidephoto.png")
+                Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/hidephoto.png")
                 My.Forms.BmpFrm.MdiParent = Me
                 My.Forms.BmpFrm.Show()
                 My.Forms.BmpFrm.SendToBack()
@@ -406,7 +406,7 @@ Partial Public Class Main
             Item.Image = Nothing
         Next
         Control.ForeColor = ColorTranslator.FromHtml("#d80027")
-        Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\canvas.png")
+        Control.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/canvas.png")
         MainMnu10.DropDown.Close()
     End Sub
     ''' <summary>

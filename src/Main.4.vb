@@ -282,7 +282,7 @@ leave:
                 Dim OptMenuItem As ToolStripMenuItem = MainMnu.Items(10)
                 Dim PhotoMenu As ToolStripMenuItem = OptMenuItem.DropDownItems(2)
                 PhotoMenu.Text = "Enable Photo"
-                PhotoMenu.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\viewphoto.png")
+                PhotoMenu.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/viewphoto.png")
             End If
             News.MdiParent = Me
             News.Show()

@@ -122,13 +122,13 @@ Partial Public Class Main
         For Each Mn As Windows.Forms.ToolStripMenuItem In Mn1000.DropDownItems.OfType(Of Windows.Forms.ToolStripMenuItem)()
             If CDbl(Mid$(Mn.Name, 5, 2)) = ThemeNumber Then
                 Mn.ForeColor = ColorTranslator.FromHtml("#d80027")
-                Mn.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\canvas.png")
+                Mn.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/canvas.png")
             End If
         Next
         For Each Mn As Windows.Forms.ToolStripMenuItem In Mn1100.DropDownItems.OfType(Of Windows.Forms.ToolStripMenuItem)()
             If CDbl(Mid$(Mn.Name, 5, 2)) = ThemeNumber Then
                 Mn.ForeColor = ColorTranslator.FromHtml("#d80027")
-                Mn.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\canvas.png")
+                Mn.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/canvas.png")
             End If
         Next
         MainMnu.CanOverflow = True

@@ -67,11 +67,11 @@ Public Class News
         IntImg.Top = Me.ClientRectangle.Height - (IntImg.Height * 2) - 15
         IntImg.Top = RefImg.Top + RefImg.Height + 5
         If Appl.InterEnable = 1 Then
-            IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\IntRun.png")
+            IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/IntRun.png")
             NewsTmr.Interval = 30000
             NewsTmr.Enabled = True
         Else
-            IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\IntStop.png")
+            IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/IntStop.png")
         End If
         ToolTip1.SetToolTip(IntImg, "Παύση Ενημέρωσης")
         IntImg.Enabled = Appl.InterEnable = 1
@@ -119,7 +119,7 @@ Public Class News
 
         NewsMnu = MnuItem.DropDownItems(3)
         NewsMnu.Text = "Enable News"
-        NewsMnu.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\viewphoto.png")
+        NewsMnu.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/viewphoto.png")
 
         NewsTmr.Enabled = False
 
@@ -128,12 +128,12 @@ Public Class News
     Private Sub IntImg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles IntImg.Click
 
         If OnOff Then
-            IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\IntStop.png")
+            IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/IntStop.png")
             ToolTip1.SetToolTip(IntImg, "Εναρξη Ενημέρωσης")
             NewsTmr.Enabled = False
             OnOff = False
         Else
-            IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\IntRun.png")
+            IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/IntRun.png")
             ToolTip1.SetToolTip(IntImg, "Παύση Ενημέρωσης")
             NewsTmr.Interval = 60000
             NewsTmr.Enabled = True
