@@ -155,9 +155,9 @@ Partial Public Class Entypa
                 Lsel >= 20 And Lsel <= 24 Or Lsel = 28 Or Lsel = 44 Or Lsel = 30 Or
                 Lsel = 33 Or Lsel = 34 Or Lsel = 38 Or Lsel = 31 Or Lsel = 41 Or
                 Lsel = 42 Or Lsel = 45 Or Lsel = 46 Or Lsel = 47 Then
-                Pdf.DefaultPageSize = TxPageSize.ps_A4
+                Pdf.DefaultPageSize = TxPageSize.PageSize_A4
             Else
-                Pdf.DefaultPageSize = TxPageSize.ps_A3
+                Pdf.DefaultPageSize = TxPageSize.PageSize_A3
             End If
         End If
 
@@ -279,7 +279,7 @@ Partial Public Class Entypa
             Pages = 3
             While Pages <= 6
                 If Pages = 3 Then If RstRslt3.State = 1 Then RstRslt3.MoveFirst()
-                Pdf.DefaultPageSize = -(Pdf.DefaultPageSize = TxPageSize.ps_A3)
+                Pdf.DefaultPageSize = -(Pdf.DefaultPageSize = TxPageSize.PageSize_A3)
                 PdfPage = PdfPage + 1 : Pdf.AddPage(PdfPage) : Pdf.ReleaseBMPHandle = False
                 ShowEntypo()
                 If RecNos(Pages - 3) <> 0 Then

@@ -231,7 +231,7 @@ L0:
 		Grd.Redraw = True
 		Grd.Cols = 2
 		Grd.Rows = 15
-		Grd.Height = VB6.TwipsToPixelsY(Grd.Rows * (Grd.RowHeight(0) + Grd.GridLineWidth * Lbmodule.PointPix()) * Grd.Font.SizeInPoints / 10)
+		Grd.Height = VB6.TwipsToPixelsY(Grd.Rows * (Grd.RowHeight(0) + Grd.GridLineWidth * VB6.TwipsPerPixelY()) * Grd.Font.SizeInPoints / 10)
 		Grd.Top = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Tools.Height) + 20)
 		Grd.Left = 0
 		Grd.Row = 0
@@ -247,7 +247,7 @@ L0:
             End If
             Grd.ColAlignment(I) = 0
             Grd.FixedAlignment(I) = 0
-            Grd.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Grd.Width) + Grd.ColWidth(I) + Grd.GridLineWidth * Lbmodule.PointPix())
+            Grd.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Grd.Width) + Grd.ColWidth(I) + Grd.GridLineWidth * VB6.TwipsPerPixelY())
 		Next I
 		If Not (AdoRslt.BOF And AdoRslt.EOF) Then GetNext()
         Grd.Focus()
