@@ -7,8 +7,8 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' <summary>
 ''' Έλεγχος Δομής Βάσης Δεδομένων (ProgramMenu 264). Compares the open database with Back.Mdb, the
 ''' empty database of the current version that ships beside the program (BackRestCmp copies it for
-''' every company backup and CheckDatabaseVer compares it the same way). Every table of Back.Mdb
-''' that the database lacks, and every column missing from a table, is listed in Lbprint.
+''' every company backup and CheckDatabaseVer compares the two the same way). For every table both
+''' hold, the columns that one of them lacks are listed in Lbprint.
 ''' </summary>
 Partial Public Class CheckDB
     Inherits System.Windows.Forms.Form
@@ -67,12 +67,26 @@ Partial Public Class CheckDB
         Keypr = KeyCode
     End Sub
 
+    ''' <summary>
+    ''' True when the rowset Rs holds Name in field Fld (compared without regard to case, as both
+    ''' engines treat names).
+    ''' </summary>
+    Private Function HasName(ByVal Rs As Recordset, ByVal Fld As Short, ByVal Name As String) As Boolean
+        HasName = False
+        If Rs.RecordCount = 0 Then Exit Function
+        Rs.MoveFirst()
+        Do
+            If UCase(Trim(Rs.Fields(Fld).Value)) = UCase(Trim(Name)) Then HasName = True : Exit Do
+            Rs.MoveNext()
+        Loop Until Rs.EOF
+    End Function
+
     Private Sub PrtData()
         Dim BackCon As New ADODB.Connection
         Dim MainTb As Recordset, BackTb As Recordset
         Dim MainCl As Recordset, BackCl As Recordset
         Dim Prt As New Lbprint
-        Dim Tbl As String, Fnd As Boolean, Lines As Integer, TblLines As Integer
+        Dim Tbl As String, Lines As Integer
         Keypr = 0
         If Dir(My.Application.Info.DirectoryPath & "\Back.Mdb") = "" Then
             ErrMess(10, "", "", 0)
@@ -88,59 +102,46 @@ Partial Public Class CheckDB
         Prt.InitTitles("", "")
         ProgBar.Minimum = 0
         ProgBar.Value = 0
-        ProgBar.Maximum = BackTb.RecordCount + 1
+        ProgBar.Maximum = MainTb.RecordCount + 1
         Lines = 0
-        If BackTb.RecordCount > 0 Then
-            BackTb.MoveFirst()
+        ' As in CheckDatabaseVer, each table of the database is looked up in Back.Mdb, so Back.Mdb's
+        ' own reference tables are left out. Field 2 of the tables rowset is TABLE_NAME, field 3 of
+        ' the columns rowset COLUMN_NAME.
+        If MainTb.RecordCount > 0 Then
+            MainTb.MoveFirst()
             Do
                 ProgBar.Value = ProgBar.Value + 1
-                Tbl = Trim(BackTb.Fields(2).Value)
-                ' Table names are compared without regard to case, as both engines treat them.
-                Fnd = False
-                If MainTb.RecordCount > 0 Then
-                    MainTb.MoveFirst()
-                    Do
-                        If UCase(Trim(MainTb.Fields(2).Value)) = UCase(Tbl) Then Fnd = True : Exit Do
-                        MainTb.MoveNext()
-                    Loop Until MainTb.EOF
-                End If
-                If Not Fnd Then
-                    Prt.PutLine(VB.Left(Tbl & Space(31), 31) & Space(31) & VB.Left("Δεν υπάρχει ο πίνακας" & Space(40), 40), "")
-                    Lines = Lines + 1
-                Else
-                    MainCl = MisCon.OpenSchema(SchemaEnum.adSchemaColumns, New Object() {Nothing, Nothing, Trim(MainTb.Fields(2).Value), Nothing})
+                Tbl = Trim(MainTb.Fields(2).Value)
+                If HasName(BackTb, 2, Tbl) Then
+                    MainCl = MisCon.OpenSchema(SchemaEnum.adSchemaColumns, New Object() {Nothing, Nothing, Tbl, Nothing})
                     BackCl = BackCon.OpenSchema(SchemaEnum.adSchemaColumns, New Object() {Nothing, Nothing, Trim(BackTb.Fields(2).Value), Nothing})
-                    TblLines = Lines
                     If BackCl.RecordCount > 0 Then
                         BackCl.MoveFirst()
                         Do
-                            ' Field 3 of the columns rowset is COLUMN_NAME.
-                            Fnd = False
-                            If MainCl.RecordCount > 0 Then
-                                MainCl.MoveFirst()
-                                Do
-                                    If UCase(Trim(MainCl.Fields(3).Value)) = UCase(Trim(BackCl.Fields(3).Value)) Then Fnd = True : Exit Do
-                                    MainCl.MoveNext()
-                                Loop Until MainCl.EOF
-                            End If
-                            If Not Fnd Then
+                            If Not HasName(MainCl, 3, BackCl.Fields(3).Value) Then
                                 Prt.PutLine(VB.Left(Tbl & Space(31), 31) & VB.Left(Trim(BackCl.Fields(3).Value) & Space(31), 31) & VB.Left("Δεν υπάρχει το πεδίο" & Space(40), 40), "")
                                 Lines = Lines + 1
                             End If
                             BackCl.MoveNext()
                         Loop Until BackCl.EOF
                     End If
-                    ' The columns are in place; a different count means columns the program does
-                    ' not know.
-                    If MainCl.RecordCount <> BackCl.RecordCount And Lines = TblLines Then
-                        Prt.PutLine(VB.Left(Tbl & Space(31), 31) & Space(31) & VB.Left("Διαφορετικό πλήθος πεδίων" & Space(40), 40), "")
-                        Lines = Lines + 1
+                    ' Columns the version does not have make the counts differ too, the test
+                    ' CheckDatabaseVer applies.
+                    If MainCl.RecordCount > 0 Then
+                        MainCl.MoveFirst()
+                        Do
+                            If Not HasName(BackCl, 3, MainCl.Fields(3).Value) Then
+                                Prt.PutLine(VB.Left(Tbl & Space(31), 31) & VB.Left(Trim(MainCl.Fields(3).Value) & Space(31), 31) & VB.Left("Πεδίο εκτός έκδοσης" & Space(40), 40), "")
+                                Lines = Lines + 1
+                            End If
+                            MainCl.MoveNext()
+                        Loop Until MainCl.EOF
                     End If
                     MainCl.Close()
                     BackCl.Close()
                 End If
-                BackTb.MoveNext()
-            Loop Until BackTb.EOF
+                MainTb.MoveNext()
+            Loop Until MainTb.EOF
         End If
         MainTb.Close()
         BackTb.Close()
