@@ -27,6 +27,13 @@ Partial Public Class Entypa
 		' shifts coordinates, hides the column drawn at 987, 1012 and 1033, and allows one extra
 		' vehicle row.
 		Dim Done2020 As Boolean = (Letos(0) >= 2018)
+		' The certificate's figures are the members of Beb (BebeRec, Entypa.57.vb), which ZeroBeb and
+		' ShowOneBeb fill. These names are Beb's own arrays, so what this routine changes in them lands
+		' in Beb; Splhr, the net pay, is worked out below.
+		Dim Sapod() As Integer = Beb.Sapod, StamPer() As String = Beb.StamPer, StamEisf(,) As Integer = Beb.StamEisf, Sxart() As Integer = Beb.Sxart, Soga() As Integer = Beb.Soga, Sfmy() As Integer = Beb.Sfmy
+		Dim SepidPer() As String = Beb.SepidPer, SepidAxia(,) As Integer = Beb.SepidAxia, SepidAsf() As Byte = Beb.SepidAsf, SepidEisf() As Integer = Beb.SepidEisf, SepidNomos() As String = Beb.SepidNomos
+		Dim Aapod() As Long = Beb.Aapod, AtamEisf(,) As Long = Beb.AtamEisf, Afmy() As Long = Beb.Afmy, AeisfAll() As Long = Beb.AeisfAll, Aetos() As Integer = Beb.Aetos
+		Dim SeisfAll As Integer = Beb.SeisfAll, Speriod As String = Beb.Speriod, Splhr As Integer
 
 
 		'Σύνολο Αποδοχών

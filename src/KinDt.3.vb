@@ -12,7 +12,7 @@ Partial Public Class KinDt
     Dim KeyPr As Short
     Dim FldCnt As Short
     Dim KeysEnable, ShowMess, ErgView, DatChng As Boolean
-    Dim DoraApol, AnadrXeir As Boolean
+    Dim DoraApol, AnadrXeir, ErgKlash As Boolean
     Dim YpoSel As String
     Dim Kcovid As ComboBox()
 
