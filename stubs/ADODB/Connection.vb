@@ -45,29 +45,35 @@ Namespace ADODB
                 Dim Eq As Integer = Part.IndexOf("="c)
                 If Eq > 0 Then Keys(Part.Substring(0, Eq).Trim()) = Part.Substring(Eq + 1).Trim()
             Next
-            Dim File As String
-            If Keys.ContainsKey("DBQ") Then
-                IsServer = False
-                File = FindFile(LocalPath(Keys("DBQ")))
-                DbName = IO.Path.ChangeExtension(Keys("DBQ"), Nothing)
-            ElseIf Keys.ContainsKey("database") Then
-                IsServer = True
-                DbName = Keys("database")
-                File = FindFile(IO.Path.Combine(ServerFolder(), DbName & ".db"))
-                If DbName.Equals("master", StringComparison.OrdinalIgnoreCase) AndAlso Not IO.File.Exists(File) Then IO.File.Create(File).Close()
-            Else
-                Throw AdoError(ErrFail, "Data source name not found and no default driver specified")
-            End If
-            If Not IO.File.Exists(File) Then
-                Throw AdoError(ErrFail, If(IsServer, "Cannot open database """ & DbName & """ requested by the login.", "Could not find file '" & File & "'."))
-            End If
-            Dim C As New SqliteConnection("Data Source=" & File & ";Version=3;FailIfMissing=True;Default Timeout=30")
+            Dim C As SqliteConnection = Nothing
             Try
+                Dim File As String
+                If Keys.ContainsKey("DBQ") Then
+                    IsServer = False
+                    File = FindFile(LocalPath(Keys("DBQ")))
+                    DbName = IO.Path.ChangeExtension(Keys("DBQ"), Nothing)
+                ElseIf Keys.ContainsKey("database") Then
+                    IsServer = True
+                    DbName = Keys("database")
+                    File = FindFile(IO.Path.Combine(ServerFolder(), DbName & ".db"))
+                    If DbName.Equals("master", StringComparison.OrdinalIgnoreCase) AndAlso Not IO.File.Exists(File) Then IO.File.Create(File).Close()
+                Else
+                    Throw AdoError(ErrFail, "Data source name not found and no default driver specified")
+                End If
+                If Not IO.File.Exists(File) Then
+                    Throw AdoError(ErrFail, If(IsServer, "Cannot open database """ & DbName & """ requested by the login.", "Could not find file '" & File & "'."))
+                End If
+                C = New SqliteConnection("Data Source=" & File & ";Version=3;FailIfMissing=True;Default Timeout=30")
                 C.Open()
-                UseNoCase(C)
             Catch ex As Exception
-                C.Dispose()
+                If C IsNot Nothing Then C.Dispose()
+                If TypeOf ex Is Runtime.InteropServices.COMException Then Throw
                 Throw AdoError(ErrFail, ex.Message)
+            End Try
+            Try
+                UseNoCase(C)
+            Catch ex As SqliteException
+                ' A file that can't be written is still read, with SQLite's own comparison.
             End Try
             Db = C
             Tables = Nothing

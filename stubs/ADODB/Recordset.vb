@@ -74,7 +74,8 @@ Namespace ADODB
         Private Prms As List(Of Parameter)
         Private Src As String = ""
 
-        Default Public ReadOnly Property Item(ByVal Index As Object) As Field
+        ' rs(i) is the field; typed Object as the program also uses it as its value (Entypa.31.vb).
+        Default Public ReadOnly Property Item(ByVal Index As Object) As Object
             Get
                 Return Fields(Index)
             End Get
@@ -189,8 +190,10 @@ Namespace ADODB
         End Property
     End Class
 
-    ' A column of a recordset; Value is that column of the recordset's current row.
+    ' A column of a recordset; Value is that column of the recordset's current row. Where the
+    ' program takes a field for a value, it converts as its Value (ADO's default member).
     Public Class Field
+        Implements IConvertible
         Private ReadOnly Owner As Record
         Private ReadOnly Col As Integer
 
@@ -234,6 +237,71 @@ Namespace ADODB
                 Return Owner.Cols(Col).Scale
             End Get
         End Property
+
+        Public Shared Operator =(ByVal F As Field, ByVal V As Object) As Object
+            Return F.Value = V
+        End Operator
+        Public Shared Operator <>(ByVal F As Field, ByVal V As Object) As Object
+            Return F.Value <> V
+        End Operator
+        Public Shared Operator <=(ByVal F As Field, ByVal V As Object) As Object
+            Return F.Value <= V
+        End Operator
+        Public Shared Operator >=(ByVal F As Field, ByVal V As Object) As Object
+            Return F.Value >= V
+        End Operator
+
+        Private Function GetTypeCode() As TypeCode Implements IConvertible.GetTypeCode
+            Return Convert.GetTypeCode(Value)
+        End Function
+        Private Function ToBoolean(ByVal P As IFormatProvider) As Boolean Implements IConvertible.ToBoolean
+            Return Convert.ToBoolean(Value, P)
+        End Function
+        Private Function ToByte(ByVal P As IFormatProvider) As Byte Implements IConvertible.ToByte
+            Return Convert.ToByte(Value, P)
+        End Function
+        Private Function ToChar(ByVal P As IFormatProvider) As Char Implements IConvertible.ToChar
+            Return Convert.ToChar(Value, P)
+        End Function
+        Private Function ToDateTime(ByVal P As IFormatProvider) As Date Implements IConvertible.ToDateTime
+            Return Convert.ToDateTime(Value, P)
+        End Function
+        Private Function ToDecimal(ByVal P As IFormatProvider) As Decimal Implements IConvertible.ToDecimal
+            Return Convert.ToDecimal(Value, P)
+        End Function
+        Private Function ToDouble(ByVal P As IFormatProvider) As Double Implements IConvertible.ToDouble
+            Return Convert.ToDouble(Value, P)
+        End Function
+        Private Function ToInt16(ByVal P As IFormatProvider) As Short Implements IConvertible.ToInt16
+            Return Convert.ToInt16(Value, P)
+        End Function
+        Private Function ToInt32(ByVal P As IFormatProvider) As Integer Implements IConvertible.ToInt32
+            Return Convert.ToInt32(Value, P)
+        End Function
+        Private Function ToInt64(ByVal P As IFormatProvider) As Long Implements IConvertible.ToInt64
+            Return Convert.ToInt64(Value, P)
+        End Function
+        Private Function ToSByte(ByVal P As IFormatProvider) As SByte Implements IConvertible.ToSByte
+            Return Convert.ToSByte(Value, P)
+        End Function
+        Private Function ToSingle(ByVal P As IFormatProvider) As Single Implements IConvertible.ToSingle
+            Return Convert.ToSingle(Value, P)
+        End Function
+        Private Function ToText(ByVal P As IFormatProvider) As String Implements IConvertible.ToString
+            Return Convert.ToString(Value, P)
+        End Function
+        Private Function ToType(ByVal T As Type, ByVal P As IFormatProvider) As Object Implements IConvertible.ToType
+            Return Convert.ChangeType(Value, T, P)
+        End Function
+        Private Function ToUInt16(ByVal P As IFormatProvider) As UShort Implements IConvertible.ToUInt16
+            Return Convert.ToUInt16(Value, P)
+        End Function
+        Private Function ToUInt32(ByVal P As IFormatProvider) As UInteger Implements IConvertible.ToUInt32
+            Return Convert.ToUInt32(Value, P)
+        End Function
+        Private Function ToUInt64(ByVal P As IFormatProvider) As ULong Implements IConvertible.ToUInt64
+            Return Convert.ToUInt64(Value, P)
+        End Function
     End Class
 
 End Namespace

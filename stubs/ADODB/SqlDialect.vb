@@ -15,6 +15,10 @@ Namespace ADODB
     Friend Class Token
         Friend Kind As TokKind
         Friend Text As String
+        ' Text added before and after the token by a translation; the token itself stays as it
+        ' was read, for the steps that follow.
+        Friend Prefix As String = ""
+        Friend Suffix As String = ""
 
         Friend Sub New(ByVal Kind As TokKind, ByVal Text As String)
             Me.Kind = Kind
@@ -87,7 +91,7 @@ Namespace ADODB
             If Last < 0 Then Last = T.Count - 1
             Dim Sb As New Text.StringBuilder
             For I As Integer = First To Last
-                Sb.Append(T(I).Text)
+                Sb.Append(T(I).Prefix).Append(T(I).Text).Append(T(I).Suffix)
             Next
             Return Sb.ToString()
         End Function
@@ -192,7 +196,7 @@ Namespace ADODB
                 Dim EndOfType As Integer = Ty
                 Dim P As Integer = NextSig(T, Ty)
                 If P >= 0 AndAlso P <= R(1) AndAlso IsSym(T, P, "(") Then EndOfType = MatchParen(T, P)
-                T(EndOfType).Text &= " COLLATE NOCASE"
+                T(EndOfType).Suffix &= " COLLATE NOCASE"
             Next
         End Sub
 
@@ -231,7 +235,12 @@ Namespace ADODB
             Dim Result As New List(Of String)
             If W(0) = "CREATE" AndAlso W(1) = "TABLE" Then
                 Dim Open As Integer = T.FindIndex(Function(X) X.Kind = TokKind.Symbol AndAlso X.Text = "(")
-                If Open > 0 Then AddNoCase(T, Open + 1, MatchParen(T, Open) - 1)
+                If Open > 0 Then
+                    ' SQL Server takes a comma after the last column (RdbmsObj.2.vb's Trap); SQLite not.
+                    Dim Close As Integer = MatchParen(T, Open)
+                    If IsSym(T, PrevSig(T, Close), ",") Then T(PrevSig(T, Close)).Blank()
+                    AddNoCase(T, Open + 1, Close - 1)
+                End If
             ElseIf W(0) = "CREATE" AndAlso (W(1) = "INDEX" OrElse W(2) = "INDEX") Then
                 ' Index names are per table in Jet and SQL Server but per database in SQLite.
                 Dim N As Integer = NextSig(T, T.FindIndex(Function(X) X.IsWord("INDEX")))
@@ -284,17 +293,17 @@ Namespace ADODB
                 If IsSym(T, J, "(") Then Depth += 1
                 If IsSym(T, J, ")") Then
                     If Depth = 0 Then
-                        T(J).Text = Limit & T(J).Text
+                        T(J).Prefix = Limit & T(J).Prefix
                         Return
                     End If
                     Depth -= 1
                 End If
                 If Depth = 0 AndAlso IsSym(T, J, ";") Then
-                    T(J).Text = Limit & T(J).Text
+                    T(J).Prefix = Limit & T(J).Prefix
                     Return
                 End If
             Next
-            T.Add(New Token(TokKind.Space, Limit))
+            T(T.Count - 1).Suffix &= Limit
         End Sub
 
         ' Whether the operand of + next to it (Left: the token before; else the token after) is

@@ -10,7 +10,12 @@ Namespace ADODB
     Friend Class NoCaseCollation
         Inherits SqliteFunction
         Public Overrides Function Compare(ByVal param1 As String, ByVal param2 As String) As Integer
-            Return String.Compare(param1.TrimEnd(" "c), param2.TrimEnd(" "c), StringComparison.OrdinalIgnoreCase)
+            Return String.CompareOrdinal(Fold(param1), Fold(param2))
+        End Function
+
+        ' Upper case without trailing blanks; final sigma too, which Mono leaves as it is.
+        Friend Shared Function Fold(ByVal S As String) As String
+            Return S.TrimEnd(" "c).ToUpperInvariant().Replace("ς"c, "Σ"c)
         End Function
     End Class
 
@@ -20,10 +25,8 @@ Namespace ADODB
         Inherits SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If IsDBNull(args(0)) OrElse IsDBNull(args(1)) Then Return DBNull.Value
-            Dim Rx As String = "^" & Text.RegularExpressions.Regex.Escape(CStr(args(0))).Replace("%", ".*").Replace("_", ".") & "$"
-            Dim Txt As String = CStr(args(1))
-            Return If(Text.RegularExpressions.Regex.IsMatch(Txt, Rx, Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline Or Text.RegularExpressions.RegexOptions.CultureInvariant) OrElse
-                      Text.RegularExpressions.Regex.IsMatch(Txt.TrimEnd(" "c), Rx, Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline Or Text.RegularExpressions.RegexOptions.CultureInvariant), 1, 0)
+            Dim Rx As String = "^" & Text.RegularExpressions.Regex.Escape(CStr(args(0)).ToUpperInvariant().Replace("ς"c, "Σ"c)).Replace("%", ".*").Replace("_", ".") & "$"
+            Return If(Text.RegularExpressions.Regex.IsMatch(NoCaseCollation.Fold(CStr(args(1))), Rx, Text.RegularExpressions.RegexOptions.Singleline), 1, 0)
         End Function
     End Class
 
