@@ -1,3 +1,0 @@
-' Stand-ins: placeholder so the library builds while its folders are empty.
-Friend Module StubsPlaceholder
-End Module
