@@ -75,31 +75,31 @@ Partial Public Class CheckComp
                     RaiseFnd()
                     ' Only the first 9 characters of the AFM are shown, padded to 10, so the
                     ' problem column keeps its 23 + 10 = 33 width.
-                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Εταιρείας " & Left(RsCompany.Fields(4).Value, 9) & New String(" ", 10 - Len(Left(RsCompany.Fields(4).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
+                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Εταιρείας " & Microsoft.VisualBasic.Left(RsCompany.Fields(4).Value, 9) & New String(" ", 10 - Len(Microsoft.VisualBasic.Left(RsCompany.Fields(4).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
                 End If
                 AkrError = RsCompany.Fields(5).Value
                 Aderror = CheckAfm(AkrError)
                 If Aderror = False Then
                     RaiseFnd()
-                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Υπεύθυνου " & Left(RsCompany.Fields(5).Value, 9) & New String(" ", 10 - Len(Left(RsCompany.Fields(5).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
+                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Υπεύθυνου " & Microsoft.VisualBasic.Left(RsCompany.Fields(5).Value, 9) & New String(" ", 10 - Len(Microsoft.VisualBasic.Left(RsCompany.Fields(5).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
                 End If
                 AkrError = RsCompany.Fields(6).Value
                 Aderror = CheckAfm(AkrError)
                 If Aderror = False Then
                     RaiseFnd()
-                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Τεχνικου  " & Left(RsCompany.Fields(6).Value, 9) & New String(" ", 10 - Len(Left(RsCompany.Fields(6).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
+                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Τεχνικου  " & Microsoft.VisualBasic.Left(RsCompany.Fields(6).Value, 9) & New String(" ", 10 - Len(Microsoft.VisualBasic.Left(RsCompany.Fields(6).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
                 End If
                 AkrError = RsCompany.Fields(7).Value
                 Aderror = CheckAfm(AkrError)
                 If Aderror = False Then
                     RaiseFnd()
-                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Λογιστή   " & Left(RsCompany.Fields(7).Value, 9) & New String(" ", 10 - Len(Left(RsCompany.Fields(7).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
+                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Λογιστή   " & Microsoft.VisualBasic.Left(RsCompany.Fields(7).Value, 9) & New String(" ", 10 - Len(Microsoft.VisualBasic.Left(RsCompany.Fields(7).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
                 End If
                 AkrError = RsCompany.Fields(8).Value
                 Aderror = CheckAfm(AkrError)
                 If Aderror = False Then
                     RaiseFnd()
-                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Ιατρου    " & Left(RsCompany.Fields(8).Value, 9) & New String(" ", 10 - Len(Left(RsCompany.Fields(8).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
+                    Prt.PutLine(RsCompany.Fields(0).Value & New String(" ", 41 - Len(RsCompany.Fields(0).Value)) & "Λαθος Α.Φ.Μ. Ιατρου    " & Microsoft.VisualBasic.Left(RsCompany.Fields(8).Value, 9) & New String(" ", 10 - Len(Microsoft.VisualBasic.Left(RsCompany.Fields(8).Value, 9))) & "Στοιχεία Εταιρείας                         " & "1    ", RsCompany.Fields(3).Value)
                 End If
 
                 For I = 0 To 9

@@ -90,7 +90,7 @@ Partial Public Class EnhmTm
         If WindowState = FormWindowState.Minimized Then Exit Sub
         ' KeyPr = F3 means a search form was opened from here. On return the selection is read
         ' from Gcode and checked by the Leave handler.
-        If (KeyPr = vbKeyF3) Then
+        If (KeyPr = System.Windows.Forms.Keys.F3) Then
             Dim Index As Short
             Select Case Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)
                 Case "TmCod"

@@ -107,7 +107,7 @@ Partial Public Class Entypa
             Wdate = Date.FromOADate(Wdate.ToOADate - 1)
             ' Str$ adds a leading space for the sign. Lapo is printed when nonzero, otherwise
             ' Leos.
-            Graphics.FromImage(Pict0.Image).DrawString(" 1  " & Str$(IIf(Lapo <> 0, Lapo, Leos)) & "    " & Day(Wdate) & "   " & Leos, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Graphics.FromImage(Pict0.Image).DrawString(" 1  " & Str$(IIf(Lapo <> 0, Lapo, Leos)) & "    " & DateAndTime.Day(Wdate) & "   " & Leos, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             CurrentX = 422
             Graphics.FromImage(Pict0.Image).DrawString(Strings.Right(Letos(0), 2), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             CurrentY = CurrentY + 15

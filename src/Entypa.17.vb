@@ -145,7 +145,7 @@ Partial Public Class Entypa
                         ' The description is drawn at size 4 and cut to 80 characters. The font
                         ' goes back to 5 right after so the remaining slots use the normal size.
                         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
-                        System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Left(RstRslt3.Fields(0).Value, 80), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                        System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt3.Fields(0).Value, 80), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
                         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 5)
                     End If
 
@@ -205,7 +205,7 @@ Partial Public Class Entypa
                     CurrentX = 767
 
 
-                    System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Right(RstRslt3.Fields(6).Value, 3), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                    System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Right(RstRslt3.Fields(6).Value, 3), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
                 End If
 
                 CurrentY = 810

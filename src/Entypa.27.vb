@@ -124,7 +124,7 @@ Partial Public Class Entypa
                         ' description was found, and at 5 otherwise.
                         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
                         Dim Temp As Graphics = Graphics.FromImage(Pict0.Image)
-                        Temp.DrawString(Left(RstRslt3.Fields(0).Value, 80), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                        Temp.DrawString(Microsoft.VisualBasic.Left(RstRslt3.Fields(0).Value, 80), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                         Pict0.Font = VB6.FontChangeSize(Pict0.Font(), 6)
                     End If
                     RstRslt3.Close()
@@ -167,7 +167,7 @@ Partial Public Class Entypa
                     CurrentX = 767
                     ' The last three characters of the Ika code are drawn separately, at the right
                     ' edge of the form.
-                    Temp4.DrawString(Right(RstRslt3.Fields(6).Value, 3), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                    Temp4.DrawString(Microsoft.VisualBasic.Right(RstRslt3.Fields(6).Value, 3), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 End If
                 CurrentY = 790
                 CurrentX = 183

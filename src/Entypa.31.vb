@@ -181,14 +181,14 @@ Err_:
                         Do
                             RstRslt1.MovePrevious()
                             If RstRslt1.BOF Then Exit Do
-                        Loop Until Oeafm <> Left(RstRslt1(123), 9) Or YpalOrom <> IIf(RstRslt1(116) <= 2 Or RstRslt1(116) = 4, 0, RstRslt1(116))
+                        Loop Until Oeafm <> Microsoft.VisualBasic.Left(RstRslt1(123), 9) Or YpalOrom <> IIf(RstRslt1(116) <= 2 Or RstRslt1(116) = 4, 0, RstRslt1(116))
                         If Not RstRslt1.BOF Then
-                            Oeafm = Left(RstRslt1(123), 9)
+                            Oeafm = Microsoft.VisualBasic.Left(RstRslt1(123), 9)
                             YpalOrom = IIf(RstRslt1(116) <= 2 Or RstRslt1(116) = 4, 0, RstRslt1(116))
                             Do
                                 RstRslt1.MovePrevious()
                                 If RstRslt1.BOF Then Exit Do
-                            Loop Until Oeafm <> Left(RstRslt1(123), 9) Or YpalOrom <> IIf(RstRslt1(116) <= 2 Or RstRslt1(116) = 4, 0, RstRslt1(116))
+                            Loop Until Oeafm <> Microsoft.VisualBasic.Left(RstRslt1(123), 9) Or YpalOrom <> IIf(RstRslt1(116) <= 2 Or RstRslt1(116) = 4, 0, RstRslt1(116))
                         End If
 
                         If RstRslt1.BOF Then
@@ -413,7 +413,7 @@ Err_:
                 If Not RstRslt1.EOF Then
                     If Lkin = 1 Then
                         ' Only records the current group key. The recordset is not moved here.
-                        Oeafm = Left(RstRslt1(123), 9)
+                        Oeafm = Microsoft.VisualBasic.Left(RstRslt1(123), 9)
                         YpalOrom = IIf(RstRslt1(116) <= 2 Or RstRslt1(116) = 4, 0, RstRslt1(116))
                     Else
                         RstRslt1.MoveNext()

@@ -315,7 +315,7 @@ Partial Public Class Entypa
                 ' A day is listed only when its Xhmer character is "1" and its Xadia character is
                 ' "0". J indexes both strings from position 1 and Xores from row 0.
                 If Mid(Kin.Xhmer, J + 1, 1) = "1" And Mid(Kin.Xadia, J + 1, 1) = "0" Then
-                    Fil = Fil & Strings.Left(Hmera(LDate(0)), 3) & " " & IIf(Day(LDate(0)) <= 9, "0" & Day(LDate(0)), CStr(Day(LDate(0)))) & "/" & Month(LDate(0)) & " " & Kin.Xores(J, 0) & " " & Kin.Xores(J, 1) & " " & Kin.Xores(J, 2) & " " & Kin.Xores(J, 3) & " "
+                    Fil = Fil & Strings.Left(Hmera(LDate(0)), 3) & " " & IIf(DateAndTime.Day(LDate(0)) <= 9, "0" & DateAndTime.Day(LDate(0)), CStr(DateAndTime.Day(LDate(0)))) & "/" & Month(LDate(0)) & " " & Kin.Xores(J, 0) & " " & Kin.Xores(J, 1) & " " & Kin.Xores(J, 2) & " " & Kin.Xores(J, 3) & " "
                     I = I + 1
                 End If
             End If

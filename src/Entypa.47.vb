@@ -135,7 +135,7 @@ Partial Public Class Entypa
             'Corp
             CurrentY = 380
             ' Sums hold hundredths, so 123456 is shown as 1,234.56.
-            Ltemp = Format((Sums(0, 0) / 100), "#,###,##0.00")
+            Ltemp = Support.Format((Sums(0, 0) / 100), "#,###,##0.00")
             ' Left padding to 12 characters lines the figures up on the right. Space fails on a
             ' negative count, so a value longer than 12 characters, such as 10,000,000.00, raises
             ' an error.
@@ -144,39 +144,39 @@ Partial Public Class Entypa
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             CurrentX = 697
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            Ltemp = Format((Sums(0, 1) / 100), "#,###,##0.00")
+            Ltemp = Support.Format((Sums(0, 1) / 100), "#,###,##0.00")
             Ltemp = Space(12 - Len(Ltemp)) & Ltemp
             CurrentX = 793
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
-            Ltemp = Format((Sums(0, 2) / 100), "#,###,##0.00")
+            Ltemp = Support.Format((Sums(0, 2) / 100), "#,###,##0.00")
             Ltemp = Space(12 - Len(Ltemp)) & Ltemp
             CurrentX = 883
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             ' The total column is the sum of columns 793 and 883.
-            Ltemp = Format(((Sums(0, 1) + Sums(0, 2)) / 100), "##,###,##0.00")
+            Ltemp = Support.Format(((Sums(0, 1) + Sums(0, 2)) / 100), "##,###,##0.00")
             Ltemp = Space(12 - Len(Ltemp)) & Ltemp
             CurrentX = 979
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             'Acc
             CurrentY = 437
-            Ltemp = Format((Sums(0, 0) / 100), "#,###,##0.00")
+            Ltemp = Support.Format((Sums(0, 0) / 100), "#,###,##0.00")
             Ltemp = Space(12 - Len(Ltemp)) & Ltemp
             CurrentX = 509
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             CurrentX = 697
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            Ltemp = Format((Sums(0, 1) / 100), "#,###,##0.00")
+            Ltemp = Support.Format((Sums(0, 1) / 100), "#,###,##0.00")
             Ltemp = Space(12 - Len(Ltemp)) & Ltemp
             CurrentX = 793
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
-            Ltemp = Format((Sums(0, 2) / 100), "#,###,##0.00")
+            Ltemp = Support.Format((Sums(0, 2) / 100), "#,###,##0.00")
             Ltemp = Space(12 - Len(Ltemp)) & Ltemp
             CurrentX = 883
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            Ltemp = Format(((Sums(0, 1) + Sums(0, 2)) / 100), "##,###,##0.00")
+            Ltemp = Support.Format(((Sums(0, 1) + Sums(0, 2)) / 100), "##,###,##0.00")
             Ltemp = Space(12 - Len(Ltemp)) & Ltemp
             CurrentX = 979
             Graphics.FromImage(Pict0.Image).DrawString(Ltemp, Pict0.Font, Brushes.Black, CurrentX, CurrentY)

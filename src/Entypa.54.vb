@@ -55,7 +55,7 @@ Partial Public Class Entypa
 		CurrentX = 343
 		Dim MyGraphics As System.Drawing.Graphics
 		MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
-		MyGraphics.DrawString(Left(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 20).Value), 38) & New String(" ", 36) & RstRslt1.Fields(RstRslt1.Fields.Count - 21).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+		MyGraphics.DrawString(VB.Left(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 20).Value), 38) & New String(" ", 36) & RstRslt1.Fields(RstRslt1.Fields.Count - 21).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 		
 		CurrentY = 133
 		CurrentX = 377
@@ -100,7 +100,7 @@ Partial Public Class Entypa
 				' A day is printed only if it falls inside one of the four periods and field 1 has
 				' "1" at the position equal to the day of the month. Only the day number is used,
 				' so a range spanning two months reads the same mask twice.
-				If ((Wdate >= OraArxiki(0, 0) And Wdate <= OraArxiki(0, 1)) Or (Wdate >= OraArxiki(1, 0) And Wdate <= OraArxiki(1, 1)) Or (Wdate >= OraArxiki(2, 0) And Wdate <= OraArxiki(2, 1)) Or (Wdate >= OraArxiki(3, 0) And Wdate <= OraArxiki(3, 1))) And Mid(CStr(RstRslt1.Fields(1).Value), Day(Wdate), 1) = "1" Then
+				If ((Wdate >= OraArxiki(0, 0) And Wdate <= OraArxiki(0, 1)) Or (Wdate >= OraArxiki(1, 0) And Wdate <= OraArxiki(1, 1)) Or (Wdate >= OraArxiki(2, 0) And Wdate <= OraArxiki(2, 1)) Or (Wdate >= OraArxiki(3, 0) And Wdate <= OraArxiki(3, 1))) And Mid(CStr(RstRslt1.Fields(1).Value), VB.Day(Wdate), 1) = "1" Then
 					ErgCnt = ErgCnt + 1
 					k = k + 1
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 5)
@@ -114,7 +114,7 @@ Partial Public Class Entypa
 					
 					CurrentX = 83
 					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
-					MyGraphics.DrawString(Left(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value), 9), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+					MyGraphics.DrawString(VB.Left(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value), 9), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 3)
 					
@@ -176,7 +176,7 @@ Partial Public Class Entypa
 					CurrentX = 1033
 					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					' Fields 2 and 3 hold five characters per day, e.g. day 3 uses chars 11-15.
-					MyGraphics.DrawString(Mid(CStr(RstRslt1.Fields(2).Value), (Day(Wdate) - 1) * 5 + 1, 5) & " " & Mid(CStr(RstRslt1.Fields(3).Value), (Day(Wdate) - 1) * 5 + 1, 5), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+					MyGraphics.DrawString(Mid(CStr(RstRslt1.Fields(2).Value), (VB.Day(Wdate) - 1) * 5 + 1, 5) & " " & Mid(CStr(RstRslt1.Fields(3).Value), (VB.Day(Wdate) - 1) * 5 + 1, 5), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					' Ten rows of 28 take CurrentY from 390 to 670, which stays above the footer
 					' at 745.

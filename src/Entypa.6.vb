@@ -7,12 +7,12 @@ Partial Public Class Entypa
     Private Function CatKin(ByRef Prtkin As Kinrec, ByVal Eisf As Long) As Long
         Dim Cat As Single
         CatKin = 0
-        Dim MonthDt As Date = CDate(Day(Prtkin.Kprog(0)) & "/" & Prtkin.Kmonth & "/" & Prtkin.Ketos)
+        Dim MonthDt As Date = CDate(DateAndTime.Day(Prtkin.Kprog(0)) & "/" & Prtkin.Kmonth & "/" & Prtkin.Ketos)
         'If it breaks because kprog is not initialized, theu set kprog(0)=#1/1/1996# & kprog(1)=Now before the call 
         If Prtkin.ProgCode = "0001" And MonthDt >= Prtkin.Kprog(0) And MonthDt.AddDays(-1) <= Prtkin.Kprog(1) And (Prtkin.Kapod = 0 Or Prtkin.Kapod = 6) Then
             If Prtkin.Kmonth = Month(Prtkin.Kprog(1)) And Prtkin.Ketos = Year(Prtkin.Kprog(1)) Then
-                If Day(Prtkin.Kprog(1)) <> 1 Then
-                    Cat = AsfHm(Day(Prtkin.Kprog(1).AddDays(-1))) / 25
+                If DateAndTime.Day(Prtkin.Kprog(1)) <> 1 Then
+                    Cat = AsfHm(DateAndTime.Day(Prtkin.Kprog(1).AddDays(-1))) / 25
                 Else
                     ' A period ending on the 1st counts as one day in 25.
                     Cat = 0.04
@@ -69,7 +69,7 @@ Partial Public Class Entypa
             If Prtkin.Kapod = 3 Then
                 If Year(Prtkin.Kprog(0)) < Prtkin.Ketos Then
                     ' A period ending 30 June gives 2 * (5 + 30/30) / 12.5 = 0.96.
-                    Cat = 2 * (Month(Prtkin.Kprog(1)) - 1 + Day(Prtkin.Kprog(1)) / 30) / 12.5
+                    Cat = 2 * (Month(Prtkin.Kprog(1)) - 1 + DateAndTime.Day(Prtkin.Kprog(1)) / 30) / 12.5
                 Else
                     If Year(Prtkin.Kprog(1)) > Prtkin.Ketos Then
                         Cat = 1

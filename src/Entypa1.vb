@@ -417,12 +417,12 @@ Partial Public Class Entypa
                     End If
                     CurrentX = 70
                     G = Graphics.FromImage(Me.Pict0.Image)
-                    G.DrawString(Left(Lpar(N), P), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                    G.DrawString(Microsoft.VisualBasic.Left(Lpar(N), P), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                     CurrentY = CurrentY + 4 / 3 * 9 + 5
-                    If Trim(Right(Lpar(N), Len(Lpar(N)) - P)) <> "" Then
+                    If Trim(Microsoft.VisualBasic.Right(Lpar(N), Len(Lpar(N)) - P)) <> "" Then
                         CurrentX = 70
                         G = Graphics.FromImage(Me.Pict0.Image)
-                        G.DrawString(Right(Lpar(N), Len(Lpar(N)) - P), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                        G.DrawString(Microsoft.VisualBasic.Right(Lpar(N), Len(Lpar(N)) - P), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                         CurrentY = CurrentY + 4 / 3 * 9 + 5
                     End If
                 Next N

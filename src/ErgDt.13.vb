@@ -68,7 +68,7 @@ Partial Class ErgDt
                     End If
                 Else
                     ' This message is suppressed while the last key was F3.
-                    If KeyPr <> vbKeyF3 Then MsgBox("Το πακέτο κάλύψης δεν υπάρχει. (" & KadEidPKT(0) & ")", MsgBoxStyle.Exclamation, "ΠΡΟΣΟΧΗ")
+                    If KeyPr <> System.Windows.Forms.Keys.F3 Then MsgBox("Το πακέτο κάλύψης δεν υπάρχει. (" & KadEidPKT(0) & ")", MsgBoxStyle.Exclamation, "ΠΡΟΣΟΧΗ")
                 End If
                 ' RstRslt is shared, so each Open must be closed before the next Open on it.
                 RstRslt.Close()

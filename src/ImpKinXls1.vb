@@ -251,22 +251,22 @@ EXITP:
             WDateStr = WrkSht.Cells(Wrow, 3).value
             ' Marks each day that appears in the sheet. CalcErg treats this flag string as the
             ' list of days actually worked.
-            Mid(Wread, Day(WDateStr), 1) = "1"
+            Mid(Wread, DateAndTime.Day(WDateStr), 1) = "1"
             WTime = Nothing
             WTime = WTime.AddDays(WrkSht.Cells(Wrow, 4).value)
-            Wores(Day(WDateStr) + DatPos - 1, 0) = Format(WTime, "HH:mm")
+            Wores(DateAndTime.Day(WDateStr) + DatPos - 1, 0) = Format(WTime, "HH:mm")
             WTime = Nothing
             WTime = WTime.AddDays(WrkSht.Cells(Wrow, 5).value)
-            Wores(Day(WDateStr) + DatPos - 1, 1) = Format(WTime, "HH:mm")
+            Wores(DateAndTime.Day(WDateStr) + DatPos - 1, 1) = Format(WTime, "HH:mm")
             If Trim(WrkSht.Cells(Wrow, 6).value) <> "" Then
                 WTime = Nothing
                 WTime = WTime.AddDays(WrkSht.Cells(Wrow, 6).value)
-                Wores(Day(WDateStr) + DatPos - 1, 2) = Format(WTime, "HH:mm")
+                Wores(DateAndTime.Day(WDateStr) + DatPos - 1, 2) = Format(WTime, "HH:mm")
             End If
             If Trim(WrkSht.Cells(Wrow, 7).value) <> "" Then
                 WTime = Nothing
                 WTime = WTime.AddDays(WrkSht.Cells(Wrow, 7).value)
-                Wores(Day(WDateStr) + DatPos - 1, 3) = Format(WTime, "HH:mm")
+                Wores(DateAndTime.Day(WDateStr) + DatPos - 1, 3) = Format(WTime, "HH:mm")
             End If
             Wrow += 1
             WDateStr = WrkSht.Cells(Wrow, 3).value
@@ -760,7 +760,7 @@ FOUNDREC:
 
         Wtypes(K) = 3
         If Math.Round(EnhmYper(0) * 60, 0) > 0 Then
-            Wday(K) = Day(Wdate(0))
+            Wday(K) = DateAndTime.Day(Wdate(0))
             EnhmYper(0) = Math.Round(EnhmYper(0) * 60, 0)
             If Trim(EnhmOra(1)) <> "" Then
                 Wyeos(K) = EnhmOra(1)
@@ -782,7 +782,7 @@ FOUNDREC:
             End If
         End If
         If Math.Round(EnhmYperErg(1) * 60, 0) > 0 Then
-            Wday(K) = Day(Wdate(1))
+            Wday(K) = DateAndTime.Day(Wdate(1))
             EnhmYperErg(1) = Math.Round(EnhmYperErg(1) * 60, 0)
             If Trim(EnhmOra(1)) <> "" Then
                 If Xhours(J - 1, 4) + Xhours(J - 1, 5) <> 0 Then CalcHM2(EnhmOra, H, M, L1)

@@ -294,7 +294,7 @@ IXls_End:
                     ' Hire and leave dates are compared as "yyyyMM" strings, so a one-digit month
                     ' gets a leading zero. The first period covering the import month selects this
                     ' employee; an empty leave date counts as still employed.
-                    If Left(Kin.Iproslipsi(I), 6) <= CStr(Kin.Ketos) & IIf(Kin.Kmonth <= 9, "0" & Kin.Kmonth, Kin.Kmonth) And (Left(Kin.Iapoxorisi(I), 6) >= CStr(Kin.Ketos) & IIf(Kin.Kmonth <= 9, "0" & Kin.Kmonth, Kin.Kmonth) Or Kin.Iapoxorisi(I) = "") Then
+                    If Microsoft.VisualBasic.Left(Kin.Iproslipsi(I), 6) <= CStr(Kin.Ketos) & IIf(Kin.Kmonth <= 9, "0" & Kin.Kmonth, Kin.Kmonth) And (Microsoft.VisualBasic.Left(Kin.Iapoxorisi(I), 6) >= CStr(Kin.Ketos) & IIf(Kin.Kmonth <= 9, "0" & Kin.Kmonth, Kin.Kmonth) Or Kin.Iapoxorisi(I) = "") Then
                         Kin.Ecode = Rslt.Fields(1).Value
                         ' Leaving here keeps Rslt on the matched row, which LoadKinErg reads.
                         Exit Do

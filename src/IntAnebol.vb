@@ -202,7 +202,7 @@ L1:     On Error GoTo 0
                     WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_RapidControl_RapidView_DateFromToWeekFromEdit').value = '" & Format(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday) - 6), "dd/MM/yyyy") & "';")
                     ' The hidden "_p" field takes year-month-day without zero padding, followed by
                     ' "-0-0-0-0". The visible fields take dd/MM/yyyy.
-                    WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_RapidControl_RapidView_DateFromToWeekFromEdit_p').value = '" & Year(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday) - 6)) & "-" & Month(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday) - 6)) & "-" & Day(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday) - 6)) & "-0-0-0-0';")
+                    WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_RapidControl_RapidView_DateFromToWeekFromEdit_p').value = '" & Year(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday) - 6)) & "-" & Month(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday) - 6)) & "-" & DateAndTime.Day(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday) - 6)) & "-0-0-0-0';")
                     Application.DoEvents()
                     Elem = WebView(0).GetDOMWindow.document.getElementById("igtxtctl00_ctl00_ContentHolder_ContentHolder_RapidControl_RapidView_DateFromToWeekToEdit")
                     Elem.InvokeFunction("focus")
@@ -211,7 +211,7 @@ L1:     On Error GoTo 0
                     ' previous Monday-to-Sunday week.
                     WebView(0).EvalScript("document.getElementById('igtxtctl00_ctl00_ContentHolder_ContentHolder_RapidControl_RapidView_DateFromToWeekToEdit').value = '" & Format(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday)), "dd/MM/yyyy") & "';")
                     WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_RapidControl_RapidView_DateFromToWeekToEdit').value = '" & Format(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday)), "dd/MM/yyyy") & "';")
-                    WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_RapidControl_RapidView_DateFromToWeekToEdit_p').value = '" & Year(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday))) & "-" & Month(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday))) & "-" & Day(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday))) & "-0-0-0-0';")
+                    WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_RapidControl_RapidView_DateFromToWeekToEdit_p').value = '" & Year(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday))) & "-" & Month(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday))) & "-" & DateAndTime.Day(Sdate.AddDays(-Weekday(Sdate, FirstDayOfWeek.Monday))) & "-0-0-0-0';")
                     Application.DoEvents()
                 End If
                 FrstTm = FrstTm + 1

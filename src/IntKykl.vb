@@ -278,7 +278,7 @@ L1:
                 hDoc.getElementById("ctl00$ctl00$ContentHolder$ContentHolder$MoveCertificateControl$MoveCertificateView$DateFromEdit").Value = Format(Sdate, "dd/MM/yyyy")
 
                 ' The _p value is unpadded, e.g. day 5 of month 3 gives "...-3-5-0-0-0-0".
-                hDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_MoveCertificateControl_MoveCertificateView_DateFromEdit_p").item(0).Value = Year(Sdate) & "-" & Month(Sdate) & "-" & Day(Sdate) & "-0-0-0-0"
+                hDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_MoveCertificateControl_MoveCertificateView_DateFromEdit_p").item(0).Value = Year(Sdate) & "-" & Month(Sdate) & "-" & DateAndTime.Day(Sdate) & "-0-0-0-0"
                 System.Windows.Forms.Application.DoEvents()
 
                 DatEos = Sdate.AddDays(14)
@@ -291,7 +291,7 @@ L1:
                 hDoc.getElementById("igtxtctl00_ctl00_ContentHolder_ContentHolder_MoveCertificateControl_MoveCertificateView_RevokeToDateEdit").Value = Format(DatEos, "dd/MM/yyyy")
                 hDoc.getElementById("ctl00$ctl00$ContentHolder$ContentHolder$MoveCertificateControl$MoveCertificateView$RevokeToDateEdit").Value = Format(DatEos, "dd/MM/yyyy")
 
-                hDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_MoveCertificateControl_MoveCertificateView_RevokeToDateEdit_p").item(0).Value = Year(DatEos) & "-" & Month(DatEos) & "-" & Day(DatEos) & "-0-0-0-0"
+                hDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_MoveCertificateControl_MoveCertificateView_RevokeToDateEdit_p").item(0).Value = Year(DatEos) & "-" & Month(DatEos) & "-" & DateAndTime.Day(DatEos) & "-0-0-0-0"
                 System.Windows.Forms.Application.DoEvents()
 
                 hDoc.getElementById("igtxtctl00_ctl00_ContentHolder_ContentHolder_MoveCertificateControl_MoveCertificateView_TimeFromEdit").focus()

@@ -231,7 +231,7 @@ Err_:
                     DHTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$BikeUsageControl$BikeUsageRegister$BikeUsageRegister$BikeUsageRegisterView$DateEnarxisEdit").item(0).Value = Format(Sdate, "dd/MM/yyyy")
                     ' Hidden field takes year-month-day without zero padding, followed by
                     ' "-0-0-0-0".
-                    DHTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_BikeUsageControl_BikeUsageRegister_BikeUsageRegister_BikeUsageRegisterView_DateEnarxisEdit_p").item(0).Value = Year(Sdate) & "-" & Month(Sdate) & "-" & Day(Sdate) & "-0-0-0-0"
+                    DHTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_BikeUsageControl_BikeUsageRegister_BikeUsageRegister_BikeUsageRegisterView_DateEnarxisEdit_p").item(0).Value = Year(Sdate) & "-" & Month(Sdate) & "-" & VB.Day(Sdate) & "-0-0-0-0"
                     ' Ores holds 10 characters per weekday, Monday first. The start time is the 5
                     ' characters at (weekday - 1) * 10 + 1; if blank, the 5 at +71 are used. For
                     ' Wednesday, Weekday = 3, so characters 21-25, else 91-95.

@@ -28,7 +28,7 @@ Friend Class InterAnagMer
             ' the close started later by the login page returns early.
             If Not (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebBr(0).LocationURL, 13) = "))/login.aspx") And Not (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebBr(0).LocationURL, 27) = "))/login.aspx?ReturnUrl=%2f") Then
                 DispOk = True
-                Dim apeuth As HTMLDocument = WebBr(0).Document
+                Dim apeuth As MSHTML.HTMLDocument = WebBr(0).Document
                 Dim ApLnk As HTMLAnchorElement = apeuth.getElementById("ctl00_ctl00_ContentHolder_Logout")
                 ApLnk.click()
                 ' This waits so the logout request can be sent before the form and its browsers
@@ -183,7 +183,7 @@ FinVar:
             ' position 30. They are reused in the Contract.aspx URL built below, so that
             ' navigation stays in the same session.
             UniqeCon = Mid(WebBr(0).LocationURL, 30, 24)
-            Dim apeuth As HTMLDocument = WebBr(0).Document
+            Dim apeuth As MSHTML.HTMLDocument = WebBr(0).Document
             Dim ApInpt As HTMLInputElement
             apeuth.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName").item(0).value = Trim(Rslt.Fields(11).Value)
             apeuth.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password").item(0).value = Trim(Rslt.Fields(12).Value)
@@ -209,13 +209,13 @@ FinVar:
             ' nothing runs here, and later employees are sent with SendBut.
             Select Case FrstTm
                 Case 0 To 2
-                    Dim apeuth As HTMLDocument = WebBr(0).Document
+                    Dim apeuth As MSHTML.HTMLDocument = WebBr(0).Document
                     If FrstTm = 0 Then apeuth.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ContractControl$ContractView$PararthmaSelection$PararthmaListEdit").item(0).value = Val(Trim(Rslt.Fields(7).Value))
                     If FrstTm = 1 Then apeuth.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ContractControl$ContractView$SKYpobolesList").item(0).value = 18
                     FrstTm = FrstTm + 1
                 Case 3
                     FrstTm = 4
-                    Dim apeuth As HTMLDocument = WebBr(0).Document
+                    Dim apeuth As MSHTML.HTMLDocument = WebBr(0).Document
                     Dim ApLnk As HTMLAnchorElement
                     ' CkadEfor (field 10) holds up to three codes in 12-character slots starting
                     ' at 1, 13 and 25. A blank slot is skipped. Characters 1-2 and 4-5 of a slot
@@ -254,7 +254,7 @@ FinVar:
                     End If
                 Case 4
                     FrstTm = 5
-                    Dim apeuth As HTMLDocument = WebBr(0).Document
+                    Dim apeuth As MSHTML.HTMLDocument = WebBr(0).Document
                     Dim ApLnk As HTMLAnchorElement = apeuth.getElementsByName("ErgazomenoiTabId").item(0)
                     ApLnk.click()
                     Application.DoEvents()
@@ -285,7 +285,7 @@ FinVar:
         Dim EmffVl As Byte
         Dim LikVal As Single
         Dim DHStr As String
-        Dim apeuth As HTMLDocument = WebBr(0).Document
+        Dim apeuth As MSHTML.HTMLDocument = WebBr(0).Document
         ' A filled VAT box means the previous employee is still on the page and not saved. Filling
         ' now would overwrite it, so the record pointer is left where it is.
         If Trim(apeuth.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ContractControl$ErgazomenoiContract$ErgazomenosContract$ErgazomenosContractView$AfmErgazomenosEdit").item(0).value) <> "" Then MsgBox("Το πεδίο ΑΦΜ δεν ειναι κενο.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ") : Exit Sub

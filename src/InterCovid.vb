@@ -326,7 +326,7 @@ EXIT0:
                         Wstr = Format(Wdate, "ddMMyyyy")
                         ' Khmerol is indexed by day of month minus one. A day fills a slot only
                         ' when its entry is 1.
-                        If PrtKin.Khmerol(Day(Wdate) - 1) = 1 Then
+                        If PrtKin.Khmerol(VB.Day(Wdate) - 1) = 1 Then
                             CntDays += 1
                             WebView(0).EvalScript("document.getElementById('igtxtctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit1').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
                             WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit1').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
@@ -362,11 +362,11 @@ EXIT0:
                     ' stays below the count needed for slot 5.
                     If PrtKin.IcalcType = 0 Then
                         Wdate = Wdate.AddDays(1)
-                        Do While Not (PrtKin.Khmerol(Day(Wdate) - 1) = 1 Or Wdate > CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)))
+                        Do While Not (PrtKin.Khmerol(VB.Day(Wdate) - 1) = 1 Or Wdate > CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)))
                             Wdate = Wdate.AddDays(1)
                         Loop
                         Wstr = Format(Wdate, "ddMMyyyy")
-                        If PrtKin.Khmerol(Day(Wdate) - 1) = 1 And Wdate <= CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)) Then
+                        If PrtKin.Khmerol(VB.Day(Wdate) - 1) = 1 And Wdate <= CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)) Then
                             CntDays += 1
                             WebView(0).EvalScript("document.getElementById('igtxtctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit2').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
                             WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit2').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
@@ -392,11 +392,11 @@ EXIT0:
 
                     If PrtKin.IcalcType = 0 Then
                         Wdate = Wdate.AddDays(1)
-                        Do While Not (PrtKin.Khmerol(Day(Wdate) - 1) = 1 Or Wdate > CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)))
+                        Do While Not (PrtKin.Khmerol(VB.Day(Wdate) - 1) = 1 Or Wdate > CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)))
                             Wdate = Wdate.AddDays(1)
                         Loop
                         Wstr = Format(Wdate, "ddMMyyyy")
-                        If PrtKin.Khmerol(Day(Wdate) - 1) = 1 And Wdate <= CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)) Then
+                        If PrtKin.Khmerol(VB.Day(Wdate) - 1) = 1 And Wdate <= CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)) Then
                             CntDays += 1
                             WebView(0).EvalScript("document.getElementById('igtxtctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit3').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
                             WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit3').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
@@ -422,11 +422,11 @@ EXIT0:
 
                     If PrtKin.IcalcType = 0 Then
                         Wdate = Wdate.AddDays(1)
-                        Do While Not (PrtKin.Khmerol(Day(Wdate) - 1) = 1 Or Wdate > CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)))
+                        Do While Not (PrtKin.Khmerol(VB.Day(Wdate) - 1) = 1 Or Wdate > CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)))
                             Wdate = Wdate.AddDays(1)
                         Loop
                         Wstr = Format(Wdate, "ddMMyyyy")
-                        If PrtKin.Khmerol(Day(Wdate) - 1) = 1 And Wdate <= CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)) Then
+                        If PrtKin.Khmerol(VB.Day(Wdate) - 1) = 1 And Wdate <= CDate(Mid(PrtKin.KasthDt(Wpos + 1), 1, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 3, 2) & "/" & Mid(PrtKin.KasthDt(Wpos + 1), 5, 4)) Then
                             CntDays += 1
                             WebView(0).EvalScript("document.getElementById('igtxtctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit4').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
                             WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit4').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
@@ -456,7 +456,7 @@ EXIT0:
                     If CntDays = 4 Then
                         Wdate = Wdate.AddDays(1)
                         Wstr = Format(Wdate, "ddMMyyyy")
-                        If PrtKin.Khmerol(Day(Wdate) - 1) = 1 Then
+                        If PrtKin.Khmerol(VB.Day(Wdate) - 1) = 1 Then
                             CntDays += 1
                             WebView(0).EvalScript("document.getElementById('igtxtctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit5').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")
                             WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_ParentalLeaveControl_StoixeiaParentalLeave_StoixeiaParentalLeaveView_LeaveDateEdit5').value = '" & Mid(Wstr, 1, 2) & "/" & Mid(Wstr, 3, 2) & "/" & Mid(Wstr, 5, 4) & "';")

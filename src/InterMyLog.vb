@@ -197,7 +197,7 @@ Public Class InterMyLog
 				' The comparison takes only the first 39 characters, so any query string on the
 				' login page still matches. Only the first arrival is filled. A second arrival
 				' closes the window instead of resubmitting the same codes.
-				If Left(WebView(0).Url, 39) = "https://login.gsis.gr/mylogin/login.jsp" Then
+				If Microsoft.VisualBasic.Left(WebView(0).Url, 39) = "https://login.gsis.gr/mylogin/login.jsp" Then
 					If FrstTm Then
 						FrstTm = False
 						WebView(0).EvalScript("document.getElementsByName('username')[0].value = '" & JsText(Trim(Tcode(0))) & "';")
@@ -214,7 +214,7 @@ Public Class InterMyLog
 				If WebView(0).Url = "javascript:false" Then
 					Exit Sub
 				End If
-				If Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And Right(WebView(0).Url, 27) = "))/login.aspx?ReturnUrl=%2f" Then
+				If Microsoft.VisualBasic.Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And Microsoft.VisualBasic.Right(WebView(0).Url, 27) = "))/login.aspx?ReturnUrl=%2f" Then
 					' YekaCod allows one automatic submit per window. If the login page comes back
 					' after that, the codes are not sent again and the user takes over.
 					If YekaCod = 1 Then Exit Sub
@@ -225,7 +225,7 @@ Public Class InterMyLog
 					Elem = WebView(0).GetDOMWindow.document.getElementById("ctl00_ctl00_ContentHolder_ContentHolder_SiteLogin_Login")
 					Elem.InvokeFunction("click")
 				End If
-				If Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And Right(WebView(0).Url, 15) = "))/Default.aspx" And PopSelected = 21 Then
+				If Microsoft.VisualBasic.Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And Microsoft.VisualBasic.Right(WebView(0).Url, 15) = "))/Default.aspx" And PopSelected = 21 Then
 					WebView(0).LoadUrl("https://eservices.yeka.gr/(S(" & UniqeCon & "))/WTO/Workcard/DailyWorkTimesSearch.aspx")
 				End If
 				If WebView(0).Url = "https://eservices.yeka.gr/(S(" & UniqeCon & "))/WTO/Workcard/DailyWorkTimesSearch.aspx" And PopSelected = 21 Then
@@ -248,7 +248,7 @@ Public Class InterMyLog
 					WebView(0).EvalScript("document.getElementById('ctl00_ctl00_ContentHolder_ContentHolder_DailyWorkTimesSearchControl_DateToEdit_p').value = '" & CStr(EntEtos(0)) & "-" & IIf(EntApo <= 9, "0" & CStr(EntApo), CStr(EntApo)) & "-" & CStr(GetMaxMonthDay(CShort(Val(CStr(EntEtos(0)))), CShort(Val(CStr(EntApo))))) & "-0-0-0-0" & "';")
 					System.Windows.Forms.Application.DoEvents()
 				End If
-				If Left(WebView(0).Url, 40) = "https:  //supportemployees.services.gov.gr" Then
+				If Microsoft.VisualBasic.Left(WebView(0).Url, 40) = "https:  //supportemployees.services.gov.gr" Then
 					System.Windows.Forms.Application.DoEvents()
 					Elem = WebView(0).GetDOMWindow.document.getElementById("ctl00_ctl00_ContentHolder_ContentHolder_UseGSISLink")
 					Elem.InvokeFunction("click")
@@ -271,13 +271,13 @@ Public Class InterMyLog
 					Elem.InvokeFunction("click")
 					System.Windows.Forms.Application.DoEvents()
 				End If
-				If Left(site, 43) = "https://www1.gsis.gr/oauth2server/login.jsp" Then
+				If Microsoft.VisualBasic.Left(site, 43) = "https://www1.gsis.gr/oauth2server/login.jsp" Then
 					WebView(0).EvalScript("document.getElementsByName('j_username')[0].value = '" & JsText(Trim(Tcode(0))) & "';")
 					WebView(0).EvalScript("document.getElementsByName('j_password')[0].value = '" & JsText(Trim(Tpass(0))) & "';")
 					Elem = WebView(0).GetDOMWindow.document.getElementById("btn-login-submit")
 					Elem.InvokeFunction("click")
 				End If
-				If Left(site, 49) = "https://www1.gsis.gr/oauth2server/oauth/authorize" Then
+				If Microsoft.VisualBasic.Left(site, 49) = "https://www1.gsis.gr/oauth2server/oauth/authorize" Then
 					Elem = WebView(0).GetDOMWindow.document.getElementById("btn-submit")
 					Elem.InvokeFunction("click")
 				End If
@@ -291,13 +291,13 @@ Public Class InterMyLog
 					Elem = WebView(0).GetDOMWindow.document.getElementById("ContentPlaceHolder1_btnGGPSAuth")
 					Elem.InvokeFunction("click")
 				End If
-				If Left(site, 43) = "https://www1.gsis.gr/oauth2server/login.jsp" Then
+				If Microsoft.VisualBasic.Left(site, 43) = "https://www1.gsis.gr/oauth2server/login.jsp" Then
 					WebView(0).EvalScript("document.getElementsByName('j_username')[0].value = '" & JsText(Trim(Tcode(0))) & "';")
 					WebView(0).EvalScript("document.getElementsByName('j_password')[0].value = '" & JsText(Trim(Tpass(0))) & "';")
 					Elem = WebView(0).GetDOMWindow.document.getElementById("btn-login-submit")
 					Elem.InvokeFunction("click")
 				End If
-				If Left(site, 49) = "https://www1.gsis.gr/oauth2server/oauth/authorize" Then
+				If Microsoft.VisualBasic.Left(site, 49) = "https://www1.gsis.gr/oauth2server/oauth/authorize" Then
 					Elem = WebView(0).GetDOMWindow.document.getElementById("btn-submit")
 					Elem.InvokeFunction("click")
 				End If
@@ -351,7 +351,7 @@ L4:
 		If PopSelected = 2 Or PopSelected = 15 Or PopSelected = 16 Then
 			' The logout click is sent only when the page is not one of the two login URLs.
 			' Delay(3) gives it time before the form is disposed.
-			If Not (Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And Right(WebView(0).Url, 13) = "))/login.aspx") And Not (Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And Right(WebView(0).Url, 27) = "))/login.aspx?ReturnUrl=%2f") Then
+			If Not (Microsoft.VisualBasic.Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And Microsoft.VisualBasic.Right(WebView(0).Url, 13) = "))/login.aspx") And Not (Microsoft.VisualBasic.Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And Microsoft.VisualBasic.Right(WebView(0).Url, 27) = "))/login.aspx?ReturnUrl=%2f") Then
 				Elem = WebView(0).GetDOMWindow.document.getElementById("ctl00_ctl00_ContentHolder_Logout")
 				Elem.InvokeFunction("click")
 				Delay(3)

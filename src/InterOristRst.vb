@@ -17,11 +17,11 @@ Partial Public Class InterOristRst
 
         ' Removes both the upload file and its name with the last 4 characters cut, e.g.
         ' "C:\x\apod.zip" and "C:\x\apod", so both copies go when the form closes.
-        If Dir(Left(Lbmodule.FlExtName, Len(Lbmodule.FlExtName) - 4), FileAttribute.Normal) <> "" Then Kill(Left(Lbmodule.FlExtName, Len(Lbmodule.FlExtName) - 4))
+        If Dir(Microsoft.VisualBasic.Left(Lbmodule.FlExtName, Len(Lbmodule.FlExtName) - 4), FileAttribute.Normal) <> "" Then Kill(Microsoft.VisualBasic.Left(Lbmodule.FlExtName, Len(Lbmodule.FlExtName) - 4))
         If Dir(Lbmodule.FlExtName, FileAttribute.Normal) <> "" Then Kill(Lbmodule.FlExtName)
         ' 39 is the length of the login page address, so query strings after it still match. If
         ' the portal never got past login there is no session to end, so logout is skipped.
-        If Left(WebView.Url, 39) <> "https://login.gsis.gr/mylogin/login.jsp" Then
+        If Microsoft.VisualBasic.Left(WebView.Url, 39) <> "https://login.gsis.gr/mylogin/login.jsp" Then
             'Aposyndesh apo thn selida
             If Lbmodule.InterYear <= 2018 Or Lbmodule.InterMonth = 0 Then
                 ' Years up to 2018, or month 0, use the older portal. SendData and
@@ -134,7 +134,7 @@ Proc_Exit:
     Private Sub WebView_LoadCompleted(sender As Object, e As WebBrowser.LoadCompletedEventArgs) Handles WebView.LoadCompleted
         On Error GoTo MErr
         Dim s As Integer
-        If Left(WebView.Url, 39) = "https://login.gsis.gr/mylogin/login.jsp" Then
+        If Microsoft.VisualBasic.Left(WebView.Url, 39) = "https://login.gsis.gr/mylogin/login.jsp" Then
             If FrstIn Then
                 FrstIn = False
                 ' Backslashes are doubled before quotes are escaped. The other order would double
@@ -198,7 +198,7 @@ Proc_Exit:
 
 
             ' A prefix test, so the search result page matches whatever pattern value follows.
-            If Left(WebView.Url, 102) = "https://www1.gsis.gr/sgsisapps/apcpriv/protected/displayAgentTaxpayerList.htm?taxpayerVatNumberPattern" Then 'isws nohxreiasto
+            If Microsoft.VisualBasic.Left(WebView.Url, 102) = "https://www1.gsis.gr/sgsisapps/apcpriv/protected/displayAgentTaxpayerList.htm?taxpayerVatNumberPattern" Then 'isws nohxreiasto
 
                 ElemArr = WebView.GetDOMWindow().document.getElementsByTagName("a") 'βρεσ ολα τα HREF
                 For s = 0 To ElemArr.GetLength(0) - 1
@@ -258,7 +258,7 @@ Proc_Exit:
             End If
 
 
-            If Left(WebView.Url, 105) = "https://www1.aade.gr/sgsisapps/apcmonthly/protected/displayAgentTaxpayerList.htm?taxpayerVatNumberPattern" Then 'isws nohxreiasto
+            If Microsoft.VisualBasic.Left(WebView.Url, 105) = "https://www1.aade.gr/sgsisapps/apcmonthly/protected/displayAgentTaxpayerList.htm?taxpayerVatNumberPattern" Then 'isws nohxreiasto
 
                 ElemArr = WebView.GetDOMWindow().document.getElementsByTagName("a") 'βρεσ ολα τα HREF
                 For s = 0 To ElemArr.GetLength(0) - 1
@@ -331,7 +331,7 @@ Proc_Exit:
 
     Private Sub WebViewFrst_LoadCompleted(sender As Object, e As EO.WebBrowser.LoadCompletedEventArgs) Handles WebViewFrst.LoadCompleted
         Dim Ndx As Integer
-        If Left(WebViewFrst.Url, 72) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayPeriodTypes.htm" Then
+        If Microsoft.VisualBasic.Left(WebViewFrst.Url, 72) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayPeriodTypes.htm" Then
 
             ElemArr = WebViewFrst.GetDOMWindow().document.getElementsByTagName("input")
             For Ndx = 0 To ElemArr.GetLength(0) - 1
@@ -348,14 +348,14 @@ Proc_Exit:
         End If
 
 
-        If Left(WebViewFrst.Url, 79) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayLiabilitiesForYear.htm" Then
+        If Microsoft.VisualBasic.Left(WebViewFrst.Url, 79) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayLiabilitiesForYear.htm" Then
 
             ElemArr = WebViewFrst.GetDOMWindow().document.getElementsByTagName("div")
             For Ndx = 0 To ElemArr.GetLength(0) - 1
                 If ElemArr(Ndx).className = "navbtn" Then
                     ' 7 is the length of the word tested, so labels that only start with it match
                     ' too.
-                    If Left(Trim(ElemArr(Ndx).innerText), 7) = "Υποβολή" Then
+                    If Microsoft.VisualBasic.Left(Trim(ElemArr(Ndx).innerText), 7) = "Υποβολή" Then
                         ' Matches the period as two-digit month, slash, then EntEtos(0). For
                         ' EntEos 3 and "2021" the text sought is "03/2021".
                         If InStr(1, ElemArr(Ndx).outerHTML, (IIf(Lbprog.EntEos <= 9, "0" & Lbprog.EntEos, CStr(Lbprog.EntEos)) & "/" & Lbprog.EntEtos(0))) <> 0 Then ElemArr(Ndx).InvokeFunction("click") : Exit For

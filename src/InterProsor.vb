@@ -103,7 +103,7 @@ Err_:
 
         ' Credentials are filled and submitted only on the first arrival at the login page. A
         ' later return to it, for example after a rejected login, ends processing of every load.
-        If Left(WebView.Url, 39) = "https://login.gsis.gr/mylogin/login.jsp" Then
+        If Microsoft.VisualBasic.Left(WebView.Url, 39) = "https://login.gsis.gr/mylogin/login.jsp" Then
             If FrstIn Then
                 FrstIn = False
                 WebView.EvalScript("document.getElementsByName('username')[0].value = '" & JsText(Trim(LbEktyp.TaxisCode)) & "';")
@@ -118,7 +118,7 @@ Err_:
         ' And binds tighter than Or here, so this reads as (declaration types page And not yet
         ' redirected And TypSend = 2) Or agent taxpayer list page. OneFnd keeps the redirect to
         ' the roles page to a single time.
-        If Left(WebView.Url, 77) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayDeclarationTypes.htm" And OneFnd = False And LbEktyp.TypSend = 2 _
+        If Microsoft.VisualBasic.Left(WebView.Url, 77) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayDeclarationTypes.htm" And OneFnd = False And LbEktyp.TypSend = 2 _
            Or WebView.Url = "https://www1.gsis.gr/taxisnet/deduction/protected/displayAgentTaxpayerList.htm" Then
 
             OneFnd = True
@@ -163,7 +163,7 @@ Err_:
             Next i
         End If
 
-        If Left(WebView.Url, 103) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayAgentTaxpayerList.htm?taxpayerVatNumberPattern" Then
+        If Microsoft.VisualBasic.Left(WebView.Url, 103) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayAgentTaxpayerList.htm?taxpayerVatNumberPattern" Then
             ElemArr = WebView.GetDOMWindow().document.getElementsByTagName("a")
             For i = 0 To ElemArr.GetLength(0) - 1
                 If ElemArr(i).innerText = LbEktyp.TypAfm Then
@@ -175,7 +175,7 @@ Err_:
 
 
         'ΕΠΙΛΟΓΗ ΔΗΛΩΣΗΣ
-        If Left(WebView.Url, 77) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayDeclarationTypes.htm" And FrstTm = 0 Then
+        If Microsoft.VisualBasic.Left(WebView.Url, 77) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayDeclarationTypes.htm" And FrstTm = 0 Then
             ' The period page is requested for the first entry of Lbprog.EntEtos. It is only
             ' reached while FrstTm is still 0.
             WebView.LoadUrl("https://www1.gsis.gr/taxisnet/deduction/protected/displayPeriodTypes.htm?declarationType=deductFMYTemporary&year=" & CType(Lbprog.EntEtos(0), String))
@@ -183,7 +183,7 @@ Err_:
 
         If FrstTm = 0 Then
             'ΕΠΙΛΟΓΗ ΠΕΡΙΟΔΟΥ
-            If Left(WebView.Url, 72) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayPeriodTypes.htm" Then
+            If Microsoft.VisualBasic.Left(WebView.Url, 72) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayPeriodTypes.htm" Then
                 ElemArr = WebView.GetDOMWindow().document.getElementsByTagName("input")
                 For i = 0 To ElemArr.GetLength(0) - 1
                     If ElemArr(i).className = "navbtn" Then
@@ -204,11 +204,11 @@ Err_:
                 If ButFnd = False Then Exit Sub
             End If
             'ΠΟΙΑ ΥΠΟΒΟΛΗ
-            If Left(WebView.Url, 79) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayLiabilitiesForYear.htm" Then
+            If Microsoft.VisualBasic.Left(WebView.Url, 79) = "https://www1.gsis.gr/taxisnet/deduction/protected/displayLiabilitiesForYear.htm" Then
                 ElemArr = WebView.GetDOMWindow().document.getElementsByTagName("div")
                 For i = 0 To ElemArr.GetLength(0) - 1
                     If ElemArr(i).className = "navbtn" Then
-                        If Left(Trim(ElemArr(i).innerText), 7) = "Υποβολή" Then
+                        If Microsoft.VisualBasic.Left(Trim(ElemArr(i).innerText), 7) = "Υποβολή" Then
                             ' Builds "MM/YYYY" from the end period and year. For example, EntEos 3
                             ' and year 2018 give "03/2018", and EntEos 11 gives "11/2018".
                             If InStr(1, (ElemArr(i).outerHTML), (IIf(Lbprog.EntEos <= 9, "0" & CType(Lbprog.EntEos, String), CType(Lbprog.EntEos, String)) & "/" & CType(Lbprog.EntEtos(0), String)), CompareMethod.Binary) <> 0 Then
@@ -223,7 +223,7 @@ Err_:
             End If
         End If
 
-        If Left(WebView.Url, 65) = "https://www1.gsis.gr/taxisnet/deduction/protected/submit-flow.htm" Then
+        If Microsoft.VisualBasic.Left(WebView.Url, 65) = "https://www1.gsis.gr/taxisnet/deduction/protected/submit-flow.htm" Then
             ' PopSelected 1, 2 and 3 map to the radios submitType_1, submitType_2 and
             ' submitType_6. Amounts are written only when the first year is 2018 or earlier.
             If PopSelected = 1 Then
@@ -330,7 +330,7 @@ Err_:
 
     Private Sub InterProsor_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Logout is requested only when the session has moved past the login page.
-        If Left(WebView.Url, 39) <> "https://login.gsis.gr/mylogin/login.jsp" Then
+        If Microsoft.VisualBasic.Left(WebView.Url, 39) <> "https://login.gsis.gr/mylogin/login.jsp" Then
             WebView.LoadUrl("https://www1.gsis.gr/taxisnet/deduction/logout.htm")
             Delay(3)
         End If

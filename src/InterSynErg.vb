@@ -422,12 +422,12 @@ ErrLab1:
                     WebBr(0).Document.Forms(0).All("ctl00$ctl00$ContentHolder$ContentHolder$SynergasiaControl$ErgazomenoiSynergasiaTab$ErgazomenosSynergasia$ErgazomenosSynergasiaView$FromDateEdit").Value = Format(glog(0), "dd/MM/yyyy")
                     ' The hidden "_p" date takes the form year-month-day-0-0-0-0 without padding,
                     ' for example "2020-6-15-0-0-0-0".
-                    WebBr(0).Document.Forms(0).All("ctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_FromDateEdit_p").Value = CStr(Year(glog(0))) & "-" & CStr(Month(glog(0))) & "-" & CStr(Day(glog(0))) & "-0-0-0-0"
+                    WebBr(0).Document.Forms(0).All("ctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_FromDateEdit_p").Value = CStr(Year(glog(0))) & "-" & CStr(Month(glog(0))) & "-" & CStr(VB.Day(glog(0))) & "-0-0-0-0"
                     System.Windows.Forms.Application.DoEvents()
                     WebBr(0).Document.Forms(0).All("igtxtctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_ToDateEdit").focus()
                     WebBr(0).Document.Forms(0).All("igtxtctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_ToDateEdit").Value = Format(glog(1), "dd/MM/yyyy")
                     WebBr(0).Document.Forms(0).All("ctl00$ctl00$ContentHolder$ContentHolder$SynergasiaControl$ErgazomenoiSynergasiaTab$ErgazomenosSynergasia$ErgazomenosSynergasiaView$ToDateEdit").Value = Format(glog(1), "dd/MM/yyyy")
-                    WebBr(0).Document.Forms(0).All("ctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_ToDateEdit_p").Value = CStr(Year(glog(1))) & "-" & CStr(Month(glog(1))) & "-" & CStr(Day(glog(1))) & "-0-0-0-0"
+                    WebBr(0).Document.Forms(0).All("ctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_ToDateEdit_p").Value = CStr(Year(glog(1))) & "-" & CStr(Month(glog(1))) & "-" & CStr(VB.Day(glog(1))) & "-0-0-0-0"
                     Exit Do
                 End If
                 Drslt.MoveNext()

@@ -309,7 +309,7 @@ Partial Public Class KinDt
 		
 		If Ergasia(16) = 2 Then
 			WarnLbl.Text = "Τροποποιημένη Εγγραφή"
-            WarnLbl.BackColor = System.Drawing.ColorTranslator.FromOle(vbRed)
+            WarnLbl.BackColor = System.Drawing.ColorTranslator.FromOle(&HFF)
         End If
 		
 	End Sub

@@ -515,10 +515,10 @@ InactiveErrorHandler:
         ' Kcovid plus one digit: "Kcovid1" gives 1. Any other character makes CShort throw.
         Dim Index As Short = CShort(Mid(CType(eventSender, System.Windows.Forms.ComboBox).Name, 7, 1))
         KeysEnable = True
-        If Kcovid.Item(Index).SelectedIndex <> Kin.Kcovid(Index) Then
+        If Kcovid(Index).SelectedIndex <> Kin.Kcovid(Index) Then
             Call LoadFrmToKin()
             ' Any choice other than entry 0 clears the KflAsth checkbox with the same index.
-            If Kcovid.Item(Index).SelectedIndex <> 0 Then
+            If Kcovid(Index).SelectedIndex <> 0 Then
                 KflAsth.Item(Index).CheckState = System.Windows.Forms.CheckState.Unchecked
             End If
             ' The day counts are recalculated only when Kin.IcalcType is 0, and before CalcMis, so

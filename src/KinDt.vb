@@ -41,6 +41,8 @@ Partial Public Class KinDt
         ' controls.
         MyBase.Dispose(Disposing)
     End Sub
+    Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
 
 #Region "Windows Form Designer generated code "
     ''' <summary>

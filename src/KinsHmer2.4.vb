@@ -372,7 +372,7 @@ ErrorHandler:
         ' cells are used.
         For I As Byte = 0 To 41
             If Month(Wdate) = Val(KinDt.Kmonth.Text) Then
-                Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & Day(Wdate) & "/" & Month(Wdate)
+                Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate)
                 ' Wores is indexed by grid cell, not by day of month.
                 Xora1(I).Text = Trim(Wores(I, 0))
                 Xora2(I).Text = Trim(Wores(I, 1))
@@ -389,10 +389,10 @@ ErrorHandler:
             Else
                 Xhmer(I).Enabled = False : Xadia(I).Enabled = False : Xasth(I).Enabled = False : Xora1(I).Enabled = False
                 Xora2(I).Enabled = False : Xora3(I).Enabled = False : Xora4(I).Enabled = False
-                If Month(Wdate) < Val(KinDt.Kmonth.Text) Then Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & Day(Wdate) & "/" & Month(Wdate)
+                If Month(Wdate) < Val(KinDt.Kmonth.Text) Then Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate)
                 ' Cells outside the month show their stored times and are checked when any exist,
                 ' otherwise they stay unchecked; they are disabled either way.
-                If Trim(Wores(I, 0)) & Trim(Wores(I, 1)) & Trim(Wores(I, 2)) & Trim(Wores(I, 3)) <> "" Then Xhmer(I).CheckState = 1 : Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & Day(Wdate) & "/" & Month(Wdate) : Xora1(I).Text = Trim(Wores(I, 0)) : Xora2(I).Text = Trim(Wores(I, 1)) : Xora3(I).Text = Trim(Wores(I, 2)) : Xora4(I).Text = Trim(Wores(I, 3)) Else Xhmer(I).CheckState = 0 : Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & Day(Wdate) & "/" & Month(Wdate)
+                If Trim(Wores(I, 0)) & Trim(Wores(I, 1)) & Trim(Wores(I, 2)) & Trim(Wores(I, 3)) <> "" Then Xhmer(I).CheckState = 1 : Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate) : Xora1(I).Text = Trim(Wores(I, 0)) : Xora2(I).Text = Trim(Wores(I, 1)) : Xora3(I).Text = Trim(Wores(I, 2)) : Xora4(I).Text = Trim(Wores(I, 3)) Else Xhmer(I).CheckState = 0 : Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate)
             End If
             ' Whmer, Wadia and Wasth hold one digit per day of month, so day I + 1 maps to cell I
             ' + DatPos. Example: with DatPos 2, day 1 goes to cell 2.

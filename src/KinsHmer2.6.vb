@@ -223,7 +223,7 @@ Partial Public Class KinsHmer2
         ' Each call fills the slot at EnhmPos and then moves to the next one.
         Lbprog.Wtypes(EnhmPos) = 3
         If Math.Round(EnhmYper(0) * 60, 0) > 0 Then
-            Lbprog.Wday(EnhmPos) = Day(Wdate(0))
+            Lbprog.Wday(EnhmPos) = DateAndTime.Day(Wdate(0))
             EnhmYper(0) = Math.Round(EnhmYper(0) * 60, 0)
             If Trim(EnhmOra(1)) <> "" Then
                 Lbprog.Wyeos(EnhmPos) = EnhmOra(1)
@@ -242,12 +242,12 @@ Partial Public Class KinsHmer2
                 EnhmOra(0) = Lbprog.Wyapo(EnhmPos)
             End If
             ' A result of exactly 1440 minutes prints as hour 24, so it is shown as 00.
-            If Left(Lbprog.Wyapo(EnhmPos), 2) = "24" Then Mid(Lbprog.Wyapo(EnhmPos), 1, 2) = "00"
-            If Left(Lbprog.Wyeos(EnhmPos), 2) = "24" Then Mid(Lbprog.Wyeos(EnhmPos), 1, 2) = "00"
+            If Microsoft.VisualBasic.Left(Lbprog.Wyapo(EnhmPos), 2) = "24" Then Mid(Lbprog.Wyapo(EnhmPos), 1, 2) = "00"
+            If Microsoft.VisualBasic.Left(Lbprog.Wyeos(EnhmPos), 2) = "24" Then Mid(Lbprog.Wyeos(EnhmPos), 1, 2) = "00"
         End If
 
         If Math.Round(EnhmYperErg(1) * 60, 0) > 0 Then
-            Lbprog.Wday(EnhmPos) = Day(Wdate(1))
+            Lbprog.Wday(EnhmPos) = DateAndTime.Day(Wdate(1))
             EnhmYperErg(1) = Math.Round(EnhmYperErg(1) * 60, 0)
             If Trim(EnhmOra(1)) <> "" Then
                 If Xhours(J - 1, 4) + Xhours(J - 1, 5) <> 0 Then CalcHM2(EnhmOra, J, L1, M, H)
@@ -265,8 +265,8 @@ Partial Public Class KinsHmer2
                 Lbprog.Woapo(EnhmPos) = New String("0", 2 - Len(CStr(H))) & H & ":" & New String("0", 2 - Len(CStr(M))) & M
                 EnhmOra(0) = Lbprog.Woapo(EnhmPos)
             End If
-            If Left(Lbprog.Woapo(EnhmPos), 2) = "24" Then Mid(Lbprog.Woapo(EnhmPos), 1, 2) = "00"
-            If Left(Lbprog.Woeos(EnhmPos), 2) = "24" Then Mid(Lbprog.Woeos(EnhmPos), 1, 2) = "00"
+            If Microsoft.VisualBasic.Left(Lbprog.Woapo(EnhmPos), 2) = "24" Then Mid(Lbprog.Woapo(EnhmPos), 1, 2) = "00"
+            If Microsoft.VisualBasic.Left(Lbprog.Woeos(EnhmPos), 2) = "24" Then Mid(Lbprog.Woeos(EnhmPos), 1, 2) = "00"
         End If
         EnhmPos = EnhmPos + 1
     End Sub

@@ -220,7 +220,7 @@ Partial Module LbCalcMis
                         ' KasthDt holds six from/to pairs whose first two characters are a day of
                         ' month; a from-day of 0 marks the pair unused, and a date inside any pair
                         ' adds nothing to Khours.
-                        If Day(d) >= Val(Mid(Kin.KasthDt((j * 2)), 1, 2)) And Val(Mid(Kin.KasthDt((j * 2)), 1, 2)) <> 0 And Day(d) <= Val(Mid(Kin.KasthDt((j * 2 + 1)), 1, 2)) Then DiffDays = True
+                        If DateAndTime.Day(d) >= Val(Mid(Kin.KasthDt((j * 2)), 1, 2)) And Val(Mid(Kin.KasthDt((j * 2)), 1, 2)) <> 0 And DateAndTime.Day(d) <= Val(Mid(Kin.KasthDt((j * 2 + 1)), 1, 2)) Then DiffDays = True
                         j = j + 1
                     Loop Until j > 5
 

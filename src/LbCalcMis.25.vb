@@ -110,17 +110,17 @@ Partial Module LbCalcMis
                         If Kin.Ketos = Year(Kin.Kprog(1)) And Kin.Kmonth = Month(Kin.Kprog(1)) And Kin.Kprog(1).ToOADate - Kin.Kprog(0).ToOADate < 365 Then
                             If Kin.Iplhres = 1 And Kin.Ifull = 0 Then AsfD = Kin.Kdays / 25
                             If Kin.Iplhres = 1 And Kin.Ifull = 1 Or Kin.Iplhres = 0 Then   ' Υπολογισμός αναλόγως ημερών τελικού μήνα.
-                                If AsfHm(Day(Kin.Kprog(1)) - 1) > Kin.Kdays + Kinmon.Kdays Then
+                                If AsfHm(DateAndTime.Day(Kin.Kprog(1)) - 1) > Kin.Kdays + Kinmon.Kdays Then
                                     Kin.KepidDays = Kin.Kdays
                                     If Val(Mid(Kin.Iapoxorisi(0), 5, 2)) = Month(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Year(Kin.Kprog(1)) Then AsfD = 1 Else AsfD = Kin.Kdays / 25
                                 Else
                                     ' The companion's KepidDays are taken off so that the pair
                                     ' does not count them twice.
-                                    B = AsfHm(Day(Kin.Kprog(1)) - 1) - Kinmon.KepidDays
+                                    B = AsfHm(DateAndTime.Day(Kin.Kprog(1)) - 1) - Kinmon.KepidDays
                                     ' If the pair's days reach 25 and the programme runs to the
                                     ' last calendar day, a record with IypalOrom = 0 keeps all its
                                     ' own days.
-                                    If B + Kinmon.KepidDays = 25 And Day(Kin.Kprog(1)) = GetMaxMonthDay(Year(Kin.Kprog(1)), Month(Kin.Kprog(1))) And Kin.IypalOrom = 0 Then B = Kin.Kdays
+                                    If B + Kinmon.KepidDays = 25 And DateAndTime.Day(Kin.Kprog(1)) = GetMaxMonthDay(Year(Kin.Kprog(1)), Month(Kin.Kprog(1))) And Kin.IypalOrom = 0 Then B = Kin.Kdays
                                     Kin.KepidDays = B
                                     If Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Kin.Ketos And Val(Mid(Kin.Iapoxorisi(0), 5, 2)) = Kin.Kmonth Then
                                         ' With Kdays zero, Asfs keeps its earlier value.
@@ -177,11 +177,11 @@ Partial Module LbCalcMis
                                     ' the first period.
                                     Asfs = 1
                                 Else
-                                    If AsfHm(Day(Kin.Kprog(1)) - 1) > Kin.Kdays + Kinmon.Kdays Then
+                                    If AsfHm(DateAndTime.Day(Kin.Kprog(1)) - 1) > Kin.Kdays + Kinmon.Kdays Then
                                         Kin.KepidDays = Kin.Kdays
                                         If Val(Mid(Kin.Iapoxorisi(0), 5, 2)) = Month(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Year(Kin.Kprog(1)) Then AsfD = 1 Else AsfD = Kin.Kdays / 25
                                     Else
-                                        B = AsfHm(Day(Kin.Kprog(1)) - 1) - Kinmon.KepidDays
+                                        B = AsfHm(DateAndTime.Day(Kin.Kprog(1)) - 1) - Kinmon.KepidDays
                                         Kin.KepidDays = B
                                         If Val(Mid(Kin.Iapoxorisi(0), 5, 2)) = Month(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Year(Kin.Kprog(1)) Then
                                             If Kin.Kdays <> 0 Then
@@ -202,14 +202,14 @@ Partial Module LbCalcMis
                         If Kin.Ketos = Year(Kin.Kprog(0)) Then
                             KatEpid(0, 0) = Kin.KposEpid(0, Kin.Ketos - Year(Kin.Kprog(0)))
                             KatEpid(0, 1) = Kin.KposEpid(1, Kin.Ketos - Year(Kin.Kprog(0)))
-                            If Val(Mid(Kin.Iproslipsi(0), 1, 4)) < Year(Kin.Kprog(0)) Or Val(Mid(Kin.Iproslipsi(0), 1, 4)) = Year(Kin.Kprog(0)) And Val(Mid(Kin.Iproslipsi(0), 5, 2)) < Month(Kin.Kprog(0)) Or Val(Mid(Kin.Iproslipsi(0), 1, 4)) = Year(Kin.Kprog(0)) And Val(Mid(Kin.Iproslipsi(0), 5, 2)) = Month(Kin.Kprog(0)) And Val(Mid(Kin.Iproslipsi(0), 7, 2)) < Day(Kin.Kprog(0)) Then
+                            If Val(Mid(Kin.Iproslipsi(0), 1, 4)) < Year(Kin.Kprog(0)) Or Val(Mid(Kin.Iproslipsi(0), 1, 4)) = Year(Kin.Kprog(0)) And Val(Mid(Kin.Iproslipsi(0), 5, 2)) < Month(Kin.Kprog(0)) Or Val(Mid(Kin.Iproslipsi(0), 1, 4)) = Year(Kin.Kprog(0)) And Val(Mid(Kin.Iproslipsi(0), 5, 2)) = Month(Kin.Kprog(0)) And Val(Mid(Kin.Iproslipsi(0), 7, 2)) < DateAndTime.Day(Kin.Kprog(0)) Then
                                 If Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Year(Kin.Kprog(0)) And Val(Mid(Kin.Iapoxorisi(0), 5, 2)) = Month(Kin.Kprog(0)) Then
                                     ' Leaving after the start day within the start month limits
                                     ' the covered share to the days between the two.
-                                    If (Day(Kin.Kprog(0)) - 1) < Val(Mid(Kin.Iapoxorisi(0), 7, 2)) Then
+                                    If (DateAndTime.Day(Kin.Kprog(0)) - 1) < Val(Mid(Kin.Iapoxorisi(0), 7, 2)) Then
                                         If Kin.Iplhres = 1 And Kin.Ifull = 1 Then
-                                            If AsfHm(Val(Mid(Kin.Iapoxorisi(0), 7, 2)) - Day(Kin.Kprog(0))) <= Kin.Kdays + Kinmon.Kdays And Kin.ProgCode <> "0001" Then
-                                                B = AsfHm(Val(Mid(Kin.Iapoxorisi(0), 7, 2) - Day(Kin.Kprog(0)))) : Kin.KepidDays = B : Asfs = B / 25
+                                            If AsfHm(Val(Mid(Kin.Iapoxorisi(0), 7, 2)) - DateAndTime.Day(Kin.Kprog(0))) <= Kin.Kdays + Kinmon.Kdays And Kin.ProgCode <> "0001" Then
+                                                B = AsfHm(Val(Mid(Kin.Iapoxorisi(0), 7, 2) - DateAndTime.Day(Kin.Kprog(0)))) : Kin.KepidDays = B : Asfs = B / 25
                                                 If Asfs = 1 Then B = 1
                                             Else
                                                 Kin.KepidDays = Kin.Kdays : AsfD = Kin.Kdays / 25
@@ -217,18 +217,18 @@ Partial Module LbCalcMis
                                         Else
                                             ' For example, start on the 11th and leave on the 20th
                                             ' gives 1 - 10/20 = 0.5.
-                                            Asfs = (Day(Kin.Kprog(0)) - 1) / Val(Mid(Kin.Iapoxorisi(0), 7, 2))
+                                            Asfs = (DateAndTime.Day(Kin.Kprog(0)) - 1) / Val(Mid(Kin.Iapoxorisi(0), 7, 2))
                                             Asfs = 1 - Asfs
                                         End If
                                     End If
                                 Else
                                     If Kin.Iplhres = 1 And Kin.Ifull = 1 Then
                                         ' The 31st counts as day 30.
-                                        If Day(Kin.Kprog(0)) = 31 Then DPer(0) = 30 Else DPer(0) = Day(Kin.Kprog(0))
+                                        If DateAndTime.Day(Kin.Kprog(0)) = 31 Then DPer(0) = 30 Else DPer(0) = DateAndTime.Day(Kin.Kprog(0))
                                         ' If the programme also ends this month, AsfHm receives
                                         ' the programme's length in the month: start 5 and end 20
                                         ' give DPer(0) = 14, and 30 - 14 = 16 = 20 - 5 + 1.
-                                        If Kin.Kmonth = Month(Kin.Kprog(1)) And Kin.Ketos = Year(Kin.Kprog(1)) Then DPer(0) = 30 + DPer(0) - Day(Kin.Kprog(1)) - 1
+                                        If Kin.Kmonth = Month(Kin.Kprog(1)) And Kin.Ketos = Year(Kin.Kprog(1)) Then DPer(0) = 30 + DPer(0) - DateAndTime.Day(Kin.Kprog(1)) - 1
                                         If AsfHm(30 - DPer(0)) <= Kin.Kdays + Kinmon.Kdays And Kin.ProgCode <> "0001" Then
                                             B = AsfHm(30 - DPer(0)) : Kin.KepidDays = B : Asfs = B / 25
                                             If Asfs = 1 Then B = 1
@@ -238,7 +238,7 @@ Partial Module LbCalcMis
                                     Else
                                         ' For example, a start on the 11th of a 30-day month gives
                                         ' 1 - 10/30 = 0.667.
-                                        Asfs = (Day(Kin.Kprog(0)) - 1) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
+                                        Asfs = (DateAndTime.Day(Kin.Kprog(0)) - 1) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
                                         Asfs = 1 - Asfs
                                     End If
                                 End If
@@ -260,7 +260,7 @@ Partial Module LbCalcMis
                             ' This is the anniversary month of a later year. A start on day 1 puts
                             ' the whole month in this year's column; otherwise the days before the
                             ' anniversary stay in the previous year's column.
-                            If Day(Kin.Kprog(0)) <> 1 Then
+                            If DateAndTime.Day(Kin.Kprog(0)) <> 1 Then
                                 KatEpid(0, 0) = Kin.KposEpid(0, Kin.Ketos - Year(Kin.Kprog(0)) - 1)
                                 KatEpid(0, 1) = Kin.KposEpid(1, Kin.Ketos - Year(Kin.Kprog(0)) - 1)
                             Else
@@ -270,14 +270,14 @@ Partial Module LbCalcMis
                             ' In the programme's last month there is no following column, so
                             ' KatEpid(1, *) stays zero.
                             If Kin.Ketos <> Year(Kin.Kprog(1)) Or Kin.Kmonth <> Month(Kin.Kprog(1)) Then
-                                If Day(Kin.Kprog(0)) <> 1 Then
+                                If DateAndTime.Day(Kin.Kprog(0)) <> 1 Then
                                     KatEpid(1, 0) = Kin.KposEpid(0, Kin.Ketos - Year(Kin.Kprog(0)))
                                     KatEpid(1, 1) = Kin.KposEpid(1, Kin.Ketos - Year(Kin.Kprog(0)))
                                     If Kin.Iplhres = 1 And Kin.Ifull = 1 Then
                                         ' kepidBool marks this anniversary split for the
                                         ' second-period caps at 583 and 603.
-                                        If AsfHm(Day(Kin.Kprog(0)) - 2) <= Kin.Kdays + Kinmon.Kdays And Kin.ProgCode <> "0001" Then
-                                            B = AsfHm(Day(Kin.Kprog(0)) - 2) : kepidBool = True : Kin.KepidDays = B : Asfs = B / 25
+                                        If AsfHm(DateAndTime.Day(Kin.Kprog(0)) - 2) <= Kin.Kdays + Kinmon.Kdays And Kin.ProgCode <> "0001" Then
+                                            B = AsfHm(DateAndTime.Day(Kin.Kprog(0)) - 2) : kepidBool = True : Kin.KepidDays = B : Asfs = B / 25
                                             If Asfs = 1 Then B = 1
                                         Else
                                             Kin.KepidDays = Kin.Kdays : AsfD = Kin.Kdays / 25
@@ -287,21 +287,21 @@ Partial Module LbCalcMis
                                         ' to the previous year's column. A start on the 11th of a
                                         ' 30-day month gives 10/30 = 0.333 there and 0.667 to this
                                         ' year's column.
-                                        Asfs = (Day(Kin.Kprog(0)) - 1) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
+                                        Asfs = (DateAndTime.Day(Kin.Kprog(0)) - 1) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
                                     End If
                                 End If
                             End If
                             ' This branch covers the final year when no leave date falls on or
                             ' before the programme end.
-                            If Kin.Ketos = Year(Kin.Kprog(1)) And (Trim(Kin.Iapoxorisi(0)) = "" Or Val(Mid(Kin.Iapoxorisi(0), 1, 4)) > Year(Kin.Kprog(1)) Or Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Year(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 5, 2)) > Month(Kin.Kprog(1)) Or Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Year(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 5, 2)) = Month(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 7, 2)) > Day(Kin.Kprog(1))) Then
+                            If Kin.Ketos = Year(Kin.Kprog(1)) And (Trim(Kin.Iapoxorisi(0)) = "" Or Val(Mid(Kin.Iapoxorisi(0), 1, 4)) > Year(Kin.Kprog(1)) Or Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Year(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 5, 2)) > Month(Kin.Kprog(1)) Or Val(Mid(Kin.Iapoxorisi(0), 1, 4)) = Year(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 5, 2)) = Month(Kin.Kprog(1)) And Val(Mid(Kin.Iapoxorisi(0), 7, 2)) > DateAndTime.Day(Kin.Kprog(1))) Then
                                 If Kin.Iplhres = 1 And Kin.Ifull = 1 Then
                                     DayB = 0
                                     ' DayB is the hire day when hiring was this month and 0
                                     ' otherwise, so the count runs from the hire day or from the
                                     ' start of the month.
                                     If Val(Mid(Kin.Iproslipsi(0), 1, 4)) = Kin.Ketos And Val(Mid(Kin.Iproslipsi(0), 5, 2)) = Kin.Kmonth Then DayB = Val(Mid(Kin.Iproslipsi(0), 7, 2))
-                                    If AsfHm(Day(Kin.Kprog(1)) - DayB - 1) <= Kin.Kdays + Kinmon.Kdays And Kin.ProgCode <> "0001" Then
-                                        B = AsfHm(Day(Kin.Kprog(1)) - DayB - 1) : Kin.KepidDays = B : Asfs = B / 25
+                                    If AsfHm(DateAndTime.Day(Kin.Kprog(1)) - DayB - 1) <= Kin.Kdays + Kinmon.Kdays And Kin.ProgCode <> "0001" Then
+                                        B = AsfHm(DateAndTime.Day(Kin.Kprog(1)) - DayB - 1) : Kin.KepidDays = B : Asfs = B / 25
                                         If Asfs = 1 Then B = 1
                                     Else
                                         Kin.KepidDays = Kin.Kdays : AsfD = Kin.Kdays / 25
@@ -309,7 +309,7 @@ Partial Module LbCalcMis
                                 Else
                                     ' For example, a programme ending on the 10th of a 30-day
                                     ' month gives 10/30 = 0.333.
-                                    Asfs = Day(Kin.Kprog(1)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
+                                    Asfs = DateAndTime.Day(Kin.Kprog(1)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
                                 End If
                             End If
                         End If

@@ -122,7 +122,7 @@ Partial Module LbCalcMis
         Dim Drep As Byte
         ' Share of the month covered up to the day of Kprog(1). A full month leaves nothing to
         ' scale.
-        Tsmeres = Day(Kin.Kprog(1)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
+        Tsmeres = VB.Day(Kin.Kprog(1)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
         If Tsmeres = 1 Then Exit Sub
         If Tsmeres <> 1 And Kin.Kdays <> 0 Then
             ' The share is re-derived from whole days so it matches the rounded day count. Day 10

@@ -57,7 +57,7 @@ Partial Module LbCalcMis
                 ' This is the fraction of the month up to Kprog(1), snapped to whole Kdays. For
                 ' day 10 of a 31-day month with Kdays 25: 0.3226 becomes 8.06, which rounds to 8,
                 ' giving 8/25 = 0.32.
-                FullProp = Day(Kin.Kprog(1)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
+                FullProp = DateAndTime.Day(Kin.Kprog(1)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
                 If FullProp <> 1 And Kin.Kdays <> 0 Then
                     FullProp = RoundNum(Kin.Kdays * FullProp, 0) / Kin.Kdays
                 End If

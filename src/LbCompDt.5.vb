@@ -296,7 +296,7 @@ Partial Public Class LbCompDt
         If keyPr = 114 Then
             ' Five characters tell the arrays apart: "TamCo" covers TamCod and "CkadE" covers
             ' CkadEfor. "Ckad0" and "Ckad1" match the two Ckad boxes by full name.
-            Select Case Left(Me.ActiveControl.Name, 5)
+            Select Case VB.Left(Me.ActiveControl.Name, 5)
                 Case "Cypok"
                     ' An empty Gcode entry keeps the current code, and the field is not reloaded.
                     If Trim(Gcode(2)) <> "" Then

@@ -123,7 +123,7 @@ Partial Module LbEktyp
                 If SynDates(2).ToOADate <> 0 Then
                     Lin(0) = Lin(0) & Format(SynDates(2), "ddMMyyyy")
                 Else
-                    If Day(SynDates(0)) <> 1 And SynDates(0).ToOADate <> 0 Then
+                    If DateAndTime.Day(SynDates(0)) <> 1 And SynDates(0).ToOADate <> 0 Then
                         Lin(0) = Lin(0) & "01" & IIf(Emon <= 9, "0" & Emon, CStr(Emon)) & Etos
                     Else
                         Lin(0) = Lin(0) & New String(" ", 8)
@@ -155,7 +155,7 @@ Partial Module LbEktyp
         If RstRslt.Fields(5).Value = 0 Or RstRslt.Fields(5).Value = 10 Or RstRslt.Fields(5).Value = 3 Then
 
             If M = 0 Then
-                If Day(SynDates(0)) <> 1 And SynDates(0).ToOADate <> 0 Then
+                If DateAndTime.Day(SynDates(0)) <> 1 And SynDates(0).ToOADate <> 0 Then
                     Lin(0) = Lin(0) & Format(SynDates(0).AddDays(-1), "ddMMyyyy")
                 Else
                     If SynDates(3).ToOADate <> 0 Then

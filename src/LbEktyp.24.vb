@@ -806,7 +806,7 @@ Partial Module LbEktyp
                     If Mid(Prtkin.Xhmer, I + 1, 1) = "1" And Mid(Prtkin.Xadia, I + 1, 1) = "0" Then
                         ' The day is padded to two digits; the month is not.
                         Wstr = Wstr + Left(Hmera(WOrar(0)), 3) & " " &
-                            IIf(Day(WOrar(0)) <= 9, "0" & CStr(Day(WOrar(0))), CStr(Day(WOrar(0)))) & "/" & Month(WOrar(0)) & " " &
+                            IIf(DateAndTime.Day(WOrar(0)) <= 9, "0" & CStr(DateAndTime.Day(WOrar(0))), CStr(DateAndTime.Day(WOrar(0)))) & "/" & Month(WOrar(0)) & " " &
                             Prtkin.Xores(I, 0) & " " & Prtkin.Xores(I, 1) & " " & Prtkin.Xores(I, 2) & " " & Prtkin.Xores(I, 3) & " "
                         Kprog = Kprog + 1
                     End If

@@ -32,16 +32,16 @@ Partial Module LbEktyp
 
                 If Prtkin.KposDec = 0 Then
                     PosEisf = 0
-                    If (Prtkin.Kmonth = Month(GlComp.CsynApo) And Day(GlComp.CsynApo) <> 1) Then
+                    If (Prtkin.Kmonth = Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1) Then
                         ' A period starting mid-month keeps the days before the start, e.g. a
                         ' 30-day month starting on day 11 gives 1 - 19/30 = 11/30.
-                        PosEisf = 1 - (GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - Day(GlComp.CsynApo)) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
+                        PosEisf = 1 - (GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - VB.Day(GlComp.CsynApo)) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
                     End If
-                    If (Prtkin.Kmonth = Month(GlComp.CsynEos) And Day(GlComp.CsynEos) <> GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)) Then
+                    If (Prtkin.Kmonth = Month(GlComp.CsynEos) And VB.Day(GlComp.CsynEos) <> GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)) Then
                         ' A period ending mid-month keeps the days after the end, e.g. ending on
                         ' day 10 of 30 gives 20/30. When start and end fall in the same month,
                         ' this overwrites the start-month value.
-                        PosEisf = 1 - Day(GlComp.CsynEos) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
+                        PosEisf = 1 - VB.Day(GlComp.CsynEos) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
                     End If
                 End If
             End If

@@ -87,16 +87,16 @@ Partial Module LbEktyp
                         B = True
                         If .KposDec = 0 Then
                             PosEisf = 0
-                            If .Kmonth = Month(GlComp.CsynApo) And Day(GlComp.CsynApo) <> 1 Then
+                            If .Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then
                                 ' A mid-month start keeps the days before it. In a 30-day month
                                 ' starting on day 11: 1 - (30 - 11) / 30 = 11/30.
-                                PosEisf = 1 - ((GetMaxMonthDay(.Ketos, .Kmonth) - Day(GlComp.CsynApo)) / GetMaxMonthDay(.Ketos, .Kmonth))
+                                PosEisf = 1 - ((GetMaxMonthDay(.Ketos, .Kmonth) - DateAndTime.Day(GlComp.CsynApo)) / GetMaxMonthDay(.Ketos, .Kmonth))
                             End If
-                            If .Kmonth = Month(GlComp.CsynEos) And Day(GlComp.CsynEos) <> GetMaxMonthDay(.Ketos, .Kmonth) Then
+                            If .Kmonth = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(.Ketos, .Kmonth) Then
                                 ' A mid-month end keeps the days after it. Ending on day 20 of 30
                                 ' gives 1 - 20/30 = 1/3. If the period starts and ends in the same
                                 ' month, this result replaces the one above.
-                                PosEisf = 1 - (Day(GlComp.CsynEos) / GetMaxMonthDay(.Ketos, .Kmonth))
+                                PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos) / GetMaxMonthDay(.Ketos, .Kmonth))
                             End If
                         End If
                     End If

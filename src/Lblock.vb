@@ -33,7 +33,7 @@ Partial Public Class Lblock
 		PrgNew.Focus()
 		
 		If Trim(Lbmodule.Appl.PrgVer) <> "" And Trim(Lbmodule.Appl.SerialNo) <> "" Then
-			Scod = CStr(CInt(Timer * ApplNum / 100000000 + 1))
+			Scod = CStr(CInt(DateAndTime.Timer * ApplNum / 100000000 + 1))
 			YpDate = Format(Now, "ddMMyyyy")
 			Cod = ApplNum * CDbl(Mid(YpDate, 3, 2)) + Val(Strings.Right(Lbmodule.Appl.SerialNo, 5)) * CDbl(Mid(YpDate, 1, 2)) + CDbl(Scod)
 			Scod = Scod & "-" & Mid(Lbmodule.Appl.PrgVer, 3, 2) & "-" & CStr(CompNo)

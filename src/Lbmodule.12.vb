@@ -136,7 +136,7 @@ Partial Module Lbmodule
                     If Month(Adate) <= 2 Then abyte += 1
                 Else
                     If I = Year(Edate) Then
-                        If ((Month(Edate) >= 3)) Or (Month(Edate) = 2 And Day(Edate) = 29) Then abyte += 1
+                        If ((Month(Edate) >= 3)) Or (Month(Edate) = 2 And DateAndTime.Day(Edate) = 29) Then abyte += 1
                     Else
                         abyte += 1
                     End If

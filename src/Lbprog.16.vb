@@ -258,7 +258,7 @@ Partial Module Lbprog
                 If (Year(d(0)) < Etos Or (Year(d(0)) = Etos And Month(d(0)) <= Mon)) And (Year(d(1)) > Etos Or (Year(d(1)) = Etos And Month(d(1)) >= Mon)) Then
                     ' Returns False when the covering period starts after day 1 or ends before the
                     ' last day of Mon. This means a partial month.
-                    If (Year(d(0)) = Etos And Month(d(0)) = Mon And Day(d(0)) <> 1) Or (Year(d(1)) = Etos And Month(d(1)) = Mon And Day(d(1)) <> GetMaxMonthDay(Year(d(1)), Month(d(1)))) Then Return False
+                    If (Year(d(0)) = Etos And Month(d(0)) = Mon And VB.Day(d(0)) <> 1) Or (Year(d(1)) = Etos And Month(d(1)) = Mon And VB.Day(d(1)) <> GetMaxMonthDay(Year(d(1)), Month(d(1)))) Then Return False
                     Exit Do
                 End If
                 rsD.MoveNext()

@@ -254,7 +254,7 @@ Partial Module Lbprog
         E = "01/" & Kin.Kmonth & "/" & Kin.Ketos
         ' Slots past the month's last day keep their earlier labels.
         For J = 0 To 30
-            Kin.KhmLekt(J) = Left(Hmera(E), 3) & " " & Day(E) & "/" & Month(E)
+            Kin.KhmLekt(J) = Left(Hmera(E), 3) & " " & DateAndTime.Day(E) & "/" & Month(E)
             E = DateTime.FromOADate(E.ToOADate + 1)
             If Month(E) <> Kin.Kmonth Then Exit For
         Next

@@ -1,6 +1,5 @@
 Imports Microsoft.VisualBasic.Compatibility
 Imports ADODB
-Imports eo = Microsoft.Office.Interop.Excel
 
 Partial Public Class Main
     Inherits System.Windows.Forms.Form

@@ -246,7 +246,7 @@ Exit_Sub:
         Cmd = New ADODB.Command
         Cmd.ActiveConnection = RsCon
         Cmd.CommandText = "Select LastEntered, TimesUpToDay From Contracts Where SerialNum = ?"
-        Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 5, Right(Appl.SerialNo, 5)))
+        Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 5, Microsoft.VisualBasic.Right(Appl.SerialNo, 5)))
 
         With Rs
             .Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, 1)
@@ -254,7 +254,7 @@ Exit_Sub:
                 Cmd = New ADODB.Command
                 Cmd.ActiveConnection = RsCon
                 Cmd.CommandText = "Update Contracts Set LastEntered='" & Format(Sdate, "dd/MM/yyyy") & "',TimesUpToDay=" & .Fields(1).Value + 1 & " Where SerialNum = ?"
-                Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 5, Right(Appl.SerialNo, 5)))
+                Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 5, Microsoft.VisualBasic.Right(Appl.SerialNo, 5)))
                 Cmd.Execute()
             End If
             .Close()

@@ -92,7 +92,7 @@ Partial Public Class OikHmer
 			' Cells outside the payroll month stay disabled, but one that still has stored times
 			' is shown ticked with those times.
 			If Month(D) = Val(OikDt.Omonth.Text) Then
-				Xhmer(I).Text = VB.Left(Hmera(D), 3) & " " & Day(D) & "/" & Month(D)
+				Xhmer(I).Text = VB.Left(Hmera(D), 3) & " " & VB.Day(D) & "/" & Month(D)
 				Xora1(I).Text = Trim(Wores(I, 0))
 				Xora2(I).Text = Trim(Wores(I, 1))
 				If EnergDay(D) = False Then
@@ -104,15 +104,15 @@ Partial Public Class OikHmer
 				Xhmer(I).Enabled = False
 				Xora1(I).Enabled = False
 				Xora2(I).Enabled = False
-				If Month(D) < Val(OikDt.Omonth.Text) Then Xhmer(I).Text = VB.Left(Hmera(D), 3) & " " & Day(D) & "/" & Month(D)
+				If Month(D) < Val(OikDt.Omonth.Text) Then Xhmer(I).Text = VB.Left(Hmera(D), 3) & " " & VB.Day(D) & "/" & Month(D)
 				If Trim(Wores(I, 0)) & Trim(Wores(I, 1)) <> "" Then
 					Xhmer(I).CheckState = System.Windows.Forms.CheckState.Checked
-					Xhmer(I).Text = VB.Left(Hmera(D), 3) & " " & Day(D) & "/" & Month(D)
+					Xhmer(I).Text = VB.Left(Hmera(D), 3) & " " & VB.Day(D) & "/" & Month(D)
 					Xora1(I).Text = Trim(Wores(I, 0))
 					Xora2(I).Text = Trim(Wores(I, 1))
 				Else
 					Xhmer(I).CheckState = System.Windows.Forms.CheckState.Unchecked
-					Xhmer(I).Text = VB.Left(Hmera(D), 3) & " " & Day(D) & "/" & Month(D)
+					Xhmer(I).Text = VB.Left(Hmera(D), 3) & " " & VB.Day(D) & "/" & Month(D)
 				End If
 			End If
 			' Whmer holds one character per day of the month, so day I+1 maps to cell I+DatPos.

@@ -49,7 +49,7 @@ Public Class PrtApodixi
 		End If
 		' Setting KeyPr to a non-zero value other than F3 keeps Activated from moving focus when
 		' the list window closes.
-		KeyPr = vbKeyF4
+		KeyPr = System.Windows.Forms.Keys.F4
 		Rslt = Nothing
 	End Sub
 	

@@ -255,7 +255,7 @@ Partial Public Class PrtKeimena
 
         ' Marking F6 as the last key makes Activated skip the F3 result handling and the initial
         ' focus when this form regains focus.
-        KeyPr = vbKeyF6
+        KeyPr = System.Windows.Forms.Keys.F6
 
     End Sub
 	
@@ -431,7 +431,7 @@ Partial Public Class PrtKeimena
 
         ' F3 as the last key means a search form was just closed. Its pick is read from the Gcode
         ' slots.
-        If KeyPr = vbKeyF3 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
 
             Caller = Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)
             Select Case Caller
@@ -831,7 +831,7 @@ Partial Public Class PrtKeimena
                         ' The employee resignation (index 6) bypasses the Entypa form and is
                         ' printed per company from EntRec and EntRst.
                         If SelKeim.SelectedIndex <> 6 Then
-                            EntYpo = Y(0) & Y(1) & Y(2)
+                            Lbprog.EntYpo = Y(0) & Y(1) & Y(2)
                             ' Index 0-4 give codes 20-24. Index 5 gives 25+3 = 28 and index 7 is
                             ' forced to 46. Index 6 never reaches here.
                             EntSel = SelKeim.SelectedIndex + 20

@@ -713,17 +713,17 @@ CloseAll1:
                                 ' Xores rows start at 0. Columns 0-1 of Xores are the first shift
                                 ' and 2-3 the second. A second shift is written only when column 3
                                 ' is not blank.
-                                If Mid(Kr.Xhmer, Day(Days(2)), 1) = "1" And Mid(Kr.Xadia, Day(Days(2)), 1) = "0" Then
+                                If Mid(Kr.Xhmer, VB.Day(Days(2)), 1) = "1" And Mid(Kr.Xadia, VB.Day(Days(2)), 1) = "0" Then
                                     PrintLine(1, "<f_date>" & Format(Days(2), "dd/MM/yyyy") & "</f_date>")
                                     PrintLine(1, "<ErgazomenosAnalytics>")
                                     PrintLine(1, "<ErgazomenosWTOAnalytics>")
                                     PrintLine(1, "<f_type>" & ConvStrUtf("ΕΡΓ") & "</f_type>")
-                                    PrintLine(1, "<f_from>" & Kr.Xores(Day(Days(2)) - 1, 0) & "</f_from>")
-                                    PrintLine(1, "<f_to>" & Kr.Xores(Day(Days(2)) - 1, 1) & "</f_to>")
-                                    If Trim(Kr.Xores(Day(Days(2)) - 1, 3)) <> "" Then
+                                    PrintLine(1, "<f_from>" & Kr.Xores(VB.Day(Days(2)) - 1, 0) & "</f_from>")
+                                    PrintLine(1, "<f_to>" & Kr.Xores(VB.Day(Days(2)) - 1, 1) & "</f_to>")
+                                    If Trim(Kr.Xores(VB.Day(Days(2)) - 1, 3)) <> "" Then
                                         PrintLine(1, "<f_type>" & ConvStrUtf("ΕΡΓ") & "</f_type>")
-                                        PrintLine(1, "<f_from>" & Kr.Xores(Day(Days(2)) - 1, 2) & "</f_from>")
-                                        PrintLine(1, "<f_to>" & Kr.Xores(Day(Days(2)) - 1, 3) & "</f_to>")
+                                        PrintLine(1, "<f_from>" & Kr.Xores(VB.Day(Days(2)) - 1, 2) & "</f_from>")
+                                        PrintLine(1, "<f_to>" & Kr.Xores(VB.Day(Days(2)) - 1, 3) & "</f_to>")
                                     End If
                                     PrintLine(1, "</ErgazomenosWTOAnalytics>")
                                     PrintLine(1, "</ErgazomenosAnalytics>")
@@ -734,7 +734,7 @@ CloseAll1:
                                     ' Saturday (6) and Sunday (0) always get ΑΝ when not worked.
                                     ' Other days get ΑΔΚΑΝ or ΜΕ depending on Xadia.
                                     If Weekday(Days(2), FirstDayOfWeek.Sunday) - 1 <> 0 And Weekday(Days(2), FirstDayOfWeek.Sunday) - 1 <> 6 Then
-                                        If Mid(Kr.Xadia, Day(Days(2)), 1) = "1" Then
+                                        If Mid(Kr.Xadia, VB.Day(Days(2)), 1) = "1" Then
                                             PrintLine(1, "<f_type>" & ConvStrUtf("ΑΔΚΑΝ") & "</f_type>")
                                         Else
                                             PrintLine(1, "<f_type>" & ConvStrUtf("ΜΕ") & "</f_type>")

@@ -367,21 +367,21 @@ Public Class PrtMisthKat
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         If Shift = 0 Then
             Select Case KeyCode
-                Case KeyCodeConstants.vbKeyReturn
+                Case VB6.KeyCodeConstants.vbKeyReturn
                     eventArgs.Handled = True
                     ' Enter moves to the next field and re-enables the arrow keys after the sort
                     ' drop-down.
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0 : KeysEnable = True
-                Case KeyCodeConstants.vbKeyUp
+                Case VB6.KeyCodeConstants.vbKeyUp
                     eventArgs.Handled = True
                     If KeysEnable = True Then Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
-                Case KeyCodeConstants.vbKeyDown
+                Case VB6.KeyCodeConstants.vbKeyDown
                     eventArgs.Handled = True
                     If KeysEnable = True Then Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
-                Case KeyCodeConstants.vbKeyEscape
+                Case VB6.KeyCodeConstants.vbKeyEscape
                     eventArgs.Handled = True
                     Exodos()
-                Case KeyCodeConstants.vbKeyF3
+                Case VB6.KeyCodeConstants.vbKeyF3
                     eventArgs.Handled = True
                     Select Case Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)
                         Case "Ccode"
@@ -400,10 +400,10 @@ Public Class PrtMisthKat
                             CodeSelected = 5
                             LbCodesSrch.MdiParent = Main : LbCodesSrch.Show()
                     End Select
-                Case KeyCodeConstants.vbKeyF6 '** λιστα εταιρειων 
+                Case VB6.KeyCodeConstants.vbKeyF6 '** λιστα εταιρειων 
                     eventArgs.Handled = True
                     Epilbut_Click(Epilbut, New System.EventArgs())
-                Case KeyCodeConstants.vbKeyF10
+                Case VB6.KeyCodeConstants.vbKeyF10
                     eventArgs.Handled = True
                     PrtData() : KeyCode = 0
             End Select

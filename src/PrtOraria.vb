@@ -483,7 +483,7 @@ Public Class PrtOraria
                             OldErg = Trim(RstRslt.Fields(1).Value)
                             ' Fields 5 to 8 hold five characters per day. Day 3 (DayHmer 2) is
                             ' read from characters 11 to 15 of each.
-                            StrHour = StrHour & Microsoft.VisualBasic.Left(Hmera(CurDate), 3) & " " & IIf(Day(CurDate) <= 9, "0" & Day(CurDate), CStr(Day(CurDate))) & "/" & Month(CurDate) & " " & Mid(RstRslt.Fields(5).Value, DayHmer * 5 + 1, 5) & " " & Mid(RstRslt.Fields(6).Value, DayHmer * 5 + 1, 5) & " " & Mid(RstRslt.Fields(7).Value, DayHmer * 5 + 1, 5) & " " & Mid(RstRslt.Fields(8).Value, DayHmer * 5 + 1, 5) & " "
+                            StrHour = StrHour & Microsoft.VisualBasic.Left(Hmera(CurDate), 3) & " " & IIf(Microsoft.VisualBasic.Day(CurDate) <= 9, "0" & Microsoft.VisualBasic.Day(CurDate), CStr(Microsoft.VisualBasic.Day(CurDate))) & "/" & Month(CurDate) & " " & Mid(RstRslt.Fields(5).Value, DayHmer * 5 + 1, 5) & " " & Mid(RstRslt.Fields(6).Value, DayHmer * 5 + 1, 5) & " " & Mid(RstRslt.Fields(7).Value, DayHmer * 5 + 1, 5) & " " & Mid(RstRslt.Fields(8).Value, DayHmer * 5 + 1, 5) & " "
                             LinPag = LinPag + 1
                         End If
                     End If

@@ -349,7 +349,7 @@ ByRef Sapods As Integer, ByRef Seisf() As Integer, ByRef Eisf(,) As Integer)
                     asfpos(3) = 1
                 Else
                     'Ποσοστό επέκτασης της ασφάλισης για την τρέχουσα εκκαθάριση
-                    asfpos(3) = 2 * ((Month(Prtkin.Kprog(1)) - 1) + (Day(Prtkin.Kprog(1)) / 30)) / 12.5
+                    asfpos(3) = 2 * ((Month(Prtkin.Kprog(1)) - 1) + (Microsoft.VisualBasic.Day(Prtkin.Kprog(1)) / 30)) / 12.5
                 End If
             Else
                 If Year(Prtkin.Kprog(1)) > Prtkin.Ketos Then

@@ -44,7 +44,7 @@ Partial Public Class PrtTam
 		Lin = Lin & Mid(RstRslt.Fields(7).Value, 1, 10) & Space(11 - Len(Mid(RstRslt.Fields(7).Value, 1, 10)))
 		Lin = Lin & Mid(RstRslt.Fields(8).Value, 1, 10) & Space(11 - Len(Mid(RstRslt.Fields(8).Value, 1, 10)))
 		Lin = Lin & Mid(RstRslt.Fields(9).Value, 1, 10) & Space(11 - Len(Mid(RstRslt.Fields(9).Value, 1, 10)))
-		Lin = Lin & Mid(RstRslt.Fields(12).Value, Lbmodule.Codes(1).FldStart(0), Lbmodule.Codes(1).FldLen(0) - IIf(Right(Lbmodule.Appl.SerialNo, 5) = "51482", 50, 0)) & Space(21 - Len(Mid(RstRslt.Fields(12).Value, Lbmodule.Codes(1).FldStart(0), Lbmodule.Codes(1).FldLen(0) - IIf(Right(Lbmodule.Appl.SerialNo, 5) = "51482", 50, 0))))
+		Lin = Lin & Mid(RstRslt.Fields(12).Value, Lbmodule.Codes(1).FldStart(0), Lbmodule.Codes(1).FldLen(0) - IIf(VB.Right(Lbmodule.Appl.SerialNo, 5) = "51482", 50, 0)) & Space(21 - Len(Mid(RstRslt.Fields(12).Value, Lbmodule.Codes(1).FldStart(0), Lbmodule.Codes(1).FldLen(0) - IIf(VB.Right(Lbmodule.Appl.SerialNo, 5) = "51482", 50, 0))))
 		Sum = Prtkin.Khmeres + (Prtkin.KdtAsth(0) + Prtkin.KdtAsth(1) + Prtkin.KdtAsth(2) + Prtkin.KdtAsth(3) + Prtkin.KdtAsth(4) + Prtkin.KdtAsth(5)) * 100
 		If Prtkin.Kapod = 0 Or Prtkin.Kapod = 6 Then
 			Wstr = Format(Prtkin.Kdays, "##0")

@@ -39,7 +39,7 @@ Partial Public Class PrtTam
 		End If
 		' vbKeyF4 rather than vbKeyF3 keeps PrtTam_Activated from treating the return as a
 		' single-code lookup.
-		KeyPr = vbKeyF4
+		KeyPr = System.Windows.Forms.Keys.F4
 
 	End Sub
 
@@ -67,7 +67,7 @@ Partial Public Class PrtTam
 			Lbscroll.InitScroll(Lf, Tp, "Επιλογή Εταιρειών", Prompt, True)
 		End If
 
-		KeyPr = vbKeyF4
+		KeyPr = System.Windows.Forms.Keys.F4
 		Rs = Nothing
 	End Sub
 	Private Sub Kad_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Kad.Leave
@@ -112,7 +112,7 @@ Partial Public Class PrtTam
 			Tp = (MainClHei - Lbscroll.Height) / 2
 			Lbscroll.InitScroll(Lf, Tp, "Επιλογή Ταμείων", Prompt, True)
 		End If
-		KeyPr = vbKeyF4
+		KeyPr = System.Windows.Forms.Keys.F4
 		Rs = Nothing
 	End Sub
 	Private Sub Ccode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ccode.Enter
@@ -317,7 +317,7 @@ Partial Public Class PrtTam
 		If WindowState = FormWindowState.Minimized Then Exit Sub
 		' KeyPr is vbKeyF3 after an F3 lookup. The lookup result is then read from Gcode for
 		' whichever field still has focus.
-		If KeyPr = vbKeyF3 Then
+		If KeyPr = System.Windows.Forms.Keys.F3 Then
 			Dim Lf As Short
 			' Only the first 5 characters of the control name are compared, so "EidTa" matches
 			' EidTam.

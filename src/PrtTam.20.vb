@@ -94,8 +94,8 @@ Partial Public Class PrtTam
         Lin = Lin & RstRslt.Fields(RstRslt.Fields.Count - 8).Value & Space(31 - Len(RstRslt.Fields(RstRslt.Fields.Count - 8).Value))
         Lin = Lin & RstRslt.Fields(RstRslt.Fields.Count - 6).Value & Space(16 - Len(RstRslt.Fields(RstRslt.Fields.Count - 6).Value))
         Lin = Lin & Mid$(RstRslt.Fields(RstRslt.Fields.Count - 3).Value, Codes(1).FldStart(0), Codes(1).FldLen(0) _
-                           - IIf(Right$(Appl.SerialNo, 5) = "51482", 50, 0)) & Space(21 - Len(Mid$(RstRslt.Fields(RstRslt.Fields.Count - 3).Value, Codes(1).FldStart(0), Codes(1).FldLen(0) _
-                           - IIf(Right$(Appl.SerialNo, 5) = "51482", 50, 0))))
+                           - IIf(Microsoft.VisualBasic.Right$(Appl.SerialNo, 5) = "51482", 50, 0)) & Space(21 - Len(Mid$(RstRslt.Fields(RstRslt.Fields.Count - 3).Value, Codes(1).FldStart(0), Codes(1).FldLen(0) _
+                           - IIf(Microsoft.VisualBasic.Right$(Appl.SerialNo, 5) = "51482", 50, 0))))
         Lin = Lin & Space(9)
         ' Gross earnings are the fixed items plus all 30 Ksposo pairs, the first 12 Kaxia values,
         ' and the first 5 KepidAxia values whose KepAsf flag is 1.

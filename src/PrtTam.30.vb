@@ -219,7 +219,7 @@ Partial Public Class PrtTam
                                 ' just written with "01" when Iproslipsi(0) falls in the Ketos
                                 ' year and Kmonth month. That date is then used as the first
                                 ' reference date.
-                                Lin = Left(Lin, Len(Lin) - 2) & "01" & Prtkin.Iproslipsi(0)
+                                Lin = Microsoft.VisualBasic.Left(Lin, Len(Lin) - 2) & "01" & Prtkin.Iproslipsi(0)
                             Else
                                 ' The month is zero-padded to two digits, so month 3 gives "03"
                                 ' and the date reads year, "03", "01".
@@ -233,7 +233,7 @@ Partial Public Class PrtTam
                             For I = 9 To 0 Step -1
                                 If Prtkin.Iproslipsi(I) <> "" Then
                                     If Val(Mid(Prtkin.Iapoxorisi(I), 1, 4)) = Prtkin.Ketos And Val(Mid(Prtkin.Iapoxorisi(I), 5, 2)) = Prtkin.Kmonth Then
-                                        Lin = Left(Lin, Len(Lin) - 2) & "02" & Prtkin.Iapoxorisi(I)
+                                        Lin = Microsoft.VisualBasic.Left(Lin, Len(Lin) - 2) & "02" & Prtkin.Iapoxorisi(I)
                                         Epin = True
                                     End If
                                     Exit For

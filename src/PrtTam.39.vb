@@ -34,7 +34,7 @@ Partial Public Class PrtTam
                 Buffer(0) = Buffer(0) & "<CompanyRegNo>" & Trim(CarMhtr) & "</CompanyRegNo>" & vbCrLf
                 Buffer(0) = Buffer(0) & "<SocialSecurityNo>" & Trim(RstRslt.Fields(7).Value) & "</SocialSecurityNo>" & vbCrLf
                 ' Only the first 9 characters of field 6 are sent as the tax number.
-                Buffer(0) = Buffer(0) & "<TaxRegNo>" & Trim(Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
+                Buffer(0) = Buffer(0) & "<TaxRegNo>" & Trim(Microsoft.VisualBasic.Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
 
                 Select Case M
                     Case 0 : Buffer(0) = Buffer(0) & "<SalaryType>1</SalaryType>" & vbCrLf
@@ -93,7 +93,7 @@ Partial Public Class PrtTam
                         Buffer(1) = Buffer(1) & "<SalaryAnalysisRecord>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<CompanyRegNo>" & Trim(CarMhtr) & "</CompanyRegNo>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SocialSecurityNo>" & Trim(RstRslt.Fields(7).Value) & "</SocialSecurityNo>" & vbCrLf
-                        Buffer(1) = Buffer(1) & "<TaxRegNo>" & Trim(Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
+                        Buffer(1) = Buffer(1) & "<TaxRegNo>" & Trim(Microsoft.VisualBasic.Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SalaryType>1</SalaryType>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SalaryYearMonth>" & Etos.Text & "-" & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), Val(Mon(0).Text)) & "</SalaryYearMonth>" & Chr(13) & Chr(10)
                         Buffer(1) = Buffer(1) & "<IncomeType>1</IncomeType>" & vbCrLf
@@ -106,7 +106,7 @@ Partial Public Class PrtTam
                         Buffer(1) = Buffer(1) & "<SalaryAnalysisRecord>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<CompanyRegNo>" & Trim(CarMhtr) & "</CompanyRegNo>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SocialSecurityNo>" & Trim(RstRslt.Fields(7).Value) & "</SocialSecurityNo>" & vbCrLf
-                        Buffer(1) = Buffer(1) & "<TaxRegNo>" & Trim(Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
+                        Buffer(1) = Buffer(1) & "<TaxRegNo>" & Trim(Microsoft.VisualBasic.Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SalaryType>1</SalaryType>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SalaryYearMonth>" & Etos.Text & "-" & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), Val(Mon(0).Text)) & "</SalaryYearMonth>" & Chr(13) & Chr(10)
                         Buffer(1) = Buffer(1) & "<IncomeType>2</IncomeType>" & vbCrLf
@@ -120,7 +120,7 @@ Partial Public Class PrtTam
                         Buffer(1) = Buffer(1) & "<SalaryAnalysisRecord>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<CompanyRegNo>" & Trim(CarMhtr) & "</CompanyRegNo>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SocialSecurityNo>" & Trim(RstRslt.Fields(7).Value) & "</SocialSecurityNo>" & vbCrLf
-                        Buffer(1) = Buffer(1) & "<TaxRegNo>" & Trim(Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
+                        Buffer(1) = Buffer(1) & "<TaxRegNo>" & Trim(Microsoft.VisualBasic.Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SalaryType>1</SalaryType>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SalaryYearMonth>" & Etos.Text & "-" & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), Val(Mon(0).Text)) & "</SalaryYearMonth>" & Chr(13) & Chr(10)
                         Buffer(1) = Buffer(1) & "<IncomeType>3</IncomeType>" & vbCrLf
@@ -133,7 +133,7 @@ Partial Public Class PrtTam
                         Buffer(1) = Buffer(1) & "<SalaryAnalysisRecord>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<CompanyRegNo>" & Trim(CarMhtr) & "</CompanyRegNo>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SocialSecurityNo>" & Trim(RstRslt.Fields(7).Value) & "</SocialSecurityNo>" & vbCrLf
-                        Buffer(1) = Buffer(1) & "<TaxRegNo>" & Trim(Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
+                        Buffer(1) = Buffer(1) & "<TaxRegNo>" & Trim(Microsoft.VisualBasic.Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SalaryType>1</SalaryType>" & vbCrLf
                         Buffer(1) = Buffer(1) & "<SalaryYearMonth>" & Etos.Text & "-" & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), Val(Mon(0).Text)) & "</SalaryYearMonth>" & Chr(13) & Chr(10)
                         Buffer(1) = Buffer(1) & "<IncomeType>7</IncomeType>" & vbCrLf
@@ -157,7 +157,7 @@ Partial Public Class PrtTam
                     Buffer(0) = Buffer(0) & "<SalaryContributionRecord>" & vbCrLf
                     Buffer(0) = Buffer(0) & "<CompanyRegNo>" & Trim(CarMhtr) & "</CompanyRegNo>" & vbCrLf
                     Buffer(0) = Buffer(0) & "<SocialSecurityNo>" & Trim(RstRslt.Fields(7).Value) & "</SocialSecurityNo>" & vbCrLf
-                    Buffer(0) = Buffer(0) & "<TaxRegNo>" & Trim(Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
+                    Buffer(0) = Buffer(0) & "<TaxRegNo>" & Trim(Microsoft.VisualBasic.Left(RstRslt.Fields(6).Value, 9)) & "</TaxRegNo>" & vbCrLf
                     Buffer(0) = Buffer(0) & "<SalaryType>9</SalaryType>" & vbCrLf
                     Buffer(0) = Buffer(0) & "<SalaryYearMonth>" & Etos.Text & "-" & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), Val(Mon(0).Text)) & "</SalaryYearMonth>" & Chr(13) & Chr(10)
                     ' The start year comes from ApoEt(2) and the end year from ApoEt(3), while the

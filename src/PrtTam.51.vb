@@ -23,7 +23,7 @@ Partial Public Class PrtTam
             If SynDates(2) <> Date.FromOADate(0) Then
                 LrecT = LrecT & Format(SynDates(2), "ddMMyyyy")
             Else
-                If Day(SynDates(0)) <> 1 Then
+                If Microsoft.VisualBasic.Day(SynDates(0)) <> 1 Then
                     LrecT = LrecT & "01" & IIf(Val(Mon.Item(0).Text) <= 9, "0" & Val(Mon.Item(0).Text), Val(Mon.Item(0).Text)) & Etos.Text
                 Else
                     LrecT = LrecT & Space(8)
@@ -44,7 +44,7 @@ Partial Public Class PrtTam
         If K = 0 Then                           'ΛΟΥΚ
             ' When SynDates(0) is not the 1st and SynDates(1) is set, the end date is the day
             ' before SynDates(0), so the 15th gives the 14th.
-            If Day(SynDates(0)) <> 1 And SynDates(1) <> Date.FromOADate(0) Then
+            If Microsoft.VisualBasic.Day(SynDates(0)) <> 1 And SynDates(1) <> Date.FromOADate(0) Then
                 LrecT = LrecT & Format(SynDates(0).AddDays(-1), "ddMMyyyy")
             Else
                 If SynDates(3) <> Date.FromOADate(0) Then

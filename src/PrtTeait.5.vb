@@ -136,7 +136,7 @@ Partial Public Class PrtTeait
                     'FLEXTNAME=C:\K
                     'FLEXTNAME=FLEXTNAME & last 2 digits from Kins.Ketos
                     'FLEXTNAME=FLEXTNAME & 2 digits from Kins.Kmonth
-                    FlExtName = "C:\K" & Right(CStr(RstRslt.Fields(2).Value), 2) _
+                    FlExtName = "C:\K" & Microsoft.VisualBasic.Right(CStr(RstRslt.Fields(2).Value), 2) _
                                 & IIf(RstRslt.Fields(3).Value <= 9, "0" & CStr(RstRslt.Fields(3).Value), CStr(RstRslt.Fields(3).Value))
                     'FLEXTNAME=FLEXTNAME + 2 digits for Kapod: 0,9=01 1,10=04 2,11=03 3=05 6=15 8=02
                     Select Case RstRslt.Fields(4).Value

@@ -322,15 +322,15 @@ PrtExit:
         LinNo = 0 : ChrNo = Weekday(Dats(0), FirstDayOfWeek.Monday) - 1
         For dPoint As Double = Dats(0).ToOADate To Dats(1).ToOADate
             Mder = Date.FromOADate(dPoint)
-            If Day(Mder) = 1 Then
+            If Microsoft.VisualBasic.Day(Mder) = 1 Then
                 MnText = Mhnas(Mder)
                 Mid(Titles(LinNo), ChrNo * 2 + 1, Len(MnText)) = MnText
             End If
-            If Day(Mder) >= 10 Then
+            If Microsoft.VisualBasic.Day(Mder) >= 10 Then
                 ' The tens digit goes on the row above the units digit. Days 1-9 leave it blank.
-                Mid(Titles(LinNo + 1), ChrNo * 2 + 1, 1) = Microsoft.VisualBasic.Left(Day(Mder), 1)
+                Mid(Titles(LinNo + 1), ChrNo * 2 + 1, 1) = Microsoft.VisualBasic.Left(Microsoft.VisualBasic.Day(Mder), 1)
             End If
-            Mid(Titles(LinNo + 2), ChrNo * 2 + 1, 1) = Microsoft.VisualBasic.Right(Day(Mder), 1)
+            Mid(Titles(LinNo + 2), ChrNo * 2 + 1, 1) = Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Day(Mder), 1)
             '
             ChrNo = ChrNo + 1
             ' Each band holds 98 days of 2 characters (196). Later days go to the second band in

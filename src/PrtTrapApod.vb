@@ -1024,7 +1024,7 @@ PrtEnd:
         End If
 		' F4 keeps Activated from treating the return as an F3 search and from moving focus to the
 		' first box.
-		Keypr = vbKeyF4
+		Keypr = System.Windows.Forms.Keys.F4
 		Rst = Nothing
 	End Sub
 	Private Sub LoadTrap()

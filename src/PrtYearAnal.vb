@@ -437,13 +437,13 @@ Partial Public Class PrtYearAnal
                         PosEisf = 0
                         ' In a partial first month, for a start on day 11 of a 30-day month, the
                         ' factor is 1 - (30 - 11) / 30 = 11/30.
-                        If Kin.Kmonth = Month(GlComp.CsynApo) And Day(GlComp.CsynApo) <> 1 Then
-                            PosEisf = 1 - (GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) - Day(GlComp.CsynApo)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
+                        If Kin.Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then
+                            PosEisf = 1 - (GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) - DateAndTime.Day(GlComp.CsynApo)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
                         End If
                         ' In a partial last month, for an end on day 20 of a 30-day month, the
                         ' factor is 1 - 20/30 = 1/3.
-                        If Kin.Kmonth = Month(GlComp.CsynEos) And Day(GlComp.CsynEos) <> GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) Then
-                            PosEisf = 1 - (Day(GlComp.CsynEos) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth))
+                        If Kin.Kmonth = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) Then
+                            PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth))
                         End If
                     End If
                 End If

@@ -12,7 +12,7 @@ Partial Public Class PrtYpReport
                     Lbreport.Rep(FileNo - 1).FldLen(FldNo - 1) - Len(Rslt(FileNo - 1).Fields(Lbreport.Rep(FileNo - 1).FldNo(FldNo - 1)).Value))
             Else
                 ' Field 1 of a source with a TblPrefix shows only its last four characters.
-                Fstr = Right(Rslt(FileNo - 1).Fields(Lbreport.Rep(FileNo - 1).FldNo(FldNo - 1)).Value, 4)
+                Fstr = Microsoft.VisualBasic.Right(Rslt(FileNo - 1).Fields(Lbreport.Rep(FileNo - 1).FldNo(FldNo - 1)).Value, 4)
             End If
         Else
             Fstr = New String(" ", Lbreport.Rep(FileNo - 1).FldLen(FldNo - 1))
@@ -56,7 +56,7 @@ Partial Public Class PrtYpReport
                 ' decimal point when RfldDec is 0. For example, 1234.5 gives "1,234.500", which
                 ' becomes "1,234.5" for RfldDec 1 and "1,234" for RfldDec 0. This truncates and
                 ' does not round, so the Math.Round above has to run first.
-                If Lbreport.GlRep.RfldDec(K) <> 3 Then Fnum = Left(Fnum, Len(Fnum) - _
+                If Lbreport.GlRep.RfldDec(K) <> 3 Then Fnum = Microsoft.VisualBasic.Left(Fnum, Len(Fnum) - _
                 (3 - Lbreport.GlRep.RfldDec(K) + (IIf(Lbreport.GlRep.RfldDec(K) = 0, 1, 0))))
                 ' The totals add the raw unscaled integer rather than Fdbl, and the total lines
                 ' divide by 10 ^ Decs(K). Every source added into column K must therefore use the
@@ -70,7 +70,7 @@ Partial Public Class PrtYpReport
                 Fdbl = Rslt(FileNo - 1).Fields(Lbreport.Rep(FileNo - 1).FldNo(FldNo - 1)).Value / (10 ^ Lbreport.Rep(FileNo - 1).FldDec(FldNo - 1))
                 If Lbreport.Rep(FileNo - 1).FldDec(FldNo - 1) <> Lbreport.GlRep.RfldDec(K) Then Fdbl = Math.Round(Fdbl, Lbreport.GlRep.RfldDec(K))  'sw - switches
                 Fnum = Format(Fdbl, "###,###,##0.000")
-                If Lbreport.GlRep.RfldDec(K) <> 3 Then Fnum = Left(Fnum, Len(Fnum) - _
+                If Lbreport.GlRep.RfldDec(K) <> 3 Then Fnum = Microsoft.VisualBasic.Left(Fnum, Len(Fnum) - _
                 (3 - Lbreport.GlRep.RfldDec(K) + (IIf(Lbreport.GlRep.RfldDec(K) = 0, 1, 0))))
                 Ysums(0, K) = Ysums(0, K) + Rslt(FileNo - 1).Fields(Lbreport.Rep(FileNo - 1).FldNo(FldNo - 1)).Value
                 Ysums(1, K) = Ysums(1, K) + Rslt(FileNo - 1).Fields(Lbreport.Rep(FileNo - 1).FldNo(FldNo - 1)).Value
@@ -108,7 +108,7 @@ Partial Public Class PrtYpReport
                         (10 ^ Lbreport.Rep(FileNo - 1).FldDec(FldNo - 1))
                         If Lbreport.Rep(FileNo - 1).FldDec(FldNo - 1) <> Lbreport.GlRep.RfldDec(K) Then Fdbl = Math.Round(Fdbl, Lbreport.GlRep.RfldDec(K)) ' sw - switches
                         Fnum = Format(Fdbl, "###,###,##0.000")
-                        If Lbreport.GlRep.RfldDec(K) <> 3 Then Fnum = Left(Fnum, Len(Fnum) - _
+                        If Lbreport.GlRep.RfldDec(K) <> 3 Then Fnum = Microsoft.VisualBasic.Left(Fnum, Len(Fnum) - _
                         (3 - Lbreport.GlRep.RfldDec(K) + (IIf(Lbreport.GlRep.RfldDec(K) = 0, 1, 0))))
                         Ysums(0, K) = Ysums(0, K) + Rslt(FileNo - 1).Fields(Lbreport.Rep(FileNo - 1).FldNo(FldNo - 1) + RepCnt(K) - 1).Value
                         Ysums(1, K) = Ysums(1, K) + Rslt(FileNo - 1).Fields(Lbreport.Rep(FileNo - 1).FldNo(FldNo - 1) + RepCnt(K) - 1).Value
@@ -172,7 +172,7 @@ Partial Public Class PrtYpReport
 
                             If Decs(J) <> Lbreport.GlRep.RfldDec(J) Then Fdbl = Math.Round(Fdbl, Lbreport.GlRep.RfldDec(J))  'sw - switches
                             Fstr = Format(Fdbl, "###,###,##0.000")  '20070704 wasnew
-                            If Lbreport.GlRep.RfldDec(J) <> 3 Then Fstr = Left(Fstr, Len(Fstr) - _
+                            If Lbreport.GlRep.RfldDec(J) <> 3 Then Fstr = Microsoft.VisualBasic.Left(Fstr, Len(Fstr) - _
                                 (3 - Lbreport.GlRep.RfldDec(J) + (IIf(Lbreport.GlRep.RfldDec(J) = 0, 1, 0))))
                         Else
                             Fstr = ""
@@ -182,7 +182,7 @@ Partial Public Class PrtYpReport
                         Else
                             ' A number wider than the column keeps only its rightmost HSiz
                             ' characters.
-                            Lin = Lin & Right(Fstr, HSiz) & " "
+                            Lin = Lin & Microsoft.VisualBasic.Right(Fstr, HSiz) & " "
                         End If
                 End Select
             End If
@@ -228,7 +228,7 @@ Partial Public Class PrtYpReport
 
                             If Decs(J) <> Lbreport.GlRep.RfldDec(J) Then Fdbl = Math.Round(Fdbl, Lbreport.GlRep.RfldDec(J))  'sw - switches
                             Fstr = Format(Fdbl, "###,###,##0.000")  '20070704 wasnew
-                            If Lbreport.GlRep.RfldDec(J) <> 3 Then Fstr = Left(Fstr, Len(Fstr) - _
+                            If Lbreport.GlRep.RfldDec(J) <> 3 Then Fstr = Microsoft.VisualBasic.Left(Fstr, Len(Fstr) - _
                                 (3 - Lbreport.GlRep.RfldDec(J) + (IIf(Lbreport.GlRep.RfldDec(J) = 0, 1, 0))))
                         Else
                             Fstr = ""
@@ -236,7 +236,7 @@ Partial Public Class PrtYpReport
                         If HSiz > Len(Fstr) Then
                             Lin = Lin & New String(" ", HSiz - Len(Fstr)) & Fstr & " "
                         Else
-                            Lin = Lin & Right(Fstr, HSiz) & " "
+                            Lin = Lin & Microsoft.VisualBasic.Right(Fstr, HSiz) & " "
                         End If
                 End Select
             End If

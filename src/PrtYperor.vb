@@ -224,7 +224,7 @@ EdwEnd1:
         EntSel = 8 : EntShow = PopSelected = 1 : EntEtos(0) = Val(Etos.Text)
         EntApo = Val(Mon.Text) : EntAday = Val(ApoDay.Text) : EntEday = Val(EosDay.Text)
         EntPdf = PopSelected >= 3 : EntEmail = 0 : If PopSelected = 4 Then EntEmail = 1
-        EntYpo = Ycode.Text : Entypo.MdiParent = Main : Entypo.Show()
+        Lbprog.EntYpo = Ycode.Text : Entypo.MdiParent = Main : Entypo.Show()
         On Error GoTo 0 : Exit Sub
 364:    If Err.Number <> 364 Then MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         Resume Next

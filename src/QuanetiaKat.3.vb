@@ -500,13 +500,13 @@ Partial Public Class QuanetiaKat
             ' Lbl(3) shows the tens digit only on the day it changes, and Lbl(4) shows the units
             ' digit. Each entry is three characters wide so it sits over its column. Day 9 adds "
             ' " and "9  ", day 10 adds "1  " and "0  ", and day 11 adds "   " and "1  ".
-            If Not Strings.Left(CStr(Day(Daysoly)), 1) = TensDigit And Len(CStr(Day(Daysoly))) > 1 Then
-                Lbl(3).Text = Lbl(3).Text & Strings.Left(CStr(Day(Daysoly)), 1) & "  "
-                TensDigit = Strings.Left(CStr(Day(Daysoly)), 1)
+            If Not Strings.Left(CStr(DateAndTime.Day(Daysoly)), 1) = TensDigit And Len(CStr(DateAndTime.Day(Daysoly))) > 1 Then
+                Lbl(3).Text = Lbl(3).Text & Strings.Left(CStr(DateAndTime.Day(Daysoly)), 1) & "  "
+                TensDigit = Strings.Left(CStr(DateAndTime.Day(Daysoly)), 1)
             Else
                 Lbl(3).Text = Lbl(3).Text & "   "
             End If
-            Lbl(4).Text = Lbl(4).Text & Strings.Right(CStr(Day(Daysoly)), 1) & "  "
+            Lbl(4).Text = Lbl(4).Text & Strings.Right(CStr(DateAndTime.Day(Daysoly)), 1) & "  "
 
             ' The holiday check runs after the weekday case, so its colour replaces the weekend
             ' one. Each of the 30 Cargies entries matches when its first four characters equal the

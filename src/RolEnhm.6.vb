@@ -67,7 +67,7 @@ Partial Public Class RolEnhm
                                         ' 12 = −12. Only an absolute difference above ApokTm is
                                         ' passed on.
                                         DiffTm = (Oores(DayWeek, K, 0) - DayHrs(J).InHr) * 60 + Oores(DayWeek, K, 1) - DayHrs(J).InMin
-                                        If Abs(DiffTm) > ApokTm Then CntNyxt1(Oores(DayWeek, K, 0), Oores(DayWeek, K, 1), DayHrs(J).InHr, DayHrs(J).InMin, True)
+                                        If Math.Abs(DiffTm) > ApokTm Then CntNyxt1(Oores(DayWeek, K, 0), Oores(DayWeek, K, 1), DayHrs(J).InHr, DayHrs(J).InMin, True)
                                     End If : If Not J + 1 > CntKin \ 2 - 1 Then
                                         If DayHrs(J + 1).InHr >= Oores(DayWeek, K, 0) And DayHrs(J + 1).InHr <= Oores(DayWeek, K + 1, 0) Then
                                             DiffTm = (DayHrs(J + 1).InHr - DayHrs(J).OutHr) * 60 + DayHrs(J + 1).InMin - DayHrs(J).OutMin
@@ -75,7 +75,7 @@ Partial Public Class RolEnhm
                                         End If
                                     Else
                                         DiffTm = (DayHrs(J).OutHr - Oores(DayWeek, K + 1, 0)) * 60 + DayHrs(J).OutMin - Oores(DayWeek, K + 1, 1)
-                                        If Abs(DiffTm) > ApokTm Then CntNyxt1(Oores(DayWeek, K + 1, 0), Oores(DayWeek, K + 1, 1), DayHrs(J).OutHr, DayHrs(J).OutMin, False)
+                                        If Math.Abs(DiffTm) > ApokTm Then CntNyxt1(Oores(DayWeek, K + 1, 0), Oores(DayWeek, K + 1, 1), DayHrs(J).OutHr, DayHrs(J).OutMin, False)
                                     End If : FlWrgEis = False
                                 End If : Next : DblHr = (Oores(DayWeek, 0, 0) <> 0 Or Oores(DayWeek, 1, 0) <> 0) And _
                                 (Oores(DayWeek, 2, 0) <> 0 Or Oores(DayWeek, 3, 0) <> 0) : If (DayHrs(J).InHr < Oores(DayWeek, 0, 0) And _

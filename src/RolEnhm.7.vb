@@ -142,7 +142,7 @@ Ton:
                                 DiffTm = (Oores(Bard, 0, 0) - DayHrs(J).InHr) * 60 + Oores(Bard, 0, 1) - DayHrs(J).InMin  '&&& Chk telos prwiniou an einai anamesa sto prog.wrario
                                 ' Only differences beyond the tolerance are counted. With a
                                 ' tolerance of 10, arriving 25 minutes early counts as 15.
-                                If Abs(DiffTm) > ApokTm Then CntNyxt1(Oores(Bard, 0, 0), Oores(Bard, 0, 1), DayHrs(J).InHr, DayHrs(J).InMin, True)
+                                If Math.Abs(DiffTm) > ApokTm Then CntNyxt1(Oores(Bard, 0, 0), Oores(Bard, 0, 1), DayHrs(J).InHr, DayHrs(J).InMin, True)
                             End If 'End edw einai to END END
                             If J + 1 <= (CntKin \ 2) - 1 Then
                                 If DayHrs(J + 1).InHr >= Oores(Bard, 0, 0) And DayHrs(J + 1).InHr <= Oores(Bard, 1, 0) Then
@@ -156,7 +156,7 @@ Ton:
                                 ' For the last pair, a positive result means the employee left
                                 ' after the shift end.
                                 DiffTm = (DayHrs(J).OutHr - Oores(Bard, 1, 0)) * 60 + DayHrs(J).OutMin - Oores(Bard, 1, 1) '&&& Chk arxh deyterou apoceuris
-                                If Abs(DiffTm) > ApokTm Then CntNyxt1(Oores(Bard, 1, 0), Oores(Bard, 1, 1), DayHrs(J).OutHr, DayHrs(J).OutMin, False)
+                                If Math.Abs(DiffTm) > ApokTm Then CntNyxt1(Oores(Bard, 1, 0), Oores(Bard, 1, 1), DayHrs(J).OutHr, DayHrs(J).OutMin, False)
                             End If
                             Logik = False
                         End If

@@ -286,13 +286,13 @@ Partial Public Class TmimaErg
             End Select
             ' Lbl(1) shows the tens digit only on the first day of each new tens, e.g. days 9, 10
             ' and 11 give " ", "1" and " ".
-            If Strings.Left(Day(cTmpMDY), 1) <> fresto And Len(CStr(Day(cTmpMDY))) > 1 Then
-                Lbl(1).Text = Lbl(1).Text & Strings.Left(Day(cTmpMDY), 1)
-                fresto = Strings.Left(Day(cTmpMDY), 1)
+            If Strings.Left(DateAndTime.Day(cTmpMDY), 1) <> fresto And Len(CStr(DateAndTime.Day(cTmpMDY))) > 1 Then
+                Lbl(1).Text = Lbl(1).Text & Strings.Left(DateAndTime.Day(cTmpMDY), 1)
+                fresto = Strings.Left(DateAndTime.Day(cTmpMDY), 1)
             Else
                 Lbl(1).Text = Lbl(1).Text & " "
             End If
-            Lbl(2).Text = Lbl(2).Text & Strings.Right(Day(cTmpMDY), 1)
+            Lbl(2).Text = Lbl(2).Text & Strings.Right(DateAndTime.Day(cTmpMDY), 1)
             cTmpMDY = Date.FromOADate(cTmpMDY.ToOADate + 1)
         Next cCnt
         ' Each header row is padded to 36 columns, e.g. a 28-day month gets 8 spaces, so the
@@ -325,13 +325,13 @@ Partial Public Class TmimaErg
                 Case 7
                     Lbl(0).Text = Lbl(0).Text & "Σ"
             End Select
-            If Strings.Left(Day(cTmpMDY), 1) <> fresto And Len(CStr(Day(cTmpMDY))) > 1 Then
-                Lbl(1).Text = Lbl(1).Text & Strings.Left(Day(cTmpMDY), 1)
-                fresto = Strings.Left(Day(cTmpMDY), 1)
+            If Strings.Left(DateAndTime.Day(cTmpMDY), 1) <> fresto And Len(CStr(DateAndTime.Day(cTmpMDY))) > 1 Then
+                Lbl(1).Text = Lbl(1).Text & Strings.Left(DateAndTime.Day(cTmpMDY), 1)
+                fresto = Strings.Left(DateAndTime.Day(cTmpMDY), 1)
             Else
                 Lbl(1).Text = Lbl(1).Text & " "
             End If
-            Lbl(2).Text = Lbl(2).Text & Strings.Right(Day(cTmpMDY), 1)
+            Lbl(2).Text = Lbl(2).Text & Strings.Right(DateAndTime.Day(cTmpMDY), 1)
             cTmpMDY = Date.FromOADate(cTmpMDY.ToOADate + 1)
         Next cCnt
     End Sub

@@ -223,13 +223,13 @@ Public Class XenodDt
             End Select
             ' The tens row shows a digit only on the first day of each ten: days 1 to 9 are blank,
             ' day 10 shows "1", days 11 to 19 are blank, and day 20 shows "2".
-            If Strings.Left(Day(WDate), 1) <> DayDig And Len(CStr(Day(WDate))) > 1 Then
-                Lbl(1).Text = Lbl(1).Text & Strings.Left(Day(WDate), 1)
-                DayDig = Strings.Left(Day(WDate), 1)
+            If Strings.Left(DateAndTime.Day(WDate), 1) <> DayDig And Len(CStr(DateAndTime.Day(WDate))) > 1 Then
+                Lbl(1).Text = Lbl(1).Text & Strings.Left(DateAndTime.Day(WDate), 1)
+                DayDig = Strings.Left(DateAndTime.Day(WDate), 1)
             Else
                 Lbl(1).Text = Lbl(1).Text & " "
             End If
-            Lbl(2).Text = Lbl(2).Text & Strings.Right(Day(WDate), 1)
+            Lbl(2).Text = Lbl(2).Text & Strings.Right(DateAndTime.Day(WDate), 1)
             WDate = Date.FromOADate(WDate.ToOADate + 1)
         Next
 	End Sub
