@@ -553,7 +553,7 @@ Partial Public Class KinDt
 		' modified here.
 		If Val(Ketos.Text) <> Kin.Ketos Then
 			LoadFrmToKin()
-			LoadParam(Kin.Ketos)
+			Lbprog.LoadParam(Kin.Ketos)
 			' LoadResSet is skipped when the last key was F3.
 			If KeyPr <> System.Windows.Forms.Keys.F3 Then LoadResSet()
 		End If

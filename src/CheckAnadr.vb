@@ -275,7 +275,7 @@ Public Class CheckAnadr
         Str = ""
 
         Apar.Initialize()
-        LoadParam(Val(Etos.Text))
+        Lbprog.LoadParam(Val(Etos.Text))
 
         Smint(0) = Ccode(0).Text
         Smint(1) = Ccode(1).Text

@@ -69,7 +69,7 @@ Public Class DateDt
 		Else
 			Sdate = CDate(DateFld.Text)
 		End If
-		LoadParam(Year(Sdate))
+		Lbprog.LoadParam(Year(Sdate))
 		Dispose()
 	End Sub
 

@@ -158,7 +158,7 @@ Errhand:
 				AdoRslt.MoveNext()
 			Loop While Not AdoRslt.EOF
 			PrtScr.FixTitles("Ευρετήριο Κ.Α.Δ.-Ειδικοτήτων",  , False)
-			PrtScr.FixTitles("Κ.Α.Δ.|Ειδ/τητα|Πακέτο|Περιγραφή                                         |", 1)
+			PrtScr.FixTitles("Κ.Α.Δ.|Ειδ/τητα|Πακέτο|Περιγραφή                                         |", 1, True)
 			PrtScr.Initprint((74), (2))
 			PrtScr.PictPages()
 		Else

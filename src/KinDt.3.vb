@@ -76,7 +76,7 @@ Partial Public Class KinDt
                         ' year, 25-26 the month, and 27 the Kapod index. LoadParam is given that
                         ' year before LoadResSet runs.
                         Ketos.Text = Mid(Gcode(16), 21, 4) : Kmonth.Text = Mid(Gcode(16), 25, 2) : Kapod.SelectedIndex = Val(Mid(Gcode(16), 27, 1))
-                        LoadParam(Val(Ketos.Text))
+                        Lbprog.LoadParam(Val(Ketos.Text))
                         LoadResSet()
                     End If
                 Case "Ccode"   'κωδικός εταιρείας 
@@ -246,7 +246,7 @@ Partial Public Class KinDt
         FixYperLbls()
         Kin.Kapod = 0 : Kapod.SelectedIndex = 0
         ClrAll()
-        If Gcode(16) <> "" Then Ketos.Text = Mid(Gcode(16), 21, 4) : Kmonth.Text = Mid(Gcode(16), 25, 2) : Kapod.SelectedIndex = Val(Mid(Gcode(16), 27, 1)) : LoadParam(Val(Ketos.Text))
+        If Gcode(16) <> "" Then Ketos.Text = Mid(Gcode(16), 21, 4) : Kmonth.Text = Mid(Gcode(16), 25, 2) : Kapod.SelectedIndex = Val(Mid(Gcode(16), 27, 1)) : Lbprog.LoadParam(Val(Ketos.Text))
         LoadResSet()
 
     End Sub

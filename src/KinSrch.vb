@@ -246,7 +246,7 @@ Public Class KinSrch
                 If Grd.Row = 0 Then Exit Sub
                 If RecNos(Grd.Row - 1) <> 0 Then
                     AdoRslt.Bookmark = RecNos(Grd.Row - 1)
-                    PrtMisthKat(CStr(AdoRslt.Fields(6).Value), CStr(AdoRslt.Fields(6).Value), "", "", "", "", "", "", "", CShort(AdoRslt.Fields(3).Value), CByte(AdoRslt.Fields(4).Value), CByte(AdoRslt.Fields(4).Value), "(0,1,2,3,4,5,6,7,8)", 1, True, False, False, True, False, False, False, "", 1, New String(" ", 4), New String(Chr(255), 4), New String("*", 4), True, False, False, 0, False, "")
+                    LbEktyp.PrtMisthKat(CStr(AdoRslt.Fields(6).Value), CStr(AdoRslt.Fields(6).Value), "", "", "", "", "", "", "", CShort(AdoRslt.Fields(3).Value), CByte(AdoRslt.Fields(4).Value), CByte(AdoRslt.Fields(4).Value), "(0,1,2,3,4,5,6,7,8)", 1, True, False, False, True, False, False, False, "", 1, New String(" ", 4), New String(Chr(255), 4), New String("*", 4), True, False, False, 0, False, "")
                 End If
 			Case 3
                 If grd.Row = 0 Then Exit Sub
@@ -286,14 +286,14 @@ Public Class KinSrch
                 If grd.Row = 0 Then Exit Sub
                 If Recnos(grd.Row - 1) <> 0 Then
                     AdoRslt.Bookmark = RecNos(Grd.Row - 1)
-                    PrtLogArth(AdoRslt.Fields(6).Value, AdoRslt.Fields(6).Value, "", "", "", "", "", "", "", AdoRslt.Fields(3).Value, AdoRslt.Fields(4).Value, AdoRslt.Fields(4).Value, 9, True, False, True, _
+                    LbEktyp.PrtLogArth(AdoRslt.Fields(6).Value, AdoRslt.Fields(6).Value, "", "", "", "", "", "", "", AdoRslt.Fields(3).Value, AdoRslt.Fields(4).Value, AdoRslt.Fields(4).Value, 9, True, False, True, _
                       False, False, False, "", False, "", False, "", False, False, True, False, False, False, True)
                 End If
             Case 5
                 If Grd.Row = 0 Then Exit Sub
                 If RecNos(Grd.Row - 1) <> 0 Then
                     AdoRslt.Bookmark = RecNos(Grd.Row - 1)
-                    PrtKartPlhr(CStr(AdoRslt.Fields(6).Value), CStr(AdoRslt.Fields(6).Value), "", CShort(AdoRslt.Fields(3).Value), CByte(AdoRslt.Fields(4).Value), CByte(AdoRslt.Fields(4).Value), "(0,1,2,3,4,5,6,7,8)", "", "", "", True, "", "", "", False, True, False, False)
+                    LbEktyp.PrtKartPlhr(CStr(AdoRslt.Fields(6).Value), CStr(AdoRslt.Fields(6).Value), "", CShort(AdoRslt.Fields(3).Value), CByte(AdoRslt.Fields(4).Value), CByte(AdoRslt.Fields(4).Value), "(0,1,2,3,4,5,6,7,8)", "", "", "", True, "", "", "", False, True, False, False)
                 End If
             Case 6
                 If Grd.Row = 0 Then Exit Sub

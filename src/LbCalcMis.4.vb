@@ -6,10 +6,10 @@ Imports VB = Microsoft.VisualBasic
 Partial Module LbCalcMis
 	'  Calculates vals for Kin
 
-    Public Sub CalcMis(ByRef Kin As Kinrec, ByVal CalcType As Byte, ByVal Anadr As Boolean, ByVal ShowMess As Boolean, ByVal Oikodom As Boolean)
+    Public Sub CalcMis(ByRef Kin As Kinrec, ByVal CalcType As Byte, Optional ByVal Anadr As Boolean = False, Optional ByVal ShowMess As Boolean = True, Optional ByVal Oikodom As Boolean = False)
         On Error GoTo err_
         ' Parameters must match the entry's year before any calculation.
-        If Kin.Ketos <> GlParam.Etos Then LoadParam(Kin.Ketos)
+        If Kin.Ketos <> GlParam.Etos Then Lbprog.LoadParam(Kin.Ketos)
 
         If Kin.Kflag <> 0 And ShowMess Then
             If Kin.Kflag And 4 Then MsgBox("Η κίνηση έχει εκτυπωθεί στην Α.Π.Δ.", vbInformation, "ΠΡΟΣΟΧΗ")

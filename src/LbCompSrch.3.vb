@@ -150,9 +150,9 @@ Partial Public Class LbCompSrch
                         If Year(Sdate) >= 2016 Or (Year(Sdate) = 2015 And Month(Sdate) = 12) Then
                             If Month(Sdate) = 4 Then Par(0) = "0,2,3,6,8"
                             If Month(Sdate) = 12 Then Par(0) = "0,1,3,6,8"
-                            PrtApd(AdoRslt.Fields(0).Value, "", "", "", "", "", "", Year(Sdate), Dates(0), Dates(1), 0, Par, True, "", 1, False, 0, False, True, False, False, False)
+                            LbEktyp.PrtApd(AdoRslt.Fields(0).Value, "", "", "", "", "", "", Year(Sdate), Dates(0), Dates(1), 0, Par, True, "", 1, False, 0, False, True, False, False, False)
                         Else
-                            PrtApd(AdoRslt.Fields(0).Value, "", "", "", "", "", "", Year(Sdate), Dates(0), Dates(1), 0, Par, True, "", 1, False, 0, False, False, False, False, False)
+                            LbEktyp.PrtApd(AdoRslt.Fields(0).Value, "", "", "", "", "", "", Year(Sdate), Dates(0), Dates(1), 0, Par, True, "", 1, False, 0, False, False, False, False, False)
                         End If
                     End If
                 End If

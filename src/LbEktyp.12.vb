@@ -159,7 +159,7 @@ Partial Module LbEktyp
             If EpikTamOnly <> 1 And (RstRslt.Fields(2).Value <> 2016 Or RstRslt.Fields(3).Value <> 6 Or Eidos <> 2) Then
                 'ΓΙΑ ΠΑΡΑΓΟΥΣ ΤΑΜΕΙΟΥ ΜΕ ΤΡΕΧΩΝ ΤΑΜΕΙΟ ΕΚΤΟΣ ΣΧΕΔΙΟΥ ΑΞΙΑΣ ΔΕΝ ΔΕΙΧΝΩ ΤΟΝ ΚΑΔ
                 'ΣΚΟΠΟΣ ΝΑ ΜΗΝ ΔΗΜΙΟΥΡΓΟΥΝΤΑΙ ΛΑΘΗ ΣΕ ΠΕΡΙΠΤΩΣΗ ΑΛΛΑΓΗΣ ΤΑΜΕΙΟΥ ΜΕΣΗ ΤΟΥ ΜΗΝΑ ΜΕΣΑ ΣΤΗΝ ΠΕΡΙΟΔΟ
-                FixKad(RstRslt, , Wstr)
+                FixKad(RstRslt, "", Wstr)
             Else
                 Wstr = "0010"
             End If
@@ -258,7 +258,7 @@ Partial Module LbEktyp
                 TamiouTh03 = "994"
             End If
         Else
-            FixCodEid(RstRslt, , CodEid)
+            FixCodEid(RstRslt, "", CodEid)
         End If
 
         '* ΚΩΔΙΚΟΣ ΕΙΔΙΚΟΤΗΤΑΣ

@@ -198,7 +198,7 @@ Partial Module LbEktyp
                 ' Every pass of this company rewinds to this row, its first.
                 If Not rsA.EOF Then BkMark = rsA.Bookmark
                 FlExtName = "C:\JL10"
-                If GetFile(rsA.Fields(0).Value, "") Then
+                If Lbmodule.GetFile(rsA.Fields(0).Value, "") Then
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                     Do
                         ' Control break: the previous person's group closes when the first 9

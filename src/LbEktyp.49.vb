@@ -178,7 +178,7 @@ Partial Module LbEktyp
 
 				FlExtName = "C:\JL10"
 				' A False result jumps to Continue1 and ends the whole run, not just this company.
-				If GetFile(Cnt.Fields.Item(0).Value, "") = False Then
+				If Lbmodule.GetFile(Cnt.Fields.Item(0).Value, "") = False Then
 					GoTo Continue1
 				End If
 

@@ -131,7 +131,7 @@ Partial Module LbEktyp
                             FlExtName = "C:\" & Trim(Rs.Fields(0).Value) & "-" & Trim(Rs.Fields(40).Value) & ".xml"
                             ' If GetFile returns False, the whole run ends and no further
                             ' companies are processed.
-                            If Not GetFile(Trim(Rs.Fields(0).Value), "") Then GoTo Err_Exit
+                            If Not Lbmodule.GetFile(Trim(Rs.Fields(0).Value), "") Then GoTo Err_Exit
 
                             ' File number 1 is fixed. This works only because each company/branch
                             ' file is closed before the next group opens another.

@@ -122,7 +122,7 @@ Partial Module LbEktyp
             PrtPage.FixTitles("Εταιρεία                                |Επώνυμο                       |Ονομα          |", 1, True, 1, 1, 1)
             PrtPage.FixTitles("  Ιαν   |  Φεβρ  |  Μαρ   |  Απρ   |  Μαι   |  Ιουν  |  Ιουλ  |  Αυγ   |  Σεπ   |  Οκτ   |  Νοε   |  Δεκ   | Δ.Πάσχα|Δ.Χριστ.| Επ.Αδ. |   Σύνολο|", 2, True)
             ' 145 matches the Space(145) separator line width.
-            PrtPage.Initprint(Val("145"))
+            PrtPage.Initprint(Val("145"), 3)
             PrtPage.PictPages()
         Else
             ErrMess(18)

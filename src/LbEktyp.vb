@@ -51,7 +51,7 @@ Partial Module LbEktyp
     ''' codes. Neither bound may be longer than Mlen once trimmed, or the padding count goes
     ''' negative.
     ''' </summary>
-    Public Sub FixOria(ByRef Apo As String, ByRef Eos As String, ByRef Msk As String, ByVal Mlen As Byte)
+    Public Sub FixOria(ByRef Apo As String, ByRef Eos As String, ByRef Msk As String, Optional ByVal Mlen As Byte = 10)
         Apo = Trim(Apo)
         Eos = Trim(Eos)
         ' Padding the lower bound with spaces and the upper with Chr(255) makes the range cover

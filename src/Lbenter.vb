@@ -116,7 +116,7 @@ Partial Public Class Lbenter
         Else
             Sdate = CDate(DateFld.Text)
         End If
-        LoadParam(Year(Sdate))
+        Lbprog.LoadParam(Year(Sdate))
         If Not Suser = -1 Then
             ExitBut_Click(ExitBut, New System.EventArgs())
             Return

@@ -21,7 +21,7 @@ AccessError:
 AccessExit:
 		FileClose(1)
 	End Sub
-    Public Function LoadAppl(ByVal RdPar As Boolean, ByRef Init As Boolean) As Boolean
+    Public Function LoadAppl(ByVal RdPar As Boolean, Optional ByRef Init As Boolean = False) As Boolean
         If RdPar Then
             With Appl
                 .Initialize()
@@ -166,7 +166,7 @@ MultErr:
 MultExit: 
 	On Error GoTo 0
 End Function
-Public Function GetCode(ByVal Check As Boolean) As Boolean
+Public Function GetCode(Optional ByVal Check As Boolean = False) As Boolean
 	GetCode = False
     ' From 15 July to the end of August, and always in demo mode, the check returns False and
     ' prints no warning.

@@ -39,16 +39,18 @@ Hell:
 
     End Function
 
-    Public Function RoundNum(ByVal Rslt As Double, ByVal Dec As Byte) As Integer
+    Public Function RoundNum(ByVal Rslt As Double, Optional ByVal Dec As Byte = 0) As Integer
         ' Math.Round sends halves to even by default. Adding 0.01 pushes exact halves up, so
         ' RoundNum(2.5, 0) gives 3 rather than 2. The result is an Integer, so it carries no
         ' decimals whatever Dec is.
         RoundNum = CInt(Math.Round(Rslt + 0.01, Dec))
     End Function
 
-    Public Sub FixNumTxt(ByVal Numb As TextBox, ByVal Dec As Byte, ByVal Xil As Boolean)
+    Public Sub FixNumTxt(ByVal Numb As TextBox, Optional ByVal Dec As Byte = 0, Optional ByVal Xil As Boolean? = Nothing)
         Dim R As String, Ri As Integer
         On Error GoTo Hell
+        ' Without Xil, amounts with decimals get thousands marks (as their Leave handlers pass) and whole numbers such as years none.
+        If Xil Is Nothing Then Xil = Dec <> 0
         R = Numb.Text
         ' Only the box is set to "0" here. R stays blank until the IsNumeric check turns it into
         ' "0".

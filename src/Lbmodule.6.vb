@@ -40,7 +40,7 @@ Partial Module Lbmodule
             End If
         Next I
     End Sub
-    Public Sub KeyUp(ByVal Ctrl As Windows.Forms.Control, ByVal FldCnt As Short, ByVal TabIndex As Integer, ByVal Start As Boolean)
+    Public Sub KeyUp(ByVal Ctrl As Windows.Forms.Control, ByVal FldCnt As Short, ByVal TabIndex As Integer, Optional ByVal Start As Boolean = True)
         Dim TabCtrl As TabControl
         If Start Then
             TabIdx = TabIndex - 1
@@ -99,7 +99,7 @@ Partial Module Lbmodule
             Loop
         End If
     End Sub
-    Public Sub KeyDown(ByVal Ctrl As Windows.Forms.Control, ByVal FldCnt As Short, ByVal TabIndex As Integer, ByVal Start As Boolean)
+    Public Sub KeyDown(ByVal Ctrl As Windows.Forms.Control, ByVal FldCnt As Short, ByVal TabIndex As Integer, Optional ByVal Start As Boolean = True)
         Dim TabCtrl As TabControl
         If Start Then
             TabIdx = TabIndex + 1

@@ -34,7 +34,7 @@ Partial Module Lbmodule
     End Function
 
 
-    Public Function CheckAfm(ByRef Afm As String, ByVal ShowMess As Boolean) As Boolean
+    Public Function CheckAfm(ByRef Afm As String, Optional ByVal ShowMess As Boolean = False) As Boolean
 
 
         Dim n As Integer

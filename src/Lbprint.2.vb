@@ -59,6 +59,11 @@ Partial Public Class Lbprint
         End If
     End Sub
 
+    ' Callers that set a plain title line omit No and Ekt (VB allows no Optional beside a ParamArray).
+    Public Sub FixTitles(ByVal Tit As String, Optional ByVal No As Byte = 0, Optional ByVal Ekt As Boolean = False)
+        FixTitles(Tit, No, Ekt, New Object() {})
+    End Sub
+
     Private Sub CreateFonts()
         If PrtFontSize = 0 Then
             ' Scales the font to the sheet width and line length. For example, width 826 and
@@ -101,7 +106,7 @@ Partial Public Class Lbprint
         DeleteFonts()
     End Sub
 
-    Public Sub Initprint(ByVal Plen As Short, ByRef Ptit As Short, ByRef PfontSize As Single, ByRef PpageLines As Short, ByRef Pdate As Boolean, ByRef Ppage As Boolean, ByRef Pboxes As Boolean, ByVal Pcode As String, ByRef Pepon As String, ByRef Picon As String)
+    Public Sub Initprint(ByVal Plen As Short, ByRef Ptit As Short, Optional ByRef PfontSize As Single = 0, Optional ByRef PpageLines As Short = 0, Optional ByRef Pdate As Boolean = True, Optional ByRef Ppage As Boolean = True, Optional ByRef Pboxes As Boolean = False, Optional ByVal Pcode As String = "", Optional ByRef Pepon As String = "", Optional ByRef Picon As String = "")
         On Error GoTo L0
         Prtlen = Plen
         ' Two extra columns are counted for the box borders when sizing the font. FlLen keeps the

@@ -86,7 +86,7 @@ Partial Module Lbprog
         Ergat.Close()
         Ergat = Nothing
     End Sub
-    Public Sub LoadKinOrario(ByRef Kin As Kinrec, ByVal Original As Boolean)
+    Public Sub LoadKinOrario(ByRef Kin As Kinrec, Optional ByVal Original As Boolean = True)
         Dim Ergas As New ADODB.Recordset
         Dim Ior2 As Byte
         Dim Ior4 As Single
@@ -146,7 +146,7 @@ Partial Module Lbprog
     ''' IstDat selects the Iepid arrays when True and the Kep arrays when False. It is not changed
     ''' here.
     ''' </summary>
-    Public Sub LoadKinEpi(ByRef Kin As Kinrec, ByVal Index As Short, ByRef IstDat As Boolean)
+    Public Sub LoadKinEpi(ByRef Kin As Kinrec, ByVal Index As Short, Optional ByRef IstDat As Boolean = False)
         Dim Ergas As New ADODB.Recordset
         If IstDat = True Then
             If Trim(Kin.IepidCod(Index)) = "" Then

@@ -121,7 +121,7 @@ Partial Module Lbprog
 
 	End Sub
 	
-	Public Sub LoadKinSymb(ByRef Kin As Kinrec, ByVal Zero As Boolean, ByVal Show As Boolean, ByVal CalcSymb As Boolean, ByVal ZeroDiast As Boolean) 'KinRec -> Kin (01-11-2005)
+	Public Sub LoadKinSymb(ByRef Kin As Kinrec, ByVal Zero As Boolean, Optional ByVal Show As Boolean = True, Optional ByVal CalcSymb As Boolean = True, Optional ByVal ZeroDiast As Boolean = False) 'KinRec -> Kin (01-11-2005)
 		
 		Dim Mrs As New ADODB.Recordset
 		

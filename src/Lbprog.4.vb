@@ -159,7 +159,7 @@ Partial Module Lbprog
         ads = Nothing
     End Sub
 
-    Public Sub LoadKinYpo(ByRef Kin As Kinrec, ByVal CheckIt As Boolean)
+    Public Sub LoadKinYpo(ByRef Kin As Kinrec, Optional ByVal CheckIt As Boolean = True)
         Dim ads As ADODB.Recordset
         ads = New ADODB.Recordset
         If Trim(Kin.Kypo) = "" Then Kin.KypoLekt = "" : Exit Sub

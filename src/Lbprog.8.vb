@@ -8,7 +8,7 @@ Partial Module Lbprog
     ''' rows from Ergaz, KinsIst, KinsApd, KinsHmer, KinsAna, KinsYper and ErgRest. Most values are
     ''' read by column position, so they depend on the column order of each table.
     ''' </summary>
-    Public Sub LoadKinKin(ByRef Kin As Kinrec, ByVal Reload As Boolean, ByVal ReadAll As Boolean, ByVal Zero As Boolean, ByVal ReadRest As Boolean, ByVal ErgKlash As Boolean, ByVal LoadYper As Boolean, ByVal LoadCalc As Boolean, ByVal LoadAllEnerg As Boolean)
+    Public Sub LoadKinKin(ByRef Kin As Kinrec, ByVal Reload As Boolean, ByVal ReadAll As Boolean, ByVal Zero As Boolean, Optional ByVal ReadRest As Boolean = False, Optional ByVal ErgKlash As Boolean = False, Optional ByVal LoadYper As Boolean = False, Optional ByVal LoadCalc As Boolean = False, Optional ByVal LoadAllEnerg As Boolean = False)
         Dim Rs As Recordset
         Dim j, m As Integer
         Dim i As Short

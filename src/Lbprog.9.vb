@@ -2,7 +2,7 @@ Partial Module Lbprog
 
     'Initialize misthodosia vars which are stored in DB
     Public Sub InitMisth(ByRef Kin As Kinrec, ByRef RstRslt As ADODB.Recordset, ByRef CheckAdeia As Boolean, _
-            ByVal ZeroYper As Boolean, ByVal Force As Boolean)
+            Optional ByVal ZeroYper As Boolean = True, Optional ByVal Force As Boolean = False)
         Dim J As Byte
 
         If ZeroYper Then
@@ -118,7 +118,7 @@ Partial Module Lbprog
     End Function
 
     'Counts days in month and updates Khmerol array
-    Public Sub CalcHmerol(ByRef Kin As Kinrec, ByVal CheckAdeia As Boolean, ByVal Force As Boolean)
+    Public Sub CalcHmerol(ByRef Kin As Kinrec, ByVal CheckAdeia As Boolean, Optional ByVal Force As Boolean = False)
         Dim J As Byte, Z As Byte, Y As Byte
         Dim E(3) As Date
         Dim currDay As Date

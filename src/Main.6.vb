@@ -59,7 +59,7 @@ Partial Public Class Main
         Mn62513.Enabled = False
         Sdate = Now
         Lstr = (Val(Mid$("084023306225056469", 1, 3)) / 12) & (Val(Mid$("084023306225056469", 4, 3)) / 23) & (Val(Mid$("084023306225056469", 7, 3)) / 34) & (Val(Mid$("084023306225056469", 10, 3)) / 45) & (Val(Mid$("084023306225056469", 13, 3)) / 56) & (Val(Mid$("084023306225056469", 16, 3)) / 67)
-        LoadParam()
+        Lbmodule.LoadParam()
         InitWinPos()
         ' These are the defaults for theme 0. GetTheme may replace them.
         ThemeNumber = 0

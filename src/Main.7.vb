@@ -105,7 +105,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Function IntVersionCheck(ByVal Show_Renamed As Boolean) As Boolean
+    Private Function IntVersionCheck(Optional ByVal Show_Renamed As Boolean = False) As Boolean
 
         Dim I As Integer, J As Integer, BytesRead As Integer
         Dim sBuffer As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(5000)
@@ -377,7 +377,7 @@ Exit_Sub:
         If I Then Call InternetCloseHandle(I)
         On Error GoTo 0
     End Sub
-    Public Sub FixRegistry(ByVal FixReg As Boolean)
+    Public Sub FixRegistry(Optional ByVal FixReg As Boolean = True)
 
         ' Fix cosntacts Registry so it will find allways the correct Scripts 
         Dim SwitchValue As Integer

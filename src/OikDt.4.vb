@@ -216,7 +216,7 @@ Partial Public Class OikDt
                         End If
                         ' LoadParam, FixLocks and Ecode_Leave run only after year, month and Oapod
                         ' are set, so Ecode_Leave sees the whole key.
-                        Call LoadParam(Val(Oetos.Text))
+                        Call Lbprog.LoadParam(Val(Oetos.Text))
                         Call FixLocks()
                         Ecode_Leave(Ecode, New System.EventArgs())
                     Else

@@ -201,7 +201,7 @@ Partial Public Class OikDt
 			LoadFrmToKin()
 			' The extra parentheses pass a copy, so LoadParam cannot write back into Kin.Ketos.
 			' LoadFrmToKin stores the new year first, and CalcMis is not called here.
-			LoadParam((Kin.Ketos))
+			Lbprog.LoadParam((Kin.Ketos))
 		End If
 		
 	End Sub

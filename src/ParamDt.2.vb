@@ -497,7 +497,7 @@ ErrorHandler:
         ' call serves all four modes.
         FixSql(InsSql)
         MisCon.Execute(InsSql, , ADODB.CommandTypeEnum.adCmdText)
-        LoadParam(Year(Sdate))
+        Lbprog.LoadParam(Year(Sdate))
         On Error GoTo 0
         If Not StopIt Then Close()
         Exit Sub

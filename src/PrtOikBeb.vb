@@ -526,7 +526,7 @@ Public Class PrtOikBeb
                 PrtLins(RstRslt, o, Lins)
                 PrtLastPg(o, RstRslt)
             End If
-            o.FixTitles(New String(" ", 80) & "|")
+            o.FixTitles(New String(" ", 80) & "|", 0, True)
             o.Initprint(80, 1, 0)
             o.PictPages()
         Else

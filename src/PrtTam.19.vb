@@ -24,22 +24,22 @@ Partial Public Class PrtTam
         Lin = Space(86)
         ' Values wider than their column become asterisks to keep the columns aligned. Amounts are
         ' in hundredths, so 123456 prints as "  1234.56".
-        Wstr = Format(Sdays, "###0") : If Len(Wstr) > 4 Then Wstr = New String("*", 4)
+        Wstr = VB.Format(Sdays, "###0") : If Len(Wstr) > 4 Then Wstr = New String("*", 4)
         Wstr = Space(4 - Len(Wstr)) & Wstr
         Lin = Lin + Wstr + " "
-        Wstr = Format(Sapods / 100.0, "#####0.00") : If Len(Wstr) > 9 Then Wstr = New String("*", 9)
+        Wstr = VB.Format(Sapods / 100.0, "#####0.00") : If Len(Wstr) > 9 Then Wstr = New String("*", 9)
         Wstr = Space(9 - Len(Wstr)) & Wstr
         Lin = Lin + Wstr + " "
-        Wstr = Format((Seisf(0, 0)) / 100.0, "####0.00") : If Len(Wstr) > 8 Then Wstr = New String("*", 8)
+        Wstr = VB.Format((Seisf(0, 0)) / 100.0, "####0.00") : If Len(Wstr) > 8 Then Wstr = New String("*", 8)
         Wstr = Space(8 - Len(Wstr)) & Wstr
         Lin = Lin + Wstr + " "
-        Wstr = Format((Seisf(0, 1)) / 100.0, "####0.00") : If Len(Wstr) > 8 Then Wstr = New String("*", 8)
+        Wstr = VB.Format((Seisf(0, 1)) / 100.0, "####0.00") : If Len(Wstr) > 8 Then Wstr = New String("*", 8)
         Wstr = Space(8 - Len(Wstr)) & Wstr
         Lin = Lin + Wstr + " "
-        Wstr = Format((Seisf(1, 0)) / 100.0, "####0.00") : If Len(Wstr) > 8 Then Wstr = New String("*", 8)
+        Wstr = VB.Format((Seisf(1, 0)) / 100.0, "####0.00") : If Len(Wstr) > 8 Then Wstr = New String("*", 8)
         Wstr = Space(8 - Len(Wstr)) & Wstr
         Lin = Lin + Wstr + " "
-        Wstr = Format((Seisf(0, 0) + Seisf(0, 1) + Seisf(1, 0)) / 100.0, "####0.00") : If Len(Wstr) > 9 Then Wstr = New String("*", 9)
+        Wstr = VB.Format((Seisf(0, 0) + Seisf(0, 1) + Seisf(1, 0)) / 100.0, "####0.00") : If Len(Wstr) > 9 Then Wstr = New String("*", 9)
         Wstr = Space(9 - Len(Wstr)) & Wstr
         Lin = Lin + Wstr
         ' The fixed widths add up to 137 characters, so padding to 138 puts the end marker at the

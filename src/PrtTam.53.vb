@@ -149,13 +149,13 @@ Partial Public Class PrtTam
                 Lin = "ΗΜΕΡΟΜΙΣΘΙΟ:         "
                 ' Amounts are in hundredths, e.g. Apods 150000 over 25 days prints 60.00. With
                 ' zero days no division happens and Wstr still holds the days text from above.
-                If Days(K, J) <> 0 Then Wstr = Format(Apods(K, J) / Days(K, J) / 100, "###,###,##0.00")
+                If Days(K, J) <> 0 Then Wstr = VB.Format(Apods(K, J) / Days(K, J) / 100, "###,###,##0.00")
                 Wstr = Space(15 - Len(Wstr)) & Wstr & " "
                 Lin = Lin & Wstr
                 Lin = Lin & Space(80 - Len(Lin))
                 Prt.PutLine(Lin & "0    ", "")
                 Lin = "ΑΠΟΔΟΧΕΣ:            "
-                Wstr = Format(Apods(K, J) / 100, "###,###,##0.00")
+                Wstr = VB.Format(Apods(K, J) / 100, "###,###,##0.00")
                 ' A value wider than 15 characters is printed as 15 asterisks, so the column stays
                 ' aligned.
                 If Len(Wstr) > 15 Then Wstr = New String("*"c, 15)
@@ -164,21 +164,21 @@ Partial Public Class PrtTam
                 Lin = Lin & Space(80 - Len(Lin))
                 Prt.PutLine(Lin & "0    ", "")
                 Lin = "ΕΙΣΦΟΡΕΣ ΑΣΦΑΛΙΣΜ.:  "
-                Wstr = Format(Eisf(K, 0, J) / 100, "###,###,##0.00")
+                Wstr = VB.Format(Eisf(K, 0, J) / 100, "###,###,##0.00")
                 If Len(Wstr) > 15 Then Wstr = New String("*"c, 15)
                 Wstr = Space(15 - Len(Wstr)) & Wstr & " "
                 Lin = Lin & Wstr
                 Lin = Lin & Space(80 - Len(Lin))
                 Prt.PutLine(Lin & "0    ", "")
                 Lin = "ΕΙΣΦΟΡΕΣ ΕΡΓΟΔΟΤΗ:   "
-                Wstr = Format(Eisf(K, 1, J) / 100, "###,###,##0.00")
+                Wstr = VB.Format(Eisf(K, 1, J) / 100, "###,###,##0.00")
                 If Len(Wstr) > 15 Then Wstr = New String("*"c, 15)
                 Wstr = Space(15 - Len(Wstr)) & Wstr & " "
                 Lin = Lin & Wstr
                 Lin = Lin & Space(80 - Len(Lin))
                 Prt.PutLine(Lin & "0    ", "")
                 Lin = "ΣΥΝΟΛΙΚΕΣ ΕΙΣΦΟΡΕΣ:  "
-                Wstr = Format((Eisf(K, 0, J) + Eisf(K, 1, J)) / 100, "###,###,##0.00")
+                Wstr = VB.Format((Eisf(K, 0, J) + Eisf(K, 1, J)) / 100, "###,###,##0.00")
                 If Len(Wstr) > 15 Then Wstr = New String("*"c, 15)
                 Wstr = Space(15 - Len(Wstr)) & Wstr & " "
                 Lin = Lin & Wstr
@@ -207,7 +207,7 @@ Partial Public Class PrtTam
                 If K <= 11 Then
                     Wstr = "0,00"
                 Else
-                    Wstr = Format((Eisf(K, 0, J) + Eisf(K, 1, J)) / 100, "###,###,##0.00")
+                    Wstr = VB.Format((Eisf(K, 0, J) + Eisf(K, 1, J)) / 100, "###,###,##0.00")
                 End If
                 Wstr = Space(15 - Len(Wstr)) & Wstr & " "
                 Lin = Lin & Wstr
@@ -215,7 +215,7 @@ Partial Public Class PrtTam
                 Prt.PutLine(Lin & "0    ", "")
                 Lin = "ΚΑΤΑΒΛ.ΕΙΣΦΟΡΕΣ:     "
                 If K <= 11 Then
-                    Wstr = Format((Eisf(K, 0, J) + Eisf(K, 1, J)) / 100, "###,###,##0.00")
+                    Wstr = VB.Format((Eisf(K, 0, J) + Eisf(K, 1, J)) / 100, "###,###,##0.00")
                 Else
                     Wstr = "0,00"
                 End If

@@ -107,8 +107,8 @@ Partial Public Class PrtTeait
             rs.MoveLast()
             PrtSums_PrtTEAYFE(Prtline, Lep, prt, Ke, Ka, Ld, rs)
             If Found Then
-                prt.FixTitles(Space(132) & "|")
-                prt.Initprint(133)
+                prt.FixTitles(Space(132) & "|", 0, True)
+                prt.Initprint(133, 1)
                 prt.PictPages()
             End If
         End If

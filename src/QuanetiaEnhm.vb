@@ -170,7 +170,7 @@ Friend Class QuanetiaEnhm
 		Kin(0).Initialize()
 		Kin(1).Initialize()
 		
-		LoadParam(CShort(Val(Etos.Text)))
+		Lbprog.LoadParam(CShort(Val(Etos.Text)))
 		' Stops when the chosen year/month is at or before either lock period. A lock with a zero
 		' year or month is ignored. With LockEtos 2023 and LockMon 6, month 6 of 2023 is refused
 		' and month 7 is allowed.
@@ -394,7 +394,7 @@ ErrHand:
     Dim Ho, Ha As Integer
 		If Not Demo Then Exit Sub
 		Kin.Initialize()
-		LoadParam(CShort(Val(Etos.Text)))
+		Lbprog.LoadParam(CShort(Val(Etos.Text)))
 		If ((Val(Etos.Text) < GlParam.LockEtos Or (Val(Etos.Text) = GlParam.LockEtos And Val(Mon.Text) <= GlParam.LockMon)) And GlParam.LockEtos <> 0 And GlParam.LockMon <> 0) Or ((Val(Etos.Text) < GlComp.ClockEtos Or (Val(Etos.Text) = GlComp.ClockEtos And Val(Mon.Text) <= GlComp.ClockMon)) And GlComp.ClockEtos <> 0 And GlComp.ClockMon <> 0) Then
 			ErrMess(33, "", "", 0)
 			Exit Sub

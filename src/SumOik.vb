@@ -196,7 +196,7 @@ Public Class SumOik
         Dim Pname As Short
         Dim Record As Boolean = False
         If Not Demo() Then Exit Sub
-        LoadParam(Val(Etos.Text))
+        Lbprog.LoadParam(Val(Etos.Text))
         ' The check runs only when both lock values are non-zero. With lock month 6, months 1–6 of
         ' the lock year and every month of earlier years are refused.
         If (Val(Etos.Text) < GlParam.LockEtos Or Val(Etos.Text) = GlParam.LockEtos And Val(Mon.Text) <= GlParam.LockMon) And GlParam.LockEtos <> 0 And GlParam.LockMon <> 0 Then

@@ -254,7 +254,7 @@ Friend Class SumOikAna
         Call PinOld.Initialize()
         ' GlParam holds the lock values, so it must be loaded for the chosen year before the check
         ' below.
-        Call LoadParam(CShort(Val(Etos.Text)))
+        Call Lbprog.LoadParam(CShort(Val(Etos.Text)))
 
         ' The global lock applies only when both LockEtos and LockMon are nonzero. Months up to
         ' and including that lock are refused.

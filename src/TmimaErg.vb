@@ -188,17 +188,17 @@ Partial Public Class TmimaErg
         Select Case KeyCode
             Case Keys.Return
                 eventArgs.Handled = True
-                KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
+                Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 ' Navigation keys leave Keypr at 0, so TmimaErg_Activated does not run its F3
                 ' branch for them.
                 KeyCode = 0
             Case Keys.Down
                 eventArgs.Handled = True
-                KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
+                Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
             Case Keys.Up
                 eventArgs.Handled = True
-                KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
+                Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
             Case Keys.PageUp
                 eventArgs.Handled = True

@@ -120,7 +120,7 @@ Partial Public Class TrapDt
 			On Error GoTo 0
 			
 		Else 
-			If Not GetFile("", "") Then Exit Sub ' An acceptable file is not selected or Cancelled.
+			If Not Lbmodule.GetFile("", "") Then Exit Sub ' An acceptable file is not selected or Cancelled.
 			' Output mode truncates an existing file, so overwriting needs confirmation.
 			If Dir(FlExtName) <> "" Then
 				If MsgBox("Το αρχείο υπάρχει ήδη.", CType(MsgBoxStyle.Information + MsgBoxStyle.YesNo, MsgBoxStyle), "ΠΡΟΣΟΧΗ") = MsgBoxResult.No Then Exit Sub

@@ -303,7 +303,7 @@ Public Class YpolMis
             MsgBox("Ο μήνας καταχώρησης κινήσεων αποζημίωσης αδείας ΠΡΕΠΕΙ να είναι 12.", MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ") : Exit Sub
         End If
 
-        Call LoadParam(Val(Etos.Text))
+        Call Lbprog.LoadParam(Val(Etos.Text))
         ' Periods at or before the global lock year/month are refused. The check is skipped when
         ' either lock value is 0. Example: with a lock of 2023/6, 2023/6 is refused and 2023/7 is
         ' allowed.
