@@ -85,8 +85,8 @@ Partial Public Class CheckDB
         Dim BackCon As New ADODB.Connection
         Dim MainTb As Recordset, BackTb As Recordset
         Dim MainCl As Recordset, BackCl As Recordset
-        Dim Prt As New Lbprint
-        Dim Tbl As String, Lines As Integer
+        Dim Prt As Lbprint
+        Dim Tbl As String, Lines As New List(Of String)
         Keypr = 0
         If Dir(My.Application.Info.DirectoryPath & "\Back.Mdb") = "" Then
             ErrMess(10, "", "", 0)
@@ -97,13 +97,9 @@ Partial Public Class CheckDB
         BackCon.Open("", "", "", -1)
         MainTb = MisCon.OpenSchema(SchemaEnum.adSchemaTables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
         BackTb = BackCon.OpenSchema(SchemaEnum.adSchemaTables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
-        Prt.MdiParent = Main
-        Prt.Show()
-        Prt.InitTitles("", "")
         ProgBar.Minimum = 0
         ProgBar.Value = 0
         ProgBar.Maximum = MainTb.RecordCount + 1
-        Lines = 0
         ' As in CheckDatabaseVer, each table of the database is looked up in Back.Mdb, so Back.Mdb's
         ' own reference tables are left out. Field 2 of the tables rowset is TABLE_NAME, field 3 of
         ' the columns rowset COLUMN_NAME.
@@ -119,8 +115,7 @@ Partial Public Class CheckDB
                         BackCl.MoveFirst()
                         Do
                             If Not HasName(MainCl, 3, BackCl.Fields(3).Value) Then
-                                Prt.PutLine(VB.Left(Tbl & Space(31), 31) & VB.Left(Trim(BackCl.Fields(3).Value) & Space(31), 31) & VB.Left("Δεν υπάρχει το πεδίο" & Space(40), 40), "")
-                                Lines = Lines + 1
+                                Lines.Add(VB.Left(Tbl & Space(31), 31) & VB.Left(Trim(BackCl.Fields(3).Value) & Space(31), 31) & VB.Left("Δεν υπάρχει το πεδίο" & Space(40), 40))
                             End If
                             BackCl.MoveNext()
                         Loop Until BackCl.EOF
@@ -131,8 +126,7 @@ Partial Public Class CheckDB
                         MainCl.MoveFirst()
                         Do
                             If Not HasName(BackCl, 3, MainCl.Fields(3).Value) Then
-                                Prt.PutLine(VB.Left(Tbl & Space(31), 31) & VB.Left(Trim(MainCl.Fields(3).Value) & Space(31), 31) & VB.Left("Πεδίο εκτός έκδοσης" & Space(40), 40), "")
-                                Lines = Lines + 1
+                                Lines.Add(VB.Left(Tbl & Space(31), 31) & VB.Left(Trim(MainCl.Fields(3).Value) & Space(31), 31) & VB.Left("Πεδίο εκτός έκδοσης" & Space(40), 40))
                             End If
                             MainCl.MoveNext()
                         Loop Until MainCl.EOF
@@ -147,10 +141,16 @@ Partial Public Class CheckDB
         BackTb.Close()
         BackCon.Close()
         ProgBar.Value = 0
-        If Lines = 0 Then
-            Prt.Close()
+        If Lines.Count = 0 Then
             ErrMess(27, "", "", 0)
         Else
+            Prt = New Lbprint
+            Prt.MdiParent = Main
+            Prt.Show()
+            Prt.InitTitles("", "")
+            For Each L As String In Lines
+                Prt.PutLine(L, "")
+            Next
             Prt.FixTitles("Έλεγχος Δομής Βάσης Δεδομένων", 0, False)
             Prt.FixTitles("Πίνακας                       |Πεδίο                         |Πρόβλημα                               |", 1, True)
             Prt.Initprint(102, 2, 0, 0, False, False, False, "", "", "")
