@@ -1,0 +1,88 @@
+''' <summary>
+''' J01, company master data: the company form (LbCompDt) opened as the company search opens it,
+''' typed into and saved with its Save button; the Company table read back through MisCon.
+''' </summary>
+Public Class CompanyTests
+    ''' <summary>Opens the company form in Mode (1 insert, 2 change) for Code, as LbCompSrch does.</summary>
+    Friend Shared Function OpenCompany(ByVal Mode As Byte, Optional ByVal Code As String = "") As LbCompDt
+        Ergasia(0) = Mode : Gcode(0) = Code
+        Forms.LbCompDt.MdiParent = Forms.Main
+        Forms.LbCompDt.Show()
+        Return Forms.LbCompDt
+    End Function
+
+    ''' <summary>Saves a new company through the form.</summary>
+    Friend Shared Function NewCompany(ByVal Code As String, ByVal Name As String) As LbCompDt
+        Dim F As LbCompDt = OpenCompany(1)
+        TypeInto(F, F.Ccode, Code)
+        TypeInto(F, F.Cepon, Name)
+        TypeInto(F, F.CafmTayf, "099999999")
+        F.SaveBut.PerformClick()
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub J01SavesANewCompany()
+        Run(Sub()
+                Dim F As LbCompDt = NewCompany("C01", "ΔΟΚΙΜΗ Α.Ε.")
+                Assert.Empty(Shown)
+                Assert.True(F.IsDisposed)
+                Assert.Equal("ΔΟΚΙΜΗ Α.Ε.", Trim(Scalar("Select Cepon From Company Where Ccode='C01'")))
+                Assert.Equal("099999999", Trim(Scalar("Select CafmTayf From Company Where Ccode='C01'")))
+                Assert.Equal(1, CInt(Scalar("Select Cactive From Company Where Ccode='C01'")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J01RefusesACompanyWithoutACode()
+        Run(Sub()
+                Dim F As LbCompDt = OpenCompany(1)
+                TypeInto(F, F.Cepon, "ΧΩΡΙΣ ΚΩΔΙΚΟ")
+                F.SaveBut.PerformClick()
+                Assert.Equal({"Λανθασμένα ή ελλειπή στοιχεία."}, Shown)
+                Assert.False(F.IsDisposed)
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From Company Where Cepon='ΧΩΡΙΣ ΚΩΔΙΚΟ'")))
+                F.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J01RefusesACodeThatExists()
+        Run(Sub()
+                NewCompany("C02", "ΠΡΩΤΗ")
+                Dim F As LbCompDt = NewCompany("C02", "ΔΕΥΤΕΡΗ")
+                Assert.Equal({"Η εγγραφή υπάρχει ήδη."}, Shown)
+                Assert.False(F.IsDisposed)
+                Assert.Equal("ΠΡΩΤΗ", Trim(Scalar("Select Cepon From Company Where Ccode='C02'")))
+                F.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J01ChangesACompany()
+        Run(Sub()
+                NewCompany("C03", "ΠΑΛΙΟ ΟΝΟΜΑ")
+                Dim F As LbCompDt = OpenCompany(2, "C03")
+                Assert.Equal("ΠΑΛΙΟ ΟΝΟΜΑ", F.Cepon.Text)
+                TypeInto(F, F.Cepon, "ΝΕΟ ΟΝΟΜΑ")
+                F.SaveBut.PerformClick()
+                Assert.Empty(Shown)
+                Assert.Equal("ΝΕΟ ΟΝΟΜΑ", Trim(Scalar("Select Cepon From Company Where Ccode='C03'")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J01RefusesAChangeOverAnotherUsersSave()
+        Run(Sub()
+                NewCompany("C04", "ΠΡΙΝ")
+                Dim F As LbCompDt = OpenCompany(2, "C04")
+                ' Another user saves the company after this form read it.
+                MisCon.Execute("Update Company Set Cepon='ΑΛΛΟΣ',LastUpd='01/01/2020 10:00:00' Where Ccode='C04'")
+                TypeInto(F, F.Cepon, "ΜΕΤΑ")
+                F.SaveBut.PerformClick()
+                Assert.Equal({"H εγγραφή έχει τροποποιηθεί από άλλο χρήστη."}, Shown)
+                Assert.Equal("ΑΛΛΟΣ", Trim(Scalar("Select Cepon From Company Where Ccode='C04'")))
+                F.Close()
+            End Sub)
+    End Sub
+End Class

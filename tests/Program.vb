@@ -1,0 +1,149 @@
+' The tests share the program's state (its modules, forms and database), so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' How the tests reach the program. Every call runs on one thread, as the program runs on its UI
+''' thread (its default form instances are per thread). That thread works in the Greek culture the
+''' program is written for (decimal comma, dd/MM/yyyy). The message boxes and other modal dialogs
+''' the program opens are answered with <see cref="Answer"/> and their texts kept in
+''' <see cref="Shown"/>. Before the first call the shipped data beside the program is restored from
+''' the build's pristine copies and the program is started as Main_Load starts it: LoadAppl,
+''' Connect, then LoadParam for the working date's year.
+''' </summary>
+Public Module Prog
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private UiThread As Thread
+    Private StartFailure As Exception
+
+    ''' <summary>The texts of the message boxes shown during the current Run.</summary>
+    Public ReadOnly Shown As New List(Of String)
+    ''' <summary>The button that answers a message box; other modal forms get Cancel.</summary>
+    Public Answer As DialogResult = DialogResult.Yes
+
+    ''' <summary>The program's folder: where it reads Appl.Bt and MisAna.mdb.</summary>
+    Public ReadOnly Property ProgDir As String
+        Get
+            Return Global.Norneto.My.MyProject.Application.Info.DirectoryPath
+        End Get
+    End Property
+
+    ''' <summary>The program's default form instances (Main, LbCompDt ...), as its own code names them.</summary>
+    Friend ReadOnly Property Forms As Global.Norneto.My.MyProject.MyForms
+        Get
+            Return Global.Norneto.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Runs Body on the program's thread and rethrows what it throws.</summary>
+    Public Sub Run(ByVal Body As Action)
+        SyncLock Work
+            If UiThread Is Nothing Then
+                UiThread = New Thread(AddressOf Loop_) With {.IsBackground = True}
+                UiThread.SetApartmentState(ApartmentState.STA)
+                UiThread.Start()
+                Try
+                    Call_(AddressOf Start)
+                Catch Ex As Exception
+                    StartFailure = Ex
+                End Try
+            End If
+            If StartFailure IsNot Nothing Then Throw New InvalidOperationException("The program did not start.", StartFailure)
+            Answer = DialogResult.Yes
+            Call_(Sub()
+                      Shown.Clear()
+                      Try
+                          Body()
+                          Application.DoEvents()
+                      Finally
+                          ' What a test opened is closed, so the next one starts from Main alone.
+                          For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                              If Not TypeOf F Is Main Then F.Close()
+                          Next
+                      End Try
+                  End Sub)
+        End SyncLock
+    End Sub
+
+    Private Sub Call_(ByVal Body As Action)
+        Dim Failure As Exception = Nothing
+        Using Done As New ManualResetEventSlim()
+            Work.Add(Sub()
+                         Try
+                             Body()
+                         Catch Ex As Exception
+                             Failure = Ex
+                         End Try
+                         Done.Set()
+                     End Sub)
+            If Not Done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The program did not return.")
+        End Using
+        If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
+    End Sub
+
+    Private Sub Loop_()
+        Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("el-GR")
+        Dim Closer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Closer.Tick, AddressOf CloseDialogs
+        Closer.Start()
+        For Each Job As Action In Work.GetConsumingEnumerable()
+            Job()
+        Next
+    End Sub
+
+    ' Runs inside the modal loop of a dialog the program opened.
+    Private Sub CloseDialogs(ByVal Sender As Object, ByVal E As EventArgs)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not F.Modal Then Continue For
+            Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If Text IsNot Nothing Then
+                Shown.Add(CStr(Text.GetValue(F)))
+                F.DialogResult = Answer
+            Else
+                Shown.Add(F.Name & ": " & F.Text)
+                F.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+
+    Private Sub Start()
+        If Not String.Equals(ProgDir, Path.GetDirectoryName(GetType(Prog).Assembly.Location), StringComparison.Ordinal) Then
+            Throw New InvalidOperationException("The program's folder is " & ProgDir & ", not the tests' folder.")
+        End If
+        Restore("MisAna.mdb")
+        Restore("Appl.Bt")
+        ' Main_Load starts the program. Main_Activated's login is left out: cancelled, it ends the process.
+        Forms.Main.HasFormBeenActivatedOnce = True
+        Forms.Main.Show()
+        If MisCon.State <> 1 Or Shown.Count > 0 Then Throw New InvalidOperationException("Main_Load failed: " & String.Join(" | ", Shown))
+        ' What the login then does for the administrator while no password is set.
+        Suser = 9
+        Sdate = Today
+        Lbprog.LoadParam(Year(Sdate))
+    End Sub
+
+    ''' <summary>Copies the build's pristine copy of a shipped file over the one beside the program.</summary>
+    Public Sub Restore(ByVal Name As String)
+        ' tests/bin/<Configuration>/net48 -> src/obj/<Configuration>/net48/data
+        Dim Config As String = Path.GetFileName(Path.GetDirectoryName(ProgDir))
+        Dim Pristine As String = Path.GetFullPath(Path.Combine(ProgDir, "..", "..", "..", "..", "src", "obj", Config, "net48", "data", Name))
+        File.Copy(Pristine, Path.Combine(ProgDir, Name), True)
+    End Sub
+
+    ''' <summary>Types Text into a control of a shown form as a user does: enter it, type, leave it.</summary>
+    Public Sub TypeInto(ByVal Frm As ContainerControl, ByVal Ctl As Control, ByVal Text As String)
+        Frm.ActiveControl = Ctl
+        Ctl.Text = Text
+        Frm.ActiveControl = Nothing
+    End Sub
+
+    ''' <summary>The first column of the first row a query returns through the program's connection.</summary>
+    Public Function Scalar(ByVal Sql As String) As Object
+        Dim Rs As New ADODB.Recordset
+        Rs.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+        Try
+            Return If(Rs.RecordCount > 0, Rs.Fields(0).Value, Nothing)
+        Finally
+            Rs.Close()
+        End Try
+    End Function
+End Module
