@@ -15,7 +15,7 @@ Public Module Prog
     Private UiThread As Thread
     Private StartFailure As Exception
 
-    ''' <summary>The texts of the message boxes shown during the current Run.</summary>
+    ''' <summary>The texts of the message boxes shown, and exceptions let out, during the current Run.</summary>
     Public ReadOnly Shown As New List(Of String)
     ''' <summary>The button that answers a message box; other modal forms get Cancel.</summary>
     Public Answer As DialogResult = DialogResult.Yes
@@ -82,6 +82,9 @@ Public Module Prog
 
     Private Sub Loop_()
         Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("el-GR")
+        ' An exception a handler lets out is kept and the program goes on, as after Continue in the
+        ' dialog Windows shows (Mono, with no handler, would end the message loops).
+        AddHandler Application.ThreadException, Sub(S, E) Shown.Add("Unhandled " & E.Exception.GetType().Name & ": " & E.Exception.Message)
         Dim Closer As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler Closer.Tick, AddressOf CloseDialogs
         Closer.Start()
@@ -115,9 +118,10 @@ Public Module Prog
         Forms.Main.HasFormBeenActivatedOnce = True
         Forms.Main.Show()
         If MisCon.State <> 1 Or Shown.Count > 0 Then Throw New InvalidOperationException("Main_Load failed: " & String.Join(" | ", Shown))
-        ' What the login then does for the administrator while no password is set.
+        ' What the login then does for the administrator while no password is set, with the
+        ' working date typed as 15/03/2022 (a year the shipped Params and the forms' year lists have).
         Suser = 9
-        Sdate = Today
+        Sdate = #3/15/2022#
         Lbprog.LoadParam(Year(Sdate))
     End Sub
 

@@ -1,0 +1,131 @@
+''' <summary>
+''' J14, the employee file: the employee form (ErgDt) opened as the employee search opens it for the
+''' selected company, typed into and saved; the Ergaz table read back through MisCon.
+''' </summary>
+Public Class EmployeeTests
+    ''' <summary>
+    ''' The reference rows an employee points to, as the code tables, funds, schedules and branch
+    ''' forms would store them: specialty 0001, cost centre 0001, fund 0900, a Monday-to-Friday
+    ''' 09:00-17:00 schedule 0001, activity 5000/123456 and the company's branch 0001.
+    ''' </summary>
+    Friend Shared Sub AddReferences(ByVal Company As String)
+        If CInt(Scalar("Select Count(*) From Tam Where Tcode='0900'")) = 0 Then
+            AddRow("Codes", "Ccode='010001'", "Cline='ΥΠΑΛΛΗΛΟΣ'")
+            AddRow("Codes", "Ccode='050001'", "Cline='ΓΕΝΙΚΟ'")
+            AddRow("Tam", "Tcode='0900'", "Tper='ΤΑΜΕΙΟ ΔΟΚΙΜΗΣ'", "Ttameio='0900'", "TallKin=1")
+            AddRow("Orario", "Ocode='0001'", "Oper='ΠΛΗΡΕΣ'", "Oores='" & String.Concat(Enumerable.Repeat("09:0017:00", 5)) & "'")
+            AddRow("Kad", "KadCode='5000'", "KadPer='ΔΟΚΙΜΗ'")
+            AddRow("KadEid", "EidCode='123456'", "EidPer='ΔΟΚΙΜΗ'")
+        End If
+        AddRow("Ypo", "Ccode='" & Company & "'", "Ycode='0001'", "Yaddr='ΟΔΟΣ 1'", "Ymain=1", "Yenerg=1")
+    End Sub
+
+    ''' <summary>Inserts a row with the given columns and blank or zero in the others.</summary>
+    Friend Shared Sub AddRow(ByVal Table As String, ByVal ParamArray Values() As String)
+        Dim Given As Dictionary(Of String, String) = Values.ToDictionary(Function(V) V.Split("="c)(0), Function(V) V.Substring(V.IndexOf("="c) + 1), StringComparer.OrdinalIgnoreCase)
+        Dim Rs As New ADODB.Recordset
+        Rs.Open("Select * From " & Table & " Where 1=0", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+        Dim Names As New List(Of String), Vals As New List(Of String)
+        For I As Integer = 0 To Rs.Fields.Count - 1
+            Dim N As String = Rs.Fields(I).Name
+            Names.Add(N)
+            Vals.Add(If(Given.ContainsKey(N), Given(N), If(Rs.Fields(I).Type = ADODB.DataTypeEnum.adChar Or Rs.Fields(I).Type = ADODB.DataTypeEnum.adVarWChar, "''", "0")))
+        Next
+        Rs.Close()
+        MisCon.Execute("Insert Into " & Table & " (" & String.Join(",", Names) & ") Values (" & String.Join(",", Vals) & ")")
+    End Sub
+
+    ''' <summary>Opens the employee form in Mode (1 insert, 2 change) for the selected company, as ErgSrch does.</summary>
+    Friend Shared Function OpenEmployee(ByVal Mode As Byte, Optional ByVal Company As String = "", Optional ByVal Code As String = "") As ErgDt
+        Ergasia(11) = Mode
+        Gcode(11) = If(Code = "", "", Company.PadRight(10) & Code)
+        Forms.ErgDt.MdiParent = Forms.Main
+        Forms.ErgDt.Show()
+        Return Forms.ErgDt
+    End Function
+
+    ''' <summary>Types a daily-wage employee of the selected company into an open employee form.</summary>
+    Friend Shared Sub TypeEmployee(ByVal F As ErgDt, ByVal Code As String, ByVal Surname As String, Optional ByVal Afm As String = "123456783")
+        TypeInto(F, F.Ecode, Code)
+        TypeInto(F, F.Eepon, Surname)
+        TypeInto(F, F.Eonoma, "ΓΙΩΡΓΟΣ")
+        TypeInto(F, F.EonomPat, "ΝΙΚΟΣ")
+        TypeInto(F, F.EonomMht, "ΜΑΡΙΑ")
+        TypeInto(F, F.EhmGenDt, "01/01/1980")
+        TypeInto(F, F.Eafm, Afm)
+        TypeInto(F, F.Eamk, "01018012345")
+        F.EypalOrom.SelectedIndex = 0
+        TypeInto(F, F.EtamCod(0), "0900")
+        TypeInto(F, F.EariMhtr(0), "1234567")
+        TypeInto(F, F.Ekad, "5000")
+        TypeInto(F, F.EkadEid0, "123456")
+        TypeInto(F, F.Eeidik, "0001")
+        TypeInto(F, F.Eorario, "0001")
+        F.EapodType(0).SelectedIndex = 1
+        F.EapodType(1).SelectedIndex = 1
+        For I As Short = 0 To 16
+            F.Eperiod(I).CheckState = CheckState.Checked
+        Next
+        For I As Short = 0 To 11
+            F.Pperiod(I).CheckState = CheckState.Checked
+        Next
+    End Sub
+
+
+    <Fact>
+    Public Sub J14SavesANewEmployee()
+        Run(Sub()
+                CompanyTests.NewCompany("E01", "ΕΡΓΟΔΟΤΗΣ Α.Ε.")
+                AddReferences("E01")
+                Scomp = "E01"
+                Dim F As ErgDt = OpenEmployee(1)
+                TypeEmployee(F, "1", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
+                F.SaveBut.PerformClick()
+                Assert.True(F.IsDisposed)
+                ' Without hiring date and pay history the save only warns.
+                Assert.Contains("O εργαζόμενος δεν εχει ιστορικό αποδοχών.", Shown)
+                Assert.Contains("O εργαζόμενος δεν εχει ημερομηνία προσληψης.", Shown)
+                Assert.Equal("ΠΑΠΑΔΟΠΟΥΛΟΣ", Trim(Scalar("Select Eepon From Ergaz Where Ccode='E01' And Ecode='1'")))
+                Assert.Equal("123456783", Trim(Scalar("Select Eafm From Ergaz Where Ccode='E01' And Ecode='1'")))
+                Assert.Equal("0900", Left(Scalar("Select EtamCod From Ergaz Where Ccode='E01' And Ecode='1'"), 4))
+                Assert.Equal("0001", Trim(Scalar("Select Eypo From Ergaz Where Ccode='E01' And Ecode='1'")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J14RefusesATaxNumberTheCompanyHasAlready()
+        Run(Sub()
+                CompanyTests.NewCompany("E02", "ΕΡΓΟΔΟΤΗΣ Β Α.Ε.")
+                AddReferences("E02")
+                Scomp = "E02"
+                TypeEmployee(OpenEmployee(1), "1", "ΠΡΩΤΟΣ")
+                Forms.ErgDt.SaveBut.PerformClick()
+                Dim F As ErgDt = OpenEmployee(1)
+                TypeEmployee(F, "2", "ΔΕΥΤΕΡΟΣ")
+                Shown.Clear()
+                F.SaveBut.PerformClick()
+                Assert.Contains("Ο Α.Φ.Μ. υπάρχει ήδη στην εταιρεία.", Shown)
+                Assert.False(F.IsDisposed)
+                Assert.Equal(1, CInt(Scalar("Select Count(*) From Ergaz Where Ccode='E02'")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J14ChangesAnEmployee()
+        Run(Sub()
+                CompanyTests.NewCompany("E03", "ΕΡΓΟΔΟΤΗΣ Γ Α.Ε.")
+                AddReferences("E03")
+                Scomp = "E03"
+                TypeEmployee(OpenEmployee(1), "1", "ΠΑΛΙΟ")
+                Forms.ErgDt.SaveBut.PerformClick()
+                Dim F As ErgDt = OpenEmployee(2, "E03", "1")
+                Assert.Equal("ΠΑΛΙΟ", Trim(F.Eepon.Text))
+                TypeInto(F, F.Eepon, "ΝΕΟ")
+                Shown.Clear()
+                F.SaveBut.PerformClick()
+                Assert.DoesNotContain("H εγγραφή έχει τροποποιηθεί από άλλο χρήστη.", Shown)
+                Assert.True(F.IsDisposed)
+                Assert.Equal("ΝΕΟ", Trim(Scalar("Select Eepon From Ergaz Where Ccode='E03' And Ecode='1'")))
+            End Sub)
+    End Sub
+End Class

@@ -1,0 +1,157 @@
+''' <summary>
+''' J20, the mass payroll calculation (YpolMis, run with its Calculate button) on a company and a
+''' daily-wage employee made through J01 and J14, whose hiring date and pay history are typed into
+''' the employee's own forms (ErgDatesDt, ErgApodDt). Also FixOria, which turns the form's company
+''' range into the bounds of its query.
+''' </summary>
+Public Class PayrollTests
+    ''' <summary>
+    ''' A company and its daily-wage employee 1, hired 01/01/2022, paid Wage a day from January
+    ''' 2022 on the days of the employee's pattern (calculation type 1) rather than the calendar.
+    ''' </summary>
+    Private Shared Sub Hire(ByVal Company As String, ByVal Days As String, ByVal Wage As String)
+        CompanyTests.NewCompany(Company, "ΜΙΣΘΟΔΟΣΙΑ Α.Ε.")
+        EmployeeTests.AddReferences(Company)
+        Scomp = Company
+        Dim F As ErgDt = EmployeeTests.OpenEmployee(1)
+        EmployeeTests.TypeEmployee(F, "1", "ΜΙΣΘΩΤΟΣ")
+        F.EcalcType.SelectedIndex = 1
+        For I As Short = 0 To 11
+            F.Pperiod(I).CheckState = CheckState.Unchecked
+        Next
+        TypeInto(F, F.Phmeres, Days)
+        TypeInto(F, F.Pdays, Days)
+        F.SaveBut.PerformClick()
+
+        Gcode(11) = Company.PadRight(10) & "1"
+        Ergasia(14) = 1
+        Dim D As ErgDatesDt = Forms.ErgDatesDt
+        D.MdiParent = Forms.Main
+        D.Show()
+        TypeInto(D, D.Dpros, "01/01/2022")
+        D.SaveBut.PerformClick()
+        Pay(1, Wage)
+    End Sub
+
+    ''' <summary>Types a pay-history entry from month Month of 2022 for the employee in Gcode(11).</summary>
+    Private Shared Sub Pay(ByVal Month As Byte, ByVal Wage As String)
+        Ergasia(13) = 1
+        Dim A As ErgApodDt = Forms.ErgApodDt
+        A.MdiParent = Forms.Main
+        A.Show()
+        TypeInto(A, A.Ietos, "2022")
+        TypeInto(A, A.Imon, CStr(Month))
+        TypeInto(A, A.Iapod, Wage)
+        TypeInto(A, A.Ihours, "8")
+        TypeInto(A, A.Iorario, "0001")
+        A.SaveBut.PerformClick()
+    End Sub
+
+    ''' <summary>Runs the calculation of regular pay for one company and month of 2022.</summary>
+    Private Shared Sub Calculate(ByVal Company As String, ByVal Month As Byte)
+        Dim Y As YpolMis = Forms.YpolMis
+        Y.Show()
+        TypeInto(Y, Y.Ccode(0), Company)
+        TypeInto(Y, Y.Ccode(1), Company)
+        TypeInto(Y, Y.Etos, "2022")
+        TypeInto(Y, Y.Mon, CStr(Month))
+        Shown.Clear()
+        Y.Button1.PerformClick()
+        Y.Close()
+    End Sub
+
+    Private Shared Function Kins(ByVal Company As String, ByVal Column As String) As Object
+        Return Scalar("Select " & Column & " From Kins Where Ccode='" & Company & "' And Ecode='1' And Ketos=2022 And Kmonth=3 And Kapod=0")
+    End Function
+
+    <Fact>
+    Public Sub J20PaysADailyWageForTheDaysOfTheMonth()
+        Run(Sub()
+                Hire("P01", "25,00", "50,00")
+                Calculate("P01", 3)
+                Assert.Contains(Shown, Function(M) M.StartsWith("Το πρόγραμμα θα καταχωρήσει κινήσεις μισθοδοσίας για ΟΛΟΥΣ"))
+                ' 25 days (in thousandths) at 50,00 a day (in cents): 25 x 5000.
+                Assert.Equal(25000, CInt(Kins("P01", "Khmeres")))
+                Assert.Equal(125000, CInt(Kins("P01", "Kmisthos")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J20RecalculatesAnEntryAfterARaise()
+        Run(Sub()
+                Hire("P02", "20,00", "50,00")
+                Calculate("P02", 3)
+                Assert.Equal(100000, CInt(Kins("P02", "Kmisthos")))
+                Pay(3, "60,00")
+                Calculate("P02", 3)
+                Assert.Equal(1, CInt(Scalar("Select Count(*) From Kins Where Ccode='P02'")))
+                Assert.Equal(120000, CInt(Kins("P02", "Kmisthos")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J20LeavesAPeriodTheCompanyHasLocked()
+        Run(Sub()
+                Hire("P03", "25,00", "50,00")
+                Dim C As LbCompDt = CompanyTests.OpenCompany(2, "P03")
+                TypeInto(C, C.ClockEtos, "2022")
+                TypeInto(C, C.ClockMon, "6")
+                C.SaveBut.PerformClick()
+                Calculate("P03", 3)
+                Assert.Contains(Shown, Function(M) M.StartsWith("Δεν επιτρέπονται μεταβολές στο επιλεγμένο διάστημα."))
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From Kins Where Ccode='P03'")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J20InADemoStopsPastFortyEntries()
+        Run(Sub()
+                Hire("P04", "25,00", "50,00")
+                For I As Integer = 1 To 41
+                    EmployeeTests.AddRow("Kins", "Ccode='DEMO'", "Ecode='" & I & "'", "Ketos=2021")
+                Next
+                Appl.Demo = True
+                Try
+                    Calculate("P04", 3)
+                Finally
+                    Appl.Demo = False
+                    MisCon.Execute("Delete From Kins Where Ccode='DEMO'")
+                End Try
+                Assert.Equal({"Δεν επιτρέπονται περισσότερες εγγραφές."}, Shown)
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From Kins Where Ccode='P04'")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FixOriaPadsTheBoundsToTheCodeWidth()
+        Run(Sub()
+                Dim Apo As String = " 12", Eos As String = "3", Msk As String = ""
+                FixOria(Apo, Eos, Msk, 5)
+                Assert.Equal("12   ", Apo)
+                Assert.Equal("3" & New String(Chr(255), 4), Eos)
+                Assert.Equal("*****", Msk)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FixOriaSwapsBoundsGivenInReverse()
+        Run(Sub()
+                Dim Apo As String = "5", Eos As String = "1", Msk As String = "*****"
+                FixOria(Apo, Eos, Msk, 5)
+                Assert.Equal("1" & New String(Chr(255), 4), Apo)
+                Assert.Equal("5    ", Eos)
+                Assert.Equal("*****", Msk)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FixOriaTurnsAPartialMaskIntoALikePattern()
+        Run(Sub()
+                Dim Apo As String = "", Eos As String = "", Msk As String = "AB***"
+                FixOria(Apo, Eos, Msk, 5)
+                Assert.Equal("AB%%%", Msk)
+                Assert.Equal("     ", Apo)
+                Assert.Equal(New String(Chr(255), 5), Eos)
+            End Sub)
+    End Sub
+End Class
