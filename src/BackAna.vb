@@ -100,7 +100,7 @@ Public Class BackAna
         Tools.Items(1).Enabled = True
     End Sub
 
-    Private Function BackupSql() As Boolean
+    Friend Shared Function BackupSql() As Boolean
         On Error GoTo Breakdown
         Dim Error_number As Integer
         Dim ComName As String

@@ -14,7 +14,7 @@ Partial Module ConvMis
             FileCopy(My.Application.Info.DirectoryPath & "\MisAna.Mdb", My.Application.Info.DirectoryPath & "\MisAna.Ika")
             Connect()
         Else
-            If Not BackupSql() Then
+            If Not BackAna.BackupSql() Then
                 ' Answering No jumps to convok. The whole upgrade is skipped and PrgVer is not
                 ' set, so the step can be run again later.
                 If MsgBox("Το backup της βάσης απέτυχε. Εχετε backup για να συνεχίσετε;", vbCritical + vbYesNo, "ΠΡΟΣΟΧΗ") = vbNo Then GoTo convok
