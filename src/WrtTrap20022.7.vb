@@ -62,7 +62,7 @@ Partial Public Class WrtTrap20022
             Lbscroll.InitScroll(X, Y, "Επιλογή Εργαζομένων", KodPer, True)
         End If
         ' F4 keeps Activated from treating the return as an F3 search.
-        KeyPr = vbKeyF4
+        KeyPr = Keys.F4
         Rst = Nothing
     End Sub
 End Class
