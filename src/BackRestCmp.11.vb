@@ -1,5 +1,3 @@
-Imports ADODB
-
 Partial Public Class BackRestCmp
     Inherits System.Windows.Forms.Form
 
@@ -74,9 +72,9 @@ Partial Public Class BackRestCmp
         Cmd = New ADODB.Command
         Cmd.ActiveConnection = RestCon
         Cmd.CommandText = "Select * From " & Table & IIf(PerCmp, " Where Ccode=?", "")
-        Cmd.CommandType = CommandTypeEnum.adCmdText
-        If PerCmp Then Cmd.Parameters.Append(Cmd.CreateParameter("Ccode", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, Trim(Ccode.Text)))
-        RstRslt(0).Open(Cmd, , CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        Cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
+        If PerCmp Then Cmd.Parameters.Append(Cmd.CreateParameter("Ccode", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Trim(Ccode.Text)))
+        RstRslt(0).Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt += RstRslt(0).RecordCount
             For F = 0 To RstRslt(0).Fields.Count - 1
@@ -91,16 +89,16 @@ Partial Public Class BackRestCmp
                 Cmd = New ADODB.Command
                 Cmd.ActiveConnection = MisCon
                 Cmd.CommandText = "Select " & Keys(0) & " From " & Table & " Where " & KeyWhere
-                Cmd.CommandType = CommandTypeEnum.adCmdText
+                Cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
                 For F = 0 To Keys.Length - 1
                     Cmd.Parameters.Append(FieldParam(Cmd, RstRslt(0).Fields(Keys(F))))
                 Next F
-                RstRslt(1).Open(Cmd, , CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                RstRslt(1).Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt(1).RecordCount <= 0 Then
                     Cmd = New ADODB.Command
                     Cmd.ActiveConnection = MisCon
                     Cmd.CommandText = "Insert Into " & Table & " (" & Cols & ") Values (" & Marks & ")"
-                    Cmd.CommandType = CommandTypeEnum.adCmdText
+                    Cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
                     For F = 0 To RstRslt(0).Fields.Count - 1
                         Cmd.Parameters.Append(FieldParam(Cmd, RstRslt(0).Fields(F)))
                     Next F
@@ -118,7 +116,7 @@ Partial Public Class BackRestCmp
     ''' RdbmsObj's InsertRow builds them. ADO rejects a zero size, so at least 1 is used.
     ''' </summary>
     Private Function FieldParam(ByVal Cmd As ADODB.Command, ByVal Fld As ADODB.Field) As ADODB.Parameter
-        Dim Prm As ADODB.Parameter = Cmd.CreateParameter(, Fld.Type, ParameterDirectionEnum.adParamInput, Math.Max(1, Fld.DefinedSize), Fld.Value)
+        Dim Prm As ADODB.Parameter = Cmd.CreateParameter(, Fld.Type, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Fld.DefinedSize), Fld.Value)
         Prm.Precision = Fld.Precision
         Prm.NumericScale = Fld.NumericScale
         Return Prm

@@ -1,5 +1,3 @@
-Imports ADODB
-
 Partial Public Class LbCompDt
     Inherits System.Windows.Forms.Form
 
@@ -164,7 +162,7 @@ Partial Public Class LbCompDt
 
         ' The year's ProsFor rows, one per type (Ctype 0-3): twelve ddMMyyyy dates of 8
         ' characters and twelve numbers of 12, as SavePros keeps them.
-        RstRslt.Open(CompCmd("Select Ctype,Ddats,Darth From ProsFor Where Ccode=? And Cetos=?", CStr(AdoRslt.Fields(0).Value), CInt(Year(Sdate))), , CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        RstRslt.Open(CompCmd("Select Ctype,Ddats,Darth From ProsFor Where Ccode=? And Cetos=?", CStr(AdoRslt.Fields(0).Value), CInt(Year(Sdate))), , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
             Do
@@ -211,7 +209,7 @@ Partial Public Class LbCompDt
         ' LastUpd read at load must still match the stored value; otherwise another user saved in
         ' between, message 12 is shown and nothing is written.
         If Ergasia(0) = 2 Or Ergasia(0) = 3 Then
-            Rst.Open(CompCmd("Select LastUpd From Company Where Ccode=?", Ccode.Text), , CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+            Rst.Open(CompCmd("Select LastUpd From Company Where Ccode=?", Ccode.Text), , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rst.RecordCount <= 0 Then
                 ErrMess(8, "", "", 0) : RunErr = True
             ElseIf LastUpd <> Rst.Fields(0).Value Then
@@ -327,7 +325,7 @@ SaveErr:
     ''' </summary>
     Private Function Exist(ByVal Sql As String, ByVal ParamArray Prms() As Object) As Boolean
         Dim Rst As New ADODB.Recordset
-        Rst.Open(CompCmd(Sql, Prms), , CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        Rst.Open(CompCmd(Sql, Prms), , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         Exist = Rst.RecordCount > 0
         Rst.Close()
     End Function

@@ -1,5 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-
 Partial Public Class ParamDt
     Inherits System.Windows.Forms.Form
 
@@ -66,13 +64,13 @@ Partial Public Class ParamDt
 
         ' ExodLekt packs the five expense titles in 20-character slots.
         For I = 0 To 4
-            Exodo(I).Text = VB.Trim(Mid(AdoRslt.Fields(123).Value & "", I * 20 + 1, 20))
+            Exodo(I).Text = Trim(Mid(AdoRslt.Fields(123).Value & "", I * 20 + 1, 20))
         Next I
-        Smtp.Text = VB.Trim(AdoRslt.Fields(124).Value & "")
-        Uemail.Text = VB.Trim(AdoRslt.Fields(125).Value & "")
-        Usr.Text = VB.Trim(AdoRslt.Fields(126).Value & "")
-        Pws.Text = VB.Trim(AdoRslt.Fields(127).Value & "")
+        Smtp.Text = Trim(AdoRslt.Fields(124).Value & "")
+        Uemail.Text = Trim(AdoRslt.Fields(125).Value & "")
+        Usr.Text = Trim(AdoRslt.Fields(126).Value & "")
+        Pws.Text = Trim(AdoRslt.Fields(127).Value & "")
         Port.Text = CStr(Val(AdoRslt.Fields(128).Value & "")) : Port_Leave(Port, New System.EventArgs())
-        Asfal.Text = VB.Trim(AdoRslt.Fields(129).Value & "")
+        Asfal.Text = Trim(AdoRslt.Fields(129).Value & "")
     End Sub
 End Class

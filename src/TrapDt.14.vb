@@ -1,5 +1,3 @@
-Imports ADODB
-
 Partial Public Class TrapDt
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,3 @@
-Imports ADODB
-
 Partial Public Class WrtTrap20022
     Inherits System.Windows.Forms.Form
 
@@ -14,7 +12,7 @@ Partial Public Class WrtTrap20022
             TrapLekt.Text = ""
             Exit Sub
         End If
-        Rst.Open("Select Cline From Codes Where Ccode='09" & Replace(Trap.Text, "'", "''") & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        Rst.Open("Select Cline From Codes Where Ccode='09" & Replace(Trap.Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rst.RecordCount > 0 Then
             TrapLekt.Text = Mid(Rst.Fields(0).Value, Codes(9).FldStart(0), Codes(9).FldLen(0))
         Else
@@ -40,11 +38,11 @@ Partial Public Class WrtTrap20022
         If Trim(Ccode.Text) <> "" Then
             Cmd.ActiveConnection = MisCon
             Cmd.CommandText = "Select Eepon,Eonoma From Ergaz Where Ccode=? And Ecode In (Select Ecode From Kins Where Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode And Ketos=? And Kmonth=?) Order By Eepon,Ecode"
-            Cmd.CommandType = CommandTypeEnum.adCmdText
-            Cmd.Parameters.Append(Cmd.CreateParameter("Ccode", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, Ccode.Text))
-            Cmd.Parameters.Append(Cmd.CreateParameter("Ketos", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, , CInt(Val(Etos.Text))))
-            Cmd.Parameters.Append(Cmd.CreateParameter("Kmonth", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, , CInt(Val(Trim(Mon.Text)))))
-            Rst.Open(Cmd, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
+            Cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
+            Cmd.Parameters.Append(Cmd.CreateParameter("Ccode", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Ccode.Text))
+            Cmd.Parameters.Append(Cmd.CreateParameter("Ketos", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , CInt(Val(Etos.Text))))
+            Cmd.Parameters.Append(Cmd.CreateParameter("Kmonth", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , CInt(Val(Trim(Mon.Text)))))
+            Rst.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If Rst.RecordCount > 0 Then
                 Rst.MoveFirst()
                 Do
