@@ -105,7 +105,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Function IntVersionCheck(ByVal Show_Renamed As Boolean) As Boolean
+    Private Function IntVersionCheck(Optional ByVal Show_Renamed As Boolean = False) As Boolean
 
         Dim I As Integer, J As Integer, BytesRead As Integer
         Dim sBuffer As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(5000)
@@ -246,7 +246,7 @@ Exit_Sub:
         Cmd = New ADODB.Command
         Cmd.ActiveConnection = RsCon
         Cmd.CommandText = "Select LastEntered, TimesUpToDay From Contracts Where SerialNum = ?"
-        Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 5, Right(Appl.SerialNo, 5)))
+        Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 5, Microsoft.VisualBasic.Right(Appl.SerialNo, 5)))
 
         With Rs
             .Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, 1)
@@ -254,7 +254,7 @@ Exit_Sub:
                 Cmd = New ADODB.Command
                 Cmd.ActiveConnection = RsCon
                 Cmd.CommandText = "Update Contracts Set LastEntered='" & Format(Sdate, "dd/MM/yyyy") & "',TimesUpToDay=" & .Fields(1).Value + 1 & " Where SerialNum = ?"
-                Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 5, Right(Appl.SerialNo, 5)))
+                Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 5, Microsoft.VisualBasic.Right(Appl.SerialNo, 5)))
                 Cmd.Execute()
             End If
             .Close()
@@ -377,7 +377,7 @@ Exit_Sub:
         If I Then Call InternetCloseHandle(I)
         On Error GoTo 0
     End Sub
-    Public Sub FixRegistry(ByVal FixReg As Boolean)
+    Public Sub FixRegistry(Optional ByVal FixReg As Boolean = True)
 
         ' Fix cosntacts Registry so it will find allways the correct Scripts 
         Dim SwitchValue As Integer
