@@ -744,6 +744,7 @@ Partial Class DefLogsDt
         Me.LcostLekt19.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt19.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt19.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt19, CType(19, Short))
         Me.LcostLekt19.Location = New System.Drawing.Point(66, 424)
         Me.LcostLekt19.Name = "LcostLekt19"
         Me.LcostLekt19.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -752,6 +753,7 @@ Partial Class DefLogsDt
         Me.LcostLekt18.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt18.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt18.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt18, CType(18, Short))
         Me.LcostLekt18.Location = New System.Drawing.Point(66, 403)
         Me.LcostLekt18.Name = "LcostLekt18"
         Me.LcostLekt18.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -760,6 +762,7 @@ Partial Class DefLogsDt
         Me.LcostLekt17.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt17.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt17.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt17, CType(17, Short))
         Me.LcostLekt17.Location = New System.Drawing.Point(66, 382)
         Me.LcostLekt17.Name = "LcostLekt17"
         Me.LcostLekt17.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -768,6 +771,7 @@ Partial Class DefLogsDt
         Me.LcostLekt16.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt16.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt16.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt16, CType(16, Short))
         Me.LcostLekt16.Location = New System.Drawing.Point(66, 361)
         Me.LcostLekt16.Name = "LcostLekt16"
         Me.LcostLekt16.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -776,6 +780,7 @@ Partial Class DefLogsDt
         Me.LcostLekt15.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt15.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt15.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt15, CType(15, Short))
         Me.LcostLekt15.Location = New System.Drawing.Point(66, 340)
         Me.LcostLekt15.Name = "LcostLekt15"
         Me.LcostLekt15.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -784,6 +789,7 @@ Partial Class DefLogsDt
         Me.LcostLekt14.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt14.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt14.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt14, CType(14, Short))
         Me.LcostLekt14.Location = New System.Drawing.Point(66, 319)
         Me.LcostLekt14.Name = "LcostLekt14"
         Me.LcostLekt14.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -792,6 +798,7 @@ Partial Class DefLogsDt
         Me.LcostLekt13.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt13.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt13.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt13, CType(13, Short))
         Me.LcostLekt13.Location = New System.Drawing.Point(66, 298)
         Me.LcostLekt13.Name = "LcostLekt13"
         Me.LcostLekt13.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -800,6 +807,7 @@ Partial Class DefLogsDt
         Me.LcostLekt12.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt12.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt12.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt12, CType(12, Short))
         Me.LcostLekt12.Location = New System.Drawing.Point(66, 277)
         Me.LcostLekt12.Name = "LcostLekt12"
         Me.LcostLekt12.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -808,6 +816,7 @@ Partial Class DefLogsDt
         Me.LcostLekt11.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt11.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt11.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt11, CType(11, Short))
         Me.LcostLekt11.Location = New System.Drawing.Point(66, 256)
         Me.LcostLekt11.Name = "LcostLekt11"
         Me.LcostLekt11.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -816,6 +825,7 @@ Partial Class DefLogsDt
         Me.LcostLekt10.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt10.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt10.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt10, CType(10, Short))
         Me.LcostLekt10.Location = New System.Drawing.Point(66, 235)
         Me.LcostLekt10.Name = "LcostLekt10"
         Me.LcostLekt10.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -824,6 +834,7 @@ Partial Class DefLogsDt
         Me.LcostLekt9.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt9.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt9.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt9, CType(9, Short))
         Me.LcostLekt9.Location = New System.Drawing.Point(66, 214)
         Me.LcostLekt9.Name = "LcostLekt9"
         Me.LcostLekt9.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -832,6 +843,7 @@ Partial Class DefLogsDt
         Me.LcostLekt8.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt8.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt8.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt8, CType(8, Short))
         Me.LcostLekt8.Location = New System.Drawing.Point(66, 193)
         Me.LcostLekt8.Name = "LcostLekt8"
         Me.LcostLekt8.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -840,6 +852,7 @@ Partial Class DefLogsDt
         Me.LcostLekt7.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt7.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt7, CType(7, Short))
         Me.LcostLekt7.Location = New System.Drawing.Point(66, 172)
         Me.LcostLekt7.Name = "LcostLekt7"
         Me.LcostLekt7.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -848,6 +861,7 @@ Partial Class DefLogsDt
         Me.LcostLekt6.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt6.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt6.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt6, CType(6, Short))
         Me.LcostLekt6.Location = New System.Drawing.Point(66, 151)
         Me.LcostLekt6.Name = "LcostLekt6"
         Me.LcostLekt6.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -856,6 +870,7 @@ Partial Class DefLogsDt
         Me.LcostLekt5.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt5.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt5.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt5, CType(5, Short))
         Me.LcostLekt5.Location = New System.Drawing.Point(66, 130)
         Me.LcostLekt5.Name = "LcostLekt5"
         Me.LcostLekt5.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -864,6 +879,7 @@ Partial Class DefLogsDt
         Me.LcostLekt4.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt4.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt4, CType(4, Short))
         Me.LcostLekt4.Location = New System.Drawing.Point(66, 109)
         Me.LcostLekt4.Name = "LcostLekt4"
         Me.LcostLekt4.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -872,6 +888,7 @@ Partial Class DefLogsDt
         Me.LcostLekt3.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt3.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt3, CType(3, Short))
         Me.LcostLekt3.Location = New System.Drawing.Point(66, 88)
         Me.LcostLekt3.Name = "LcostLekt3"
         Me.LcostLekt3.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -880,6 +897,7 @@ Partial Class DefLogsDt
         Me.LcostLekt2.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt2.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt2, CType(2, Short))
         Me.LcostLekt2.Location = New System.Drawing.Point(66, 67)
         Me.LcostLekt2.Name = "LcostLekt2"
         Me.LcostLekt2.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -888,6 +906,7 @@ Partial Class DefLogsDt
         Me.LcostLekt1.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt1.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt1, CType(1, Short))
         Me.LcostLekt1.Location = New System.Drawing.Point(66, 46)
         Me.LcostLekt1.Name = "LcostLekt1"
         Me.LcostLekt1.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -905,6 +924,7 @@ Partial Class DefLogsDt
         Me.LcostLekt0.BackColor = System.Drawing.SystemColors.Window
         Me.LcostLekt0.Cursor = System.Windows.Forms.Cursors.Default
         Me.LcostLekt0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LcostLekt.SetIndex(Me.LcostLekt0, CType(0, Short))
         Me.LcostLekt0.Location = New System.Drawing.Point(66, 25)
         Me.LcostLekt0.Name = "LcostLekt0"
         Me.LcostLekt0.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -914,6 +934,7 @@ Partial Class DefLogsDt
         Me.Find39.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find39.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find39.Image = CType(resources.GetObject("Find39.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find39, CType(39, Short))
         Me.Find39.Location = New System.Drawing.Point(3, 424)
         Me.Find39.Name = "Find39"
         Me.Find39.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -925,6 +946,7 @@ Partial Class DefLogsDt
         Me.Find38.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find38.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find38.Image = CType(resources.GetObject("Find38.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find38, CType(38, Short))
         Me.Find38.Location = New System.Drawing.Point(3, 403)
         Me.Find38.Name = "Find38"
         Me.Find38.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -936,6 +958,7 @@ Partial Class DefLogsDt
         Me.Find37.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find37.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find37.Image = CType(resources.GetObject("Find37.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find37, CType(37, Short))
         Me.Find37.Location = New System.Drawing.Point(3, 382)
         Me.Find37.Name = "Find37"
         Me.Find37.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -947,6 +970,7 @@ Partial Class DefLogsDt
         Me.Find36.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find36.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find36.Image = CType(resources.GetObject("Find36.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find36, CType(36, Short))
         Me.Find36.Location = New System.Drawing.Point(3, 361)
         Me.Find36.Name = "Find36"
         Me.Find36.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -958,6 +982,7 @@ Partial Class DefLogsDt
         Me.Find35.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find35.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find35.Image = CType(resources.GetObject("Find35.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find35, CType(35, Short))
         Me.Find35.Location = New System.Drawing.Point(3, 340)
         Me.Find35.Name = "Find35"
         Me.Find35.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -969,6 +994,7 @@ Partial Class DefLogsDt
         Me.Find34.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find34.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find34.Image = CType(resources.GetObject("Find34.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find34, CType(34, Short))
         Me.Find34.Location = New System.Drawing.Point(3, 319)
         Me.Find34.Name = "Find34"
         Me.Find34.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -980,6 +1006,7 @@ Partial Class DefLogsDt
         Me.Find33.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find33.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find33.Image = CType(resources.GetObject("Find33.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find33, CType(33, Short))
         Me.Find33.Location = New System.Drawing.Point(3, 298)
         Me.Find33.Name = "Find33"
         Me.Find33.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -991,6 +1018,7 @@ Partial Class DefLogsDt
         Me.Find32.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find32.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find32.Image = CType(resources.GetObject("Find32.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find32, CType(32, Short))
         Me.Find32.Location = New System.Drawing.Point(3, 277)
         Me.Find32.Name = "Find32"
         Me.Find32.RightToLeft = System.Windows.Forms.RightToLeft.No

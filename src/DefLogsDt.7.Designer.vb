@@ -8,6 +8,7 @@ Partial Class DefLogsDt
         Me.Find31.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find31.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find31.Image = CType(resources.GetObject("Find31.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find31, CType(31, Short))
         Me.Find31.Location = New System.Drawing.Point(3, 256)
         Me.Find31.Name = "Find31"
         Me.Find31.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -19,6 +20,7 @@ Partial Class DefLogsDt
         Me.Find30.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find30.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find30.Image = CType(resources.GetObject("Find30.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find30, CType(30, Short))
         Me.Find30.Location = New System.Drawing.Point(3, 235)
         Me.Find30.Name = "Find30"
         Me.Find30.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -31,6 +33,7 @@ Partial Class DefLogsDt
         Me.LcostLog19.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog19.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog19.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog19, CType(19, Short))
         Me.LcostLog19.Location = New System.Drawing.Point(267, 424)
         Me.LcostLog19.MaxLength = 2
         Me.LcostLog19.Name = "LcostLog19"
@@ -42,6 +45,7 @@ Partial Class DefLogsDt
         Me.LcostCod19.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod19.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod19.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod19, CType(19, Short))
         Me.LcostCod19.Location = New System.Drawing.Point(24, 424)
         Me.LcostCod19.MaxLength = 4
         Me.LcostCod19.Name = "LcostCod19"
@@ -53,6 +57,7 @@ Partial Class DefLogsDt
         Me.LcostLog18.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog18.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog18.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog18, CType(18, Short))
         Me.LcostLog18.Location = New System.Drawing.Point(267, 403)
         Me.LcostLog18.MaxLength = 2
         Me.LcostLog18.Name = "LcostLog18"
@@ -64,6 +69,7 @@ Partial Class DefLogsDt
         Me.LcostCod18.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod18.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod18.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod18, CType(18, Short))
         Me.LcostCod18.Location = New System.Drawing.Point(24, 403)
         Me.LcostCod18.MaxLength = 4
         Me.LcostCod18.Name = "LcostCod18"
@@ -75,6 +81,7 @@ Partial Class DefLogsDt
         Me.LcostLog17.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog17.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog17.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog17, CType(17, Short))
         Me.LcostLog17.Location = New System.Drawing.Point(267, 382)
         Me.LcostLog17.MaxLength = 2
         Me.LcostLog17.Name = "LcostLog17"
@@ -86,6 +93,7 @@ Partial Class DefLogsDt
         Me.LcostCod17.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod17.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod17.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod17, CType(17, Short))
         Me.LcostCod17.Location = New System.Drawing.Point(24, 382)
         Me.LcostCod17.MaxLength = 4
         Me.LcostCod17.Name = "LcostCod17"
@@ -97,6 +105,7 @@ Partial Class DefLogsDt
         Me.LcostLog16.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog16.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog16.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog16, CType(16, Short))
         Me.LcostLog16.Location = New System.Drawing.Point(267, 361)
         Me.LcostLog16.MaxLength = 2
         Me.LcostLog16.Name = "LcostLog16"
@@ -108,6 +117,7 @@ Partial Class DefLogsDt
         Me.LcostCod16.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod16.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod16.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod16, CType(16, Short))
         Me.LcostCod16.Location = New System.Drawing.Point(24, 361)
         Me.LcostCod16.MaxLength = 4
         Me.LcostCod16.Name = "LcostCod16"
@@ -119,6 +129,7 @@ Partial Class DefLogsDt
         Me.LcostLog15.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog15.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog15.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog15, CType(15, Short))
         Me.LcostLog15.Location = New System.Drawing.Point(267, 340)
         Me.LcostLog15.MaxLength = 2
         Me.LcostLog15.Name = "LcostLog15"
@@ -130,6 +141,7 @@ Partial Class DefLogsDt
         Me.LcostCod15.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod15.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod15.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod15, CType(15, Short))
         Me.LcostCod15.Location = New System.Drawing.Point(24, 340)
         Me.LcostCod15.MaxLength = 4
         Me.LcostCod15.Name = "LcostCod15"
@@ -141,6 +153,7 @@ Partial Class DefLogsDt
         Me.LcostLog14.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog14.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog14.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog14, CType(14, Short))
         Me.LcostLog14.Location = New System.Drawing.Point(267, 319)
         Me.LcostLog14.MaxLength = 2
         Me.LcostLog14.Name = "LcostLog14"
@@ -152,6 +165,7 @@ Partial Class DefLogsDt
         Me.LcostCod14.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod14.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod14.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod14, CType(14, Short))
         Me.LcostCod14.Location = New System.Drawing.Point(24, 319)
         Me.LcostCod14.MaxLength = 4
         Me.LcostCod14.Name = "LcostCod14"
@@ -163,6 +177,7 @@ Partial Class DefLogsDt
         Me.LcostLog13.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog13.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog13.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog13, CType(13, Short))
         Me.LcostLog13.Location = New System.Drawing.Point(267, 298)
         Me.LcostLog13.MaxLength = 2
         Me.LcostLog13.Name = "LcostLog13"
@@ -174,6 +189,7 @@ Partial Class DefLogsDt
         Me.LcostCod13.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod13.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod13.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod13, CType(13, Short))
         Me.LcostCod13.Location = New System.Drawing.Point(24, 298)
         Me.LcostCod13.MaxLength = 4
         Me.LcostCod13.Name = "LcostCod13"
@@ -185,6 +201,7 @@ Partial Class DefLogsDt
         Me.LcostLog12.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog12.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog12.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog12, CType(12, Short))
         Me.LcostLog12.Location = New System.Drawing.Point(267, 277)
         Me.LcostLog12.MaxLength = 2
         Me.LcostLog12.Name = "LcostLog12"
@@ -196,6 +213,7 @@ Partial Class DefLogsDt
         Me.LcostCod12.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod12.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod12.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod12, CType(12, Short))
         Me.LcostCod12.Location = New System.Drawing.Point(24, 277)
         Me.LcostCod12.MaxLength = 4
         Me.LcostCod12.Name = "LcostCod12"
@@ -207,6 +225,7 @@ Partial Class DefLogsDt
         Me.LcostLog11.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog11.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog11.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog11, CType(11, Short))
         Me.LcostLog11.Location = New System.Drawing.Point(267, 256)
         Me.LcostLog11.MaxLength = 2
         Me.LcostLog11.Name = "LcostLog11"
@@ -218,6 +237,7 @@ Partial Class DefLogsDt
         Me.LcostCod11.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod11.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod11.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod11, CType(11, Short))
         Me.LcostCod11.Location = New System.Drawing.Point(24, 256)
         Me.LcostCod11.MaxLength = 4
         Me.LcostCod11.Name = "LcostCod11"
@@ -229,6 +249,7 @@ Partial Class DefLogsDt
         Me.LcostLog10.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog10.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog10.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog10, CType(10, Short))
         Me.LcostLog10.Location = New System.Drawing.Point(267, 235)
         Me.LcostLog10.MaxLength = 2
         Me.LcostLog10.Name = "LcostLog10"
@@ -240,6 +261,7 @@ Partial Class DefLogsDt
         Me.LcostCod10.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod10.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod10.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod10, CType(10, Short))
         Me.LcostCod10.Location = New System.Drawing.Point(24, 235)
         Me.LcostCod10.MaxLength = 4
         Me.LcostCod10.Name = "LcostCod10"
@@ -250,6 +272,7 @@ Partial Class DefLogsDt
         Me.Find29.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find29.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find29.Image = CType(resources.GetObject("Find29.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find29, CType(29, Short))
         Me.Find29.Location = New System.Drawing.Point(3, 214)
         Me.Find29.Name = "Find29"
         Me.Find29.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -262,6 +285,7 @@ Partial Class DefLogsDt
         Me.LcostCod9.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod9.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod9.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod9, CType(9, Short))
         Me.LcostCod9.Location = New System.Drawing.Point(24, 214)
         Me.LcostCod9.MaxLength = 4
         Me.LcostCod9.Name = "LcostCod9"
@@ -273,6 +297,7 @@ Partial Class DefLogsDt
         Me.LcostLog9.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog9.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog9.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog9, CType(9, Short))
         Me.LcostLog9.Location = New System.Drawing.Point(267, 214)
         Me.LcostLog9.MaxLength = 2
         Me.LcostLog9.Name = "LcostLog9"
@@ -283,6 +308,7 @@ Partial Class DefLogsDt
         Me.Find28.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find28.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find28.Image = CType(resources.GetObject("Find28.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find28, CType(28, Short))
         Me.Find28.Location = New System.Drawing.Point(3, 193)
         Me.Find28.Name = "Find28"
         Me.Find28.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -295,6 +321,7 @@ Partial Class DefLogsDt
         Me.LcostCod8.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod8.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod8.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod8, CType(8, Short))
         Me.LcostCod8.Location = New System.Drawing.Point(24, 193)
         Me.LcostCod8.MaxLength = 4
         Me.LcostCod8.Name = "LcostCod8"
@@ -306,6 +333,7 @@ Partial Class DefLogsDt
         Me.LcostLog8.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog8.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog8.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog8, CType(8, Short))
         Me.LcostLog8.Location = New System.Drawing.Point(267, 193)
         Me.LcostLog8.MaxLength = 2
         Me.LcostLog8.Name = "LcostLog8"
@@ -316,6 +344,7 @@ Partial Class DefLogsDt
         Me.Find27.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find27.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find27.Image = CType(resources.GetObject("Find27.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find27, CType(27, Short))
         Me.Find27.Location = New System.Drawing.Point(3, 172)
         Me.Find27.Name = "Find27"
         Me.Find27.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -328,6 +357,7 @@ Partial Class DefLogsDt
         Me.LcostCod7.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod7.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod7.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod7, CType(7, Short))
         Me.LcostCod7.Location = New System.Drawing.Point(24, 172)
         Me.LcostCod7.MaxLength = 4
         Me.LcostCod7.Name = "LcostCod7"
@@ -339,6 +369,7 @@ Partial Class DefLogsDt
         Me.LcostLog7.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog7.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog7.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog7, CType(7, Short))
         Me.LcostLog7.Location = New System.Drawing.Point(267, 172)
         Me.LcostLog7.MaxLength = 2
         Me.LcostLog7.Name = "LcostLog7"
@@ -349,6 +380,7 @@ Partial Class DefLogsDt
         Me.Find26.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find26.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find26.Image = CType(resources.GetObject("Find26.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find26, CType(26, Short))
         Me.Find26.Location = New System.Drawing.Point(3, 151)
         Me.Find26.Name = "Find26"
         Me.Find26.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -361,6 +393,7 @@ Partial Class DefLogsDt
         Me.LcostCod6.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod6.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod6.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod6, CType(6, Short))
         Me.LcostCod6.Location = New System.Drawing.Point(24, 151)
         Me.LcostCod6.MaxLength = 4
         Me.LcostCod6.Name = "LcostCod6"
@@ -372,6 +405,7 @@ Partial Class DefLogsDt
         Me.LcostLog6.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog6.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog6.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog6, CType(6, Short))
         Me.LcostLog6.Location = New System.Drawing.Point(267, 151)
         Me.LcostLog6.MaxLength = 2
         Me.LcostLog6.Name = "LcostLog6"
@@ -382,6 +416,7 @@ Partial Class DefLogsDt
         Me.Find25.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find25.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find25.Image = CType(resources.GetObject("Find25.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find25, CType(25, Short))
         Me.Find25.Location = New System.Drawing.Point(3, 130)
         Me.Find25.Name = "Find25"
         Me.Find25.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -394,6 +429,7 @@ Partial Class DefLogsDt
         Me.LcostCod5.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod5.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod5, CType(5, Short))
         Me.LcostCod5.Location = New System.Drawing.Point(24, 130)
         Me.LcostCod5.MaxLength = 4
         Me.LcostCod5.Name = "LcostCod5"
@@ -405,6 +441,7 @@ Partial Class DefLogsDt
         Me.LcostLog5.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog5.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog5, CType(5, Short))
         Me.LcostLog5.Location = New System.Drawing.Point(267, 130)
         Me.LcostLog5.MaxLength = 2
         Me.LcostLog5.Name = "LcostLog5"
@@ -415,6 +452,7 @@ Partial Class DefLogsDt
         Me.Find24.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find24.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find24.Image = CType(resources.GetObject("Find24.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find24, CType(24, Short))
         Me.Find24.Location = New System.Drawing.Point(3, 109)
         Me.Find24.Name = "Find24"
         Me.Find24.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -427,6 +465,7 @@ Partial Class DefLogsDt
         Me.LcostCod4.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod4.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod4, CType(4, Short))
         Me.LcostCod4.Location = New System.Drawing.Point(24, 109)
         Me.LcostCod4.MaxLength = 4
         Me.LcostCod4.Name = "LcostCod4"
@@ -438,6 +477,7 @@ Partial Class DefLogsDt
         Me.LcostLog4.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog4.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog4, CType(4, Short))
         Me.LcostLog4.Location = New System.Drawing.Point(267, 109)
         Me.LcostLog4.MaxLength = 2
         Me.LcostLog4.Name = "LcostLog4"
@@ -448,6 +488,7 @@ Partial Class DefLogsDt
         Me.Find23.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find23.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find23.Image = CType(resources.GetObject("Find23.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find23, CType(23, Short))
         Me.Find23.Location = New System.Drawing.Point(3, 88)
         Me.Find23.Name = "Find23"
         Me.Find23.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -460,6 +501,7 @@ Partial Class DefLogsDt
         Me.LcostCod3.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod3.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod3, CType(3, Short))
         Me.LcostCod3.Location = New System.Drawing.Point(24, 88)
         Me.LcostCod3.MaxLength = 4
         Me.LcostCod3.Name = "LcostCod3"
@@ -471,6 +513,7 @@ Partial Class DefLogsDt
         Me.LcostLog3.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog3.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog3, CType(3, Short))
         Me.LcostLog3.Location = New System.Drawing.Point(267, 88)
         Me.LcostLog3.MaxLength = 2
         Me.LcostLog3.Name = "LcostLog3"
@@ -481,6 +524,7 @@ Partial Class DefLogsDt
         Me.Find22.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find22.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find22.Image = CType(resources.GetObject("Find22.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find22, CType(22, Short))
         Me.Find22.Location = New System.Drawing.Point(3, 67)
         Me.Find22.Name = "Find22"
         Me.Find22.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -493,6 +537,7 @@ Partial Class DefLogsDt
         Me.LcostCod2.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod2.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod2, CType(2, Short))
         Me.LcostCod2.Location = New System.Drawing.Point(24, 67)
         Me.LcostCod2.MaxLength = 4
         Me.LcostCod2.Name = "LcostCod2"
@@ -504,6 +549,7 @@ Partial Class DefLogsDt
         Me.LcostLog2.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog2.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog2, CType(2, Short))
         Me.LcostLog2.Location = New System.Drawing.Point(267, 67)
         Me.LcostLog2.MaxLength = 2
         Me.LcostLog2.Name = "LcostLog2"
@@ -514,6 +560,7 @@ Partial Class DefLogsDt
         Me.Find21.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find21.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find21.Image = CType(resources.GetObject("Find21.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find21, CType(21, Short))
         Me.Find21.Location = New System.Drawing.Point(3, 46)
         Me.Find21.Name = "Find21"
         Me.Find21.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -526,6 +573,7 @@ Partial Class DefLogsDt
         Me.LcostCod1.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod1.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod1, CType(1, Short))
         Me.LcostCod1.Location = New System.Drawing.Point(24, 46)
         Me.LcostCod1.MaxLength = 4
         Me.LcostCod1.Name = "LcostCod1"
@@ -537,6 +585,7 @@ Partial Class DefLogsDt
         Me.LcostLog1.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog1.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog1, CType(1, Short))
         Me.LcostLog1.Location = New System.Drawing.Point(267, 46)
         Me.LcostLog1.MaxLength = 2
         Me.LcostLog1.Name = "LcostLog1"
@@ -548,6 +597,7 @@ Partial Class DefLogsDt
         Me.LcostLog0.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostLog0.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostLog0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostLog.SetIndex(Me.LcostLog0, CType(0, Short))
         Me.LcostLog0.Location = New System.Drawing.Point(267, 25)
         Me.LcostLog0.MaxLength = 2
         Me.LcostLog0.Name = "LcostLog0"
@@ -559,6 +609,7 @@ Partial Class DefLogsDt
         Me.LcostCod0.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.LcostCod0.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.LcostCod0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LcostCod.SetIndex(Me.LcostCod0, CType(0, Short))
         Me.LcostCod0.Location = New System.Drawing.Point(24, 25)
         Me.LcostCod0.MaxLength = 4
         Me.LcostCod0.Name = "LcostCod0"
@@ -569,6 +620,7 @@ Partial Class DefLogsDt
         Me.Find20.Cursor = System.Windows.Forms.Cursors.Default
         Me.Find20.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Find20.Image = CType(resources.GetObject("Find20.Image"), System.Drawing.Image)
+        Me.Find.SetIndex(Me.Find20, CType(20, Short))
         Me.Find20.Location = New System.Drawing.Point(3, 25)
         Me.Find20.Name = "Find20"
         Me.Find20.RightToLeft = System.Windows.Forms.RightToLeft.No
