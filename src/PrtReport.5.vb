@@ -15,9 +15,9 @@ Partial Public Class PrtReport
 
         EvalField = ""
         If FldLen(Idx) = 0 Then Exit Function
-        Decs(Idx) = 0
         ' Only fields with several entries print on the extra lines.
         If OccCnt > 0 And Not RepField(Fcode) Then EvalField = Space(FldLen(Idx) + 1) : Exit Function
+        Decs(Idx) = 0
         ' The pay record fields, the same codes that set KinData in Load.
         If (Fcode >= "0086" And Fcode <= "0135") Or Fcode = "0138" Or Fcode = "0139" Or Fcode = "0145" Or Fcode = "0146" Then
             If Not KinData Then EvalField = Space(FldLen(Idx) + 1) : Exit Function
