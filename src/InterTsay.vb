@@ -86,7 +86,7 @@ Partial Public Class InterTsay
 
     Private Sub InterTsay_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
 
-        If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
+        If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Or WebBr Is Nothing Then Exit Sub
         WebBr(0).Top = 0
         WebBr(0).Left = 0
         WebBr(0).Width = Me.ClientRectangle.Width
