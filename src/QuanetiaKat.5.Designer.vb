@@ -1,6 +1,8 @@
 Partial Class QuanetiaKat
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents Frame1 As System.Windows.Forms.GroupBox
+
 #Region "Windows Form Designer generated code "
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
@@ -15,6 +17,7 @@ Partial Class QuanetiaKat
         Me.Lbl2 = New System.Windows.Forms.Label()
         Me.Lbl3 = New System.Windows.Forms.Label()
         Me.Lbl4 = New System.Windows.Forms.Label()
+        Me.Frame1 = New System.Windows.Forms.GroupBox()
         Me.Lbl5 = New System.Windows.Forms.Label()
         Me.L10 = New System.Windows.Forms.TextBox()
         Me.L11 = New System.Windows.Forms.TextBox()
@@ -294,6 +297,7 @@ Partial Class QuanetiaKat
         Me.L8 = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
         Me.Lbl = New Microsoft.VisualBasic.Compatibility.VB6.LabelArray(Me.components)
         CType(Me.Find, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Frame1.SuspendLayout()
         CType(Me.HlpImg, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.L1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.L2, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -407,7 +411,7 @@ Partial Class QuanetiaKat
         Me.Lbl2.Location = New System.Drawing.Point(124, 58)
         Me.Lbl2.Name = "Lbl2"
         Me.Lbl2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Lbl2.Size = New System.Drawing.Size(756, 19)
+        Me.Lbl2.Size = New System.Drawing.Size(752, 19)
         Me.Lbl2.TabIndex = 266
         Me.Lbl2.Text = ""
         '
@@ -421,7 +425,7 @@ Partial Class QuanetiaKat
         Me.Lbl3.Location = New System.Drawing.Point(124, 77)
         Me.Lbl3.Name = "Lbl3"
         Me.Lbl3.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Lbl3.Size = New System.Drawing.Size(756, 19)
+        Me.Lbl3.Size = New System.Drawing.Size(752, 19)
         Me.Lbl3.TabIndex = 267
         Me.Lbl3.Text = ""
         '
@@ -435,9 +439,112 @@ Partial Class QuanetiaKat
         Me.Lbl4.Location = New System.Drawing.Point(124, 96)
         Me.Lbl4.Name = "Lbl4"
         Me.Lbl4.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Lbl4.Size = New System.Drawing.Size(756, 19)
+        Me.Lbl4.Size = New System.Drawing.Size(752, 19)
         Me.Lbl4.TabIndex = 268
         Me.Lbl4.Text = ""
+        '
+        'Frame1
+        '
+        Me.Frame1.Controls.Add(Me.S1)
+        Me.Frame1.Controls.Add(Me.S2)
+        Me.Frame1.Controls.Add(Me.S3)
+        Me.Frame1.Controls.Add(Me.S4)
+        Me.Frame1.Controls.Add(Me.S5)
+        Me.Frame1.Controls.Add(Me.S6)
+        Me.Frame1.BackColor = System.Drawing.SystemColors.Control
+        Me.Frame1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Frame1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Frame1.Location = New System.Drawing.Point(884, 101)
+        Me.Frame1.Name = "Frame1"
+        Me.Frame1.Padding = New System.Windows.Forms.Padding(0)
+        Me.Frame1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Frame1.Size = New System.Drawing.Size(66, 160)
+        Me.Frame1.TabIndex = 250
+        Me.Frame1.Text = "Σύνολα"
+        '
+        'S1
+        '
+        Me.S1.AcceptsReturn = True
+        Me.S1.BackColor = System.Drawing.SystemColors.Window
+        Me.S1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.S1.Enabled = False
+        Me.S1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.S1.Location = New System.Drawing.Point(10, 16)
+        Me.S1.MaxLength = 5
+        Me.S1.Name = "S1"
+        Me.S1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.S1.Size = New System.Drawing.Size(46, 20)
+        Me.S1.TabIndex = 250
+        '
+        'S2
+        '
+        Me.S2.AcceptsReturn = True
+        Me.S2.BackColor = System.Drawing.SystemColors.Window
+        Me.S2.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.S2.Enabled = False
+        Me.S2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.S2.Location = New System.Drawing.Point(10, 39)
+        Me.S2.MaxLength = 5
+        Me.S2.Name = "S2"
+        Me.S2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.S2.Size = New System.Drawing.Size(46, 20)
+        Me.S2.TabIndex = 251
+        '
+        'S3
+        '
+        Me.S3.AcceptsReturn = True
+        Me.S3.BackColor = System.Drawing.SystemColors.Window
+        Me.S3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.S3.Enabled = False
+        Me.S3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.S3.Location = New System.Drawing.Point(10, 62)
+        Me.S3.MaxLength = 5
+        Me.S3.Name = "S3"
+        Me.S3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.S3.Size = New System.Drawing.Size(46, 20)
+        Me.S3.TabIndex = 252
+        '
+        'S4
+        '
+        Me.S4.AcceptsReturn = True
+        Me.S4.BackColor = System.Drawing.SystemColors.Window
+        Me.S4.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.S4.Enabled = False
+        Me.S4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.S4.Location = New System.Drawing.Point(10, 85)
+        Me.S4.MaxLength = 5
+        Me.S4.Name = "S4"
+        Me.S4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.S4.Size = New System.Drawing.Size(46, 20)
+        Me.S4.TabIndex = 253
+        '
+        'S5
+        '
+        Me.S5.AcceptsReturn = True
+        Me.S5.BackColor = System.Drawing.SystemColors.Window
+        Me.S5.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.S5.Enabled = False
+        Me.S5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.S5.Location = New System.Drawing.Point(10, 108)
+        Me.S5.MaxLength = 5
+        Me.S5.Name = "S5"
+        Me.S5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.S5.Size = New System.Drawing.Size(46, 20)
+        Me.S5.TabIndex = 254
+        '
+        'S6
+        '
+        Me.S6.AcceptsReturn = True
+        Me.S6.BackColor = System.Drawing.SystemColors.Window
+        Me.S6.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.S6.Enabled = False
+        Me.S6.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.S6.Location = New System.Drawing.Point(10, 131)
+        Me.S6.MaxLength = 5
+        Me.S6.Name = "S6"
+        Me.S6.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.S6.Size = New System.Drawing.Size(46, 20)
+        Me.S6.TabIndex = 255
         '
         'Lbl5
         '
@@ -886,20 +993,6 @@ Partial Class QuanetiaKat
         Me.L130.Size = New System.Drawing.Size(22, 20)
         Me.L130.TabIndex = 32
         '
-        'S1
-        '
-        Me.S1.AcceptsReturn = True
-        Me.S1.BackColor = System.Drawing.SystemColors.Window
-        Me.S1.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.S1.Enabled = False
-        Me.S1.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.S1.Location = New System.Drawing.Point(884, 117)
-        Me.S1.MaxLength = 5
-        Me.S1.Name = "S1"
-        Me.S1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.S1.Size = New System.Drawing.Size(46, 20)
-        Me.S1.TabIndex = 250
-        '
         'Lbl6
         '
         Me.Lbl6.BackColor = System.Drawing.SystemColors.Control
@@ -1346,20 +1439,6 @@ Partial Class QuanetiaKat
         Me.L230.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.L230.Size = New System.Drawing.Size(22, 20)
         Me.L230.TabIndex = 63
-        '
-        'S2
-        '
-        Me.S2.AcceptsReturn = True
-        Me.S2.BackColor = System.Drawing.SystemColors.Window
-        Me.S2.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.S2.Enabled = False
-        Me.S2.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.S2.Location = New System.Drawing.Point(884, 140)
-        Me.S2.MaxLength = 5
-        Me.S2.Name = "S2"
-        Me.S2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.S2.Size = New System.Drawing.Size(46, 20)
-        Me.S2.TabIndex = 251
         '
         'Lbl7
         '
@@ -1808,20 +1887,6 @@ Partial Class QuanetiaKat
         Me.L330.Size = New System.Drawing.Size(22, 20)
         Me.L330.TabIndex = 94
         '
-        'S3
-        '
-        Me.S3.AcceptsReturn = True
-        Me.S3.BackColor = System.Drawing.SystemColors.Window
-        Me.S3.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.S3.Enabled = False
-        Me.S3.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.S3.Location = New System.Drawing.Point(884, 163)
-        Me.S3.MaxLength = 5
-        Me.S3.Name = "S3"
-        Me.S3.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.S3.Size = New System.Drawing.Size(46, 20)
-        Me.S3.TabIndex = 252
-        '
         'Lbl8
         '
         Me.Lbl8.BackColor = System.Drawing.SystemColors.Control
@@ -2268,20 +2333,6 @@ Partial Class QuanetiaKat
         Me.L430.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.L430.Size = New System.Drawing.Size(22, 20)
         Me.L430.TabIndex = 125
-        '
-        'S4
-        '
-        Me.S4.AcceptsReturn = True
-        Me.S4.BackColor = System.Drawing.SystemColors.Window
-        Me.S4.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.S4.Enabled = False
-        Me.S4.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.S4.Location = New System.Drawing.Point(884, 186)
-        Me.S4.MaxLength = 5
-        Me.S4.Name = "S4"
-        Me.S4.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.S4.Size = New System.Drawing.Size(46, 20)
-        Me.S4.TabIndex = 253
         '
         'Lbl9
         '
@@ -2730,20 +2781,6 @@ Partial Class QuanetiaKat
         Me.L530.Size = New System.Drawing.Size(22, 20)
         Me.L530.TabIndex = 156
         '
-        'S5
-        '
-        Me.S5.AcceptsReturn = True
-        Me.S5.BackColor = System.Drawing.SystemColors.Window
-        Me.S5.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.S5.Enabled = False
-        Me.S5.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.S5.Location = New System.Drawing.Point(884, 209)
-        Me.S5.MaxLength = 5
-        Me.S5.Name = "S5"
-        Me.S5.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.S5.Size = New System.Drawing.Size(46, 20)
-        Me.S5.TabIndex = 254
-        '
         'Lbl10
         '
         Me.Lbl10.BackColor = System.Drawing.SystemColors.Control
@@ -3190,20 +3227,6 @@ Partial Class QuanetiaKat
         Me.L630.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.L630.Size = New System.Drawing.Size(22, 20)
         Me.L630.TabIndex = 187
-        '
-        'S6
-        '
-        Me.S6.AcceptsReturn = True
-        Me.S6.BackColor = System.Drawing.SystemColors.Window
-        Me.S6.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.S6.Enabled = False
-        Me.S6.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.S6.Location = New System.Drawing.Point(884, 232)
-        Me.S6.MaxLength = 5
-        Me.S6.Name = "S6"
-        Me.S6.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.S6.Size = New System.Drawing.Size(46, 20)
-        Me.S6.TabIndex = 255
         '
         'Lbl11
         '
@@ -4202,7 +4225,7 @@ Partial Class QuanetiaKat
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.ClientSize = New System.Drawing.Size(936, 359)
+        Me.ClientSize = New System.Drawing.Size(954, 359)
         Me.Controls.Add(Me.Lbl0)
         Me.Controls.Add(Me.Ccode)
         Me.Controls.Add(Me.Cepon)
@@ -4213,6 +4236,7 @@ Partial Class QuanetiaKat
         Me.Controls.Add(Me.Lbl2)
         Me.Controls.Add(Me.Lbl3)
         Me.Controls.Add(Me.Lbl4)
+        Me.Controls.Add(Me.Frame1)
         Me.Controls.Add(Me.Lbl5)
         Me.Controls.Add(Me.L10)
         Me.Controls.Add(Me.L11)
@@ -4245,7 +4269,6 @@ Partial Class QuanetiaKat
         Me.Controls.Add(Me.L128)
         Me.Controls.Add(Me.L129)
         Me.Controls.Add(Me.L130)
-        Me.Controls.Add(Me.S1)
         Me.Controls.Add(Me.Lbl6)
         Me.Controls.Add(Me.L20)
         Me.Controls.Add(Me.L21)
@@ -4278,7 +4301,6 @@ Partial Class QuanetiaKat
         Me.Controls.Add(Me.L228)
         Me.Controls.Add(Me.L229)
         Me.Controls.Add(Me.L230)
-        Me.Controls.Add(Me.S2)
         Me.Controls.Add(Me.Lbl7)
         Me.Controls.Add(Me.L30)
         Me.Controls.Add(Me.L31)
@@ -4311,7 +4333,6 @@ Partial Class QuanetiaKat
         Me.Controls.Add(Me.L328)
         Me.Controls.Add(Me.L329)
         Me.Controls.Add(Me.L330)
-        Me.Controls.Add(Me.S3)
         Me.Controls.Add(Me.Lbl8)
         Me.Controls.Add(Me.L40)
         Me.Controls.Add(Me.L41)
@@ -4344,7 +4365,6 @@ Partial Class QuanetiaKat
         Me.Controls.Add(Me.L428)
         Me.Controls.Add(Me.L429)
         Me.Controls.Add(Me.L430)
-        Me.Controls.Add(Me.S4)
         Me.Controls.Add(Me.Lbl9)
         Me.Controls.Add(Me.L50)
         Me.Controls.Add(Me.L51)
@@ -4377,7 +4397,6 @@ Partial Class QuanetiaKat
         Me.Controls.Add(Me.L528)
         Me.Controls.Add(Me.L529)
         Me.Controls.Add(Me.L530)
-        Me.Controls.Add(Me.S5)
         Me.Controls.Add(Me.Lbl10)
         Me.Controls.Add(Me.L60)
         Me.Controls.Add(Me.L61)
@@ -4410,7 +4429,6 @@ Partial Class QuanetiaKat
         Me.Controls.Add(Me.L628)
         Me.Controls.Add(Me.L629)
         Me.Controls.Add(Me.L630)
-        Me.Controls.Add(Me.S6)
         Me.Controls.Add(Me.Lbl11)
         Me.Controls.Add(Me.L70)
         Me.Controls.Add(Me.L71)
@@ -4503,6 +4521,8 @@ Partial Class QuanetiaKat
         CType(Me.L7, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.L8, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Lbl, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Frame1.ResumeLayout(False)
+        Me.Frame1.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
