@@ -7,18 +7,20 @@
 ''' program is written for (decimal comma, dd/MM/yyyy). The message boxes and other modal dialogs
 ''' the program opens are answered with <see cref="Answer"/> and their texts kept in
 ''' <see cref="Shown"/>. Before the first call the shipped data beside the program is restored from
-''' the build's pristine copies and the program is started as Main_Load starts it: LoadAppl,
-''' Connect, then LoadParam for the working date's year.
+''' the build's pristine copies and the program is started by showing Main (Main_Load: LoadAppl,
+''' Connect ...), then given what the login gives it: the user and the working date's Params.
 ''' </summary>
 Public Module Prog
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private UiThread As Thread
-    Private StartFailure As Exception
+    ' Set when the program did not start or its thread stopped returning: later tests fail at once.
+    Private Broken As Exception
 
-    ''' <summary>The texts of the message boxes shown, and exceptions let out, during the current Run.</summary>
+    ''' <summary>
+    ''' The texts of the message boxes shown (each answered Yes, or OK), the modal forms opened
+    ''' (cancelled) and the exceptions let out during the current Run.
+    ''' </summary>
     Public ReadOnly Shown As New List(Of String)
-    ''' <summary>The button that answers a message box; other modal forms get Cancel.</summary>
-    Public Answer As DialogResult = DialogResult.Yes
 
     ''' <summary>The program's folder: where it reads Appl.Bt and MisAna.mdb.</summary>
     Public ReadOnly Property ProgDir As String
@@ -44,11 +46,10 @@ Public Module Prog
                 Try
                     Call_(AddressOf Start)
                 Catch Ex As Exception
-                    StartFailure = Ex
+                    Broken = Ex
                 End Try
             End If
-            If StartFailure IsNot Nothing Then Throw New InvalidOperationException("The program did not start.", StartFailure)
-            Answer = DialogResult.Yes
+            If Broken IsNot Nothing Then Throw New InvalidOperationException("The program is not usable.", Broken)
             Call_(Sub()
                       Shown.Clear()
                       Try
@@ -75,7 +76,10 @@ Public Module Prog
                          End Try
                          Done.Set()
                      End Sub)
-            If Not Done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The program did not return.")
+            If Not Done.Wait(TimeSpan.FromMinutes(3)) Then
+                Broken = New TimeoutException("The program did not return.")
+                Throw Broken
+            End If
         End Using
         If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
     End Sub
@@ -93,14 +97,15 @@ Public Module Prog
         Next
     End Sub
 
-    ' Runs inside the modal loop of a dialog the program opened.
+    ' Runs inside the modal loop of a dialog the program opened. Mono's message box keeps its text
+    ' in msgbox_text.
     Private Sub CloseDialogs(ByVal Sender As Object, ByVal E As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not F.Modal Then Continue For
             Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If Text IsNot Nothing Then
                 Shown.Add(CStr(Text.GetValue(F)))
-                F.DialogResult = Answer
+                F.DialogResult = DialogResult.Yes
             Else
                 Shown.Add(F.Name & ": " & F.Text)
                 F.DialogResult = DialogResult.Cancel

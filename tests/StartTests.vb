@@ -75,6 +75,7 @@ Public Class StartTests
                 Lbprog.LoadParam(2089)
                 Assert.Equal(2022, CInt(GlParam.Etos))
                 Assert.Empty(Shown)
+                MisCon.Execute("Delete From Params Where Etos=2090")
             End Sub)
     End Sub
 
