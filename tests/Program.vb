@@ -22,6 +22,12 @@ Public Module Prog
     ''' </summary>
     Public ReadOnly Shown As New List(Of String)
 
+    ''' <summary>
+    ''' For the current Run only: a test's own answer to the modal forms the program opens. When it
+    ''' returns True the form was answered by it, and is neither cancelled nor kept in Shown.
+    ''' </summary>
+    Public AnswerForm As Func(Of Form, Boolean)
+
     ''' <summary>The program's folder: where it reads Appl.Bt and MisAna.mdb.</summary>
     Public ReadOnly Property ProgDir As String
         Get
@@ -52,6 +58,7 @@ Public Module Prog
             If Broken IsNot Nothing Then Throw New InvalidOperationException("The program is not usable.", Broken)
             Call_(Sub()
                       Shown.Clear()
+                      AnswerForm = Nothing
                       Try
                           Body()
                           Application.DoEvents()
@@ -102,6 +109,7 @@ Public Module Prog
     Private Sub CloseDialogs(ByVal Sender As Object, ByVal E As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not F.Modal Then Continue For
+            If AnswerForm IsNot Nothing AndAlso AnswerForm(F) Then Continue For
             Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If Text IsNot Nothing Then
                 Shown.Add(CStr(Text.GetValue(F)))
@@ -143,6 +151,22 @@ Public Module Prog
         Frm.ActiveControl = Ctl
         Ctl.Text = Text
         Frm.ActiveControl = Nothing
+    End Sub
+
+    ''' <summary>Presses Key on a shown form whose KeyPreview is on: its KeyDown handler gets it first.</summary>
+    Public Sub Press(ByVal Frm As Form, ByVal Key As Keys)
+        Raise(Frm, "OnKeyDown", New KeyEventArgs(Key))
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a control that has no PerformClick (a picture) as a user does.</summary>
+    Public Sub ClickOn(ByVal Ctl As Control)
+        Raise(Ctl, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Raises a control's own event through its On... method, as the user's input does.</summary>
+    Public Sub Raise(ByVal Ctl As Control, ByVal Method As String, ByVal E As EventArgs)
+        GetType(Control).GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ctl, {E})
     End Sub
 
     ''' <summary>The first column of the first row a query returns through the program's connection.</summary>

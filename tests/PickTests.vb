@@ -1,0 +1,81 @@
+''' <summary>
+''' The program's pick forms reaching their callers: the pick list (Lbscroll) on TrapDt's F3, the
+''' calendar (Lbcalendar) on ErgDatesDt's date pictures, and the company search (LbCompSrch) grid.
+''' </summary>
+Public Class PickTests
+    ' Μισθοδοσία/Εντ.Εισφορών/Παράμετροι Ταμείων: bank 0001's file layout, field picked with F3.
+    ' Fails under Mono: once Lbscroll (an MDI child) is active, TrapDt.ActiveControl is Nothing, so
+    ' TrapDt_KeyDown's Tcod1.GetIndex(Me.ActiveControl) after Lbscroll.Show() throws, and on return
+    ' the form's ActiveControl is SaveBut, not the Tcod1 field TrapDt_Activated fills.
+    <Fact(Skip:="MDI child loses its ActiveControl while Lbscroll is active (TrapDt.4.vb:266-273, 101-118)")>
+    Public Sub TrapDtTakesTheFieldPickedFromTheList()
+        Run(Sub()
+                If CInt(Scalar("Select Count(*) From Codes Where Ccode='090001'")) = 0 Then
+                    EmployeeTests.AddRow("Codes", "Ccode='090001'", "Cline='ΤΡΑΠΕΖΑ ΔΟΚΙΜΗΣ'")
+                End If
+                Forms.TrapDt.MdiParent = Forms.Main : Forms.TrapDt.Show()
+                Dim F As TrapDt = Forms.TrapDt
+                F.ActiveControl = F.Tcode
+                F.Tcode.Text = "0001"
+                Press(F, Keys.Enter)
+                Press(F, Keys.PageDown)
+                Assert.Same(F.Tcod1(0), F.ActiveControl)
+                Press(F, Keys.F3)
+                Dim L As Lbscroll = Forms.Lbscroll
+                Assert.True(L.Visible)
+                ' The third row, Μήνας.
+                L.Lscroll.SelectedIndex = 2
+                Press(L, Keys.Enter)
+                Assert.True(L.IsDisposed)
+                F.Activate()
+                Application.DoEvents()
+                Assert.Empty(Shown)
+                Assert.Equal("03", F.Tcod1(0).Text)
+                Assert.Equal("Μήνας", F.Tper1(0).Text)
+            End Sub)
+    End Sub
+
+    ' Εργαζόμενοι/Ημερομηνίες: a new row's hiring date picked in the calendar.
+    <Fact>
+    Public Sub ErgDatesDtTakesTheDatePickedInTheCalendar()
+        Run(Sub()
+                AnswerForm = Function(D As Form)
+                                 Dim C As Lbcalendar = TryCast(D, Lbcalendar)
+                                 If C Is Nothing Then Return False
+                                 C.MonthView.SetDate(#3/20/2022#)
+                                 C.EpilBut.PerformClick()
+                                 Return True
+                             End Function
+                ' As ErgDatesSrch's Εισαγωγή opens it.
+                Ergasia(14) = 1 : Gcode(14) = ""
+                Forms.ErgDatesDt.MdiParent = Forms.Main : Forms.ErgDatesDt.Show()
+                Dim F As ErgDatesDt = Forms.ErgDatesDt
+                ClickOn(F.Cal0)
+                Assert.Empty(Shown)
+                Assert.Equal("20/03/2022", F.Dpros.Text)
+            End Sub)
+    End Sub
+
+    ' Εταιρείες: the search opened from the main toolbar finds a saved company.
+    <Fact>
+    Public Sub LbCompSrchListsASavedCompany()
+        Run(Sub()
+                CompanyTests.NewCompany("C20", "ΑΝΑΖΗΤΗΣΗ Ε.Π.Ε.")
+                Forms.Main.MainTools.Items(0).PerformClick()
+                Dim S As LbCompSrch = Forms.LbCompSrch
+                Application.DoEvents()
+                ' Typed into the search box: the last key's KeyUp moves the page to the first match.
+                S.ActiveControl = S.SrchTxt
+                S.SrchTxt.Text = If(CompSrt = 1, "ΑΝΑΖ", "C20")
+                Raise(S.SrchTxt, "OnKeyUp", New KeyEventArgs(Keys.A))
+                Assert.Empty(Shown)
+                S.Grd.Row = 1
+                S.Grd.Col = 0
+                Assert.Equal("C20", Trim(S.Grd.Text))
+                S.Grd.Col = 1
+                Assert.Equal("ΑΝΑΖΗΤΗΣΗ Ε.Π.Ε.", Trim(S.Grd.Text))
+                S.Grd.Col = 3
+                Assert.Equal("Ναι", S.Grd.Text)
+            End Sub)
+    End Sub
+End Class
