@@ -7,7 +7,7 @@ Public Class PickTests
     ' Fails under Mono: once Lbscroll (an MDI child) is active, TrapDt.ActiveControl is Nothing, so
     ' TrapDt_KeyDown's Tcod1.GetIndex(Me.ActiveControl) after Lbscroll.Show() throws, and on return
     ' the form's ActiveControl is SaveBut, not the Tcod1 field TrapDt_Activated fills.
-    <Fact(Skip:="MDI child loses its ActiveControl while Lbscroll is active (TrapDt.4.vb:266-273, 101-118)")>
+    <Fact(Skip:="Under Mono an MDI child loses its ActiveControl while Lbscroll is active (TrapDt.4.vb:266-273, 101-118)")>
     Public Sub TrapDtTakesTheFieldPickedFromTheList()
         Run(Sub()
                 If CInt(Scalar("Select Count(*) From Codes Where Ccode='090001'")) = 0 Then
