@@ -8,7 +8,7 @@ Partial Public Class Entypa
 
     Private Sub ShowEntypo()
         Dim Lmb, Bw As Boolean
-        Dim FlPdf As String = GlbPath & "Pdf.Bmp"
+        Dim FlPdf As String = Replace(GlbPath, "\", "/") & "Pdf.Bmp"
 
         If Lshow Then Pict0.Focus()
         Select Case Lsel
