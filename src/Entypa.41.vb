@@ -132,7 +132,7 @@ Partial Public Class Entypa
 
     ' Δημιουργία Pdf αρχείου
     Private Sub PdfFile()
-        Dim NameBmp As String = GlbPath & "Pdf.Bmp"
+        Dim NameBmp As String = Replace(GlbPath, "\", "/") & "Pdf.Bmp"
 
         On Error GoTo PdfFileErr
         ' The file name is the trimmed 10-character slice of Lrst or Lrec that starts at RecCnt.

@@ -200,7 +200,7 @@ ExitLbl:
         PressOK = GetFile("", "")
         If PressOK = False Then Exit Sub
 
-        PictName = GlbPath & "Pdf.Bmp"
+        PictName = Replace(GlbPath, "\", "/") & "Pdf.Bmp"
         Pdf.Clear()
         ' Listings wider than 132 characters go on A3 pages.
         If Prtlen > 132 Then
