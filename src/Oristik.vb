@@ -73,7 +73,7 @@ Partial Public Class Oristik
 
         ' After returning from the F3 search, a non-blank Gcode(0) is copied into the code box and
         ' validated, then focus moves to the next field.
-        If Keypr = System.Windows.Forms.Keys.F3 And Me.ActiveControl.Name = "Ccode" Then
+        If Keypr = System.Windows.Forms.Keys.F3 AndAlso Me.ActiveControl.Name = "Ccode" Then
             Dim Index As Short = Ccode.GetIndex(eventSender)
             If Trim(Gcode(0)) <> "" Then
                 Ccode.Item(Ccode.GetIndex(eventSender)).Text = Trim(Gcode(0))

@@ -42,7 +42,7 @@ Public Class RepDt
 		' After the picker closes, the form activates again with KeyPr still F3. ScrSel is
 		' 1-based, 0 meaning nothing was picked, so entry ScrSel-1 lines up with Rcods and with
 		' the Flds list.
-		If KeyPr = System.Windows.Forms.Keys.F3 And VB.Left(Me.ActiveControl.Name, 5) = "Rflds" Then
+		If KeyPr = System.Windows.Forms.Keys.F3 AndAlso VB.Left(Me.ActiveControl.Name, 5) = "Rflds" Then
 			Index = Rflds.GetIndex(CType(Me.ActiveControl, System.Windows.Forms.TextBox))
 			If Lbprog.ScrSel Then
 				Rflds(Index).Text = GetFldPer(Rcods(Lbprog.ScrSel - 1))

@@ -63,7 +63,7 @@ Public Class SumOik
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' After F3 opened the search form, returning here copies Lbprog.Gcode(0) into the box that
         ' had focus, if it is not blank, and moves focus on.
-        If KeyPr = Keys.F3 And Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
+        If KeyPr = Keys.F3 AndAlso Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
             index = Ccode.GetIndex(Me.ActiveControl)
             If Trim(Lbprog.Gcode(0)) <> "" Then
                 Ccode(index).Text = Trim(Lbprog.Gcode(0))

@@ -67,7 +67,7 @@ Friend Class SumOikAna
         Dim Index As Short
         ' The last key was F3 on a Ccode box, so the form is returning from the search window. The
         ' code left in Gcode(0) is copied in and validated, then focus moves on.
-        If KeyPr = System.Windows.Forms.Keys.F3 And Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
+        If KeyPr = System.Windows.Forms.Keys.F3 AndAlso Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
             Index = Ccode.GetIndex(Me.ActiveControl)
             If Trim(Gcode(0)) <> "" Then
                 Ccode(Index).Text = Trim(Gcode(0))
