@@ -2,33 +2,20 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' Shows the text of Help\RepFiltDt (rich text, no extension), the folder HelpShow and
-''' KinsHmerHlp read their texts from. RepFiltDt opens this on F1 and on its help picture, as an MDI child of Main.
+''' Shows the text of Help\RepFiltDt in the Manual viewer. RepFiltDt opens this on F1 and on its help picture, as an MDI child of Main.
 ''' </summary>
 Public Class FiltHlp
-    Inherits System.Windows.Forms.Form
+    Inherits Manual
 
-    Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click
-        Me.Close()
+    Public Sub New()
+        MyBase.New()
+        Me.Name = "FiltHlp"
+        Me.Text = "Βοήθεια Φίλτρων"
     End Sub
 
-    Private Sub FiltHlp_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' KeyPreview is set, so Escape (27) closes the form even while the text box has focus.
-        If KeyAscii = 27 Then Me.Close()
-        eventArgs.KeyChar = Chr(KeyAscii)
-        If KeyAscii = 0 Then eventArgs.Handled = True
-    End Sub
-
-    Private Sub FiltHlp_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Me.Top = CInt((Lbmodule.MainClHei - Me.Height) / 2)
-        Me.Left = CInt((Lbmodule.MainClWid - Me.Width) / 2)
-        FixColors(Me)
-        ' As in HelpShow, a missing file shows the placeholder text instead of failing.
-        If Dir(My.Application.Info.DirectoryPath & "\Help\RepFiltDt") = "" Then
-            Rts.Text = "Η βοηθεια δεν είναι ακόμη ετοιμη."
-        Else
-            Rts.LoadFile(My.Application.Info.DirectoryPath & "\Help\RepFiltDt", RichTextBoxStreamType.RichText)
-        End If
-    End Sub
+    Protected Overrides ReadOnly Property HelpFile As String
+        Get
+            Return "RepFiltDt"
+        End Get
+    End Property
 End Class

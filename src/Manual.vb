@@ -8,6 +8,13 @@ Option Explicit On
 Public Class Manual
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>The file under Help\ this viewer shows; EnxXrh, FiltHlp and ParsHlp show theirs.</summary>
+    Protected Overridable ReadOnly Property HelpFile As String
+        Get
+            Return "Manual"
+        End Get
+    End Property
+
     Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click
         Me.Close()
     End Sub
@@ -25,10 +32,10 @@ Public Class Manual
         Me.Left = CInt((Lbmodule.MainClWid - Me.Width) / 2)
         FixColors(Me)
         ' As in HelpShow, a missing file shows the placeholder text instead of failing.
-        If Dir(My.Application.Info.DirectoryPath & "\Help\Manual") = "" Then
+        If Dir(My.Application.Info.DirectoryPath & "\Help\" & HelpFile) = "" Then
             Rts.Text = "Η βοηθεια δεν είναι ακόμη ετοιμη."
         Else
-            Rts.LoadFile(My.Application.Info.DirectoryPath & "\Help\Manual", RichTextBoxStreamType.RichText)
+            Rts.LoadFile(My.Application.Info.DirectoryPath & "\Help\" & HelpFile, RichTextBoxStreamType.RichText)
         End If
     End Sub
 End Class
