@@ -4,6 +4,13 @@ Option Explicit On
 Partial Public Class Lbscroll
     Inherits System.Windows.Forms.Form
     Private MultiSel As Boolean
+    ' Under Mono an MDI child that another child deactivates loses its ActiveControl (the private
+    ' field active_control of ContainerControl is cleared), while the callers read their own
+    ' Me.ActiveControl right after Show() and again in their Activated handler when the list closes.
+    ' So the list keeps the caller and its field and puts the field back there. .NET keeps the
+    ' caller's ActiveControl and has no such field, and nothing is done.
+    Private Caller As System.Windows.Forms.Form
+    Private CallerCtl As System.Windows.Forms.Control
     '
     ' ********************************************************************************************
     ' * Λίστα Επιλογής
@@ -67,6 +74,34 @@ Partial Public Class Lbscroll
             Lbprog.ScrSel = Lscroll.SelectedIndex + 1
         End If
         Close()
+    End Sub
+
+    Private Sub SetCallerCtl(ByVal Ctl As System.Windows.Forms.Control)
+        Dim Fld As System.Reflection.FieldInfo = GetType(System.Windows.Forms.ContainerControl).GetField("active_control", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
+        If Fld IsNot Nothing AndAlso CallerCtl IsNot Nothing Then Fld.SetValue(Caller, Ctl)
+    End Sub
+
+    Private Sub Lbscroll_ParentChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.ParentChanged
+        ' Callers set MdiParent before Show(), while their own form is still the active child.
+        If Caller Is Nothing AndAlso MdiParent IsNot Nothing Then Caller = MdiParent.ActiveMdiChild
+        If Caller IsNot Nothing AndAlso CallerCtl Is Nothing Then CallerCtl = Caller.ActiveControl
+    End Sub
+
+    Private Sub Lbscroll_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+        SetCallerCtl(CallerCtl)
+    End Sub
+
+    Private Sub Lbscroll_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Mono raises the caller's Activated on return only when the caller has no ActiveControl;
+        ' the field is put back when the caller gets the focus, just before its Activated handler runs.
+        If CallerCtl Is Nothing Then Exit Sub
+        SetCallerCtl(Nothing)
+        AddHandler Caller.GotFocus, AddressOf Caller_GotFocus
+    End Sub
+
+    Private Sub Caller_GotFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        RemoveHandler Caller.GotFocus, AddressOf Caller_GotFocus
+        SetCallerCtl(CallerCtl)
     End Sub
 
     Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click

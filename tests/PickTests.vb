@@ -4,10 +4,7 @@
 ''' </summary>
 Public Class PickTests
     ' Μισθοδοσία/Εντ.Εισφορών/Παράμετροι Ταμείων: bank 0001's file layout, field picked with F3.
-    ' Fails under Mono: once Lbscroll (an MDI child) is active, TrapDt.ActiveControl is Nothing, so
-    ' TrapDt_KeyDown's Tcod1.GetIndex(Me.ActiveControl) after Lbscroll.Show() throws, and on return
-    ' the form's ActiveControl is SaveBut, not the Tcod1 field TrapDt_Activated fills.
-    <Fact(Skip:="Under Mono an MDI child loses its ActiveControl while Lbscroll is active (TrapDt.4.vb:266-273, 101-118)")>
+    <Fact>
     Public Sub TrapDtTakesTheFieldPickedFromTheList()
         Run(Sub()
                 If CInt(Scalar("Select Count(*) From Codes Where Ccode='090001'")) = 0 Then
@@ -27,10 +24,11 @@ Public Class PickTests
                 L.Lscroll.SelectedIndex = 2
                 Press(L, Keys.Enter)
                 Assert.True(L.IsDisposed)
-                F.Activate()
                 Application.DoEvents()
                 Assert.Empty(Shown)
-                Assert.Equal("03", F.Tcod1(0).Text)
+                ' TrapDt_Activated writes "03" and moves on to Tst1, whose Tcod1_Leave makes it "3".
+                Assert.Same(F.Tst1(0), F.ActiveControl)
+                Assert.Equal("3", F.Tcod1(0).Text)
                 Assert.Equal("Μήνας", F.Tper1(0).Text)
             End Sub)
     End Sub
