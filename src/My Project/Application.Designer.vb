@@ -8,15 +8,15 @@ Namespace My
         ' ShowDialog disables the other open forms. Mono enables them again only when the dialog
         ' raises its closed events, which it does not do for a dialog that ends with Dispose()
         ' (Lbenter and the other forms that close so), so the whole program would stay disabled
-        ' after the login. Once no modal form is showing, the disabled forms are enabled (the
-        ' program itself never disables a form).
+        ' after the login. So the innermost modal form that is showing, or every form when none
+        ' is, is enabled again (the program itself never disables a form).
         Private Sub EnableForms(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim F As System.Windows.Forms.Form
+            Dim F, Top As System.Windows.Forms.Form
             For Each F In System.Windows.Forms.Application.OpenForms
-                If F.Modal AndAlso F.Visible Then Exit Sub
+                If F.Modal AndAlso F.Visible Then Top = F
             Next
             For Each F In System.Windows.Forms.Application.OpenForms
-                If Not F.Enabled Then F.Enabled = True
+                If Not F.Enabled AndAlso (Top Is Nothing OrElse F Is Top) Then F.Enabled = True
             Next
         End Sub
     End Class
