@@ -4,11 +4,11 @@ Option Explicit On
 Partial Public Class Lbscroll
     Inherits System.Windows.Forms.Form
     Private MultiSel As Boolean
-    ' Under Mono an MDI child that another child deactivates loses its ActiveControl (the private
-    ' field active_control of ContainerControl is cleared), while the callers read their own
-    ' Me.ActiveControl right after Show() and again in their Activated handler when the list closes.
-    ' So the list keeps the caller and its field and puts the field back there. .NET keeps the
-    ' caller's ActiveControl and has no such field, and nothing is done.
+    ' The form whose field opened the list, and that field. Under Mono the caller loses its
+    ' ActiveControl while the list is active (see My.MyApplication.KeepActiveControls), but the
+    ' callers read Me.ActiveControl right after Show(), so the list puts the field back once it is
+    ' activated, and takes it away again when it closes, so that Mono raises the caller's
+    ' Activated on return (KeepActiveControls then puts it back before that runs).
     Private Caller As System.Windows.Forms.Form
     Private CallerCtl As System.Windows.Forms.Control
     '
@@ -77,8 +77,7 @@ Partial Public Class Lbscroll
     End Sub
 
     Private Sub SetCallerCtl(ByVal Ctl As System.Windows.Forms.Control)
-        Dim Fld As System.Reflection.FieldInfo = GetType(System.Windows.Forms.ContainerControl).GetField("active_control", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
-        If Fld IsNot Nothing AndAlso CallerCtl IsNot Nothing Then Fld.SetValue(Caller, Ctl)
+        If My.MyApplication.ActiveControlField IsNot Nothing AndAlso CallerCtl IsNot Nothing Then My.MyApplication.ActiveControlField.SetValue(Caller, Ctl)
     End Sub
 
     Private Sub Lbscroll_ParentChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.ParentChanged
@@ -92,16 +91,7 @@ Partial Public Class Lbscroll
     End Sub
 
     Private Sub Lbscroll_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Mono raises the caller's Activated on return only when the caller has no ActiveControl;
-        ' the field is put back when the caller gets the focus, just before its Activated handler runs.
-        If CallerCtl Is Nothing Then Exit Sub
         SetCallerCtl(Nothing)
-        AddHandler Caller.GotFocus, AddressOf Caller_GotFocus
-    End Sub
-
-    Private Sub Caller_GotFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        RemoveHandler Caller.GotFocus, AddressOf Caller_GotFocus
-        SetCallerCtl(CallerCtl)
     End Sub
 
     Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click

@@ -1,5 +1,6 @@
 ''' <summary>
-''' The program's pick forms reaching their callers: the pick list (Lbscroll) on TrapDt's F3, the
+''' The program's pick forms reaching their callers: the pick list (Lbscroll) and the codes search on
+''' TrapDt's F3, the
 ''' calendar (Lbcalendar) on ErgDatesDt's date pictures, and the company search (LbCompSrch) grid.
 ''' </summary>
 Public Class PickTests
@@ -30,6 +31,30 @@ Public Class PickTests
                 Assert.Same(F.Tst1(0), F.ActiveControl)
                 Assert.Equal("3", F.Tcod1(0).Text)
                 Assert.Equal("Μήνας", F.Tper1(0).Text)
+            End Sub)
+    End Sub
+
+    ' The same form's bank code picked with F3 in the codes search (another MDI child): on return
+    ' TrapDt_Activated reads its ActiveControl, which Mono clears while the search is active.
+    <Fact>
+    Public Sub TrapDtTakesTheBankPickedInTheCodesSearch()
+        Run(Sub()
+                If CInt(Scalar("Select Count(*) From Codes Where Ccode='090001'")) = 0 Then
+                    EmployeeTests.AddRow("Codes", "Ccode='090001'", "Cline='ΤΡΑΠΕΖΑ ΔΟΚΙΜΗΣ'")
+                End If
+                Forms.TrapDt.MdiParent = Forms.Main : Forms.TrapDt.Show()
+                Dim F As TrapDt = Forms.TrapDt
+                F.ActiveControl = F.Tcode
+                Press(F, Keys.F3)
+                Dim S As LbCodesSrch = Forms.LbCodesSrch
+                Assert.True(S.Visible)
+                S.Grd.Row = 1
+                Press(S, Keys.Enter)
+                Assert.True(S.IsDisposed)
+                Application.DoEvents()
+                Assert.Empty(Shown)
+                Assert.Equal("0001", F.Tcode.Text)
+                Assert.Same(F.Tfile, F.ActiveControl)
             End Sub)
     End Sub
 

@@ -129,6 +129,7 @@ Public Module Prog
         Restore("Appl.Bt")
         ' Main_Load starts the program. Main_Activated's login is left out: cancelled, it ends the process.
         Forms.Main.HasFormBeenActivatedOnce = True
+        Global.Norneto.My.MyApplication.KeepActiveControls(Forms.Main)
         Forms.Main.Show()
         If MisCon.State <> 1 Or Shown.Count > 0 Then Throw New InvalidOperationException("Main_Load failed: " & String.Join(" | ", Shown))
         ' What the login then does for the administrator while no password is set, with the

@@ -3,6 +3,7 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.Norneto.Main
             AddHandler System.Windows.Forms.Application.Idle, AddressOf EnableForms
+            KeepActiveControls(Global.Norneto.Main)
         End Sub
 
         ' ShowDialog disables the other open forms. Mono enables them again only when the dialog
@@ -18,6 +19,34 @@ Namespace My
             For Each F In System.Windows.Forms.Application.OpenForms
                 If Not F.Enabled AndAlso (Top Is Nothing OrElse F Is Top) Then F.Enabled = True
             Next
+        End Sub
+
+        ' Under Mono an MDI child loses its ActiveControl (the private field active_control of
+        ' ContainerControl) when another child is activated, and on return gets its Activated
+        ' event only while that is still empty. The forms read Me.ActiveControl in their Activated
+        ' handler to know which field opened the search form or pick list (F3). So each child's
+        ' control is kept when it is deactivated and put back when the child gets the focus again,
+        ' just before Mono raises its Activated. .NET keeps the control and has no such field, and
+        ' nothing is done there.
+        Friend Shared ReadOnly ActiveControlField As System.Reflection.FieldInfo = GetType(System.Windows.Forms.ContainerControl).GetField("active_control", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
+        Friend Shared ReadOnly KeptControls As New System.Collections.Generic.Dictionary(Of System.Windows.Forms.Form, System.Windows.Forms.Control)
+
+        Friend Shared Sub KeepActiveControls(ByVal Parent As System.Windows.Forms.Form)
+            If ActiveControlField Is Nothing Then Exit Sub
+            For Each C As System.Windows.Forms.Control In Parent.Controls
+                If TypeOf C Is System.Windows.Forms.MdiClient Then AddHandler C.ControlAdded, AddressOf ChildAdded
+            Next
+        End Sub
+
+        Private Shared Sub ChildAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs)
+            Dim F As System.Windows.Forms.Form = CType(e.Control, System.Windows.Forms.Form)
+            AddHandler F.Deactivate, Sub()
+                                         If F.ActiveControl IsNot Nothing Then KeptControls(F) = F.ActiveControl
+                                     End Sub
+            AddHandler F.GotFocus, Sub()
+                                       If F.ActiveControl Is Nothing AndAlso KeptControls.ContainsKey(F) Then ActiveControlField.SetValue(F, KeptControls(F))
+                                   End Sub
+            AddHandler F.FormClosed, Sub() KeptControls.Remove(F)
         End Sub
     End Class
 End Namespace
