@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The program's pick forms reaching their callers: the pick list (Lbscroll) and the codes search on
-''' TrapDt's F3, the
-''' calendar (Lbcalendar) on ErgDatesDt's date pictures, and the company search (LbCompSrch) grid.
+''' TrapDt's F3, the calendar (Lbcalendar) on ErgDatesDt's date pictures, and the company search
+''' (LbCompSrch) grid.
 ''' </summary>
 Public Class PickTests
     ' Μισθοδοσία/Εντ.Εισφορών/Παράμετροι Ταμείων: bank 0001's file layout, field picked with F3.
