@@ -4,13 +4,12 @@ Option Explicit On
 Partial Public Class Lbscroll
     Inherits System.Windows.Forms.Form
     Private MultiSel As Boolean
-    ' The form whose field opened the list, and that field. Under Mono the caller loses its
-    ' ActiveControl while the list is active (see My.MyApplication.KeepActiveControls), but the
-    ' callers read Me.ActiveControl right after Show(), so the list puts the field back once it is
+    ' The form whose field opened the list. Under Mono the caller loses its ActiveControl while the
+    ' list is active (My.MyApplication.KeepActiveControls keeps it), but the callers read
+    ' Me.ActiveControl right after Show(), so the list puts the kept field back once it is
     ' activated, and takes it away again when it closes, so that Mono raises the caller's
     ' Activated on return (KeepActiveControls then puts it back before that runs).
     Private Caller As System.Windows.Forms.Form
-    Private CallerCtl As System.Windows.Forms.Control
     '
     ' ********************************************************************************************
     ' * Λίστα Επιλογής
@@ -76,22 +75,21 @@ Partial Public Class Lbscroll
         Close()
     End Sub
 
-    Private Sub SetCallerCtl(ByVal Ctl As System.Windows.Forms.Control)
-        If My.MyApplication.ActiveControlField IsNot Nothing AndAlso CallerCtl IsNot Nothing Then My.MyApplication.ActiveControlField.SetValue(Caller, Ctl)
+    Private Sub SetCallerCtl(ByVal Put As Boolean)
+        If Caller IsNot Nothing AndAlso My.MyApplication.KeptControls.ContainsKey(Caller) Then My.MyApplication.ActiveControlField.SetValue(Caller, If(Put, My.MyApplication.KeptControls(Caller), Nothing))
     End Sub
 
     Private Sub Lbscroll_ParentChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.ParentChanged
         ' Callers set MdiParent before Show(), while their own form is still the active child.
         If Caller Is Nothing AndAlso MdiParent IsNot Nothing Then Caller = MdiParent.ActiveMdiChild
-        If Caller IsNot Nothing AndAlso CallerCtl Is Nothing Then CallerCtl = Caller.ActiveControl
     End Sub
 
     Private Sub Lbscroll_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-        SetCallerCtl(CallerCtl)
+        SetCallerCtl(True)
     End Sub
 
     Private Sub Lbscroll_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        SetCallerCtl(Nothing)
+        SetCallerCtl(False)
     End Sub
 
     Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click
