@@ -193,6 +193,15 @@ Errl:
         Me.Close()
     End Sub
 
+    ' Mono's RichTextBox writes a character above 255 as \' and its code in hex (Η as \'397), which
+    ' RTF reads as \'39 and "7" in code page 1252; here it is written as \uN? instead (Η as \u919?).
+    Public Function KeimRtf() As String
+        KeimRtf = Rkeim.Rtf
+        For Each C As Char In Rkeim.Text.Distinct()
+            If AscW(C) > 255 Then KeimRtf = KeimRtf.Replace("\'" & Hex(AscW(C)), "\u" & AscW(C) & "?")
+        Next
+    End Function
+
     Private Sub SaveFl()
 
         'Δύο παράμετροι στον Dialog αποθήκευσης  
@@ -245,7 +254,7 @@ Errl:
                 Exit Sub
             End If
         End If
-        Rkeim.SaveFile(SaveFlName, System.Windows.Forms.RichTextBoxStreamType.RichText)
+        IO.File.WriteAllText(SaveFlName, KeimRtf())
         ' The change flag is cleared only after the save call succeeds.
         KeimChng = False
         Exit Sub

@@ -345,9 +345,11 @@ Partial Module Lbmodule
         ' the rest of the line right.
         If fillwith > endVar Then fillwith = endVar
 
-        ' Find selects the first case-sensitive match of the marker text anywhere in the box, and
-        ' SelectedText replaces that selection. With no match nothing is written.
-        If Rkeim.Find(Mid(Rkeim.Text, Position, fillwith), 0, Len(Rkeim.Text), RichTextBoxFinds.MatchCase) <> -1 Then
+        ' Find selects the first case-sensitive match of the marker text anywhere in the box (Mono's
+        ' only returns it), and SelectedText replaces that selection. With no match nothing is written.
+        k = Rkeim.Find(Mid(Rkeim.Text, Position, fillwith), 0, Len(Rkeim.Text), RichTextBoxFinds.MatchCase)
+        If k <> -1 Then
+            Rkeim.Select(k, fillwith)
             Rkeim.SelectedText = VB.Mid(var, 1, endVar)
         End If
         Rs = Nothing
