@@ -399,6 +399,7 @@ Partial Public Class ParamDt
             LockMon.Text = "0" : LockMon_Leave(LockMon, New System.EventArgs())
             EEEmon.Text = "0" : EEEmon_Leave(EEEmon, New System.EventArgs())
             Klashmon.Text = "0" : Klashmon_Leave(Klashmon, New System.EventArgs())
+            Port.Text = "0" : Port_Leave(Port, New System.EventArgs())
             For I = 0 To 59
                 If I <= 9 Then
                     Klimaka(I).Text = "0" : Klimaka_Leave(Klimaka(I), New System.EventArgs())
