@@ -107,7 +107,8 @@ L50:
     End Sub
 
     Private Sub ErgPlhrSrch_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-        ' Any error ends the handler at L1, leaving Reload unchanged.
+        ' Any error skips to the next statement. On first activation the recordset is not open
+        ' yet, so the Close raises an error that is ignored here.
         On Error GoTo L1
         If Reload Then
             AdoRslt.Close()
@@ -119,9 +120,9 @@ L50:
         ' Each activation after the first is a reload again, unless a caller clears Reload before
         ' leaving the form.
         Reload = True
-
+        Exit Sub
 L1:
-
+        Resume Next
     End Sub
 
     Private Sub ErgPlhrSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
