@@ -188,7 +188,7 @@ Partial Public Class Entypa
                 End If
 
                 If (Lsel = 2 Or Lsel = 4 Or Lsel = 41) And Lemail = 2 Then
-                    If EmailTyp = 1 And GlParam.Smtp = "" Or GlParam.Uemail = "" Then
+                    If EmailTyp = 1 And (GlParam.Smtp = "" Or GlParam.Uemail = "") Then
                         ErrMess(17, "", "", 0)
                         Exit Sub
                     End If
