@@ -46,7 +46,7 @@ Public Class PrtMazKart
         ' In schedule mode (CheckSel 1) the Enflags filter is added so the list matches the rows
         ' the schedule and leave writers loop over. Dapol is compared as a yyyyMM string, so a
         ' blank Dapol or one not before Sdate's month keeps the employee listed.
-        CurSql = "Select Eepon,Eonoma From Ergaz Inner Join ErgRest On ErgRest.Ccode=Ergaz.Ccode And ErgRest.Ecode=Ergaz.Ecode Where " & IIf(CheckSel = 1, "Right(Enflags,2)='11' And ", "") & " Eoikodom=0 And EypalOrom<=2 And Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And " & "Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) " & "Order By Eepon"
+        CurSql = "Select Eepon,Eonoma From Ergaz Inner Join ErgRest On ErgRest.Ccode=Ergaz.Ccode And ErgRest.Ecode=Ergaz.Ecode Where " & IIf(CheckSel = 1, "Right(Enflags,2)='11' And ", "") & " Eoikodom=0 And EypalOrom<=2 And Ergaz.Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And " & "Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) " & "Order By Eepon"
         RstRslt.Open(CurSql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
