@@ -314,7 +314,7 @@ Syn:
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         End If
-        Resume
+        Resume Next
         On Error GoTo 0
 
     End Sub
