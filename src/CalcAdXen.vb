@@ -6,8 +6,9 @@ Public Class CalcAdXen
     Dim Sql As String
 
     Private Sub Ccode_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ccode.Leave
-        ' FormClosing sets Rslt0 to Nothing, so a Leave fired while closing does nothing.
-        If IsNothing(Rslt0) Then Exit Sub
+        ' A local recordset: a Leave can fire after FormClosing has set Rslt0 to Nothing, and while
+        ' the report's Lbprint is shown (it takes the focus), when PrtData holds Rslt0 open.
+        Dim Rslt0 As New ADODB.Recordset
         If Trim(Ccode.Text) = "" Then Cepon.Text = "" : Exit Sub
         ' Quotes are doubled to keep the code inside the SQL literal. Cursor type 1 is keyset, so
         ' RecordCount gives a real count.

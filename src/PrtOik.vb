@@ -22,11 +22,10 @@ Partial Public Class PrtOik
     End Sub
     Private Sub Ecode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ecode.Leave
         Dim Index As Short = Ecode.GetIndex(eventSender)
-        ' FormClosing sets RstRslt to Nothing, and a Leave can still fire while the form closes.
-        ' Without this guard that Leave would use a recordset that is no longer there.
-        If IsNothing(RstRslt) Then
-            Exit Sub
-        End If
+        ' A local recordset, as in Ccode_Leave: a Leave can still fire while the form closes, when
+        ' FormClosing has set RstRslt to Nothing, and while a report's Lbprint is shown (it takes
+        ' the focus), when PrtData holds RstRslt open.
+        Dim RstRslt As New ADODB.Recordset
         Select Case Index
             Case 0, 1
                 If Trim(Ecode(Index).Text) = "" Then
@@ -98,9 +97,7 @@ Partial Public Class PrtOik
     End Sub
     Private Sub Pcode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Pcode.Leave
         Dim Index As Short = Pcode.GetIndex(eventSender)
-        If IsNothing(RstRslt) Then
-            Exit Sub
-        End If
+        Dim RstRslt As New ADODB.Recordset
         Select Case Index
             Case 0, 1
                 If Trim(Pcode(Index).Text) = "" Then

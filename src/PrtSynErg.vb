@@ -57,9 +57,9 @@ Public Class PrtSynErg
         End If
     End Sub
     Private Sub Ccode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ccode.Leave
-        ' FormClosing sets RstRslt to Nothing, so a Leave event fired while the form closes stops
-        ' here instead of opening a query.
-        If IsNothing(RstRslt) Then Exit Sub
+        ' A local recordset: a Leave can fire after FormClosing has set RstRslt to Nothing, and
+        ' while the report's Lbprint is shown (it takes the focus), when PrtData holds RstRslt open.
+        Dim RstRslt As New ADODB.Recordset
 
         If Trim(Ccode.Text) = "" Then
             Cepon.Text = ""
@@ -137,7 +137,7 @@ Public Class PrtSynErg
         End If
     End Sub
     Private Sub Ycode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ycode.Leave
-        If IsNothing(RstRslt) Then Exit Sub
+        Dim RstRslt As New ADODB.Recordset
 
         If Trim(Ycode.Text) = "" Then
             Yaddr.Text = ""
@@ -155,7 +155,7 @@ Public Class PrtSynErg
     Private Sub Ecode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ecode.Leave
         Dim Index As Short = Ecode.GetIndex(eventSender)
 
-        If IsNothing(RstRslt) Then Exit Sub
+        Dim RstRslt As New ADODB.Recordset
 
         Select Case Index
             Case 0, 1
