@@ -9,7 +9,7 @@ Public Class PayrollTests
     ''' A company and its daily-wage employee 1, hired 01/01/2022, paid Wage a day from January
     ''' 2022 on the days of the employee's pattern (calculation type 1) rather than the calendar.
     ''' </summary>
-    Private Shared Sub Hire(ByVal Company As String, ByVal Days As String, ByVal Wage As String)
+    Friend Shared Sub Hire(ByVal Company As String, ByVal Days As String, ByVal Wage As String)
         CompanyTests.NewCompany(Company, "ΜΙΣΘΟΔΟΣΙΑ Α.Ε.")
         EmployeeTests.AddReferences(Company)
         Scomp = Company
@@ -48,7 +48,7 @@ Public Class PayrollTests
     End Sub
 
     ''' <summary>Runs the calculation of regular pay for one company and month of 2022.</summary>
-    Private Shared Sub Calculate(ByVal Company As String, ByVal Month As Byte)
+    Friend Shared Sub Calculate(ByVal Company As String, ByVal Month As Byte)
         Dim Y As YpolMis = Forms.YpolMis
         Y.Show()
         TypeInto(Y, Y.Ccode(0), Company)
@@ -128,7 +128,7 @@ Public Class PayrollTests
                 Dim Apo As String = " 12", Eos As String = "3", Msk As String = ""
                 FixOria(Apo, Eos, Msk, 5)
                 Assert.Equal("12   ", Apo)
-                Assert.Equal("3" & New String(Chr(255), 4), Eos)
+                Assert.Equal("3" & New String(ChrW(&HF8FB), 4), Eos)
                 Assert.Equal("*****", Msk)
             End Sub)
     End Sub
@@ -138,7 +138,7 @@ Public Class PayrollTests
         Run(Sub()
                 Dim Apo As String = "5", Eos As String = "1", Msk As String = "*****"
                 FixOria(Apo, Eos, Msk, 5)
-                Assert.Equal("1" & New String(Chr(255), 4), Apo)
+                Assert.Equal("1" & New String(ChrW(&HF8FB), 4), Apo)
                 Assert.Equal("5    ", Eos)
                 Assert.Equal("*****", Msk)
             End Sub)
@@ -151,7 +151,7 @@ Public Class PayrollTests
                 FixOria(Apo, Eos, Msk, 5)
                 Assert.Equal("AB%%%", Msk)
                 Assert.Equal("     ", Apo)
-                Assert.Equal(New String(Chr(255), 5), Eos)
+                Assert.Equal(New String(ChrW(&HF8FB), 5), Eos)
             End Sub)
     End Sub
 End Class
