@@ -1,0 +1,132 @@
+''' <summary>
+''' Reports shown in Lbprint: J72's movement index (PrtOik) and J21's payroll register (PrtMisthKat)
+''' with their code ranges left empty, which FixOria turns into bounds that must take in codes
+''' beginning with a Greek or Latin letter; and J72, J101 (CalcAdXen) and J52 (PrtSynErg) printed
+''' with the focus in a code field, whose Leave runs while the report holds the form's recordset
+''' open, as Lbprint takes the focus.
+''' </summary>
+Public Class ReportTests
+    ''' <summary>A company saved through J01 with employee 1, as the reports below read them.</summary>
+    Private Shared Sub AddCompany(ByVal Code As String)
+        CompanyTests.NewCompany(Code, "ΕΚΤΥΠΩΣΗ " & Code)
+        EmployeeTests.AddRow("Ergaz", "Ccode='" & Code & "'", "Ecode='1'", "Eepon='ΕΠΩΝΥΜΟ'", "Eonoma='ΟΝΟΜΑ'", "Eplhres=1", "Efull=1")
+    End Sub
+
+    ''' <summary>A construction project P1 of the company with one movement of employee 1 in 3/2022.</summary>
+    Private Shared Sub AddMovement(ByVal Code As String)
+        AddCompany(Code)
+        EmployeeTests.AddRow("Project", "Ccode='" & Code & "'", "Pcode='P1'", "Pper='ΕΡΓΟ " & Code & "'")
+        EmployeeTests.AddRow("Oik", "Ccode='" & Code & "'", "Pcode='P1'", "Ecode='1'", "Oetos=2022", "Omonth=3", "Odays=5")
+    End Sub
+
+    ''' <summary>The lines (PrtLines) or their keys (PrtKeys) put in the report's Lbprint.</summary>
+    Private Shared Function Report(ByVal Field As String) As String()
+        Dim P As Lbprint = Application.OpenForms.OfType(Of Lbprint)().Single()
+        Dim Lines As String() = GetType(Lbprint).GetField(Field, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(P)
+        Return Lines.Where(Function(L) L <> "").ToArray()
+    End Function
+
+    ''' <summary>The company codes that begin the keys of the report's lines.</summary>
+    Private Shared Function Printed() As List(Of String)
+        Return Report("PrtKeys").Select(Function(K) Trim(Strings.Left(K, 10))).Distinct().ToList()
+    End Function
+
+    ''' <summary>
+    ''' No exception was let out. Lbprint itself shows message 10 in the tests' small main window,
+    ''' where Initprint's font size comes out below zero.
+    ''' </summary>
+    Private Shared Sub NoneUnhandled()
+        Assert.DoesNotContain(Shown, Function(M) M.StartsWith("Unhandled"))
+    End Sub
+
+    ' Οικοδομικά/Εκτυπώσεις/Ευρετήριο Κινήσεων with every range empty.
+    <Fact>
+    Public Sub J72ListsCompaniesCodedWithLettersAndDigits()
+        Run(Sub()
+                AddMovement("Ω72") : AddMovement("K72") : AddMovement("7272")
+                Scomp = ""
+                ProgramMenu(607)
+                Forms.PrtOik.Button1.PerformClick()
+                NoneUnhandled()
+                Dim Codes As List(Of String) = Printed()
+                Assert.Contains("Ω72", Codes)
+                Assert.Contains("K72", Codes)
+                Assert.Contains("7272", Codes)
+            End Sub)
+    End Sub
+
+    ' Μισθοδοσία/Εκτυπώσεις/Μισθοδοτική Κατάσταση of 3/2022 with every range empty, after J20.
+    <Fact>
+    Public Sub J21ListsCompaniesCodedWithLettersAndDigits()
+        Run(Sub()
+                PayrollTests.Hire("Ω21", "25,00", "50,00")
+                PayrollTests.Calculate("Ω21", 3)
+                PayrollTests.Hire("2121", "25,00", "50,00")
+                PayrollTests.Calculate("2121", 3)
+                Scomp = ""
+                ProgramMenu(220)
+                Shown.Clear()
+                Forms.PrtMisthKat.Button1.PerformClick()
+                NoneUnhandled()
+                Dim Codes As List(Of String) = Printed()
+                Assert.Contains("Ω21", Codes)
+                Assert.Contains("2121", Codes)
+                ' Empty ranges are the defaults: the report keeps its order by name and is not split
+                ' by the codes of Codes, as a branch range given would (Taxin 2).
+                Assert.StartsWith("ΜΙΣΘΟΔΟΣΙΑ Α.Ε.", Report("PrtLines")(0))
+            End Sub)
+    End Sub
+
+    ' J72 printed with the focus left in a project code just typed.
+    <Fact>
+    Public Sub J72PrintsWithTheFocusInAProjectCode()
+        Run(Sub()
+                AddMovement("L72")
+                Scomp = "L72"
+                ProgramMenu(607)
+                Dim F As PrtOik = Forms.PrtOik
+                F.ActiveControl = F.Pcode(0)
+                F.Pcode(0).Text = "P1"
+                F.Button1.PerformClick()
+                NoneUnhandled()
+                Assert.Equal({"L72"}, Printed())
+            End Sub)
+    End Sub
+
+    ' Βοηθητικές/Υπολ/μος Αποζημίωσης Αδείας Ξενοδ/λων printed with the focus in the company code.
+    <Fact>
+    Public Sub J101PrintsWithTheFocusInTheCompanyCode()
+        Run(Sub()
+                AddCompany("101")
+                EmployeeTests.AddRow("ErgEnerg", "Ccode='101'", "Ecode='1'", "Dapenerg='20200601'", "Denerg='20200731'")
+                Scomp = ""
+                ProgramMenu(457)
+                Dim F As CalcAdXen = Forms.CalcAdXen
+                F.ActiveControl = F.Ccode
+                F.Ccode.Text = "101"
+                F.Button1.PerformClick()
+                NoneUnhandled()
+                Assert.Equal({"101"}, Printed())
+                ' The Leave ran its own lookup while the report was shown.
+                Assert.Equal("ΕΚΤΥΠΩΣΗ 101", Trim(F.Cepon.Text))
+            End Sub)
+    End Sub
+
+    ' Εκτυπώσεις/Έντυπα/Δήλωση Συν-Εργασία, phase B, printed with the focus in the company code.
+    <Fact>
+    Public Sub J52PrintsWithTheFocusInTheCompanyCode()
+        Run(Sub()
+                AddCompany("52")
+                EmployeeTests.AddRow("ErgDates", "Ccode='52'", "Ecode='1'", "Dpros='20210101'")
+                EmployeeTests.AddRow("ErgEnerg", "Ccode='52'", "Ecode='1'", "Dapenerg='20220301'", "Denerg='20220331'", "Dtype=1")
+                Scomp = "52"
+                ProgramMenu(284)
+                Dim F As PrtSynErg = Forms.PrtSynErg
+                F.Fash.SelectedIndex = 1
+                F.ActiveControl = F.Ccode
+                F.Button1.PerformClick()
+                NoneUnhandled()
+                Assert.Equal({"52"}, Printed())
+            End Sub)
+    End Sub
+End Class
