@@ -244,6 +244,9 @@ Partial Public Class Main
                 ' early exit when VertMenou is already False keeps a second call from cutting real
                 ' text. An empty caption would make Left throw.
                 MainMnu.Items(I).Text = Trim(Strings.Left(MainMnu.Items(I).Text, Len(MainMnu.Items(I).Text) - 1))
+                ' Mono's flow layout shows only the items that the last stack layout placed; an
+                ' item added again, here at its own place, is placed.
+                MainMnu.Items.Insert(I, MainMnu.Items(I))
             Next
         Else
             MainMnu.Dock = DockStyle.Left
@@ -261,6 +264,8 @@ Partial Public Class Main
                 MainMnu.Items(I).ImageScaling = ToolStripItemImageScaling.SizeToFit
                 MainMnu.Items(I).Width = 194
             Next
+            ' Mono lays the strip out again only when asked, once the heights are set.
+            MainMnu.PerformLayout()
         End If
     End Sub
     ''' <summary>

@@ -34,6 +34,7 @@ Partial Public Class Main
             ' 23.
             If MainMnu.Items(I).Height < 23 Then MainMnu.Items(I).Height = 23
         Next
+        MainMnu.PerformLayout()
         ' News is reopened and docked again so that it fits the new client size.
         If News.Visible Then
             News.Close()
