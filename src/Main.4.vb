@@ -308,6 +308,7 @@ leave:
                     MainTools.Items.Item(7).Enabled = Mn5600.Enabled
                     MainTools.Items.Item(8).Enabled = Mn7700.Enabled
                 End If
+                LoadUserBut()
             End If
         End If
         If Ones(1) = False Then

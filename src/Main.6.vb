@@ -426,7 +426,7 @@ ErrOut:
         ' above. A second click switches it back off.
         If Index = 516 Then
             BuildUserTool = Not BuildUserTool
-            UserBut.Visible = BuildUserTool
+            UserBut.Visible = BuildUserTool Or UserBut.UserTools.Items.Count > 0
         End If
         GoTo ErrOut
 ErrIn:

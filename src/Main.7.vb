@@ -67,7 +67,7 @@ Partial Public Class Main
                 If Not (UserBut.Visible) Then
                     UserBut.Visible = True
                 End If
-                T.Items.Add(New ToolStripButton)
+                T.Items.Add(New ToolStripButton(ToolText))
                 UserBut.UserTools.Items.Item(UserBut.UserTools.Items.Count - 1).ToolTipText = ToolText
                 UserBut.UserTools.Items.Item(UserBut.UserTools.Items.Count - 1).Tag = CStr(Index)
             End If
@@ -79,12 +79,12 @@ Partial Public Class Main
         Dim T As ToolStrip = UserBut.UserTools
         For I = 0 To 12
             If Appl.MnuIndex(I) <> 0 Then
-                T.Items.Add(New ToolStripButton)
+                T.Items.Add(New ToolStripButton(Trim(Appl.MnuToolTip(I))))
                 UserBut.UserTools.Items.Item(UserBut.UserTools.Items.Count - 1).ToolTipText = Trim(Appl.MnuToolTip(I))
                 UserBut.UserTools.Items.Item(UserBut.UserTools.Items.Count - 1).Tag = CStr(Appl.MnuIndex(I))
             End If
         Next
-        UserBut.Visible = False
+        UserBut.Visible = T.Items.Count > 0
     End Sub
 
     Private Sub SaveUserBut()
@@ -95,7 +95,7 @@ Partial Public Class Main
         Next
 
         For I = 1 To UserBut.UserTools.Items.Count
-            Appl.MnuToolTip(I - 1) = UserBut.UserTools.Items.Item(I - 1).ToolTipText
+            Appl.MnuToolTip(I - 1) = LSet(UserBut.UserTools.Items.Item(I - 1).ToolTipText, 30)
             Appl.MnuIndex(I - 1) = Val(UserBut.UserTools.Items.Item(I - 1).Tag)
         Next
 
