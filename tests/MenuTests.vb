@@ -1,0 +1,110 @@
+''' <summary>
+''' Main's menus: the side menu's 14 top items laid out where they can be clicked, in both
+''' orientations (Επιλογή Μενού), and J92, the user's tool bar (Δημιουργία Μπάρας Εργασίας) made
+''' from menu jobs, used, saved in Appl.Bt at the exit and loaded again after the next login.
+''' </summary>
+Public Class MenuTests
+    Private Shared Function Top(ByVal I As Integer) As ToolStripItem
+        Return Forms.Main.MainMnu.Items(I)
+    End Function
+
+    ' Each top item is drawn (placed on the strip itself) and has a place of its own.
+    Private Shared Sub AssertAllPlaced()
+        For I = 1 To 14
+            Assert.Equal(ToolStripItemPlacement.Main, Top(I).Placement)
+            If I > 1 Then Assert.False(Top(I).Bounds.IntersectsWith(Top(I - 1).Bounds), "item " & I)
+        Next
+    End Sub
+
+    ' After the start: Main_Load set the items' heights while the strip could not be laid out, and the
+    ' first Resize after the login (the maximize) left the strip's size as it was.
+    <Fact>
+    Public Sub TheSideMenuIsLaidOutAgainWhenTheWindowIsSized()
+        Run(Sub()
+                Forms.Main.ClientSize = New Drawing.Size(1200, 500)
+                Forms.Main.MainMnu.SuspendLayout()
+                Forms.Main.ClientSize = New Drawing.Size(1200, 900)
+                Forms.Main.MainMnu.ResumeLayout(False)
+                Raise(Forms.Main, "OnResize", EventArgs.Empty)
+                AssertAllPlaced()
+            End Sub)
+    End Sub
+
+    ' Επιλογή Μενού › Οριζόντιο Μενού in a short window, where the side menu had overflowed, then
+    ' › Κάθετο Μενού.
+    <Fact>
+    Public Sub BothMenuChoicesPlaceEveryTopItem()
+        Run(Sub()
+                Forms.Main.ClientSize = New Drawing.Size(1200, 400)
+                Try
+                    Forms.Main.Mn1700.PerformClick()
+                    Assert.Equal(DockStyle.Top, Forms.Main.MainMnu.Dock)
+                    AssertAllPlaced()
+                    Forms.Main.ClientSize = New Drawing.Size(1200, 900)
+                Finally
+                    Forms.Main.Mn1701.PerformClick()
+                End Try
+                Assert.Equal(DockStyle.Left, Forms.Main.MainMnu.Dock)
+                AssertAllPlaced()
+                Assert.Empty(Shown)
+            End Sub)
+    End Sub
+
+    ' Βοηθητικές › Γενικές Εργασίες › Δημιουργία Μπάρας Εργασίας, then Κύριες Εργασίες › Ταμεία and
+    ' › Υποκαταστήματα ΙΚΑ, and Δημιουργία Μπάρας Εργασίας again.
+    Private Shared Function MakeBar() As ToolStrip
+        Forms.Main.Mn62516.PerformClick()
+        Forms.Main.Mn1105.PerformClick()
+        Forms.Main.Mn1106.PerformClick()
+        Forms.Main.Mn62516.PerformClick()
+        Return Forms.UserBut.UserTools
+    End Function
+
+    Private Shared Sub ClickButton(ByVal T As ToolStrip, ByVal I As Integer, ByVal Opens As String)
+        ' A click on a button raises its strip's ItemClicked.
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(T, {New ToolStripItemClickedEventArgs(T.Items(I))})
+        Assert.Contains(Opens, Application.OpenForms.Cast(Of Form).Select(Function(F) F.Name))
+    End Sub
+
+    <Fact>
+    Public Sub J92ButtonsMadeInBuildModeOpenTheirJobs()
+        Run(Sub()
+                Try
+                    Dim T As ToolStrip = MakeBar()
+                    Assert.False(BuildUserTool)
+                    Assert.True(Forms.UserBut.Visible)
+                    Assert.Equal({"Ταμεία", "Υποκαταστήματα ΙΚΑ"}, T.Items.Cast(Of ToolStripItem).Select(Function(B) B.Text))
+                    ClickButton(T, 0, "TamSrch")
+                    ClickButton(T, 1, "IkaSrch")
+                    Assert.Empty(Shown)
+                Finally
+                    BuildUserTool = False
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J92TheBarSavedAtTheExitIsLoadedAtTheNextStart()
+        Run(Sub()
+                Dim Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Try
+                    MakeBar()
+                    GetType(Main).GetMethod("SaveUserBut", Flags).Invoke(Forms.Main, Nothing)
+                    ' The next start: a new bar, Appl.Bt read, then the login's LoadUserBut.
+                    Forms.UserBut.Close()
+                    Assert.True(LoadAppl(True))
+                    GetType(Main).GetMethod("LoadUserBut", Flags).Invoke(Forms.Main, Nothing)
+                    Dim T As ToolStrip = Forms.UserBut.UserTools
+                    Assert.True(Forms.UserBut.Visible)
+                    Assert.Equal({"Ταμεία", "Υποκαταστήματα ΙΚΑ"}, T.Items.Cast(Of ToolStripItem).Select(Function(B) B.Text))
+                    ClickButton(T, 1, "IkaSrch")
+                    Assert.Empty(Shown)
+                Finally
+                    BuildUserTool = False
+                    Forms.UserBut.Dispose()
+                    Restore("Appl.Bt")
+                    LoadAppl(True)
+                End Try
+            End Sub)
+    End Sub
+End Class
