@@ -24,6 +24,7 @@ Public Class SlipTests
                 Assert.Empty(Shown)
                 Assert.True(F.IsDisposed)
                 Assert.Equal(0, CInt(Scalar("Select Port From Params Where Etos=2031")))
+                MisCon.Execute("Delete From Params Where Etos=2031")
             End Sub)
     End Sub
 
