@@ -9,7 +9,7 @@ Public Class PayrollTests
     ''' A company and its daily-wage employee 1, hired 01/01/2022, paid Wage a day from January
     ''' 2022 on the days of the employee's pattern (calculation type 1) rather than the calendar.
     ''' </summary>
-    Private Shared Sub Hire(ByVal Company As String, ByVal Days As String, ByVal Wage As String)
+    Friend Shared Sub Hire(ByVal Company As String, ByVal Days As String, ByVal Wage As String)
         CompanyTests.NewCompany(Company, "ΜΙΣΘΟΔΟΣΙΑ Α.Ε.")
         EmployeeTests.AddReferences(Company)
         Scomp = Company
@@ -48,7 +48,7 @@ Public Class PayrollTests
     End Sub
 
     ''' <summary>Runs the calculation of regular pay for one company and month of 2022.</summary>
-    Private Shared Sub Calculate(ByVal Company As String, ByVal Month As Byte)
+    Friend Shared Sub Calculate(ByVal Company As String, ByVal Month As Byte)
         Dim Y As YpolMis = Forms.YpolMis
         Y.Show()
         TypeInto(Y, Y.Ccode(0), Company)

@@ -1,0 +1,183 @@
+''' <summary>
+''' The text files the program writes and reads with FileOpen, in the code page of Greek Windows
+''' (1253), as TextFiles.FileOpen gives them under Mono: J30's SEPA file, J31's ΑΠΔ file, J50's
+''' ΕΡΓΑΝΗ XML, J12's bank layout export and import, J09's agreement text.
+''' </summary>
+Public Class FileTests
+    Private Shared ReadOnly Greek As Text.Encoding = Text.Encoding.GetEncoding(1253)
+    ' The folder the dialogs show: one without pictures, whose thumbnails Mono's file dialog
+    ' makes on a thread that a click on its button at once can deadlock.
+    Private Shared ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "FileTests")
+
+    ''' <summary>
+    ''' For the current Run: answers the program's pop-up menus with Picks in turn (1 = the first
+    ''' item), and its file dialogs (DumFrm's and others) with their OK button, with FileName typed
+    ''' in when given, else the name the program offers (DumFrm puts it in Folder).
+    ''' </summary>
+    Private Shared Sub Answer(ByVal FileName As String, ByVal ParamArray Picks() As Integer)
+        Dim Left As New Queue(Of Integer)(Picks), Done As New HashSet(Of Form)
+        Directory.CreateDirectory(Folder)
+        GlbPath = Folder & "\"
+        ' LbPopUp and DumFrm end with Dispose(), after which Mono leaves disabled the forms their
+        ' ShowDialog disabled. The program's My.MyApplication enables them when idle, which this
+        ' thread does not reach, so it is done here.
+        Dim EnableForms As Action = Sub()
+                                        For Each F As Form In Application.OpenForms
+                                            F.Enabled = True
+                                        Next
+                                    End Sub
+        AnswerForm = Function(D As Form)
+                         If TypeOf D Is LbPopUp Then
+                             CType(D, LbPopUp).ContMnu.Items(Left.Dequeue() - 1).PerformClick()
+                             EnableForms()
+                             Return True
+                         End If
+                         If Not TypeOf D Is DumFrm And D.GetType().Name <> "DialogForm" Then Return False
+                         ' Once each, after this tick. Without a window manager nothing activates DumFrm,
+                         ' whose Activated opens the dialog.
+                         If Done.Add(D) Then D.BeginInvoke(Sub()
+                                                               If TypeOf D Is DumFrm Then
+                                                                   GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D, {EventArgs.Empty})
+                                                                   EnableForms()
+                                                                   Exit Sub
+                                                               End If
+                                                               If FileName <> "" Then D.Controls.OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                                                               D.AcceptButton.PerformClick()
+                                                           End Sub)
+                         Return True
+                     End Function
+    End Sub
+
+    ''' <summary>The lines of a file read in 1253, where each character is one byte.</summary>
+    Private Shared Function Lines(ByVal Name As String) As String()
+        Return Greek.GetString(File.ReadAllBytes(Path.Combine(Folder, Name))).Split({vbCrLf}, StringSplitOptions.None)
+    End Function
+
+    ''' <summary>A UTF-8 XML file: its byte-order mark and its text.</summary>
+    Private Shared Function Utf8Xml(ByVal Name As String) As String
+        Dim Bytes As Byte() = File.ReadAllBytes(Path.Combine(Folder, Name))
+        Assert.Equal({&HEF, &HBB, &HBF, Asc("<")}, Bytes.Take(4).Select(Function(B) CInt(B)))
+        Return Text.Encoding.UTF8.GetString(Bytes, 3, Bytes.Length - 3)
+    End Function
+
+    <Fact>
+    Public Sub J30WritesThePiraeusFileAsUtf8Xml()
+        Run(Sub()
+                PayrollTests.Hire("F01", "25,00", "50,00")
+                PayrollTests.Calculate("F01", 3)
+                ' Bank 0002 in the company's first bank slot and for its employee.
+                EmployeeTests.AddRow("Codes", "Ccode='090002'", "Cline='ΤΡΑΠΕΖΑ ΠΕΙΡΑΙΩΣ'")
+                MisCon.Execute("Update Company Set Ctrap='0002',Ckrypt='0002' Where Ccode='F01'")
+                MisCon.Execute("Update CompRest Set TrapPelCod='12345',TrapKxp='99' Where Ccode='F01'")
+                MisCon.Execute("Update Ergaz Set Etrap='0002',EtrapLog='GR1601101250000000012300695' Where Ccode='F01'")
+                Scomp = "F01"
+                Dim W As WrtTrap20022 = Forms.WrtTrap20022
+                W.MdiParent = Forms.Main
+                W.Show()
+                W.Pperiod(0).CheckState = CheckState.Checked
+                Answer("", 2, 1)
+                W.Button1.PerformClick()
+                Assert.Contains("Η εγγραφή του αρχείου ολοκληρώθηκε.", Shown)
+                Dim Xml As String = Utf8Xml("PRS_12345_220315001.Xml")
+                Assert.Contains("<Nm>ΜΙΣΘΟΔΟΣΙΑ Α.Ε.</Nm>", Xml)
+                Assert.Contains("<Nm>ΜΙΣΘΩΤΟΣ ΓΙΩΡΓΟΣ</Nm>", Xml)
+                Assert.Contains("<Ustrd>ΤΑ 3 2022</Ustrd>", Xml)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J31WritesTheApdFileWithRecordsOfTheLayoutsBytes()
+        Run(Sub()
+                PayrollTests.Hire("F02", "25,00", "50,00")
+                PayrollTests.Calculate("F02", 3)
+                ' The company's ΙΚΑ branch, and the month's ΑΠΔ row that a calculation with an
+                ' insurance package stores.
+                EmployeeTests.AddRow("Ika", "Icode='0001'", "Iper='ΑΘΗΝΩΝ'")
+                MisCon.Execute("Update Company Set CypokIka='0001' Where Ccode='F02'")
+                EmployeeTests.AddRow("KinsApd", "Ccode='F02'", "Ecode='1'", "Aetos=2022", "Amonth=3", "Adays=25", "Aapod=125000", "Apaket='101'")
+                Scomp = "F02"
+                ApdSel = 2
+                Dim A As PrtApd = Forms.PrtApd
+                A.MdiParent = Forms.Main
+                A.Show()
+                Answer("")
+                A.Button1.PerformClick()
+                Assert.Contains("Η εγγραφή του αρχείου ολοκληρώθηκε.", Shown)
+                Dim Csl01 As String() = Lines("CSL01")
+                Assert.Equal(414, Csl01(0).Length)
+                Assert.StartsWith("10101CSL01   0101001ΑΘΗΝΩΝ ", Csl01(0))
+                Assert.Contains("ΜΙΣΘΩΤΟΣ    ", Csl01(1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J50WritesTheWorkingStatusChangesAsUtf8Xml()
+        Run(Sub()
+                PayrollTests.Hire("F03", "25,00", "50,00")
+                ' The employee's other details as their form stores them with nothing chosen.
+                EmployeeTests.AddRow("ErgRest", "Ccode='F03'", "Ecode='1'", "Eflags='" & Chr(1) & "0" & Chr(1) & New String("0"c, 18) & "'")
+                Scomp = "F03"
+                CheckSel = 0
+                Dim K As PrtMazKart = Forms.PrtMazKart
+                K.MdiParent = Forms.Main
+                K.Show()
+                Answer("")
+                K.Button2.PerformClick()
+                Assert.Contains("Η εγγραφή του αρχείου ολοκληρώθηκε.", Shown)
+                Dim Xml As String = Utf8Xml("F03.xml")
+                Assert.Contains("<f_eponymo>ΜΙΣΘΩΤΟΣ</f_eponymo>", Xml)
+                Assert.Contains("<f_onoma>ΓΙΩΡΓΟΣ</f_onoma>", Xml)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J12ExportsALayoutInGreekBytesAndImportsItBack()
+        Run(Sub()
+                EmployeeTests.AddRow("Codes", "Ccode='090012'", "Cline='ΤΡΑΠΕΖΑ ΜΙΣΘΩΝ'")
+                Dim T As TrapDt = Forms.TrapDt
+                T.MdiParent = Forms.Main
+                T.Show()
+                TypeInto(T, T.Tcode, "0012")
+                TypeInto(T, T.Tfile, "ΜΙΣΘΟΙ.TXT")
+                TypeInto(T, T.Tcod1(0), "1")
+                TypeInto(T, T.Tst1(0), "1")
+                TypeInto(T, T.Tlen1(0), "18")
+                TypeInto(T, T.Tkeim1(0), "ΜΙΣΘΟΔΟΣΙΑ ΜΑΡΤΙΟΥ")
+                Answer(Path.Combine(Folder, "Layout.Txt"), 2)
+                T.FlBut.PerformClick()
+                Dim Layout As String() = Lines("Layout.Txt")
+                Assert.StartsWith("ΜΙΣΘΟΙ.TXT ", Layout(0))
+                Assert.Equal("11  1    18 " & "ΜΙΣΘΟΔΟΣΙΑ ΜΑΡΤΙΟΥ".PadRight(40), Layout(1))
+            End Sub)
+        Run(Sub()
+                Dim T As TrapDt = Forms.TrapDt
+                T.MdiParent = Forms.Main
+                T.Show()
+                TypeInto(T, T.Tcode, "0012")
+                ' The code is taken when it is left for the next field.
+                T.ActiveControl = T.Tfile
+                Answer(Path.Combine(Folder, "Layout.Txt"), 1)
+                T.FlBut.PerformClick()
+                Assert.Equal("ΜΙΣΘΟΙ.TXT", T.Tfile.Text)
+                Assert.Equal("ΜΙΣΘΟΔΟΣΙΑ ΜΑΡΤΙΟΥ", T.Tkeim1(0).Text)
+                Assert.Equal("18", T.Tlen1(0).Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J09ShowsAnAgreementTextSavedInGreek()
+        Run(Sub()
+                Dim Name As String = Path.Combine(ProgDir, "Keim2022.Asc")
+                File.WriteAllBytes(Name, Greek.GetBytes("0001S" & vbCrLf & "ΣΥΜΒΑΣΗ ΕΡΓΑΣΙΑΣ ΥΠΑΛΛΗΛΩΝ" & vbCrLf & "0001E" & vbCrLf))
+                Try
+                    SymbEscode = "0001"
+                    Forms.Keimena.MdiParent = Forms.Main
+                    Forms.Keimena.Show()
+                    Assert.Empty(Shown)
+                    Assert.Equal("ΣΥΜΒΑΣΗ ΕΡΓΑΣΙΑΣ ΥΠΑΛΛΗΛΩΝ", Forms.Keimena.KeimTxt.Text.TrimEnd())
+                Finally
+                    File.Delete(Name)
+                End Try
+            End Sub)
+    End Sub
+End Class
