@@ -114,7 +114,7 @@ L1:
         RecPsn = 1
         FilPsn = 1
         RetBts = Space(32768)
-        FlBts = FileLen(Trim(Disk.SelectedItem) & ":\MisAna.Mdb")
+        FlBts = FlSys.GetFile(Trim(Disk.SelectedItem) & ":\MisAna.Mdb").Size
         ProgBar.Maximum = FlBts
         ' The roles are swapped from BackFile: file 1 is the target and file 2 is the backup
         ' source.
@@ -164,7 +164,7 @@ L1:
         ' In FileSystemObject, DriveType 4 is a CD-ROM drive, which is not offered as a target.
         If TmpDrv.IsReady And TmpDrv.DriveType <> 4 Then
             If FlSys.FileExists(Trim(Disk.SelectedItem) & ":\MisAna.Mdb") Then
-                DskFree = FileLen(Trim(Disk.SelectedItem) & ":\MisAna.Mdb")
+                DskFree = FlSys.GetFile(Trim(Disk.SelectedItem) & ":\MisAna.Mdb").Size
             End If
             DskFree += TmpDrv.FreeSpace
             DiskSize.Text = Format(TmpDrv.TotalSize, "##,###,###,##0")

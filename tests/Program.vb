@@ -28,7 +28,7 @@ Public Module Prog
     ''' </summary>
     Public AnswerForm As Func(Of Form, Boolean)
 
-    ''' <summary>The program's folder: where it reads Appl.Bt and MisAna.mdb.</summary>
+    ''' <summary>The program's folder: where it reads Appl.Bt and MisAna.Mdb.</summary>
     Public ReadOnly Property ProgDir As String
         Get
             Return Global.Norneto.My.MyProject.Application.Info.DirectoryPath
@@ -125,11 +125,12 @@ Public Module Prog
         If Not String.Equals(ProgDir, Path.GetDirectoryName(GetType(Prog).Assembly.Location), StringComparison.Ordinal) Then
             Throw New InvalidOperationException("The program's folder is " & ProgDir & ", not the tests' folder.")
         End If
-        Restore("MisAna.mdb")
+        Restore("MisAna.Mdb")
         Restore("Appl.Bt")
         ' Main_Load starts the program. Main_Activated's login is left out: cancelled, it ends the process.
         Forms.Main.HasFormBeenActivatedOnce = True
         Global.Norneto.My.MyApplication.KeepActiveControls(Forms.Main)
+        Global.Norneto.My.MyApplication.UseWindowsGreek()
         Forms.Main.Show()
         If MisCon.State <> 1 Or Shown.Count > 0 Then Throw New InvalidOperationException("Main_Load failed: " & String.Join(" | ", Shown))
         ' What the login then does for the administrator while no password is set, with the

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Start-up (Main_Load before the login): LoadAppl on the shipped Appl.Bt, Connect to the shipped
-''' MisAna.mdb, and the login's Lbprog.LoadParam for the working year.
+''' MisAna.Mdb, and the login's Lbprog.LoadParam for the working year.
 ''' </summary>
 Public Class StartTests
     <Fact>
@@ -44,7 +44,7 @@ Public Class StartTests
     <Fact>
     Public Sub ConnectWithoutTheDatabaseShowsTheErrorAndFails()
         Run(Sub()
-                Dim Db As String = Path.Combine(ProgDir, "MisAna.mdb")
+                Dim Db As String = Path.Combine(ProgDir, "MisAna.Mdb")
                 Disconnect()
                 File.Move(Db, Db & ".away")
                 Try

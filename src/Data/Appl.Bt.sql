@@ -19,7 +19,7 @@ INSERT INTO Appl VALUES
   ( 28, 'PrgVer',      CAST('7.94' AS BLOB)),               -- String(4): the program version, no upgrade step runs
   ( 32, 'UseNo',       X'00'),                              -- Byte: 0 days with a warning
   ( 33, 'UseFree',     X'0000'),                            -- Short: 0 free days
-  ( 35, 'AccSql',      X'00'),                              -- Byte: 0 = Access, MisAna.mdb beside the exe
+  ( 35, 'AccSql',      X'00'),                              -- Byte: 0 = Access, MisAna.Mdb beside the exe
   ( 36, 'IpAddr1',     CAST(printf('%15s', '') AS BLOB)),   -- String(15): SQL Server name, part 1
   ( 51, 'SqlUser',     CAST(printf('%12s', '') AS BLOB)),   -- String(12)
   ( 63, 'SqlPass',     CAST(printf('%12s', '') AS BLOB)),   -- String(12)

@@ -1,4 +1,4 @@
--- The rows a new install's MisAna.mdb holds, run by the build after MisAna.sql.
+-- The rows a new install's MisAna.Mdb holds, run by the build after MisAna.sql.
 --
 -- GenParam: one row. CheckConvert (ConvMis.2.vb) ends the program when GenParam is empty or its
 -- DbVer differs from the program version "7.94"; a blank PrSerNo is stamped with the serial

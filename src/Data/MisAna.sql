@@ -1,5 +1,5 @@
--- MisAna.mdb: the program's database, as a SQLite file for the ADODB stand-in (stubs/ADODB).
--- The build runs this file, then MisAna.rows.sql, through sqlite3 into $(OutDir)MisAna.mdb.
+-- MisAna.Mdb: the program's database, as a SQLite file for the ADODB stand-in (stubs/ADODB).
+-- The build runs this file, then MisAna.rows.sql, through sqlite3 into $(OutDir)MisAna.Mdb.
 --
 -- Written from RdbmsObj.2.vb, which creates the 7.94 schema on a new SQL Server database:
 -- the same 70 tables, in the same order, each with its columns in exactly the order and with

@@ -4,6 +4,7 @@ Namespace My
             Me.MainForm = Global.Norneto.Main
             AddHandler System.Windows.Forms.Application.Idle, AddressOf EnableForms
             KeepActiveControls(Global.Norneto.Main)
+            UseWindowsGreek()
         End Sub
 
         ' ShowDialog disables the other open forms. Mono enables them again only when the dialog

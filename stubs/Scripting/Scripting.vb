@@ -1,29 +1,34 @@
 ' Stand-in for the Scripting runtime's FileSystemObject (made by CreateObject("Scripting.FileSystemObject")):
 ' the members the program calls, done over System.IO. A drive is named by its root ("C", "C:" or
-' "C:\"); a name this machine has no such root for does not exist.
+' "C:\"); a name this machine has no such root for does not exist. Paths are read as Mono reads the
+' program's others (FileOpen, FileCopy, Kill): a backslash separates, so on Linux C:\x is the
+' relative path C:/x, and a folder named C: in the current directory is drive C, ready and fixed,
+' with the free space of the disk that holds it.
 
 Namespace Scripting
 
     Public Class FileSystemObject
         Public Function FileExists(ByVal FileSpec As String) As Boolean
-            Return System.IO.File.Exists(FileSpec)
+            Return System.IO.File.Exists(Local(FileSpec))
         End Function
 
         Public Sub DeleteFile(ByVal FileSpec As String, Optional ByVal Force As Boolean = False)
+            FileSpec = Local(FileSpec)
             If Not System.IO.File.Exists(FileSpec) Then Throw New System.IO.FileNotFoundException("File not found", FileSpec)
             If Force Then System.IO.File.SetAttributes(FileSpec, System.IO.File.GetAttributes(FileSpec) And Not System.IO.FileAttributes.ReadOnly)
             System.IO.File.Delete(FileSpec)
         End Sub
 
         Public Function DriveExists(ByVal DriveSpec As String) As Boolean
-            Return System.IO.Directory.Exists(Root(DriveSpec))
+            Return System.IO.Directory.Exists(Local(Root(DriveSpec)))
         End Function
 
         Public Function GetDrive(ByVal DriveSpec As String) As Drive
-            Return New Drive(New System.IO.DriveInfo(Root(DriveSpec)))
+            Return New Drive(New System.IO.DriveInfo(System.IO.Path.GetFullPath(Local(Root(DriveSpec)))))
         End Function
 
         Public Function GetFile(ByVal FilePath As String) As File
+            FilePath = Local(FilePath)
             If Not System.IO.File.Exists(FilePath) Then Throw New System.IO.FileNotFoundException("File not found", FilePath)
             Return New File(New System.IO.FileInfo(FilePath))
         End Function
@@ -32,6 +37,10 @@ Namespace Scripting
             If DriveSpec.Length = 1 Then Return DriveSpec & ":\"
             If DriveSpec.Length = 2 AndAlso DriveSpec(1) = ":"c Then Return DriveSpec & "\"
             Return DriveSpec
+        End Function
+
+        Private Shared Function Local(ByVal P As String) As String
+            Return P.Replace("\"c, System.IO.Path.DirectorySeparatorChar)
         End Function
     End Class
 
