@@ -229,6 +229,10 @@ Namespace ADODB
             Next
             For I = 0 To T.Count - 1
                 If IsSym(T, I, "+") AndAlso (TextOperand(T, PrevSig(T, I), True, Conn) OrElse TextOperand(T, NextSig(T, I), False, Conn)) Then T(I).Text = "||"
+                ' A comparison whose left side is a function's result or a literal: SQLite compares
+                ' it without the columns' collation, so it is given NOCASE (see NoCaseCollation).
+                Dim Pv As Integer = PrevSig(T, I)
+                If (IsSym(T, I, "=") OrElse IsSym(T, I, "<") OrElse IsSym(T, I, ">")) AndAlso (IsSym(T, Pv, ")") OrElse (Pv >= 0 AndAlso T(Pv).Kind = TokKind.Text)) Then T(Pv).Suffix &= " COLLATE NOCASE"
             Next
 
             Dim W() As String = LeadWords(T, 4)

@@ -5,7 +5,7 @@ Namespace ADODB
 
     ' Text compares as Jet and SQL Server (Greek_CI_AS) compare it: case-insensitive, Greek
     ' included, and blind to trailing blanks. It replaces SQLite's NOCASE, which every text column
-    ' is given (see SqlDialect.AddNoCase).
+    ' is given (see SqlDialect.AddNoCase), and so is a function's result or a literal compared.
     <SqliteFunction(Name:="NOCASE", FuncType:=FunctionType.Collation)>
     Friend Class NoCaseCollation
         Inherits SqliteFunction
