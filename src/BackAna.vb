@@ -63,12 +63,12 @@ Public Class BackAna
             Exit Sub
         End If
         Dim RemName As String = "/Ergasia/" & Strings.Right(Lbmodule.Appl.SerialNo, 5) & IIf(Lbmodule.Appl.AccSql = 0, "Acc", "Sql") & IIf(Month(Lbmodule.Sdate) <= 9, "0" & CStr(Month(Lbmodule.Sdate)), CStr(Month(Lbmodule.Sdate))) & CStr(Year(Lbmodule.Sdate)) & ".Zip"
-        Dim CliName As String = My.Application.Info.DirectoryPath & "\" & Strings.Right(Lbmodule.Appl.SerialNo, 5) & IIf(Lbmodule.Appl.AccSql = 0, "Acc", "Sql") & IIf(Month(Lbmodule.Sdate) <= 9, "0" & CStr(Month(Lbmodule.Sdate)), CStr(Month(Lbmodule.Sdate))) & CStr(Year(Lbmodule.Sdate)) & ".Zip"
+        Dim CliName As String = My.Application.Info.DirectoryPath & "/" & Strings.Right(Lbmodule.Appl.SerialNo, 5) & IIf(Lbmodule.Appl.AccSql = 0, "Acc", "Sql") & IIf(Month(Lbmodule.Sdate) <= 9, "0" & CStr(Month(Lbmodule.Sdate)), CStr(Month(Lbmodule.Sdate))) & CStr(Year(Lbmodule.Sdate)) & ".Zip"
         Dim Ok As Short
         Dim Command_Renamed As String
         If Lbmodule.Appl.AccSql = 0 Then
             Call Lbmodule.Disconnect()
-            Command_Renamed = """" & My.Application.Info.DirectoryPath & "\7za"" a """ & CliName & """ """ & My.Application.Info.DirectoryPath & "\MisAna.Mdb"" """ & My.Application.Info.DirectoryPath & "\Appl.Bt"""
+            Command_Renamed = """" & My.Application.Info.DirectoryPath & "\7za"" a """ & CliName & """ """ & My.Application.Info.DirectoryPath & "/MisAna.Mdb"" """ & My.Application.Info.DirectoryPath & "/Appl.Bt"""
             Shell(Command_Renamed, AppWinStyle.NormalFocus, False)
             MsgBox("Παρακαλώ περιμένετε μέχριxaxa να κλείσει το παράθυρο.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
             If Not Lbmodule.Connect() Then End
@@ -78,7 +78,7 @@ Public Class BackAna
                 Tools.Items(1).Enabled = True
                 Exit Sub
             End If
-            Command_Renamed = """" & My.Application.Info.DirectoryPath & "\7za"" a """ & CliName & """ """ & My.Application.Info.DirectoryPath & "\MisAna.Bak"" """ & My.Application.Info.DirectoryPath & "\Appl.Bt"""
+            Command_Renamed = """" & My.Application.Info.DirectoryPath & "\7za"" a """ & CliName & """ """ & My.Application.Info.DirectoryPath & "/MisAna.Bak"" """ & My.Application.Info.DirectoryPath & "/Appl.Bt"""
             Shell(Command_Renamed, AppWinStyle.NormalFocus, False)
             MsgBox("Παρακαλώ περιμένετε μέχρι να κλείσει το παράθυρο.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
             Kill(My.Application.Info.DirectoryPath & "\MisAna.Bak")

@@ -50,7 +50,7 @@ Partial Public Class BackRestCmp
 			ChDir(My.Application.Info.DirectoryPath)
 			' Shell is called with Wait set to False, so 7za is still running when the next line
 			' is reached.
-			Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & My.Application.Info.DirectoryPath & "\" & Trim(Ccode.Text) & ".zip"" """ & My.Application.Info.DirectoryPath & "\" & Trim(Ccode.Text) & ".mdb""", AppWinStyle.Hide, False, -1)
+			Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & My.Application.Info.DirectoryPath & "/" & Trim(Ccode.Text) & ".zip"" """ & My.Application.Info.DirectoryPath & "/" & Trim(Ccode.Text) & ".Mdb""", AppWinStyle.Hide, False, -1)
 			DelayBack()
 			FileCopy((My.Application.Info.DirectoryPath & "\" & Trim(Ccode.Text) & ".zip"), Disk.SelectedItem & ":\" & Trim(Ccode.Text) & ".zip")
 			Lbl(1).Text = ""

@@ -37,7 +37,7 @@ Partial Public Class BackRestCmp
         ChDir(My.Application.Info.DirectoryPath)
         ' Shell returns without waiting for 7za, because Wait is False, so the extracted file may
         ' not exist yet when the next step runs.
-        Shell(My.Application.Info.DirectoryPath & "\7za x """ & VB6.GetItemString(Disk, Disk.SelectedIndex) & ":\" & Trim(Ccode.Text) & ".zip"" """ & Trim(Ccode.Text) & ".mdb""", AppWinStyle.Hide, False, -1)
+        Shell(My.Application.Info.DirectoryPath & "\7za x """ & VB6.GetItemString(Disk, Disk.SelectedIndex) & ":/" & Trim(Ccode.Text) & ".zip"" """ & Trim(Ccode.Text) & ".Mdb""", AppWinStyle.Hide, False, -1)
         DelayBack()
         MyDBcmp.CursorLocation = CursorLocationEnum.adUseClient
         MyDBcmp.ConnectionTimeout = 15
