@@ -1,0 +1,170 @@
+''' <summary>
+''' J80-J82, back up and restore: the whole database to a drive (BackRest), one company zipped to a
+''' drive (BackRestCmp) and the vendor backup (BackAna), opened as the menus and the toolbar open
+''' them. Drive C is the folder C: in the program's folder, started from there as the README says.
+''' Also J105, the obligations calendar, whose rows are found again with Rtrim(Hetos).
+''' </summary>
+Public Class BackupTests
+    ''' <summary>Makes drive C as the README says; the path of its folder.</summary>
+    Private Shared Function DriveC() As String
+        Directory.SetCurrentDirectory(ProgDir)
+        Return Directory.CreateDirectory(Path.Combine(ProgDir, "C:")).FullName
+    End Function
+
+    ''' <summary>
+    ''' Opens a dialog of type T with Open, as the program does (modal), and runs Body on it inside
+    ''' its modal loop, where the message boxes Body leads to are answered (after Other, if given);
+    ''' then closes it.
+    ''' </summary>
+    Private Shared Sub InDialog(Of T As Form)(ByVal Open As Action, ByVal Body As Action(Of T), Optional ByVal Other As Func(Of Form, Boolean) = Nothing)
+        Dim Posted As Boolean = False
+        Dim Failure As Exception = Nothing
+        AnswerForm = Function(D As Form)
+                         If Not TypeOf D Is T Then Return Other IsNot Nothing AndAlso Other(D)
+                         If Not Posted Then
+                             Posted = True
+                             D.BeginInvoke(Sub()
+                                               Try
+                                                   Body(CType(D, T))
+                                               Catch Ex As Exception
+                                                   Failure = Ex
+                                               Finally
+                                                   If Not D.IsDisposed Then D.Close()
+                                               End Try
+                                           End Sub)
+                         End If
+                         Return True
+                     End Function
+        Open()
+        If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
+    End Sub
+
+    <Fact>
+    Public Sub J80RestoresTheDatabaseBackedUpToADrive()
+        Run(Sub()
+                Dim C As String = DriveC()
+                File.Delete(Path.Combine(C, "MisAna.Mdb"))
+                CompanyTests.NewCompany("B80", "ΠΑΛΙΑ ΕΠΩΝΥΜΙΑ")
+                ' As ProgramMenu(501) opens it for an Access database.
+                InDialog(Of BackRest)(Sub() Forms.BackRest.ShowDialog(),
+                                      Sub(F)
+                                          F.Disk.SelectedItem = "C"c
+                                          F.Button1.PerformClick()
+                                          ' Copied byte for byte (through strings, code page 1253).
+                                          Assert.Equal(File.ReadAllBytes(Path.Combine(ProgDir, "MisAna.Mdb")), File.ReadAllBytes(Path.Combine(C, "MisAna.Mdb")))
+                                      End Sub)
+                Dim Cd As LbCompDt = CompanyTests.OpenCompany(2, "B80")
+                TypeInto(Cd, Cd.Cepon, "ΝΕΑ ΕΠΩΝΥΜΙΑ")
+                Cd.SaveBut.PerformClick()
+                Assert.Equal("ΝΕΑ ΕΠΩΝΥΜΙΑ", Trim(Scalar("Select Cepon From Company Where Ccode='B80'")))
+                InDialog(Of BackRest)(Sub() Forms.BackRest.ShowDialog(),
+                                      Sub(F)
+                                          F.Disk.SelectedItem = "C"c
+                                          F.Button2.PerformClick()
+                                      End Sub)
+                Assert.Equal(1, MisCon.State)
+                Assert.Equal("ΠΑΛΙΑ ΕΠΩΝΥΜΙΑ", Trim(Scalar("Select Cepon From Company Where Ccode='B80'")))
+                Assert.Equal(2, Shown.Where(Function(S) S = "H εργασία εκτελέστηκε κανονικά.").Count())
+                Assert.Equal(3, Shown.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J81RestoresACompanyZippedToADrive()
+        Run(Sub()
+                Dim C As String = DriveC()
+                File.Delete(Path.Combine(C, "B81.zip"))
+                CompanyTests.NewCompany("B81", "ΦΥΛΑΞΗ Ε.Π.Ε.")
+                EmployeeTests.AddRow("Ergaz", "Ccode='B81'", "Ecode='0001'", "Eepon='ΠΑΠΑΔΟΠΟΥΛΟΣ'")
+                ' As ProgramMenu(502) opens it.
+                Forms.BackRestCmp.MdiParent = Forms.Main : Forms.BackRestCmp.Show()
+                Dim F As BackRestCmp = Forms.BackRestCmp
+                TypeInto(F, F.Ccode, "B81")
+                ' The user goes on to the drive: Ccode_Leave shows the company.
+                F.ActiveControl = F.Disk
+                Assert.Equal("ΦΥΛΑΞΗ Ε.Π.Ε.", F.Cepon.Text)
+                F.Disk.SelectedItem = "C"
+                F.Button1.PerformClick()
+                Assert.True(File.Exists(Path.Combine(C, "B81.zip")))
+                MisCon.Execute("Delete From Ergaz Where Ccode='B81'")
+                F.Button2.PerformClick()
+                Assert.Equal("ΠΑΠΑΔΟΠΟΥΛΟΣ", Trim(Scalar("Select Eepon From Ergaz Where Ccode='B81' And Ecode='0001'")))
+                Assert.Equal(2, Shown.Where(Function(S) S.StartsWith("Εγινε μεταφορά ")).Count())
+                Assert.Equal(3, Shown.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J82LeavesTheProgramConnected()
+        Run(Sub()
+                CompanyTests.NewCompany("B82", "ΜΕΤΑ ΤΗ ΦΥΛΑΞΗ")
+                ' The message box shown while disconnected asks to wait for 7za, which runs apart.
+                InDialog(Of BackAna)(Sub() Forms.Main.MainTools.Items(14).PerformClick(),
+                                     Sub(F) F.Button1.PerformClick(),
+                                     Function(D)
+                                         For I As Integer = 1 To 300
+                                             If MisCon.State = 1 OrElse Not Zipping() Then Exit For
+                                             Thread.Sleep(100)
+                                         Next
+                                         Return False
+                                     End Function)
+                Assert.Equal(1, MisCon.State)
+                ' The zip of a small database is refused (message 106) and deleted, before any upload.
+                Assert.Equal(3, Shown.Count)
+                Assert.StartsWith("To Backup δεν μπορεί να δημιουργηθεί.", Shown(2))
+                Forms.Main.MainTools.Items(0).PerformClick()
+                Dim S As LbCompSrch = Forms.LbCompSrch
+                Application.DoEvents()
+                S.ActiveControl = S.SrchTxt
+                S.SrchTxt.Text = If(CompSrt = 1, "ΜΕΤΑ", "B82")
+                Raise(S.SrchTxt, "OnKeyUp", New KeyEventArgs(Keys.A))
+                S.Grd.Row = 1
+                S.Grd.Col = 0
+                Assert.Equal("B82", Trim(S.Grd.Text))
+            End Sub)
+    End Sub
+
+    ''' <summary>Whether a 7za that the program started runs.</summary>
+    Private Shared Function Zipping() As Boolean
+        For Each P As Diagnostics.Process In Diagnostics.Process.GetProcessesByName("7za")
+            Try
+                Dim Stat() As String = File.ReadAllText("/proc/" & P.Id & "/stat").Split(" "c)
+                If Stat(2) <> "Z" AndAlso Stat(3) = CStr(Diagnostics.Process.GetCurrentProcess().Id) Then Return True
+            Catch Ex As IOException
+            End Try
+        Next
+        Return False
+    End Function
+
+    ''' <summary>Opens the obligation form in Mode (1 insert, 2 change, 3 delete) for a row, as LbHmerSrch does.</summary>
+    Private Shared Function OpenObligation(ByVal Mode As Byte, Optional ByVal Hdate As String = "", Optional ByVal Hetos As String = "") As LbHmerDt
+        Ergasia(29) = Mode
+        Gcode(29) = Hdate & Hetos & New String(" "c, 4 - Len(Hetos))
+        Forms.LbHmerDt.MdiParent = Forms.Main : Forms.LbHmerDt.Show()
+        Return Forms.LbHmerDt
+    End Function
+
+    ' Ημερολόγιο Υποχρεώσεων: the form finds its row by Rtrim(Hetos)='<year>', which for an
+    ' obligation whose year is left empty compares '' with '    '.
+    <Fact>
+    Public Sub J105ReopensChangesAndDeletesObligationsWithAndWithoutAYear()
+        Run(Sub()
+                For Each Etos As String In {"", "2022"}
+                    Dim F As LbHmerDt = OpenObligation(1)
+                    TypeInto(F, F.Ccode, "")
+                    TypeInto(F, F.Hdate, "20/03")
+                    TypeInto(F, F.Hetos, Etos)
+                    TypeInto(F, F.Hsxol, "ΑΠΔ")
+                    F.SaveBut.PerformClick()
+                    F = OpenObligation(2, "0320", Etos)
+                    Assert.Equal("ΑΠΔ", F.Hsxol.Text)
+                    TypeInto(F, F.Hsxol, "ΑΠΔ ΜΗΝΟΣ")
+                    F.SaveBut.PerformClick()
+                    Assert.Equal("ΑΠΔ ΜΗΝΟΣ", Trim(Scalar("Select Hsxol From Hmerol Where Hdate='0320' And Hetos='" & Etos & "'")))
+                    OpenObligation(3, "0320", Etos).SaveBut.PerformClick()
+                    Assert.Equal(0, CInt(Scalar("Select Count(*) From Hmerol Where Hdate='0320'")))
+                Next
+                Assert.Empty(Shown)
+            End Sub)
+    End Sub
+End Class
