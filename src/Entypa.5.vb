@@ -411,7 +411,7 @@ Partial Public Class Entypa
                             Sql = Sql & " And Kins.Kprokat" & LproNo + 1 & "<>0"
                         End If
 
-                        If Lypo <> Space(4) & New String(ChrW(&HF8FB), 4) & "****" Then
+                        If Lypo <> Space(4) & New String(Chr(255), 4) & "****" Then
                             Sql = Sql & " And Kins.Kypo>='" & Mid(Lypo, 1, 4) & "' And Kins.Kypo<='" & Mid(Lypo, 5, 4) & "'"
                         End If
 
@@ -420,7 +420,7 @@ Partial Public Class Entypa
                         End If
 
                         If Strings.Left(Lrst, 1) = "^" Then
-                            If Mid(Lrst, 2, Len(Lrst) - 1) <> Space(10) & New String(ChrW(&HF8FB), 10) & "**********" Then
+                            If Mid(Lrst, 2, Len(Lrst) - 1) <> Space(10) & New String(Chr(255), 10) & "**********" Then
                                 Sql = Sql & " And Kins.Ecode>='" & Mid(Lrst, 2, 10) & "' And Kins.Ecode<='" & Mid(Lrst, 12, 10) & "'"
                             End If
                             If Mid(Lrst, 22, 10) <> "**********" Then
@@ -706,7 +706,7 @@ Partial Public Class Entypa
                             Sql = Sql & " And ((Oik.Oprokat1<>0 And Mid(Oik.Oprtpro,1,1)='0') Or (Oik.Oprokat2<>0 And Mid(Oik.Oprtpro,2,1)='0') Or (Oik.Oprokat3<>0 And Mid(Oik.Oprtpro,3,1)='0') Or (Oik.Oprokat4<>0 And Mid(Oik.Oprtpro,4,1)='0'))"
                         End If
 
-                        If Lrst <> Space(10) & New String(ChrW(&HF8FB), 10) & "**********" Then
+                        If Lrst <> Space(10) & New String(Chr(255), 10) & "**********" Then
                             Sql = Sql & " And Oik.Pcode>='" & Mid(Lrst, 1, 10) & "' And Oik.Pcode<='" & Mid(Lrst, 11, 10) & "'"
                         End If
 
@@ -913,7 +913,7 @@ Partial Public Class Entypa
                               " And KinsYper.Ccode='" & Trim(Mid(Lrec, 1, 10)) & "' And Yetos=" & Letos(0) & " And Ymonth=" & Lapo & " And Yday>=" & LaDay & " And Yday<=" & LeDay
 
                 If Strings.Left(Lrst, 1) = "^" Then
-                    If Mid(Lrst, 2, Len(Lrst) - 1) <> Space(10) & New String(ChrW(&HF8FB), 10) & "**********" Then
+                    If Mid(Lrst, 2, Len(Lrst) - 1) <> Space(10) & New String(Chr(255), 10) & "**********" Then
                         Sql = Sql & " And Kins.Ecode>='" & Mid(Lrst, 2, 10) & "' And Kins.Ecode<='" & Mid(Lrst, 12, 10) & "'"
                     End If
                     If Mid(Lrst, 22, 10) <> "**********" Then
@@ -1182,7 +1182,7 @@ Partial Public Class Entypa
                     Sql = "Select Eepon,Eonoma,(Select Top 1 Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And Rtrim(Dapol)<>'' Order By Dapol Desc) As Apol " &
                           "From Ergaz Where Ergaz.Ccode='" & Trim(Lrec) & "' And Eypalorom<=2"
                 End If
-                If Lypo <> Space(4) & New String(ChrW(&HF8FB), 4) & "****" Then
+                If Lypo <> Space(4) & New String(Chr(255), 4) & "****" Then
                     Sql = Sql & " And Ergaz.Eypo>='" & Mid(Lypo, 1, 4) & "' And Ergaz.Eypo<='" & Mid(Lypo, 5, 4) & "'"
                 End If
                 If Mid(Lypo, 9, 4) <> "****" Then
@@ -1377,7 +1377,7 @@ Partial Public Class Entypa
                 RstRslt3.Close()
                 Sql = "Select Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod,Company.Camt,Company.Cepon From Kins Inner Join Company On Company.Ccode=Kins.Ccode " &
                       "Where Kins.Ccode='" & Trim(Mid(Lrec, RecCnt, 10)) & "' And Kins.Kapod In (0,1,2,3,6,8,9,10,11) And Kins.Ketos=" & Letos(0) & " And Kins.Kmonth=" & Lapo
-                If Lypo <> Space(4) & New String(ChrW(&HF8FB), 4) & "****" Then
+                If Lypo <> Space(4) & New String(Chr(255), 4) & "****" Then
                     Sql = Sql & " And Kins.Kypo>='" & Mid(Lypo, 1, 4) & "' And Kins.Kypo<='" & Mid(Lypo, 5, 4) & "'"
                 End If
                 If Mid(Lypo, 9, 4) <> "****" Then

@@ -14,7 +14,7 @@ Partial Public Class KinDt
 		If Lbmodule.PopSelected = 0 Then Exit Sub
 		Select Case Lbmodule.PopSelected
 			Case 1
-				LbEktyp.PrtMisthKat(Kin.Ccode, Kin.Ccode, "", "", "", "", "", "", "", Val(Ketos.Text), Val(Kmonth.Text), Val(Kmonth.Text), "(0,1,2,3,4,5,6,7,8)", 1, True, False, False, True, False, False, False, "", 1, New String(" "c, 4), New String(ChrW(&HF8FB), 4), New String("*"c, 4), True, False, False, 0, False, "")
+				LbEktyp.PrtMisthKat(Kin.Ccode, Kin.Ccode, "", "", "", "", "", "", "", Val(Ketos.Text), Val(Kmonth.Text), Val(Kmonth.Text), "(0,1,2,3,4,5,6,7,8)", 1, True, False, False, True, False, False, False, "", 1, New String(" "c, 4), New String(Chr(255), 4), New String("*"c, 4), True, False, False, 0, False, "")
 				
 			Case 2
 				If Trim(Kin.Ccode) = "" Then Exit Sub

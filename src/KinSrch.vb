@@ -246,7 +246,7 @@ Public Class KinSrch
                 If Grd.Row = 0 Then Exit Sub
                 If RecNos(Grd.Row - 1) <> 0 Then
                     AdoRslt.Bookmark = RecNos(Grd.Row - 1)
-                    LbEktyp.PrtMisthKat(CStr(AdoRslt.Fields(6).Value), CStr(AdoRslt.Fields(6).Value), "", "", "", "", "", "", "", CShort(AdoRslt.Fields(3).Value), CByte(AdoRslt.Fields(4).Value), CByte(AdoRslt.Fields(4).Value), "(0,1,2,3,4,5,6,7,8)", 1, True, False, False, True, False, False, False, "", 1, New String(" ", 4), New String(ChrW(&HF8FB), 4), New String("*", 4), True, False, False, 0, False, "")
+                    LbEktyp.PrtMisthKat(CStr(AdoRslt.Fields(6).Value), CStr(AdoRslt.Fields(6).Value), "", "", "", "", "", "", "", CShort(AdoRslt.Fields(3).Value), CByte(AdoRslt.Fields(4).Value), CByte(AdoRslt.Fields(4).Value), "(0,1,2,3,4,5,6,7,8)", 1, True, False, False, True, False, False, False, "", 1, New String(" ", 4), New String(Chr(255), 4), New String("*", 4), True, False, False, 0, False, "")
                 End If
 			Case 3
                 If grd.Row = 0 Then Exit Sub

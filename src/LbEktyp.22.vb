@@ -17,7 +17,7 @@ Partial Module LbEktyp
         Dim FirstNotOpen As Boolean = False
         ' If any of the Akk, Ekk or Mkk filters differs from its default, Taxin is forced to 2,
         ' which in turn turns Synola off on the next line.
-        If Akk <> Space(4) Or Ekk <> ChrW(&HF8FB) & ChrW(&HF8FB) & ChrW(&HF8FB) & ChrW(&HF8FB) Or Mkk <> "****" Then Taxin = 2
+        If Akk <> Space(4) Or Ekk <> Chr(255) & Chr(255) & Chr(255) & Chr(255) Or Mkk <> "****" Then Taxin = 2
         If Taxin = 2 Then Synola = False
         If Synola = True Then EidosKin = False
 

@@ -54,12 +54,11 @@ Partial Module LbEktyp
     Public Sub FixOria(ByRef Apo As String, ByRef Eos As String, ByRef Msk As String, Optional ByVal Mlen As Byte = 10)
         Apo = Trim(Apo)
         Eos = Trim(Eos)
-        ' Padding the lower bound with spaces and the upper with ChrW(&HF8FB) makes the range cover
+        ' Padding the lower bound with spaces and the upper with Chr(255) makes the range cover
         ' every code with that prefix. With Mlen 5, "12" to "3" gives "12   " to "3" plus four
-        ' ChrW(&HF8FB). That is Chr(255) on Greek Windows (code page 1253), a character that sorts
-        ' after every Greek and Latin letter; Mono's Chr(255) there is "?", below letters.
+        ' Chr(255).
         Apo = Apo & New String(" ", Mlen - Len(Trim(Apo)))
-        Eos = Eos & New String(ChrW(&HF8FB), Mlen - Len(Trim(Eos)))
+        Eos = Eos & New String(Chr(255), Mlen - Len(Trim(Eos)))
         ' Bounds given in reverse order are swapped rather than rejected.
         If Apo > Eos Then
             Wstr = Apo

@@ -128,7 +128,7 @@ Public Class PayrollTests
                 Dim Apo As String = " 12", Eos As String = "3", Msk As String = ""
                 FixOria(Apo, Eos, Msk, 5)
                 Assert.Equal("12   ", Apo)
-                Assert.Equal("3" & New String(ChrW(&HF8FB), 4), Eos)
+                Assert.Equal("3" & New String(Chr(255), 4), Eos)
                 Assert.Equal("*****", Msk)
             End Sub)
     End Sub
@@ -138,7 +138,7 @@ Public Class PayrollTests
         Run(Sub()
                 Dim Apo As String = "5", Eos As String = "1", Msk As String = "*****"
                 FixOria(Apo, Eos, Msk, 5)
-                Assert.Equal("1" & New String(ChrW(&HF8FB), 4), Apo)
+                Assert.Equal("1" & New String(Chr(255), 4), Apo)
                 Assert.Equal("5    ", Eos)
                 Assert.Equal("*****", Msk)
             End Sub)
@@ -151,7 +151,7 @@ Public Class PayrollTests
                 FixOria(Apo, Eos, Msk, 5)
                 Assert.Equal("AB%%%", Msk)
                 Assert.Equal("     ", Apo)
-                Assert.Equal(New String(ChrW(&HF8FB), 5), Eos)
+                Assert.Equal(New String(Chr(255), 5), Eos)
             End Sub)
     End Sub
 End Class
