@@ -48,7 +48,12 @@ Public Class PickTests
                 Press(F, Keys.F3)
                 Dim S As LbCodesSrch = Forms.LbCodesSrch
                 Assert.True(S.Visible)
-                S.Grd.Row = 1
+                ' Other tests add banks of their own: the row of bank 0001 is picked.
+                S.Grd.Col = 0
+                S.Grd.Row = Enumerable.Range(1, 14).First(Function(R)
+                                                              S.Grd.Row = R
+                                                              Return S.Grd.Text = "090001"
+                                                          End Function)
                 Press(S, Keys.Enter)
                 Assert.True(S.IsDisposed)
                 Application.DoEvents()
