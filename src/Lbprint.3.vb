@@ -276,7 +276,7 @@ Partial Public Class Lbprint
     Private Sub PictTitles(ByVal DoAll As Boolean)
         'Εδώ κάνει το draw τους τίτλους της Profoma
         'Αν DoAll =False κάνει μόνο τους τίτλους των πεδίων
-        Brush = New Drawing.SolidBrush(Drawing.Graphics.FromImage(Pict.Image).GetNearestColor(Color.Black))
+        Brush = New Drawing.SolidBrush(Color.Black)
         ' A freshly drawn page starts with no marked line.
         MarkLin = -1
         Pict.ForeColor = ColorTranslator.FromOle(Param.Colors(4))
@@ -361,7 +361,7 @@ Partial Public Class Lbprint
         Brush.Dispose()
     End Sub
     Private Sub FindLineHei()
-        Brush = New Drawing.SolidBrush(Drawing.Graphics.FromImage(Pict.Image).GetNearestColor(Color.Black))
+        Brush = New Drawing.SolidBrush(Color.Black)
         ' Runs only when PrtPageLines is 0, and restores CurrentY when done.
         If PrtPageLines = 0 Then
             Picthei = CurrentY

@@ -75,6 +75,9 @@ Partial Public Class Lbprint
         ' Recomputed because the picture may have been enlarged just above.
         Oriz.Maximum = Pict.Width - Frm.Width + Oriz.LargeChange
         Vert.Maximum = Pict.Height - Frm.Height + Vert.LargeChange
+        ' The page is drawn up to Pict.Width and Pict.Height (page number, rules, bottom margin),
+        ' so its picture takes the zoomed size too.
+        Pict.Image = New Bitmap(Pict.Image, Pict.Size)
 
         If RunSub Then PictPages()
     End Sub

@@ -127,6 +127,7 @@ Public Module Prog
         End If
         Restore("MisAna.mdb")
         Restore("Appl.Bt")
+        Restore("Param.Bt")
         ' Main_Load starts the program. Main_Activated's login is left out: cancelled, it ends the process.
         Forms.Main.HasFormBeenActivatedOnce = True
         Global.Norneto.My.MyApplication.KeepActiveControls(Forms.Main)

@@ -1,0 +1,68 @@
+Imports System.Drawing
+
+''' <summary>
+''' The print preview (Lbprint) that the reports open, as a new install draws it: the users'
+''' settings record it takes its colours from (Param.Bt, shipped beside the program) and the page
+''' of the company index (J02), read from the preview's picture.
+''' </summary>
+Public Class PrintTests
+    ' Param.Bt as shipped is read in full (not taken for an older, shorter file and rewritten):
+    ' every user has every menu right and there are no passwords.
+    <Fact>
+    Public Sub NewInstallParamGivesEveryUserTheMenusAndNoPasswords()
+        Run(Sub()
+                Restore("Param.Bt")
+                Dim Shipped As Byte() = File.ReadAllBytes(Path.Combine(ProgDir, "Param.Bt"))
+                Lbmodule.LoadParam()
+                Assert.Equal(Shipped, File.ReadAllBytes(Path.Combine(ProgDir, "Param.Bt")))
+                Assert.All(Param.MnuJobs.Cast(Of Byte), Sub(Right) Assert.Equal(1, CInt(Right)))
+                Assert.All(Param.PassWrd, Sub(Pass) Assert.Equal("", Trim(Pass)))
+                Assert.Equal("11000", Param.Filler)
+            End Sub)
+    End Sub
+
+    ''' <summary>Pixels of Page between rows Top and Bottom, columns Left and Right, that are not Back.</summary>
+    Private Shared Function Ink(ByVal Page As Bitmap, ByVal Back As Color, ByVal Top As Integer, ByVal Bottom As Integer, ByVal Left As Integer, ByVal Right As Integer) As Integer
+        For Y As Integer = Top To Math.Min(Bottom, Page.Height - 1)
+            For X As Integer = Left To Math.Min(Right, Page.Width - 1)
+                If Page.GetPixel(X, Y).ToArgb() <> Back.ToArgb() Then Ink += 1
+            Next
+        Next
+    End Function
+
+    ' J02: the company index, printed from the company search (F7, Ευρετήριο), opens the preview
+    ' on its first page: the company, date and page number, the report's title and its column
+    ' headings above the rules, then the companies' lines, dark on light.
+    <Fact>
+    Public Sub J02CompanyIndexPreviewShowsTitlesHeadingsAndLines()
+        Run(Sub()
+                CompanyTests.NewCompany("I01", "ΕΥΡΕΤΗΡΙΟ ΠΡΩΤΗ Α.Ε.")
+                CompanyTests.NewCompany("I02", "ΕΥΡΕΤΗΡΙΟ ΔΕΥΤΕΡΗ Α.Ε.")
+                Forms.Main.MainTools.Items(0).PerformClick()
+                AnswerForm = Function(D As Form)
+                                 If Not TypeOf D Is LbPopUp Then Return False
+                                 CType(D, LbPopUp).Mnu01.PerformClick()
+                                 Return True
+                             End Function
+                Press(Forms.LbCompSrch, Keys.F7)
+                Assert.Empty(Shown)
+                Dim F As Lbprint = Application.OpenForms.OfType(Of Lbprint)().Single()
+                Assert.Equal("Ευρετήριο Εταιρειών", F.Text)
+                Dim Page As New Bitmap(F.Pict.Image)
+                Dim W As Integer = F.Pict.Width
+                ' The rules drawn from margin to margin: under the title, under the headings and
+                ' under each company.
+                Dim Rules As List(Of Integer) = Enumerable.Range(37, Page.Height - 37).Where(Function(Y) Enumerable.Range(24, Page.Width - 48).All(Function(X) Page.GetPixel(X, Y).GetBrightness() < 0.3)).ToList()
+                Assert.True(Rules.Count >= 4, "rules: " & String.Join(",", Rules))
+                ' Company, date and page number on the first line, the title under them.
+                Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, 23, W \ 3) > 0, "no company")
+                Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, W \ 3, 2 * W \ 3) > 0, "no date or title")
+                Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, 2 * W \ 3, W - 24) > 0, "no page number")
+                Assert.True(Ink(Page, Color.White, Rules(0) + 1, Rules(1) - 1, 23, W - 24) > 0, "no headings")
+                ' The second company's line (the first is marked): text on a light row.
+                Dim Row As Color = Page.GetPixel(24, Rules(2) + 3)
+                Assert.True(Row.GetBrightness() > 0.8, "row colour " & Row.ToString())
+                Assert.True(Ink(Page, Row, Rules(2) + 1, Rules(3) - 1, 23, W - 24) > 0, "no text on the line")
+            End Sub)
+    End Sub
+End Class
