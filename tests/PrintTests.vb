@@ -36,6 +36,9 @@ Public Class PrintTests
     <Fact>
     Public Sub J02CompanyIndexPreviewShowsTitlesHeadingsAndLines()
         Run(Sub()
+                ' Main as Main_Activated leaves it, maximized (here with no window manager to do it):
+                ' the preview takes its size from Main's.
+                Forms.Main.Size = New Size(1600, 1000)
                 CompanyTests.NewCompany("I01", "ΕΥΡΕΤΗΡΙΟ ΠΡΩΤΗ Α.Ε.")
                 CompanyTests.NewCompany("I02", "ΕΥΡΕΤΗΡΙΟ ΔΕΥΤΕΡΗ Α.Ε.")
                 Forms.Main.MainTools.Items(0).PerformClick()
