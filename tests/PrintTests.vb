@@ -36,36 +36,43 @@ Public Class PrintTests
     <Fact>
     Public Sub J02CompanyIndexPreviewShowsTitlesHeadingsAndLines()
         Run(Sub()
-                ' Main as Main_Activated leaves it, maximized (here with no window manager to do it):
-                ' the preview takes its size from Main's.
-                Forms.Main.Size = New Size(1600, 1000)
-                CompanyTests.NewCompany("I01", "ΕΥΡΕΤΗΡΙΟ ΠΡΩΤΗ Α.Ε.")
-                CompanyTests.NewCompany("I02", "ΕΥΡΕΤΗΡΙΟ ΔΕΥΤΕΡΗ Α.Ε.")
-                Forms.Main.MainTools.Items(0).PerformClick()
-                AnswerForm = Function(D As Form)
-                                 If Not TypeOf D Is LbPopUp Then Return False
-                                 CType(D, LbPopUp).Mnu01.PerformClick()
-                                 Return True
-                             End Function
-                Press(Forms.LbCompSrch, Keys.F7)
-                Assert.Empty(Shown)
-                Dim F As Lbprint = Application.OpenForms.OfType(Of Lbprint)().Single()
-                Assert.Equal("Ευρετήριο Εταιρειών", F.Text)
-                Dim Page As New Bitmap(F.Pict.Image)
-                Dim W As Integer = F.Pict.Width
-                ' The rules drawn from margin to margin: under the title, under the headings and
-                ' under each company.
-                Dim Rules As List(Of Integer) = Enumerable.Range(37, Page.Height - 37).Where(Function(Y) Enumerable.Range(24, Page.Width - 48).All(Function(X) Page.GetPixel(X, Y).GetBrightness() < 0.3)).ToList()
-                Assert.True(Rules.Count >= 4, "rules: " & String.Join(",", Rules))
-                ' Company, date and page number on the first line, the title under them.
-                Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, 23, W \ 3) > 0, "no company")
-                Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, W \ 3, 2 * W \ 3) > 0, "no date or title")
-                Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, 2 * W \ 3, W - 24) > 0, "no page number")
-                Assert.True(Ink(Page, Color.White, Rules(0) + 1, Rules(1) - 1, 23, W - 24) > 0, "no headings")
-                ' The second company's line (the first is marked): text on a light row.
-                Dim Row As Color = Page.GetPixel(24, Rules(2) + 3)
-                Assert.True(Row.GetBrightness() > 0.8, "row colour " & Row.ToString())
-                Assert.True(Ink(Page, Row, Rules(2) + 1, Rules(3) - 1, 23, W - 24) > 0, "no text on the line")
+                ' The MDI area that Main_Resize measures once Main_Activated has maximized Main (no
+                ' window manager does that here): the preview sizes itself from it.
+                Dim Area As Short() = {MainClWid, MainClHei}
+                MainClWid = 1390 : MainClHei = 893
+                Try
+                    CompanyTests.NewCompany("I01", "ΕΥΡΕΤΗΡΙΟ ΠΡΩΤΗ Α.Ε.")
+                    CompanyTests.NewCompany("I02", "ΕΥΡΕΤΗΡΙΟ ΔΕΥΤΕΡΗ Α.Ε.")
+                    Forms.Main.MainTools.Items(0).PerformClick()
+                    AnswerForm = Function(D As Form)
+                                     If Not TypeOf D Is LbPopUp Then Return False
+                                     ' Its first item, Ευρετήριο, picked (closed as the harness closes a dialog).
+                                     PopSelected = 1
+                                     D.DialogResult = DialogResult.OK
+                                     Return True
+                                 End Function
+                    Press(Forms.LbCompSrch, Keys.F7)
+                    Assert.Empty(Shown)
+                    Dim F As Lbprint = Application.OpenForms.OfType(Of Lbprint)().Single()
+                    Assert.Equal("Ευρετήριο Εταιρειών", F.Text)
+                    Dim Page As New Bitmap(F.Pict.Image)
+                    Dim W As Integer = F.Pict.Width
+                    ' The rules drawn from margin to margin: under the title, under the headings and
+                    ' under each company.
+                    Dim Rules As List(Of Integer) = Enumerable.Range(37, Page.Height - 37).Where(Function(Y) Enumerable.Range(24, Page.Width - 48).All(Function(X) Page.GetPixel(X, Y).GetBrightness() < 0.3)).ToList()
+                    Assert.True(Rules.Count >= 4, "rules: " & String.Join(",", Rules))
+                    ' Company, date and page number on the first line, the title under them.
+                    Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, 23, W \ 3) > 0, "no company")
+                    Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, W \ 3, 2 * W \ 3) > 0, "no date or title")
+                    Assert.True(Ink(Page, Color.White, 37, Rules(0) - 1, 2 * W \ 3, W - 24) > 0, "no page number")
+                    Assert.True(Ink(Page, Color.White, Rules(0) + 1, Rules(1) - 1, 23, W - 24) > 0, "no headings")
+                    ' The second company's line (the first is marked): text on a light row.
+                    Dim Row As Color = Page.GetPixel(24, Rules(2) + 3)
+                    Assert.True(Row.GetBrightness() > 0.8, "row colour " & Row.ToString())
+                    Assert.True(Ink(Page, Row, Rules(2) + 1, Rules(3) - 1, 23, W - 24) > 0, "no text on the line")
+                Finally
+                    MainClWid = Area(0) : MainClHei = Area(1)
+                End Try
             End Sub)
     End Sub
 End Class
