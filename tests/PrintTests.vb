@@ -23,11 +23,13 @@ Public Class PrintTests
 
     ''' <summary>Pixels of Page between rows Top and Bottom, columns Left and Right, that are not Back.</summary>
     Private Shared Function Ink(ByVal Page As Bitmap, ByVal Back As Color, ByVal Top As Integer, ByVal Bottom As Integer, ByVal Left As Integer, ByVal Right As Integer) As Integer
+        Dim Count As Integer = 0
         For Y As Integer = Top To Math.Min(Bottom, Page.Height - 1)
             For X As Integer = Left To Math.Min(Right, Page.Width - 1)
-                If Page.GetPixel(X, Y).ToArgb() <> Back.ToArgb() Then Ink += 1
+                If Page.GetPixel(X, Y).ToArgb() <> Back.ToArgb() Then Count += 1
             Next
         Next
+        Return Count
     End Function
 
     ' J02: the company index, printed from the company search (F7, Ευρετήριο), opens the preview
