@@ -135,7 +135,7 @@ Public Class SlipTests
                     F.SaveBut.PerformClick()
                     EmployeeTests.AddRow("Oik", "Ccode='SL6'", "Pcode='0001'", "Jcode='0001'", "Ecode='" & Code & "'", "Oetos=2022", "Omonth=3", "Odays=10", "Ohmeres1=10000", "Otakt='11111111111'", "OtamCod='0900'")
                 Next
-                EmployeeTests.AddRow("Kins", "Ccode='SL6'", "Ecode='1'", "Ketos=2022", "Kmonth=3")
+                EmployeeTests.AddRow("Kins", "Ccode='SL6'", "Ecode='1'", "Ketos=2022", "Kmonth=3", "Kypo='0001'")
                 ' Were the same insert retried, the row is taken away at the second message, so the run ends.
                 AnswerForm = Function(D As Form)
                                  If Shown.Where(Function(M) M = "Η εγγραφή υπάρχει ήδη.").Count() = 2 Then MisCon.Execute("Delete From Kins Where Ccode='SL6' And Ecode='1'")
