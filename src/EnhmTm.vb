@@ -355,6 +355,10 @@ Telos:
             If RstRslt.Fields(17).Value = 1 Then ImIs = Kyl(ErgNo).EbardNo Else ImIs = 0
             Kins.Ccode = Ccode.Text : Kins.Ecode = Kyl(ErgNo).Ergaz : Kins.Ketos = Val(Etos.Text) : Kins.Kmonth = Val(Mon.Text) : Kins.Kapod = 0
             LoadKinErg(Kins, Rst1, True, False, False, True, False)
+            ' The programme's days with a shift, read as FixHours reads them, are the days worked
+            ' that CalcHmErg counts.
+            Dim Prg As String = IIf(RstRslt.Fields(17).Value = 1, Bprg(ImIs), Kyl(ErgNo).Eprg)
+            For I = 0 To 30 : Kins.Khmerol(I) = IIf(Mid(Prg, I + 1, 1) <> "Ρ" And Trim(Mid(Prg, I + 1, 1)) <> "", 1, 0) : Next
             SumYp = Syper(ImIs, 4)
             ' The day count is forced to 25 only when Fields(4) is 5, the group number is at most
             ' Fields(5) and IypalOrom is 1.
