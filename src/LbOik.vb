@@ -178,7 +178,7 @@ Partial Module LbOik
                     '----
                     If Proj <> RstHmer(1).Value Or Comp <> RstHmer(0).Value Then
                         Rst.Open("Select Pper,Faseis,Fensima0,Fensima1,Fensima2,Fensima3,Fensima4,Fensima5,Fensima6,Fensima7,Fensima8,Fensima9 From Project Where Ccode='" & SqlQuote(RstHmer(0).Value) & "' And Pcode='" & SqlQuote(RstHmer(1).Value) & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
-                        Kod = ""
+                        Kod = "" : S = ""
                         ' Planned days and phase descriptions are reset for each project. Kod
                         ' holds up to ten 4-character phase codes.
                         For I = 0 To 9
@@ -215,22 +215,24 @@ Partial Module LbOik
                     Next
                 End If
                 RstHmer.MoveNext()
+                ' A project's phase lines follow its own heading line, once its last row is read.
+                If Not RstHmer.EOF Then If Comp = RstHmer(0).Value And Proj = RstHmer(1).Value Then Continue Do
+                For I = 0 To 9
+                    Astr = Format(Hmery(I, 1), "###,###,###")
+                    If Len(Astr) < 11 Then Astr = New String(" "c, 11 - Len(Astr)) & Astr
+                    Lin = Astr & " "
+                    Astr = Format(Hmery(I, 0), "###,###,###")
+                    If Len(Astr) < 11 Then Astr = New String(" "c, 11 - Len(Astr)) & Astr
+                    Lin = Lin & Astr & " "
+                    ' Remaining days are planned minus actual, e.g. 120 - 95 = 25, right-aligned in 7
+                    ' columns.
+                    Astr = Format(Hmery(I, 0) - Hmery(I, 1), "###,###,###")
+                    If Len(Astr) < 7 Then Astr = New String(" "c, 7 - Len(Astr)) & Astr
+                    Lin = Lin & Astr
+                    Lin = Lpers(I) & New String(" "c, 41 - Len(Lpers(I))) & Lin
+                    Ht.PutLine((Lin) & New String(" "c, 92 - Len(Lin)) & "2    ", "")
+                Next
             Loop Until RstHmer.EOF
-            For I = 0 To 9
-                Astr = Format(Hmery(I, 1), "###,###,###")
-                If Len(Astr) < 11 Then Astr = New String(" "c, 11 - Len(Astr)) & Astr
-                Lin = Astr & " "
-                Astr = Format(Hmery(I, 0), "###,###,###")
-                If Len(Astr) < 11 Then Astr = New String(" "c, 11 - Len(Astr)) & Astr
-                Lin = Lin & Astr & " "
-                ' Remaining days are planned minus actual, e.g. 120 - 95 = 25, right-aligned in 7
-                ' columns.
-                Astr = Format(Hmery(I, 0) - Hmery(I, 1), "###,###,###")
-                If Len(Astr) < 7 Then Astr = New String(" "c, 7 - Len(Astr)) & Astr
-                Lin = Lin & Astr
-                Lin = Lpers(I) & New String(" "c, 41 - Len(Lpers(I))) & Lin
-                Ht.PutLine((Lin) & New String(" "c, 92 - Len(Lin)) & "2    ", "")
-            Next
             Ht.FixTitles("Πραγματοποιηθέντα Ημερομίσθια / Φάση", 0, False)
             Ht.FixTitles("Εταιρεία                                |Οικοδομικό Εργο                                   |", 1, True)
             Ht.FixTitles("Φάση                                    |Πραγμ.Ημερ.|Προβλ.Ημερ.|                          |", 2, True)

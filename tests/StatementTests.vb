@@ -1,4 +1,39 @@
 Public Class StatementTests
+    ''' <summary>The lines a report put into the print preview (Lbprint) it opened.</summary>
+    Private Shared Function Printed() As String()
+        Dim L As Lbprint = Application.OpenForms.OfType(Of Lbprint)().Single()
+        Dim Field = Function(Name As String) GetType(Lbprint).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(L)
+        Return CType(Field("PrtLines"), String()).Take(CInt(Field("PrtCount"))).ToArray()
+    End Function
+
+    ' Οικοδομικά/Εκτυπώσεις/Πραγματοποιηθέντα Ημερομίσθια: two projects sharing phase 0001, each
+    ' line of phase days under its own project.
+    <Fact>
+    Public Sub J72PrintsEachProjectsPhasesUnderIt()
+        Run(Sub()
+                CompanyTests.NewCompany("O01", "ΟΙΚΟΔΟΜΙΚΗ Α.Ε.")
+                EmployeeTests.AddRow("Jobs", "Jcode='0001'", "Jper='ΘΕΜΕΛΙΑ'")
+                EmployeeTests.AddRow("Jobs", "Jcode='0002'", "Jper='ΣΚΕΛΕΤΟΣ'")
+                EmployeeTests.AddRow("Project", "Ccode='O01'", "Pcode='1001'", "Pper='ΠΟΛΥΚΑΤΟΙΚΙΑ Α'", "Faseis='00020001'", "Fensima0=50", "Fensima1=100")
+                EmployeeTests.AddRow("Project", "Ccode='O01'", "Pcode='1002'", "Pper='ΠΟΛΥΚΑΤΟΙΚΙΑ Β'", "Faseis='0002'", "Fensima0=80")
+                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1001'", "Jcode='0001'", "Ecode='1'", "Oetos=2022", "Omonth=3", "Odays=20")
+                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1001'", "Jcode='0002'", "Ecode='1'", "Oetos=2022", "Omonth=3", "Odays=5")
+                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1002'", "Jcode='0002'", "Ecode='2'", "Oetos=2022", "Omonth=3", "Odays=30")
+                Scomp = "O01"
+                ProgramMenu(612)
+                Forms.PrtOik.Button1.PerformClick()
+                ' Each project's heading, then its ten phase slots: done, planned, left.
+                Dim Lines As String() = Printed()
+                Assert.Equal(22, Lines.Length)
+                Assert.StartsWith("ΟΙΚΟΔΟΜΙΚΗ Α.Ε.", Lines(0))
+                Assert.Contains("ΠΟΛΥΚΑΤΟΙΚΙΑ Α", Lines(0))
+                Assert.Equal("ΣΚΕΛΕΤΟΣ".PadRight(41) & "          5          50      45", Lines(1).Substring(0, 72))
+                Assert.Equal("ΘΕΜΕΛΙΑ".PadRight(41) & "         20         100      80", Lines(2).Substring(0, 72))
+                Assert.Contains("ΠΟΛΥΚΑΤΟΙΚΙΑ Β", Lines(11))
+                Assert.Equal("ΣΚΕΛΕΤΟΣ".PadRight(41) & "         30          80      50", Lines(12).Substring(0, 72))
+            End Sub)
+    End Sub
+
     ''' <summary>A company and its daily-wage employees 1 and 2 (schedule 0001, Monday to Friday), hired 01/01/2022.</summary>
     Private Shared Sub Hire(ByVal Company As String)
         CompanyTests.NewCompany(Company, "ΚΑΤΑΣΤΑΣΕΙΣ Α.Ε.")
