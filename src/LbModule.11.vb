@@ -440,9 +440,9 @@ Again:
                     If s = "" Then Exit Sub
 
                     MnuDezine = True
-                    ' FixCtrls runs on the first nine top level menu items, so MainMnu must have
-                    ' at least nine items.
-                    For I = 0 To 8
+                    ' FixCtrls runs on top level menu items 1 to 8, the menus whose rights the
+                    ' login applies; item 0, the logo, has no drop-down items for its Byte counters.
+                    For I = 1 To 8
                         FixCtrls(Main.MainMnu.Items(I))
                     Next
                 End If

@@ -61,6 +61,34 @@ Public Class StatementTests
         Next
     End Sub
 
+    ' Βοηθητικές/Γενικές Εργασίες/Ορισμός Μενού Χρηστών for user 1: the stored rights are ticked,
+    ' a click unticks one, and leaving design mode (Exodos) stores it.
+    <Fact>
+    Public Sub J87TicksAUsersRightsAndStoresAChange()
+        Run(Sub()
+                Param.MnuJobs(1, 101) = 1 : Param.MnuJobs(1, 102) = 0
+                AnswerForm = Function(D As Form)
+                                 If D.Text <> "Επιλογή Χρήστη" Then Return False
+                                 D.Controls.OfType(Of TextBox)().Single().Text = "1"
+                                 D.Controls.OfType(Of Button)().First(Function(B) B.Text = "OK").PerformClick()
+                                 Return True
+                             End Function
+                Try
+                    ProgramMenu(511)
+                    Assert.Empty(Shown)
+                    Assert.True(Forms.Main.Mn1101.Checked)
+                    Assert.False(Forms.Main.Mn1102.Checked)
+                    Forms.Main.Mn1101.PerformClick()
+                    Forms.Main.Exodos()
+                    Assert.Equal({"Επιβεβαίωση καταχώρησης δικαιωμάτων"}, Shown)
+                    Assert.Equal(0, Param.MnuJobs(1, 101))
+                    Assert.Equal(9, CInt(Suser))
+                Finally
+                    MnuDezine = False : Suser = 9
+                End Try
+            End Sub)
+    End Sub
+
     ' Κυλιόμενα Ωράρια/Ενημέρωση Μισθοδοσίας: a department whose programme gives group 0 the
     ' morning shift on 1-10 March, weekend included, and rest days after.
     <Fact>
