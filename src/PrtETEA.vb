@@ -594,7 +594,7 @@ LastOne:
 		Dim OldEisf(1) As Integer : OldEisf(0) = Eisf(0, 0) : OldEisf(1) = Eisf(0, 1)
 		For Kod = 0 To 9
 			If (Apods(Kod) <> 0) And ((Kod = 0) Or (Kod >= 6)) Then
-				If RoundNum(Apods(Kod) * (Posost(0) + Posost(1)) / 1000000, 0) > OldEisf(0) + OldEisf(1) Then
+				If RoundNum(CDbl(Apods(Kod)) * (Posost(0) + Posost(1)) / 1000000, 0) > OldEisf(0) + OldEisf(1) Then
 					Apods(Kod) = RoundNum((OldEisf(0) + OldEisf(1)) * (1000000 / (Posost(0) + Posost(1))), 0)
 					Eisf(Kod, 0) = RoundNum(Apods(Kod) * (Posost(0) / 1000000), 0) : Eisf(Kod, 1) = RoundNum(Apods(Kod) * (Posost(1) / 1000000), 0)
 					OldEisf(0) = 0 : OldEisf(1) = 0
@@ -908,7 +908,7 @@ LastOne:
 		Eis = Eisf(0, 0) + Eisf(0, 1)
 		For Kod = 0 To 9
 			If (Apods(Kod) <> 0) And ((Kod = 0) Or (Kod >= 6)) Then
-				If ((Apods(Kod) * (Posost(0) + Posost(1)) / 1000000) > Eis) Then
+				If ((CDbl(Apods(Kod)) * (Posost(0) + Posost(1)) / 1000000) > Eis) Then
 					Apods(Kod) = RoundNum((Eis) * (1000000 / (Posost(0) + Posost(1))), 0)
 					Eisf(Kod, 0) = RoundNum(Apods(Kod) * (Posost(0) / 1000000), 0) : Eisf(Kod, 1) = RoundNum(Apods(Kod) * (Posost(1) / 1000000), 0)
 					Exit For

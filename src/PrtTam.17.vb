@@ -391,7 +391,7 @@ Partial Class PrtTam
         Eispos = Eisf(0, 0, 0) + Eisf(0, 0, 1) + Eisf(10, 0, 0) + Eisf(10, 0, 1)
         For K = 0 To 10
             If Apods(K) <> 0 And (K = 0 Or K >= 6) Then
-                If Apods(K) * (Posost(0) + Posost(1)) / 1000000.0 > Eispos Then
+                If CDbl(Apods(K)) * (Posost(0) + Posost(1)) / 1000000.0 > Eispos Then
                     Apods(K) = RoundNum(Eispos * (1000000.0# / (Posost(0) + Posost(1))), 0)
                     Eisf(K, 0, 0) = RoundNum(Apods(K) * (Posost(0) / 1000000.0#), 0)
                     Eisf(K, 0, 1) = RoundNum(Apods(K) * (Posost(1) / 1000000.0#), 0)

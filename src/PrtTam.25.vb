@@ -99,6 +99,7 @@ Partial Public Class PrtTam
         GoTo NoErr
 WrtTEAXErr:
         MsgBox(Err.Description, vbCritical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
 NoErr:
         Rst.Close() : Rst = Nothing
         On Error GoTo 0
@@ -180,7 +181,7 @@ NoErr:
                 ' the two rates and takes its part from SumApod. The first one that would go over
                 ' is cut to what is left, and the loop then stops, so later buckets keep their
                 ' zero contributions and are not written.
-                If (Apods(M) * (Posost(0) + Posost(1))) / 1000000 > SumApod Then
+                If (CDbl(Apods(M)) * (Posost(0) + Posost(1))) / 1000000 > SumApod Then
                     Apods(M) = RoundNum((SumApod * (1000000 / (Posost(0) + Posost(1)))), 0)
                     Eisf(M, 0) = RoundNum((Apods(M) * (Posost(0) / 1000000)), 0)
                     Eisf(M, 1) = RoundNum((Apods(M) * (Posost(1) / 1000000)), 0)

@@ -39,7 +39,7 @@ Partial Public Class PrtTam
                 If M Then
                     If M < 6 Then GoTo NxM_WrtTEAYFE
                 End If
-                If Apods(M) * (Posost(0) + Posost(1)) / 1000000 > O1 Then
+                If CDbl(Apods(M)) * (Posost(0) + Posost(1)) / 1000000 > O1 Then
                     Apods(M) = RoundNum(O1 * (1000000 / (Posost(0) + Posost(1))), 0)
                     Eisf(M, 0, 0) = RoundNum(Apods(M) * (Posost(0) / 1000000), 0)
                     Eisf(M, 0, 1) = RoundNum(Apods(M) * (Posost(1) / 1000000), 0)

@@ -1,3 +1,9 @@
+''' <summary>
+''' Statements and files of the payroll: the insurance-fund statements and files of J34 and J37
+''' (PrtTam, PrtETEA) for employees paid by J20, the construction report of realised day-wages
+''' (J72), the rotating-shift payroll update (J76) and the per-user menu rights (J87), each run
+''' from its menu entry (ProgramMenu) or form as the program opens it.
+''' </summary>
 Public Class StatementTests
     ''' <summary>The lines a report put into the print preview (Lbprint) it opened.</summary>
     Private Shared Function Printed() As String()
@@ -5,34 +11,6 @@ Public Class StatementTests
         Dim Field = Function(Name As String) GetType(Lbprint).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(L)
         Return CType(Field("PrtLines"), String()).Take(CInt(Field("PrtCount"))).ToArray()
     End Function
-
-    ' Οικοδομικά/Εκτυπώσεις/Πραγματοποιηθέντα Ημερομίσθια: two projects sharing phase 0001, each
-    ' line of phase days under its own project.
-    <Fact>
-    Public Sub J72PrintsEachProjectsPhasesUnderIt()
-        Run(Sub()
-                CompanyTests.NewCompany("O01", "ΟΙΚΟΔΟΜΙΚΗ Α.Ε.")
-                EmployeeTests.AddRow("Jobs", "Jcode='0001'", "Jper='ΘΕΜΕΛΙΑ'")
-                EmployeeTests.AddRow("Jobs", "Jcode='0002'", "Jper='ΣΚΕΛΕΤΟΣ'")
-                EmployeeTests.AddRow("Project", "Ccode='O01'", "Pcode='1001'", "Pper='ΠΟΛΥΚΑΤΟΙΚΙΑ Α'", "Faseis='00020001'", "Fensima0=50", "Fensima1=100")
-                EmployeeTests.AddRow("Project", "Ccode='O01'", "Pcode='1002'", "Pper='ΠΟΛΥΚΑΤΟΙΚΙΑ Β'", "Faseis='0002'", "Fensima0=80")
-                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1001'", "Jcode='0001'", "Ecode='1'", "Oetos=2022", "Omonth=3", "Odays=20")
-                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1001'", "Jcode='0002'", "Ecode='1'", "Oetos=2022", "Omonth=3", "Odays=5")
-                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1002'", "Jcode='0002'", "Ecode='2'", "Oetos=2022", "Omonth=3", "Odays=30")
-                Scomp = "O01"
-                ProgramMenu(612)
-                Forms.PrtOik.Button1.PerformClick()
-                ' Each project's heading, then its ten phase slots: done, planned, left.
-                Dim Lines As String() = Printed()
-                Assert.Equal(22, Lines.Length)
-                Assert.StartsWith("ΟΙΚΟΔΟΜΙΚΗ Α.Ε.", Lines(0))
-                Assert.Contains("ΠΟΛΥΚΑΤΟΙΚΙΑ Α", Lines(0))
-                Assert.Equal("ΣΚΕΛΕΤΟΣ".PadRight(41) & "          5          50      45", Lines(1).Substring(0, 72))
-                Assert.Equal("ΘΕΜΕΛΙΑ".PadRight(41) & "         20         100      80", Lines(2).Substring(0, 72))
-                Assert.Contains("ΠΟΛΥΚΑΤΟΙΚΙΑ Β", Lines(11))
-                Assert.Equal("ΣΚΕΛΕΤΟΣ".PadRight(41) & "         30          80      50", Lines(12).Substring(0, 72))
-            End Sub)
-    End Sub
 
     ''' <summary>A company and its daily-wage employees 1 and 2 (schedule 0001, Monday to Friday), hired 01/01/2022.</summary>
     Private Shared Sub Hire(ByVal Company As String)
@@ -61,31 +39,176 @@ Public Class StatementTests
         Next
     End Sub
 
-    ' Βοηθητικές/Γενικές Εργασίες/Ορισμός Μενού Χρηστών for user 1: the stored rights are ticked,
-    ' a click unticks one, and leaving design mode (Exodos) stores it.
+    ''' <summary>
+    ''' The company's employees 1 and 2 insured with a fund of kind Kind (3% each side) and paid for
+    ''' March 2022 by J20: 27 days, 1.350,00 and 40,50 + 40,50 of contributions each.
+    ''' </summary>
+    Private Shared Sub Insure(ByVal Company As String, ByVal Kind As String)
+        If CInt(Scalar("Select Count(*) From Tam Where Tcode='" & Kind & "'")) = 0 Then
+            EmployeeTests.AddRow("Codes", "Ccode='10" & Kind & "'", "Cline='ΤΑΜΕΙΟ " & Kind & "'")
+            EmployeeTests.AddRow("Tam", "Tcode='" & Kind & "'", "Tper='ΤΑΜΕΙΟ " & Kind & "'", "Ttameio='" & Kind & "'", "TallKin=1")
+            EmployeeTests.AddRow("TamIst", "Icode='" & Kind & "'", "Ietos=2022", "Imonth=1", "Iplaf1=600000", "Iplaf2=600000", "Iposost1=30000", "Iposost2=30000")
+        End If
+        Hire(Company)
+        ' In place of fund 0900, typed in the form, which has no rates.
+        MisCon.Execute("Update Ergaz Set EtamCod='" & Kind & "' Where Ccode='" & Company & "'")
+        Dim Y As YpolMis = Forms.YpolMis
+        Y.Show()
+        TypeInto(Y, Y.Ccode(0), Company)
+        TypeInto(Y, Y.Ccode(1), Company)
+        TypeInto(Y, Y.Etos, "2022")
+        TypeInto(Y, Y.Mon, "3")
+        Y.Button1.PerformClick()
+        Y.Close()
+        Scomp = Company
+    End Sub
+
+    ''' <summary>Opens Κατάσταση Ασφάλισης Index (ProgramMenu) for March 2022 of the selected company.</summary>
+    Private Shared Function Statement(ByVal Index As Short) As PrtTam
+        ProgramMenu(Index)
+        Dim P As PrtTam = Forms.PrtTam
+        TypeInto(P, P.Etos, "2022")
+        TypeInto(P, P.Mon(0), "3")
+        Shown.Clear()
+        Return P
+    End Function
+
+    ''' <summary>Answers the output file dialog (DumFrm) with Name beside the program, as the user picks it.</summary>
+    Private Shared Function SaveAs(ByVal Name As String) As String
+        Dim File As String = Path.Combine(ProgDir, Name)
+        IO.File.Delete(File)
+        AnswerForm = Function(D As Form)
+                         If Not TypeOf D Is DumFrm Then Return False
+                         FlExtName = File
+                         D.Close()
+                         Return True
+                     End Function
+        Return File
+    End Function
+
+    ' Εκτυπώσεις/Μισθοδοσία/Κατάσταση Ασφάλισης/Κατάσταση ΤΕΑΥΦΕ, printed for two employees.
     <Fact>
-    Public Sub J87TicksAUsersRightsAndStoresAChange()
+    Public Sub J34PrintsTheTeayfeStatementOfOrdinaryWages()
         Run(Sub()
-                Param.MnuJobs(1, 101) = 1 : Param.MnuJobs(1, 102) = 0
-                AnswerForm = Function(D As Form)
-                                 If D.Text <> "Επιλογή Χρήστη" Then Return False
-                                 D.Controls.OfType(Of TextBox)().Single().Text = "1"
-                                 D.Controls.OfType(Of Button)().First(Function(B) B.Text = "OK").PerformClick()
-                                 Return True
-                             End Function
-                Try
-                    ProgramMenu(511)
-                    Assert.Empty(Shown)
-                    Assert.True(Forms.Main.Mn1101.Checked)
-                    Assert.False(Forms.Main.Mn1102.Checked)
-                    Forms.Main.Mn1101.PerformClick()
-                    Forms.Main.Exodos()
-                    Assert.Equal({"Επιβεβαίωση καταχώρησης δικαιωμάτων"}, Shown)
-                    Assert.Equal(0, Param.MnuJobs(1, 101))
-                    Assert.Equal(9, CInt(Suser))
-                Finally
-                    MnuDezine = False : Suser = 9
-                End Try
+                Insure("T01", "0013")
+                Statement(417).Button1.PerformClick()
+                Dim Lines As String() = Printed().Where(Function(L) L.Contains("ΕΡΓΑΖΟΜΕΝΟΣ")).ToArray()
+                Assert.Equal(2, Lines.Length)
+                Assert.All(Lines, Sub(L) Assert.Matches("1350,00 +17,36 +40,50 +23,14 +81,00", L))
+            End Sub)
+    End Sub
+
+    ' The same fund's file (Αρχείο): each employee's lines of wages and contributions.
+    <Fact>
+    Public Sub J34WritesTheTeayfeFile()
+        Run(Sub()
+                Insure("T02", "0013")
+                Dim F As String = SaveAs("teayfe.txt")
+                Statement(417).Button2.PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                Assert.Equal(2, File.ReadAllLines(F).Count(Function(L) L.Contains("027000135000000017360000405")))
+            End Sub)
+    End Sub
+
+    ' Αρχείο ΤΕΑΧ.
+    <Fact>
+    Public Sub J34WritesTheTeaxFile()
+        Run(Sub()
+                Insure("T03", "0014")
+                Dim F As String = SaveAs("teax.txt")
+                Statement(416).Button2.PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                Assert.Equal(2, File.ReadAllLines(F).Count(Function(L) L.Contains("02710001350000000405000004050")))
+            End Sub)
+    End Sub
+
+    ' An error while the ΤΕΑΧ file is written (an employee whose registry numbers were never
+    ' stored) is shown, and the file is closed: the next file job can open it.
+    <Fact>
+    Public Sub J34TeaxFileErrorLeavesNoFileOpen()
+        Run(Sub()
+                Insure("T07", "0014")
+                MisCon.Execute("Update Ergaz Set EariMhtr=Null Where Ccode='T07' And Ecode='2'")
+                SaveAs("teax-error.txt")
+                Statement(416).Button2.PerformClick()
+                Assert.Contains(Shown, Function(M) M.Contains("DBNull"))
+                MisCon.Execute("Update Ergaz Set EariMhtr='1234567' Where Ccode='T07'")
+                Dim F As String = SaveAs("teax-again.txt")
+                Statement(416).Button2.PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                Assert.Equal(2, File.ReadAllLines(F).Length)
+            End Sub)
+    End Sub
+
+    ' Αρχείο ΤΕΑΠΕΠ: the master file _3.xml of the three it writes.
+    <Fact>
+    Public Sub J34WritesAWellFormedTeapepMasterFile()
+        Run(Sub()
+                Insure("T04", "0035")
+                ' The other data (ErgRest) that the employee form's Λοιπά Στοιχεία keep, which the file reads.
+                For Each Code As String In {"1", "2"}
+                    EmployeeTests.AddRow("ErgRest", "Ccode='T04'", "Ecode='" & Code & "'")
+                Next
+                Dim F As String = SaveAs("T04_202203_3.xml")
+                Statement(420).Button2.PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                Dim X As New Xml.XmlDocument
+                X.LoadXml(File.ReadAllText(F))
+                Assert.Equal("SalaryContributionsMaster", X.DocumentElement.Name)
+                Assert.Equal(2, X.DocumentElement.ChildNodes.Count)
+            End Sub)
+    End Sub
+
+    ' Εκτυπώσεις/Μισθοδοσία/Αρχεία ΕΤΕΑ of a ΤΕΑΧ fund, all funds picked: the file of the other
+    ' funds, then the ΤΕΑΥΕΚ one.
+    <Fact>
+    Public Sub J37WritesTheEteaFiles()
+        Run(Sub()
+                Insure("T06", "0014")
+                ProgramMenu(233)
+                Dim P As PrtETEA = Forms.PrtETEA
+                TypeInto(P, P.EidTam, "0014")
+                ScrStr = New String("1"c, CInt(Scalar("Select Count(*) From Tam")))
+                Dim F As String = SaveAs("etea.txt")
+                P.TamEpil.Checked = False
+                Shown.Clear()
+                P.Tools.Items(1).PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                Assert.Equal(2, File.ReadAllLines(F).Count(Function(L) L.Contains("0270001350000000405000004050")))
+                F = SaveAs("teayek.txt")
+                P.TamEpil.Checked = True
+                Shown.Clear()
+                P.Tools.Items(1).PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                Assert.Equal(2, File.ReadAllLines(F).Count(Function(L) L.Contains("027000027000001350000000405000004050")))
+            End Sub)
+    End Sub
+
+    ' Οικοδομικά/Εκτυπώσεις/Πραγματοποιηθέντα Ημερομίσθια: two projects, the second starting with
+    ' the phase the first ends on, each project's phase days under its own heading.
+    <Fact>
+    Public Sub J72PrintsEachProjectsPhasesUnderIt()
+        Run(Sub()
+                CompanyTests.NewCompany("O01", "ΟΙΚΟΔΟΜΙΚΗ Α.Ε.")
+                EmployeeTests.AddRow("Jobs", "Jcode='0001'", "Jper='ΘΕΜΕΛΙΑ'")
+                EmployeeTests.AddRow("Jobs", "Jcode='0002'", "Jper='ΣΚΕΛΕΤΟΣ'")
+                EmployeeTests.AddRow("Project", "Ccode='O01'", "Pcode='1001'", "Pper='ΠΟΛΥΚΑΤΟΙΚΙΑ Α'", "Faseis='00020001'", "Fensima0=50", "Fensima1=100")
+                EmployeeTests.AddRow("Project", "Ccode='O01'", "Pcode='1002'", "Pper='ΠΟΛΥΚΑΤΟΙΚΙΑ Β'", "Faseis='0002'", "Fensima0=80")
+                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1001'", "Jcode='0001'", "Ecode='1'", "Oetos=2022", "Omonth=3", "Odays=20")
+                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1001'", "Jcode='0002'", "Ecode='1'", "Oetos=2022", "Omonth=3", "Odays=5")
+                EmployeeTests.AddRow("Oik", "Ccode='O01'", "Pcode='1002'", "Jcode='0002'", "Ecode='2'", "Oetos=2022", "Omonth=3", "Odays=30")
+                Scomp = "O01"
+                ProgramMenu(612)
+                Forms.PrtOik.Button1.PerformClick()
+                ' Each project's heading, then its ten phase slots: done, planned, left.
+                Dim Lines As String() = Printed()
+                Assert.Equal(22, Lines.Length)
+                Assert.StartsWith("ΟΙΚΟΔΟΜΙΚΗ Α.Ε.", Lines(0))
+                Assert.Contains("ΠΟΛΥΚΑΤΟΙΚΙΑ Α", Lines(0))
+                Assert.Equal("ΣΚΕΛΕΤΟΣ".PadRight(41) & "          5          50      45", Lines(1).Substring(0, 72))
+                Assert.Equal("ΘΕΜΕΛΙΑ".PadRight(41) & "         20         100      80", Lines(2).Substring(0, 72))
+                Assert.Contains("ΠΟΛΥΚΑΤΟΙΚΙΑ Β", Lines(11))
+                Assert.Equal("ΣΚΕΛΕΤΟΣ".PadRight(41) & "         30          80      50", Lines(12).Substring(0, 72))
             End Sub)
     End Sub
 
@@ -130,6 +253,34 @@ Public Class StatementTests
                 T.Button1.PerformClick()
                 Assert.Equal({"H εργασία εκτελέστηκε κανονικά."}, Shown)
                 Assert.Equal({12000, 6000}, Enumerable.Select(Of String, Integer)({"1", "2"}, Function(E) CInt(Scalar("Select Khmeres From Kins Where Ccode='K02' And Ecode='" & E & "' And Ketos=2022 And Kmonth=3 And Kapod=0"))))
+            End Sub)
+    End Sub
+
+    ' Βοηθητικές/Γενικές Εργασίες/Ορισμός Μενού Χρηστών for user 1: the stored rights are ticked,
+    ' a click unticks one, and leaving design mode (Exodos) stores it.
+    <Fact>
+    Public Sub J87TicksAUsersRightsAndStoresAChange()
+        Run(Sub()
+                Param.MnuJobs(1, 101) = 1 : Param.MnuJobs(1, 102) = 0
+                AnswerForm = Function(D As Form)
+                                 If D.Text <> "Επιλογή Χρήστη" Then Return False
+                                 D.Controls.OfType(Of TextBox)().Single().Text = "1"
+                                 D.Controls.OfType(Of Button)().First(Function(B) B.Text = "OK").PerformClick()
+                                 Return True
+                             End Function
+                Try
+                    ProgramMenu(511)
+                    Assert.Empty(Shown)
+                    Assert.True(Forms.Main.Mn1101.Checked)
+                    Assert.False(Forms.Main.Mn1102.Checked)
+                    Forms.Main.Mn1101.PerformClick()
+                    Forms.Main.Exodos()
+                    Assert.Equal({"Επιβεβαίωση καταχώρησης δικαιωμάτων"}, Shown)
+                    Assert.Equal(0, Param.MnuJobs(1, 101))
+                    Assert.Equal(9, CInt(Suser))
+                Finally
+                    MnuDezine = False : Suser = 9
+                End Try
             End Sub)
     End Sub
 End Class
