@@ -265,8 +265,6 @@ Partial Public Class PrtTam
                     LinArtxt(1) &= "<SalaryContributionsDetail xmlns:xs=""http://www.w3.org/2001/XMLSchema"">" & vbNewLine
                     LinArtxt(2) = "<?xml version=""1.0"" encoding=""UTF-16LE""?>" & vbNewLine
                     LinArtxt(2) &= "<InsuredMaster xmlns:xs=""http://www.w3.org/2001/XMLSchema"">" & vbNewLine
-                    ' Only file 1's header is written now. The other two headers wait in LinArtxt.
-                    FilePut(1, LinArtxt(0))
                 End If
                 LastCcode = RstAno.Fields(0).Value
                 LastEcode = RstAno.Fields(1).Value
