@@ -849,7 +849,7 @@ LastOne:
 		Dim Npd As Integer
 
 		' AtLeast tells the F10 and toolbar handlers that at least one pay type produced data.
-		AtLeast = True : ComFnd = True : TotEisf(0) = 0 : TotEisf(1) = 0
+		AtLeast = True : ComFnd = True
 		Posost(0) = Prtkin.Kposost(I, 0) : Posost(1) = Prtkin.Kposost(I, 1) : Barea = Prtkin.Kbarea(I)
 		ArMhtrErg = Trim(Mid(Rslt.Fields(Rslt.Fields.Count - 2).Value, I * 10 + 1, 10))
 		Dim Ypoloip As Byte

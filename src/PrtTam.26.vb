@@ -229,7 +229,7 @@ ExitSub:
             If Apods(M) <> 0 And (M = 0 Or M >= 6) Then
                 ' For example, earnings 150000 at rates 70000 and 130000 give 150000 × 200000 /
                 ' 1000000 = 30000, split into 10500 and 19500.
-                If Apods(M) * (Posost(0) + Posost(1)) / 1000000 > Y1 Then
+                If CDbl(Apods(M)) * (Posost(0) + Posost(1)) / 1000000 > Y1 Then
                     Apods(M) = RoundNum(Y1 * (1000000 / (Posost(0) + Posost(1))), 0)
                     Eisf(M, 0) = RoundNum(Apods(M) * (Posost(0) / 1000000), 0)
                     Eisf(M, 1) = RoundNum(Apods(M) * (Posost(1) / 1000000), 0)

@@ -175,6 +175,8 @@ Public Class StatementTests
                 P.Tools.Items(1).PerformClick()
                 Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
                 Assert.Equal(2, File.ReadAllLines(F).Count(Function(L) L.Contains("0270001350000000405000004050")))
+                ' The trailer: both employees' earnings and contributions.
+                Assert.Contains("00000270000" & "0000008100" & "0000008100", File.ReadAllLines(F).Last())
                 F = SaveAs("teayek.txt")
                 P.TamEpil.Checked = True
                 Shown.Clear()
