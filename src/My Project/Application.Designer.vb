@@ -5,6 +5,9 @@ Namespace My
             AddHandler System.Windows.Forms.Application.Idle, AddressOf EnableForms
             KeepActiveControls(Global.Norneto.Main)
             UseWindowsGreek()
+            ' Mono's system renderer, the main menu's, draws no check marks (its OnRenderItemCheck
+            ' only raises the event), so the rights ticked in Ορισμός Μενού Χρηστών could not be seen.
+            If ActiveControlField IsNot Nothing Then AddHandler Global.Norneto.Main.MainMnu.Renderer.RenderItemCheck, Sub(s, e) System.Windows.Forms.ControlPaint.DrawMenuGlyph(e.Graphics, e.ImageRectangle, System.Windows.Forms.MenuGlyph.Checkmark)
         End Sub
 
         ' ShowDialog disables the other open forms. Mono enables them again only when the dialog
