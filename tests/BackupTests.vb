@@ -14,13 +14,17 @@ Public Class BackupTests
     ''' <summary>
     ''' Opens a dialog of type T with Open, as the program does (modal), and runs Body on it inside
     ''' its modal loop, where the message boxes Body leads to are answered (after Other, if given);
-    ''' then closes it.
+    ''' then closes it, and disposes of it once its loop has ended: Mono gives it the message boxes
+    ''' shown over it as owned forms, whose finalizers at exit would lay it out again with its
+    ''' images gone (a fatal error on the finalizer thread).
     ''' </summary>
     Private Shared Sub InDialog(Of T As Form)(ByVal Open As Action, ByVal Body As Action(Of T), Optional ByVal Other As Func(Of Form, Boolean) = Nothing)
         Dim Posted As Boolean = False
         Dim Failure As Exception = Nothing
+        Dim Dialog As Form = Nothing
         AnswerForm = Function(D As Form)
                          If Not TypeOf D Is T Then Return Other IsNot Nothing AndAlso Other(D)
+                         Dialog = D
                          If Not Posted Then
                              Posted = True
                              D.BeginInvoke(Sub()
@@ -36,6 +40,7 @@ Public Class BackupTests
                          Return True
                      End Function
         Open()
+        If Dialog IsNot Nothing Then Dialog.Dispose()
         If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
     End Sub
 
