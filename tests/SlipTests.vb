@@ -77,7 +77,7 @@ Public Class SlipTests
                 Shown.Clear()
                 Forms.PrtApodixi.Button3.PerformClick()
                 Application.DoEvents()
-                Assert.DoesNotContain("Αόριστες παράμετροι έτους εργασίας.", Shown)
+                Assert.Equal({"H εργασία εκτελέστηκε κανονικά."}, Shown)
                 Dim Mail As String = File.ReadAllText(Directory.GetFiles(Outbox, "*.txt").Single())
                 Assert.StartsWith("To: ergazomenos@example.com", Mail)
                 Assert.Contains("Attachment: ", Mail)

@@ -50,7 +50,15 @@ Namespace My
             AddHandler F.GotFocus, Sub()
                                        If F.ActiveControl Is Nothing AndAlso KeptControls.ContainsKey(F) Then ActiveControlField.SetValue(F, KeptControls(F))
                                    End Sub
-            AddHandler F.FormClosed, Sub() KeptControls.Remove(F)
+            ' Mono's MDI window manager handles a child's LocationChanged through its MdiParent, which
+            ' closing clears, so a child that closes in its own Load (Entypa printing without a
+            ' preview) threw from Show(); a closed child's LocationChanged handlers are dropped.
+            AddHandler F.FormClosed, Sub()
+                                         KeptControls.Remove(F)
+                                         Dim Events As System.ComponentModel.EventHandlerList = GetType(System.ComponentModel.Component).GetProperty("Events", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).GetValue(F, Nothing)
+                                         Dim Key As Object = GetType(System.Windows.Forms.Control).GetField("LocationChangedEvent", System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+                                         Events.RemoveHandler(Key, Events(Key))
+                                     End Sub
         End Sub
     End Class
 End Namespace
