@@ -14,15 +14,20 @@ Namespace My
         ' raises its closed events, which it does not do for a dialog that ends with Dispose()
         ' (Lbenter and the other forms that close so), so the whole program would stay disabled
         ' after the login. So the innermost modal form that is showing, or every form when none
-        ' is, is enabled again (the program itself never disables a form).
+        ' is, is enabled again (the program itself never disables a form): when idle, and when
+        ' that modal form is disposed, so that its caller goes on with enabled forms (Mono's Close
+        ' does nothing to a disabled form, such as Entypa's after the mail menu in its Load).
         Private Sub EnableForms(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim F, Top As System.Windows.Forms.Form
             For Each F In System.Windows.Forms.Application.OpenForms
-                If F.Modal AndAlso F.Visible Then Top = F
+                If F.Modal AndAlso F.Visible AndAlso F IsNot sender Then Top = F
             Next
             For Each F In System.Windows.Forms.Application.OpenForms
                 If Not F.Enabled AndAlso (Top Is Nothing OrElse F Is Top) Then F.Enabled = True
             Next
+            If Top Is Nothing Then Exit Sub
+            RemoveHandler Top.Disposed, AddressOf EnableForms
+            AddHandler Top.Disposed, AddressOf EnableForms
         End Sub
 
         ' Under Mono an MDI child loses its ActiveControl (the private field active_control of
