@@ -22,8 +22,12 @@ Public Class PayrollTests
         TypeInto(F, F.Phmeres, Days)
         TypeInto(F, F.Pdays, Days)
         F.SaveBut.PerformClick()
+        Engage(Company, "1", Wage)
+    End Sub
 
-        Gcode(11) = Company.PadRight(10) & "1"
+    ''' <summary>The saved employee Code of Company hired 01/01/2022 and paid Wage a day from January 2022.</summary>
+    Friend Shared Sub Engage(ByVal Company As String, ByVal Code As String, ByVal Wage As String)
+        Gcode(11) = Company.PadRight(10) & Code
         Ergasia(14) = 1
         Dim D As ErgDatesDt = Forms.ErgDatesDt
         D.MdiParent = Forms.Main

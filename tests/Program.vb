@@ -172,6 +172,12 @@ Public Module Prog
         GetType(Control).GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ctl, {E})
     End Sub
 
+    ''' <summary>A field (PrtLines, PrtKeys, PrtCount ...) of the one print preview (Lbprint) open.</summary>
+    Public Function Preview(ByVal Field As String) As Object
+        Dim P As Lbprint = Application.OpenForms.OfType(Of Lbprint)().Single()
+        Return GetType(Lbprint).GetField(Field, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(P)
+    End Function
+
     ''' <summary>The first column of the first row a query returns through the program's connection.</summary>
     Public Function Scalar(ByVal Sql As String) As Object
         Dim Rs As New ADODB.Recordset

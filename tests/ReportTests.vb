@@ -21,9 +21,7 @@ Public Class ReportTests
 
     ''' <summary>The lines (PrtLines) or their keys (PrtKeys) put in the report's Lbprint.</summary>
     Private Shared Function Report(ByVal Field As String) As String()
-        Dim P As Lbprint = Application.OpenForms.OfType(Of Lbprint)().Single()
-        Dim Lines As String() = GetType(Lbprint).GetField(Field, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(P)
-        Return Lines.Where(Function(L) L <> "").ToArray()
+        Return CType(Preview(Field), String()).Where(Function(L) L <> "").ToArray()
     End Function
 
     ''' <summary>The company codes that begin the keys of the report's lines.</summary>

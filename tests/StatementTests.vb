@@ -7,9 +7,7 @@
 Public Class StatementTests
     ''' <summary>The lines a report put into the print preview (Lbprint) it opened.</summary>
     Private Shared Function Printed() As String()
-        Dim L As Lbprint = Application.OpenForms.OfType(Of Lbprint)().Single()
-        Dim Field = Function(Name As String) GetType(Lbprint).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(L)
-        Return CType(Field("PrtLines"), String()).Take(CInt(Field("PrtCount"))).ToArray()
+        Return CType(Preview("PrtLines"), String()).Take(CInt(Preview("PrtCount"))).ToArray()
     End Function
 
     ''' <summary>A company and its daily-wage employees 1 and 2 (schedule 0001, Monday to Friday), hired 01/01/2022.</summary>
@@ -21,21 +19,7 @@ Public Class StatementTests
             Dim F As ErgDt = EmployeeTests.OpenEmployee(1)
             EmployeeTests.TypeEmployee(F, Code, "ΕΡΓΑΖΟΜΕΝΟΣ " & Code, If(Code = "1", "123456783", "111111111"))
             F.SaveBut.PerformClick()
-            Gcode(11) = Company.PadRight(10) & Code
-            Ergasia(14) = 1
-            Dim D As ErgDatesDt = Forms.ErgDatesDt
-            D.MdiParent = Forms.Main : D.Show()
-            TypeInto(D, D.Dpros, "01/01/2022")
-            D.SaveBut.PerformClick()
-            Ergasia(13) = 1
-            Dim A As ErgApodDt = Forms.ErgApodDt
-            A.MdiParent = Forms.Main : A.Show()
-            TypeInto(A, A.Ietos, "2022")
-            TypeInto(A, A.Imon, "1")
-            TypeInto(A, A.Iapod, "50,00")
-            TypeInto(A, A.Ihours, "8")
-            TypeInto(A, A.Iorario, "0001")
-            A.SaveBut.PerformClick()
+            PayrollTests.Engage(Company, Code, "50,00")
         Next
     End Sub
 
