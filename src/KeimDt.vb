@@ -194,11 +194,12 @@ Errl:
     End Sub
 
     ' Mono's RichTextBox writes a character above 255 as \' and its code in hex (Η as \'397), which
-    ' RTF reads as \'39 and "7" in code page 1252; here it is written as \uN? instead (Η as \u919?).
-    Public Function KeimRtf() As String
-        KeimRtf = Rkeim.Rtf
-        For Each C As Char In Rkeim.Text.Distinct()
-            If AscW(C) > 255 Then KeimRtf = KeimRtf.Replace("\'" & Hex(AscW(C)), "\u" & AscW(C) & "?")
+    ' RTF reads as \'39 and "7" in code page 1252; here the text is written in code page 1253, as
+    ' Greek Windows writes it (Η as \'c7). SqlEkt saves its query through this too.
+    Public Shared Function KeimRtf(ByVal R As RichTextBox) As String
+        KeimRtf = R.Rtf.Replace("\ansicpg1252", "\ansicpg1253").Replace("\fcharset0", "\fcharset161")
+        For Each C As Char In R.Text.Distinct()
+            If AscW(C) > 127 Then KeimRtf = KeimRtf.Replace("\'" & Hex(AscW(C)), "\'" & LCase(Hex(System.Text.Encoding.GetEncoding(1253).GetBytes(C)(0))))
         Next
     End Function
 
@@ -254,7 +255,7 @@ Errl:
                 Exit Sub
             End If
         End If
-        IO.File.WriteAllText(SaveFlName, KeimRtf())
+        IO.File.WriteAllText(SaveFlName, KeimRtf(Rkeim))
         ' The change flag is cleared only after the save call succeeds.
         KeimChng = False
         Exit Sub

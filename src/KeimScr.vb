@@ -234,7 +234,7 @@ PrintError:
 			' position ErgCnt is "1" are shown, and others are skipped in the direction of travel.
 			If ScrStr = "" Or (Mid(ScrStr, ErgCnt, 1) = "1" And ScrStr <> "") Then
 				' The template is copied afresh so FixKeim fills a clean copy for each record.
-				Rkeim.Rtf = KeimDt.KeimRtf()
+				Rkeim.Rtf = KeimDt.KeimRtf(KeimDt.Rkeim)
 				FixKeim(RstRslt, Rkeim)
 				Exit Do
 			Else

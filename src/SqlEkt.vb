@@ -127,8 +127,8 @@ Public Class SqlEkt
 			' Cancel is the default button, so pressing Enter does not overwrite the file.
 			If MsgBox("To αρχείο υπάρχει ήδη.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "ΠΡΟΣΟΧΗ !!!") = MsgBoxResult.Cancel Then Exit Sub
 		End If
-		Rsql.SaveFile(SqlFlName, System.Windows.Forms.RichTextBoxStreamType.RichText)
-		' This is reached only after SaveFile succeeds. Any error jumps straight to ErrHandle and
+		IO.File.WriteAllText(SqlFlName, KeimDt.KeimRtf(Rsql))
+		' This is reached only after the file is written. Any error jumps straight to ErrHandle and
 		' leaves the flag as it was.
 		KeimChng = False
 		

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' J111, the text editor (Εκτυπώσεις › Κειμενογράφος, KeimDt): a letter merged with a company's
-''' employees on the screen (KeimPrt's Οθόνη, KeimScr), and a letter saved and opened again.
+''' employees on the screen (KeimPrt's Οθόνη, KeimScr), and a letter saved and opened again; J93,
+''' a query saved as rich text in the same form, opened again and run.
 ''' </summary>
 Public Class TextTests
     Const Letter As String = "Η εταιρεία @19 βεβαιώνει ότι ο/η @31 @32 (κωδ. @30)"
@@ -28,36 +29,66 @@ Public Class TextTests
             End Sub)
     End Sub
 
-    ' Άνοιγμα and Αποθήκευση, the file named in their dialogs.
+    ' Άνοιγμα and Αποθήκευση, the file named in their dialogs; the letter's second word in bold.
     <Fact>
     Public Sub J111SavesAndOpensAGreekLetter()
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), "TextTests")
-        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
-        Directory.CreateDirectory(Folder)
-        Dim Name As String = Path.Combine(Folder, "Letter.rtf")
         Run(Sub()
                 Dim F As KeimDt = Forms.KeimDt
-                ' Mono's file dialog: the name typed into its file name box and its Open/Save button.
-                Dim Member = Function(Dlg As FileDialog, Field As String) GetType(FileDialog).GetField(Field, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dlg)
-                AnswerForm = Function(D As Form)
-                                 For Each Dlg As FileDialog In {F.ComDlgSave, F.ComDlgOpen}
-                                     If Member(Dlg, "fileNameComboBox").FindForm() IsNot D Then Continue For
-                                     Member(Dlg, "fileNameComboBox").Text = Name
-                                     Member(Dlg, "openSaveButton").PerformClick()
-                                     Return True
-                                 Next
-                                 Return False
-                             End Function
-                ' Both dialogs open in a folder without pictures: Mono's file dialog can lock up when
-                ' its button is clicked while it still makes their thumbnails.
-                GlbPath = Folder : F.ComDlgSave.InitialDirectory = Folder
+                FileNamed("Letter.rtf", F.ComDlgSave, F.ComDlgOpen)
                 F.MdiParent = Forms.Main : F.Show()
                 F.Rkeim.Text = Letter
+                F.Rkeim.Select(2, 8) : F.Button5.PerformClick()
                 F.Button2.PerformClick()
                 F.Rkeim.Text = ""
                 F.Button1.PerformClick()
                 Assert.Empty(Shown)
                 Assert.Equal(Letter, F.Rkeim.Text.TrimEnd(vbLf))
+                Dim Bold As String = String.Concat(Letter.Select(Function(C, I)
+                                                                     F.Rkeim.Select(I, 1)
+                                                                     Return If(F.Rkeim.SelectionFont.Bold, "B", ".")
+                                                                 End Function))
+                Assert.Equal("..BBBBBBBB" & New String("."c, Letter.Length - 10), Bold)
             End Sub)
+    End Sub
+
+    ' Βοηθητικές › Γενικές Εργασίες › Οριζόμενες Εκτυπώσεις (SqlEkt): Αποθήκευση, Άνοιγμα, Εκτέλεση.
+    <Fact>
+    Public Sub J93SavesOpensAndRunsAGreekQuery()
+        Const Query As String = "Select Eepon From Ergaz Where Ccode='T93' And Eepon='ΓΕΩΡΓΙΟΥ'"
+        Run(Sub()
+                EmployeeTests.AddRow("Ergaz", "Ccode='T93'", "Ecode='0001'", "Eepon='ΓΕΩΡΓΙΟΥ'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='T93'", "Ecode='0002'", "Eepon='ΝΙΚΟΛΑΟΥ'")
+                ProgramMenu(517)
+                Dim F As SqlEkt = Forms.SqlEkt
+                FileNamed("Ekt.Sql", F.ComDlgSave, F.ComDlgOpen)
+                F.Rsql.Text = Query
+                F.Button2.PerformClick()
+                F.Rsql.Text = ""
+                F.Button1.PerformClick()
+                Assert.Equal(Query, F.Rsql.Text.TrimEnd(vbLf))
+                F.Button3.PerformClick()
+                Assert.Equal({"ΓΕΩΡΓΙΟΥ"}, CType(Preview("PrtLines"), String()).Where(Function(L) L <> "").Select(Function(L) L.Split(" "c)(0)))
+            End Sub)
+    End Sub
+
+    ' Mono's file dialogs answered with the file Name typed into their file name box and their
+    ' Open/Save button. They open in a new empty folder: Mono's file dialog can lock up when its
+    ' button is clicked while it still makes the thumbnails of pictures.
+    Private Shared Sub FileNamed(ByVal Name As String, ParamArray Dlgs() As FileDialog)
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "TextTests")
+        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+        Directory.CreateDirectory(Folder)
+        GlbPath = Folder & "/"
+        For Each Dlg As FileDialog In Dlgs : Dlg.InitialDirectory = Folder : Next
+        Dim Member = Function(Dlg As FileDialog, Field As String) GetType(FileDialog).GetField(Field, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dlg)
+        AnswerForm = Function(D As Form)
+                         For Each Dlg As FileDialog In Dlgs
+                             If Member(Dlg, "fileNameComboBox").FindForm() IsNot D Then Continue For
+                             Member(Dlg, "fileNameComboBox").Text = Path.Combine(Folder, Name)
+                             Member(Dlg, "openSaveButton").PerformClick()
+                             Return True
+                         Next
+                         Return False
+                     End Function
     End Sub
 End Class
