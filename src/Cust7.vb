@@ -1138,7 +1138,7 @@ ExitProc:
                 InterLink = 1
                 InterYear = Etos
                 InterMonth = Month
-                FlExtName = FlExtName & ".Zip"
+                FlExtName = FlExtName & ".zip"
                 LbEktyp.TypSend = 1
                 LbEktyp.TypAfm = ""
                 ' TypSend is 0 when the company AFM equals Lafm. Otherwise it is 2 when Lmemo

@@ -218,7 +218,7 @@ Partial Module LbEktyp
 				InterYear = CShort(Etos)
 				InterMonth = Month
 			
-				FlExtName = FlExtName & ".Zip"
+				FlExtName = FlExtName & ".zip"
 				TypSend = 1
 				TypAfm = ""
 				' TypSend is 0 when Fields(16) and Fields(21) match after trimming. It is 2 when

@@ -15,7 +15,7 @@ Partial Module LbEktyp
             Exit Sub
         End If
         InterLink = ErgEpil
-        FlExtName = FlExtName & ".Zip"
+        FlExtName = FlExtName & ".zip"
         TypSend = 1
         TypAfm = ""
 

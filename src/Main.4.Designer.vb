@@ -768,7 +768,7 @@ Partial Class Main
         '
         'Mn214
         '
-        Me.Mn214.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mn23238, Me.Mn23239, Me.Mn23240, Me.Mn23241, Me.Mn23242, Me.Mn23245, Me.Mn23246, Me.Mn23247, Me.Mn23248, Me.Mn23249, Me.Mn23250, Me.Mn23251, Me.Mn23252, Me.Mn23253, Me.Mn23254, Me.Mn23255, Me.Mn23256, Me.Mn23257, Me.Mn23283, Me.Mn23284, Me.Mn23285, Me.Mn23286, Me.Mn23287, Me.Mn23288})
+        Me.Mn214.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mn23238, Me.Mn23239, Me.Mn23240, Me.Mn23241, Me.Mn23242, Me.Mn23245, Me.Mn23246, Me.Mn23247, Me.Mn23248, Me.Mn23249, Me.Mn23250, Me.Mn23251, Me.Mn23252, Me.Mn23253, Me.Mn23254, Me.Mn23255, Me.Mn23256, Me.Mn23257, Me.Mn23283, Me.Mn23284, Me.Mn23285, Me.Mn23286})
         Me.Mn2.SetIndex(Me.Mn214, CType(14, Short))
         Me.Mn214.Name = "Mn214"
         Me.Mn214.Size = New System.Drawing.Size(219, 26)

@@ -258,7 +258,7 @@ GetOut:
     End Sub
     Private Sub Transfer(ByRef Rslt() As ADODB.Recordset)
         ' The zip created by WrtFl is the file that gets sent.
-        FlExtName = FlExtName + ".Zip"
+        FlExtName = FlExtName + ".zip"
         PopStr = "UserName Λογιστή|UserName Πελάτη|Εξοδος|"
         LbPopUp.ShowDialog()
         If PopSelected = 0 Then Exit Sub

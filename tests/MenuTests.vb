@@ -107,4 +107,30 @@ Public Class MenuTests
                 End Try
             End Sub)
     End Sub
+
+    ' J87 for user 1, saved twice in design mode with nothing unticked: every right stays given.
+    ' Κάρτα Εργασίας's two items, left also in Έντυπα/Βεβαιώσεις under Mono, were stored as 0.
+    <Fact>
+    Public Sub J87TwoSavesKeepEveryRightNotUnticked()
+        Run(Sub()
+                For J As Integer = 0 To UBound(Param.MnuJobs, 2)
+                    Param.MnuJobs(1, J) = 1
+                Next
+                AnswerForm = Function(D As Form)
+                                 If D.Text <> "Επιλογή Χρήστη" Then Return False
+                                 D.Controls.OfType(Of TextBox)().Single().Text = "1"
+                                 D.Controls.OfType(Of Button)().First(Function(B) B.Text = "OK").PerformClick()
+                                 Return True
+                             End Function
+                Try
+                    For I As Integer = 1 To 2
+                        ProgramMenu(511)
+                        Forms.Main.Exodos()
+                    Next
+                    Assert.Empty(Enumerable.Range(0, UBound(Param.MnuJobs, 2) + 1).Where(Function(J) Param.MnuJobs(1, J) <> 1))
+                Finally
+                    MnuDezine = False : Suser = 9
+                End Try
+            End Sub)
+    End Sub
 End Class
