@@ -14,7 +14,7 @@ Public Class FileTests
     ''' item), and its file dialogs (DumFrm's and others) with their OK button, with FileName typed
     ''' in when given, else the name the program offers (DumFrm puts it in Folder).
     ''' </summary>
-    Private Shared Sub Answer(ByVal FileName As String, ByVal ParamArray Picks() As Integer)
+    Friend Shared Sub Answer(ByVal FileName As String, ByVal ParamArray Picks() As Integer)
         Dim Left As New Queue(Of Integer)(Picks), Done As New HashSet(Of Form)
         Directory.CreateDirectory(Folder)
         GlbPath = Folder & "\"

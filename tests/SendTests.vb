@@ -11,7 +11,7 @@ Public Class SendTests
                 EmployeeTests.AddRow("Ypoxr", "Ccode='S01'", "Yafm='123456783'", "Yepon='ΜΕΤΟΧΟΣ'", "Yposo=100000")
                 Scomp = "S01"
                 ' FileTests' answers: the name DumFrm offers, then the first user name.
-                GetType(FileTests).GetMethod("Answer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {"", New Integer() {1}})
+                FileTests.Answer("", 1)
                 Forms.YpoxrFl.MdiParent = Forms.Main
                 Forms.YpoxrFl.Show()
                 Forms.YpoxrFl.Button2.PerformClick()
