@@ -140,7 +140,7 @@ Partial Public Class Entypa
 
         ' ApodSums holds hundredths, e.g. 123456 prints as 1,234.56, left-padded to 12 characters.
         ' A formatted amount longer than 12 characters makes Space throw.
-        CurrentY = 212 : Wstr = Format(ApodSums(ApodNo) / 100, "##,###,##0.00") : CurrentX = 6200
+        CurrentY = 212 : Wstr = Format(ApodSums(ApodNo) / 100, "##,###,##0.00") : CurrentX = 413
         Graphics.FromImage(Pict0.Image).DrawString(Space(12 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 363 : CurrentX = 360
 

@@ -847,8 +847,8 @@ Partial Public Class Entypa
                     Sql = "Select Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod,Kins.Kypo,Ergaz.EendProg,(Select Yaddr From Ypo Where Ypo.Ccode=Kins.Ccode And Ypo.Ycode=Kins.Kypo) As Yaddr,Ergaz.EstProg,Ergaz.EariMhtr,Ergaz.Eepon,Ergaz.Eonoma,EhmGenDt,(Select Cline From Codes Where Ccode='01' + Ergaz.Eeidik) As Eidik,Ergaz.Eamk," &
                           "(Select Top 1 Dpros From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode Order By Dpros Desc) As Pros " &
                           "From (Kins Inner Join Ergaz On Ergaz.Ccode=Kins.Ccode And Ergaz.Ecode=Kins.Ecode) Inner Join KinsIst On KinsIst.Ccode=Kins.Ccode And KinsIst.Ecode=Kins.Ecode And KinsIst.Ietos=Kins.Ketos And KinsIst.Imonth=Kins.Kmonth And KinsIst.Iapod=Kins.Kapod " &
-                          "Where Kapod In (0,1,2,3,4,5,6,7,8) And KposUsed1+KposUsed2<>0 And " & IIf(LASym(0) = True Or LASym(1) = True, "(", "") & "((Kins.Ketos=" & Letos(0) & " And Kins.Kmonth>=" & Lapo & ") " &
-                          IIf(Letos(0) = Letos(1), "And", "Or") & " (Kins.Ketos=" & Letos(1) & " And Kins.Kmonth<=" & Leos & "))"
+                          "Where Kapod In (0,1,2,3,4,5,6,7,8) And KposUsed1+KposUsed2<>0 And " & IIf(LASym(0) = True, "(", "") & IIf(LASym(1) = True, "(", "") & "((Kins.Ketos=" & Letos(0) & " And Kins.Kmonth>=" & Lapo & ") " &
+                          IIf(Letos(0) = Letos(1), "And", "Or") & " (Kins.Ketos=" & Letos(1) & " And Kins.Kmonth<=" & Leos & ")"
 
                     If LASym(0) = True Then
                         Sql = Sql & ") Or (Kins.Ketos=" & Letos(0) & " And Kins.Kmonth=4 And Kins.Kapod=1)"
@@ -1299,8 +1299,8 @@ Partial Public Class Entypa
                     Sql = "Select Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod,Kins.Kypo,(Select Yaddr From Ypo Where Ypo.Ccode=Kins.Ccode And Ypo.Ycode=Kins.Kypo) As Yaddr,Ergaz.EariMhtr,Ergaz.Eepon,Ergaz.Eonoma,EhmGenDt,(Select Cline From Codes Where Ccode='01' + Ergaz.Eeidik) As Eidik,Ergaz.Eamk," &
                           "(Select Top 1 Dpros From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode Order By Dpros Desc) As Pros " &
                           "From (Kins Inner Join Ergaz On Ergaz.Ccode=Kins.Ccode And Ergaz.Ecode=Kins.Ecode) Inner Join KinsIst On KinsIst.Ccode=Kins.Ccode And KinsIst.Ecode=Kins.Ecode And KinsIst.Ietos=Kins.Ketos And KinsIst.Imonth=Kins.Kmonth And KinsIst.Iapod=Kins.Kapod " &
-                          "Where Kapod<=8 And Kepid='9999' And " & IIf(LASym(0) = True Or LASym(1) = True, "(", "") & "((Kins.Ketos=" & Letos(0) & " And Kins.Kmonth>=" & Lapo & ") " &
-                          IIf(Letos(0) = Letos(1), "And", "Or") & " (Kins.Ketos=" & Letos(1) & " And Kins.Kmonth<=" & Leos & "))"
+                          "Where Kapod<=8 And Kepid='9999' And " & IIf(LASym(0) = True, "(", "") & IIf(LASym(1) = True, "(", "") & "((Kins.Ketos=" & Letos(0) & " And Kins.Kmonth>=" & Lapo & ") " &
+                          IIf(Letos(0) = Letos(1), "And", "Or") & " (Kins.Ketos=" & Letos(1) & " And Kins.Kmonth<=" & Leos & ")"
 
                     If LASym(0) = True Then
                         Sql = Sql & ") Or (Kins.Ketos=" & Letos(0) & " And Kins.Kmonth=4 And Kins.Kapod=1)"

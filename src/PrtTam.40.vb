@@ -46,8 +46,8 @@ Partial Public Class PrtTam
         Buffer(2) = Buffer(2) + "<TaxRegNo>" & Strings.Left(RstRslt.Fields(6).Value, 9) & "</TaxRegNo>" & vbCrLf
         Buffer(2) = Buffer(2) + "<TaxAuthority></TaxAuthority>" & vbCrLf
         Buffer(2) = Buffer(2) + "<IDNo>" & Trim(RstRslt.Fields(16).Value) & "</IDNo>" & vbCrLf
-        Buffer(2) = Buffer(2) + "<IDIssueDate>" & IIf(Trim(RstRslt.Fields(17).Value) <> "", Mid(RstRslt.Fields(17).Value, 5, 4) + "-" + Mid(RstRslt.Fields(17).Value, 3, 2) + "-" + Mid(RstRslt.Fields(17).Value, 1, 2), "") & "</IDIssueDate>" & vbCrLf
-        Buffer(2) = Buffer(2) + "<IDIssueAuthority>" & Trim(RstRslt.Fields(18).Value) & "</IDIssueAuthority>" & vbCrLf
+        Buffer(2) = Buffer(2) + "<IDIssueDate>" & IIf(Trim(RstRslt.Fields(17).Value & "") <> "", Mid(RstRslt.Fields(17).Value & "", 5, 4) + "-" + Mid(RstRslt.Fields(17).Value & "", 3, 2) + "-" + Mid(RstRslt.Fields(17).Value & "", 1, 2), "") & "</IDIssueDate>" & vbCrLf
+        Buffer(2) = Buffer(2) + "<IDIssueAuthority>" & Trim(RstRslt.Fields(18).Value & "") & "</IDIssueAuthority>" & vbCrLf
         Buffer(2) = Buffer(2) + "<PassportNo></PassportNo>" & vbCrLf
         Buffer(2) = Buffer(2) + "<PassportIssueDate></PassportIssueDate>" & vbCrLf
         Buffer(2) = Buffer(2) + "<PassportIssueAuthority></PassportIssueAuthority>" & vbCrLf
@@ -57,7 +57,7 @@ Partial Public Class PrtTam
         Buffer(2) = Buffer(2) + "<City>" & Trim(RstRslt.Fields(22).Value) & "</City>" & vbCrLf
         Buffer(2) = Buffer(2) + "<Phone>" & Trim(RstRslt.Fields(23).Value) & "</Phone>" & vbCrLf
         Buffer(2) = Buffer(2) + "<Mobile></Mobile>" & vbCrLf
-        Buffer(2) = Buffer(2) + "<Email>" & Trim(RstRslt.Fields(24).Value) & "</Email>" & vbCrLf
+        Buffer(2) = Buffer(2) + "<Email>" & Trim(RstRslt.Fields(24).Value & "") & "</Email>" & vbCrLf
         ' The category follows the slot's Kposost value: 50000 gives 2, 42500 gives 3, and any
         ' other value gives 1.
         Select Case Prtkin.Kposost(TamPos, 0)

@@ -1,8 +1,9 @@
 ''' <summary>
 ''' Statements and files of the payroll: the insurance-fund statements and files of J34 and J37
-''' (PrtTam, PrtETEA) for employees paid by J20, the construction report of realised day-wages
-''' (J72), the rotating-shift payroll update (J76) and the per-user menu rights (J87), each run
-''' from its menu entry (ProgramMenu) or form as the program opens it.
+''' (PrtTam, PrtETEA) for employees paid by J20, the contribution-subsidy statement (J40), the
+''' construction report of realised day-wages (J72), the rotating-shift payroll update (J76) and
+''' the per-user menu rights (J87), each run from its menu entry (ProgramMenu) or form as the
+''' program opens it.
 ''' </summary>
 Public Class StatementTests
     ''' <summary>The lines a report put into the print preview (Lbprint) it opened.</summary>
@@ -124,15 +125,12 @@ Public Class StatementTests
             End Sub)
     End Sub
 
-    ' Αρχείο ΤΕΑΠΕΠ: the master file _3.xml of the three it writes.
+    ' Αρχείο ΤΕΑΠΕΠ: the master file _3.xml of the three it writes, for employees saved through the
+    ' employee form alone (no other data in ErgRest, which the insured file reads).
     <Fact>
     Public Sub J34WritesAWellFormedTeapepMasterFile()
         Run(Sub()
                 Insure("T04", "0035")
-                ' The other data (ErgRest) that the employee form's Λοιπά Στοιχεία keep, which the file reads.
-                For Each Code As String In {"1", "2"}
-                    EmployeeTests.AddRow("ErgRest", "Ccode='T04'", "Ecode='" & Code & "'")
-                Next
                 Dim F As String = SaveAs("T04_202203_3.xml")
                 Statement(420).Button2.PerformClick()
                 Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
@@ -167,6 +165,28 @@ Public Class StatementTests
                 P.Tools.Items(1).PerformClick()
                 Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
                 Assert.Equal(2, File.ReadAllLines(F).Count(Function(L) L.Contains("027000027000001350000000405000004050")))
+            End Sub)
+    End Sub
+
+    ' Εκτυπώσεις/Μισθοδοσία/Κατάσταση Επιδοτήσεων Εισφορών of the first quarter, the Christmas
+    ' bonus asked for: the employees of a subsidy programme paid for March.
+    <Fact>
+    Public Sub J40ListsTheSubsidisedEmployees()
+        Run(Sub()
+                ' Subsidy programme (Οργανισμοί Επιδότησης) 0010: 100% of the employer's contributions
+                ' on pay up to 2.000,00.
+                EmployeeTests.AddRow("Codes", "Ccode='040010'", "Cline='" & "ΠΡΟΓΡΑΜΜΑ".PadRight(16) & "N 1".PadRight(32) & "100".PadRight(16) & "  2000'")
+                Insure("S01", "0001")
+                ' The employees' programme and its period, as the employee form keeps them; March paid again.
+                MisCon.Execute("Update Ergaz Set Eepid='0010',EstProg='01012022',EendProg='31122022' Where Ccode='S01'")
+                PayrollTests.Calculate("S01", 3)
+                ProgramMenu(249)
+                Shown.Clear()
+                Forms.PrtEpidEisf.Tools.Items(0).PerformClick()
+                Assert.Equal({"Να συμπεριληφθούν οι αποδοχές του Δώρου Χριστουγέννων;"}, Shown)
+                ' The lines of the statement's first page (Entypa's Saa): both employees.
+                Dim E As Entypa = Application.OpenForms.OfType(Of Entypa)().Single()
+                Assert.Equal(2, CType(GetType(Entypa).GetField("Saa", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(E), Integer())(0))
             End Sub)
     End Sub
 
