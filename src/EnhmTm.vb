@@ -243,7 +243,7 @@ Telos:
                     If Hr1 < 30 Then Onyxt(I, 1) = Onyxt(I, 1) + (Hr1 - 24 + Mins2 / 60) * 10 Else Onyxt(I, 1) = Onyxt(I, 1) + CShort(60) : Ohour(I, 1) = Ohour(I, 1) + (Hr1 - 30) * 10 + Mins2 / 60 * 10
                     BlForth = True
                 End If
-                If HrAp <= 6 Then
+                If HrAp < 6 Then
                     If Hr1 >= 6 Then Onyxt(I, 1) = Onyxt(I, 1) + CShort((6 - HrAp) * 10) : Ohour(I, 1) = Ohour(I, 1) + (Hr1 - 6) * 10 + Mins2 / 60 * 10 Else Onyxt(I, 1) = Onyxt(I, 1) + (CByte(Hr1 - HrAp) + Mins2 / 60) * 10
                     ' The start minutes are removed from the early-morning night part only when
                     ' some of it was counted.

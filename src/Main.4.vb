@@ -308,7 +308,8 @@ leave:
                     MainTools.Items.Item(7).Enabled = Mn5600.Enabled
                     MainTools.Items.Item(8).Enabled = Mn7700.Enabled
                 End If
-                LoadUserBut()
+                Static UserButLoaded As Boolean ' A change of user keeps the bar as it is.
+                If Not UserButLoaded Then LoadUserBut() : UserButLoaded = True
             End If
         End If
         If Ones(1) = False Then

@@ -195,6 +195,7 @@ Partial Public Class PrtMazYEKA
 
         KeyPr = Keys.None
         CompSel = False
+        ScrStr = ""
 
         'ΕΙΚΟΝΕΣ ΠΑΡΑΘΥΡΟΥ
         LoadPrtImages(Me, 4, ImgLst, Tools)

@@ -1,0 +1,110 @@
+''' <summary>
+''' J48's Ε9 file after a pick on the work card (J50), J76's payroll update of shifts starting at
+''' 06:00, and J92's user tool bar after changes of user (Main's toolbar 13), each run from its menu
+''' or button as the program opens it.
+''' </summary>
+Public Class ShiftTests
+    ''' <summary>A company and its daily-wage employees 1 and 2, hired 01/01/2022; Part makes them part-time.</summary>
+    Private Shared Sub Hire(ByVal Company As String, Optional ByVal Part As Boolean = False)
+        CompanyTests.NewCompany(Company, "ΒΑΡΔΙΕΣ Α.Ε.")
+        EmployeeTests.AddReferences(Company)
+        Scomp = Company
+        For Each Code As String In {"1", "2"}
+            Dim F As ErgDt = EmployeeTests.OpenEmployee(1)
+            EmployeeTests.TypeEmployee(F, Code, "ΕΡΓΑΖΟΜΕΝΟΣ " & Code, If(Code = "1", "123456783", "111111111"))
+            If Part Then F.Efull.SelectedIndex = 0
+            F.SaveBut.PerformClick()
+            PayrollTests.Engage(Company, Code, "50,00")
+        Next
+    End Sub
+
+    ' Κάρτα Εργασίας › Μαζική Μεταβολή Στοιχείων: employee 2 picked; then Μαζικές Προσλήψεις
+    ' Μερικής Απασχόλησης, Αποστολή, for the hirings of January.
+    <Fact>
+    Public Sub J48E9AfterAWorkCardPickSendsEveryEmployee()
+        Run(Sub()
+                Hire("Y01", True)
+                For Each Code As String In {"1", "2"}
+                    EmployeeTests.AddRow("ErgRest", "Ccode='Y01'", "Ecode='" & Code & "'")
+                Next
+                ProgramMenu(287)
+                TypeInto(Forms.PrtMazKart, Forms.PrtMazKart.Ccode, "Y01")
+                Forms.PrtMazKart.Epilbut.PerformClick()
+                Forms.Lbscroll.Lcheck.SetItemChecked(1, True)
+                Press(Forms.Lbscroll, Keys.Enter)
+                ProgramMenu(254)
+                Dim P As PrtMazYEKA = Forms.PrtMazYEKA
+                TypeInto(P, P.HmPros(0), "01/01/2022")
+                TypeInto(P, P.HmPros(1), "31/01/2022")
+                Dim Xml As String = Path.Combine(ProgDir, "e9.xml")
+                File.Delete(Xml)
+                AnswerForm = Function(D As Form)
+                                 If Not TypeOf D Is DumFrm Then Return False
+                                 FlExtName = Xml
+                                 D.Close()
+                                 Return True
+                             End Function
+                P.Tools.Items(1).PerformClick()
+                Assert.Equal(2, File.ReadAllLines(Xml).Count(Function(L) L = "<ErgazomenoiE9>"))
+            End Sub)
+    End Sub
+
+    ' Κυλιόμενα Ωράρια › Ενημέρωση Μισθοδοσίας: the shift 06:00-14:00 on 8-17 March but Saturday
+    ' the 12th; of Sunday/holiday hours only Sunday the 13th's 8.
+    <Fact>
+    Public Sub J76ChargesA6OClockShiftToItsOwnDay()
+        Run(Sub()
+                Hire("K06")
+                EmployeeTests.AddRow("Tmima", "Ccode='K06'", "TmCod='0001'", "TmPer='ΠΡΩΙΝΗ'", "TmeDays=5", "TmBard=1", "TmaOra1='06:00'", "TmeOra1='14:00'", "TmAuto=1", "TmEnhm=1", "TmEnerg=1")
+                For Each Code As String In {"1", "2"}
+                    EmployeeTests.AddRow("TmimaDet", "Ccode='K06'", "TmCod='0001'", "TmBardNo=0", "Ecode='" & Code & "'")
+                Next
+                For Dd As Integer = 1 To 31
+                    EmployeeTests.AddRow("Kyliom1", "Ccode='K06'", "TmCod='0001'", "Kdate='202203" & Format(Dd, "00") & "'", "Kprg='" & If(Dd >= 8 And Dd <= 17 And Dd <> 12, "Α", "Ρ") & "'")
+                Next
+                ProgramMenu(703)
+                TypeInto(Forms.EnhmTm, Forms.EnhmTm.Mon, "3")
+                Shown.Clear()
+                Forms.EnhmTm.Button1.PerformClick()
+                Assert.Equal({"H εργασία εκτελέστηκε κανονικά."}, Shown)
+                Assert.Equal({800, 800}, Enumerable.Select(Of String, Integer)({"1", "2"}, Function(E) CInt(Scalar("Select Khours07 From Kins Where Ccode='K06' And Ecode='" & E & "' And Ketos=2022 And Kmonth=3 And Kapod=0"))))
+            End Sub)
+    End Sub
+
+    ' Βοηθητικές › Δημιουργία Μπάρας Εργασίας with two jobs, kept as the exit keeps it; then, with the
+    ' bar a new start has, the login and two changes of user (Αλλαγή Κωδικού), each logging in.
+    <Fact>
+    Public Sub J92TheBarHoldsItsButtonsOnceAfterChangesOfUser()
+        Run(Sub()
+                AnswerForm = Function(D As Form)
+                                 Dim L As Lbenter = TryCast(D, Lbenter)
+                                 If L Is Nothing Then Return False
+                                 L.InterEnable.Checked = False
+                                 TypeInto(L, L.DateFld, "15/03/2022")
+                                 L.SaveBut.PerformClick()
+                                 Return True
+                             End Function
+                Try
+                    Forms.Main.Mn62516.PerformClick()
+                    Forms.Main.Mn1105.PerformClick()
+                    Forms.Main.Mn1106.PerformClick()
+                    Forms.Main.Mn62516.PerformClick()
+                    GetType(Main).GetMethod("SaveUserBut", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Main, Nothing)
+                    Forms.UserBut.Close()
+                    For I As Integer = 1 To 3
+                        Forms.Main.MainTools.Items(13).PerformClick()
+                    Next
+                    Assert.Equal({"Ταμεία", "Υποκαταστήματα ΙΚΑ"}, Forms.UserBut.UserTools.Items.Cast(Of ToolStripItem).Select(Function(B) B.Text))
+                Finally
+                    BuildUserTool = False
+                    ' The login maximized Main and, ending with Dispose(), left it disabled for the
+                    ' program's idle handler (EnableForms), which the harness has not, to enable.
+                    Forms.Main.WindowState = FormWindowState.Normal
+                    Forms.Main.Enabled = True
+                    Forms.UserBut.Dispose()
+                    Restore("Appl.Bt")
+                    LoadAppl(True)
+                End Try
+            End Sub)
+    End Sub
+End Class
