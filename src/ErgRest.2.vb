@@ -2,9 +2,10 @@ Partial Public Class ErgRest
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' One search form instance is created with this form and kept for its lifetime.
+    ''' The search form F3 opens from EantCode, made there: a made ErgSrch is Main's MDI child at
+    ''' once, and one never shown would get Main's closing (its FormClosing closes ErgRslt).
     ''' </summary>
-    Dim Esrch As New ErgSrch
+    Dim Esrch As ErgSrch
 
     ''' <summary>
     ''' One recordset object is created with the form and shared by everything in it.

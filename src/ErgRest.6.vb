@@ -130,6 +130,7 @@ Partial Public Class ErgRest
                         Lbprog.Mload(11) = False
                         ' Ogcode keeps Gcode(11) as it was when the search opened.
                         Ogcode = Lbprog.Gcode(11)
+                        Esrch = New ErgSrch
                         Esrch.MdiParent = Main
                         Esrch.Show()
                 End Select
