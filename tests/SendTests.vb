@@ -7,9 +7,9 @@ Public Class SendTests
     <Fact>
     Public Sub J44HandsTheZipItMadeToTheSend()
         Run(Sub()
-                CompanyTests.NewCompany("S01", "ΜΕΡΙΣΜΑΤΑ Α.Ε.")
-                EmployeeTests.AddRow("Ypoxr", "Ccode='S01'", "Yafm='123456783'", "Yepon='ΜΕΤΟΧΟΣ'", "Yposo=100000")
-                Scomp = "S01"
+                CompanyTests.NewCompany("D01", "ΜΕΡΙΣΜΑΤΑ Α.Ε.")
+                EmployeeTests.AddRow("Ypoxr", "Ccode='D01'", "Yafm='123456783'", "Yepon='ΜΕΤΟΧΟΣ'", "Yposo=100000")
+                Scomp = "D01"
                 ' FileTests' answers: the name DumFrm offers, then the first user name.
                 FileTests.Answer("", 1)
                 Forms.YpoxrFl.MdiParent = Forms.Main

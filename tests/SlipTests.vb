@@ -81,6 +81,8 @@ Public Class SlipTests
                 Dim Mail As String = File.ReadAllText(Directory.GetFiles(Outbox, "*.txt").Single())
                 Assert.StartsWith("To: ergazomenos@example.com", Mail)
                 Assert.Contains("Attachment: ", Mail)
+                ' The mail choice stays for the next caller of Entypa that sets none (J40's statement).
+                EntEmail = 0
             End Sub)
     End Sub
 

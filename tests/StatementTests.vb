@@ -184,8 +184,8 @@ Public Class StatementTests
                 Shown.Clear()
                 Forms.PrtEpidEisf.Tools.Items(0).PerformClick()
                 Assert.Equal({"Να συμπεριληφθούν οι αποδοχές του Δώρου Χριστουγέννων;"}, Shown)
-                ' The lines of the statement's first page (Entypa's Saa): both employees.
-                Dim E As Entypa = Application.OpenForms.OfType(Of Entypa)().Single()
+                ' The lines of the statement's first page (Entypa's Saa, the preview opened last): both employees.
+                Dim E As Entypa = Application.OpenForms.OfType(Of Entypa)().Last()
                 Assert.Equal(2, CType(GetType(Entypa).GetField("Saa", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(E), Integer())(0))
             End Sub)
     End Sub
