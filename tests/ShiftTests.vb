@@ -4,26 +4,12 @@
 ''' or button as the program opens it.
 ''' </summary>
 Public Class ShiftTests
-    ''' <summary>A company and its daily-wage employees 1 and 2, hired 01/01/2022; Part makes them part-time.</summary>
-    Private Shared Sub Hire(ByVal Company As String, Optional ByVal Part As Boolean = False)
-        CompanyTests.NewCompany(Company, "ΒΑΡΔΙΕΣ Α.Ε.")
-        EmployeeTests.AddReferences(Company)
-        Scomp = Company
-        For Each Code As String In {"1", "2"}
-            Dim F As ErgDt = EmployeeTests.OpenEmployee(1)
-            EmployeeTests.TypeEmployee(F, Code, "ΕΡΓΑΖΟΜΕΝΟΣ " & Code, If(Code = "1", "123456783", "111111111"))
-            If Part Then F.Efull.SelectedIndex = 0
-            F.SaveBut.PerformClick()
-            PayrollTests.Engage(Company, Code, "50,00")
-        Next
-    End Sub
-
     ' Κάρτα Εργασίας › Μαζική Μεταβολή Στοιχείων: employee 2 picked; then Μαζικές Προσλήψεις
     ' Μερικής Απασχόλησης, Αποστολή, for the hirings of January.
     <Fact>
     Public Sub J48E9AfterAWorkCardPickSendsEveryEmployee()
         Run(Sub()
-                Hire("Y01", True)
+                StatementTests.Hire("Y01", True)
                 For Each Code As String In {"1", "2"}
                     EmployeeTests.AddRow("ErgRest", "Ccode='Y01'", "Ecode='" & Code & "'")
                 Next
@@ -36,14 +22,7 @@ Public Class ShiftTests
                 Dim P As PrtMazYEKA = Forms.PrtMazYEKA
                 TypeInto(P, P.HmPros(0), "01/01/2022")
                 TypeInto(P, P.HmPros(1), "31/01/2022")
-                Dim Xml As String = Path.Combine(ProgDir, "e9.xml")
-                File.Delete(Xml)
-                AnswerForm = Function(D As Form)
-                                 If Not TypeOf D Is DumFrm Then Return False
-                                 FlExtName = Xml
-                                 D.Close()
-                                 Return True
-                             End Function
+                Dim Xml As String = StatementTests.SaveAs("e9.xml")
                 P.Tools.Items(1).PerformClick()
                 Assert.Equal(2, File.ReadAllLines(Xml).Count(Function(L) L = "<ErgazomenoiE9>"))
             End Sub)
@@ -54,7 +33,7 @@ Public Class ShiftTests
     <Fact>
     Public Sub J76ChargesA6OClockShiftToItsOwnDay()
         Run(Sub()
-                Hire("K06")
+                StatementTests.Hire("K06")
                 EmployeeTests.AddRow("Tmima", "Ccode='K06'", "TmCod='0001'", "TmPer='ΠΡΩΙΝΗ'", "TmeDays=5", "TmBard=1", "TmaOra1='06:00'", "TmeOra1='14:00'", "TmAuto=1", "TmEnhm=1", "TmEnerg=1")
                 For Each Code As String In {"1", "2"}
                     EmployeeTests.AddRow("TmimaDet", "Ccode='K06'", "TmCod='0001'", "TmBardNo=0", "Ecode='" & Code & "'")

@@ -11,14 +11,15 @@ Public Class StatementTests
         Return CType(Preview("PrtLines"), String()).Take(CInt(Preview("PrtCount"))).ToArray()
     End Function
 
-    ''' <summary>A company and its daily-wage employees 1 and 2 (schedule 0001, Monday to Friday), hired 01/01/2022.</summary>
-    Private Shared Sub Hire(ByVal Company As String)
+    ''' <summary>A company and its daily-wage employees 1 and 2 (schedule 0001, Monday to Friday), hired 01/01/2022; Part makes them part-time.</summary>
+    Friend Shared Sub Hire(ByVal Company As String, Optional ByVal Part As Boolean = False)
         CompanyTests.NewCompany(Company, "ΚΑΤΑΣΤΑΣΕΙΣ Α.Ε.")
         EmployeeTests.AddReferences(Company)
         Scomp = Company
         For Each Code As String In {"1", "2"}
             Dim F As ErgDt = EmployeeTests.OpenEmployee(1)
             EmployeeTests.TypeEmployee(F, Code, "ΕΡΓΑΖΟΜΕΝΟΣ " & Code, If(Code = "1", "123456783", "111111111"))
+            If Part Then F.Efull.SelectedIndex = 0
             F.SaveBut.PerformClick()
             PayrollTests.Engage(Company, Code, "50,00")
         Next
@@ -59,7 +60,7 @@ Public Class StatementTests
     End Function
 
     ''' <summary>Answers the output file dialog (DumFrm) with Name beside the program, as the user picks it.</summary>
-    Private Shared Function SaveAs(ByVal Name As String) As String
+    Friend Shared Function SaveAs(ByVal Name As String) As String
         Dim File As String = Path.Combine(ProgDir, Name)
         IO.File.Delete(File)
         AnswerForm = Function(D As Form)
