@@ -30,6 +30,7 @@ Partial Module LbEktyp
         TypAfm = Trim(RstRslt.Fields(RstRslt.Fields.Count - 13).Value)
 
         InterYear = Etos
+        InterMonth = 0
 
         InterOristRst.ShowDialog()
         RstRslt.MoveNext()

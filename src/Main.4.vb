@@ -301,12 +301,12 @@ leave:
                     Next
                     ' Toolbar buttons copy the enabled state of the matching menu items, so a
                     ' right removed from the menu also disables its button.
-                    MainTools.Items.Item(1).Enabled = Mn1111.Enabled
-                    MainTools.Items.Item(2).Enabled = Mn1101.Enabled
-                    MainTools.Items.Item(3).Enabled = Mn1102.Enabled
-                    MainTools.Items.Item(4).Enabled = Mn1104.Enabled
-                    MainTools.Items.Item(7).Enabled = Mn5600.Enabled
-                    MainTools.Items.Item(8).Enabled = Mn7700.Enabled
+                    MainTools.Items.Item(0).Enabled = Mn1111.Enabled
+                    MainTools.Items.Item(1).Enabled = Mn1101.Enabled
+                    MainTools.Items.Item(2).Enabled = Mn1102.Enabled
+                    MainTools.Items.Item(3).Enabled = Mn1104.Enabled
+                    MainTools.Items.Item(6).Enabled = Mn5600.Enabled
+                    MainTools.Items.Item(7).Enabled = Mn7700.Enabled
                 End If
                 Static UserButLoaded As Boolean ' A change of user keeps the bar as it is.
                 If Not UserButLoaded Then LoadUserBut() : UserButLoaded = True

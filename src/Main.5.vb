@@ -32,14 +32,14 @@ Partial Public Class Main
                 Case 600, 601, 602, 603, 604, 607, 608, 609, 611, 612, 613, 614, 615, 616, 617, 618
                     Smnue.Enabled = Smnue.Enabled And Appl.Oikodom
                     If Microsoft.VisualBasic.Right$(Smnue.Name, 3) = 600 Then
-                        ' Toolbar item 7 mirrors menu item 600 and item 8 mirrors 700. This
+                        ' Toolbar item 6 mirrors menu item 600 and item 7 mirrors 700. This
                         ' depends on the order of items in MainTools.
-                        Me.MainTools.Items(7).Enabled = Smnue.Enabled
+                        Me.MainTools.Items(6).Enabled = Smnue.Enabled
                     End If
                 Case 700, 701, 702, 703, 704, 705
                     Smnue.Enabled = Smnue.Enabled And Appl.Kyliom
                     If Microsoft.VisualBasic.Right$(Smnue.Name, 3) = 700 Then
-                        Me.MainTools.Items(8).Enabled = Smnue.Enabled
+                        Me.MainTools.Items(7).Enabled = Smnue.Enabled
                     End If
                 Case 750, 751, 752, 753
                     Smnue.Enabled = Smnue.Enabled And Appl.Quanetia
@@ -58,12 +58,12 @@ Partial Public Class Main
                         Case 600, 601, 602, 603, 604, 607, 608, 609, 611, 612, 613, 614, 615, 616, 617, 618
                             Smnue1.Enabled = Smnue1.Enabled And Appl.Oikodom
                             If Microsoft.VisualBasic.Right$(Smnue1.Name, 3) = 600 Then
-                                Me.MainTools.Items(7).Enabled = Smnue1.Enabled
+                                Me.MainTools.Items(6).Enabled = Smnue1.Enabled
                             End If
                         Case 700, 701, 702, 703, 704, 705
                             Smnue1.Enabled = Smnue1.Enabled And Appl.Kyliom
                             If Microsoft.VisualBasic.Right$(Smnue1.Name, 3) = 700 Then
-                                Me.MainTools.Items(8).Enabled = Smnue1.Enabled
+                                Me.MainTools.Items(7).Enabled = Smnue1.Enabled
                             End If
                         Case 750, 751, 752, 753
                             Smnue1.Enabled = Smnue1.Enabled And Appl.Quanetia
@@ -81,12 +81,12 @@ Partial Public Class Main
                                 Case 600, 601, 602, 603, 604, 607, 608, 609, 611, 612, 613, 614, 615, 616, 617, 618
                                     Smnue2.Enabled = Smnue2.Enabled And Appl.Oikodom
                                     If Microsoft.VisualBasic.Right$(Smnue2.Name, 3) = 600 Then
-                                        Me.MainTools.Items(7).Enabled = Smnue2.Enabled
+                                        Me.MainTools.Items(6).Enabled = Smnue2.Enabled
                                     End If
                                 Case 700, 701, 702, 703, 704, 705
                                     Smnue2.Enabled = Smnue2.Enabled And Appl.Kyliom
                                     If Microsoft.VisualBasic.Right$(Smnue2.Name, 3) = 700 Then
-                                        Me.MainTools.Items(8).Enabled = Smnue2.Enabled
+                                        Me.MainTools.Items(7).Enabled = Smnue2.Enabled
                                     End If
                                 Case 750, 751, 752, 753
                                     Smnue2.Enabled = Smnue2.Enabled And Appl.Quanetia

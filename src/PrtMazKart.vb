@@ -135,6 +135,7 @@ Public Class PrtMazKart
         Me.Left = VB6.TwipsToPixelsX(160)
         KeyPr = 0
         CompSel = False
+        ScrStr = ""
         LoadPrtImages(Me, 4, ImgLst, Tools)
         FixColors(Me)
         CountCtrls(Me, FldCnt)

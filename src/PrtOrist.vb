@@ -138,6 +138,7 @@ Partial Public Class PrtOrist
         Me.Left = VB6.TwipsToPixelsX(160)
         Keypr = 0
         CompSel = False
+        ScrStr = ""
         Select Case OristSel
             Case 1
                 Me.Text = "Αναλυτικός Πίνακας"

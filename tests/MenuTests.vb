@@ -108,6 +108,42 @@ Public Class MenuTests
             End Sub)
     End Sub
 
+    ' J87: user 0, whose rights leave out Εργαζόμενοι (Mn1104) and Κινήσεις (Mn5600), logs in
+    ' (toolbar 13): the toolbar's employees button is off, the agreements button beside it on.
+    <Fact>
+    Public Sub J87TheToolbarFollowsTheUsersMenuRights()
+        Run(Sub()
+                Dim Items As New List(Of ToolStripItem)
+                Dim Add As Action(Of ToolStripItemCollection) = Sub(C)
+                                                                     For Each I As ToolStripItem In C
+                                                                         Items.Add(I)
+                                                                         If TypeOf I Is ToolStripMenuItem Then Add(CType(I, ToolStripMenuItem).DropDownItems)
+                                                                     Next
+                                                                 End Sub
+                Add(Forms.Main.MainMnu.Items) : Add(Forms.Main.MainTools.Items)
+                Dim Was As Boolean() = Items.Select(Function(I) I.Enabled).ToArray()
+                For J As Integer = 0 To UBound(Param.MnuJobs, 2)
+                    Param.MnuJobs(0, J) = If(J = 104 Or J = 600, 0, 1)
+                Next
+                Param.PassWrd(0) = "ΧΡΗΣΤΗΣ0  "
+                Try
+                    AnswerForm = ShiftTests.Login("ΧΡΗΣΤΗΣ0")
+                    Forms.Main.MainTools.Items(13).PerformClick()
+                    Assert.Equal(0, Suser)
+                    Forms.Main.Enabled = True ' As the program's idle handler (EnableForms) does.
+                    Dim T As ToolStripItemCollection = Forms.Main.MainTools.Items
+                    Assert.Equal({True, True, True, False, True, False, Forms.Main.Mn7700.Enabled}, {T(0).Enabled, T(1).Enabled, T(2).Enabled, T(3).Enabled, T(4).Enabled, T(6).Enabled, T(7).Enabled})
+                Finally
+                    Param.PassWrd(0) = Space(10) : Suser = 9
+                    For K As Integer = 0 To Items.Count - 1
+                        Items(K).Enabled = Was(K)
+                    Next
+                    Forms.Main.WindowState = FormWindowState.Normal
+                    Forms.Main.Enabled = True
+                End Try
+            End Sub)
+    End Sub
+
     ' J87 for user 1, saved twice in design mode with nothing unticked: every right stays given.
     ' Κάρτα Εργασίας's two items, left also in Έντυπα/Βεβαιώσεις under Mono, were stored as 0.
     <Fact>

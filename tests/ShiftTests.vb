@@ -1,7 +1,7 @@
 ''' <summary>
-''' J48's Ε9 file after a pick on the work card (J50), J76's payroll update of shifts starting at
-''' 06:00, and J92's user tool bar after changes of user (Main's toolbar 13), each run from its menu
-''' or button as the program opens it.
+''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J76's
+''' payroll update of shifts starting at 06:00, and J92's user tool bar after changes of user
+''' (Main's toolbar 13), each run from its menu or button as the program opens it.
 ''' </summary>
 Public Class ShiftTests
     ' Κάρτα Εργασίας › Μαζική Μεταβολή Στοιχείων: employee 2 picked; then Μαζικές Προσλήψεις
@@ -28,6 +28,30 @@ Public Class ShiftTests
             End Sub)
     End Sub
 
+    ' The other way round (J50): Ε9 for January with employee 2 picked, then Κάρτα Εργασίας ›
+    ' Μαζική Μεταβολή Στοιχείων, Αποστολή, with no pick of its own.
+    <Fact>
+    Public Sub J50WorkCardAfterAnE9PickSendsEveryEmployee()
+        Run(Sub()
+                StatementTests.Hire("Y02", True)
+                For Each Code As String In {"1", "2"}
+                    EmployeeTests.AddRow("ErgRest", "Ccode='Y02'", "Ecode='" & Code & "'")
+                Next
+                ProgramMenu(254)
+                Dim P As PrtMazYEKA = Forms.PrtMazYEKA
+                TypeInto(P, P.HmPros(0), "01/01/2022")
+                TypeInto(P, P.HmPros(1), "31/01/2022")
+                P.Epilbut.PerformClick()
+                Forms.Lbscroll.Lcheck.SetItemChecked(1, True)
+                Press(Forms.Lbscroll, Keys.Enter)
+                ProgramMenu(287)
+                TypeInto(Forms.PrtMazKart, Forms.PrtMazKart.Ccode, "Y02")
+                Dim Xml As String = StatementTests.SaveAs("kart.xml")
+                Forms.PrtMazKart.Tools.Items(1).PerformClick()
+                Assert.Equal(2, File.ReadAllLines(Xml).Count(Function(L) L = "<Ergazomenos>"))
+            End Sub)
+    End Sub
+
     ' Κυλιόμενα Ωράρια › Ενημέρωση Μισθοδοσίας: the shift 06:00-14:00 on 8-17 March but Saturday
     ' the 12th; of Sunday/holiday hours only Sunday the 13th's 8.
     <Fact>
@@ -50,19 +74,25 @@ Public Class ShiftTests
             End Sub)
     End Sub
 
+    ''' <summary>The login (Lbenter) that Main's activation opens, answered with the password Pass.</summary>
+    Friend Shared Function Login(ByVal Pass As String) As Func(Of Form, Boolean)
+        Return Function(D As Form)
+                   Dim L As Lbenter = TryCast(D, Lbenter)
+                   If L Is Nothing Then Return False
+                   L.InterEnable.Checked = False
+                   TypeInto(L, L.PassFld, Pass)
+                   TypeInto(L, L.DateFld, "15/03/2022")
+                   L.SaveBut.PerformClick()
+                   Return True
+               End Function
+    End Function
+
     ' Βοηθητικές › Δημιουργία Μπάρας Εργασίας with two jobs, kept as the exit keeps it; then, with the
     ' bar a new start has, the login and two changes of user (Αλλαγή Κωδικού), each logging in.
     <Fact>
     Public Sub J92TheBarHoldsItsButtonsOnceAfterChangesOfUser()
         Run(Sub()
-                AnswerForm = Function(D As Form)
-                                 Dim L As Lbenter = TryCast(D, Lbenter)
-                                 If L Is Nothing Then Return False
-                                 L.InterEnable.Checked = False
-                                 TypeInto(L, L.DateFld, "15/03/2022")
-                                 L.SaveBut.PerformClick()
-                                 Return True
-                             End Function
+                AnswerForm = Login("")
                 Try
                     Forms.Main.Mn62516.PerformClick()
                     Forms.Main.Mn1105.PerformClick()
@@ -70,6 +100,8 @@ Public Class ShiftTests
                     Forms.Main.Mn62516.PerformClick()
                     GetType(Main).GetMethod("SaveUserBut", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Main, Nothing)
                     Forms.UserBut.Close()
+                    ' As at a new start, where no login has loaded the bar yet.
+                    GetType(Main).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Single(Function(F) F.Name.Contains("UserButLoaded")).SetValue(Forms.Main, False)
                     For I As Integer = 1 To 3
                         Forms.Main.MainTools.Items(13).PerformClick()
                     Next
