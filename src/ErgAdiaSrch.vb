@@ -71,6 +71,7 @@ Public Class ErgAdiaSrch
     End Sub
 
     Private Sub ErgAdiaSrch_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If IsDisposed Then Exit Sub
         AdoRslt.Close()
         AdoRslt = Nothing
         ' A non-zero Ergasia(26) means ErgAdiaDt was opened from this list, so it is closed

@@ -82,6 +82,7 @@ Public Class ErgApodSrch
 	End Sub
 
     Private Sub ErgApodSrch_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If IsDisposed Then Exit Sub
         AdoRslt.Close()
 
         AdoRslt = Nothing

@@ -90,6 +90,7 @@ Public Class ErgAutoSrch
 
     End Sub
     Private Sub ErgAutoSrch_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If IsDisposed Then Exit Sub
 
         AdoRslt.Close()
         AdoRslt = Nothing

@@ -73,6 +73,7 @@ Public Class ErgDanSrch
 	End Sub
 	
 	Private Sub ErgDanSrch_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If IsDisposed Then Exit Sub
         AdoRslt.Close()
 		' A nonzero Ergasia(15) means a detail form was opened from here, and it closes together
 		' with this one.

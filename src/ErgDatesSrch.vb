@@ -64,6 +64,7 @@ Partial Public Class ErgDatesSrch
         Tools.Items(0).Visible = False
     End Sub
     Private Sub ErgDatesSrch_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If IsDisposed Then Exit Sub
         'Dispose of Recordsets
         AdoRslt.Close() : AdoRslt = Nothing
         ' A nonzero mode means ErgDatesDt was opened from this screen, so it is closed along with

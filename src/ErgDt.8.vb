@@ -272,6 +272,8 @@ ErrPr:
         Me.Close()
     End Sub
     Private Sub ErgDt_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Under Mono, Main's close raises this again on the form ErgSrch's closing has closed.
+        If IsDisposed Then Exit Sub
         Tmr.Enabled = False
 
         If DatChng = True Then

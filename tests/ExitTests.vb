@@ -7,22 +7,28 @@
 ''' </summary>
 Public Class ExitTests
     <Fact>
-    Public Sub J109ExitsThroughMainFormClosingAfterTheEmployeeListWasClosed()
+    Public Sub J109ExitsThroughMainFormClosingWithAnEmployeeOpenFromTheList()
         Dim LetGo As Action = Sub() Array.ForEach(Forms.Main.MdiChildren, Sub(F) F.Dispose())
         Run(Sub()
                 LetGo()
-                CompanyTests.NewCompany("X01", "ΕΞΟΔΟΣ Α.Ε.")
-                EmployeeTests.AddReferences("X01")
-                Scomp = "X01"
-                EmployeeTests.TypeEmployee(EmployeeTests.OpenEmployee(1), "1", "ΕΞΟΔΟΥ")
-                Forms.ErgDt.SaveBut.PerformClick()
-                ' Twice: the list, its employee opened for change and his other data, the list closed.
+                StatementTests.Hire("X01")
+                ' Twice: the list, its employee opened for change and his other data. The list is closed
+                ' the first time and left open the second, with the searches the employee opens and an
+                ' entry's form from each that ErgSrch's closing closes.
                 For I As Integer = 1 To 2
                     Forms.Main.Mn1104.PerformClick()
                     Press(Forms.ErgSrch, Keys.F4)
                     Forms.ErgDt.RestBut.PerformClick()
-                    Forms.ErgSrch.Close()
+                    If I = 1 Then Forms.ErgSrch.Close()
                 Next
+                ClickOn(Forms.ErgDt.ErgAdeies)
+                ClickOn(Forms.ErgDt.ErgAuto)
+                For Each Key As Keys In {Keys.F5, Keys.F6, Keys.F7}
+                    Press(Forms.ErgDt, Key)
+                Next
+                Press(Forms.ErgApodSrch, Keys.F6)
+                Press(Forms.ErgDatesSrch, Keys.F4)
+                Press(Forms.ErgDanSrch, Keys.F6)
                 Dim Keep As FormClosingEventHandler = Sub(S, E) E.Cancel = True
                 AddHandler Forms.Main.FormClosing, Keep
                 Shown.Clear()
