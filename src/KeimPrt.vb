@@ -411,7 +411,7 @@ Public Class KeimPrt
                 If ScrStr = "" Or (Mid(ScrStr, I, 1) = "1" And ScrStr <> "") Then
                     ' The template is reloaded for every record because FixKeim fills in Rkeim in
                     ' place.
-                    Rkeim.Text = KeimDt.Rkeim.Rtf
+                    Rkeim.Rtf = KeimDt.KeimRtf(KeimDt.Rkeim)
                     FixKeim(RstRslt, Rkeim)
                     If Epil = 1 Then
                         Rkeim.SelectionStart = 0
@@ -441,7 +441,7 @@ Public Class KeimPrt
                         Else
                             E_PdfFl = FlExtName & Trim(RstRslt.Fields(1).Value)
                         End If
-                        Rkeim.SaveFile(E_PdfFl, System.Windows.Forms.RichTextBoxStreamType.PlainText)
+                        IO.File.WriteAllText(E_PdfFl, KeimDt.KeimRtf(Rkeim))
                     End If
                 End If
                 RstRslt.MoveNext()

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' J111, the text editor (Εκτυπώσεις › Κειμενογράφος, KeimDt): a letter merged with a company's
-''' employees on the screen (KeimPrt's Οθόνη, KeimScr), and a letter saved and opened again; J93,
-''' a query saved as rich text in the same form, opened again and run.
+''' employees on the screen (KeimPrt's Οθόνη, KeimScr) and to files (Αρχείο Pdf), and a letter
+''' saved and opened again; J93, a query saved as rich text in the same form, opened again and run.
 ''' </summary>
 Public Class TextTests
     Const Letter As String = "Η εταιρεία @19 βεβαιώνει ότι ο/η @31 @32 (κωδ. @30)"
@@ -26,6 +26,37 @@ Public Class TextTests
                 S.Button3.PerformClick()
                 Assert.Equal("Η εταιρεία ΑΛΦΑ ΕΜΠΟΡΙΚΗβεβαιώνει ότι ο/η ΠΑΠΑΔΟΠΟΥΛΟΣΓΙΩΡΓΟΣ(κωδ. 0001)", S.Rkeim.Text.TrimEnd(vbLf))
                 Assert.Empty(Shown)
+            End Sub)
+    End Sub
+
+    ' Αρχείο Pdf: a file for each employee, the employee code after the name (Prt0001.Rtf), which
+    ' the editor opens as it opens any letter; the letter's second word in bold.
+    <Fact>
+    Public Sub J111WritesTheMergedLetterToAFileForEachEmployee()
+        Run(Sub()
+                EmployeeTests.AddRow("Company", "Ccode='M36'", "Cepon='ΒΗΤΑ ΑΕ'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='M36'", "Ecode='0001'", "Eepon='ΠΑΠΑΔΟΠΟΥΛΟΣ'", "Eonoma='ΓΙΩΡΓΟΣ'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='M36'", "Ecode='0002'", "Eepon='ΝΙΚΟΛΑΟΥ'", "Eonoma='ΜΑΡΙΑ'")
+                Dim F As KeimDt = Forms.KeimDt
+                F.MdiParent = Forms.Main : F.Show()
+                F.Rkeim.Text = Letter
+                F.Rkeim.Select(2, 8) : F.Button5.PerformClick()
+                F.Button3.PerformClick()
+                Dim P As KeimPrt = Forms.KeimPrt
+                TypeInto(P, P.Ccode(0), "M36")
+                TypeInto(P, P.Ccode(1), "M36")
+                StatementTests.SaveAs("Prt.Rtf")
+                P.Button3.PerformClick()
+                For Each E As String() In {({"0001", "ΠΑΠΑΔΟΠΟΥΛΟΣΓΙΩΡΓΟΣ"}), ({"0002", "ΝΙΚΟΛΑΟΥΜΑΡΙΑ"})}
+                    Dim R As New RichTextBox, Written As String = Path.Combine(ProgDir, "Prt" & E(0) & ".Rtf")
+                    R.LoadFile(Written, RichTextBoxStreamType.RichText)
+                    Assert.Equal("Η εταιρεία ΒΗΤΑ ΑΕβεβαιώνει ότι ο/η " & E(1) & "(κωδ. " & E(0) & ")", R.Text.TrimEnd(vbLf))
+                    Assert.Equal({False, True, True, False}, {0, 2, 9, 10}.Select(Function(I)
+                                                                                   R.Select(I, 1)
+                                                                                   Return R.SelectionFont.Bold
+                                                                               End Function))
+                    File.Delete(Written)
+                Next
             End Sub)
     End Sub
 
