@@ -176,6 +176,7 @@ Public Class Cust3
         Me.Left = VB6.TwipsToPixelsX(160)
         KeyPr = 0
         CompSel = False
+        ScrStr = ""
         Call FixColors(Me)
         Call CountCtrls(Me, FldCnt)
         Ecode(2).Text = StrDup(Ecode(2).MaxLength, "*")

@@ -237,6 +237,7 @@ Partial Public Class Cust5
         KeyPr = 0
         ' CompSel is False while this form is open and set back to True in FormClosing.
         CompSel = False
+        ScrStr = ""
 
         FixColors(Me)
         CountCtrls(Me, FldCnt)

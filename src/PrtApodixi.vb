@@ -275,6 +275,7 @@ Public Class PrtApodixi
         Me.Left = VB6.TwipsToPixelsX(160)
         KeyPr = 0
         Lbprog.CompSel = False
+        ScrStr = ""
         Call FixColors(Me)
         Call CountCtrls(Me, FldCnt)
         Antigrafa.Text = "1"

@@ -230,6 +230,7 @@ Public Class PrtBebEisf
         Me.Left = VB6.TwipsToPixelsX(160)
         Keypr = 0
         CompSel = False
+        ScrStr = ""
         LoadPrtImages(Me, 0, ImgLst, Tools)
         FixColors(Me)
         CountCtrls(Me, FldCnt)

@@ -258,6 +258,7 @@ Public Class PrtBibAd
         Me.Left = VB6.TwipsToPixelsX(160)
         KeyPr = 0
         CompSel = False
+        ScrStr = ""
         FixColors(Me)
         Warn.BackColor = ColorTranslator.FromOle(&H80FFFF)
         CountCtrls(Me, FldCnt)

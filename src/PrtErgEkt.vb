@@ -298,6 +298,7 @@ Partial Public Class PrtErgEkt
 		KeysEnable = True
 		KeyPr = 0
 		CompSel = False
+		ScrStr = ""
 		
 		LoadPrtImages(Me,0,ImgLst,Tools)
 		FixColors(Me)

@@ -275,6 +275,7 @@ Partial Public Class PrtKatPros
         Me.Left = Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsX(160)
         KeyPr = 0
         CompSel = False
+        ScrStr = ""
         LoadPrtImages(Me, 4, ImgLst, Tools)
         fixcolors(Me)
         CountCtrls(Me, FldCnt)

@@ -423,6 +423,7 @@ Public Class PrtLogArth
 		KeyPr = 0
 		' CompSel stays False while this form is open. FormClosing sets it back to True.
 		CompSel = False
+		ScrStr = ""
 		KeysEnable = True
 		
 		Call LoadPrtImages(Me, 3, ImgLst, Tools)

@@ -282,6 +282,7 @@ Public Class PrtOikApd
         Me.Left = VB6.TwipsToPixelsX(160)
         KeyPr = 0
         CompSel = False
+        ScrStr = ""
         KeysEnable = True
 
         ' The printer button shows only when ApdOikSel is 2 or more.

@@ -256,6 +256,7 @@ Partial Class PrtReport
         Me.Left = VB6.TwipsToPixelsX(160)
         KeyPr = 0
         CompSel = False
+        ScrStr = ""
         Tools.Items(1).Visible = False
         LoadPrtImages(Me, 0, ImgLst, Tools)
         FixColors(Me)

@@ -113,6 +113,7 @@ Partial Public Class RolEnhm
         Me.Top = VB6.TwipsToPixelsY(150)
         Me.Left = VB6.TwipsToPixelsX(160)
         KeyPr = 0
+        ScrStr = ""
         FixColors(Me)
         Call CountCtrls(Me, FldCnt)
         ' The pattern field starts fully masked with '*'.

@@ -152,6 +152,7 @@ Public Class Ypoxr
         Me.Left = VB6.TwipsToPixelsX(160)
         KeyPr = 0
         CompSel = False
+        ScrStr = ""
         If Me.Left > MainClWid Then MainMenuStrip.Left = Me.Left
         Tools.Items(1).Visible = False
         LoadPrtImages(Me, 0, ImgLst, Tools)

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The program's pick forms reaching their callers: the pick list (Lbscroll) and the codes search on
-''' TrapDt's F3, the calendar (Lbcalendar) on ErgDatesDt's date pictures, and the company search
-''' (LbCompSrch) grid.
+''' TrapDt's F3, the calendar (Lbcalendar) on ErgDatesDt's date pictures, the company search
+''' (LbCompSrch) grid, and the time clock's payroll update (RolEnhm) left free of a pick made in Ε9.
 ''' </summary>
 Public Class PickTests
     ' Μισθοδοσία/Εντ.Εισφορών/Παράμετροι Ταμείων: bank 0001's file layout, field picked with F3.
@@ -104,6 +104,34 @@ Public Class PickTests
                 Assert.Equal("ΑΝΑΖΗΤΗΣΗ Ε.Π.Ε.", Trim(S.Grd.Text))
                 S.Grd.Col = 3
                 Assert.Equal("Ναι", S.Grd.Text)
+            End Sub)
+    End Sub
+
+    ' Ρολόι › Εισαγωγή Μισθοδοσίας, Ενημέρωση with no pick of its own, after Ε9 for January with
+    ' employee 2 picked: both fixed-pay employees (Eroloi flag 1) punched in March.
+    <Fact>
+    Public Sub RolEnhmAfterAnE9PickUpdatesEveryEmployee()
+        Run(Sub()
+                StatementTests.Hire("P37", True)
+                For Each Code As String In {"1", "2"}
+                    EmployeeTests.AddRow("ErgRest", "Ccode='P37'", "Ecode='" & Code & "'")
+                Next
+                MisCon.Execute("Update Ergaz Set Eroloi='1',ErolCod=Ecode Where Ccode='P37'")
+                ' The clock file's layout: code at 1, date (dd/mm/yyyy) at 3, time (hh:mm) at 14.
+                Dim Clock As String = Path.Combine(Path.GetTempPath(), "p37.txt")
+                File.WriteAllLines(Clock, {"1 01/03/2022 08:00", "2 01/03/2022 08:00"})
+                EmployeeTests.AddRow("Import", "Iaa=1", "Iname='" & Clock & "'", "Istart01=1", "Istart02=3", "Istart03=14", "Ilen01=1", "Ilen02=10", "Ilen03=5")
+                ProgramMenu(254)
+                Dim P As PrtMazYEKA = Forms.PrtMazYEKA
+                TypeInto(P, P.HmPros(0), "01/01/2022")
+                TypeInto(P, P.HmPros(1), "31/01/2022")
+                P.Epilbut.PerformClick()
+                Forms.Lbscroll.Lcheck.SetItemChecked(1, True)
+                Press(Forms.Lbscroll, Keys.Enter)
+                ProgramMenu(470)
+                Forms.RolEnhm.Tools.Items(0).PerformClick()
+                MisCon.Execute("Delete From Import Where Iaa=1")
+                Assert.Equal(2, CInt(Scalar("Select Count(*) From Kins Where Ccode='P37' And Ketos=2022 And Kmonth=3 And Kapod=0")))
             End Sub)
     End Sub
 End Class
