@@ -385,7 +385,7 @@ ErrPr:
         'save routine text
         If Dir(My.Application.Info.DirectoryPath & "\ErgTxt", vbDirectory) = "" Then MkDir(My.Application.Info.DirectoryPath & "\ErgTxt")
         Call FixCodes()
-        Ekeim.SaveFile(My.Application.Info.DirectoryPath & "\ErgTxt\" & ComCode & ErgCode, RichTextBoxStreamType.RichText)
+        IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\ErgTxt\" & ComCode & ErgCode, KeimDt.KeimRtf(Ekeim))
 
         On Error GoTo 0
 

@@ -149,7 +149,7 @@ L0:
     Private Sub SaveFl()
         On Error GoTo L0
         ' On failure the flag stays set, so leaving still warns.
-        Rhelp.SaveFile(My.Application.Info.DirectoryPath & "\Help\" & HlpFlName, RichTextBoxStreamType.RichText)
+        IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\Help\" & HlpFlName, KeimDt.KeimRtf(Rhelp))
         KeimChng = False
 L0:
         On Error GoTo 0

@@ -280,7 +280,7 @@ PrtBut_Err:
         ' The file is written only when GetFile returns True.
         If GetFile("", "") Then 'save file
             ' Plain text drops the RTF formatting.
-            NewsTxt.SaveFile(FlExtName, RichTextBoxStreamType.PlainText)
+            IO.File.WriteAllText(FlExtName, NewsTxt.Text, System.Text.Encoding.GetEncoding(1253))
         Else
             Exit Sub
         End If

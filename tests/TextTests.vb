@@ -1,7 +1,8 @@
 ''' <summary>
 ''' J111, the text editor (Εκτυπώσεις › Κειμενογράφος, KeimDt): a letter merged with a company's
 ''' employees on the screen (KeimPrt's Οθόνη, KeimScr) and to files (Αρχείο Pdf), and a letter
-''' saved and opened again; J93, a query saved as rich text in the same form, opened again and run.
+''' saved and opened again; J93, a query saved as rich text in the same form, opened again and run;
+''' J14, an employee's notes (Σχόλια) saved with the employee and shown again.
 ''' </summary>
 Public Class TextTests
     Const Letter As String = "Η εταιρεία @19 βεβαιώνει ότι ο/η @31 @32 (κωδ. @30)"
@@ -79,6 +80,30 @@ Public Class TextTests
                                                                      Return If(F.Rkeim.SelectionFont.Bold, "B", ".")
                                                                  End Function))
                 Assert.Equal("..BBBBBBBB" & New String("."c, Letter.Length - 10), Bold)
+            End Sub)
+    End Sub
+
+    ' The employee's notes (ErgDt's Σχόλια), written when the employee is saved and shown when it
+    ' opens again; the second word in bold.
+    <Fact>
+    Public Sub J14KeepsAnEmployeesGreekNotes()
+        Run(Sub()
+                CompanyTests.NewCompany("R37", "ΣΗΜΕΙΩΣΕΙΣ Α.Ε.")
+                EmployeeTests.AddReferences("R37")
+                Scomp = "R37"
+                Dim F As ErgDt = EmployeeTests.OpenEmployee(1)
+                EmployeeTests.TypeEmployee(F, "1", "ΠΑΠΑΔΟΠΟΥΛΟΣ")
+                F.Ekeim.Text = Letter
+                F.Ekeim.Select(2, 8) : F.Ekeim.SelectionFont = New Drawing.Font(F.Ekeim.SelectionFont, Drawing.FontStyle.Bold)
+                F.SaveBut.PerformClick()
+                F = EmployeeTests.OpenEmployee(2, "R37", "1")
+                Assert.Equal(Letter, F.Ekeim.Text.TrimEnd(vbLf))
+                Assert.Equal({False, True, True, False}, {0, 2, 9, 10}.Select(Function(I)
+                                                                               F.Ekeim.Select(I, 1)
+                                                                               Return F.Ekeim.SelectionFont.Bold
+                                                                           End Function))
+                F.Close()
+                File.Delete(Path.Combine(ProgDir, "ErgTxt", "R371"))
             End Sub)
     End Sub
 
