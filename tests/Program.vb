@@ -105,19 +105,24 @@ Public Module Prog
     End Sub
 
     ' Runs inside the modal loop of a dialog the program opened. Mono's message box keeps its text
-    ' in msgbox_text.
+    ' in msgbox_text. What an answer throws (a form the same tick closed, say) is kept like the
+    ' program's own: out of a Tick, Mono's timer would never fire again and the next dialog would wait.
     Private Sub CloseDialogs(ByVal Sender As Object, ByVal E As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not F.Modal Then Continue For
-            If AnswerForm IsNot Nothing AndAlso AnswerForm(F) Then Continue For
-            Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If Text IsNot Nothing Then
-                Shown.Add(CStr(Text.GetValue(F)))
-                F.DialogResult = DialogResult.Yes
-            Else
-                Shown.Add(F.Name & ": " & F.Text)
-                F.DialogResult = DialogResult.Cancel
-            End If
+            Try
+                If Not F.Modal Then Continue For
+                If AnswerForm IsNot Nothing AndAlso AnswerForm(F) Then Continue For
+                Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                If Text IsNot Nothing Then
+                    Shown.Add(CStr(Text.GetValue(F)))
+                    F.DialogResult = DialogResult.Yes
+                Else
+                    Shown.Add(F.Name & ": " & F.Text)
+                    F.DialogResult = DialogResult.Cancel
+                End If
+            Catch Ex As Exception
+                Shown.Add("Unhandled " & Ex.GetType().Name & ": " & Ex.Message)
+            End Try
         Next
     End Sub
 
