@@ -112,22 +112,13 @@ Public Class PickTests
     <Fact>
     Public Sub RolEnhmAfterAnE9PickUpdatesEveryEmployee()
         Run(Sub()
-                StatementTests.Hire("P37", True)
-                For Each Code As String In {"1", "2"}
-                    EmployeeTests.AddRow("ErgRest", "Ccode='P37'", "Ecode='" & Code & "'")
-                Next
+                ShiftTests.HirePartTime("P37")
                 MisCon.Execute("Update Ergaz Set Eroloi='1',ErolCod=Ecode Where Ccode='P37'")
                 ' The clock file's layout: code at 1, date (dd/mm/yyyy) at 3, time (hh:mm) at 14.
                 Dim Clock As String = Path.Combine(Path.GetTempPath(), "p37.txt")
                 File.WriteAllLines(Clock, {"1 01/03/2022 08:00", "2 01/03/2022 08:00"})
                 EmployeeTests.AddRow("Import", "Iaa=1", "Iname='" & Clock & "'", "Istart01=1", "Istart02=3", "Istart03=14", "Ilen01=1", "Ilen02=10", "Ilen03=5")
-                ProgramMenu(254)
-                Dim P As PrtMazYEKA = Forms.PrtMazYEKA
-                TypeInto(P, P.HmPros(0), "01/01/2022")
-                TypeInto(P, P.HmPros(1), "31/01/2022")
-                P.Epilbut.PerformClick()
-                Forms.Lbscroll.Lcheck.SetItemChecked(1, True)
-                Press(Forms.Lbscroll, Keys.Enter)
+                ShiftTests.E9(True)
                 ProgramMenu(470)
                 Forms.RolEnhm.Tools.Items(0).PerformClick()
                 MisCon.Execute("Delete From Import Where Iaa=1")

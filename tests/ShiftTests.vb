@@ -4,24 +4,40 @@
 ''' (Main's toolbar 13), each run from its menu or button as the program opens it.
 ''' </summary>
 Public Class ShiftTests
+    ''' <summary>Company's part-time employees 1 and 2 (StatementTests.Hire) with their other data (ErgRest).</summary>
+    Friend Shared Sub HirePartTime(ByVal Company As String)
+        StatementTests.Hire(Company, True)
+        For Each Code As String In {"1", "2"}
+            EmployeeTests.AddRow("ErgRest", "Ccode='" & Company & "'", "Ecode='" & Code & "'")
+        Next
+    End Sub
+
+    ''' <summary>Μαζικές Προσλήψεις Μερικής Απασχόλησης (Ε9) for the hirings of January; Pick picks employee 2 in its list.</summary>
+    Friend Shared Function E9(Optional ByVal Pick As Boolean = False) As PrtMazYEKA
+        ProgramMenu(254)
+        Dim P As PrtMazYEKA = Forms.PrtMazYEKA
+        TypeInto(P, P.HmPros(0), "01/01/2022")
+        TypeInto(P, P.HmPros(1), "31/01/2022")
+        If Pick Then
+            P.Epilbut.PerformClick()
+            Forms.Lbscroll.Lcheck.SetItemChecked(1, True)
+            Press(Forms.Lbscroll, Keys.Enter)
+        End If
+        Return P
+    End Function
+
     ' Κάρτα Εργασίας › Μαζική Μεταβολή Στοιχείων: employee 2 picked; then Μαζικές Προσλήψεις
     ' Μερικής Απασχόλησης, Αποστολή, for the hirings of January.
     <Fact>
     Public Sub J48E9AfterAWorkCardPickSendsEveryEmployee()
         Run(Sub()
-                StatementTests.Hire("Y01", True)
-                For Each Code As String In {"1", "2"}
-                    EmployeeTests.AddRow("ErgRest", "Ccode='Y01'", "Ecode='" & Code & "'")
-                Next
+                HirePartTime("Y01")
                 ProgramMenu(287)
                 TypeInto(Forms.PrtMazKart, Forms.PrtMazKart.Ccode, "Y01")
                 Forms.PrtMazKart.Epilbut.PerformClick()
                 Forms.Lbscroll.Lcheck.SetItemChecked(1, True)
                 Press(Forms.Lbscroll, Keys.Enter)
-                ProgramMenu(254)
-                Dim P As PrtMazYEKA = Forms.PrtMazYEKA
-                TypeInto(P, P.HmPros(0), "01/01/2022")
-                TypeInto(P, P.HmPros(1), "31/01/2022")
+                Dim P As PrtMazYEKA = E9()
                 Dim Xml As String = StatementTests.SaveAs("e9.xml")
                 P.Tools.Items(1).PerformClick()
                 Assert.Equal(2, File.ReadAllLines(Xml).Count(Function(L) L = "<ErgazomenoiE9>"))
@@ -33,17 +49,8 @@ Public Class ShiftTests
     <Fact>
     Public Sub J50WorkCardAfterAnE9PickSendsEveryEmployee()
         Run(Sub()
-                StatementTests.Hire("Y02", True)
-                For Each Code As String In {"1", "2"}
-                    EmployeeTests.AddRow("ErgRest", "Ccode='Y02'", "Ecode='" & Code & "'")
-                Next
-                ProgramMenu(254)
-                Dim P As PrtMazYEKA = Forms.PrtMazYEKA
-                TypeInto(P, P.HmPros(0), "01/01/2022")
-                TypeInto(P, P.HmPros(1), "31/01/2022")
-                P.Epilbut.PerformClick()
-                Forms.Lbscroll.Lcheck.SetItemChecked(1, True)
-                Press(Forms.Lbscroll, Keys.Enter)
+                HirePartTime("Y02")
+                E9(True)
                 ProgramMenu(287)
                 TypeInto(Forms.PrtMazKart, Forms.PrtMazKart.Ccode, "Y02")
                 Dim Xml As String = StatementTests.SaveAs("kart.xml")

@@ -52,10 +52,7 @@ Public Class TextTests
                     Dim R As New RichTextBox, Written As String = Path.Combine(ProgDir, "Prt" & E(0) & ".Rtf")
                     R.LoadFile(Written, RichTextBoxStreamType.RichText)
                     Assert.Equal("Η εταιρεία ΒΗΤΑ ΑΕβεβαιώνει ότι ο/η " & E(1) & "(κωδ. " & E(0) & ")", R.Text.TrimEnd(vbLf))
-                    Assert.Equal({False, True, True, False}, {0, 2, 9, 10}.Select(Function(I)
-                                                                                   R.Select(I, 1)
-                                                                                   Return R.SelectionFont.Bold
-                                                                               End Function))
+                    Assert.Equal({False, True, True, False}, {0, 2, 9, 10}.Select(Function(I) BoldAt(R, I)))
                     File.Delete(Written)
                 Next
             End Sub)
@@ -75,10 +72,7 @@ Public Class TextTests
                 F.Button1.PerformClick()
                 Assert.Empty(Shown)
                 Assert.Equal(Letter, F.Rkeim.Text.TrimEnd(vbLf))
-                Dim Bold As String = String.Concat(Letter.Select(Function(C, I)
-                                                                     F.Rkeim.Select(I, 1)
-                                                                     Return If(F.Rkeim.SelectionFont.Bold, "B", ".")
-                                                                 End Function))
+                Dim Bold As String = String.Concat(Letter.Select(Function(C, I) If(BoldAt(F.Rkeim, I), "B", ".")))
                 Assert.Equal("..BBBBBBBB" & New String("."c, Letter.Length - 10), Bold)
             End Sub)
     End Sub
@@ -98,10 +92,7 @@ Public Class TextTests
                 F.SaveBut.PerformClick()
                 F = EmployeeTests.OpenEmployee(2, "R37", "1")
                 Assert.Equal(Letter, F.Ekeim.Text.TrimEnd(vbLf))
-                Assert.Equal({False, True, True, False}, {0, 2, 9, 10}.Select(Function(I)
-                                                                               F.Ekeim.Select(I, 1)
-                                                                               Return F.Ekeim.SelectionFont.Bold
-                                                                           End Function))
+                Assert.Equal({False, True, True, False}, {0, 2, 9, 10}.Select(Function(I) BoldAt(F.Ekeim, I)))
                 F.Close()
                 File.Delete(Path.Combine(ProgDir, "ErgTxt", "R371"))
             End Sub)
@@ -126,6 +117,12 @@ Public Class TextTests
                 Assert.Equal({"ΓΕΩΡΓΙΟΥ"}, CType(Preview("PrtLines"), String()).Where(Function(L) L <> "").Select(Function(L) L.Split(" "c)(0)))
             End Sub)
     End Sub
+
+    ''' <summary>Whether the character at I of R is bold.</summary>
+    Private Shared Function BoldAt(ByVal R As RichTextBox, ByVal I As Integer) As Boolean
+        R.Select(I, 1)
+        Return R.SelectionFont.Bold
+    End Function
 
     ' Mono's file dialogs answered with the file Name typed into their file name box and their
     ' Open/Save button. They open in a new empty folder: Mono's file dialog can lock up when its
