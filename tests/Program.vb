@@ -104,13 +104,19 @@ Public Module Prog
         Next
     End Sub
 
+    ' The modal forms the last tick saw.
+    Private Seen As New List(Of Form)
+
     ' Runs inside the modal loop of a dialog the program opened. Mono's message box keeps its text
-    ' in msgbox_text. What an answer throws (a form the same tick closed, say) is kept like the
-    ' program's own: out of a Tick, Mono's timer would never fire again and the next dialog would wait.
+    ' in msgbox_text. A dialog is answered from the tick after the one that first saw it, as a user
+    ' answers one once it is up: the timers its opening started (the browser's page load) have run.
+    ' What an answer throws (a form the same tick closed, say) is kept like the program's own: out of
+    ' a Tick, Mono's timer would never fire again and the next dialog would wait.
     Private Sub CloseDialogs(ByVal Sender As Object, ByVal E As EventArgs)
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+        Dim Modal As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToList()
+        For Each F As Form In Modal
             Try
-                If Not F.Modal Then Continue For
+                If Not Seen.Contains(F) Then Continue For
                 If AnswerForm IsNot Nothing AndAlso AnswerForm(F) Then Continue For
                 Dim Text As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 If Text IsNot Nothing Then
@@ -124,6 +130,7 @@ Public Module Prog
                 Shown.Add("Unhandled " & Ex.GetType().Name & ": " & Ex.Message)
             End Try
         Next
+        Seen = Modal
     End Sub
 
     Private Sub Start()
