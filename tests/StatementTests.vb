@@ -59,13 +59,18 @@ Public Class StatementTests
         Return P
     End Function
 
-    ''' <summary>Answers the output file dialog (DumFrm) with Name beside the program, as the user picks it.</summary>
-    Friend Shared Function SaveAs(ByVal Name As String) As String
+    ''' <summary>
+    ''' Answers the output file dialog (DumFrm) with Name beside the program, as the user picks it;
+    ''' with AsName, with Name alone, the program's folder being the current one (a path whose only dot
+    ''' is the file's own, wherever the project lies).
+    ''' </summary>
+    Friend Shared Function SaveAs(ByVal Name As String, Optional ByVal AsName As Boolean = False) As String
         Dim File As String = Path.Combine(ProgDir, Name)
         IO.File.Delete(File)
+        If AsName Then Directory.SetCurrentDirectory(ProgDir)
         AnswerForm = Function(D As Form)
                          If Not TypeOf D Is DumFrm Then Return False
-                         FlExtName = File
+                         FlExtName = If(AsName, Name, File)
                          D.Close()
                          Return True
                      End Function

@@ -31,7 +31,8 @@ Public Class TextTests
     End Sub
 
     ' Αρχείο Pdf: a file for each employee, the employee code after the name (Prt0001.Rtf), which
-    ' the editor opens as it opens any letter; the letter's second word in bold.
+    ' the editor opens as it opens any letter; the letter's second word in bold. The code goes before
+    ' the first dot of the whole path, so the file is named without its folder, as the default C:\Prt.Rtf.
     <Fact>
     Public Sub J111WritesTheMergedLetterToAFileForEachEmployee()
         Run(Sub()
@@ -46,7 +47,7 @@ Public Class TextTests
                 Dim P As KeimPrt = Forms.KeimPrt
                 TypeInto(P, P.Ccode(0), "M36")
                 TypeInto(P, P.Ccode(1), "M36")
-                StatementTests.SaveAs("Prt.Rtf")
+                StatementTests.SaveAs("Prt.Rtf", AsName:=True)
                 P.Button3.PerformClick()
                 For Each E As String() In {({"0001", "ΠΑΠΑΔΟΠΟΥΛΟΣΓΙΩΡΓΟΣ"}), ({"0002", "ΝΙΚΟΛΑΟΥΜΑΡΙΑ"})}
                     Dim R As New RichTextBox, Written As String = Path.Combine(ProgDir, "Prt" & E(0) & ".Rtf")
