@@ -89,7 +89,8 @@ Public Class AkatFrm
         ' name is looked up. Focus then moves on: from the start box to the end box, and from the
         ' end box to the mask.
         If KeyPr = Windows.Forms.Keys.F3 Then
-            If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
+            KeyPr = 0
+            If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" AndAlso Ccode.GetIndex(Me.ActiveControl) <= 1 Then
                 Dim Ind As Short = Ccode.GetIndex(Me.ActiveControl)
                 If Trim(Gcode(0)) <> "" Then
                     Ccode(Ind).Text = Trim(Gcode(0))
@@ -101,9 +102,9 @@ Public Class AkatFrm
                     Ccode(CShort(2)).Focus()
                 End If
             End If
+        ElseIf KeyPr = 0 Then
+            Ccode(CShort(0)).Focus()
         End If
-
-        If KeyPr = 0 Then Ccode(CShort(0)).Focus()
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -179,7 +180,7 @@ Public Class AkatFrm
                     eventArgs.Handled = True
                     ' F3 opens the company search only from the two range boxes, not from the
                     ' mask.
-                    If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" And Ccode.GetIndex(Me.ActiveControl) <= 1 Then
+                    If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" AndAlso Ccode.GetIndex(Me.ActiveControl) <= 1 Then
                         LbCompSrch.MdiParent = Main
                         LbCompSrch.Show()
                     End If
@@ -212,6 +213,7 @@ Public Class AkatFrm
 
         ' Clearing KeyPr makes the next Activated focus the first company box.
         KeyPr = 0
+        Mon_Leave(Mon(0), New System.EventArgs()) : Mon_Leave(Mon(1), New System.EventArgs())
         Kp.Initialize()
         cod(0) = Ccode(0).Text : cod(1) = Ccode(1).Text : cod(2) = Ccode(2).Text
         FixOria(cod(0), cod(1), cod(2), 10)
