@@ -106,6 +106,7 @@ Public Class ApogrYpo
                     End If
                 Case System.Windows.Forms.Keys.F10
                     eventArgs.Handled = True
+                    Ycode_Leave(Ycode, New System.EventArgs())
                     SaveBut_Click(SaveBut, New System.EventArgs())
                     KeyCode = 0
             End Select
