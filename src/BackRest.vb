@@ -74,6 +74,9 @@ Ag01:
 
         GoTo L1
 L0:
+        FileClose(2)
+        FileClose(1)
+        ProgBar.Value = 0
         ' Error 70 is the runtime's "Permission denied". The backup then closes the form, while
         ' the restore keeps it open.
         If Err.Number = 70 Then
@@ -141,6 +144,9 @@ Ag01:
 
         GoTo L1
 L0:
+        FileClose(2)
+        FileClose(1)
+        ProgBar.Value = 0
         If Err.Number = 70 Then
             ErrMess(29, "", "", 0)
         Else
