@@ -465,7 +465,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά τμημάτων κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open("Select * From Tmima", MisCon, 1, 1)
+        RstRslt(0).Open(CmpRows("Tmima"), , 1, 1)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -533,7 +533,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά details κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open("Select * From TmimaDet", MisCon, 1, 1)
+        RstRslt(0).Open(CmpRows("TmimaDet"), , 1, 1)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -564,7 +564,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open("Select * From Kyliom1", MisCon, 1, 1)
+        RstRslt(0).Open(CmpRows("Kyliom1"), , 1, 1)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -595,7 +595,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open("Select * From Kyliom2", MisCon, 1, 1)
+        RstRslt(0).Open(CmpRows("Kyliom2"), , 1, 1)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -656,5 +656,16 @@ Partial Public Class BackRestCmp
     ''' </summary>
     Private Function EscSql(ByVal Value As Object) As String
         Return ("" & Value).Replace("'", "''")
+    End Function
+
+    ''' <summary>
+    ''' The rows of Table that belong to the company in Ccode, as a command whose code goes in as
+    ''' a parameter.
+    ''' </summary>
+    Private Function CmpRows(ByVal Table As String) As ADODB.Command
+        CmpRows = New ADODB.Command
+        CmpRows.ActiveConnection = MisCon
+        CmpRows.CommandText = "Select * From " & Table & " Where Ccode=?"
+        CmpRows.Parameters.Append(CmpRows.CreateParameter("Ccode", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Trim(Ccode.Text)))
     End Function
 End Class
