@@ -17,7 +17,7 @@ Partial Public Class BackRestCmp
         Else
             Running = True
         End If
-        If MsgBox("Η φόρτωση θα μεταφέρει ΜΟΝΟ τις νέες εγγραφές που υπάρχουν στο Backup", vbInformation + vbOKCancel, "ΠΡΟΣΟΧΗ") = vbCancel Then Exit Sub
+        If MsgBox("Η φόρτωση θα μεταφέρει ΜΟΝΟ τις νέες εγγραφές που υπάρχουν στο Backup", vbInformation + vbOKCancel, "ΠΡΟΣΟΧΗ") = vbCancel Then GoTo L2
         ' From here on, any error shows its message and then falls through to the cleanup at L1.
         On Error GoTo ErrOpen
         If Dir(My.Application.Info.DirectoryPath & "\" & Trim(Ccode.Text) & ".Mdb") <> "" Then
@@ -56,7 +56,7 @@ Partial Public Class BackRestCmp
 ErrOpen:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 L1:
-        MyDBcmp.Close()
+        If (MyDBcmp.State And ObjectStateEnum.adStateOpen) <> 0 Then MyDBcmp.Close()
         MyDBcmp = Nothing
 L2:
         Running = False
