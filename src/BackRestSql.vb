@@ -76,6 +76,7 @@ End Sub
 
 Private Sub BackupSql()
  Dim Lerr As Integer
+ Dim AddDev As Boolean
  Dim MyIPAdd As String
  Dim IpPosBs As Integer
  '-----------------------------------------Κανω Backup του SQL-----------------------------------
@@ -103,7 +104,9 @@ Private Sub BackupSql()
  MisCon.ConnectionString = "uid=" & Trim(Appl.SqlUser) & ";pwd=" & Trim(Appl.SqlPass) & ";driver={SQL Server};server=" & Trim(Appl.IpAddr1) & Trim(Appl.IpAddr2) & ";database=master;"
  MisCon.Open()
  ' The handler skips error -2147217900, so a failure of this call does not stop the backup.
+ AddDev = True
  MisCon.Execute("Exec sp_addumpdevice 'disk','MisAnaBak','C:" & "\Backup\MisAna.Bak'")
+ AddDev = False
  ' With Init overwrites the earlier backup sets in the file, so it holds only this backup.
  MisCon.Execute("Backup Database MisAna To MisAnaBak With Init")
  If Lerr = 0 Then FileCopy("\\" & MyIPAdd & "\C" & "\BackUp\MisAna.Bak", Trim(Appl.SqlPath))
@@ -116,15 +119,19 @@ Private Sub BackupSql()
 BakErr:
  Select Case Err.Number
   Case -2147217900
-   Resume Next
+   If AddDev Then Resume Next
+   MsgBox(Err.Description, MsgBoxStyle.Critical)
+   Resume Backup
   Case 57
    Lerr = Err.Number
    Resume Next
   Case Else
-   ' After the message, execution falls through to the reconnect below.
+   ' After the message, execution resumes at the reconnect below.
    MsgBox(Err.Description, MsgBoxStyle.Critical)
+   Resume Backup
 End Select
 Backup:
+     On Error Resume Next
      ' Reconnects to MisAna, which the rest of the application uses.
      MisCon.Close()
      MisCon.ConnectionString = "uid=" & Trim(Appl.SqlUser) & ";pwd=" & Trim(Appl.SqlPass) & ";driver={SQL Server};server=" & Trim(Appl.IpAddr1) & Trim(Appl.IpAddr2) & ";database=MisAna;"
@@ -177,8 +184,10 @@ Select Case Err.Number
   Resume Next
   Case Else
  MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+ Resume Restore
 End Select
 Restore:
+On Error Resume Next
 MisCon.Close()
 MisCon.ConnectionString = "uid=" & Trim(Appl.SqlUser) & ";pwd=" & Trim(Appl.SqlPass) & ";driver={SQL Server};server=" & Trim(Appl.IpAddr1) & Trim(Appl.IpAddr2) & ";database=MisAna;"
  MisCon.Open()
