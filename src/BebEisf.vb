@@ -24,9 +24,9 @@ Public Class BebEisf
     End Sub
     Private Sub Mon_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Mon.Leave
         Dim Index As Short = Mon.GetIndex(CType(eventSender, System.Windows.Forms.TextBox))
-        ' An empty month, 0 or above 12 becomes the month of Sdate, e.g. "15" with Sdate in March
+        ' An empty month, below 1 or above 12 becomes the month of Sdate, e.g. "15" with Sdate in March
         ' turns to "3". The start month is not checked against the end month.
-        FixNumTxt(Mon(Index), 0, False) : If Val(Mon(Index).Text) = 0 Or Val(Mon(Index).Text) > 12 Then Mon(Index).Text = CStr(Month(Sdate))
+        FixNumTxt(Mon(Index), 0, False) : If Val(Mon(Index).Text) < 1 Or Val(Mon(Index).Text) > 12 Then Mon(Index).Text = CStr(Month(Sdate))
     End Sub
     Private Sub Etos_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Etos.Enter
         Etos.SelectionStart = 0
@@ -36,6 +36,7 @@ Public Class BebEisf
         FixNumTxt(Etos, 0, False)
     End Sub
     Private Sub SaveBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveBut.Click
+        Mon_Leave(Mon(0), New System.EventArgs()) : Mon_Leave(Mon(1), New System.EventArgs())
         Etoss = CShort(Val(Etos.Text))
         ' Val of an empty box gives 0; MaxLength 4 keeps the year within Short range.
         Mons(0) = CByte(Val(Mon(0).Text)) : Mons(1) = CByte(Val(Mon(1).Text))
