@@ -69,7 +69,8 @@ Public Class CheckApenerg
         ' On return from the company search, the chosen code is copied into the active box. It
         ' then goes through the same check as Leave, and focus moves to the next box.
         If KeyPr = System.Windows.Forms.Keys.F3 Then
-            If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
+            KeyPr = 0
+            If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" AndAlso Ccode.GetIndex(Me.ActiveControl) <= 1 Then
                 Index = Ccode.GetIndex(Me.ActiveControl)
                 Ccode(Index).Text = Trim(Lbprog.Gcode(0))
                 Ccode_Leave(Ccode(Index), New System.EventArgs())
@@ -79,10 +80,9 @@ Public Class CheckApenerg
                     Ccode(2).Focus()
                 End If
             End If
-        End If
-        ' KeyPr is 0 on first activation and after handled keys, which sends focus back to the
-        ' first code box.
-        If KeyPr = 0 Then
+            ' KeyPr is 0 on first activation and after handled keys, which sends focus back to the
+            ' first code box.
+        ElseIf KeyPr = 0 Then
             Ccode(0).Focus()
         End If
     End Sub
@@ -307,7 +307,7 @@ Public Class CheckApenerg
 
 Err_Exec:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
-        ' After the message, execution continues with the statement after the one that failed.
-        Resume Next
+        ' After the message, the print is abandoned.
+        Exit Sub
     End Sub
 End Class
