@@ -202,7 +202,7 @@ Me.Left = VB6.TwipsToPixelsX(160)
                 Case System.Windows.Forms.Keys.F3
                     eventArgs.Handled = True
                     ' The search opens only from the two company fields, not from the mask.
-                    If Microsoft.VisualBasic.Left(ActiveControl.Name, 5) = "Ccode" And (Ccode.GetIndex(ActiveControl) <= 1) Then
+                    If Microsoft.VisualBasic.Left(ActiveControl.Name, 5) = "Ccode" AndAlso (Ccode.GetIndex(ActiveControl) <= 1) Then
                         LbCompSrch.MdiParent = Main
                         LbCompSrch.Show()
                     End If
@@ -274,6 +274,7 @@ Me.Left = VB6.TwipsToPixelsX(160)
             Do
                 ' Company data for 2020 is loaded before any of its employees are processed.
                 LoadDtComp(Rsa(0).Fields(0).Value, 2020)
+                ExitSub = False
                 ' Only employees with an ErgDates row whose Dapol is blank or not earlier than
                 ' '20200501' are taken. The comparison is on the text value.
                 Command = "Select Ergaz.* From Ergaz Where Ccode='" & Rsa(0).Fields(0).Value & "' And Eypalorom<=2 And Eoikodom=0 And Ekyliom=0 And Ecalctype<>3 And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Dapol>='20200501')) "
@@ -301,6 +302,8 @@ Me.Left = VB6.TwipsToPixelsX(160)
 ErrHnd:
         If Err.Number <> 0 Then
             MsgBox(Err.Description, MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, "ΠΡΟΣΟΧΗ")
+            If Rs2.State <> ADODB.ObjectStateEnum.adStateClosed Then Rs2.Close()
+            If Rs1.State <> ADODB.ObjectStateEnum.adStateClosed Then Rs1.Close()
         End If
     End Sub
 
