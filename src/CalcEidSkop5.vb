@@ -168,7 +168,7 @@ Public Class CalcEidSkop5
                 Case 114 'F3-Αναζήτηση
                     eventArgs.Handled = True
                     ' Search is offered for the from and to codes only, not the mask.
-                    If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" And Ccode.GetIndex(Me.ActiveControl) <= 1 Then
+                    If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" AndAlso Ccode.GetIndex(Me.ActiveControl) <= 1 Then
                         LbCompSrch.MdiParent = Main
                         LbCompSrch.Show()
                     End If
@@ -269,6 +269,8 @@ SkipAll:
         MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ")
 EndAll:
         On Error GoTo 0
+        If Kinhs.State <> ADODB.ObjectStateEnum.adStateClosed Then Kinhs.Close()
+        If Kinhs1.State <> ADODB.ObjectStateEnum.adStateClosed Then Kinhs1.Close()
     End Sub
 
     Private Sub CalcKins(ByRef Rslt1 As ADODB.Recordset, ByRef ExitSub As Boolean)
