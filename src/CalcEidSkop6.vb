@@ -277,6 +277,8 @@ Public Class CalcEidSkop6
 ErrHnd:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
+        If (Rs1.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then Rs1.Close()
+        If (RsComp.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RsComp.Close()
     End Sub
     ''' <summary>
     ''' Computes one employee from the current Ergaz row. A regular run gives the furlough
@@ -532,9 +534,9 @@ ErrHnd:
                             Else
                                 ' With a nonzero old benefit, a package other than "047", EergTyp
                                 ' 1 to 3 and a Dpaket present, the row's package is replaced from
-                                ' Kin.Dpaket.
+                                ' CalcKin.Dpaket.
                                 If Kin.Aapod(Apmp1) <> 0 And Trim(CalcKin.Apaket(Apmp)) <> "047" And Kin.EergTyp >= 1 And Kin.EergTyp <= 3 And Trim(CalcKin.Dpaket(Apmp)) <> "" Then
-                                    CalcKin.Apaket(Apmp) = Kin.Dpaket(Apmp)
+                                    CalcKin.Apaket(Apmp) = CalcKin.Dpaket(Apmp)
                                 End If
                             End If
                         Else
