@@ -326,6 +326,8 @@ Partial Public Class CalcEidSkop7
 		Exit Sub
 ErrorHandler: 
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        If Rs(1).State <> ObjectStateEnum.adStateClosed Then Rs(1).Close()
+        If Rs(0).State <> ObjectStateEnum.adStateClosed Then Rs(0).Close()
 	End Sub
 	Private Sub CalcKins(ByRef Rslt1 As ADODB.Recordset)
 
@@ -582,7 +584,7 @@ ErrorHandler:
 							CalcKin.Atype(Igod) = -1
 						Else
 							If Kin.Aapod(Iapod) <> 0 And Trim(CalcKin.Apaket(Igod)) <> "047" And Kin.EergTyp >= 1 And Kin.EergTyp <= 3 And Trim(CalcKin.Dpaket(Igod)) <> "" Then
-								CalcKin.Apaket(Igod) = Kin.Dpaket(Igod)
+								CalcKin.Apaket(Igod) = CalcKin.Dpaket(Igod)
 							End If
 						End If
 					End If
