@@ -260,7 +260,7 @@ Partial Public Class CalcYpolAdEa
 				Tmp = ""
 				If Rs.Fields(3).Value <> 0 Then Tmp = Format(Rs.Fields(3).Value / 1000, "###0.000")
 				Tmp = New String(" "c, 8 - Len(Tmp)) & Tmp
-				PrLine = PrLine & Tmp
+				PrLine = PrLine & Tmp & " "
 				
 				Tmp = ""
 				If Rs.Fields(5).Value <> 0 Then Tmp = Format(Rs.Fields(5).Value / 1000, "###0.000")
@@ -341,6 +341,7 @@ Partial Public Class CalcYpolAdEa
 		GoTo ErrExit
 ErrHandler:
 		MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+		If Rs0.State = ObjectStateEnum.adStateOpen Then Rs0.Close()
 ErrExit:
 		On Error GoTo 0
 		
@@ -403,7 +404,7 @@ ErrExit:
 		' A row is written only when leave days plus allowance days is nonzero. Hours alone never
 		' produce a row.
 		If AdDays + EaDays <> 0 Then
-			MisCon.Execute("Insert Into ErgRstAd (Ccode,Ecode,Eetos,AdDays,EaDays,Adhour,Eahour) Values ('" & Rslt0.Fields(0).Value & "','" & Rslt0.Fields(1).Value & "'," & Etos.Text & "," & CStr(AdDays) & "," & CStr(EaDays) & "," & CStr(AdHour) & "," & CStr(EaHour) & ")", , CommandTypeEnum.adCmdText)
+			MisCon.Execute("Insert Into ErgRstAd (Ccode,Ecode,Eetos,AdDays,EaDays,Adhour,Eahour) Values ('" & Replace(Rslt0.Fields(0).Value, "'", "''") & "','" & Replace(Rslt0.Fields(1).Value, "'", "''") & "'," & Etos.Text & "," & CStr(AdDays) & "," & CStr(EaDays) & "," & CStr(AdHour) & "," & CStr(EaHour) & ")", , CommandTypeEnum.adCmdText)
 		End If
 		
 	End Sub
