@@ -131,11 +131,11 @@ Public Class CheckAnadr
                     Ccode(2).Focus()
                 End If
             End If
-        End If
+            KeyPr = 0
 
         ' KeyPr is 0 on first activation and after a report, so focus returns to the first company
         ' box.
-        If KeyPr = 0 Then
+        ElseIf KeyPr = 0 Then
             Ccode(0).Focus()
         End If
 
@@ -234,11 +234,13 @@ Public Class CheckAnadr
                 Case System.Windows.Forms.Keys.F3
                     eventArgs.Handled = True
                     If VB.Left(Me.ActiveControl.Name, 5) = "Ccode" _
-                       And Ccode.GetIndex(ActiveControl) <= 1 Then
+                       AndAlso Ccode.GetIndex(ActiveControl) <= 1 Then
 
                         LbCompSrch.MdiParent = Main
                         LbCompSrch.Show()
 
+                    Else
+                        KeyCode = 0
                     End If
                 Case System.Windows.Forms.Keys.F10
                     eventArgs.Handled = True
