@@ -94,6 +94,7 @@ Public Class CheckApd
 
   Private Sub CheckApd_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     Lbprog.CompSel = True
+    If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt.Close()
     RstRslt = Nothing
   End Sub
 
@@ -233,17 +234,18 @@ Public Class CheckApd
     Dim i As Short
     Dim J As Short
     Dim csList As String = ""
+    Dim RstItm As New ADODB.Recordset 'Recordset για προσωρινή χρήση
     ' The order must match the query in PrtData so that ScrStr positions line up.
-    RstRslt.Open("Select Cepon From Company Where Cactive>=" & CompTyp.CheckState & " Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
-    If RstRslt.RecordCount > 0 Then
-      RstRslt.MoveFirst()
+    RstItm.Open("Select Cepon From Company Where Cactive>=" & CompTyp.CheckState & " Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
+    If RstItm.RecordCount > 0 Then
+      RstItm.MoveFirst()
       Do
-        csList = csList & Trim(RstRslt.Fields(0).Value) & "|"
-        RstRslt.MoveNext()
-        If RstRslt.EOF Then Exit Do
+        csList = csList & Trim(RstItm.Fields(0).Value) & "|"
+        RstItm.MoveNext()
+        If RstItm.EOF Then Exit Do
       Loop
     End If
-    RstRslt.Close()
+    RstItm.Close()
     If csList <> "" Then
       Lbscroll.MdiParent = Main
       Lbscroll.Show()
