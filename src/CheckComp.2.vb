@@ -270,7 +270,7 @@ Partial Public Class CheckComp
                         End If
                         Rslt.Close()
                         For J = 1 To Len(Trim(Mid(RsCompany.Fields(12).Value, I * 10 + 1, 10)))
-                            If Mid(Trim(RsCompany.Fields(12).Value), I * 10 + J, 1) < "0" Or Mid(Trim(RsCompany.Fields(12).Value), I * 10 + J, 1) > "9" Then
+                            If Mid(Trim(Mid(RsCompany.Fields(12).Value, I * 10 + 1, 10)), J, 1) < "0" Or Mid(Trim(Mid(RsCompany.Fields(12).Value, I * 10 + 1, 10)), J, 1) > "9" Then
                                 RaiseFnd()
                                 Prt.PutLine(RsCompany.Fields(RsCompany.Fields.Count - 1).Value & New String(" ", 41 - Len(RsCompany.Fields(RsCompany.Fields.Count - 1).Value)) & "Λαθος Αριθμος Μητρωου " & Mid(RsCompany.Fields(12).Value, I * 10 + 1, 10) & " " & "Εργαζόμενος " & RsCompany.Fields(0).Value & New String(" ", 43 - Len(RsCompany.Fields(0).Value)) & "1    ", RsCompany.Fields(RsCompany.Fields.Count - 2).Value & New String(" ", 47 - Len(RsCompany.Fields(RsCompany.Fields.Count - 2).Value)) & RsCompany.Fields(RsCompany.Fields.Count - 2).Value & New String(" ", 10 - Len(RsCompany.Fields(RsCompany.Fields.Count - 2).Value)) & RsCompany.Fields(0).Value & New String(" ", 10 - Len(RsCompany.Fields(0).Value)))
                                 Exit For
