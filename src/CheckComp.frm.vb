@@ -94,7 +94,7 @@ Partial Public Class CheckComp
             Case VB6.KeyCodeConstants.vbKeyF3
                eventArgs.Handled = True
                ' Only the first two code fields open the lookup.
-               If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" And Ccode.GetIndex(CType(Me.ActiveControl, System.Windows.Forms.TextBox)) <= 1 Then
+               If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" AndAlso Ccode.GetIndex(CType(Me.ActiveControl, System.Windows.Forms.TextBox)) <= 1 Then
                   LbCompSrch.MdiParent = Main
                   LbCompSrch.Show()
                End If
