@@ -439,7 +439,7 @@ Public Class CheckEaAd
                             CalcKinSums(Klin)   'Reform sums
                             ' Sapod is divided by 100 for two decimals.
                             Data = Format(Klin.Sapod / 100, "###,##0.00")
-                            If Len(Data) > 10 Then Data = New String("*", 1)
+                            If Len(Data) > 10 Then Data = New String("*", 10)
                             Data = New String(" ", 10 - Len(Data)) & Data
                             DataKin = DataKin & Data   'Compensation
                         Else
