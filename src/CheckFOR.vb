@@ -212,7 +212,7 @@ Public Class CheckFOR
         ' With no Params row for the year every limit, rate and PosEkp stays zero, so the computed
         ' tax is zero for everyone.
         If Rst.RecordCount > 0 Then
-            For II = 0 To 10
+            For II = 0 To 9
                 Wklim(II) = Rst.Fields(II).Value
                 KlimSyn(II) = Rst.Fields(II + 10).Value
             Next II
@@ -236,11 +236,11 @@ Public Class CheckFOR
         If Rst.RecordCount > 0 Then
             Rst.MoveFirst()
             Do
-                ' Rows arrive sorted by company and employee; a change of Ecode closes the
+                ' Rows arrive sorted by company and employee; a change of Ccode or Ecode closes the
                 ' previous employee, whose flags and totals are then reset.
-                If Stmt <> Rst.Fields(1).Value Or Stmt = "" Then
+                If Stmt <> CStr(Rst.Fields(0).Value) & vbTab & CStr(Rst.Fields(1).Value) Or Stmt = "" Then
                     If Stmt <> "" Then CalcOne(Sc, Rst, KinExist, Kl, Sums, RowFnd, Ocomp, Klim, Wklim, PosEkp, KlimSyn)
-                    Stmt = CStr(Rst.Fields(1).Value)
+                    Stmt = CStr(Rst.Fields(0).Value) & vbTab & CStr(Rst.Fields(1).Value)
                     For II = 0 To 16
                         KinExist(II) = False
                     Next II
