@@ -105,7 +105,7 @@ Public Class CheckYEKA
                     eventArgs.Handled = True
                     ' Only the two company fields, index 0 and 1, open the search. The mask field
                     ' does not.
-                    If Microsoft.VisualBasic.Left((Me.ActiveControl.Name), 5) = "Ccode" And Ccode.GetIndex(Me.ActiveControl) <= 1 Then
+                    If Microsoft.VisualBasic.Left((Me.ActiveControl.Name), 5) = "Ccode" AndAlso Ccode.GetIndex(Me.ActiveControl) <= 1 Then
                         LbCompSrch.MdiParent = Main
                         LbCompSrch.Show()
                     End If
@@ -301,7 +301,7 @@ Public Class CheckYEKA
 
                         TmpBool = True
                         PrtForm.PutLine(RstRslt.Fields(2).Value & New String(" ", 41 - Len(RstRslt.Fields(2).Value)) & Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value) _
-                            , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (30)))) & ("Συμβ.Μερικής-εκ Περιτροπ. " & (Format(System.DateTime.FromOADate(DateRaw1.ToOADate + 8), "dd/MM/yyyy"))) _
+                            , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (35)))) & ("Συμβ.Μερικής-εκ Περιτροπ. " & (Format(System.DateTime.FromOADate(DateRaw1.ToOADate + 8), "dd/MM/yyyy"))) _
                             & "1    ", RstRslt.Fields(5).Value & New String(" ", 47 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) _
                             & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)) & New String(" ", 47 - Len(RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)))))
                     Else
@@ -317,17 +317,17 @@ Public Class CheckYEKA
                             TmpBool = True
                             If RstRslt.Fields(3).Value = 0 Or RstRslt.Fields(4).Value = 0 Then
                                 PrtForm.PutLine(RstRslt.Fields(2).Value & New String(" ", 41 - Len(RstRslt.Fields(2).Value)) & Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value) _
-                                    , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (30)))) & ("Συμβ.Μερικής-εκ Περιτροπ. " & (Format(System.DateTime.FromOADate(DateRaw3.ToOADate + 8), "dd/MM/yyyy"))) _
+                                    , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (35)))) & ("Συμβ.Μερικής-εκ Περιτροπ. " & (Format(System.DateTime.FromOADate(DateRaw3.ToOADate + 8), "dd/MM/yyyy"))) _
                                     & "1    ", RstRslt.Fields(5).Value & New String(" ", 47 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) _
                                     & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)) & New String(" ", 47 - Len(RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)))))
 
                                 PrtForm.PutLine(RstRslt.Fields(2).Value & New String(" ", 41 - Len(RstRslt.Fields(2).Value)) & Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value) _
-                                    , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (30)))) & ("Πίνακα Προσωπικού         " & (Format(System.DateTime.FromOADate(DateRaw3.ToOADate + 2), "dd/MM/yyyy"))) _
+                                    , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (35)))) & ("Πίνακα Προσωπικού         " & (Format(System.DateTime.FromOADate(DateRaw3.ToOADate + 2), "dd/MM/yyyy"))) _
                                     & "1    ", RstRslt.Fields(5).Value & New String(" ", 47 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) _
                                     & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)) & New String(" ", 47 - Len(RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)))))
                             Else
                                 PrtForm.PutLine(RstRslt.Fields(2).Value & New String(" ", 41 - Len(RstRslt.Fields(2).Value)) & Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value) _
-                                    , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (30)))) & ("Πίνακα Προσωπικού         " & (Format(System.DateTime.FromOADate(DateRaw3.ToOADate + 15), "dd/MM/yyyy"))) _
+                                    , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (35)))) & ("Πίνακα Προσωπικού         " & (Format(System.DateTime.FromOADate(DateRaw3.ToOADate + 15), "dd/MM/yyyy"))) _
                                     & "1    ", RstRslt.Fields(5).Value & New String(" ", 47 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) _
                                     & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)) & New String(" ", 47 - Len(RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)))))
                             End If
@@ -344,7 +344,7 @@ Public Class CheckYEKA
                         TmpBool = True
 
                         PrtForm.PutLine(RstRslt.Fields(2).Value & New String(" ", 41 - Len(RstRslt.Fields(2).Value)) & Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value) _
-                            , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (30)))) & ("Καταγγ.Συμβ.-Οικ.Αποχωρ.  " & (Format(System.DateTime.FromOADate(DateRaw2.ToOADate + 4), "dd/MM/yyyy"))) _
+                            , (35)) & New String(" ", 36 - Len(Microsoft.VisualBasic.Left(Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value), (35)))) & ("Καταγγ.Συμβ.-Οικ.Αποχωρ.  " & (Format(System.DateTime.FromOADate(DateRaw2.ToOADate + 4), "dd/MM/yyyy"))) _
                             & "1    ", RstRslt.Fields(5).Value & New String(" ", 47 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) _
                             & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)) & New String(" ", 47 - Len(RstRslt.Fields(5).Value & New String(" ", 10 - Len(RstRslt.Fields(5).Value)) & RstRslt.Fields(6).Value & New String(" ", 10 - Len(RstRslt.Fields(6).Value)))))
                     End If
@@ -366,6 +366,7 @@ Public Class CheckYEKA
         GoTo fin
 ErrD:
         MsgBox(Err.Description & CpEpon, 16, "ΠΡΟΣΟΧΗ")
+        If (RstRslt.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RstRslt.Close()
 fin:
         On Error GoTo 0
     End Sub
