@@ -24,10 +24,11 @@ Partial Module ConvMis
                 If TamI.RecordCount > 0 Then
                     TamI.MoveLast()
                     Do
-                        ' A row dated exactly 2019 month 2 matches neither test and is left
-                        ' unchanged.
-                        If TamI.Fields(1).Value > 2019 Or (TamI.Fields(1).Value = 2019 And TamI.Fields(2).Value > 2) Then
+                        ' A row dated exactly 2019 month 2 is updated and ends the walk, so no
+                        ' second 2019 month 2 row is inserted.
+                        If TamI.Fields(1).Value > 2019 Or (TamI.Fields(1).Value = 2019 And TamI.Fields(2).Value >= 2) Then
                             MisCon.Execute("Update TamIst Set Iplaf1=650000,Iplaf2=650000,Aplaf1=650000,Aplaf2=650000 Where Icode='" & Replace(TamI.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(TamI.Fields(1).Value) & " And Imonth=" & CStr(TamI.Fields(2).Value))
+                            If TamI.Fields(1).Value = 2019 And TamI.Fields(2).Value = 2 Then Exit Do
                         End If
                         If TamI.Fields(1).Value < 2019 Or (TamI.Fields(1).Value = 2019 And TamI.Fields(2).Value < 2) Then
                             ' The newest row before 2019 month 2 gives its rates to a new 2019
