@@ -45,12 +45,14 @@ Partial Module ConvMis
 		GoTo ExitErr
 Err_Renamed: 
 		' Only error -2147217900 resumes at the next statement, so a failed insert still closes
-		' rsA2 and moves on to the next fund. Any other error shows the code and text, then jumps
-		' to ExitErr, which skips the version update.
+		' rsA2 and moves on to the next fund. Any other error shows the code and text, closes the
+		' open recordsets, then jumps to ExitErr, which skips the version update.
 		If Err.Number = -2147217900 Then
 			Resume Next
 		Else
 			MsgBox(CStr(Err.Number) & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+			If rsA2.State <> ObjectStateEnum.adStateClosed Then rsA2.Close()
+			If rsA.State <> ObjectStateEnum.adStateClosed Then rsA.Close()
 		End If
 ExitErr: 
 		On Error GoTo 0
@@ -98,6 +100,8 @@ Err_Renamed:
 			Resume Next
 		Else
 			MsgBox(CStr(Err.Number) & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+			If rsA(1).State <> ObjectStateEnum.adStateClosed Then rsA(1).Close()
+			If rsA(0).State <> ObjectStateEnum.adStateClosed Then rsA(0).Close()
 		End If
 ExitErr: 
 		On Error GoTo 0
