@@ -1575,9 +1575,9 @@ Partial Module ConvMis
                 End If
             End If
 
-            ' When DbVer is blank, the literal "7.94" is written and rDbV is taken as ProgVer. The
+            ' When DbVer is Null or blank, the literal "7.94" is written and rDbV is taken as ProgVer. The
             ' final test then compares only Appl.PrgVer with ProgVer on this run.
-            If Trim(rs3.Fields(0).Value) = "" Then ' ΕΙΝΑΙ ΑΜΕΣΑ ΜΕΤΑ ΤΟ ΑΝΟΙΓΜΑ ΤΟΥ ΠΡΟΓΡΑΜΜΑΤΟΣ.
+            If IsDBNull(rs3.Fields(0).Value) OrElse Trim(rs3.Fields(0).Value) = "" Then ' ΕΙΝΑΙ ΑΜΕΣΑ ΜΕΤΑ ΤΟ ΑΝΟΙΓΜΑ ΤΟΥ ΠΡΟΓΡΑΜΜΑΤΟΣ.
                 MisCon.Execute("Update GenParam Set Dbver='7.94'")
                 rDbV = ProgVer
             Else
@@ -1599,10 +1599,17 @@ Partial Module ConvMis
         Main.StTmr.Enabled = True
         If Appl.InterEnable = 1 Then Main.IntTmr0.Enabled = True
         rs3 = Nothing
-' Any error after On Error jumps here. The remaining steps, the title update, LoadAppl, the serial
-' and version checks and the timer restart are all skipped. The sub then returns normally with
-' both timers still off.
+        Exit Sub
+' Any error after On Error jumps here. The remaining steps, the title update, the serial and
+' version checks and the timer restart are all skipped. The error is shown, the recordset is
+' closed if still open, LoadAppl saves the version reached so far, as it does above, so the next
+' start goes on from there, and the program ends, so it does not go on with a partly converted
+' database.
 CheckConv_err:
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
+        If rs3.State <> ADODB.ObjectStateEnum.adStateClosed Then rs3.Close()
+        LoadAppl(False)
+        End
     End Sub
 End Module
