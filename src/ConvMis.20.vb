@@ -87,6 +87,8 @@ ErrRr:  'Λάθος
             Resume Next
         Else
             MsgBox(Err.Number & "/" & Err.Description, vbCritical, "ΠΡΟΣΟΧΗ")
+            If Rs(1).State = ObjectStateEnum.adStateOpen Then Rs(1).Close()
+            If Rs(0).State = ObjectStateEnum.adStateOpen Then Rs(0).Close()
         End If
 EndPrg:
         On Error GoTo 0
