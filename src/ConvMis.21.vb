@@ -1,10 +1,11 @@
 Partial Module ConvMis
 #Region "Rem"
     Private Sub Conv592()
-        Dim MyCount As Integer, MySql As String, Mrs As New ADODB.Recordset
+        Dim MyCount As Integer, MySql As String, Mrs As New ADODB.Recordset, MyDisc As Boolean
         On Error GoTo Error1
         If Appl.AccSql = 0 Then
             Disconnect()
+            MyDisc = True
             ' Only the desktop database gets a file backup. The connection is closed first so the
             ' file can be copied, and any earlier backup is deleted before the new copy is made.
             If Dir(My.Application.Info.DirectoryPath & "\MisAna.Ika", FileAttribute.Normal) <> "" Then
@@ -13,6 +14,7 @@ Partial Module ConvMis
             FileCopy(My.Application.Info.DirectoryPath & "\MisAna.Mdb", My.Application.Info.DirectoryPath & "\MisAna.Ika")
             ' Reconnect before the recordsets below use MisCon.
             Connect()
+            MyDisc = False
         End If
 
         MyCount = 0
@@ -73,6 +75,7 @@ Error1:
             Resume Next
         Else
             MsgBox(Err.Number & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+            If MyDisc Then Connect()
         End If
     End Sub
     Private Sub Conv593()
