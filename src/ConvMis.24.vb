@@ -31,10 +31,9 @@ Partial Module ConvMis
                     ' With rows ordered by month, the last row is the employee's latest month of
                     ' that year.
                     TamRec.MoveLast()
-                    ' The insert runs only when the latest row's year is not 2021 and its month is
-                    ' not 1. Either match skips the employee, so a rerun adds no second January
-                    ' 2021 row.
-                    If TamRec.Fields(1).Value <> 2021 And TamRec.Fields(2).Value <> 1 Then 'Εγγραφή για Ιανουάριο 2021 (αρχικά υπόλοιπα)
+                    ' The insert runs unless the latest row is already January 2021, so a rerun
+                    ' adds no second January 2021 row.
+                    If Not (TamRec.Fields(1).Value = 2021 And TamRec.Fields(2).Value = 1) Then 'Εγγραφή για Ιανουάριο 2021 (αρχικά υπόλοιπα)
                         ' Values are taken by position from TamIst.*: 0 is Icode, 3 to 18 fill
                         ' Ieisf1 to Aposost2 in order. Reordering TamIst columns shifts them.
                         ' Iposost1 and Aposost1 are reduced by 12100, and Iposost2 and Aposost2 by
@@ -60,6 +59,8 @@ ErrExit:
             Resume Next
         Else
             MsgBox(Err.Number & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+            If TamRec.State = ObjectStateEnum.adStateOpen Then TamRec.Close()
+            If MyRec.State = ObjectStateEnum.adStateOpen Then MyRec.Close()
         End If
 endy:
         On Error GoTo 0
@@ -97,7 +98,7 @@ endy:
                 TamRec.Open("Select TamIst.*,Tpaket From TamIst Inner Join Tam On TamIst.Icode=Tam.Tcode Where Icode='" & Replace(MyRec.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(MyRec.Fields(1).Value) & " Order By Icode,Ietos,Imonth", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 If TamRec.RecordCount > 0 Then
                     TamRec.MoveLast()
-                    If TamRec.Fields(1).Value <> 2021 And TamRec.Fields(2).Value <> 1 Then 'Εγγραφή για Ιανουάριο 2021 (αρχικά υπόλοιπα)
+                    If Not (TamRec.Fields(1).Value = 2021 And TamRec.Fields(2).Value = 1) Then 'Εγγραφή για Ιανουάριο 2021 (αρχικά υπόλοιπα)
                         ' Iposost2 and Aposost2 get the fixed value 582140, and Iposost1 and
                         ' Aposost1 get 175700, instead of values carried from the last month.
                         MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & Replace(TamRec.Fields(0).Value & "", "'", "''") & "',2021,1," & CStr(TamRec.Fields(3).Value) & "," & CStr(TamRec.Fields(4).Value) & "," & CStr(TamRec.Fields(5).Value) & "," & CStr(TamRec.Fields(6).Value) & "," & CStr(TamRec.Fields(7).Value) & "," & CStr(TamRec.Fields(8).Value) & "," & CStr(175700) & "," & CStr(582140) & "," & CStr(TamRec.Fields(11).Value) & "," & CStr(TamRec.Fields(12).Value) & "," & CStr(TamRec.Fields(13).Value) & "," & CStr(TamRec.Fields(14).Value) & "," & CStr(TamRec.Fields(15).Value) & "," & CStr(TamRec.Fields(16).Value) & "," & CStr(175700) & "," & CStr(582140) & ")")
@@ -116,6 +117,8 @@ ErrExit:
             Resume Next
         Else
             MsgBox(Err.Number & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+            If TamRec.State = ObjectStateEnum.adStateOpen Then TamRec.Close()
+            If MyRec.State = ObjectStateEnum.adStateOpen Then MyRec.Close()
         End If
 endy:
         On Error GoTo 0
@@ -160,6 +163,8 @@ ErrExit:
             Resume Next
         Else
             MsgBox(Err.Number & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+            If BakRec.State = ObjectStateEnum.adStateOpen Then BakRec.Close()
+            If BackCon.State = ObjectStateEnum.adStateOpen Then BackCon.Close()
         End If
 endy:
         On Error GoTo 0
@@ -194,6 +199,8 @@ ErrExit:
             Resume Next
         Else
             MsgBox(Err.Number & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+            If TamRec.State = ObjectStateEnum.adStateOpen Then TamRec.Close()
+            If MyRec.State = ObjectStateEnum.adStateOpen Then MyRec.Close()
         End If
 endy:
         On Error GoTo 0
