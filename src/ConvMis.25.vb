@@ -39,6 +39,8 @@ conv709_err:
             Resume Next
         Else
             MsgBox(Err.Number & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+            If (Rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then Rs.Close()
+            If (AccCon.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then AccCon.Close()
         End If
     End Sub
     Private Sub Conv715()
