@@ -160,6 +160,8 @@ R:
             Do
                 MisCon.Execute("Insert Into IkaSpec (EidAsf,Opaket,Npaket) Values ('" & Replace(Rs.Fields(0).Value & "", "'", "''") & "','" & Replace(Rs.Fields(1).Value & "", "'", "''") & "','" & Replace(Rs.Fields(2).Value & "", "'", "''") & "')")
                 Main.Stbar.Items.Item(0).Text = "Ειδ.Ασφ. " & I & "/" & Rs.RecordCount
+                Main.Stbar.Refresh()
+                Application.DoEvents()
                 I += 1
                 Rs.MoveNext()
             Loop Until Rs.EOF
@@ -280,10 +282,12 @@ EK:
         If Rs.RecordCount > 0 Then
             Rs.MoveFirst()
             Do
-                Tval = Rs.Fields(1).Value
-                ' Overwrites only the 23rd character with "N"; the line length does not change.
-                Mid(Tval, 23, 1) = "N"
-                MisCon.Execute("Update Codes Set Cline='" & Replace(Tval, "'", "''") & "' Where Ccode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "'")
+                Tval = Rs.Fields(1).Value & ""
+                If Len(Tval) >= 23 Then
+                    ' Overwrites only the 23rd character with "N"; the line length does not change.
+                    Mid(Tval, 23, 1) = "N"
+                    MisCon.Execute("Update Codes Set Cline='" & Replace(Tval, "'", "''") & "' Where Ccode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "'")
+                End If
                 Rs.MoveNext()
             Loop Until Rs.EOF
         End If
