@@ -29,7 +29,7 @@ Partial Module ConvMis
                 ' The package code is the text before the first dash, e.g. "986 - X" gives MyInd 5
                 ' and MicPaket "986".
                 MyInd = InStr(1, RsMis.Fields(0).Value, "-")
-                MicPaket = Trim(Mid(RsMis.Fields(0).Value, 1, MyInd - 1))
+                MicPaket = Trim(Mid(RsMis.Fields(0).Value, 1, IIf(MyInd > 0, MyInd - 1, Len(RsMis.Fields(0).Value))))
                 Trs.Open("Select * From Tam Where Tpaket='" & Replace(MicPaket, "'", "''") & "' Order By Tcode", MisCon, 1, 1)
                 If Trs.RecordCount > 0 Then
                     Trs.MoveFirst()
