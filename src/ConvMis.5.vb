@@ -273,6 +273,7 @@ ErrTran:
         Dim Rst As New ADODB.Recordset
 
         ' Rtrim lets padded Tpaket values match codes such as "103".
+        Try
         Rs.Open("Select Tcode From Tam Where Ttameio='0001' And Rtrim(Tpaket)='" & Paket & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
         If Rs.RecordCount > 0 Then
             Rs.MoveFirst()
@@ -297,6 +298,10 @@ ErrTran:
             Loop Until Rs.EOF
         End If
         Rs.Close()
+        Finally
+            If Rst.State <> ObjectStateEnum.adStateClosed Then Rst.Close()
+            If Rs.State <> ObjectStateEnum.adStateClosed Then Rs.Close()
+        End Try
     End Sub
     Private Sub Conv371()
         Dim Rs As New ADODB.Recordset
