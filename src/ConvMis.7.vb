@@ -24,6 +24,7 @@ Partial Module ConvMis
         ' Fund codes are written as quoted text from this counter. 31 funds are added, so without
         ' retries the codes run from 9500 to 9530, well inside Short's range.
         Dim q As Short
+        Dim alterCol As Boolean
 
         q = 9500
 
@@ -43,7 +44,7 @@ Partial Module ConvMis
         ' This fund differs from the others: TallKin is 0, Iconst1 and Aconst1 are 29, and both
         ' percentage pairs are 0.
         MisCon.Execute("Insert Into Tam (Tcode,Tper,TtamEpag,Tbarea,TtamEpik,Ttameio,TallKin,Tpaket,Ttekm,Tcalc,Tplaf) Values ('" & q & "','ΕΦΑΠΑΞ ΕΙΣΦΟΡΑ ΞΕΝΟΔ/ΛΗΛΩΝ',0,0,1,'0001',0,'025',1,0,1)", , ADODB.CommandTypeEnum.adCmdText)
-        MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & q & "',2013,12,0,0,29,0,554355,554355,0,0,29,0,0,0,554355,554355,0,0)", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & q & "',2013,12,0,0,29,0,554355,554355,0,0,0,0,29,0,554355,554355,0,0)", , ADODB.CommandTypeEnum.adCmdText)
 
         q += 1
 
@@ -132,7 +133,7 @@ Partial Module ConvMis
         MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & q & "',2013,12,0,0,0,0,25239,25239,1500,1500,0,0,0,0,25239,25239,1500,1500)", , ADODB.CommandTypeEnum.adCmdText)
         ' Second period row for the same code q: from 2014, month 7, the ceilings change while the
         ' percentages stay at 1500. This is the only fund given two TamIst rows here.
-        MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & q & "',2014,7,0,0,0,0,25826,25826,1500,1500,0,0,0,0,25829,25826,1500,1500)", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & q & "',2014,7,0,0,0,0,25826,25826,1500,1500,0,0,0,0,25826,25826,1500,1500)", , ADODB.CommandTypeEnum.adCmdText)
 
         q += 1
 
@@ -194,6 +195,7 @@ Partial Module ConvMis
         ' Access SQL needs text(n) while SQL Server needs char(n), so the same width change is
         ' written per engine. On SQL Server, char(8) pads shorter values with spaces to 8
         ' characters.
+        alterCol = True
         If Appl.AccSql = False Then
             MisCon.Execute("ALTER TABLE Company Alter COLUMN Ckad text(8)", , ADODB.CommandTypeEnum.adCmdText)
         Else
@@ -207,11 +209,13 @@ Partial Module ConvMis
 
 converror1:
 
-        ' Errors reported with this number re-run the failing statement with q one higher. The SQL
+        ' Errors reported with this number during the inserts re-run the failing statement with q
+        ' one higher; during the column change the statement is skipped. The SQL
         ' string is rebuilt on retry, so that fund takes the next free code, and every later fund
         ' shifts up by one too.
         Select Case Err.Number
         Case -2147217900
+            If alterCol Then Resume Next
             ' Resume, unlike Resume Next, repeats the statement that failed. This is why the retry
             ' picks up the new q instead of skipping the row.
             q = q + 1
