@@ -29,9 +29,9 @@ Partial Module ConvMis
         Exit Sub
 Err_Conv436:
         ' Error -2147217900 is skipped and the next statement runs; any other error is shown, then
-        ' Resume runs the failing statement again.
+        ' the sub ends without setting PrgVer.
         If Err.Number <> -2147217900 Then MsgBox(CStr(Err.Number) & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ") Else Resume Next
-        Resume
+        Exit Sub
     End Sub
     Private Sub Conv437()   'ΕΓΓΡΑΦΗ ΧΡΟΝΙΚΟΥ ΔΙΑΣΤΗΜΑΤΟΣ
         On Error GoTo Err_Conv437
@@ -192,11 +192,14 @@ Err_Conv451:
         End If
         Rslt0.Close() : Main.Stbar.Items.Item(0).Text = ""
         Appl.PrgVer = "4.53"
+        Cn2.Close()
         Cn2 = Nothing : Rslt0 = Nothing : Rslt1 = Nothing
         Exit Sub
 Err_Conv452:
-        ' Every error is skipped with Resume Next, so the loop and the change to 4.53 go on even
-        ' when a package or the backup file fails.
-        Resume Next
+        ' Error -2147217900 is skipped with Resume Next; any other error is shown and the sub ends
+        ' without setting PrgVer, so the update runs again next time.
+        If Err.Number <> -2147217900 Then MsgBox(CStr(Err.Number) & "/" & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ") Else Resume Next
+        Main.Stbar.Items.Item(0).Text = ""
+        If Cn2.State <> ObjectStateEnum.adStateClosed Then Cn2.Close()
     End Sub
 End Module
