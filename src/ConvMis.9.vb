@@ -78,7 +78,7 @@ ErrHand:
             ' The result is one "0" plus at most 29 characters.
             MisCon.Execute("Update Company Set Lmemo='" & "0" & "' + Left(Lmemo,29)", Options:=ADODB.CommandTypeEnum.adCmdText)
         Else
-            MisCon.Execute("Update Company Set Lmemo='" & "0" & "' + Substring(Lmemo,2,29)", Options:=ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("Update Company Set Lmemo='" & "0" & "' + Left(Lmemo,29)", Options:=ADODB.CommandTypeEnum.adCmdText)
         End If
         Appl.PrgVer = "4.62"
         Exit Sub
