@@ -66,6 +66,8 @@ L0:
 				Posost(0) = CType(Rslt.Fields(1).Value, Integer)
 				Posost(1) = CType(Rslt.Fields(2).Value, Integer)
 				FixOneTam_Conv372(ContRslt, MaxRslt, Paket, Posost)
+				If MaxRslt.State <> ObjectStateEnum.adStateClosed Then MaxRslt.Close()
+				If ContRslt.State <> ObjectStateEnum.adStateClosed Then ContRslt.Close()
 				My.Forms.Main.Stbar.Items(0).Text = "Πακέτο " & CType(Cntr, String) & "/" & CType(Rslt.RecordCount, String)
 				My.Forms.Main.Stbar.Refresh()
 				System.Windows.Forms.Application.DoEvents()
@@ -74,6 +76,7 @@ L0:
 			Loop Until Rslt.EOF
 		End If
 		Rslt.Close()
+		Tbl.Close()
 		My.Forms.Main.Stbar.Items(0).Text = ""
 		' The version is set even when earlier statements failed and were skipped.
 		Appl.PrgVer = "3.73"
