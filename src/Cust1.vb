@@ -182,6 +182,7 @@ Partial Public Class Cust1
                 Apstr = Apstr & Apcnt & ","
             End If
         Next
+        If Apstr = "(" Then Exit Sub
         ' Drops the trailing comma, so ticking kinds 0 and 3 gives "(0,3)".
         Apstr = Strings.Left(Apstr, Len(Apstr) - 1) & ")"
         Tl = "Select Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod,ErgRest.Eemail,Ergaz.Eepon,Ergaz.Eonoma," _
