@@ -211,7 +211,7 @@ Public Class Cust2
         ' Filters by company only when a bound is given or the mask is not all stars.
         If Mcode(0) <> "" Or Mcode(1) <> "" Or (Mcode(2) <> "" And (Mcode(2) <> New String("*", 10))) Then
             Sql = Sql & " And Kins.Ccode>='" & Replace(Trim(Mcode(0)), "'", "''") & "' And Kins.Ccode<='" & Replace(Trim(Mcode(1)), "'", "''") & "'"
-            If Mcode(2) <> "" And (Mcode(2) <> New String("*", 10)) Then Sql = Sql & " And Kins.Ccode Like '" & Replace(Trim(Mcode(0)), "'", "''") & "'"
+            If Mcode(2) <> "" And (Mcode(2) <> New String("*", 10)) Then Sql = Sql & " And Kins.Ccode Like '" & Replace(Trim(Mcode(2)), "'", "''") & "'"
         End If
         Sql = Sql & " Order By Kins.Ccode,Kins.Ecode," & "Ketos,Kmonth,Kapod"
         Rslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
@@ -225,6 +225,7 @@ Public Class Cust2
                 ' works because the Order By sorts on these two first.
                 If Scode <> Rslt.Fields(0).Value Or (Scode = "") Then
                     If Scode <> "" Then
+                        PrtOne(Prt, I, Spac)
                         Prt.PutLine(New String(" "c, 112) & "1#   ", "")
                     End If
                     Scode = Rslt.Fields(0).Value
