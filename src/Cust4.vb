@@ -139,7 +139,7 @@ Partial Public Class Cust4
         ' export carries on after a failure rather than stopping.
         On Error GoTo BadXlsErgaz
 
-        Kin.Initialize()
+        Me.Kin.Initialize()
         FlName = "C:\Ergaz.Xls"
 
         Excel = CreateObject("Excel.Application")
@@ -150,6 +150,7 @@ Partial Public Class Cust4
         ' Cancel jumps to the cleanup label and nothing is written.
         If Dir(FlName) <> "" Then
             If MsgBox("To αρχείο υπάρχει ήδη.", MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!") = vbCancel Then
+                Excel.Application.Quit()
                 GoTo EndXlsErgaz
             End If
             Kill(FlName)
@@ -323,7 +324,7 @@ Partial Public Class Cust4
                 "(Select DimPer From KalDimos Where DimSynd=ErgRest.KalCode And DimCode=ErgRest.DimCode)," & _
                 "(Select Top 1 Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode Order By Dapol Desc)," & _
                 "EgenProyp,EaaOaed,EoikoKat,Etekna,Ekad,EkadEid,(Select Tpaket From Tam Where Tcode=Left(Ergaz.EtamCod,4))," & _
-                "(Select TOP 1 Iapod From ErgIst Where ErgIst.Ccode=Ergaz.Ccode And ErgIst.Ecode=Ergaz.Ecode Order By Ccode,Ecode,Ietos,Imon Desc),EypalOrom,Eorism,'',EorioAsf," & _
+                "(Select TOP 1 Iapod From ErgIst Where ErgIst.Ccode=Ergaz.Ccode And ErgIst.Ecode=Ergaz.Ecode Order By Ccode,Ecode,Ietos Desc,Imon Desc),EypalOrom,Eorism,'',EorioAsf," & _
                 "Edoy,EekdDat,EekdArxi,Eflags,Egenos,'',EtoposGen,800,'','','','','',500,'',2500,4000,'ΑΣΦΑΛΙΣΤΙΚΑ ΗΜΕΡΟΜΗΣΘΙΑ',Etekna,'08:30',''," & _
                 " (Select KoinPer From KalKoin Where KoinSynd=ErgRest.DimCode And KoinCode=ErgRest.KoinCode),(Select PerPer From KalPer Where PerCode=ErgRest.PerCode),'ΔΕ-ΠΑ 08:30-16:30'," & _
                 "(Select EidPer From KadEid Where EidCode=Ergaz.EkadEid),Eorism,'',EypalOrom"
@@ -580,7 +581,7 @@ BadXlsErgaz:
                             Sheet.Cells(RowNo, I + 1).Value = Rslt.Fields(I).Value
                         End If
                     Else
-                        Sheet.Cells(RowNo, I + 1).Value = Trim(Rslt.Fields(I).Value)
+                        Sheet.Cells(RowNo, I + 1).Value = Trim(Rslt.Fields(I).Value & "")
                     End If
             End Select
         Next I
@@ -635,6 +636,7 @@ BadXlsErgaz:
 
         If Dir(FlName) <> "" Then
             If MsgBox("To αρχείο υπάρχει ήδη.", MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!") = vbCancel Then
+                Excel.Application.Quit()
                 GoTo EndXlsKins
             End If
             Kill(FlName)
