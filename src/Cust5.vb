@@ -176,8 +176,9 @@ Partial Public Class Cust5
                     Case "Ecode"
                         CIdx = Ecode.GetIndex(Me.ActiveControl)
                         ' Gcode(11) carries the company code in chars 1-10 and the employee code
-                        ' in chars 11-20. The pick is applied only when its company matches Ccode.
-                        If Trim(VB.Left(Gcode(11), 10)) = Trim(Ccode.Text) Then
+                        ' in chars 11-20. The pick is applied only to the two code fields, and
+                        ' only when its company matches Ccode.
+                        If CIdx <= 1 AndAlso Trim(VB.Left(Gcode(11), 10)) = Trim(Ccode.Text) Then
                             Ecode(CIdx).Text = Trim(VB.Mid(Gcode(11), 11, 10))
                             Ecode_Leave(Ecode(CIdx), New System.EventArgs())
                             If CIdx = 0 Then
@@ -416,7 +417,7 @@ Partial Public Class Cust5
                     Prt.PutLine(Titl & "2^   ", ChH)
                     Prt.PutLine(New String(" ", 104) & "1    ", "")
                     Prt.PutLine("Προσωπικά" & New String(" ", 95) & "2^   ", ChH)
-                    Titl = "Κωδικός               " & Rslt.Fields(0).Value & New String(" ", 31 - Len(Rslt.Fields(0).Value)) & "Α.Φ.Μ.              " & Rslt.Fields(6).Value & New String(" ", 31 - Len(Rslt.Fields(6).Value))
+                    Titl = "Κωδικός               " & Rslt.Fields(1).Value & New String(" ", 31 - Len(Rslt.Fields(1).Value)) & "Α.Φ.Μ.              " & Rslt.Fields(6).Value & New String(" ", 31 - Len(Rslt.Fields(6).Value))
                     Prt.PutLine(Titl & "2    ", ChH)
                     Titl = "Ον.Πατρός             " & Rslt.Fields(7).Value & New String(" ", 31 - Len(Rslt.Fields(7).Value)) & "Ον.Μητρός           " & Rslt.Fields(8).Value & New String(" ", 31 - Len(Rslt.Fields(8).Value))
                     Prt.PutLine(Titl & "2    ", ChH)
@@ -601,11 +602,13 @@ Partial Public Class Cust5
         Exit Sub
 
 ErrHandler:
-        ' Any error other than 364 is shown, and then Resume Next continues with the following
-        ' statement. A failing field therefore does not stop the card or the loop.
+        ' Any error other than 364 is shown. While the report query is open, Resume Next then
+        ' continues with the following statement, so a failing field does not stop the card or
+        ' the loop; otherwise the report is abandoned.
         If Err.Number <> 364 Then
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         End If
+        If Rslt.State = ObjectStateEnum.adStateClosed Then Exit Sub
         Resume Next
 
     End Sub
