@@ -117,6 +117,7 @@ Err1:
         If Err.Number Then
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End If
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Sheet = Nothing
         Excel = Nothing
     End Sub
@@ -138,7 +139,9 @@ Err1:
         If Rslt.RecordCount > 0 Then
             Ecode = Rslt.Fields(0).Value
         Else
-            MsgBox("Ο εργαζόμενος με ΑΦΜ=" & Trim(Sheet.Cells(Lin, 3)) & " δεν υπαρχει.", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
+            If MsgBox("Ο εργαζόμενος με ΑΦΜ=" & Trim(Sheet.Cells(Lin, 3)) & " δεν υπαρχει.", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ") = MsgBoxResult.Cancel Then
+                Err.Raise(vbObjectError + 1, , "Η ενέργεια ακυρώθηκε.")
+            End If
         End If
         If Ccode <> "" And Ecode <> "" Then
             Erg.Ketos = Val(Etos.Text)
