@@ -292,7 +292,7 @@ PrintErr:
             ' together with EapodType2, so rows of one group must be adjacent.
             Vl = Vl & " Order By Ergaz.Ccode,Ergaz.Eafm,Ergaz.EapodType2"
         Else
-            Vl = "Select Kins.Kmonth,Kins.Kapod,Ergaz.Ccode,Ergaz.Ecode,EypalOrom,Eamk,Etekna,EapodType2,Eepon,Eonoma,EonomPat,Eafm,Cepon,CtaxisCode,CtaxisPass,Cpateras,CafmTayf,CeidComp,Codos,Cpolh,Ctk,Lafm,Lmemo From (Ergaz Left Outer Join Kins On Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode And Kins.Ketos=" & Etos & " And Kmonth=" & Mon & " And Kapod In (0,1,2,3,4,5,6,7,8)) Inner Join Company On Ergaz.Ccode=Company.Ccode Where Ergaz.Ccode='" & Replace(Ccode, "'", "''") & "' And Ergaz.EypalOrom In (0,1,2,4) And Ergaz.Efmy=1 And Kins.Ketos=" & Etos
+            Vl = "Select Kins.Kmonth,Kins.Kapod,Ergaz.Ccode,Ergaz.Ecode,EypalOrom,Eamk,Etekna,EapodType2,Eepon,Eonoma,EonomPat,Eafm,Cepon,CtaxisCode,CtaxisPass,Cpateras,CafmTayf,CeidComp,Codos,Cpolh,Ctk,Lafm,Lmemo From (Ergaz Left Outer Join Kins On Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode And Kins.Ketos=" & Etos & " And Kmonth=" & Mon & " And Kapod In (0,1,2,3,4,5,6,7,8)) Inner Join Company On Ergaz.Ccode=Company.Ccode Where Ergaz.Ccode='" & Replace(Ccode, "'", "''") & "' And Ergaz.EypalOrom In (0,1,2,4) And Ergaz.Efmy=1 And (Kins.Ketos=" & Etos & " Or Kins.Ketos Is Null)"
             Vl = Vl & " Order By Ergaz.Ccode,Ergaz.Eafm,Ergaz.EapodType2"
         End If
 
@@ -339,7 +339,7 @@ PrintErr:
                     End If
                     ' Rows with a null or zero Kmonth carry no movement. EndOfFil marks that the
                     ' group still has to be flushed.
-                    If Not IsDBNull(Rsrv(0).Fields(0).Value) And Rsrv(0).Fields(0).Value <> 0 Then
+                    If Not IsDBNull(Rsrv(0).Fields(0).Value) AndAlso Rsrv(0).Fields(0).Value <> 0 Then
                         PrtKin.Ccode = Rsrv(0).Fields(2).Value
                         PrtKin.Ecode = Rsrv(0).Fields(3).Value
                         PrtKin.Ketos = Etos
@@ -494,7 +494,7 @@ ExitProc:
         Ysums(4) = Ysums(4) + Sums(6)
 
         ' A Kapod value of 9 forces a row even when every amount is zero.
-        If (Esums(0) + Esums(6) + Esums(7) + Aapod(0) + Aapod(1) + Aapod(2) + Aapod(3) + Aapod(4) + Aapod(5) + Aapod(6)) <> 0 Or Rslt(0).Fields(1).Value = 9 Then
+        If (Esums(0) + Esums(6) + Esums(7) + Aapod(0) + Aapod(1) + Aapod(2) + Aapod(3) + Aapod(4) + Aapod(5) + Aapod(6)) <> 0 Or Val("" & Rslt(0).Fields(1).Value) = 9 Then
             ' This maps EapodType2 to the two-character code written on the row. Any other value
             ' leaves ApodTyp as set by the previous group, because it is passed ByRef and never
             ' reset.
@@ -842,7 +842,7 @@ ExitProc:
         Dim Ir As Byte
 
         If ErgNo = 1 Then
-            If Esums(0) <> 0 Or Rslt(0).Fields(1).Value = 9 Then
+            If Esums(0) <> 0 Or Val("" & Rslt(0).Fields(1).Value) = 9 Then
                 ' Screen layout: code 11, surname 26, name 11, AFM 10, then 65 columns of amounts
                 ' and code, 123 in all. That matches the width given to Initprint.
                 Lin = Rslt(0).Fields(3).Value & Space(11 - Len(Rslt(0).Fields(3).Value))
@@ -877,7 +877,7 @@ ExitProc:
                 If Esums(0) = 0 Then
                     Estr = Format((Esums(1) / 100), "#####0.00") : If Len(Estr) > 9 Then Estr = StrDup(9, "*") Else Estr = Space(9 - Len(Estr)) & Estr
                     Lin = Lin & Estr & " "
-                    Estr = Format(((Esums(7) - Esums(1)) / 100), "#####0.00") : If Len(Estr) > 10 Then Estr = StrDup(10, "*") Else Estr = Space(10 - Len(Estr)) & Estr
+                    Estr = Format(((Esums(6) - Esums(1)) / 100), "#####0.00") : If Len(Estr) > 10 Then Estr = StrDup(10, "*") Else Estr = Space(10 - Len(Estr)) & Estr
                     Lin = Lin & Estr & " "
                 Else
                     Estr = Format((Esums(9) / 100), "#####0.00") : If Len(Estr) > 9 Then Estr = StrDup(9, "*") Else Estr = Space(9 - Len(Estr)) & Estr
@@ -970,7 +970,7 @@ ExitProc:
         Dim Ir As Byte
 
         If ErgNo >= 2 Then
-            If Esums(0) <> 0 Or Rslt(0).Fields(1).Value = 9 Then
+            If Esums(0) <> 0 Or Val("" & Rslt(0).Fields(1).Value) = 9 Then
                 ' Record type 3 layout: type 1, AFM 9, blank 1, surname 18, name 9, father 3, Eamk
                 ' 11, Etekna 2, code 2, gross 11, contributions 10, net 11, fixed 10, tax 10,
                 ' other contributions 10, stamp 9, OGA 8, fixed 4. That ends at column 139, and
