@@ -269,7 +269,7 @@ LoadErr:
             Fields(0) = Fields(0) & LtamCod(I).Text & New String(" ", 4 - Len(LtamCod(I).Text))
             If I <= 19 Then
                 Fields(3) = Fields(3) & LcostCod(I).Text & New String(" ", 4 - Len(LcostCod(I).Text))
-                Fields(4) = Fields(4) & LcostLog(I).Text & New String("0", 2 - Len(LcostLog(I).Text))
+                Fields(4) = Fields(4) & New String("0", 2 - Len(LcostLog(I).Text)) & LcostLog(I).Text
             End If
             If I <= 9 Then
                 Fields(1) = Fields(1) & LtamLog(I).Text & New String(" ", 16 - Len(LtamLog(I).Text))
@@ -302,8 +302,8 @@ LoadErr:
             Fields(I) = Replace(Fields(I), "'", "''")
         Next
 
-        ' The handler covers only the database write. Resume Next then falls through to Me.Close,
-        ' so the form closes even when the write failed.
+        ' The handler covers only the database write. When the write fails, the form stays open
+        ' with the entered data.
         On Error GoTo SaveErr
         ' ErgNo was fixed at Load. 1 means no 'WELBEREX' row existed then, so a new row is
         ' inserted. Otherwise that single row is updated in place.
@@ -330,7 +330,7 @@ SaveErr:
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         End If
-        Resume Next
+        Exit Sub
     End Sub
 
     Private Sub FindTab()
