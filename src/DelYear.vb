@@ -133,13 +133,14 @@ Public Class DelYear
                 MisCon.Execute(SqlStr)
                 RstRslt.MoveNext()
             Loop Until RstRslt.EOF
+            ErrMess(ErrOk)
         Else
             ErrMess(ErrNotFound)
         End If
         RstRslt.Close()
-        ErrMess(ErrOk)
         Exit Sub
 Errfil:
+        If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt.Close()
         MsgBox(Err.Description, vbCritical, "ΠΡΟΣΟΧΗ")
     End Sub
 
