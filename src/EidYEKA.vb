@@ -78,12 +78,23 @@ Public Class EidYEKA
 	
 	Private Sub EidYEKA_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 		If WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
-        ' On first activation Close fails on an unopened recordset; Resume Next skips that error.
+        ' On first activation the recordset is not open yet, so Close is skipped; other errors are reported.
         On Error GoTo L0
 		If Reload Then
-			AdoRslt.Close
-            ' Always reopens sorted by code, whatever IdxEid shows.
-            AdoRslt.Open("Select * From EidYEKA Order By EidCode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+			If AdoRslt.State = ObjectStateEnum.adStateOpen Then AdoRslt.Close()
+            ' Reopens in the order IdxEid shows.
+            Select Case ErgSrt
+                Case 0
+                    AdoRslt.Open("Select * From EidYEKA Order By EidCode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                Case 1
+                    AdoRslt.Open("Select * From EidYEKA Order By EidPer", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                Case 2
+                    Dim Cmd As New ADODB.Command
+                    Cmd.ActiveConnection = MisCon
+                    Cmd.CommandText = "Select * From EidYEKA Where EidPer Like ? Order By EidPer"
+                    Cmd.Parameters.Append(Cmd.CreateParameter("EidPer", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, "%" & Trim(SrchTxt.Text) & "%"))
+                    AdoRslt.Open(Cmd, , CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+            End Select
             FixGrd()
         End If
 		Reload = True
@@ -91,7 +102,8 @@ Public Class EidYEKA
         On Error GoTo 0
         Exit Sub
 L0:
-        Resume Next
+        MsgBox(Err.Description)
+        Exit Sub
     End Sub
 
     Private Sub EidYEKA_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -166,6 +178,10 @@ L0:
                            Strings.Left(AdoRslt.Fields(1).Value, 100) & New String(" ", 100 - Len(Strings.Left(AdoRslt.Fields(1).Value, 100))) & "1    ", "")
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
             PrtForm.FixTitles("Ευρετήριο Περιφερειών", 0, False)
             PrtForm.FixTitles("Κωδικός|Περιγραφή                                                                                           |", 1, True)
             PrtForm.Initprint(109, 2, 0, 0, True, True, False, "", "Sample Company", "")
@@ -219,8 +235,8 @@ L0:
             ' twips plus lines.
             Grd.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Grd.Width) + Grd.ColWidth(I)) + (Grd.GridLineWidth * VB6.TwipsPerPixelY)
         Next I
-        ' An empty recordset (BOF and EOF) leaves the grid blank.
-        If AdoRslt.BOF And AdoRslt.EOF Then Else GetNext()
+        ' An empty recordset (BOF and EOF) leaves the grid blank with 0 bookmarks.
+        GetNext()
         Grd.Focus()
     End Sub
 
