@@ -338,7 +338,7 @@ Partial Public Class Entypa
                 Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
 
-            If Sums(1, 1) + Sums(1, 7) Then
+            If Sums(1, 1) Then
                 Wstr = Trim$(Format((Sums(1, 1) + Sums(1, 4)) / 100, "##,###,##0.00"))
                 Wstr = New String(" "c, 13 - Len(Wstr)) & Wstr
                 CurrentX = 797
@@ -719,7 +719,7 @@ Partial Public Class Entypa
             Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)   'Total
 
             CurrentX = 447
-            Total(0) = Sums(0, 1) + Sums(0, 7) + Sums(1, 1) + Sums(1, 2) + Sums(1, 3) + Sums(1, 7) + Sums(1, 10) + Sums(2, 1) + Sums(3, 1) + Sums(0, 2) + Sums(1, 2) + Sums(2, 2) + Sums(3, 2) + Sums(0, 3) + Sums(1, 3) + Sums(2, 3) + Sums(3, 3)
+            Total(0) = Sums(0, 1) + Sums(0, 7) + Sums(1, 1) + Sums(1, 7) + Sums(1, 10) + Sums(2, 1) + Sums(3, 1) + Sums(0, 2) + Sums(1, 2) + Sums(2, 2) + Sums(3, 2) + Sums(0, 3) + Sums(1, 3) + Sums(2, 3) + Sums(3, 3)
             ' The principal must be saved here before Total(0) is overwritten with the surcharges;
             ' Total(1) then adds them to give the grand total.
             Total(1) = Total(0)
@@ -727,7 +727,7 @@ Partial Public Class Entypa
             Wstr = New String(" "c, 13 - Len(Wstr)) & Wstr
             Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             '
-            Total(0) = Sums(0, 4) + Sums(0, 8) + Sums(1, 4) + Sums(1, 5) + Sums(1, 6) + Sums(1, 8) + Sums(1, 11) + Sums(2, 4) + Sums(3, 4) + Sums(0, 5) + Sums(1, 5) + Sums(2, 5) + Sums(3, 5) + Sums(0, 6) + Sums(1, 6) + Sums(2, 6) + Sums(3, 6)
+            Total(0) = Sums(0, 4) + Sums(0, 8) + Sums(1, 4) + Sums(1, 8) + Sums(1, 11) + Sums(2, 4) + Sums(3, 4) + Sums(0, 5) + Sums(1, 5) + Sums(2, 5) + Sums(3, 5) + Sums(0, 6) + Sums(1, 6) + Sums(2, 6) + Sums(3, 6)
             Total(1) = Total(1) + Total(0)
             ' The surcharge column is left blank when zero, while the grand total is always
             ' printed.
