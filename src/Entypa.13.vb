@@ -12,7 +12,9 @@ Partial Public Class Entypa
         Dim ColoTotal(3) As Integer
         Dim ColoMinus(3) As Integer
         ' Drawing goes onto a copy, so the form in Temp(0) stays blank for the next call.
+        Dim OldImage As System.Drawing.Image = Pict0.Image
         Pict0.Image = Temp(0).Image.Clone
+        If OldImage IsNot Nothing AndAlso OldImage IsNot Temp(0).Image Then OldImage.Dispose()
         ' A WinForms scrollbar's Value only reaches Maximum - LargeChange + 1. Adding LargeChange
         ' - 1 lets it reach the full amount by which the picture overflows the frame.
         HScroll.Maximum = Pict0.Width - Frame.Width + HScroll.LargeChange - 1
@@ -159,7 +161,7 @@ Partial Public Class Entypa
                     ColoMinus(1) += Dimina(I, 1)
                     ColoMinus(2) += Dimina(I, 2)
                     ColoMinus(3) += Dimina(I, 3)
-                    If Val(Mid(RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value, I * 12 + 1, 12)) <> 0 Or I = 11 Then
+                    If Val(Mid("" & RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value, I * 12 + 1, 12)) <> 0 Or I = 11 Then
                         CurrentX = 133
                         Wstr = Trim(Format(ColoMinus(0) / 100, "##,###,##0.00"))
                         ' Amounts are divided by 100 and left-padded to 13 characters so the
@@ -193,7 +195,7 @@ Partial Public Class Entypa
                         ' After the month's Arth slot, its 8 Dats characters are shown as their 2,
                         ' 2 and 4 character parts joined by slashes (I = 1 reads characters 9 to
                         ' 16).
-                        GrInk.DrawString(Mid(RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value, I * 12 + 1, 12) & Mid(RstRslt2.Fields(19).Value, I * 8 + 1, 2) & "/" & Mid(RstRslt2.Fields(19).Value, I * 8 + 3, 2) & "/" & Mid(RstRslt2.Fields(19).Value, I * 8 + 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                        GrInk.DrawString(Mid("" & RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value, I * 12 + 1, 12) & Mid("" & RstRslt2.Fields(19).Value, I * 8 + 1, 2) & "/" & Mid("" & RstRslt2.Fields(19).Value, I * 8 + 3, 2) & "/" & Mid("" & RstRslt2.Fields(19).Value, I * 8 + 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                         ColoMinus(0) = 0
                         ColoMinus(1) = 0
                         ColoMinus(2) = 0
