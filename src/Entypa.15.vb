@@ -381,9 +381,9 @@ Partial Public Class Entypa
 							CurrentX = 987
 							Wstr = Trim(VB.Format(Afmy(I) / (100 - (PosEkp / 100)), "######0.00"))
 							Wstr = Space(9 - Len(Wstr)) & Wstr
+							Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 						End If
 
-						Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 						CurrentX = (16200 - IIf(Done2020, 600, 0)) / 15
 						Wstr = Trim(VB.Format(Afmy(I) / 100, "####0.00"))
@@ -770,7 +770,7 @@ Partial Public Class Entypa
 				Pict0.Font = FontChangeSize(Pict0.Font, 3)
 				If Not Done2020 Then
 					CurrentX = 987
-					Wstr = Trim(VB.Format(((KeepCum(2) + Afmy(0) + Afmy(1) + Afmy(2) + Afmy(3) + Afmy(4) + Afmy(5) + Afmy(6)) / 100) + (Sfmy(0) / (100 - (PosEkp / 100))), "######0.00"))
+					Wstr = Trim(VB.Format((KeepCum(2) / 100) + ((Sfmy(0) + Afmy(0) + Afmy(1) + Afmy(2) + Afmy(3) + Afmy(4) + Afmy(5) + Afmy(6)) / (100 - (PosEkp / 100))), "######0.00"))
 					Wstr = Space(9 - Len(Wstr)) & Wstr
 					Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 				End If
@@ -1085,7 +1085,7 @@ Partial Public Class Entypa
 									CurrentY = CurrentY + (4 / 3) + 10
 								End If
 								CurrentX = 307
-								Graphics.FromImage(Pict0.Image).DrawString(Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value), (I * 12) + 1, 12) & "        " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value), (I * 8) + 1, 2) & "/" & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value), (I * 8) + 3, 2) & "/" & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value), (I * 8) + 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+								Graphics.FromImage(Pict0.Image).DrawString(Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value), (I * 12) + 1, 12) & "        " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value), (I * 8) + 1, 2) & "/" & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value), (I * 8) + 3, 2) & "/" & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value), (I * 8) + 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 							End If
 						Next I
 					End If
