@@ -28,12 +28,14 @@ Partial Public Class Entypa
         CurrentY = 242
         CurrentX = 267
         ' Fields 23, 24 and 30 must be non-null, since CStr fails on DBNull.
-        System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt2.Fields(23).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
-        CurrentX = 623
-        System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt2.Fields(24).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        Using G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Pict0.Image)
+            G.DrawString(CStr(RstRslt2.Fields(23).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+            CurrentX = 623
+            G.DrawString(CStr(RstRslt2.Fields(24).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 
-        CurrentY = 281
-        CurrentX = 623
-        System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt2.Fields(30).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+            CurrentY = 281
+            CurrentX = 623
+            G.DrawString(CStr(RstRslt2.Fields(30).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        End Using
     End Sub
 End Class
