@@ -33,10 +33,12 @@ L1:
     Private Sub Entypa_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         ' 96 DPI is the small-font setting; anything larger, such as 120, closes the window before
         ' it can be used.
-        If (Me.CreateGraphics().DpiY > 96) Then
-            MsgBox("Απαιτούνται μικρές γραμματοσειρές. Επικοινωνήστε με τη Contoso.", MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
-            Me.Close()
-        End If
+        Using Gr As System.Drawing.Graphics = Me.CreateGraphics()
+            If (Gr.DpiY > 96) Then
+                MsgBox("Απαιτούνται μικρές γραμματοσειρές. Επικοινωνήστε με τη Contoso.", MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
+                Me.Close()
+            End If
+        End Using
     End Sub
 
     Private Sub Entypa_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -54,10 +56,10 @@ L1:
                 eventArgs.Handled = True
                 ' A key acts only while its toolbar button is visible, so the keyboard cannot do
                 ' what the toolbar hides.
-                If Tools.Items(5).Visible Then Call PrevPage()
+                If Shift <> 2 AndAlso Tools.Items(5).Visible Then Call PrevPage()
             Case System.Windows.Forms.Keys.PageDown '34 'PageDown
                 eventArgs.Handled = True
-                If Tools.Items(6).Visible Then Call NextPage()
+                If Shift <> 2 AndAlso Tools.Items(6).Visible Then Call NextPage()
             Case System.Windows.Forms.Keys.End '35 'End
                 eventArgs.Handled = True
                 If Tools.Items(4).Visible Then Call LastRec()
