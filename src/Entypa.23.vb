@@ -18,15 +18,17 @@ Partial Public Class Entypa
         VScroll.Minimum = 0
         VScroll.Value = 0
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 6)
-        CurrentY = 53
-        CurrentX = 267
-        Call System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt2.Fields(23).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
-        CurrentY = 92
-        CurrentX = 267
-        Call System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt2.Fields(24).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
-        CurrentY = 170
-        CurrentX = 267
-        Call System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt2.Fields(30).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Pict0.Image)
+            CurrentY = 53
+            CurrentX = 267
+            Call g.DrawString(CStr(RstRslt2.Fields(23).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+            CurrentY = 92
+            CurrentX = 267
+            Call g.DrawString(CStr(RstRslt2.Fields(24).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+            CurrentY = 170
+            CurrentX = 267
+            Call g.DrawString(CStr(RstRslt2.Fields(30).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        End Using
 
     End Sub
 
