@@ -22,15 +22,17 @@ Partial Public Class Entypa
         VScroll.Value = 0
 
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 6)
-        CurrentY = 153
-        CurrentX = 267
-        System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(23).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        CurrentY = 193
-        CurrentX = 267
-        System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(24).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        CurrentY = 271
-        CurrentX = 267
-        System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(30).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Pict0.Image)
+            CurrentY = 153
+            CurrentX = 267
+            g.DrawString(RstRslt2.Fields(23).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = 193
+            CurrentX = 267
+            g.DrawString(RstRslt2.Fields(24).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = 271
+            CurrentX = 267
+            g.DrawString(RstRslt2.Fields(30).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        End Using
     End Sub
 
 	Private Sub ShowAnagelia()
