@@ -31,6 +31,7 @@ Partial Public Class Entypa
         ' The key is the first 10 characters of Lrec, trimmed, with single quotes doubled so they
         ' stay inside the SQL literal.
         RstRslt2.Open("Select Cepon,Codos,Cpolh,CeidComp,Yepon,Yonoma,Ypateras,Ytayf From Company Where Ccode='" & VB.Replace(VB.Trim(VB.Mid(Lrec, 1, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+        Try
         ' With no matching Company row nothing is drawn, and the form keeps only the blank
         ' template.
         If RstRslt2.RecordCount > 0 Then
@@ -109,8 +110,8 @@ Partial Public Class Entypa
             CurrentY = CInt(CurrentY + 10.666666666666666) + 15
             ' A departure mark at 463 needs the end value to be present, non-blank and not earlier
             ' than the start value. Otherwise the mark goes at 273.
-            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) And VB.Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) <> "" _
-                And RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value >= RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value Then
+            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) AndAlso VB.Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) <> "" _
+                AndAlso RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value >= RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value Then
                 CurrentX = 463
                 Graphics.FromImage(Pict0.Image).DrawString("X", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
@@ -120,7 +121,7 @@ Partial Public Class Entypa
 
             'Διακοπή	Ημέρα Έναρξης
             CurrentY = CInt(CurrentY + 16.0) + 12 : CurrentX = 433
-            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) And VB.Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) <> "" Then
+            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) AndAlso VB.Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) <> "" Then
                 ' The start value is read as yyyyMMdd and printed as dd/MM/yyyy. Example: 20240315
                 ' becomes 15/03/2024.
                 Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 1, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
@@ -131,11 +132,11 @@ Partial Public Class Entypa
             CurrentY = CInt(CurrentY + 10.0) + 20 : CurrentX = 433
             ' Ldates(0) takes precedence over field 148. Both are read as ddMMyyyy, so 15032024
             ' prints as 15/03/2024. Either one prints only when it is non-blank and differs from
-            ' the start date as formatted above.
-            If VB.Trim(Ldates(0)) <> "" And VB.Trim(Ldates(0)) <> Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 1, 4) Then
+            ' the start date taken in the same ddMMyyyy form.
+            If VB.Trim(Ldates(0)) <> "" And VB.Trim(Ldates(0)) <> Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value & "", 7, 2) & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value & "", 5, 2) & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value & "", 1, 4) Then
                 Graphics.FromImage(Pict0.Image).DrawString(Mid(Ldates(0), 1, 2) & "/" & Mid(Ldates(0), 3, 2) & "/" & Mid(Ldates(0), 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
-                If VB.Trim(RstRslt1.Fields(148).Value) <> "" And VB.Trim(RstRslt1.Fields(148).Value) <> Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 1, 4) Then
+                If VB.Trim(RstRslt1.Fields(148).Value) <> "" And VB.Trim(RstRslt1.Fields(148).Value) <> Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value & "", 7, 2) & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value & "", 5, 2) & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value & "", 1, 4) Then
                     Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(148).Value, 1, 2) & "/" & Mid(RstRslt1.Fields(148).Value, 3, 2) & "/" & Mid(RstRslt1.Fields(148).Value, 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 End If
             End If
@@ -143,8 +144,8 @@ Partial Public Class Entypa
 
             'Λόγος αποχώρησης	Λόγος υποχρέωσης
             CurrentY = CInt(CurrentY + 10.0) + 20 : CurrentX = 433
-            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) And VB.Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) <> "" _
-                And RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value >= RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value Then
+            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) AndAlso VB.Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) <> "" _
+                AndAlso RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value >= RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value Then
                 Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 1, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
             Graphics.FromImage(Pict0.Image).DrawString("", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
@@ -353,7 +354,9 @@ Partial Public Class Entypa
             End If
 
         End If
-        ' RstRslt2 is closed on both paths, so the next call can open it again.
-        RstRslt2.Close()
+        Finally
+            ' RstRslt2 is closed on both paths, so the next call can open it again.
+            RstRslt2.Close()
+        End Try
     End Sub
 End Class
