@@ -542,8 +542,8 @@ Err_:
                     PopStr = "Μισθωτές Υπηρεσιών|Ελευθέρων Επαγγελμάτων|Μερίσματα-Δικαιώματα|Ναυτιλιακών|Έξοδος|"
                     LbPopUp.ShowDialog()
                     PopStr = t
-                    ' Choices 0 and 4 leave without sending.
-                    If PopSelected = 4 Or PopSelected = 0 Then Exit Sub
+                    ' Choices 0 and 5 leave without sending.
+                    If PopSelected = 5 Or PopSelected = 0 Then Exit Sub
                     If PopSelected <> 0 Then
                         ' Copies the 4 by 11 block Sums(0..3, 0..10) into PrSum, so Sums must be
                         ' at least that size.
