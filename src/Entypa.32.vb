@@ -434,6 +434,7 @@ Partial Public Class Entypa
                 LoadKinRest(KinZ, False, False, False, True)
                 CalcMis(KinZ, 1, False, True, False)
                 CalcKinSums(KinZ)
+                KinZ.Sapod -= KinZ.KepidT
                 Work = Me.Kin.Sapod - KinZ.Sapod
             End If
             ' Allowances of kind 1 are removed from the pay, allowance and payable totals.
