@@ -268,7 +268,7 @@ Partial Public Class Entypa
 
         ' A very small size so that four day entries fit on one row.
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 3.5)
-        System.Drawing.Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 680, 14450 + Y, 13300, 16230 + Y)
+        System.Drawing.Graphics.FromImage(Pict0.Image).DrawRectangle(Pens.Black, CSng(680 / 15), CSng((14450 + Y) / 15), CSng((13300 - 680) / 15), CSng((16230 - 14450) / 15))
         CurrentY = (14440 + Y) / 15
         CurrentX = 51
         System.Drawing.Graphics.FromImage(Pict0.Image).DrawString("Αναλυτικό Ωραριο Εργασίας", Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
@@ -298,7 +298,7 @@ Partial Public Class Entypa
         If Month(LDate(1)) = Val(Mid(Kin.Iproslipsi(0), 5, 2)) And Year(LDate(1)) = Val(Mid(Kin.Iproslipsi(0), 1, 4)) Then LDate(1) = CDate(Mid(Kin.Iproslipsi(0), 7, 2) & "/" & Mid(LDate(1), 4, 7))
         ' Iapoxorisi(0) is read as yyyyMMdd like Iproslipsi(0). Its day replaces the end day under
         ' the month and year test on this line.
-        If Month(LDate(2)) = Val(Mid(Kin.Iapoxorisi(0), 5, 2)) And Year(LDate(1)) = Val(Mid(Kin.Iapoxorisi(0), 1, 4)) Then LDate(2) = CDate(Mid(Kin.Iapoxorisi(0), 7, 2) & "/" & Mid(LDate(2), 4, 7))
+        If Month(LDate(2)) = Val(Mid(Kin.Iapoxorisi(0), 5, 2)) And Year(LDate(2)) = Val(Mid(Kin.Iapoxorisi(0), 1, 4)) Then LDate(2) = CDate(Mid(Kin.Iapoxorisi(0), 7, 2) & "/" & Mid(LDate(2), 4, 7))
         ' Days 1 to 31 are scanned from the first of the month. The loop exits as soon as the
         ' month rolls over, so shorter months stop early.
         For J = 0 To 30
