@@ -10,6 +10,7 @@ Partial Public Class Entypa
 
     Private Sub PutMid(Lines As Short)
         Dim Rmid As New Recordset
+        Dim Gr As Graphics = Graphics.FromImage(Pict0.Image)
 
         If Not Lprokat Then 'Εντυπο Αναλυτική Καρτέλα
             ' Gives 5.5 for jpg output and one point larger otherwise.
@@ -23,7 +24,7 @@ Partial Public Class Entypa
         ' Runs from 0 to Lines inclusive, so Lines + 1 rows are drawn.
         For I = 0 To Lines
             CurrentX = 53
-            Graphics.FromImage(Pict0.Image).DrawString(Apod.BasSt(I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Apod.BasSt(I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             ' The default of spaces leaves a zero amount blank on the slip.
             Wstr = New String(" ", 12)
             If Apod.BasMn(I, 0) <> 0 Then
@@ -33,7 +34,7 @@ Partial Public Class Entypa
                 Wstr = New String(" ", 12 - Len(Wstr)) & Wstr
             End If
             CurrentX = 180
-            Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             Wstr = New String(" ", 5)
             If Apod.BasMn(I, 2) <> 0 Then
@@ -43,7 +44,7 @@ Partial Public Class Entypa
                 If Len(Wstr) > 5 Then Wstr = ""
                 Wstr = New String(" ", 5 - Len(Wstr)) & Wstr
                 CurrentX = 149
-                Graphics.FromImage(Pict0.Image).DrawString("Ωρ.:" & LTrim(Wstr), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Ωρ.:" & LTrim(Wstr), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
             Wstr = New String(" ", 10)
             If Apod.BasMn(I, 1) <> 0 Then
@@ -53,30 +54,30 @@ Partial Public Class Entypa
                 Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
             End If
             CurrentX = 267
-            Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             ' Row EeeNo is left out of the earnings column and printed on its own line under the
             ' totals. EeeNo = 0 means no row is singled out, so row 0 prints normally.
             If I <> EeeNo Or EeeNo = 0 Then
                 CurrentX = 347
-                Graphics.FromImage(Pict0.Image).DrawString(Apod.ApodSt(I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString(Apod.ApodSt(I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Wstr = New String(" ", 10)
                 If Apod.ApodMn(I) <> 0 Then
                     Wstr = Trim(Format(Apod.ApodMn(I) / 100, "###,##0.00"))
                     Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
                 End If
                 CurrentX = 567
-                Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
             CurrentX = 653
-            Graphics.FromImage(Pict0.Image).DrawString(Apod.KratSt(I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Apod.KratSt(I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Wstr = New String(" ", 10)
             If Apod.KratMn(I) <> 0 Then
                 Wstr = Trim(Format(Apod.KratMn(I) / 100, "###,##0.00"))
                 Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
             End If
             CurrentX = 833
-            Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             CurrentY = CurrentY + 4 + 16
         Next I
 
@@ -89,7 +90,7 @@ Partial Public Class Entypa
             CurrentY = CurrentY - 62
             Wstr = "Αδεια: " & Mid(Kin.Kadeia(0), 1, 2) & "/" & Mid(Kin.Kadeia(0), 3, 2) & "/" & Mid(Kin.Kadeia(0), 5, 4) & "-" &
                             Mid(Kin.Kadeia(1), 1, 2) & "/" & Mid(Kin.Kadeia(1), 3, 2) & "/" & Mid(Kin.Kadeia(1), 5, 4)
-            Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             ' 310/15 is about 20.67, and assigning it to a Short rounds it to 21, the same step
             ' used below.
             CurrentY = CurrentY + 310 / 15
@@ -97,14 +98,14 @@ Partial Public Class Entypa
             If Trim(Kin.Kadeia(2)) <> "" Then
                 Wstr = "Adeia: " & Mid(Kin.Kadeia(2), 1, 2) & "/" & Mid(Kin.Kadeia(2), 3, 2) & "/" & Mid(Kin.Kadeia(2), 5, 4) & "-" &
                                 Mid(Kin.Kadeia(3), 1, 2) & "/" & Mid(Kin.Kadeia(3), 3, 2) & "/" & Mid(Kin.Kadeia(3), 5, 4)
-                Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
             CurrentY = CurrentY + 21
             CurrentX = 57
             If Trim(Kin.Kadeia(4)) <> "" Then
                 Wstr = "Αδεια: " & Mid(Kin.Kadeia(4), 1, 2) & "/" & Mid(Kin.Kadeia(4), 3, 2) & "/" & Mid(Kin.Kadeia(4), 5, 4) & "-" &
                                 Mid(Kin.Kadeia(5), 1, 2) & "/" & Mid(Kin.Kadeia(5), 3, 2) & "/" & Mid(Kin.Kadeia(5), 5, 4)
-                Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
             CurrentY = CurrentY + 21
         End If
@@ -113,7 +114,7 @@ Partial Public Class Entypa
             If Not Ljpg Then
                 Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
                 CurrentX = 167
-                Graphics.FromImage(Pict0.Image).DrawString("ΑΠΟΔΟΧΕΣ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("ΑΠΟΔΟΧΕΣ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             End If
             ' For serial numbers ending in this value, KepidAxia(0) is counted here with earnings
@@ -122,11 +123,11 @@ Partial Public Class Entypa
             Wstr = Trim(Format((Kin.Sapod - Kin.Sepid + IIf(Microsoft.VisualBasic.Strings.Right(appl.SerialNo, 5) = "51228", Kin.KepidAxia(0), 0)) / 100, "###,##0.00"))
             Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
             CurrentX = 267
-            Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             If Not Ljpg Then
                 Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
                 CurrentX = 437
-                Graphics.FromImage(Pict0.Image).DrawString("ΕΠΙΔΟΜΑΤΑ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("ΕΠΙΔΟΜΑΤΑ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             End If
             ' Mirror of the earnings adjustment above. Removing only one of the two shifts the sum
@@ -134,12 +135,12 @@ Partial Public Class Entypa
             Wstr = Trim(Format((Kin.Sepid - IIf(Microsoft.VisualBasic.Strings.Right(appl.SerialNo, 5) = "51228", Kin.KepidAxia(0), 0)) / 100, "###,##0.00"))
             Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
             CurrentX = 567
-            Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             If Not Ljpg Then
                 Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
                 CurrentX = 747
-                Graphics.FromImage(Pict0.Image).DrawString("ΚΡΑΤΗΣΕΙΣ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("ΚΡΑΤΗΣΕΙΣ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             End If
             ' Deductions total. Skrat plus the Plhr, Kprokat, Kdaneio and Kexodo amounts, all in
@@ -147,33 +148,33 @@ Partial Public Class Entypa
             Wstr = Trim(Format((Kin.Skrat + Apod.Plhr1 + Apod.Plhr2 + Kin.Kprokat(0) + Kin.Kprokat(1) + Kin.Kprokat(2) + Kin.Kprokat(3) + Kin.Kdaneio + Kin.Kexodo(0) + Kin.Kexodo(1) + Kin.Kexodo(2) + Kin.Kexodo(3) + Kin.Kexodo(4)) / 100, "###,##0.00"))
             Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
             CurrentX = 833
-            Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         Else
-            Graphics.FromImage(Pict0.Image).DrawString("", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString("", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         End If
         CurrentY = CurrentY + 8 + 14
         If Not Lprokat Then
             If EeeNo <> 0 Then
                 CurrentX = 57
-                Graphics.FromImage(Pict0.Image).DrawString(Apod.ApodSt(EeeNo), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString(Apod.ApodSt(EeeNo), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Wstr = New String(" ", 10)
                 If Apod.ApodMn(EeeNo) <> 0 Then
                     Wstr = Trim(Format(Apod.ApodMn(EeeNo) / 100, "###,##0.00"))
                     Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
                 End If
                 CurrentX = 270
-                Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
             If Not Ljpg Then
                 Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
                 CurrentX = 437
-                Graphics.FromImage(Pict0.Image).DrawString("ΣΥΝΟΛΟ ΑΠΟΔΟΧΏΝ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("ΣΥΝΟΛΟ ΑΠΟΔΟΧΏΝ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             End If
             Wstr = Trim(Format(Kin.Sapod / 100, "###,##0.00"))
             Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
             CurrentX = 567
-            Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         Else
             ' 2720/15 rounds to 181 units back up the page.
             If LchgPg Then CurrentY = CurrentY - 2720 / 15
@@ -181,13 +182,13 @@ Partial Public Class Entypa
         If Not Ljpg Then
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
             CurrentX = 733
-            Graphics.FromImage(Pict0.Image).DrawString("ΤΕΛΙΚΟ ΠΛΗΡΩΤΕΟ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString("ΤΕΛΙΚΟ ΠΛΗΡΩΤΕΟ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
         End If
         Wstr = Trim(Format(Kin.Splhr / 100, "###,##0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         CurrentX = 833
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'Adei
         If Lines = 15 Then
@@ -222,11 +223,12 @@ Partial Public Class Entypa
             Dim Str0 As String = ""
             ' A null bank name prints as empty text.
             If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value) Then Str0 = RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value
-            Graphics.FromImage(Pict0.Image).DrawString("ΤΡΑΠΕΖΑ: " & Str0 & " ΛΟΓΑΡΙΑΣΜΟΣ: " & Trim(RstRslt1.Fields(32).Value) & " ΩΡΕΣ ΔΙΕΥΘΕΤΗΣΗΣ:" & Format(Apod.DieHours / 100, "#,##0.00"), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            Gr.DrawString("ΤΡΑΠΕΖΑ: " & Str0 & " ΛΟΓΑΡΙΑΣΜΟΣ: " & Trim(RstRslt1.Fields(32).Value) & " ΩΡΕΣ ΔΙΕΥΘΕΤΗΣΗΣ:" & Format(Apod.DieHours / 100, "#,##0.00"), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             ' Puts back size 9, which PutKeim also uses.
             Pict0.Font = VB6.FontChangeSize(Pict0.Font, 9)
             Rmid = Nothing
         End If
+        Gr.Dispose()
     End Sub
 
     ''' <summary>
@@ -292,10 +294,14 @@ Partial Public Class Entypa
                 CurrentX = 50
                 Graphics.FromImage(Pict0.Image).DrawString(Mid(Wstr, 1, Pos - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 20
-                ' Drops the printed line plus the two-character vbNewLine. Only text followed by a
-                ' line break is drawn, and the loop ends when no break remains.
+                ' Drops the printed line plus the two-character vbNewLine. The loop ends when no
+                ' break remains, and the rest is drawn as the last line.
                 Wstr = Microsoft.VisualBasic.Right(Wstr, Len(Wstr) - Pos - 1)
             Else
+                CurrentX = 50
+                Using G As Graphics = Graphics.FromImage(Pict0.Image)
+                    G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                End Using
                 Exit Do
             End If
         Loop
