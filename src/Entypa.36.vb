@@ -13,7 +13,9 @@ Partial Public Class Entypa
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
             CurrentX = 173
             CurrentY = 1184
-            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString("Η Συλλογική σας Σύμβαση προβλέπει τις παρακάτω αποδοχές", Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+            Using G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Pict0.Image)
+                G.DrawString("Η Συλλογική σας Σύμβαση προβλέπει τις παρακάτω αποδοχές", Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+            End Using
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
         End If
 
@@ -113,10 +115,10 @@ Partial Public Class Entypa
 
         ' Entry 22 gets a row of its own in the first column.
         CurrentY = CInt(CurrentY + 7.333333333333333) + 15
-        If Kin.KsymbEpiLekt(22) <> "" And Mid(Kin.Kstype, 22 - 1, 1) <> "Ω" Then
+        If Kin.KsymbEpiLekt(22) <> "" And Mid(Kin.Kstype, 22 + 1, 1) <> "Ω" Then
             CurrentX = 60
             System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Strings.Left(Kin.KsymbEpiLekt(22), 30), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
-            If Mid(Kin.Ksepid, 22 - 1, 1) = "1" And Mid(Kin.Kstype, 22 - 1, 1) <> "Τ" Then
+            If Mid(Kin.Ksepid, 22 + 1, 1) = "1" And Mid(Kin.Kstype, 22 + 1, 1) <> "Τ" Then
                 CurrentX = 267
                 Wstr = Trim(Format(Kin.Ksepidomata(22) / 100, "###,##0.00"))
                 Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
@@ -205,14 +207,14 @@ err_VScroll_GotFocus:
 
         Wstr1 = ""
         Wstr2 = ""
-        ' Splits field 5 at its last non-digit. The trailing digits go to Wstr2, everything before
-        ' that character goes to Wstr1, and the character itself is dropped. "AB 12" gives "AB"
-        ' and "12". An all-digit value leaves Wstr1 empty.
+        ' Splits field 5 at its last non-digit. The trailing digits go to Wstr2, everything up to
+        ' and including that character goes to Wstr1. "AB 12" gives "AB " and "12". An all-digit
+        ' value leaves Wstr1 empty.
         For I = Len(RstRslt1.Fields(5).Value) To 1 Step -1
             If Mid(RstRslt1.Fields(5).Value, I, 1) >= "0" And Mid(RstRslt1.Fields(5).Value, I, 1) <= "9" Then
                 Wstr2 = Mid(RstRslt1.Fields(5).Value, I, 1) & Wstr2
             Else
-                Wstr1 = Mid(RstRslt1.Fields(5).Value, 1, I - 1)
+                Wstr1 = Mid(RstRslt1.Fields(5).Value, 1, I)
                 Exit For
             End If
         Next
