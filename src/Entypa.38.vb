@@ -85,7 +85,7 @@ Partial Public Class Entypa
                     If Mid(RstRslt1.Fields(4).Value, I, 1) >= "0" And Mid(RstRslt1.Fields(4).Value, I, 1) <= "9" Then
                         Ms = Mid(RstRslt1.Fields(4).Value, I, 1) & Ms
                     Else
-                        Md = Mid(RstRslt1.Fields(4).Value, 1, I - 1)
+                        Md = Mid(RstRslt1.Fields(4).Value, 1, I)
                         Exit For
                     End If
                 Next I
@@ -169,7 +169,7 @@ Partial Public Class Entypa
                     If Mid(RstRslt1.Fields(12).Value, I, 1) >= "0" And Mid(RstRslt1.Fields(12).Value, I, 1) <= "9" Then
                         Ms = Mid(RstRslt1.Fields(12).Value, I, 1) & Ms
                     Else
-                        Md = Mid(RstRslt1.Fields(12).Value, 1, I - 1)
+                        Md = Mid(RstRslt1.Fields(12).Value, 1, I)
                         Exit For
                     End If
                 Next I
@@ -231,12 +231,12 @@ Partial Public Class Entypa
                         Wypo(Cnt - 1) = RstRslt2.Fields(1).Value
                         ' Each branch block sits 4600/15 (about 306.7) units below the
                         ' previous one.
-                        CurrentY = 1300 + (Cnt - 1) * 4600 / 15
+                        CurrentY = (1300 + (Cnt - 1) * 4600) / 15
                         CurrentX = 87
                         Drawing.Graphics.FromImage(Pict0.Image).DrawString(" " & Cnt, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                         CurrentX = 423
                         Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(6).Value, 2, 1) & "  " & Mid(RstRslt2.Fields(6).Value, 3, 1) & "  " & Mid(RstRslt2.Fields(6).Value, 4, 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-                        CurrentY = 2080 + (Cnt - 1) * 4600 / 15
+                        CurrentY = (2080 + (Cnt - 1) * 4600) / 15
                         CurrentX = 213
                         Md = ""
                         Ms = ""
@@ -244,7 +244,7 @@ Partial Public Class Entypa
                             If Mid(RstRslt2.Fields(2).Value, I, 1) >= "0" And Mid(RstRslt2.Fields(2).Value, I, 1) <= "9" Then
                                 Ms = Mid(RstRslt2.Fields(2).Value, I, 1) & Ms
                             Else
-                                Md = Mid(RstRslt2.Fields(2).Value, 1, I - 1)
+                                Md = Mid(RstRslt2.Fields(2).Value, 1, I)
                                 Exit For
                             End If
                         Next I
