@@ -109,7 +109,7 @@ Partial Public Class Entypa
                 End If
                 CurrentX = 597
                 ' Rewrites yyyyMMdd as dd/MM/yyyy.
-                System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(CStr(RstRslt2.Fields(0).Value), 7, 2) & "/" & Mid(CStr(RstRslt2.Fields(0).Value), 5, 2) & "/" & Mid(CStr(RstRslt2.Fields(0).Value), 1, 4), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                If RstRslt2.EOF = False Then System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(CStr(RstRslt2.Fields(0).Value), 7, 2) & "/" & Mid(CStr(RstRslt2.Fields(0).Value), 5, 2) & "/" & Mid(CStr(RstRslt2.Fields(0).Value), 1, 4), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
             End If
             RstRslt2.Close()
             ' Field 92 is split into whole 300s and leftover 25s. For example, 400 shows " 1-4".
@@ -132,11 +132,6 @@ Partial Public Class Entypa
             System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt1.Fields(49).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
             CurrentX = 871
             System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(CStr(RstRslt1.Fields(50).Value), 1, 11), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
-            CurrentX = 933
-            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString("Ωράριο " & RstRslt1.Fields(65).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
-            CurrentX = 1003
-            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 39).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
-
             If RstRslt1.Fields(39).Value = 0 Then
                 CurrentX = 933
                 System.Drawing.Graphics.FromImage(Pict0.Image).DrawString("Ωραριο " & RstRslt1.Fields(65).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
