@@ -6,7 +6,9 @@ Partial Public Class Entypa
     '-------- ΜΕΤΑΒΛΗΤΕΣ ΓΙΑ ΑΝΤΙΓΡΑΦΑ-ΕΚΤΥΠΩΣΗ ΚΑΙ ΚΑΤΑΣΤΡΟΦΗ ---------
 
     Private Sub FixPrinter()
-        ComDlgPrint.Document = New PrintDocument
+        If PrtSelected = False OrElse ComDlgPrint.Document Is Nothing Then
+            ComDlgPrint.Document = New PrintDocument
+        End If
         ' Prints without a progress dialog.
         ComDlgPrint.Document.PrintController = New StandardPrintController
         If PrtSelected = False Then
