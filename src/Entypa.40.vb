@@ -18,6 +18,7 @@ Partial Public Class Entypa
         Dim MaxMerasin As Byte
         Dim Ic As Integer
         Dim Iat(0 To 27) As Integer
+        Dim KmeeTaken As Boolean = False
 
         KinOldApod.Initialize()
 
@@ -386,7 +387,7 @@ Partial Public Class Entypa
         ' Sapod and Kepidoma are in cents. Kepidoma comes from the first record only.
         CurrentX = 1167
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", (10 - Len(Wstr))) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'Ημερες Προκαταβολης
         CurrentY = 305
@@ -415,7 +416,7 @@ Partial Public Class Entypa
             Wstr = Format((KinOldApod.Kepidoma / 100), "#,###,##0.00")
             CurrentX = 1167
             G = Graphics.FromImage(Pict0.Image)
-            G.DrawString(New String(" ", (10 - Len(Wstr))) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         End If
 
         'Ημερες Ασθενειας
@@ -433,7 +434,7 @@ Partial Public Class Entypa
         Wstr = Format((KinOldApod.Sapod / 100), "#,###,##0.00")
         CurrentX = 1167
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'Άδειας με αποδοχές
         CurrentY = 343
@@ -459,7 +460,7 @@ Partial Public Class Entypa
                 Wstr = Format(((KinOldApod.Kaxia(0) / 5 + KinOldApod.Kaxia(4) / 2 + KinOldApod.Kaxia(5)) / 100), "#,###,##0.00")
                 CurrentX = 1167
                 G = Graphics.FromImage(Pict0.Image)
-                G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
         End If
 
@@ -493,7 +494,7 @@ Partial Public Class Entypa
                 Wstr = Format(((KinOldApod.Sapod - (KinOldApod.Kaxia(0) / 5) - (KinOldApod.Kaxia(4) / 2) - KinOldApod.Kaxia(5)) / 100), "#,###,##0.00")
                 CurrentX = 1167
                 G = Graphics.FromImage(Pict0.Image)
-                G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
         End If
 
@@ -595,10 +596,11 @@ Partial Public Class Entypa
                         If KinOldApod.Ktameio(I) <> "9999" Then
                             ' Kmee is taken off the worker column when Itsmede is 1 and off the
                             ' employer column when Itsmede is 0. Any other Itsmede value subtracts
-                            ' it from neither. The subtraction repeats for every entry that
-                            ' reaches this branch.
-                            QuanetiaZZZ(0, 0) = QuanetiaZZZ(0, 0) + KinOldApod.KergazAx(I, 0) + KinOldApod.KergazAx(I, 1) - IIf(KinOldApod.Itsmede = 1, KinOldApod.Kmee(0) + KinOldApod.Kmee(1), 0)  '(Κυρίως Ταμείο) (Παίρνει τα επιστραπέντα απο νεώτερο ποσό πχ απο Νομ σε ΤΑΠΙΤΕ
-                            QuanetiaZZZ(0, 1) = QuanetiaZZZ(0, 1) + KinOldApod.KergodAx(I, 0) + KinOldApod.KergodAx(I, 1) - IIf(KinOldApod.Itsmede = 0, KinOldApod.Kmee(0) + KinOldApod.Kmee(1), 0)  '(Κυρίως Ταμείο) (Παίρνει τα επιστραπέντα από νεώτερο ποσό πχ από Νομ σε ΤΑΠΙΤΕ)
+                            ' it from neither. The subtraction is made only for the first entry
+                            ' that reaches this branch.
+                            QuanetiaZZZ(0, 0) = QuanetiaZZZ(0, 0) + KinOldApod.KergazAx(I, 0) + KinOldApod.KergazAx(I, 1) - IIf(KinOldApod.Itsmede = 1 And Not KmeeTaken, KinOldApod.Kmee(0) + KinOldApod.Kmee(1), 0)  '(Κυρίως Ταμείο) (Παίρνει τα επιστραπέντα απο νεώτερο ποσό πχ απο Νομ σε ΤΑΠΙΤΕ
+                            QuanetiaZZZ(0, 1) = QuanetiaZZZ(0, 1) + KinOldApod.KergodAx(I, 0) + KinOldApod.KergodAx(I, 1) - IIf(KinOldApod.Itsmede = 0 And Not KmeeTaken, KinOldApod.Kmee(0) + KinOldApod.Kmee(1), 0)  '(Κυρίως Ταμείο) (Παίρνει τα επιστραπέντα από νεώτερο ποσό πχ από Νομ σε ΤΑΠΙΤΕ)
+                            KmeeTaken = True
                         Else
                             'For all those unregistered institutions
                             QuanetiaZZZ(0, 0) = QuanetiaZZZ(0, 0) + KinOldApod.KergazAx(I, 0) + KinOldApod.KergazAx(I, 1)    '(Κυρίως Ταμείο)
@@ -622,14 +624,14 @@ Partial Public Class Entypa
                 ' Fund columns are 684 / 15 = 45.6 pixels apart, and slot 0 starts at 163.3.
                 CurrentX = (2450 + I * 684) / 15
                 G = Graphics.FromImage(Pict0.Image)
-                G.DrawString(New String(" ", (8 - Len(Wstr))) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                G.DrawString(Wstr.PadLeft(8), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
         Next I
         'ΣΥΝΟΛΟ ΚΑΤΑΒΟΛΩΝ (ΕΡΓΟΔΟΤΗΣ)
         Wstr = Format(((QuanetiaZZZ(0, 1) + QuanetiaZZZ(1, 1) + QuanetiaZZZ(2, 1) + QuanetiaZZZ(3, 1) + QuanetiaZZZ(4, 1) + QuanetiaZZZ(5, 1) + QuanetiaZZZ(6, 1) + QuanetiaZZZ(7, 1) + QuanetiaZZZ(8, 1) + QuanetiaZZZ(9, 1) + QuanetiaZZZ(10, 1) + QuanetiaZZZ(11, 1)) / 100), "#,###,##0.00")
         CurrentX = 750
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", (8 - Len(Wstr))) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(8), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'APOKHRIXEIS APO ΠΟΣΑ (WORKER)
         CurrentY = 477
@@ -638,7 +640,7 @@ Partial Public Class Entypa
                 Wstr = Format((QuanetiaZZZ(I, 0) / 100), "#,###,##0.00")
                 CurrentX = (2450 + I * 684) / 15
                 G = Graphics.FromImage(Pict0.Image)
-                G.DrawString(New String(" ", (8 - Len(Wstr))) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                G.DrawString(Wstr.PadLeft(8), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
         Next I
 
@@ -646,7 +648,7 @@ Partial Public Class Entypa
         Wstr = Format(((QuanetiaZZZ(0, 0) + QuanetiaZZZ(1, 0) + QuanetiaZZZ(2, 0) + QuanetiaZZZ(3, 0) + QuanetiaZZZ(4, 0) + QuanetiaZZZ(5, 0) + QuanetiaZZZ(6, 0) + QuanetiaZZZ(7, 0) + QuanetiaZZZ(8, 0) + QuanetiaZZZ(9, 0) + QuanetiaZZZ(10, 0) + QuanetiaZZZ(11, 0)) / 100), "#,###,##0.00")
         CurrentX = 750
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", (8 - Len(Wstr))) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(8), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'ΕΡΓΑΖΟΜΕΝΟΣ - ΕΡΓΟΔΟΤΗΣ
         CurrentY = 495
@@ -655,7 +657,7 @@ Partial Public Class Entypa
                 Wstr = Format(((QuanetiaZZZ(I, 0) + QuanetiaZZZ(I, 1)) / 100), "#,###,##0.00")
                 CurrentX = (2450 + I * 684) / 15
                 G = Graphics.FromImage(Pict0.Image)
-                G.DrawString(New String(" ", (8 - Len(Wstr))) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                G.DrawString(Wstr.PadLeft(8), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
         Next I
 
@@ -663,7 +665,7 @@ Partial Public Class Entypa
         Wstr = Format(((QuanetiaZZZ(0, 0) + QuanetiaZZZ(1, 0) + QuanetiaZZZ(2, 0) + QuanetiaZZZ(3, 0) + QuanetiaZZZ(4, 0) + QuanetiaZZZ(5, 0) + QuanetiaZZZ(6, 0) + QuanetiaZZZ(7, 0) + QuanetiaZZZ(8, 0) + QuanetiaZZZ(9, 0) + QuanetiaZZZ(10, 0) + QuanetiaZZZ(11, 0) + QuanetiaZZZ(0, 1) + QuanetiaZZZ(1, 1) + QuanetiaZZZ(2, 1) + QuanetiaZZZ(3, 1) + QuanetiaZZZ(4, 1) + QuanetiaZZZ(5, 1) + QuanetiaZZZ(6, 1) + QuanetiaZZZ(7, 1) + QuanetiaZZZ(8, 1) + QuanetiaZZZ(9, 1) + QuanetiaZZZ(10, 1) + QuanetiaZZZ(11, 1)) / 100), "#,###,##0.00")
         CurrentX = 750
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", (8 - Len(Wstr))) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(8), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         If KinOldApod.Kprokat(0) <> 0 Then
             CurrentY = 572
@@ -676,7 +678,7 @@ Partial Public Class Entypa
             Wstr = Format((KinOldApod.Kprokat(0) / 100), "#,###,##0.00")
             CurrentX = 475
             G = Graphics.FromImage(Pict0.Image)
-            G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         End If
 
         'ΠΡΟΚΑΤΑΒΟΛΗ ΠΙΣΤΩΣΕΩΝ ΕΙΣΦΟΡΑΣ ΚΤΛ ΠΠ(ΕΘΝΙΚΗ)
@@ -686,7 +688,7 @@ Partial Public Class Entypa
             Wstr = Format((KinOldApod.Kprokat(1) / 100), "#,###,##0.00")
             CurrentX = 471
             G = Graphics.FromImage(Pict0.Image)
-            G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         End If
 
         'Totals
@@ -695,23 +697,23 @@ Partial Public Class Entypa
         Wstr = Format((KinOldApod.Sapod / 100), "#,###,##0.00")
         CurrentX = 60
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         Wstr = Format((KinOldApod.Skrat / 100), "#,###,##0.00")
         CurrentX = 152
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         ' Net pay plus both advances is printed here. Splhr alone follows at 562.
         Wstr = Format(((KinOldApod.Splhr + KinOldApod.Kprokat(0) + KinOldApod.Kprokat(1)) / 100), "#,###,##0.00")
         CurrentX = 243
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         Wstr = Format(((KinOldApod.Splhr) / 100), "#,###,##0.00")
         CurrentX = 562
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(New String(" ", 10 - Len(Wstr)) & Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr.PadLeft(10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'ΕΕΕ - Kainouria Taktiki
         If KinOldApod.Ieee = 1 Then
