@@ -25,12 +25,13 @@ Partial Public Class Entypa
             If ((I <> 17) And (I <> 18)) Then
                 ' Rows 17 and 18 are skipped, and row 19 is drawn in row 17's slot, so the printed
                 ' rows have no gap.
-                CurrentY = 6560 + (IIf(I >= 19, I - 2, I) * 288) / 15
+                CurrentY = (6560 + IIf(I >= 19, I - 2, I) * 288) / 15
                 ' Field 130 of the current record is printed once, on the first row only.
                 If I = 0 Then
                     CurrentX = 975
                     Drawing.Graphics.FromImage(Pict0.Image).DrawString(CStr(RstRslt1.Fields(130).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
                 End If
+                Wstr = ""
                 Select Case I
                     Case 0
                         CurrentX = 867
@@ -66,9 +67,8 @@ Partial Public Class Entypa
                 CurrentX = 1127
                 ' Pads the amount to 10 characters so the figures line up on the right, e.g. Ltot
                 ' = 123450 gives "1,234.50" (8 characters) plus 2 spaces. An amount of
-                ' 10,000,000.00 or more is 13 characters, the count goes negative and New String
-                ' throws.
-                Drawing.Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, 10 - Len(Wstr)) & Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                ' 1,000,000.00 or more is 12 characters or longer and is printed without padding.
+                Drawing.Graphics.FromImage(Pict0.Image).DrawString(Wstr.PadLeft(10), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
                 ' Rows after 7 get a "-" marker beside the amount.
                 If I > 7 Then
                     CurrentX = 1233
@@ -80,14 +80,14 @@ Partial Public Class Entypa
         CurrentY = 781
         Wstr = Format(Ltot(19) / 100, "###,##0.00")
         CurrentX = 1127
-        Drawing.Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, 10 - Len(Wstr)) & Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        Drawing.Graphics.FromImage(Pict0.Image).DrawString(Wstr.PadLeft(10), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 
         CurrentY = 800
         CurrentX = 867
         Drawing.Graphics.FromImage(Pict0.Image).DrawString(Logs(23), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         Wstr = Format(Ltot(23) / 100, "###,##0.00")
         CurrentX = 1127
-        Drawing.Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, 10 - Len(Wstr)) & Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        Drawing.Graphics.FromImage(Pict0.Image).DrawString(Wstr.PadLeft(10), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         CurrentX = 1233
         Drawing.Graphics.FromImage(Pict0.Image).DrawString("-", Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 
@@ -96,7 +96,7 @@ Partial Public Class Entypa
         Drawing.Graphics.FromImage(Pict0.Image).DrawString(Logs(24), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         Wstr = Format(Ltot(24) / 100, "###,##0.00")
         CurrentX = 1127
-        Drawing.Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, 10 - Len(Wstr)) & Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        Drawing.Graphics.FromImage(Pict0.Image).DrawString(Wstr.PadLeft(10), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         CurrentX = 1233
         Drawing.Graphics.FromImage(Pict0.Image).DrawString("-", Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 
@@ -105,14 +105,14 @@ Partial Public Class Entypa
         Drawing.Graphics.FromImage(Pict0.Image).DrawString(Logs(25), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         Wstr = Format(Ltot(25) / 100, "###,##0.00")
         CurrentX = 1127
-        Drawing.Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, 10 - Len(Wstr)) & Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        Drawing.Graphics.FromImage(Pict0.Image).DrawString(Wstr.PadLeft(10), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 
         CurrentY = 840
         CurrentX = 867
         Drawing.Graphics.FromImage(Pict0.Image).DrawString(Logs(26), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         Wstr = Format(Ltot(26) / 100, "###,##0.00")
         CurrentX = 1127
-        Drawing.Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, 10 - Len(Wstr)) & Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        Drawing.Graphics.FromImage(Pict0.Image).DrawString(Wstr.PadLeft(10), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         CurrentX = 1233
         Drawing.Graphics.FromImage(Pict0.Image).DrawString("-", Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 
@@ -121,7 +121,7 @@ Partial Public Class Entypa
         Drawing.Graphics.FromImage(Pict0.Image).DrawString(Logs(27), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         Wstr = Format(Ltot(27) / 100, "###,##0.00")
         CurrentX = 1127
-        Drawing.Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, 10 - Len(Wstr)) & Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+        Drawing.Graphics.FromImage(Pict0.Image).DrawString(Wstr.PadLeft(10), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
         CurrentX = 1233
         Drawing.Graphics.FromImage(Pict0.Image).DrawString("-", Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
     End Sub
@@ -283,6 +283,7 @@ Partial Public Class Entypa
                 PdfPage = PdfPage + 1 : Pdf.AddPage(PdfPage) : Pdf.ReleaseBMPHandle = False
                 ShowEntypo()
                 If RecNos(Pages - 3) <> 0 Then
+                    Pict0.Image.Save(NameBmp, ImageFormat.Bmp)
                     PdfImgNo = Pdf.AddImageFile(NameBmp)
                     Work = Pdf.ApplyResource(PdfPage, PdfImgNo)
                     Pdf.ScaleObject(PdfPage, Work, 0.85 * Pict0.Image.HorizontalResolution)
