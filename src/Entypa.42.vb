@@ -14,7 +14,7 @@ Partial Public Class Entypa
         Dim Earm As Integer, E3erg As Integer
         Dim Ecod1 As String, Ecod5 As String, EcodPrevGen As String
 
-        Dim Pawein As Boolean
+        Dim Pawein As Boolean, RowDrawn As Boolean
 
         Ecod1 = Trim(RstRslt1(1).Value)
         Ecod5 = Trim(RstRslt1(5).Value)
@@ -31,7 +31,9 @@ Partial Public Class Entypa
         Next I
 
         ' Draws on a clone so the template in Temp(0) stays blank for later pages.
+        Dim OldImage As System.Drawing.Image = Pict0.Image
         Pict0.Image = Temp(0).Image.Clone
+        If OldImage IsNot Nothing AndAlso OldImage IsNot Temp(0).Image Then OldImage.Dispose()
 
         With HScroll
             ' A scroll bar only reaches Maximum - LargeChange + 1. Adding LargeChange - 1 lets it
@@ -54,34 +56,35 @@ Partial Public Class Entypa
         Pict0.Font = FontChangeSize(Pict0.Font, 9)
 
         CurrentX = 27
-        Graphics.FromImage(Pict0.Image).DrawString(EntTam, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Dim Gr As Graphics = Graphics.FromImage(Pict0.Image)
+        Gr.DrawString(EntTam, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         ' Leteam 1 draws no mark here.
         Select Case Leteam
             Case 0
                 CurrentX = 580
-                Graphics.FromImage(Pict0.Image).DrawString("1", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("1", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Case 2
                 CurrentX = 580
-                Graphics.FromImage(Pict0.Image).DrawString("2", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("2", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         End Select
 
         Pict0.Font = FontChangeSize(Pict0.Font, 6)
 
         CurrentY = 43
         CurrentX = 953
-        Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt3(0).Value, 1, 30), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Mid(RstRslt3(0).Value, 1, 30), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 55
         CurrentX = 953
-        Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt3(1).Value, 1, 30), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Mid(RstRslt3(1).Value, 1, 30), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 67
         CurrentX = 953
         ' Characters 31 to 50 of the same field go on a second line. Mid returns an empty string
         ' when the text is shorter.
-        Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt3(1).Value, 31, 20), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Mid(RstRslt3(1).Value, 31, 20), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 80
         CurrentX = 953
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1(6).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1(6).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         Pict0.Font = FontChangeSize(Pict0.Font, 7)
 
@@ -91,24 +94,24 @@ Partial Public Class Entypa
         Select Case Lapo
             Case 1
                 CurrentX = 553
-                Graphics.FromImage(Pict0.Image).DrawString("A", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("A", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentX = 680
-                Graphics.FromImage(Pict0.Image).DrawString("A", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("A", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Case 4
                 CurrentX = 553
-                Graphics.FromImage(Pict0.Image).DrawString("B", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("B", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentX = 680
-                Graphics.FromImage(Pict0.Image).DrawString("B", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("B", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Case 7
                 CurrentX = 553
-                Graphics.FromImage(Pict0.Image).DrawString("Γ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Γ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentX = 680
-                Graphics.FromImage(Pict0.Image).DrawString("Γ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Γ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Case 10
                 CurrentX = 553
-                Graphics.FromImage(Pict0.Image).DrawString("Δ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Δ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentX = 680
-                Graphics.FromImage(Pict0.Image).DrawString("Δ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Δ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         End Select
 
         Pict0.Font = FontChangeSize(Pict0.Font, 4)
@@ -118,37 +121,38 @@ Partial Public Class Entypa
             Case 0
 
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("όλους τους κλάδους κύριας ασφα-", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("όλους τους κλάδους κύριας ασφα-", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("λισης του ΙΚΑ-ΕΤΑΜ εκτός της   ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("λισης του ΙΚΑ-ΕΤΑΜ εκτός της   ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("επικουρικής ασφάλισης του ΕΤΕΑΜ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("επικουρικής ασφάλισης του ΕΤΕΑΜ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
             Case 1
 
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("όλους τους κλάδους κύριας ασφα-", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("όλους τους κλάδους κύριας ασφα-", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("λισης του ΙΚΑ-ΕΤΑΜ και της     ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("λισης του ΙΚΑ-ΕΤΑΜ και της     ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("επικουρικής ασφάλισης του ΕΤΕΑΜ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("επικουρικής ασφάλισης του ΕΤΕΑΜ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
             Case 2
 
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("τους εργαζόμενους,που αντι του ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("τους εργαζόμενους,που αντι του ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("ΕΤΑΕM,ασφαλίζονται σε άλλα     ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("ΕΤΑΕM,ασφαλίζονται σε άλλα     ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
                 CurrentX = 788
-                Graphics.FromImage(Pict0.Image).DrawString("επικουρικά Ταμεία              ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("επικουρικά Ταμεία              ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = CurrentY + 7
         End Select
+        Gr.Dispose()
 
         Pict0.Font = FontChangeBold(Pict0.Font, False)
         Pict0.Font = FontChangeSize(Pict0.Font, 5)
@@ -164,6 +168,7 @@ Partial Public Class Entypa
             Next I
 
             Earm = 0 : E3erg = 0
+            RowDrawn = False
 
             ' Collects consecutive rows with the same field 1 code. The recordset must be ordered
             ' by that code, or one employee is split into several rows.
@@ -245,13 +250,14 @@ Partial Public Class Entypa
                                     Sepine, Earm, E3erg, Sdays, Sd, Soa, Sepid, Sdoro, Sea)
                 ' CurrentY is Short, so each step rounds: 284 becomes 311, then 338.
                 CurrentY = CurrentY + 26.666666666666668
+                RowDrawn = True
             End If
 
             If RstRslt1.EOF = False Then
-                ' And binds tighter than Or. The page breaks after a nonzero multiple of 12 in
-                ' Saa(RecPg), when Ecod5 changes while LprtGen is set, or when the grouping key
-                ' changes. VB And/Or evaluate every operand.
-                If Saa(RecPg) Mod 12 = 0 And Saa(RecPg) <> 0 Or (Ecod5 <> Trim(RstRslt1(5).Value) And LprtGen Or EcodPrevGen <> RstRslt1(RstRslt1.Fields.Count - 8).Value) Then
+                ' And binds tighter than Or. The page breaks when a row drawn in this pass brings
+                ' Saa(RecPg) to a nonzero multiple of 12, when Ecod5 changes while LprtGen is set, or
+                ' when the grouping key changes. VB And/Or evaluate every operand.
+                If Saa(RecPg) Mod 12 = 0 And Saa(RecPg) <> 0 And RowDrawn Or (Ecod5 <> Trim(RstRslt1(5).Value) And LprtGen Or EcodPrevGen <> RstRslt1(RstRslt1.Fields.Count - 8).Value) Then
                     ' The Ecod5 prefix appears only when LprtGen is set.
                     Sypo(RecPg) = IIf(LprtGen, Ecod5, "") & EcodPrevGen
                     ' True only for a group change, not for a 12-row break. It decides below
