@@ -36,6 +36,7 @@ Partial Public Class Entypa
 
         '''Epwnymo
         CurrentX = 167
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         ' Fields are addressed from the end of the field list, so added leading columns do not
         ' shift them. Count-6 is cut to 20 characters.
@@ -45,6 +46,7 @@ Partial Public Class Entypa
         '''ARM
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
         CurrentX = 277
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         ' The first 8 characters are split 2/2/4, e.g. "12345678" -> "12/34/5678".
         g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 1, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 3, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
@@ -53,6 +55,7 @@ Partial Public Class Entypa
         '''ARE
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 5)
         CurrentX = 335
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         ' Count-3 holds two 10-character parts. Characters 1-10 go on this row and 11-20 on the
         ' second row.
@@ -60,6 +63,7 @@ Partial Public Class Entypa
 
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
         CurrentX = 413
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         ' Read as 4/2/2 and printed in reverse order, e.g. "12345678" -> "78/56/1234".
         g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 1, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
@@ -71,6 +75,7 @@ Partial Public Class Entypa
         ' is printed, e.g. I = 3 -> characters 31-40. With no match, the column stays blank.
         For I = 0 To 11
             If Kin.Ktameio(I) = Ltam Then
+                g.Dispose()
                 g = Graphics.FromImage(Pict0.Image)
                 g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 7).Value, I * 10 + 1, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Exit For
@@ -84,12 +89,14 @@ Partial Public Class Entypa
         '''AMKA
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 5)
         CurrentX = 169
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 
         ''ARE
         CurrentX = 335
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 11, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -97,6 +104,7 @@ Partial Public Class Entypa
         ''Arithmos Pistopoihshs
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
         CurrentX = 471
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -110,18 +118,21 @@ Partial Public Class Entypa
         Wstr = Trim(VB.Format(Edays(0), "##0"))
         ' Right-aligned to width 6, so values up to 6 digits fit.
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 550
         Wstr = Trim(VB.Format(Edays(1), "##0"))
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 580
         Wstr = Trim(VB.Format(Edays(2), "##0"))
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -130,18 +141,21 @@ Partial Public Class Entypa
         ' Amounts are integer cents, e.g. 12345 -> "123.45", padded to width 10.
         Wstr = Trim(VB.Format(Eapod(0) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 660
         Wstr = Trim(VB.Format(Eapod(1) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 715
         Wstr = Trim(VB.Format(Eapod(2) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -149,18 +163,21 @@ Partial Public Class Entypa
         CurrentX = 768
         Wstr = Trim(VB.Format(Eepid(0) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 823
         Wstr = Trim(VB.Format(Eepid(1) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 879
         Wstr = Trim(VB.Format(Eepid(2) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -168,6 +185,7 @@ Partial Public Class Entypa
         CurrentX = 981
         Wstr = Trim(VB.Format((Edoro + Eea) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -177,6 +195,7 @@ Partial Public Class Entypa
         ' included.
         Wstr = Trim(VB.Format((Eepid(0) + Eepid(1) + Eepid(2) + Edoro + Eea) / 100, "######0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
+        g.Dispose()
         g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -187,6 +206,7 @@ Partial Public Class Entypa
         Next
         Sdoro(RecPg) = Sdoro(RecPg) + Edoro
         Sea(RecPg) = Sea(RecPg) + Eea
+        g.Dispose()
 
         ' Returns the cursor to where the caller left it, or to EOF after the last record.
         RstRslt1.MoveNext()
@@ -210,6 +230,7 @@ Partial Public Class Entypa
             Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
         End If
 
         ''Imeres
@@ -218,6 +239,7 @@ Partial Public Class Entypa
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
         Dim g2 As Graphics = Graphics.FromImage(Pict0.Image)
         g2.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g2.Dispose()
 
 
         CurrentX = 550
@@ -225,12 +247,14 @@ Partial Public Class Entypa
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
         Dim g3 As Graphics = Graphics.FromImage(Pict0.Image)
         g3.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g3.Dispose()
 
         CurrentX = 580
         Wstr = Trim(VB.Format(Sdays(RecPg, 2), "##0"))
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
         Dim g4 As Graphics = Graphics.FromImage(Pict0.Image)
         g4.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g4.Dispose()
 
         ''Ergodotikes isfores
         CurrentX = 607
@@ -238,18 +262,21 @@ Partial Public Class Entypa
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         Dim g5 As Graphics = Graphics.FromImage(Pict0.Image)
         g5.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g5.Dispose()
 
         CurrentX = 660
         Wstr = Trim(VB.Format(Sapod(RecPg, 1) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         Dim g6 As Graphics = Graphics.FromImage(Pict0.Image)
         g6.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g6.Dispose()
 
         CurrentX = 715
         Wstr = Trim(VB.Format(Sapod(RecPg, 2) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         Dim g7 As Graphics = Graphics.FromImage(Pict0.Image)
         g7.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g7.Dispose()
 
         ''Dikes eisfores
         CurrentX = 768
@@ -257,18 +284,21 @@ Partial Public Class Entypa
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         Dim g8 As Graphics = Graphics.FromImage(Pict0.Image)
         g8.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g8.Dispose()
 
         CurrentX = 823
         Wstr = Trim(VB.Format(Sepid(RecPg, 1) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         Dim g9 As Graphics = Graphics.FromImage(Pict0.Image)
         g9.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g9.Dispose()
 
         CurrentX = 879
         Wstr = Trim(VB.Format(Sepid(RecPg, 2) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         Dim g10 As Graphics = Graphics.FromImage(Pict0.Image)
         g10.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g10.Dispose()
 
         ''Doro
         CurrentX = 985
@@ -276,12 +306,14 @@ Partial Public Class Entypa
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         Dim g11 As Graphics = Graphics.FromImage(Pict0.Image)
         g11.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g11.Dispose()
         ''Genikwn synolo
         CurrentX = 1045
         Wstr = Trim(VB.Format((Sepid(RecPg, 0) + Sepid(RecPg, 1) + Sepid(RecPg, 2) + Sdoro(RecPg) + Sea(RecPg)) / 100, "######0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
         Dim g12 As Graphics = Graphics.FromImage(Pict0.Image)
         g12.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g12.Dispose()
 
         'm.a.
         If RstRslt1.EOF Or Wsyn Then
@@ -295,6 +327,7 @@ Partial Public Class Entypa
                 CurrentX = 148
                 Dim g13 As Graphics = Graphics.FromImage(Pict0.Image)
                 g13.DrawString(Sdate, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                g13.Dispose()
             Else
                 ' Splits at the last space within the first 36 characters. For a space at 30,
                 ' characters 1-29 go on the line at 757 and characters 31 onward on the line at
@@ -304,10 +337,12 @@ Partial Public Class Entypa
                         CurrentX = 148
                         Dim g14 As Graphics = Graphics.FromImage(Pict0.Image)
                         g14.DrawString(VB.Left(Sdate, j - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                        g14.Dispose()
                         CurrentY = 775
                         CurrentX = 148
                         Dim g15 As Graphics = Graphics.FromImage(Pict0.Image)
                         g15.DrawString(VB.Right(Sdate, Len(Sdate) - j), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                        g15.Dispose()
                         Exit For
                     End If
                 Next
