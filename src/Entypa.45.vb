@@ -22,6 +22,7 @@ Partial Public Class Entypa
 			Dim g As Graphics = Graphics.FromImage(Pict0.Image)
 			Dim s As String = Wstr
 			g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+			g.Dispose()
 		End If
 
 		CurrentX = 489
@@ -30,6 +31,7 @@ Partial Public Class Entypa
 		Dim g2 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s2 As String = Wstr
 		g2.DrawString(s2, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g2.Dispose()
 
 		CurrentX = 539
 		Wstr = Trim(Format(Sdays(RecPg, 1), "##0"))
@@ -37,6 +39,7 @@ Partial Public Class Entypa
 		Dim g3 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s3 As String = Wstr
 		g3.DrawString(s3, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g3.Dispose()
 
 		CurrentX = 577
 		Wstr = Trim(Format(Sdays(RecPg, 2), "##0"))
@@ -44,6 +47,7 @@ Partial Public Class Entypa
 		Dim g4 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s4 As String = Wstr
 		g4.DrawString(s4, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g4.Dispose()
 
 		CurrentX = 599
 		Wstr = Trim(Format(Sapod(RecPg, 0) / 100, "#####0.00"))
@@ -51,6 +55,7 @@ Partial Public Class Entypa
 		Dim g5 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s5 As String = Wstr
 		g5.DrawString(s5, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g5.Dispose()
 
 		CurrentX = 645
 		Wstr = Trim(Format(Sapod(RecPg, 1) / 100, "#####0.00"))
@@ -58,6 +63,7 @@ Partial Public Class Entypa
 		Dim g6 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s6 As String = Wstr
 		g6.DrawString(s6, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g6.Dispose()
 
 		CurrentX = 688
 		Wstr = Trim(Format(Sapod(RecPg, 2) / 100, "#####0.00"))
@@ -65,6 +71,7 @@ Partial Public Class Entypa
 		Dim g7 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s7 As String = Wstr
 		g7.DrawString(s7, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g7.Dispose()
 
 		CurrentX = 737
 		Wstr = Trim(Format(Seisf(RecPg, 0) / 100, "#####0.00"))
@@ -72,6 +79,7 @@ Partial Public Class Entypa
 		Dim g8 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s8 As String = Wstr
 		g8.DrawString(s8, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g8.Dispose()
 
 		CurrentX = 780
 		Wstr = Trim(Format(Seisf(RecPg, 1) / 100, "#####0.00"))
@@ -79,6 +87,7 @@ Partial Public Class Entypa
 		Dim g9 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s9 As String = Wstr
 		g9.DrawString(s9, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g9.Dispose()
 
 		CurrentX = 820
 		Wstr = Trim(Format(Seisf(RecPg, 2) / 100, "#####0.00"))
@@ -86,6 +95,7 @@ Partial Public Class Entypa
 		Dim g10 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s10 As String = Wstr
 		g10.DrawString(s10, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g10.Dispose()
 
 		CurrentX = 863
 		' These columns show Sapod plus Seisf for each month.
@@ -94,6 +104,7 @@ Partial Public Class Entypa
 		Dim g11 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s11 As String = Wstr
 		g11.DrawString(s11, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g11.Dispose()
 
 		CurrentX = 900
 		Wstr = Trim(Format((Sapod(RecPg, 1) + Seisf(RecPg, 1)) / 100, "#####0.00"))
@@ -101,6 +112,7 @@ Partial Public Class Entypa
 		Dim g12 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s12 As String = Wstr
 		g12.DrawString(s12, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g12.Dispose()
 
 		CurrentX = 947
 		Wstr = Trim(Format((Sapod(RecPg, 2) + Seisf(RecPg, 2)) / 100, "#####0.00"))
@@ -108,6 +120,7 @@ Partial Public Class Entypa
 		Dim g13 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s13 As String = Wstr
 		g13.DrawString(s13, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g13.Dispose()
 
 		CurrentX = 992
 		Wstr = Trim(Format(Sepid(RecPg, 0) / 100, "#####0.00"))
@@ -115,6 +128,7 @@ Partial Public Class Entypa
 		Dim g14 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s14 As String = Wstr
 		g14.DrawString(s14, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g14.Dispose()
 
 		CurrentX = 1039
 		Wstr = Trim(Format(Sepid(RecPg, 1) / 100, "#####0.00"))
@@ -122,6 +136,7 @@ Partial Public Class Entypa
 		Dim g15 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s15 As String = Wstr
 		g15.DrawString(s15, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g15.Dispose()
 
 		CurrentX = 1082
 		Wstr = Trim(Format(Sepid(RecPg, 2) / 100, "#####0.00"))
@@ -129,6 +144,7 @@ Partial Public Class Entypa
 		Dim g16 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s16 As String = Wstr
 		g16.DrawString(s16, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g16.Dispose()
 
 		CurrentX = 1130
 		Wstr = Trim(Format((Sepid(RecPg, 0) + Sepid(RecPg, 1) + Sepid(RecPg, 2)) / 100, "######0.00"))
@@ -136,6 +152,7 @@ Partial Public Class Entypa
 		Dim g17 As Graphics = Graphics.FromImage(Pict0.Image)
 		Dim s17 As String = Wstr
 		g17.DrawString(s17, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g17.Dispose()
 
 		If RstRslt1.EOF Or YpoChng Then
 			Dim Wstr1 As String
@@ -148,6 +165,7 @@ Partial Public Class Entypa
 				Dim g18 As Graphics = Graphics.FromImage(Pict0.Image)
 				Dim s18 As String = Wstr1
 				g18.DrawString(s18, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+				g18.Dispose()
 			Else
 				For I = 48 To 1 Step -1
 					If Mid(Wstr1, I, 1) = " " Then
@@ -155,11 +173,13 @@ Partial Public Class Entypa
 						Dim g20 As Graphics = Graphics.FromImage(Pict0.Image)
 						Dim s20 As String = Microsoft.VisualBasic.Left(Wstr1, I - 1)
 						g20.DrawString(s20, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+						g20.Dispose()
 						CurrentY = 733
 						CurrentX = 190
 						Dim g21 As Graphics = Graphics.FromImage(Pict0.Image)
 						Dim s21 As String = Microsoft.VisualBasic.Right(Wstr1, Len(Wstr1) - I)
 						g21.DrawString(s21, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+						g21.Dispose()
 						Exit For
 					End If
 				Next
@@ -180,7 +200,9 @@ Partial Public Class Entypa
 		Wast = Trim(RstRslt1.Fields(1).Value)
         ' Each page starts from a copy of the blank form, so the template itself is never drawn
         ' on.
+        Dim OldImg As System.Drawing.Image = Pict0.Image
         Pict0.Image = Temp(0).Image.Clone()
+        If OldImg IsNot Nothing AndAlso OldImg IsNot Temp(0).Image Then OldImg.Dispose()
 
         ' A scrollbar only reaches Maximum - LargeChange + 1. Adding LargeChange - 1 lets Value
         ' reach exactly the width the panel hides.
@@ -317,9 +339,9 @@ Partial Public Class Entypa
                     RecNos(RecPg + 1) = RstRslt1.Bookmark
                     ' Carrying the count keeps the 18-line page break counting across pages.
                     Saa(RecPg + 1) = Saa(RecPg)
-                    Sapod(RecPg + 1, 0) = Sapod(RecPg, 0)
-                    Sepid(RecPg + 1, 0) = Sepid(RecPg, 0)
                     For I = 0 To 2
+                        Sapod(RecPg + 1, I) = Sapod(RecPg, I)
+                        Sepid(RecPg + 1, I) = Sepid(RecPg, I)
                         Sdays(RecPg + 1, I) = Sdays(RecPg, I)
                         Sgenos(RecPg + 1, I) = Sgenos(RecPg, I)
                     Next
