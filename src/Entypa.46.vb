@@ -15,52 +15,53 @@ Partial Public Class Entypa
         ' This pads to 10 characters so the figures line up on the right. "123.45" gets 4 leading
         ' spaces.
         Wstr = Space(10 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Dim G As Graphics = Graphics.FromImage(Pict0.Image)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
         CurrentX = 591
         Wstr = Trim(Format(Sdays(RecPg, 0), "##0"))
         Wstr = Space(3 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentX = 623
         Wstr = Trim(Format(Sdays(RecPg, 1), "##0"))
         Wstr = Space(3 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentX = 656
         Wstr = Trim(Format(Sdays(RecPg, 2), "##0"))
         Wstr = Space(3 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 3)
         CurrentX = 668
         Wstr = Trim(Format(Sapod(RecPg, 0) / 100, "#####0.00"))
         Wstr = Space(10 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentX = 709
         Wstr = Trim(Format(Sapod(RecPg, 1) / 100, "#####0.00"))
         Wstr = Space(10 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentX = 745
         Wstr = Trim(Format(Sapod(RecPg, 2) / 100, "#####0.00"))
         Wstr = Space(10 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 780
         Wstr = Trim(Format(Sepid(RecPg, 0) / 100, "#####0.00"))
         Wstr = Space(10 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentX = 821
         Wstr = Trim(Format(Sepid(RecPg, 1) / 100, "#####0.00"))
         Wstr = Space(10 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentX = 859
         Wstr = Trim(Format(Sepid(RecPg, 2) / 100, "#####0.00"))
         Wstr = Space(10 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 923
         Wstr = Trim(Format((Sepid(RecPg, 0) + Sepid(RecPg, 1) + Sepid(RecPg, 2)) / 100, "#####0.00"))
         Wstr = Space(10 - Len(Wstr)) + Wstr
-        Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         ' The amount in words is written only once the rows are used up, so it appears on the last
         ' page only.
@@ -69,22 +70,23 @@ Partial Public Class Entypa
             CurrentY = 703
             If Len(Wstra) <= 50 Then
                 CurrentX = 300
-                Graphics.FromImage(Pict0.Image).DrawString(Wstra, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                G.DrawString(Wstra, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
                 I = 50
                 Do While I > 1
                     If Mid(Wstra, I, 1) = " " Then
                         CurrentX = 300
-                        Graphics.FromImage(Pict0.Image).DrawString(Strings.Left(Wstra, I - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                        G.DrawString(Strings.Left(Wstra, I - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                         CurrentY = 723
                         CurrentX = 300
-                        Graphics.FromImage(Pict0.Image).DrawString(Strings.Right(Wstra, Len(Wstra) - I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                        G.DrawString(Strings.Right(Wstra, Len(Wstra) - I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                         Exit Do
                     End If
                     I = I - 1
                 Loop
             End If
         End If
+        G.Dispose()
     End Sub
 
     Private Sub ShowYperor()
