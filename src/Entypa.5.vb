@@ -659,6 +659,8 @@ Partial Public Class Entypa
                             Call ShowOneBeb()
                             Exit Do
                         Else
+                            RstRslt1.Close()
+                            RstRslt3.Close()
                             If Lshow Then
                                 If Direction = 0 Then
                                     If RecCnt + 10 <= Len(Lrec) Then
@@ -669,6 +671,8 @@ Partial Public Class Entypa
                                 Else
                                     If RecCnt > 1 Then
                                         RecCnt -= 10
+                                    Else
+                                        Direction = 0
                                     End If
                                 End If
                             Else
@@ -725,6 +729,8 @@ Partial Public Class Entypa
                             Exit Do
 
                         Else
+                            RstRslt1.Close()
+                            RstRslt3.Close()
                             If Lshow Then
                                 If Direction = 0 Then
                                     If RecCnt + 10 <= Len(Lrec) Then
@@ -777,11 +783,12 @@ Partial Public Class Entypa
 
                     If Strings.Left(Lrst, 3) = "Erg" Then
                         Lrst = Strings.Right(Lrst, Len(Lrst) - 3)
+                        Work = 1
                         Sql = Sql & " And ("
                         Do
-                            Sql = Sql & "Ergaz.Ecode='" & Trim(Mid(Lrst, RecCnt, 10)) & "' Or "
-                            RecCnt += 10
-                        Loop While RecCnt < Len(Lrst)
+                            Sql = Sql & "Ergaz.Ecode='" & Trim(Mid(Lrst, Work, 10)) & "' Or "
+                            Work += 10
+                        Loop While Work < Len(Lrst)
                         Sql = Strings.Left(Sql, Len(Sql) - 5) & "')"
                     Else
                         Lrst = Strings.Right(Lrst, Len(Lrst) - 3)
@@ -1048,6 +1055,9 @@ Partial Public Class Entypa
                         Call ShowEntypo()
                         Exit Do
                     End If
+                    RstRslt1.Close()
+                    RecCnt += 10
+                    If RecCnt > Len(Lrst) Then Exit Do
                 Loop While True
 
             Case 11, 21
@@ -1619,7 +1629,6 @@ Partial Public Class Entypa
                             If EmailTyp = 2 Then
                                 Email = CreateObject("Outlook.Application")
                                 Item = Email.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
-                                Address = InputBox("Διεύθυνση αποστολής", "Αποστολή E-Mail", RstRslt2.Fields(0).Value)
                                 Item.To = Address
                                 Item.Subject = Trim(Me.Text)
                                 Attach = Item.Attachments.Add(FlExtName, Microsoft.Office.Interop.Outlook.OlAttachmentType.olByValue)
