@@ -344,8 +344,9 @@ Err_:
                     Pages = Pages - 1
                     If Pages >= 3 Then
                         ' For pages 3 and up, the bookmark is kept at RecNos(Pages - 3). A zero
-                        ' there means none was stored, and RstRslt3 stays where it is.
-                        If RecNos(Pages - 3) <> 0 Then
+                        ' there means none was stored, and RstRslt3 stays where it is; so does a
+                        ' closed RstRslt3, which each of pages 3 to 6 opens and closes itself.
+                        If RecNos(Pages - 3) <> 0 And RstRslt3.State = 1 Then
                             RstRslt3.Bookmark = RecNos(Pages - 3)
                         End If
                     End If

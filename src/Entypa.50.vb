@@ -32,7 +32,9 @@ Partial Public Class Entypa
                 CurrentX = 133
                 ' Only characters 2 to 4 of field 8 are drawn, each in its own box. The first
                 ' character is never shown.
-                System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(8).Value, 2, 1) & "  " & Mid(RstRslt1.Fields(8).Value, 3, 1) & " " & Mid(RstRslt1.Fields(8).Value, 4, 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'AFM
+                Using G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Pict0.Image)
+                    G.DrawString(Mid(RstRslt1.Fields(8).Value, 2, 1) & "  " & Mid(RstRslt1.Fields(8).Value, 3, 1) & " " & Mid(RstRslt1.Fields(8).Value, 4, 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'AFM
+                End Using
                 CurrentY = 368
                 CurrentX = 170
                 System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'TYPOS ERGAZ
@@ -145,15 +147,15 @@ Partial Public Class Entypa
                 CurrentX = 163
                 Str1 = ""
                 StrA = ""
-                ' Scans from the end. Trailing digits go to StrA, and everything before the first
-                ' non-digit goes to Str1, which drops that character. For example "AB/123" gives
-                ' "AB" and "123". An all-digit value leaves Str1 empty, and an empty field leaves
-                ' both empty.
+                ' Scans from the end. Trailing digits go to StrA, and everything up to the last
+                ' non-digit goes to Str1. For example "AB/123" gives "AB/" and "123", and "ΟΔΟΣ12"
+                ' gives "ΟΔΟΣ" and "12". An all-digit value leaves Str1 empty, and an empty field
+                ' leaves both empty.
                 For I = Len(RstRslt1.Fields(12).Value) To 1 Step -1
                     If Mid(RstRslt1.Fields(12).Value, I, 1) >= "0" And Mid(RstRslt1.Fields(12).Value, I, 1) <= "9" Then
                         StrA = Mid(RstRslt1.Fields(12).Value, I, 1) & StrA
                     Else
-                        Str1 = Mid(RstRslt1.Fields(12).Value, 1, I - 1)
+                        Str1 = Mid(RstRslt1.Fields(12).Value, 1, I)
                         Exit For
                     End If
                 Next I
@@ -237,7 +239,7 @@ Partial Public Class Entypa
                             If Mid(RstRslt2.Fields(2).Value, I, 1) >= "0" And Mid(RstRslt2.Fields(2).Value, I, 1) <= "9" Then
                                 StrA = Mid(RstRslt2.Fields(2).Value, I, 1) & StrA
                             Else
-                                Str1 = Mid(RstRslt2.Fields(2).Value, 1, I - 1)
+                                Str1 = Mid(RstRslt2.Fields(2).Value, 1, I)
                                 Exit For
                             End If
                         Next I
@@ -286,19 +288,23 @@ Partial Public Class Entypa
                 Else
                     ' With no matching employees the page keeps only the empty template, with
                     ' scrollbars already reset.
-                    If RstRslt3.EOF Then Exit Sub
+                    If RstRslt3.EOF Then
+                        RstRslt3.Close()
+                        Exit Sub
+                    End If
                 End If
-                ' Each of pages 3 to 6 holds 12 rows. Aa starts at 12*(Pages-3), so page 4 counts
-                ' from 13 and stops after 24.
-                Aa = (Pages - 3) * 12
-                If RstRslt2.RecordCount > 0 Then
-                    RstRslt2.MoveFirst()
+                ' Each of pages 3 to 6 holds 12 rows. Aa counts every row from 1 and only rows
+                ' above 12*(Pages-3) are drawn, so page 4 draws rows 13 to 24.
+                Aa = 0
+                If RstRslt3.RecordCount > 0 Then
+                    RstRslt3.MoveFirst()
                     Do
                         ' Rows whose last field is null are neither drawn nor counted.
-                        If Not IsDBNull(RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value) Then
-                            If RecNos(Pages - 3) = 0 Then RecNos(Pages - 3) = RstRslt3.Bookmark
+                        If Not IsDBNull(RstRslt3.Fields(RstRslt3.Fields.Count - 1).Value) Then
+                            If RecNos(Pages - 3) = 0 And Aa >= 12 * (Pages - 3) Then RecNos(Pages - 3) = RstRslt3.Bookmark
                             Aa = Aa + 1
                             If Aa > 12 * (Pages - 2) Then Exit Do
+                            If Aa > 12 * (Pages - 3) Then
                             ' Aa - 12*(Pages-3) is the slot 1 to 12 on this page. Slot 1 is at
                             ' (2070 + 480) / 15 = 170 px, and each slot is 32 px lower.
                             CurrentY = (2070 + (Aa - 12 * (Pages - 3)) * 480) / 15 'A/A
@@ -306,52 +312,53 @@ Partial Public Class Entypa
                             For I = 0 To 3
                                 ' The branch number is the position (1 to 4) of the row's branch
                                 ' code in Wypo. If there is no match, no number is drawn.
-                                If Wypo(I) = RstRslt2.Fields(40).Value Then
+                                If Wypo(I) = RstRslt3.Fields(40).Value Then
                                     CurrentX = 153
                                     System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(" " & I + 1, Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'A/A
                                     Exit For
                                 End If
                             Next I
                             CurrentX = 178
-                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt2.Fields(61).Value, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'KWD ASFALISHS
+                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt3.Fields(61).Value, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'KWD ASFALISHS
                             CurrentX = 320
-                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(2).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'KOD EFORIOU
+                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(2).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'KOD EFORIOU
                             CurrentX = 523
-                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt2.Fields(3).Value, 11), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'AFM EMP
+                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt3.Fields(3).Value, 11), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'AFM EMP
                             CurrentX = 650
-                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt2.Fields(5).Value, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'AFM APAS
+                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt3.Fields(5).Value, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'AFM APAS
 
                             For I = 1 To 9
                                 CurrentX = (11070 + I * 270) / 15
-                                System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(43).Value, I, 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'AMKA APAS 
+                                System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt3.Fields(43).Value, I, 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'AMKA APAS 
                             Next I
                             Pict0.Font = VB6.FontChangeSize(Pict0.Font, 10)
                             CurrentX = 914
                             ' Reorders characters 7-8, 5-6 and 1-4 of the last field. This is
                             ' drawn at size 10 to fit the column, and size 12 is restored just
                             ' after.
-                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value, 7, 2) & " " & Mid(RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value, 5, 2) & " " & Mid(RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value, 1, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'HM PISTOP 
+                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt3.Fields(RstRslt3.Fields.Count - 1).Value, 7, 2) & " " & Mid(RstRslt3.Fields(RstRslt3.Fields.Count - 1).Value, 5, 2) & " " & Mid(RstRslt3.Fields(RstRslt3.Fields.Count - 1).Value, 1, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'HM PISTOP 
                             Pict0.Font = VB6.FontChangeSize(Pict0.Font, 12)
                             CurrentX = 1000
                             '(11)
-                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(56).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'EIDOS APOD EF
+                            System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(56).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY) 'EIDOS APOD EF
                             ' Work, passed last, is read afterwards as an amount in hundredths.
-                            Call GetApodoxes(RstRslt2, Year(Sdate), 0, Month(Sdate), 0, RstRslt2.Fields(58).Value, "", "", 0, 0, 0, "", "", Work)
+                            Call GetApodoxes(RstRslt3, Year(Sdate), 0, Month(Sdate), 0, RstRslt3.Fields(58).Value, "", "", 0, 0, 0, "", "", Work)
                             CurrentX = 1141
                             ' For example 123456 formats as "1,234.56".
                             StrB = Format(Work / 100, "###,##0.00")
                             ' Pads on the left to 10 characters so amounts line up on the right.
                             ' If the formatted text is longer than 10 characters, from
-                            ' 1,000,000.00 upward, the count goes negative and New String throws.
-                            StrB = New String(" "c, 10 - Len(StrB)) & StrB
+                            ' 1,000,000.00 upward, it is drawn without padding.
+                            StrB = New String(" "c, Math.Max(0, 10 - Len(StrB))) & StrB
                             '(13) MIKTO APOD EFORIOU
                             System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(StrB, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                            End If
 
                         End If
-                        RstRslt2.MoveNext()
-                    Loop Until RstRslt2.EOF
+                        RstRslt3.MoveNext()
+                    Loop Until RstRslt3.EOF
                 End If
-                RstRslt2.Close()
+                RstRslt3.Close()
         End Select
 
     End Sub
