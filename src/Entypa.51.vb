@@ -19,7 +19,7 @@ Partial Public Class Entypa
             ' latest applicable entry counts. If no row passes, Wstr stays empty.
             Do
                 If (Year(Sdate) = RstFin1.Fields(2).Value And Month(Sdate) >= RstFin1.Fields(3).Value) _
-                Or (Year(Sdate) >= RstFin1.Fields(2).Value) Then
+                Or (Year(Sdate) > RstFin1.Fields(2).Value) Then
                     Select Case RstRslt1.Fields(58).Value
                         Case 0
                             If RstRslt1.Fields(103).Value = 0 And RstRslt1.Fields(68).Value = 0 And Sdays <> 6 And _
@@ -82,7 +82,9 @@ Partial Public Class Entypa
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 8)
         ' Drawing goes onto a copy, which keeps the template image in Temp(0) unchanged for the
         ' next page.
+        Dim OldImg As System.Drawing.Image = Pict0.Image
         Pict0.Image = CType(Temp.Item(0).Image.Clone(), System.Drawing.Image)
+        If OldImg IsNot Nothing AndAlso OldImg IsNot Temp.Item(0).Image Then OldImg.Dispose()
         ' Footer names are read now because the row loop below advances RstRslt1, possibly to EOF.
         fnom1 = RstRslt1.Fields(25).Value
         fnom2 = RstRslt1.Fields(26).Value
@@ -150,34 +152,42 @@ Partial Public Class Entypa
             CurrentX = 93
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(ErgCnt, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             CurrentX = 110
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(RstRslt1.Fields(9).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             CurrentX = 164
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(RstRslt1.Fields(10).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             CurrentX = 229
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(Mid(RstRslt1.Fields(11).Value, 1, 15), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             CurrentX = 296
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(RstRslt1.Fields(12).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             CurrentX = 369
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(RstRslt1.Fields(13).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             CurrentX = 436
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(RstRslt1.Fields(14).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             CurrentX = 503
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(RstRslt1.Fields(15).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
 
             If Trim(RstRslt1.Fields(16).Value) <> "" Then
@@ -185,11 +195,13 @@ Partial Public Class Entypa
                 With System.Drawing.Graphics.FromImage(Pict0.Image)
                     ' This reorders YYYYMMDD into DD/MM/YYYY. Blank values draw nothing.
                     .DrawString(Mid(RstRslt1.Fields(16).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(16).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(16).Value, 1, 4), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                    .Dispose()
                 End With
             End If
             CurrentX = 699
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(RstRslt1.Fields(17).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             ' Appending "" turns a Null code into an empty string before quotes are doubled for
             ' the SQL literal.
@@ -202,6 +214,7 @@ Partial Public Class Entypa
                 CurrentX = 840
                 With System.Drawing.Graphics.FromImage(Pict0.Image)
                     .DrawString(Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                    .Dispose()
                 End With
             End If
             ' Closing on every pass lets the same recordset be reopened for the next employee.
@@ -209,12 +222,14 @@ Partial Public Class Entypa
             CurrentX = 919
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 .DrawString(Ldates(0), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             CurrentX = 1007
             With System.Drawing.Graphics.FromImage(Pict0.Image)
                 ' This picks the 5-character slot for the day in Ldates(0). Day 1 reads characters
                 ' 1-5, and day 3 reads characters 11-15.
                 .DrawString(Mid(RstRslt1.Fields(1).Value, (Val(Mid(Ldates(0), 1, 2)) - 1) * 5 + 1, 5) & " " & Mid(RstRslt1.Fields(2).Value, (Val(Mid(Ldates(0), 1, 2)) - 1) * 5 + 1, 5), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                .Dispose()
             End With
             ' CurrentY is Short, so each sum is rounded back to a whole number. Rows therefore
             ' land 23 apart: 410, 433, 456, and so on.
