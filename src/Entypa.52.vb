@@ -144,7 +144,7 @@ Partial Public Class Entypa
             ' whose first six characters are not earlier than Sdate's yyyymm. The comparison is
             ' text, so it orders correctly only while Dapol starts with a six-digit year and
             ' month.
-            RstRslt3.Open("Select Count(*) From Ergaz Where EypalOrom<=2 And Ccode='" & Replace(Trim(Lrec), "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyymm") & "')) ", MisCon, 1, 1)
+            RstRslt3.Open("Select Count(*) From Ergaz Where EypalOrom<=2 And Ccode='" & Replace(Trim(Lrec), "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) ", MisCon, 1, 1)
             If Not IsDBNull(RstRslt3.Fields(0).Value) Then Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             RstRslt3.Close()
@@ -216,7 +216,7 @@ Partial Public Class Entypa
             Graphics.FromImage(Pict0.Image).DrawString(IIf(RstRslt1.Fields(20).Value = 0, "ΑΡΡΕΝ", "ΘΗΛΥ"), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             CurrentX = 547
             RstRslt3.Open("Select NatPer From Nationals Where NatCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 24).Value & "", "'", "''") & "'", MisCon, 1, 1)
-            Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            If RstRslt3.RecordCount > 0 Then Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             RstRslt3.Close()
             CurrentY = 1164
