@@ -12,12 +12,13 @@ Partial Public Class Entypa
 		
 		' Draw on a copy so the blank form in Temp(1) can be reused for the next page.
 		Pict0.Image = Temp(1).Image.Clone
+		Dim Gr As System.Drawing.Graphics = Graphics.FromImage(Pict0.Image)
 		' The scroll value can reach only Maximum - LargeChange + 1, so LargeChange - 1 is added
 		' to let the bar reach the image edge.
 		HScroll.Maximum = Pict0.Width - Frame.Width + HScroll.LargeChange - 1
 		HScroll.Minimum = 0
 		HScroll.Value = 0
-		VScroll.Maximum = Pict0.Height - Frame.Height + HScroll.LargeChange - 1
+		VScroll.Maximum = Pict0.Height - Frame.Height + VScroll.LargeChange - 1
 		VScroll.Minimum = 0
 		VScroll.Value = 0
 		
@@ -33,7 +34,7 @@ Partial Public Class Entypa
 			If Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 24).Value) <> "" Then
 				OnomaEp = Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 11).Value)
 				' The text before the first space is the surname and the rest is the first name.
-				OnomaEp = Mid(OnomaEp, 1, InStr(1, OnomaEp, " ") - 1) 'ΕΠΩΝΥΜΙΑ ΑΤΟΜΟΥ
+				If InStr(1, OnomaEp, " ") > 0 Then OnomaEp = Mid(OnomaEp, 1, InStr(1, OnomaEp, " ") - 1) 'ΕΠΩΝΥΜΙΑ ΑΤΟΜΟΥ
 				OnomaPr = Trim(Mid(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 11).Value), Len(OnomaEp) + 2)) 'ΟΝΟΜΑ ΑΤΟΜΟΥ
 			Else
 				OnomaEp = RstRslt1.Fields(RstRslt1.Fields.Count - 11).Value 'ΕΠΩΝΥΜΟ ΑΤΟΜΟΥ
@@ -45,28 +46,28 @@ Partial Public Class Entypa
 		
 		CurrentY = 113
 		CurrentX = 255
-		Graphics.FromImage(Pict0.Image).DrawString(VB.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 20).Value, 38) & New String(" ", 32) & RstRslt1.Fields(RstRslt1.Fields.Count - 21).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΑΦΜ
+		Gr.DrawString(VB.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 20).Value, 38) & New String(" ", 32) & RstRslt1.Fields(RstRslt1.Fields.Count - 21).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΑΦΜ
 		
 		CurrentX = 940
-		Graphics.FromImage(Pict0.Image).DrawString(CStr(Letos(0)) & New String(" ", 33) & CStr(Lapo), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+		Gr.DrawString(CStr(Letos(0)) & New String(" ", 33) & CStr(Lapo), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 		'Έτος - Περίοδος
 		
 		CurrentY = 167
 		CurrentX = 377
 		' The first 10 characters go one per box, spaced three blanks apart.
-		Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 1, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 2, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 3, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 4, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 5, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 6, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 7, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 8, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 9, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 10, 1), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'Αρ.Μητρωου
+		Gr.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 1, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 2, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 3, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 4, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 5, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 6, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 7, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 8, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 9, 1) & "   " & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value, 10, 1), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'Αρ.Μητρωου
 		
 		CurrentY = 195
 		CurrentX = 280
-		Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 18).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'Δ.Ο.Υ. 
+		Gr.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 18).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'Δ.Ο.Υ. 
 		
 		CurrentY = 221
 		CurrentX = 280
-		Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 17).Value & " " & RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value & " " & RstRslt1.Fields(RstRslt1.Fields.Count - 15).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'Επάγγελμα_Δραστηριότητα
+		Gr.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 17).Value & " " & RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value & " " & RstRslt1.Fields(RstRslt1.Fields.Count - 15).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'Επάγγελμα_Δραστηριότητα
 		
 		CurrentY = 247
 		CurrentX = 283
-		Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 23).Value & New String(" ", 90) & RstRslt1.Fields(RstRslt1.Fields.Count - 22).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΕΠΩΝΥΜΙΑ ΥΠΑΛΛΗΛΟΥ - ΟΔΩΝ - ΤΗΛΕΦΩΝΟ
+		Gr.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 23).Value & New String(" ", 90) & RstRslt1.Fields(RstRslt1.Fields.Count - 22).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΕΠΩΝΥΜΙΑ ΥΠΑΛΛΗΛΟΥ - ΟΔΩΝ - ΤΗΛΕΦΩΝΟ
 		
 		Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
 		
@@ -81,40 +82,40 @@ Partial Public Class Entypa
 			Dim Meres As Short = 0
 			Dim Synolo As Integer = 0
 			CurrentX = 30
-			Graphics.FromImage(Pict0.Image).DrawString(New String(" ", 4 - Len(CStr(ErgCnt))) & CStr(ErgCnt), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) '# ΕΡΓΑΖΟΜΕΝΟΥ
+			Gr.DrawString(New String(" ", 4 - Len(CStr(ErgCnt))) & CStr(ErgCnt), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) '# ΕΡΓΑΖΟΜΕΝΟΥ
 			Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
 			
 			CurrentX = 90
-			Graphics.FromImage(Pict0.Image).DrawString(VB.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value, 9), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΜΗΝΑΣ ΜΙΣΘΟΔΟΣΙΑΣ
+			Gr.DrawString(VB.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value, 9), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΜΗΝΑΣ ΜΙΣΘΟΔΟΣΙΑΣ
 			
 			Pict0.Font = VB6.FontChangeSize(Pict0.Font, 3)
 			CurrentX = 184
-			Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΤΥΠΟΣ ΜΙΣΘ:
+			Gr.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΤΥΠΟΣ ΜΙΣΘ:
 			
 			Pict0.Font = VB6.FontChangeSize(Pict0.Font, 3.5!)
 			CurrentX = 253
-			Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value, 1, 15), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΑΡΙΘΜΟΣ ΕΓΓΡΑΦΗΣ
+			Gr.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value, 1, 15), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΑΡΙΘΜΟΣ ΕΓΓΡΑΦΗΣ
 			
 			Pict0.Font = VB6.FontChangeSize(Pict0.Font, 3.5!)
 			CurrentX = 367
-			Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΑΡΙΘΜΟΣ ΣΥΛΛΟΓΗΣ
+			Gr.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΑΡΙΘΜΟΣ ΣΥΛΛΟΓΗΣ
 			
 			CurrentX = 469
-			Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΑΡΙΘΜΟΣ ΠΑΡΑΣΤ:
+			Gr.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΑΡΙΘΜΟΣ ΠΑΡΑΣΤ:
 			
 			CurrentX = 536
-			Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΠΑΡΟΞΥΣΜΟΣ
+			Gr.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΠΑΡΟΞΥΣΜΟΣ
 			
 			Pict0.Font = VB6.FontChangeSize(Pict0.Font, 3.5!)
 			If Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) <> "" Then
 				CurrentX = 633
 				' The end date is stored as YYYYMMDD and printed as DD/MM/YYYY. Blank dates leave
 				' the box empty.
-				Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 1, 4), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΗΜ. ΛΗΞΗΣ
+				Gr.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 1, 4), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΗΜ. ΛΗΞΗΣ
 			End If
 			
 			CurrentX = 739
-			Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΤΟΠΟΣ ΕΡΓΑΣΙΑΣ
+			Gr.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΤΟΠΟΣ ΕΡΓΑΣΙΑΣ
 			
 			' Consecutive records with the same Fields(0) key are merged into one row, so the
 			' recordset must be sorted by that key. Fields(1) adds up the days and fields 2 to 73
@@ -134,11 +135,11 @@ Partial Public Class Entypa
 			Wstr = Format(Synolo / 100, "###,##0.00")
 			Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
 			CurrentX = 847
-			Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΜΗΝΙΑΙΕΣ ΑΜΟΙΒΕΣ
+			Gr.DrawString(Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΜΗΝΙΑΙΕΣ ΑΜΟΙΒΕΣ
 			Wstr = CStr(Meres)
 			Wstr = New String(" ", 5 - Len(Wstr)) & Wstr
 			CurrentX = 987
-			Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΜΕΡΕΣ ΑΠΑΣΧΟΛΗΣΗΣ
+			Gr.DrawString(Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'ΜΕΡΕΣ ΑΠΑΣΧΟΛΗΣΗΣ
 			
 			CurrentY = CurrentY + 28#
 		Loop Until ErgCnt Mod 10 = 0 Or RstRslt1.EOF
@@ -146,7 +147,8 @@ Partial Public Class Entypa
 		CurrentY = 765
 		CurrentX = 147
 		' The surname is padded to 48 characters so the first name starts in a fixed column.
-		Graphics.FromImage(Pict0.Image).DrawString(Trim(Patrwnymo) & New String(" ", 15) & Trim(OnomaEp) & New String(" ", 48 - Len(OnomaEp)) & OnomaPr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'Φάκελλος-Ονομα-Επωνυμο
+		Gr.DrawString(Trim(Patrwnymo) & New String(" ", 15) & Trim(OnomaEp) & New String(" ", 48 - Len(Trim(OnomaEp))) & OnomaPr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY) 'Φάκελλος-Ονομα-Επωνυμο
+		Gr.Dispose()
 		
 	End Sub
 End Class
