@@ -32,6 +32,7 @@ Partial Public Class Entypa
         ' can sit inside the SQL literal.
         RstRslt2.Open("Select Cepon,Ceidcomp,Codos,Cpolh,Ctk,Cthlef,CafmTayf,Cdoy,Yepon,Yonoma,Ypateras,Yodos,Ypolh,Ytk" _
                    + ",Ythlef,Yafm,Ytayf,Ydoy From Company Where Ccode='" + Replace(Trim$(Mid$(Lrec, 1, 10)), "'", "''") + "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+        Try
         ' With no company row nothing is drawn, but RstRslt2 is still closed below.
         If RstRslt2.RecordCount > 0 Then
             Pict0.Font = FontChangeSize(Pict0.Font, 4)
@@ -151,7 +152,6 @@ Partial Public Class Entypa
             Ttyp &= "    " + Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 111, 5) + "-" + Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 116, 5)
             Ttyp &= "    " + Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 121, 5) + "-" + Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 126, 5)
             Ttyp &= "    " + Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 131, 5) + "-" + Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 136, 5)
-            Graphics.FromImage(Pict0.Image).DrawString(Ttyp, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
             If RstRslt1.Fields(39).Value = 0 Then
                 Graphics.FromImage(Pict0.Image).DrawString(Ttyp, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
             Else
@@ -172,7 +172,6 @@ Partial Public Class Entypa
                 Ttyp &= " ΠΑ " + Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value, 41, 5) + "-" + Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value, 46, 5)
                 Ttyp &= " ΣΑ " + Trim$(Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value, 51, 5)) + "-" + Trim$(Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value, 56, 5))
                 Ttyp &= " ΚΥ " + Trim$(Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value, 61, 5)) + "-" + Trim$(Mid$(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value, 66, 5))
-                Graphics.FromImage(Pict0.Image).DrawString(Ttyp, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
                 If RstRslt1.Fields(39).Value = 0 Then
                     Graphics.FromImage(Pict0.Image).DrawString(Ttyp, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
                 Else
@@ -249,13 +248,17 @@ Partial Public Class Entypa
                         Ttyp = "ΔΙΕΚ"
                     Case 19
                         Ttyp = "ΙΙΕΚ"
+                    Case Else
+                        Ttyp = ""
                 End Select
                 Graphics.FromImage(Pict0.Image).DrawString(Ttyp, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
             End If
         End If
 
+        Finally
         ' The recordset is closed here so the next call can open it again.
         RstRslt2.Close()
+        End Try
     End Sub
 #End Region
 
