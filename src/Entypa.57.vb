@@ -158,7 +158,9 @@ Partial Public Class Entypa
         End If
 
         '-- πάρε την εικόνα από το Temp(0) στο Pict0
+        Dim OldImage As Image = Pict0.Image
         Pict0.Image = CType(Temp(0).Image.Clone, Image)
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
         ' A scroll bar's highest reachable Value is Maximum - LargeChange + 1. Adding LargeChange
         ' - 1 makes the reachable range exactly the overhang. For example, Pict0 1000 wide, Frame
@@ -174,46 +176,47 @@ Partial Public Class Entypa
 
         ' The coordinates are fixed pixel positions that match the layout of the Temp(0) image.
         ' Moving a field on the template means changing these numbers.
+        Using Gr As Graphics = Graphics.FromImage(Pict0.Image)
         CurrentY = 315 : CurrentX = 150
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(12).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(12).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 315 : CurrentX = 540
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(11).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(11).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 350 : CurrentX = 235
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(15).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(15).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 385 : CurrentX = 235
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(16).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(16).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 420 : CurrentX = 235
         ' Fields(17) is stored as ddMMyyyy and is shown as dd/MM/yyyy.
-        Graphics.FromImage(Pict0.Image).DrawString(Mid$(RstRslt1.Fields(17).Value, 1, 2) & "/" & Mid$(RstRslt1.Fields(17).Value, 3, 2) & "/" & Mid$(RstRslt1.Fields(17).Value, 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Mid$(RstRslt1.Fields(17).Value, 1, 2) & "/" & Mid$(RstRslt1.Fields(17).Value, 3, 2) & "/" & Mid$(RstRslt1.Fields(17).Value, 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 455 : CurrentX = 235
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(18).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(18).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 490 : CurrentX = 235
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(19).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(19).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 490 : CurrentX = 540
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(20).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(20).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 525 : CurrentX = 185
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(23).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(23).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 525 : CurrentX = 455
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(21).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(21).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 525 : CurrentX = 675
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(22).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(22).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 525 : CurrentX = 765
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(24).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(24).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 662 : CurrentX = 85
-        Graphics.FromImage(Pict0.Image).DrawString(Trim(RstRslt1.Fields(11).Value) & " " & Trim(RstRslt1.Fields(12).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Trim(RstRslt1.Fields(11).Value) & " " & Trim(RstRslt1.Fields(12).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 662 : CurrentX = 660
-        Graphics.FromImage(Pict0.Image).DrawString((RstRslt1.Fields(14).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString((RstRslt1.Fields(14).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 662 : CurrentX = 480
         ' Only codes 0 to 3 print a marital status. Any other value leaves the box empty.
         Select Case RstRslt1.Fields(13).Value
             Case 0
-                Graphics.FromImage(Pict0.Image).DrawString("Εγγαμος", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Εγγαμος", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Case 1
-                Graphics.FromImage(Pict0.Image).DrawString("Αγαμος", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Αγαμος", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Case 2
-                Graphics.FromImage(Pict0.Image).DrawString("Διαζευγμενος", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Διαζευγμενος", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Case 3
-                Graphics.FromImage(Pict0.Image).DrawString("Χήρος", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Gr.DrawString("Χήρος", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         End Select
 
         ' Amounts are in hundredths, and the average is per working day. For example, Asfal
@@ -224,10 +227,10 @@ Partial Public Class Entypa
             x$ = Format$(Asfal / Kdays / 100, "##0.00")
         End If
         ' This left-pads to 8 characters so the figures line up on the right. Values of 100000.00
-        ' or more give 9 characters, and New String then gets a negative count and throws.
-        x$ = New String(" ", 8 - Len(x$)) & x$
+        ' or more give 9 characters and are shown without padding.
+        x$ = New String(" ", Math.Max(0, 8 - Len(x$))) & x$
         CurrentY = 682 : CurrentX = 340
-        Graphics.FromImage(Pict0.Image).DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         x$ = "0,00"
         If Kdays <> 0 Then
@@ -235,37 +238,38 @@ Partial Public Class Entypa
             ' earnings.
             x$ = Format$((Asfal - KrAsf) / Kdays / 100, "##0.00")
         End If
-        x$ = New String(" ", 8 - Len(x$)) & x$
+        x$ = New String(" ", Math.Max(0, 8 - Len(x$))) & x$
         CurrentY = 682 : CurrentX = 645
-        Graphics.FromImage(Pict0.Image).DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 
         CurrentY = 705 : CurrentX = 105
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(4).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(4).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentY = 725 : CurrentX = 105
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(5).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(5).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentY = 748 : CurrentX = 215
-        Graphics.FromImage(Pict0.Image).DrawString(Trim$(RstRslt1.Fields(6).Value) & " " & Trim$(RstRslt1.Fields(7).Value) & " του " & Trim$(RstRslt1.Fields(8).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Trim$(RstRslt1.Fields(6).Value) & " " & Trim$(RstRslt1.Fields(7).Value) & " του " & Trim$(RstRslt1.Fields(8).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 771 : CurrentX = 105
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(9).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(9).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 771 : CurrentX = 455
-        Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(10).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(RstRslt1.Fields(10).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         CurrentY = 771 : CurrentX = 725
         ' The earliest start and latest end across all of the employee's rows form the period
         ' covered.
-        Graphics.FromImage(Pict0.Image).DrawString(Format$(DateArray(0), "dd/MM/yyyy") & "-" & Format$(DateArray(1), "dd/MM/yyyy"), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Format$(DateArray(0), "dd/MM/yyyy") & "-" & Format$(DateArray(1), "dd/MM/yyyy"), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentY = 798 : CurrentX = 47
-        Graphics.FromImage(Pict0.Image).DrawString(Kdays, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(Kdays, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         x$ = "0,00"
         ' The total is not divided by Kdays, so no zero check is needed here.
         x$ = Format$((Asfal - KrAsf) / 100, "##0.00")
-        x$ = New String(" ", 8 - Len(x$)) & x$
+        x$ = New String(" ", Math.Max(0, 8 - Len(x$))) & x$
         CurrentY = 798 : CurrentX = 350
-        Graphics.FromImage(Pict0.Image).DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        Gr.DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        End Using
 
     End Sub
 
