@@ -27,12 +27,12 @@ Partial Public Class Entypa
                     Beb.AtamEisf(1, J) = Beb.AtamEisf(1, J) + RstRslt1.Fields(91).Value + RstRslt1.Fields(103).Value
                     Beb.AtamEisf(2, J) = Beb.AtamEisf(2, J) + RstRslt1.Fields(92).Value + RstRslt1.Fields(104).Value
                     Beb.AtamEisf(3, J) = Beb.AtamEisf(3, J) + RstRslt1.Fields(93).Value + RstRslt1.Fields(105).Value
-                    ' Columns J to 6 all start from column 0 before they are prorated.
+                    ' Columns J to 6 all start from column J before they are prorated.
                     For I = J To 6
-                        Beb.AtamEisf(1, I) = Beb.AtamEisf(1, 0)
-                        Beb.AtamEisf(2, I) = Beb.AtamEisf(2, 0)
-                        Beb.AtamEisf(3, I) = Beb.AtamEisf(3, 0)
-                        Beb.AtamEisf(0, I) = Beb.AtamEisf(0, 0)
+                        Beb.AtamEisf(1, I) = Beb.AtamEisf(1, J)
+                        Beb.AtamEisf(2, I) = Beb.AtamEisf(2, J)
+                        Beb.AtamEisf(3, I) = Beb.AtamEisf(3, J)
+                        Beb.AtamEisf(0, I) = Beb.AtamEisf(0, J)
                     Next I
                     I = J
                     Do While I <= 6
