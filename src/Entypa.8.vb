@@ -63,8 +63,10 @@ Partial Public Class Entypa
                 Else
                     PrtApodTwo(1)
                     RstRslt1.MoveNext()
-                    If Not RstRslt1.EOF Then SumOik()
-                    PrtApodTwo(2)
+                    If Not RstRslt1.EOF Then
+                        SumOik()
+                        PrtApodTwo(2)
+                    End If
                     FullPage = True
                 End If
             Case 6 ' Πίνακας Προκαταβολών
@@ -274,7 +276,12 @@ Partial Public Class Entypa
              Or (Lsel >= 22 And Lsel <= 24)) And PrtDuplex.CheckState = CheckState.Checked Then _
              ComDlgPrint.Document.PrinterSettings.Duplex = Drawing.Printing.Duplex.Vertical
 
-        If (Lsel = 6 Or Lsel = 7 Or Lsel = 36) And La3 Then Printer.PaperSize = 8
+        If (Lsel = 6 Or Lsel = 7 Or Lsel = 36) And La3 Then
+            Printer.PaperSize = 8
+            For Each Ps As Drawing.Printing.PaperSize In ComDlgPrint.Document.PrinterSettings.PaperSizes
+                If Ps.Kind = Drawing.Printing.PaperKind.A3 Then ComDlgPrint.Document.DefaultPageSettings.PaperSize = Ps
+            Next
+        End If
         Do
             If Lsel <= 2 Or Lsel = 3 And Pages = 0 Or Lsel = 4 And YpalOrom <> 0 _
                Or Lsel = 5 Or (Lsel >= 10 And Lsel <= 14) Or Lsel = 18 Or Lsel = 19 _
@@ -417,6 +424,7 @@ Partial Public Class Entypa
         Exit Sub
 L3:
         If Err.Number = 438 Then Resume Next
+        MsgBox(Err.Description)
         On Error GoTo 0
 
     End Sub
