@@ -236,9 +236,8 @@ Dim Ind As Short = CShort(Mid(eventSender.name, 5, 1))
                         ' Rslt1 is the same object as Rslt(1), because the array was built from
                         ' it. CalcKins therefore reads the current employee row of the loop.
                         CalcKins(Rslt1, ExitSub)
-                        ' Leaving here skips closing the recordsets and skips the message at the
-                        ' end.
-                        If ExitSub Then Exit Sub
+                        ' Leaving here closes the recordsets and skips the message at the end.
+                        If ExitSub Then Rslt(1).Close() : Rslt(0).Close() : Exit Sub
                         Rslt(1).MoveNext()
                     Loop Until Rslt(1).EOF
                 End If
@@ -255,6 +254,8 @@ Dim Ind As Short = CShort(Mid(eventSender.name, 5, 1))
 Errexec:
         MsgBox(Err.Description, vbCritical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
+        If RsltKin.State <> ADODB.ObjectStateEnum.adStateClosed Then RsltKin.Close()
+        If Rslt1.State <> ADODB.ObjectStateEnum.adStateClosed Then Rslt1.Close()
     End Sub
 	
 	Private Sub CalcKins(ByRef Rslt1 As ADODB.Recordset, ByRef ExitSub As Boolean)
