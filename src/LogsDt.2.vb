@@ -382,7 +382,7 @@ err_Error:
 			LogStr(0) = LogStr(0) & LtamCod(I).Text & New String(" ", 4 - Len(LtamCod(I).Text))
 			If I <= 19 Then
 				LogStr(3) = LogStr(3) & LcostCod(I).Text & New String(" ", 4 - Len(LcostCod(I).Text))
-				LogStr(4) = LogStr(4) & LcostLog(I).Text & New String("0", 2 - Len(LcostLog(I).Text))
+				LogStr(4) = LogStr(4) & New String("0", 2 - Len(LcostLog(I).Text)) & LcostLog(I).Text
 			End If
 			If I <= 9 Then
 				' Ten 16-character account slots per column, so LtamLog rows 0-9 fill LogStr(1)
