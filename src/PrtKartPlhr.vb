@@ -447,7 +447,8 @@ L1:
 			If I = 1 And PrtAnast.CheckState = System.Windows.Forms.CheckState.Checked Then Lpperiod = Lpperiod & "10,"
 			If I = 2 And PrtAnast.CheckState = System.Windows.Forms.CheckState.Checked Then Lpperiod = Lpperiod & "11,"
 		Next I
-		' Drops the trailing comma. With nothing checked, the result is just ")".
+		If Lpperiod = "(" Then Exit Sub
+		' Drops the trailing comma.
 		Lpperiod = VB.Left(Lpperiod, Len(Lpperiod) - 1) & ")"
 		
 		
