@@ -171,7 +171,7 @@ Partial Public Class Entypa
             CurrentX = 253
             ' The Count-3 value is stored year first, as 8 characters, and is drawn day first by
             ' taking characters 7-8, then 5-6, then 1-4.
-            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) And Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) <> "" Then
+            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) AndAlso Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) <> "" Then
                 G = Graphics.FromImage(Me.Pict0.Image)
                 G.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 1, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
@@ -180,8 +180,8 @@ Partial Public Class Entypa
             ' Both dates are 8-character year-first text, so the string comparison orders them
             ' correctly. An empty end date, or one before the start date, gets the fixed
             ' open-ended label.
-            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) And Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) <> "" _
-                And RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value >= RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value Then
+            If Not IsDBNull(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) AndAlso Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value) <> "" _
+                AndAlso RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value >= RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value Then
                 G = Graphics.FromImage(Me.Pict0.Image)
                 G.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 1, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
