@@ -906,7 +906,7 @@ ErrHand:
         If Trim(Etos.Text) <> "0" And Trim(Mon.Text) <> "0" Then Sql = Sql & " And Ecode In (Select Ecode From KinsHmer Where KinsHmer.Ccode=Ergaz.Ccode" & _
                   " And KinsHmer.Ecode=Ergaz.Ecode And Xetos=" & Val(Etos.Text) & _
                   " And Xmonth=" & Val(Mon.Text) & ")"
-        If SelKeim.SelectedIndex = 3 Then Sql = Sql & " And Exists (Select Ccode From ErgDates Where ((Ltrim(Dapol)='' Or Dapol>='" & Format(Sdate, "yyyymmdd") & "') And Dpros<='" & Format(Sdate, "yyyymmdd") & "') And ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode)"
+        If SelKeim.SelectedIndex = 3 Then Sql = Sql & " And Exists (Select Ccode From ErgDates Where ((Ltrim(Dapol)='' Or Dapol>='" & Format(Sdate, "yyyyMMdd") & "') And Dpros<='" & Format(Sdate, "yyyyMMdd") & "') And ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode)"
         If SelKeim.SelectedIndex = 5 Then Sql = Sql & " And (Eplhres=0 Or Efull=0)"
         Sql = Sql & " Order By Ergaz.Eepon"
         RstRslt.Open(Sql, MisCon, 3, 1) 'CursorType = adOpenStatic, adLockReadOnly
