@@ -99,6 +99,39 @@ Public Class BackupTests
             End Sub)
     End Sub
 
+    ' A company's backup holds its own rotating-schedule departments and no other company's, so
+    ' loading it back brings in none of those; a load answered with Άκυρο leaves the form free to close.
+    <Fact>
+    Public Sub J81KeepsToTheCompanyAndClosesAfterACancelledLoad()
+        Run(Sub()
+                Dim C As String = DriveC()
+                File.Delete(Path.Combine(C, "B83.zip"))
+                CompanyTests.NewCompany("B83", "ΤΜΗΜΑΤΑ Α.Ε.")
+                CompanyTests.NewCompany("B84", "ΑΛΛΗ Α.Ε.")
+                EmployeeTests.AddRow("Tmima", "Ccode='B83'", "TmCod='01'", "TmPer='ΤΑΜΕΙΟ'")
+                EmployeeTests.AddRow("Tmima", "Ccode='B84'", "TmCod='01'", "TmPer='ΑΠΟΘΗΚΗ'")
+                Forms.BackRestCmp.MdiParent = Forms.Main : Forms.BackRestCmp.Show()
+                Dim F As BackRestCmp = Forms.BackRestCmp
+                TypeInto(F, F.Ccode, "B83")
+                F.ActiveControl = F.Disk
+                F.Disk.SelectedItem = "C"
+                F.Button1.PerformClick()
+                MisCon.Execute("Delete From Tmima Where Ccode In ('B83','B84')")
+                F.Button2.PerformClick()
+                Assert.Equal("ΤΑΜΕΙΟ", Trim(Scalar("Select TmPer From Tmima Where Ccode='B83'")))
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From Tmima Where Ccode='B84'")))
+                ' The load's warning (a message box) answered with Άκυρο.
+                AnswerForm = Function(D As Form)
+                                 If D.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) Is Nothing Then Return False
+                                 D.DialogResult = DialogResult.Cancel
+                                 Return True
+                             End Function
+                F.Button2.PerformClick()
+                F.Button3.PerformClick()
+                Assert.True(F.IsDisposed)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub J82LeavesTheProgramConnected()
         Run(Sub()

@@ -85,4 +85,23 @@ Public Class CompanyTests
                 F.Close()
             End Sub)
     End Sub
+
+    ' The default accounting accounts (DefLogsDt, opened from the company form's accounts): a
+    ' one-digit cost account typed before its cost code (0937) is stored with its zero on the left,
+    ' as its own Leave pads it, and so shown again.
+    <Fact>
+    Public Sub J01StoresAOneDigitCostAccountPaddedOnTheLeft()
+        Run(Sub()
+                EmployeeTests.AddRow("Codes", "Ccode='050937'", "Cline='ΚΕΝΤΡΟ ΚΟΣΤΟΥΣ'")
+                Forms.DefLogsDt.MdiParent = Forms.Main : Forms.DefLogsDt.Show()
+                Dim F As DefLogsDt = Forms.DefLogsDt
+                F.LcostLog(0).Text = "5"
+                F.LcostCod(0).Text = "0937"
+                F.SaveBut.PerformClick()
+                Assert.Empty(Shown)
+                Assert.True(F.IsDisposed)
+                Forms.DefLogsDt.MdiParent = Forms.Main : Forms.DefLogsDt.Show()
+                Assert.Equal("05", Forms.DefLogsDt.LcostLog(0).Text)
+            End Sub)
+    End Sub
 End Class

@@ -4,6 +4,8 @@
 ''' beginning with a Greek or Latin letter; and J72, J101 (CalcAdXen) and J52 (PrtSynErg) printed
 ''' with the focus in a code field, whose Leave runs while the report holds the form's recordset
 ''' open, as Lbprint takes the focus.
+''' Also J42's tax differences (CheckFOR) over companies whose employees share a code, and J57's
+''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date.
 ''' </summary>
 Public Class ReportTests
     ''' <summary>A company saved through J01 with employee 1, as the reports below read them.</summary>
@@ -125,6 +127,43 @@ Public Class ReportTests
                 F.Button1.PerformClick()
                 NoneUnhandled()
                 Assert.Equal({"52"}, Printed())
+            End Sub)
+    End Sub
+
+    ' Οριστική Δήλωση/Διαφορές Φόρου (CheckFOR) over two companies whose employees share the code 1:
+    ' each one's withheld tax is checked on its own, one line each against a computed tax of 0.
+    <Fact>
+    Public Sub J42ChecksEachCompanysEmployeeApart()
+        Run(Sub()
+                For Each C As String In {"F421", "F422"}
+                    AddCompany(C)
+                    MisCon.Execute("Update Ergaz Set Eekath=1 Where Ccode='" & C & "'")
+                    EmployeeTests.AddRow("Kins", "Ccode='" & C & "'", "Ecode='1'", "Ketos=2015", "Kmonth=1", "Kapod=0", "Kfmy1=" & IIf(C = "F421", 1000, 2000))
+                    EmployeeTests.AddRow("KinsIst", "Ccode='" & C & "'", "Ecode='1'", "Ietos=2015", "Imonth=1", "Iapod=0", "IergMonth=10")
+                Next
+                Scomp = ""
+                ProgramMenu(433)
+                Dim F As CheckFOR = Forms.CheckFOR
+                TypeInto(F, F.Ccode(0), "F421")
+                TypeInto(F, F.Ccode(1), "F422")
+                Press(F, Keys.F10)
+                NoneUnhandled()
+                Assert.Single(Report("PrtLines").Where(Function(L) L.Contains("-10,00")))
+                Assert.Single(Report("PrtLines").Where(Function(L) L.Contains("-20,00")))
+            End Sub)
+    End Sub
+
+    ' Ελέγχου/Προθεσμίες ΥΕΚΑ (CheckYEKA): the search key in the reference date opens no search.
+    <Fact>
+    Public Sub J57SearchKeyInTheDateFieldDoesNothing()
+        Run(Sub()
+                Scomp = ""
+                ProgramMenu(265)
+                Dim F As CheckYEKA = Forms.CheckYEKA
+                F.ActiveControl = F.DtAnaf
+                Press(F, Keys.F3)
+                NoneUnhandled()
+                Assert.False(Application.OpenForms.OfType(Of LbCompSrch)().Any())
             End Sub)
     End Sub
 End Class

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Start-up (Main_Load before the login): LoadAppl on the shipped Appl.Bt, Connect to the shipped
-''' MisAna.Mdb, and the login's Lbprog.LoadParam for the working year.
+''' MisAna.Mdb, the login's Lbprog.LoadParam for the working year, and steps of the upgrade chain
+''' that CheckConvert runs on an older database.
 ''' </summary>
 Public Class StartTests
     <Fact>
@@ -85,6 +86,57 @@ Public Class StartTests
                 Lbprog.LoadParam(2000)
                 Assert.Equal({"Αόριστες παράμετροι έτους εργασίας."}, Shown)
                 Lbprog.LoadParam(Year(Sdate))
+            End Sub)
+    End Sub
+
+    ' Runs the conversion step Name of the upgrade chain (ConvMis) as CheckConvert calls it, then puts
+    ' back the program version and the GenParam serial the step stamps.
+    Private Shared Sub Convert(ByVal Name As String)
+        Dim Ver As String = Appl.PrgVer, Ser As Object = Scalar("Select PrSerNo From GenParam")
+        Try
+            GetType(ConvMis).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Finally
+            Appl.PrgVer = Ver
+            MisCon.Execute("Update GenParam Set PrSerNo='" & Trim(Ser & "") & "'")
+        End Try
+    End Sub
+
+    ' The upgrade to 7.03 gives a fund of package 781 last rated in January 2020 its January 2021 rates.
+    <Fact>
+    Public Sub UpgradeTo703RatesA781FundLastRatedInAJanuary()
+        Run(Sub()
+                EmployeeTests.AddRow("Tam", "Tcode='9781'", "Tper='ΟΛΚ ΔΟΚΙΜΗΣ'", "Ttameio='0001'", "Tpaket='781'")
+                EmployeeTests.AddRow("TamIst", "Icode='9781'", "Ietos=2020", "Imonth=1", "Iplaf1=650000", "Iplaf2=650000", "Iposost1=200000", "Iposost2=600000", "Aplaf1=650000", "Aplaf2=650000", "Aposost1=200000", "Aposost2=600000")
+                Try
+                    Convert("Conv702")
+                    Assert.Equal(175700, CInt(Scalar("Select Iposost1 From TamIst Where Icode='9781' And Ietos=2021 And Imonth=1")))
+                    Assert.Equal(582140, CInt(Scalar("Select Aposost2 From TamIst Where Icode='9781' And Ietos=2021 And Imonth=1")))
+                    Assert.Empty(Shown)
+                Finally
+                    MisCon.Execute("Delete From TamIst Where Icode='9781'")
+                    MisCon.Execute("Delete From Tam Where Tcode='9781'")
+                End Try
+            End Sub)
+    End Sub
+
+    ' The upgrade to 5.55 raises the ceiling of a February 2019 row, and leaves 2018's.
+    <Fact>
+    Public Sub UpgradeTo555RaisesTheCeilingOfAFebruary2019Row()
+        Run(Sub()
+                EmployeeTests.AddRow("Tam", "Tcode='9554'", "Tper='ΠΛΑΦΟΝ ΔΟΚΙΜΗΣ'", "Ttameio='0001'", "Tpaket='101'")
+                For Each D As String() In {({"2018", "1"}), ({"2019", "2"})}
+                    EmployeeTests.AddRow("TamIst", "Icode='9554'", "Ietos=" & D(0), "Imonth=" & D(1), "Iplaf1=586080", "Iplaf2=586080", "Iposost1=30000", "Iposost2=30000", "Aplaf1=586080", "Aplaf2=586080", "Aposost1=30000", "Aposost2=30000")
+                Next
+                Try
+                    Convert("Conv554")
+                    Assert.Equal(1, CInt(Scalar("Select Count(*) From TamIst Where Icode='9554' And Ietos=2019 And Imonth=2")))
+                    Assert.Equal(650000, CInt(Scalar("Select Iplaf1 From TamIst Where Icode='9554' And Ietos=2019 And Imonth=2")))
+                    Assert.Equal(586080, CInt(Scalar("Select Iplaf1 From TamIst Where Icode='9554' And Ietos=2018 And Imonth=1")))
+                    Assert.Empty(Shown)
+                Finally
+                    MisCon.Execute("Delete From TamIst Where Icode='9554'")
+                    MisCon.Execute("Delete From Tam Where Tcode='9554'")
+                End Try
             End Sub)
     End Sub
 End Class
