@@ -109,7 +109,7 @@ Partial Module LbEktyp
         Ysums(4) = Ysums(4) + Sums(6)
 
         ' A line is emitted when there is any pay, or always when Fields(1) is 9.
-        If Esums(0) + Esums(6) + Esums(7) + Aapod <> 0 Or Rslt(0).Fields(1).Value = 9 Then
+        If Esums(0) + Esums(6) + Esums(7) + Aapod <> 0 Or Val("" & Rslt(0).Fields(1).Value) = 9 Then
             ' Fields(4) values 3 and 5 use the second code table. A Fields(7) value outside 1 to
             ' 11 leaves ApodTyp as it was.
             If Rslt(0).Fields(4).Value <> 3 And Rslt(0).Fields(4).Value <> 5 Then
