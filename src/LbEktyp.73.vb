@@ -18,7 +18,7 @@ Partial Module LbEktyp
                 If ErgNo = 1 Then
                     ' A record with Fields(1) = 9 gets this line even when Esums(0) is zero, and
                     ' then it prints zero amounts.
-                    If Esums(0) <> 0 Or Rslt(0).Fields(1).Value = 9 Then
+                    If Esums(0) <> 0 Or Val("" & Rslt(0).Fields(1).Value) = 9 Then
                         ' Fields(3) is not truncated, so it must be at most 11 characters. A
                         ' longer value makes the padding count negative, and New String then
                         ' throws.
