@@ -16,7 +16,7 @@ Partial Module LbEktyp
 		' Nothing is written when ErgNo is below 2.
 		If ErgNo < 2 Then Exit Sub
 		' When Fields(1) is 9, this line is written even if Esums(0) is zero.
-		If Esums(0) <> 0 Or Rslt(0).Fields(1).Value = 9 Then
+		If Esums(0) <> 0 Or Val("" & Rslt(0).Fields(1).Value) = 9 Then
 			Lin(0) = "3" + Mid(Rslt(0).Fields(11).Value, 1, 9) + New String(" "c, 9 - Len(Mid(Rslt(0).Fields(11).Value, 1, 9))) + " "
 			Lin(0) = Lin(0) + Mid(Rslt(0).Fields(8).Value, 1, 18) + New String(" "c, 18 - Len(Mid(Rslt(0).Fields(8).Value, 1, 18)))
 			Lin(0) = Lin(0) + Mid(Rslt(0).Fields(9).Value, 1, 9) + New String(" "c, 9 - Len(Mid(Rslt(0).Fields(9).Value, 1, 9)))
