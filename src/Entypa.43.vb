@@ -36,8 +36,6 @@ Partial Public Class Entypa
 
         '''Epwnymo
         CurrentX = 167
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         ' Fields are addressed from the end of the field list, so added leading columns do not
         ' shift them. Count-6 is cut to 20 characters.
         g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value, 1, 20), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
@@ -46,8 +44,6 @@ Partial Public Class Entypa
         '''ARM
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
         CurrentX = 277
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         ' The first 8 characters are split 2/2/4, e.g. "12345678" -> "12/34/5678".
         g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 1, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 3, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -55,16 +51,12 @@ Partial Public Class Entypa
         '''ARE
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 5)
         CurrentX = 335
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         ' Count-3 holds two 10-character parts. Characters 1-10 go on this row and 11-20 on the
         ' second row.
         g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 1, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
         CurrentX = 413
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         ' Read as 4/2/2 and printed in reverse order, e.g. "12345678" -> "78/56/1234".
         g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 7, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 5, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 1, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -75,8 +67,6 @@ Partial Public Class Entypa
         ' is printed, e.g. I = 3 -> characters 31-40. With no match, the column stays blank.
         For I = 0 To 11
             If Kin.Ktameio(I) = Ltam Then
-                g.Dispose()
-                g = Graphics.FromImage(Pict0.Image)
                 g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 7).Value, I * 10 + 1, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Exit For
             End If
@@ -89,23 +79,17 @@ Partial Public Class Entypa
         '''AMKA
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 5)
         CurrentX = 169
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 
         ''ARE
         CurrentX = 335
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 11, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 
         ''Arithmos Pistopoihshs
         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
         CurrentX = 471
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 
@@ -118,22 +102,16 @@ Partial Public Class Entypa
         Wstr = Trim(VB.Format(Edays(0), "##0"))
         ' Right-aligned to width 6, so values up to 6 digits fit.
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 550
         Wstr = Trim(VB.Format(Edays(1), "##0"))
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 580
         Wstr = Trim(VB.Format(Edays(2), "##0"))
         Wstr = New String(" ", 6 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         ''Eapod
@@ -141,52 +119,38 @@ Partial Public Class Entypa
         ' Amounts are integer cents, e.g. 12345 -> "123.45", padded to width 10.
         Wstr = Trim(VB.Format(Eapod(0) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 660
         Wstr = Trim(VB.Format(Eapod(1) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 715
         Wstr = Trim(VB.Format(Eapod(2) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'Eepid
         CurrentX = 768
         Wstr = Trim(VB.Format(Eepid(0) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 823
         Wstr = Trim(VB.Format(Eepid(1) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 879
         Wstr = Trim(VB.Format(Eepid(2) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'Edoro +Eea
         CurrentX = 981
         Wstr = Trim(VB.Format((Edoro + Eea) / 100, "#####0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'Synolo
@@ -195,8 +159,6 @@ Partial Public Class Entypa
         ' included.
         Wstr = Trim(VB.Format((Eepid(0) + Eepid(1) + Eepid(2) + Edoro + Eea) / 100, "######0.00"))
         Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-        g.Dispose()
-        g = Graphics.FromImage(Pict0.Image)
         g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         For I = 0 To 2

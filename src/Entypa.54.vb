@@ -61,28 +61,20 @@ Partial Public Class Entypa
 		
 		CurrentY = 133
 		CurrentX = 377
-		MyGraphics.Dispose()
-		MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 		' Spreads the first ten characters three blanks apart so each one falls into its own box
 		' on the form.
 		MyGraphics.DrawString(Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 1, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 2, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 3, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 4, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 5, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 6, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 7, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 8, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 9, 1) & "   " & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 19).Value), 10, 1), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 		
 		CurrentY = 161
 		CurrentX = 280
-		MyGraphics.Dispose()
-		MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 		MyGraphics.DrawString(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 18).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 		
 		CurrentY = 191
 		CurrentX = 280
-		MyGraphics.Dispose()
-		MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 		MyGraphics.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 17).Value & " " & RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value & " " & RstRslt1.Fields(RstRslt1.Fields.Count - 15).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 		
 		CurrentY = 222
 		CurrentX = 283
-		MyGraphics.Dispose()
-		MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 		MyGraphics.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 23).Value & New String(" ", 90) & RstRslt1.Fields(RstRslt1.Fields.Count - 22).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 		
 		
@@ -112,53 +104,37 @@ Partial Public Class Entypa
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 5)
 					
 					CurrentX = 30
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					' ErgCnt runs across pages while k counts rows on this page only.
 					MyGraphics.DrawString(New String(" ", 4 - Len(CStr(ErgCnt))) & CStr(ErgCnt), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
 					
 					CurrentX = 83
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					MyGraphics.DrawString(VB.Left(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value), 9), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 3)
 					
 					CurrentX = 153
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					MyGraphics.DrawString(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
 					
 					CurrentX = 221
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					MyGraphics.DrawString(Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value), 1, 15), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
 					
 					CurrentX = 337
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					MyGraphics.DrawString(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					CurrentX = 435
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					MyGraphics.DrawString(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					CurrentX = 502
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					MyGraphics.DrawString(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					If Trim(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value)) <> "" Then
 						CurrentX = VB6.TwipsToPixelsX(8950)
-						MyGraphics.Dispose()
-						MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 						' Field Count-2 is read as yyyyMMdd and printed as dd/MM/yyyy.
 						MyGraphics.DrawString(Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value), 7, 2) & "/" & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value), 5, 2) & "/" & Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value), 1, 4), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					End If
@@ -166,8 +142,6 @@ Partial Public Class Entypa
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4.5)
 					
 					CurrentX = 705
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					MyGraphics.DrawString(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
@@ -178,21 +152,15 @@ Partial Public Class Entypa
 						Lbprog.GetApodoxes(RstRslt2, CShort(Val(Mid(Ldates(0), 7, 4))), 0, CByte(Val(Mid(Ldates(0), 4, 2))), 0, CByte(RstRslt2.Fields(58).Value), "", "", 0, 0, 0, "", "", Work)
 						Wstr = Format(Work / 100, "###,##0.00")
 						CurrentX = 830
-						MyGraphics.Dispose()
-						MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 						MyGraphics.DrawString(New String(" ", 8 - Len(Wstr)) & Wstr, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					End If
 					' Closed on every row so it can be reopened for the next row.
 					RstRslt2.Close()
 					
 					CurrentX = 920
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					MyGraphics.DrawString(Format(Wdate, "dd/MM/yyyy"), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
 					CurrentX = 1033
-					MyGraphics.Dispose()
-					MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 					' Fields 2 and 3 hold five characters per day, e.g. day 3 uses chars 11-15.
 					MyGraphics.DrawString(Mid(CStr(RstRslt1.Fields(2).Value), (VB.Day(Wdate) - 1) * 5 + 1, 5) & " " & Mid(CStr(RstRslt1.Fields(3).Value), (VB.Day(Wdate) - 1) * 5 + 1, 5), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 					
@@ -218,8 +186,6 @@ Partial Public Class Entypa
 		Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4.5)
 		CurrentY = 745
 		CurrentX = 127
-		MyGraphics.Dispose()
-		MyGraphics = System.Drawing.Graphics.FromImage(Pict0.Image)
 		' Pads the second name to 48 characters so Pposotis starts in a fixed column.
 		MyGraphics.DrawString(Trim(Patro) & New String(" ", 15) & Trim(Pposoteta) & New String(" ", 48 - Len(Trim(Pposoteta))) & Pposotis, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 		MyGraphics.Dispose()
