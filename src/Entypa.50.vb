@@ -349,7 +349,7 @@ Partial Public Class Entypa
                             ' Pads on the left to 10 characters so amounts line up on the right.
                             ' If the formatted text is longer than 10 characters, from
                             ' 1,000,000.00 upward, it is drawn without padding.
-                            StrB = New String(" "c, Math.Max(0, 10 - Len(StrB))) & StrB
+                            StrB = StrB.PadLeft(10)
                             '(13) MIKTO APOD EFORIOU
                             System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(StrB, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                             End If
