@@ -228,7 +228,7 @@ Partial Public Class Entypa
         End If
         ' This left-pads to 8 characters so the figures line up on the right. Values of 100000.00
         ' or more give 9 characters and are shown without padding.
-        x$ = New String(" ", Math.Max(0, 8 - Len(x$))) & x$
+        x$ = x$.PadLeft(8)
         CurrentY = 682 : CurrentX = 340
         Gr.DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -238,7 +238,7 @@ Partial Public Class Entypa
             ' earnings.
             x$ = Format$((Asfal - KrAsf) / Kdays / 100, "##0.00")
         End If
-        x$ = New String(" ", Math.Max(0, 8 - Len(x$))) & x$
+        x$ = x$.PadLeft(8)
         CurrentY = 682 : CurrentX = 645
         Gr.DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -266,7 +266,7 @@ Partial Public Class Entypa
         x$ = "0,00"
         ' The total is not divided by Kdays, so no zero check is needed here.
         x$ = Format$((Asfal - KrAsf) / 100, "##0.00")
-        x$ = New String(" ", Math.Max(0, 8 - Len(x$))) & x$
+        x$ = x$.PadLeft(8)
         CurrentY = 798 : CurrentX = 350
         Gr.DrawString(x$, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
         End Using
