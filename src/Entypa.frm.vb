@@ -48,6 +48,7 @@ Partial Public Class Entypa
 					'ΤΟ ΒΑΡΟΣ ΩΡΩΝ ΟΠΟΥ ΥΠΑΡΧΕΙ
                     s = s & New String(" ", 174 - Len(s)) & Mid(RstRslt2.Fields(1).Value, 1, 22)
 					CurrentX = 37
+                    g.Dispose()
                     g = Graphics.FromImage(Pict0.Image)
                     g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 					
@@ -62,6 +63,7 @@ Partial Public Class Entypa
 						Next 
                         s = s & New String(" ", 174 - Len(s)) & "Ωρες Διαλείμματος     "
 						CurrentX = 37
+                        g.Dispose()
                         g = Graphics.FromImage(Pict0.Image)
                         g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 						CurrentY = CurrentY + 8
@@ -70,6 +72,7 @@ Partial Public Class Entypa
 					RstRslt2.MoveNext()
 				Loop Until RstRslt2.EOF
 			End If
+			g.Dispose()
 		End If
 		' Runs even when Oraria is blank.
 		If Len(Oraria) <= 28 Then
@@ -77,12 +80,13 @@ Partial Public Class Entypa
             
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(Lpar(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+			CurrentY = CurrentY + 10
 			
 			CurrentX = 37
             g = Graphics.FromImage(Pict0.Image)
             g.DrawString(Lpar(1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		End If
-		RstRslt2.Close()
+		If (RstRslt2.State And ObjectStateEnum.adStateOpen) <> 0 Then RstRslt2.Close()
 	End Sub
 	
 	''' <summary>
@@ -110,11 +114,13 @@ Partial Public Class Entypa
 			CurrentX = 133
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
 		Else
             s = Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 37).Value, 28) & New String(" ", 28 - Len(Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 37).Value, 28))) & RstRslt1.Fields(RstRslt1.Fields.Count - 35).Value
 			CurrentX = 133
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
 		End If
 		
 		'ΚΕΝΤΡΟ ΕΠΑΓΓΕΛΜΑΤΙΚΗΣ ΚΑΤΑΡΤΙΣΗΣ (ΚΕΠΕΚ)
@@ -127,6 +133,7 @@ Partial Public Class Entypa
         s = New String(" ", 28) & "Αρ.ΚΕΠΕΚ:" & IIf(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 41).Value) = "", Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 40).Value), Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 41).Value))
         Dim g0 As Graphics = Graphics.FromImage(Pict0.Image)
         g0.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g0.Dispose()
 
 		Dim Sho As Boolean
 		If Sho Then
@@ -134,12 +141,14 @@ Partial Public Class Entypa
 			CurrentX = 933
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 31).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
 		End If
 		CurrentY = 761
 		If Sho Then
             CurrentX = 933
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 30).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
 		End If
 		
 		CurrentY = 775
@@ -148,11 +157,13 @@ Partial Public Class Entypa
 			CurrentX = 133
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
 		Else
             s = Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 34).Value, 28) & New String(" ", 28 - Len(Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 34).Value, 28))) & RstRslt1.Fields(RstRslt1.Fields.Count - 32).Value
 			CurrentX = 133
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
 		End If
 		
 		If Sho Then
@@ -161,6 +172,7 @@ Partial Public Class Entypa
             s = Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value) & " " & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value) & " " & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 7).Value)
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
         End If
         CurrentY = 785
         If Sho Then
@@ -169,6 +181,7 @@ Partial Public Class Entypa
             s = "Α.Φ.Μ.:" & RstRslt1.Fields(RstRslt1.Fields.Count - 29).Value & " Δ.O.Y.:" & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 28).Value)
             Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
 
 		End If
 		
@@ -178,11 +191,13 @@ Partial Public Class Entypa
         s = "Εργαζόμενοι Ανδρες  :" & Genos(0)
         Dim g1 As Graphics = Graphics.FromImage(Pict0.Image)
         g1.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g1.Dispose()
 		
         CurrentX = 780
 
         Dim g2 As Graphics = Graphics.FromImage(Pict0.Image)
         g2.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 17).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g2.Dispose()
 
 		
         CurrentY = 824
@@ -190,23 +205,27 @@ Partial Public Class Entypa
         s = "Εργαζόμενες Γυναίκες:" & Genos(1)
         Dim g3 As Graphics = Graphics.FromImage(Pict0.Image)
         g3.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g3.Dispose()
 
         CurrentY = 835
         CurrentX = 737
         Dim g4 As Graphics = Graphics.FromImage(Pict0.Image)
         ' Skips the first two characters and takes at most 28.
         g4.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 13).Value, 3, 28), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g4.Dispose()
 
         CurrentY = 859
         CurrentX = 800
         Dim g5 As Graphics = Graphics.FromImage(Pict0.Image)
         g5.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g5.Dispose()
 
         CurrentY = 883
 		CurrentX = 720
         Dim g6 As Graphics = Graphics.FromImage(Pict0.Image)
         ' Pads to 23 characters; a longer value gives a negative count, which New String rejects.
         g6.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 14).Value & New String(" ", 23 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 14).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 12).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g6.Dispose()
 
         RstRslt1.MoveNext()
 	End Sub
