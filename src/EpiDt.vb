@@ -130,7 +130,7 @@ Public Class EpiDt
         If EpType.SelectedIndex <> 2 Then Epvar(Index).Text = ""
         If Trim(Epvar(Index).Text) = "" Then
             EpVarLekt(Index).Text = ""
-        ElseIf CShort(Epvar(Index).Text) > 0 And CShort(Epvar(Index).Text) <= 9 Then
+        ElseIf IsNumeric(Epvar(Index).Text) AndAlso Val(Epvar(Index).Text) > 0 And Val(Epvar(Index).Text) <= 9 Then
             GetVarLekt(Index, CShort(Epvar(Index).Text))
         Else
             Epvar(Index).Text = ""
@@ -191,6 +191,9 @@ Public Class EpiDt
                     End If
             End Select
             CheckType()
+            ' The search result is taken once. A value other than 0 and 114 leaves later
+            ' activations alone until a key is pressed.
+            Keypr = -1
         End If
 
         ' Keypr is 0 on first show and after Enter, Up, Down or F10, since those set KeyCode to 0.
@@ -559,12 +562,13 @@ ErrorHandler:
 
 ErrorHandler: 
 		' This error number shows ErrMess(7) and sets Err1, which keeps the form open. Any other
-		' error is shown, and Resume Next then reaches Me.Close.
+		' error is shown and the form also stays open.
 		If Err.Number = -2147217900 Then
 			ErrMess(7, "", "", 0)
 			Err1 = True
 		Else
 			MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+			Exit Sub
 		End If
 		Resume Next
 	End Sub
@@ -675,7 +679,7 @@ ErrorHandler:
             ' their offsets.
             For VarCounter = 0 To 4
                 If Trim(Epvar(VarCounter).Text) <> "" Then
-                    Var = Var & Epvar(VarCounter).Text
+                    Var = Var & Strings.Right("0" & Trim(Epvar(VarCounter).Text), 2)
                 Else
                     Var = Var + Space(2)
                 End If
