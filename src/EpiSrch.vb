@@ -100,7 +100,10 @@ Partial Public Class EpiSrch
         ' Reopens the recordset so changes made in the detail form appear. After a change or
         ' delete, the page restarts at the previously selected row's bookmark.
         If Reload Then
+            ' On the first activation the recordset is not open yet, so Close fails and is skipped.
+            On Error Resume Next
             AdoRslt.Close()
+            On Error GoTo L0
             If Index = 0 Then
                 AdoRslt.Open("Select * From Epi Order By Epcode", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
             Else
@@ -120,11 +123,14 @@ Partial Public Class EpiSrch
         Exit Sub
 L0:
         ' For this error the cursor is moved to the last record when there are any records, and
-        ' execution then continues with the next statement.
+        ' execution then continues with the next statement. Any other error is shown.
         If Err.Number = -2147217906 Then
             If AdoRslt.RecordCount > 0 Then
                 AdoRslt.MoveLast()
             End If
+        Else
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
         End If
         Resume Next
     End Sub
@@ -216,15 +222,15 @@ L0:
 			LbPopUp.ShowDialog()
 			Select Case PopSelected
 				Case 1
-					Eisagogh()
+					If Not EpiLoaded Then Eisagogh()
 				Case 2
-					Metabolh()
+					If Not EpiLoaded Then Metabolh()
 				Case 3
-					Delete()
+					If Not EpiLoaded Then Delete()
 				Case 4
 					PrtData()
 				Case 5
-					Antigrafh()
+					If Not EpiLoaded Then Antigrafh()
 				Case 6
 					Gcode(3) = ""
 					Exodos()
@@ -258,6 +264,7 @@ L0:
         Dim Lp As New Lbprint
         Dim AdoRslt2 As New ADODB.Recordset
         Dim LinStr, TmpStr As String
+        Dim SavBm As Object = Nothing
         ' This keeps Activated from reloading and resetting the grid when focus comes back from
         ' the print window.
         Reload = False
@@ -265,6 +272,7 @@ L0:
             Lp.MdiParent = Main
             Lp.Show()
             Lp.InitTitles("EpiDt", "Επίδομα")
+            If Not AdoRslt.EOF And Not AdoRslt.BOF Then SavBm = AdoRslt.Bookmark
             AdoRslt.MoveFirst()
             Do
                 ' Line suffixes "1", "2" and "3"/"3^" match title rows 1 to 3 set by FixTitles
@@ -339,6 +347,7 @@ L0:
                 AdoRslt.MoveNext()
                 If AdoRslt.EOF Then Exit Do
             Loop
+            If Not SavBm Is Nothing Then AdoRslt.Bookmark = SavBm
             Lp.FixTitles("Ευρετήριο Επιδομάτων", 0, False)
             Lp.FixTitles("Κωδικός|Περιγραφή           |Νόμος απαλλαγής φόρου|", 1, True)
             Lp.FixTitles("       |Ασφ/κες Εισφορές|Φόρος|Τακτικές αποδοχές|Εφαπαξ αμοιβή|Υπολ/μος Υπερωριών|", 2, True)
