@@ -247,6 +247,7 @@ L99999:
 				Epitr(i, 3) = Trim(Mid(AdoRslt1.Fields(0).Value, i * 10 + 76, 5))
 			Next 
 		End If
+		AdoRslt1.Close()
 		DayCnt = 0
 		Hours(0) = Adate.Text
 		Hours(1) = Edate.Text
