@@ -83,8 +83,9 @@ Public Class ErgAdiaSrch
 
     Private Sub ErgAdiaSrch_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
-        ' Any error in this handler resumes at the next statement. This covers Close on the very
-        ' first activation, when the recordset has not been opened yet.
+        ' An error on Close resumes at the next statement. This covers Close on the very first
+        ' activation, when the recordset has not been opened yet. An error while loading is shown
+        ' and the load is tried again at the next activation.
         On Error GoTo L0
 
         ' Reload is cleared only by PrtData. The activation that follows printing therefore keeps
@@ -92,6 +93,7 @@ Public Class ErgAdiaSrch
         ' activations.
         If Reload = True Then
             AdoRslt.Close()
+            On Error GoTo L1
 
             ' Index follows the IdxComp item order: 0 sorts by date, and 1 sorts by type and then
             ' date.
@@ -105,6 +107,7 @@ Public Class ErgAdiaSrch
             End If
 
             FixGrd()
+            On Error GoTo L0
         End If
         Reload = True
 
@@ -116,6 +119,10 @@ Public Class ErgAdiaSrch
 
 L0:
         Resume Next
+
+L1:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Exit Sub
 
     End Sub
 
@@ -256,8 +263,8 @@ L0:
             Temp = ErgDt.Cepon.Text & Space(41 - Len(ErgDt.Cepon.Text)) & ErgDt.Eepon.Text & Space(31 - Len(ErgDt.Eepon.Text)) & ErgDt.Eonoma.Text & Space(16 - Len(ErgDt.Eonoma.Text))
 
 
-            ' Printing walks the whole recordset and leaves it at EOF. The grid keeps working
-            ' because it navigates by its stored bookmarks.
+            ' Printing walks the whole recordset and leaves it at EOF. Afterwards the cursor is
+            ' put back just after the last shown record, where NextPage resumes.
             AdoRslt.MoveFirst()
 
             Do
@@ -341,6 +348,10 @@ L0:
                 Temp = Space(88)
             Loop While (AdoRslt.EOF = 0)
 
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 
             ThsForm.FixTitles("Ευρετήριο Λοιπών Αδειών Εργαζομένων", 0)
 
@@ -435,8 +446,11 @@ L0:
             Me.Width = Grd.Width + 20
         End If
 
-        ' An empty result leaves only the header row. Every RecNos entry keeps its earlier value,
-        ' so after a requery to an empty set stale bookmarks can remain.
+        ' An empty result leaves only the header row. Every RecNos entry is cleared first, so
+        ' after a requery to an empty set no earlier bookmark remains.
+        For I = 0 To 13
+            RecNos(I) = 0
+        Next I
         If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
 
         GetNext()
