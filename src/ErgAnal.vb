@@ -9,6 +9,7 @@ Public Class ErgAnal
     Dim SymRslt As New ADODB.Recordset
 
     Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click
+        Close()
         Dispose()
     End Sub
 
@@ -46,9 +47,9 @@ Public Class ErgAnal
             SymRslt.MoveLast()
             Do
                 ' Walks back from the last row and stops at the first row whose year is below
-                ' Ksetos or whose month is at most Ksmon. If no row matches, the cursor is left on
-                ' BOF.
-                If SymRslt.Fields(0).Value < ErgKin.Ksetos Or SymRslt.Fields(1).Value <= ErgKin.Ksmon Then Exit Do
+                ' Ksetos, or whose year equals Ksetos and whose month is at most Ksmon. If no row
+                ' matches, the cursor is left on BOF.
+                If SymRslt.Fields(0).Value < ErgKin.Ksetos OrElse (SymRslt.Fields(0).Value = ErgKin.Ksetos AndAlso SymRslt.Fields(1).Value <= ErgKin.Ksmon) Then Exit Do
                 SymRslt.MovePrevious()
                 If SymRslt.BOF Then Exit Do
             Loop
