@@ -318,7 +318,7 @@ RoutineErr:
 
         If Lbprog.Ergasia(13) <> 3 Then
             ' Delete needs no field checks because it only uses the key.
-            If Trim(Ietos.Text) = "" Or Trim(Imon.Text) = "" Or Trim(Iapod.Text) = "" Or Trim(Ihours.Text) = "" Or Val(Ietos.text) = 0 Or Val(Imon.text) = 0 Or Ihours.Text = 0 Then
+            If Trim(Ietos.Text) = "" OrElse Trim(Imon.Text) = "" OrElse Trim(Iapod.Text) = "" OrElse Trim(Ihours.Text) = "" OrElse Val(Ietos.text) = 0 OrElse Val(Imon.text) = 0 OrElse Ihours.Text = 0 Then
                 Lbmodule.ErrMess(11, "", "", 0)
                 Exit Sub
             End If
@@ -332,10 +332,10 @@ RoutineErr:
 
             Case 1, 4
                 ' Insert and copy take the employee key from Gcode(11), not Gcode(13).
-                Lbmodule.MisCon.Execute("Insert Into ErgIst (Ccode,Ecode,Ietos,Imon,Iapod,Ihours,Isymb,Ittekm,Iatekm,Iorario) Values ('" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(11), 1, 10)), "'", "''") & "','" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(11), 11, 10)), "'", "''") & "'," & Val(Ietos.text) & "," & Val(Imon.text) & "," & Iapod.Text * 100 & "," & Ihours.Text * 1000 & "," & Isymb.Text * 100 & "," & Ittekm.Text * 100 & "," & Iatekm.Text * 100 & ",'" & Replace(Iorario.text, "'", "''") & "')", Options:=1)
+                Lbmodule.MisCon.Execute("Insert Into ErgIst (Ccode,Ecode,Ietos,Imon,Iapod,Ihours,Isymb,Ittekm,Iatekm,Iorario) Values ('" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(11), 1, 10)), "'", "''") & "','" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(11), 11, 10)), "'", "''") & "'," & Val(Ietos.text) & "," & Val(Imon.text) & "," & CLng(Math.Round(Iapod.Text * 100)) & "," & CLng(Math.Round(Ihours.Text * 1000)) & "," & CLng(Math.Round(Isymb.Text * 100)) & "," & CLng(Math.Round(Ittekm.Text * 100)) & "," & CLng(Math.Round(Iatekm.Text * 100)) & ",'" & Replace(Iorario.text, "'", "''") & "')", Options:=1)
 
             Case 2
-                Lbmodule.MisCon.Execute("Update ErgIst Set Iapod=" & Iapod.Text * 100 & ",Ihours=" & Ihours.Text * 1000 & ",Isymb=" & Isymb.Text * 100 & ",Ittekm=" & Ittekm.Text * 100 & ",Iatekm=" & Iatekm.Text * 100 & ",Iorario='" & Replace(Iorario.text, "'", "''") & "' Where Ccode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 1, 10)), "'", "''") & "' And Ecode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 11, 10)), "'", "''") & "' And Ietos=" & Val(Ietos.text) & " And Imon=" & Val(Imon.text), Options:=1)
+                Lbmodule.MisCon.Execute("Update ErgIst Set Iapod=" & CLng(Math.Round(Iapod.Text * 100)) & ",Ihours=" & CLng(Math.Round(Ihours.Text * 1000)) & ",Isymb=" & CLng(Math.Round(Isymb.Text * 100)) & ",Ittekm=" & CLng(Math.Round(Ittekm.Text * 100)) & ",Iatekm=" & CLng(Math.Round(Iatekm.Text * 100)) & ",Iorario='" & Replace(Iorario.text, "'", "''") & "' Where Ccode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 1, 10)), "'", "''") & "' And Ecode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 11, 10)), "'", "''") & "' And Ietos=" & Val(Ietos.text) & " And Imon=" & Val(Imon.text), Options:=1)
 
             Case 3
                 Lbmodule.MisCon.Execute("Delete From ErgIst Where Ccode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 1, 10)), "'", "''") & "' And Ecode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 11, 10)), "'", "''") & "' And Ietos=" & Val(Ietos.text) & " And Imon=" & Val(Imon.text), Options:=1)
