@@ -345,13 +345,14 @@ err_:
         If Not ErrFound Then Call Me.Close()
         Exit Sub
 err_:
-        ' Only this error number keeps the window open after its message. Any other error is
-        ' shown, and the window still closes.
+        ' This error number shows its own message; any other error is shown as is. Either way
+        ' the window stays open.
         If Err.Number = -2147217900 Then
             Call ErrMess(7, "", "", 0)
             ErrFound = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+            ErrFound = True
         End If
         Resume Next
     End Sub
@@ -428,7 +429,7 @@ err_:
             End If
         Next index
         'Υπολογισμός Αντιπαροχής
-        AutYear = (CDate("31/12/" & Year(Dat1) - 1).ToOADate - FrstDat.ToOADate) / 365
+        AutYear = Int((CDate("31/12/" & Year(Dat1) - 1).ToOADate - FrstDat.ToOADate) / 365)
         ' A negative age matches no case and keeps the reduction at 0.
         Select Case AutYear
             Case 0 To 2
