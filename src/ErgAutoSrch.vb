@@ -102,11 +102,11 @@ Public Class ErgAutoSrch
     End Sub
     Private Sub ErgAutoSrch_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
-        ' On the first activation the recordset was never opened, so Close raises an error; Resume
-        ' Next steps past it and goes on to Open.
+        ' On the first activation the recordset was never opened, so it is closed only when open.
+        ' A failed query is reported and the grid is left empty.
         On Error GoTo L0
         If Reload Then
-            AdoRslt.Close()
+            If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 
             ' Cars have a non-blank AutPer and benefits a blank one. Gcode(11) holds the company
             ' code in characters 1-10 and the employee code in 11-20. Quotes are doubled so they
@@ -129,7 +129,11 @@ Public Class ErgAutoSrch
         Exit Sub
 
 L0:
-        Resume Next
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        For I = 0 To 13
+            RecNos(I) = 0
+        Next
+        Grd.Clear()
 
     End Sub
     Private Sub ErgAutoSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -272,6 +276,10 @@ L0:
                 Klina.PutLine(Am & "2    ", AdoRslt.Fields(0).Value & New String(" "c, 47 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(0).Value & New String(" "c, 10 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & New String(" "c, 10 - Len(AdoRslt.Fields(1).Value)) & CStr(AdoRslt.Fields(2).Value))
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
             Klina.FixTitles("Ευρετήριο Αυτοικινητων/Παροχών σε Είδος Εργαζομένων", 0, False)
             Klina.FixTitles("Εταιρεία                                |Επώνυμο                       |Ονομα          |", 1, True)
             Klina.FixTitles("Αυτοκινητο                    |   Δ ι ά σ τ η μ α   |      Αξία|  Εισοδημα|", 2, True)
@@ -354,7 +362,12 @@ L0:
         Next
         If Grd.Width > ClientRectangle.Width Then Width = Grd.Width + 20
         'Αν δεν υπαρχει καμία εγγραφή στο αρχείο
-        If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
+        If AdoRslt.BOF And AdoRslt.EOF Then
+            For I = 0 To 13
+                RecNos(I) = 0
+            Next
+            Exit Sub
+        End If
 
         GetNext()
 
