@@ -6,6 +6,7 @@ Partial Public Class ErgDatesDt
 	Dim KeyPr As Short
 	Dim FldCnt As Short
 	Dim Oapol As String
+	Dim Lapol As String
 	Dim Opros As String
 	Dim Oproyp As String
 	Dim KeysEnabled As Boolean
@@ -128,6 +129,7 @@ Partial Public Class ErgDatesDt
                 ' those calls compare against the stored dates.
                 Opros = Trim(AdoRslt.Fields(2).Value)
                 Oapol = Trim(AdoRslt.Fields(3).Value)
+                Lapol = Oapol
                 Oproyp = Trim(AdoRslt.Fields(4).Value)
                 ' Stored dates are yyyyMMdd text. This rebuilds them as ddMMyyyy, so 20240315
                 ' becomes 15032024. The Leave call that follows passes the text through FixDate,
@@ -404,9 +406,9 @@ ERR0:
         Select Case Ergasia(14)
             Case 1, 4
                 ' Insert and copy take the company and employee from Gcode(11), not Gcode(14). A
-                ' count of exactly 1 for the same leaving date blocks the insert with message 46.
+                ' count of 1 or more for the same leaving date blocks the insert with message 46.
                 AdoRslt.Open("Select Count(*) From ErgDates Where Ccode='" & Trim(Mid(Gcode(11), 1, 10)) & "' And Ecode='" & Trim(Mid(Gcode(11), 11, 10)) & "' And Ltrim(Dapol)='" & Mid(Dapol.Text, 7, 4) & Mid(Dapol.Text, 4, 2) & Mid(Dapol.Text, 1, 2) & "'", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
-                If AdoRslt.Fields(0).Value = 1 Then
+                If AdoRslt.Fields(0).Value >= 1 Then
                     Call ErrMess(46, "", "", 0)
                 Else
                     ' Empty date fields are stored as empty strings, because Mid of an empty text
@@ -417,12 +419,12 @@ ERR0:
             Case 2
                 MisCon.Execute("Update ErgDates Set Dapol='" & Mid(Dapol.Text, 7, 4) & Mid(Dapol.Text, 4, 2) & Mid(Dapol.Text, 1, 2) & "'," & "Dproyp='" & Mid(Dproyp.Text, 7, 4) & Mid(Dproyp.Text, 4, 2) & Mid(Dproyp.Text, 1, 2) & "'," & "SymvDat='" & Mid(Dsymv.Text, 7, 4) & Mid(Dsymv.Text, 4, 2) & Mid(Dsymv.Text, 1, 2) & "'," & "ApolTyp=" & ApolTyp.SelectedIndex & "," & "ApolAit=" & ApolAit.SelectedIndex & "," & "Sxol='" & Replace(Sxol.Text, "'", "''") & "'," & "KatabApoz='" & Mid(KatabApoz.Text, 7, 4) & Mid(KatabApoz.Text, 4, 2) & Mid(KatabApoz.Text, 1, 2) & "'," & "OmadApol=" & OmadApol.CheckState & "," & "EpidDat='" & Mid(EpidDat.Text, 7, 4) & Mid(EpidDat.Text, 4, 2) & Mid(EpidDat.Text, 1, 2) & "'" & " Where Ccode='" & Mid(Gcode(14), 1, 10) & "' And Ecode='" & Trim(Mid(Gcode(14), 11, 10)) & "' And Dpros='" & Trim(Mid(Gcode(14), 21, 8)) & "'", , CommandTypeEnum.adCmdText)
                 ' The update is written first and checked afterwards. More than one row with this
-                ' leaving date for the employee shows message 46 and writes Oapol into the edited
-                ' row's Dapol.
+                ' leaving date for the employee shows message 46 and writes the leaving date
+                ' loaded with the form back into the edited row's Dapol.
                 AdoRslt.Open("Select Count(*) From ErgDates Where Ccode='" & Trim(Mid(Gcode(11), 1, 10)) & "' And Ecode='" & Trim(Mid(Gcode(11), 11, 10)) & "' And Ltrim(Dapol)='" & Trim(Mid(Dapol.Text, 7, 4) & Mid(Dapol.Text, 4, 2) & Mid(Dapol.Text, 1, 2)) & "'", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
                 If AdoRslt.Fields(0).Value > 1 Then
                     Call ErrMess(46, "", "", 0)
-                    MisCon.Execute("Update ErgDates Set Dapol='" & Oapol & "' Where Ccode='" & Mid(Gcode(14), 1, 10) & "' And Ecode='" & Trim(Mid(Gcode(14), 11, 10)) & "' And Dpros='" & Trim(Mid(Gcode(14), 21, 8)) & "'", , CommandTypeEnum.adCmdText)
+                    MisCon.Execute("Update ErgDates Set Dapol='" & Lapol & "' Where Ccode='" & Mid(Gcode(14), 1, 10) & "' And Ecode='" & Trim(Mid(Gcode(14), 11, 10)) & "' And Dpros='" & Trim(Mid(Gcode(14), 21, 8)) & "'", , CommandTypeEnum.adCmdText)
                 End If
                 AdoRslt.Close()
             Case 3
