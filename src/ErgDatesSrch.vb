@@ -21,7 +21,10 @@ Partial Public Class ErgDatesSrch
             AdoRslt.MoveLast()
             ' A new record is allowed only when the last record has a departure date (field 3).
             ' Otherwise it returns without a message.
-            If Trim(AdoRslt.Fields(3).Value) = "" Then Exit Sub
+            If Trim(AdoRslt.Fields(3).Value) = "" Then
+                If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext() : Exit Sub
+            End If
         End If
         ' Ergasia(14) tells ErgDatesDt the mode: 1 insert, 2 edit, 3 delete, 4 copy. An insert has
         ' no existing key, so Gcode(14) is emptied.
@@ -76,10 +79,9 @@ Partial Public Class ErgDatesSrch
         ' Every other activation, such as returning from ErgDatesDt, re-reads the records so that
         ' inserts, edits and deletions show up.
         If Reload Then
-            ' On the first activation the recordset is not open yet, so Close raises an error.
-            ' ActivateErr resumes at the next line, and it does the same for any failure in Open
-            ' or FixGrd.
-            AdoRslt.Close()
+            ' On the first activation the recordset is not open yet, so it is closed only when
+            ' open. ActivateErr reports any failure in Open or FixGrd.
+            If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
             ' Gcode(11) holds the company code in characters 1-10 and the employee code in 11-20.
             ' Each part is trimmed and has its quotes doubled. Since both keys are fixed, the
             ' order is effectively by Dpros, so the last record is the latest by that column.
@@ -90,7 +92,9 @@ Partial Public Class ErgDatesSrch
         On Error GoTo 0
         Exit Sub
 ActivateErr:
-        Resume Next
+        Reload = False
+        MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
+        Exit Sub
     End Sub
     Private Sub ErgDatesSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
@@ -240,6 +244,7 @@ ActivateErr:
                 Prnln = New String(" ", 78)
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
             Call Prn.FixTitles("Ευρετήριο Ημερομηνιών Εργαζομένων", 0, False)
             Call Prn.FixTitles("Εταιρεία                      |Επώνυμο                       |Ονομα          |Πρόσληψης |Αποχώρησης|Προυδ/ση  |Συμβατική |Αιτία Αποχώρησης|", 1, True)
             Call Prn.Initprint(139, 2, 0, 0, True, True, False, "", "Example Company", "")
