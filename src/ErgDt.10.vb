@@ -102,8 +102,8 @@ Partial Public Class ErgDt
                             EcostCod(2).Text + EcostCod(3).Text) = "" Then
                     MsgBox("Τα κέντρα κόστους είναι ασυμπλήρωτα.", vbInformation, "ΠΡΟΣΟΧΗ")
                     EcostCod(0).Select() : FindTab() : EcostCod(0).Focus()
-                ElseIf Math.Round(CDbl(EcostPos(0).Text) + CDbl(EcostPos(1).Text) + CDbl(EcostPos(2).Text) _
-                                  + CDbl(EcostPos(3).Text), 2) <> 100 Then
+                ElseIf Math.Round(PosVal(EcostPos(0).Text) + PosVal(EcostPos(1).Text) + PosVal(EcostPos(2).Text) _
+                                  + PosVal(EcostPos(3).Text), 2) <> 100 Then
                     MsgBox("Το σύνολο των ποσοστών των κέντρων κόστους <> 100%.", vbInformation, "ΠΡΟΣΟΧΗ")
                     EcostPos(0).Select() : FindTab() : EcostPos(0).Focus()
                 ElseIf Trim(Escode.Text) <> "" And Trim(Espin.Text) <> "" And
@@ -209,6 +209,12 @@ Partial Public Class ErgDt
         ' Ris is set only on the fully passing path, so any early exit or failed branch returns
         ' False.
         Return Ris
+    End Function
+
+    ' An empty percentage box counts as zero.
+    Private Function PosVal(ByVal Txt As String) As Double
+        If Trim(Txt) = "" Then Return 0
+        Return CDbl(Txt)
     End Function
 
 End Class
