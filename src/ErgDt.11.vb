@@ -109,9 +109,9 @@ Partial Public Class ErgDt
 	
 	Private Sub EypalOrom_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EypalOrom.Leave
 		
-		' EapolTyp keeps its value only when EypalOrom is 1. Any other choice resets it on leaving
+		' EapolTyp keeps its value only when EypalOrom is 1 or 2. Any other choice resets it on leaving
 		' the list.
-		If EypalOrom.SelectedIndex <> 1 Then
+		If EypalOrom.SelectedIndex <> 1 And EypalOrom.SelectedIndex <> 2 Then
 			EapolTyp.SelectedIndex = 0
 		End If
 		KeysEnabled = True
@@ -570,8 +570,8 @@ Partial Public Class ErgDt
 		KeysEnabled = True
 		
 		' And binds tighter than Or, so this reads (Eplhres 1 and EcalcType not 3) or (Eplhres 0
-		' and Ehours 7). Add parentheses before changing either half.
-		If Eplhres.SelectedIndex = 1 And EcalcType.SelectedIndex <> 3 Or Eplhres.SelectedIndex = 0 And Ehours.SelectedIndex = 7 Then
+		' and Ehours 8). Add parentheses before changing either half.
+		If Eplhres.SelectedIndex = 1 And EcalcType.SelectedIndex <> 3 Or Eplhres.SelectedIndex = 0 And Ehours.SelectedIndex = 8 Then
 			Ehours.SelectedIndex = 0
 		End If
 		
