@@ -46,7 +46,7 @@ Partial Public Class ErgDt
                     RstSymbRst.MoveFirst()
                     ' Codes are padded to 8 characters and the month is right-aligned in 5, so the
                     ' heading lines up with the value columns.
-                    LbPr.PutLine(RstSymbRst.Fields(0).Value & New String(" ", 8 - Len(RstSymbRst.Fields(0).Value)) & RstSymbRst.Fields(1).Value & New String(" ", 8 - Len(RstSymbRst.Fields(1).Value)) & CStr(RstSymbRst.Fields(2).Value) & " " & New String(" ", 5 - Len(CStr(RstSymbRst.Fields(3).Value))) & CStr(RstSymbRst.Fields(3).Value) & " " & Trim(RecSym.Fields(4).Value) & New String(" ", 70 - Len(Trim(RstSymbRst.Fields(4).Value))) & "1    ", "")
+                    LbPr.PutLine(RstSymbRst.Fields(0).Value & New String(" ", 8 - Len(RstSymbRst.Fields(0).Value)) & RstSymbRst.Fields(1).Value & New String(" ", 8 - Len(RstSymbRst.Fields(1).Value)) & CStr(RstSymbRst.Fields(2).Value) & " " & New String(" ", 5 - Len(CStr(RstSymbRst.Fields(3).Value))) & CStr(RstSymbRst.Fields(3).Value) & " " & Trim(RecSym.Fields(4).Value) & New String(" ", 70 - Len(Trim(RecSym.Fields(4).Value))) & "1    ", "")
                     Do
                         ' Field 4 maps to heading slot 0 and fields 5 to 33 map to slots 1 to 29.
                         ' A column prints only when its heading has text.
