@@ -79,14 +79,21 @@ Partial Public Class ErgDt
     If Eoikodom.SelectedIndex = 1 Then EeisfTekm.SelectedIndex = 0
   End Sub
   Private Sub Efoto_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Efoto.TextChanged
+    Dim OldFoto As Image = Foto.Image
     If Efoto.Text <> "" And Dir(Efoto.Text) <> "" Then
       ' The extension test is a case-insensitive substring match anywhere in the path, not only at
       ' the end.
-      If LCase(Efoto.Text).Contains(".jpg") Or LCase(Efoto.Text).Contains(".jpeg") Or LCase(Efoto.Text).Contains(".png") Or LCase(Efoto.Text).Contains(".bmp") Or LCase(Efoto.Text).Contains(".ico") Then Foto.Image = Image.FromFile(Efoto.Text) Else Foto.Image = Nothing
+      If LCase(Efoto.Text).Contains(".jpg") Or LCase(Efoto.Text).Contains(".jpeg") Or LCase(Efoto.Text).Contains(".png") Or LCase(Efoto.Text).Contains(".bmp") Or LCase(Efoto.Text).Contains(".ico") Then Foto.Image = LoadFotoCopy(Efoto.Text) Else Foto.Image = Nothing
     Else
       Foto.Image = Nothing
     End If
+    If OldFoto IsNot Nothing AndAlso OldFoto IsNot Foto.Image Then OldFoto.Dispose()
   End Sub
+  Private Function LoadFotoCopy(ByVal FotoPath As String) As Image
+    Using Img As Image = Image.FromFile(FotoPath)
+      Return New Bitmap(Img)
+    End Using
+  End Function
   Private Sub EhmGenDt_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EhmGenDt.Enter
     EhmGenDt.SelectionStart = 0 : EhmGenDt.SelectionLength = EhmGenDt.MaxLength
   End Sub
