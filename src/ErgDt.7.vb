@@ -237,7 +237,7 @@ Partial Public Class ErgDt
                             ' pixel that is about 2184 pixels, so a form placed far right on a
                             ' wide desktop can trip it.
                             Dim rr As Short = CShort(VB6.PixelsToTwipsX(Me.Left) + VB6.PixelsToTwipsX(EasfKlash.Left) + 500)
-                            Dim cc As Short = CShort(VB6.PixelsToTwipsY(Me.Top) + VB6.PixelsToTwipsX(EasfKlash.Left) - 1000)
+                            Dim cc As Short = CShort(VB6.PixelsToTwipsY(Me.Top) + VB6.PixelsToTwipsY(EasfKlash.Top) - 1000)
                             ' Show runs before InitScroll, for both pick lists.
                             Lbscroll.InitScroll(rr, cc, "Επιλογή Κλάσης", Xro, False)
                         Case "EeidAsf"
@@ -349,7 +349,7 @@ Partial Public Class ErgDt
                             ' Both values pass through CShort the same way as above. The -2000
                             ' offsets can make them negative, which Short allows.
                             Dim r1 As Short = CShort(VB6.PixelsToTwipsX(Me.Left) + VB6.PixelsToTwipsX(EasfKlash.Left) - 2000)
-                            Dim c1 As Short = CShort(VB6.PixelsToTwipsY(Me.Top) + VB6.PixelsToTwipsX(EasfKlash.Left) - 2000)
+                            Dim c1 As Short = CShort(VB6.PixelsToTwipsY(Me.Top) + VB6.PixelsToTwipsY(EasfKlash.Top) - 2000)
                             ' Unlike Lbscroll above, LbScrollBig.InitScroll is called here with
                             ' four arguments.
                             LbScrollBig.InitScroll(r1, c1, "Επιλογή Ειδικής Ασφάλισης", Xro)
