@@ -274,12 +274,13 @@ ErrPr:
     Private Sub ErgDt_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Under Mono, Main's close raises this again on the form ErgSrch's closing has closed.
         If IsDisposed Then Exit Sub
+        Dim TmrOn As Boolean = Tmr.Enabled
         Tmr.Enabled = False
 
         If DatChng = True Then
             ' No is the default button. Answering No cancels the close and leaves all windows and
             ' recordsets open.
-            If MsgBox("Πιθανόν έγιναν αλλαγές στην εγγραφή.Θέλετε να κλείσετε την εργασία;", MsgBoxStyle.Information Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ΠΡΟΣΟΧΗ") = MsgBoxResult.No Then eventArgs.Cancel = True : Exit Sub
+            If MsgBox("Πιθανόν έγιναν αλλαγές στην εγγραφή.Θέλετε να κλείσετε την εργασία;", MsgBoxStyle.Information Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ΠΡΟΣΟΧΗ") = MsgBoxResult.No Then eventArgs.Cancel = True : Tmr.Enabled = TmrOn : Exit Sub
         End If
 
         If Pos <> 255 Then
@@ -349,9 +350,6 @@ ErrPr:
         Dim RunErr As Boolean = False
         Dim KillForm As Boolean = False
 
-        ' Cleared first so the Close at the end does not ask about unsaved changes.
-        DatChng = False
-
         ' This exits when Save is disabled, as for a delete of a referenced record.
         If SaveBut.Enabled = False Then Exit Sub
 
@@ -365,12 +363,15 @@ ErrPr:
             If Not RecordOk() Then Exit Sub
         End If
 
+        ' Cleared after validation so the Close at the end does not ask about unsaved changes.
+        DatChng = False
+
         ' LastUpd read at load must still match the stored value. If another user saved in
         ' between, message 12 is shown and SaveData is skipped.
         If Ergasia(11) = 2 Or Ergasia(11) = 3 Then
             AdoRslt.Open("Select LastUpd From Ergaz Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
             If AdoRslt.RecordCount <= 0 Then ErrMess(8, "", "", 0) : RunErr = True
-            If LastUpd <> AdoRslt.Fields(0).Value Then ErrMess(12, "", "", 0) : RunErr = True 'your record has change
+            If Not RunErr AndAlso LastUpd <> AdoRslt.Fields(0).Value Then ErrMess(12, "", "", 0) : RunErr = True 'your record has change
             AdoRslt.Close()
         End If
 
@@ -392,9 +393,9 @@ ErrPr:
         If Not KillForm Then Me.Close()
         Exit Sub
 ErrPr:
-        ' After message 7 for this error number the form stays open; other errors show their
-        ' number and text. Resume Next continues either way.
-        If Err.Number = -2147217900 Then ErrMess(7, "", "", 0) : KillForm = True Else MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+        ' After message 7 for this error number the form stays open, its changes still unsaved;
+        ' other errors show their number and text. Resume Next continues either way.
+        If Err.Number = -2147217900 Then ErrMess(7, "", "", 0) : KillForm = True : DatChng = True Else MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         Resume Next
 
     End Sub
