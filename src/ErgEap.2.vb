@@ -143,11 +143,14 @@ L0:
 
 	Private Sub SaveBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveBut.Click
 		Dim S, Kod As String
+        Dim InTrans As Boolean = False
         If Ekat.SelectedIndex = -1 Or Ebathmos.SelectedIndex = -1 Or Esymb.SelectedIndex = -1 Then
 			Call Lbmodule.ErrMess(11, "", "", 0)
 			Exit Sub
 		End If
         On Error GoTo L0
+        Lbmodule.MisCon.BeginTrans()
+        InTrans = True
         ' A new row is inserted first and then given default values, so the final Update always
         ' has a row to match.
         If Ergasia = 1 Then
@@ -210,8 +213,8 @@ L0:
             Kod = Kod & AmCode(I).Text & New String(" "c, 3 - Len(AmCode(I).Text))
             I = I + 1
         Loop Until I > 30
-        ' An error in any of these statements is reported and then skipped, and the form still
-        ' closes.
+        ' An error in any of these statements is reported, the changes are undone and the form
+        ' stays open.
         Call ExecCmd("Update ErgRest Set " & _
                 "Amkae=?," & _
                 "Ekat=?," & _
@@ -227,12 +230,18 @@ L0:
                 Kod, _
                 Trim(ErgDt.Ccode.Text), _
                 Trim(ErgDt.Ecode.Text))
+        Lbmodule.MisCon.CommitTrans()
+        InTrans = False
         On Error GoTo 0
         Me.Close()
         Exit Sub
 L0:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-        Resume Next
+        If InTrans Then
+            InTrans = False
+            Lbmodule.MisCon.RollbackTrans()
+        End If
+        Exit Sub
 	End Sub
     ''' <summary>
     ''' Parameters are bound in order to the ? placeholders in Sql.

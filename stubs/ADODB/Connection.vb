@@ -85,6 +85,19 @@ Namespace ADODB
             Db = Nothing
         End Sub
 
+        ' A transaction is the database's own: BEGIN, COMMIT and ROLLBACK on this connection.
+        Public Sub BeginTrans()
+            Run("BEGIN", Nothing)
+        End Sub
+
+        Public Sub CommitTrans()
+            Run("COMMIT", Nothing)
+        End Sub
+
+        Public Sub RollbackTrans()
+            Run("ROLLBACK", Nothing)
+        End Sub
+
         Public Function Execute(ByVal CommandText As String, Optional ByRef RecordsAffected As Object = Nothing, Optional ByVal Options As Integer = -1) As Recordset
             Dim Snap As Snapshot = Run(CommandText, Nothing)
             RecordsAffected = Snap.Affected
