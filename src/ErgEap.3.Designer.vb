@@ -275,7 +275,7 @@ Partial Class ErgEap
         Me.AmCode21.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.AmCode21.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.AmCode21.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.AmCode.SetIndex(Me.AmCode21, CType(21, Short))
+        Me.AmCode.SetIndex(Me.AmCode21, CType(15, Short))
         Me.AmCode21.Location = New System.Drawing.Point(778, 25)
         Me.AmCode21.MaxLength = 3
         Me.AmCode21.Name = "AmCode21"
@@ -290,7 +290,7 @@ Partial Class ErgEap
         Me.AmCode20.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.AmCode20.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.AmCode20.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.AmCode.SetIndex(Me.AmCode20, CType(20, Short))
+        Me.AmCode.SetIndex(Me.AmCode20, CType(16, Short))
         Me.AmCode20.Location = New System.Drawing.Point(778, 46)
         Me.AmCode20.MaxLength = 3
         Me.AmCode20.Name = "AmCode20"
@@ -305,7 +305,7 @@ Partial Class ErgEap
         Me.AmCode19.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.AmCode19.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.AmCode19.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.AmCode.SetIndex(Me.AmCode19, CType(19, Short))
+        Me.AmCode.SetIndex(Me.AmCode19, CType(17, Short))
         Me.AmCode19.Location = New System.Drawing.Point(778, 67)
         Me.AmCode19.MaxLength = 3
         Me.AmCode19.Name = "AmCode19"
@@ -335,7 +335,7 @@ Partial Class ErgEap
         Me.AmCode17.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.AmCode17.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.AmCode17.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.AmCode.SetIndex(Me.AmCode17, CType(17, Short))
+        Me.AmCode.SetIndex(Me.AmCode17, CType(19, Short))
         Me.AmCode17.Location = New System.Drawing.Point(778, 109)
         Me.AmCode17.MaxLength = 3
         Me.AmCode17.Name = "AmCode17"
@@ -350,7 +350,7 @@ Partial Class ErgEap
         Me.AmCode16.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.AmCode16.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.AmCode16.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.AmCode.SetIndex(Me.AmCode16, CType(16, Short))
+        Me.AmCode.SetIndex(Me.AmCode16, CType(20, Short))
         Me.AmCode16.Location = New System.Drawing.Point(778, 130)
         Me.AmCode16.MaxLength = 3
         Me.AmCode16.Name = "AmCode16"
@@ -365,7 +365,7 @@ Partial Class ErgEap
         Me.AmCode15.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.AmCode15.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.AmCode15.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.AmCode.SetIndex(Me.AmCode15, CType(15, Short))
+        Me.AmCode.SetIndex(Me.AmCode15, CType(21, Short))
         Me.AmCode15.Location = New System.Drawing.Point(778, 151)
         Me.AmCode15.MaxLength = 3
         Me.AmCode15.Name = "AmCode15"
