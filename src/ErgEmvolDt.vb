@@ -178,6 +178,10 @@ ERR0:
         Dim EntryOk As Boolean
 
         If Ergasia(33) = 1 Then ' EISAGWGH
+            If Trim(Dapenerg.Text) = "" Then
+                ErrMess(11)
+                Exit Sub
+            End If
             ' Insert only: an employee may have one suspension (Dtype=2) starting in a given
             ' month. Left(Dapenerg,6) is the yyyyMM part of the stored start date.
             ChkErgEnerg.Open("Select * From ErgEnerg Where Ccode='" & _
@@ -202,14 +206,18 @@ ERR0:
             ' FixDate rejects it.
             If Not IsDate(Denerg.Text) Then
                 Denerg_Leave(Denerg, New System.EventArgs())
+                If Trim(Denerg.Text) = "" Then
+                    ErrMess(11)
+                    Exit Sub
+                End If
             End If
             If CDate(Dapenerg.Text) > CDate(Denerg.Text) Then
                 ErrMess(11)
                 Exit Sub
             End If
-            ' Positions 4-5 of dd/MM/yyyy text hold the month. Only the month digits are compared
-            ' here, not the year.
-            If Mid(Dapenerg.Text, 4, 2) <> Mid(Denerg.Text, 4, 2) Then
+            ' Positions 4-10 of dd/MM/yyyy text hold the month and year. Both are compared
+            ' here.
+            If Mid(Dapenerg.Text, 4, 7) <> Mid(Denerg.Text, 4, 7) Then
                 ' ΖΗΤΕΙ ΝΑ ΕΙΝΑΙ ΣΤΟΝ ΙΔΙΟ ΜΗΝΑ 
                 MsgBox("Οι ημερομηνίες πρέπει να είναι στον ίδιο μήνα.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
                 Exit Sub
