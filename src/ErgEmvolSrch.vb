@@ -30,8 +30,13 @@ Partial Public Class ErgEmvolSrch
             ' Go to last record
             AdoRslt.MoveLast()
 
-            ' Check if last record is empty and exit
-            If Trim(AdoRslt.Fields(3).Value) = "" Then Exit Sub
+            ' Check if last record is empty and exit, with the cursor put back after the
+            ' last row shown, where GetNext left it
+            If Trim(AdoRslt.Fields(3).Value) = "" Then
+                If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+                Exit Sub
+            End If
 
         End If
 
@@ -119,15 +124,14 @@ Partial Public Class ErgEmvolSrch
     End Sub
     Private Sub ErgEmvolSrch_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
-        ' On the first activation the recordset has never been opened, so Close raises an ADO
-        ' error; Resume Next skips it and Open still runs. Any other error in this handler is
-        ' skipped the same way.
+        ' The recordset is closed only when it is open, since it has never been opened on the
+        ' first activation. Any other error in this handler is reported and the reload stops.
         On Error GoTo ErrHand
 
         ' Reload data
         If Reload Then
             ' Reload employee recordset
-            AdoRslt.Close()
+            If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
             ' Gcode(11) holds two 10-character fields: characters 1-10 are matched against Ccode
             ' and 11-20 against Ecode, trimmed, with single quotes doubled so a quote in a code
             ' stays inside the SQL literal. Sorting by Dapenerg is what makes the paging below run
@@ -145,7 +149,9 @@ Partial Public Class ErgEmvolSrch
         Exit Sub
 
 ErrHand:
-        Resume Next
+        Reload = False
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Exit Sub
 
     End Sub
     Private Sub ErgEmvolSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -333,8 +339,8 @@ ErrHand:
             ' Init titles
             Prt.InitTitles("LbCompDt  ErgEmvolDt", "Εταιρεία  Ημερ/νίες")
 
-            ' The cursor ends at EOF after printing, so NextPage does nothing until the next
-            ' requery.
+            ' Printing walks the whole recordset; the cursor is set back after the last row shown
+            ' once the lines are sent.
             AdoRslt.MoveFirst()
 
             ' Put company, name, surname
@@ -358,6 +364,11 @@ ErrHand:
                 Lin = New String(Chr(32), 78)
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 
             ' Put titles for pages
             Prt.FixTitles("Ευρετήριο Ημερομηνιών Συν-Εργασία", 0, False)
