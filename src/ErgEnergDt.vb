@@ -198,6 +198,10 @@ ErrorHandler:
 			'Έλεγχος συμμόρφωσης με τον υπολογιστή
 			If Not IsDate(Denerg.Text) Then
                 Denerg_Leave(Denerg, New System.EventArgs())
+                If Trim(Denerg.Text) = "" Then
+                    ErrMess(11, "", "", 0)
+                    Exit Sub
+                End If
             End If
             ' Dates are compared as values, not as text, so day-first strings do not sort wrongly.
             If CDate(Dapenerg.Text) > CDate(Denerg.Text) Then
