@@ -31,7 +31,10 @@ Public Class ErgEnergSrch
 		'ΛΙΣΤΑ ΕΓΓΡΑΦΕΣ ΥΠΑΡΧΟΥΝ ... ΝΑ ΔΕΝ ΥΠΑΡΧΕΙ Η ΤΕΛΕΥΤΑΙΑ ΝΑ ΕΙΝΑΙ ΕΝΕΡΓΗ...
 		If AdoRslt.RecordCount > 0 Then
 			AdoRslt.MoveLast()
-			If Trim(AdoRslt.Fields(3).Value) = "" Then Exit Sub
+			If Trim(AdoRslt.Fields(3).Value) = "" Then
+				PageEnd()
+				Exit Sub
+			End If
 		End If
 		' Ergasia(32) tells ErgEnergDt the mode: 1 insert, 2 change, 3 delete, 4 copy. 0 means no
 		' detail form is in use.
@@ -257,6 +260,7 @@ L0:
                 LinStr = New String(" ", 78)
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            PageEnd()
             PrtObj.FixTitles("Ευρετήριο Ημερομηνιών Απενεργοποίησης", 0, False)
             PrtObj.FixTitles("Εταιρεία                      |Επώνυμο                       |Ονομα          |Απεν. από |Απεν. εώς |Ημ.ΔΠ|Ημ.ΔΧ|", 1, True)
             PrtObj.Initprint(112, 2, 0, 0, True, True, False, "", "Sample Company", "")
@@ -407,6 +411,18 @@ L0:
         '--IF THE START OF RECORDSET SO SET IT TO START 
         If AdoRslt.BOF Then AdoRslt.MoveFirst()
         Call GetNext()
+    End Sub
+
+    ''' <summary>
+    ''' Puts the cursor just after the last record shown, or at EOF, as GetNext leaves it.
+    ''' </summary>
+    Private Sub PageEnd()
+        If RecNos(13) <> 0 Then
+            AdoRslt.Bookmark = RecNos(13)
+        Else
+            AdoRslt.MoveLast()
+        End If
+        AdoRslt.MoveNext()
     End Sub
 
     Private Sub NextPage()
