@@ -77,7 +77,9 @@ Public Class ErgPlhrDt
             ' code, 11-20 employee code, 21-24 year, 25-26 month. For example, "C1" padded to 10,
             ' "E7" padded to 10, then "2023" and " 5" gives company C1, employee E7, year 2023,
             ' month 5.
+            On Error GoTo L1
             AdoRslt.Open("Select * From ErgPlhr Where Ccode='" & SqlTxt(Trim(Mid(Gcode(27), 1, 10))) & "' And " & "Ecode='" & SqlTxt(Trim(Mid(Gcode(27), 11, 10))) & "' And " & "Petos=" & Val(Mid(Gcode(27), 21, 4)) & " And Pmon=" & Val(Trim(Mid(Gcode(27), 25, 2))), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly, -1)
+            On Error GoTo L0
             If AdoRslt.RecordCount > 0 Then
                 Detos.Text = AdoRslt.Fields(2).Value
                 Dmon.Text = AdoRslt.Fields(5).Value
@@ -111,6 +113,11 @@ L0:
         ' Errors are reported and loading continues with the next statement.
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         Resume Next
+L1:
+        ' A failed lookup is reported and the form is closed after Load returns.
+        MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+        Exit Sub
     End Sub
 
     Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click
