@@ -139,6 +139,9 @@ Partial Public Class ErgRest
         SaveBut.Visible = True
         Exit Sub
 ErrHand:
+        PrtBut.Visible = True
+        ExitBut.Visible = True
+        SaveBut.Visible = True
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
     End Sub
