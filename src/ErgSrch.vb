@@ -1222,7 +1222,7 @@ L0:
 				Lx.MdiParent = Main
 				Lx.Show()
 				Lx.InitTitles("LbCompDt  ErgDt", "Εταιρεία  Εργ/μενος")
-				Lx.PutLine(ErgRslt.Fields(0).Value & New String(" ", 41 - Len(ErgRslt.Fields(0).Value)) & ErgRslt.Fields(3).Value & New String(" ", 31 - Len(ErgRslt.Fields(3).Value)) & ErgRslt.Fields(4).Value & New String(" ", 15 - Len(ErgRslt.Fields(4).Value)) & "1^   ", ErgRslt.Fields(1).Value & New String(" ", 47 - Len(ErgRslt.Fields(1).Value)) & ErgRslt.Fields(1).Value & New String(" ", 10 - Len(ErgRslt.Fields(1).Value)) & ErgRslt.Fields(2).Value & New String(" ", 10 - Len(ErgRslt.Fields(1).Value)))
+				Lx.PutLine(ErgRslt.Fields(0).Value & New String(" ", 41 - Len(ErgRslt.Fields(0).Value)) & ErgRslt.Fields(3).Value & New String(" ", 31 - Len(ErgRslt.Fields(3).Value)) & ErgRslt.Fields(4).Value & New String(" ", 15 - Len(ErgRslt.Fields(4).Value)) & "1^   ", ErgRslt.Fields(1).Value & New String(" ", 47 - Len(ErgRslt.Fields(1).Value)) & ErgRslt.Fields(1).Value & New String(" ", 10 - Len(ErgRslt.Fields(1).Value)) & ErgRslt.Fields(2).Value & New String(" ", 10 - Len(ErgRslt.Fields(2).Value)))
 				Rs.MoveFirst()
 				Do
 					Arr(Rs.Fields(0).Value - 1) = Rs.Fields(1).Value
@@ -1239,7 +1239,7 @@ L0:
 					' passed to Initprint.
 					Str = Str & New String(" ", 6 - Len(Str9)) & Str9 & " "
 				Next 
-				Lx.PutLine(Str & "2    ", ErgRslt.Fields(1).Value & New String(" ", 47 - Len(ErgRslt.Fields(1).Value)) & ErgRslt.Fields(1).Value & New String(" ", 10 - Len(ErgRslt.Fields(1).Value)) & ErgRslt.Fields(2).Value & New String(" ", 10 - Len(ErgRslt.Fields(1).Value)))
+				Lx.PutLine(Str & "2    ", ErgRslt.Fields(1).Value & New String(" ", 47 - Len(ErgRslt.Fields(1).Value)) & ErgRslt.Fields(1).Value & New String(" ", 10 - Len(ErgRslt.Fields(1).Value)) & ErgRslt.Fields(2).Value & New String(" ", 10 - Len(ErgRslt.Fields(2).Value)))
 				Lx.FixTitles("Ωρες Διευθέτησης Εργαζομένου (Από 01/" & Year(Sdate) & " Eως 12/" & Year(Sdate) & ")", 0, False)
 				Lx.FixTitles("Εταιρεία                                |Επώνυμο                       |Ονομα          |", 1, True)
 				Lx.FixTitles(" Ιαν  | Φεβρ | Μαρτ | Απρ  | Μαι  | Ιουν | Ιουλ | Αυγ  | Σεπτ | Οκτ  | Νοεμ | Δεκ  |Σύνολο|", 2, True)
