@@ -146,7 +146,7 @@ ErgSynDt_Load_Error:
         Dim XX As Object, AdoAux As New ADODB.Recordset
         '********************** Εισαγωγή *******************************
         'Επιτρέπονται ΜΟΝΟ μετά το Apr_12 να είναι ΜΟΝΟ ΕΝΑ εύρος από Συν-Εργασία
-        If Lbprog.Ergasia(33) = 1 Then
+        If Lbprog.Ergasia(33) = 1 AndAlso IsDate(Dapenerg.Text) Then
             ' Only one period per month: the first six characters of the stored start date
             ' (yyyyMM) are compared with the month of the typed start date. This check runs only
             ' for insert (1), not for copy (4), and its key comes from Gcode(11).
@@ -158,11 +158,12 @@ ErgSynDt_Load_Error:
             If VB.Trim(Dapenerg.Text) = "" Or VB.Trim(Denerg.Text) = "" Then : ErrMess(11, "", "", 0) : Exit Sub : End If
             '---------------------------------------------------------------------------------
             If Not IsDate(Denerg.Text) Then : Denerg_Leave(Denerg, New System.EventArgs()) : End If
+            If VB.Trim(Denerg.Text) = "" Then : ErrMess(11, "", "", 0) : Exit Sub : End If
             ' Both fields must be non-empty dates here; an end date before the start date is
             ' rejected.
             If CDate(Dapenerg.Text) > CDate(Denerg.Text) Then : ErrMess(11, "", "", 0) : Exit Sub : End If
             '----------------------------------------------------------------------------------
-            If Mid(Dapenerg.Text, 4, 2) <> Mid(Denerg.Text, 4, 2) Then : MsgBox("Οι ημερομηνίες πρέπει να είναι στον ίδιο μήνα.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ") : Exit Sub : End If
+            If Mid(Dapenerg.Text, 4, 7) <> Mid(Denerg.Text, 4, 7) Then : MsgBox("Οι ημερομηνίες πρέπει να είναι στον ίδιο μήνα.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ") : Exit Sub : End If
         End If
         Dim HasErr As Boolean : HasErr = False
         On Error GoTo SaveBut_Click_Error
@@ -173,11 +174,11 @@ ErgSynDt_Load_Error:
                 ' already has a record starting that day, so nothing is inserted.
                 AdoRslt.Open("Select Count(*) From ErgEnerg Where Ccode='" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(11), 1, 10))) & "' And Ecode='" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(11), 11, 10))) & "' And Ltrim(Dapenerg)='" & Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2) & "' And Dtype=1", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
                 If AdoRslt.Fields(0).Value = 1 Then : ErrMess(124, "", "", 0)
-                Else : MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(11), 1, 10))) & "','" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(11), 11, 10))) & "','" & Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2) & "','" & Mid(Denerg.Text, 7, 4) & Mid(Denerg.Text, 4, 2) & Mid(Denerg.Text, 1, 2) & "',0,0," & CDbl(DpHours.Text) * 100 & ",0,1,0)", XX, 1)
+                Else : MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(11), 1, 10))) & "','" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(11), 11, 10))) & "','" & Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2) & "','" & Mid(Denerg.Text, 7, 4) & Mid(Denerg.Text, 4, 2) & Mid(Denerg.Text, 1, 2) & "',0,0," & CLng(CDbl(DpHours.Text) * 100) & ",0,1,0)", XX, 1)
                 End If : AdoRslt.Close()
             ' The percentage is stored times 100, so 12,50 is saved as 1250. The Where clause
             ' matches the record that was opened, so the start date itself can be changed.
-            Case 2 : MisCon.Execute("Update ErgEnerg Set Denerg='" & Mid(Denerg.Text, 7, 4) & Mid(Denerg.Text, 4, 2) & Mid(Denerg.Text, 1, 2) & "',Dapenerg='" & Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2) & "',DpHours=" & CDbl(DpHours.Text) * 100 & " Where Ccode='" & SqlQ(Mid(Lbprog.Gcode(46), 1, 10)) & "' And Ecode='" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(46), 11, 10))) & "' And Dapenerg='" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(46), 21, 8))) & "' And Dtype=1", XX, 1)
+            Case 2 : MisCon.Execute("Update ErgEnerg Set Denerg='" & Mid(Denerg.Text, 7, 4) & Mid(Denerg.Text, 4, 2) & Mid(Denerg.Text, 1, 2) & "',Dapenerg='" & Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2) & "',DpHours=" & CLng(CDbl(DpHours.Text) * 100) & " Where Ccode='" & SqlQ(Mid(Lbprog.Gcode(46), 1, 10)) & "' And Ecode='" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(46), 11, 10))) & "' And Dapenerg='" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(46), 21, 8))) & "' And Dtype=1", XX, 1)
             Case 3 : MisCon.Execute("Delete From ErgEnerg Where Ccode='" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(46), 1, 10))) & "' And Ecode='" & SqlQ(VB.Trim(Mid(Lbprog.Gcode(46), 11, 10))) & "' And Dapenerg='" & SqlQ(Mid(Lbprog.Gcode(46), 21, 8)) & "' And Dtype=1", XX, 1)
         End Select
         ' The dialog closes only when HasErr was not set.
