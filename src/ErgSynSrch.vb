@@ -26,7 +26,11 @@ Public Class ErgSynSrch
         ' new period may be added, and the method leaves without a message.
         If AdoRslt.RecordCount > 0 Then
             AdoRslt.MoveLast()
-            If Trim(AdoRslt.Fields(3).Value) = "" Then Exit Sub
+            Dim Blank As Boolean = (Trim(AdoRslt.Fields(3).Value) = "")
+            ' Puts the cursor back where GetNext left it, so paging continues from there.
+            If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13)
+            AdoRslt.MoveNext()
+            If Blank Then Exit Sub
         End If
         ' Mode read by ErgSynDt: 1 insert, 2 change, 3 delete, 4 copy. FormClosing closes ErgSynDt
         ' when this is not 0.
@@ -79,11 +83,12 @@ Public Class ErgSynSrch
         If Lbprog.Ergasia(33) <> 0 Then ErgSynDt.Close()
     End Sub
     Private Sub ErgSynSrch_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-        ' Any error here is skipped. On the first activation the recordset is not open yet, so
-        ' Close raises an error that Resume Next passes over.
-        On Error GoTo err_
+        ' An error from Close is skipped. On the first activation the recordset is not open yet, so
+        ' Close raises an error that Resume Next passes over. Later errors are reported.
+        On Error Resume Next
         If Reload Then
             AdoRslt.Close()
+            On Error GoTo err_
             ' Gcode(11) holds the company code in characters 1 to 10 and the employee code in 11
             ' to 20. Quotes are doubled for the SQL literal. A static cursor gives RecordCount and
             ' bookmarks.
@@ -94,7 +99,9 @@ Public Class ErgSynSrch
         On Error GoTo 0
         Exit Sub
 err_:
-        Resume Next
+        Reload = False
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Exit Sub
     End Sub
     Private Sub ErgSynSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
@@ -217,6 +224,7 @@ err_:
                 LinStr = Space(78)
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
             LbPrint1.FixTitles("Ευρετήριο Ημερομηνιών Συν-Εργασία", 0, False)
             LbPrint1.FixTitles("Εταιρεία                      |Επώνυμο                       |Ονομα          |Ημ.Εναρξης|Ημ. Λήξης |% Μείωσης|", 1, True)
             LbPrint1.Initprint(110, 2, 0, 0, True, True, False, "", "Sample Company", "")
