@@ -266,6 +266,10 @@ SortErr:
             PrtGrd.PutLine(CStr(AdoRslt.Fields(0).Value & New String(" ", 8 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & New String(" ", 31 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 31 - Len(AdoRslt.Fields(2).Value)) & AdoRslt.Fields(3).Value & New String(" ", 16 - Len(AdoRslt.Fields(3).Value)) & AdoRslt.Fields(4).Value & New String(" ", 6 - Len(AdoRslt.Fields(4).Value)) & AdoRslt.Fields(7).Value & New String(" ", 31 - Len(AdoRslt.Fields(7).Value)) & AdoRslt.Fields(5).Value & New String(" ", 13 - Len(AdoRslt.Fields(5).Value)) & AdoRslt.Fields(8).Value & New String(" ", 31 - Len(AdoRslt.Fields(8).Value)) & AdoRslt.Fields(6).Value & New String(" ", 12 - Len(AdoRslt.Fields(6).Value)) & "1    "), AdoRslt.Fields(0).Value)
             AdoRslt.MoveNext()
         Loop Until AdoRslt.EOF
+        If RecNos(13) <> 0 Then
+            AdoRslt.Bookmark = RecNos(13)
+            AdoRslt.MoveNext()
+        End If
         PrtGrd.FixTitles("Ευρετήριο Υποκαταστημάτων ΙΚΑ", 0, False)
         PrtGrd.FixTitles("Κωδικός|Περιγραφή                     |" & "Διεύθυνση                     |Πόλη           |" & "Τ.Κ. |Επώνυμο-1                     |Τηλέφωνο-1  |" & "Επώνυμο-2                     |Τηλέφωνο-2  |", 1, True)
         PrtGrd.Initprint(179, 2, 0, 0, True, True, False, "", "Sample Company", "")
