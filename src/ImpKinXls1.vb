@@ -209,7 +209,9 @@ EXITP:
         GoTo EXITP
 ERR1:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
-        Resume Next
+        CheckXlsFile = False
+        If WrkBook IsNot Nothing Then WrkBook.Close(False)
+        If Objxls IsNot Nothing Then Objxls.Application.Quit()
 EXITP:
         WrkSht = Nothing
         Objxls = Nothing
@@ -246,7 +248,11 @@ EXITP:
                 Wafm = XlsAfm
                 ' Employees processed before this point have already been written to the database
                 ' and stay written.
-                If Not PreLoad() Then Exit Sub
+                If Not PreLoad() Then
+                    WrkBook.Close(False)
+                    Objxls.Application.Quit()
+                    GoTo EXITP
+                End If
             End If
             WDateStr = WrkSht.Cells(Wrow, 3).value
             ' Marks each day that appears in the sheet. CalcErg treats this flag string as the
@@ -278,6 +284,8 @@ EXITP:
         GoTo EXITP
 ERR1:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
+        If WrkBook IsNot Nothing Then WrkBook.Close(False)
+        If Objxls IsNot Nothing Then Objxls.Application.Quit()
 EXITP:
         WrkSht = Nothing
         Objxls = Nothing
@@ -319,7 +327,7 @@ EXITP:
         PreLoad = True
         Whficcal = 0
         WhficcalCount = 0
-        WorkDays(0) = 0 : WorkDays(1) = 0
+        WorkDays(0) = 0 : WorkDays(1) = 0 : Xdays(1) = 0
         Kin.Ccode = Trim(Ccode.Text)
         Kin.Ecode = ""
         Kin.Ketos = Etos
@@ -359,6 +367,7 @@ FOUNDREC:
         ' The date string is built day first. It parses as the 1st of the month only under a
         ' day/month/year culture, and the same holds for every CDate built this way below.
         Wdate(0) = CDate("1/" & Mhnas & "/" & Etos)
+        DatPos = 0
         If Weekday(Wdate(0), FirstDayOfWeek.Monday) <> 1 Then
             DatPos = Weekday(Wdate(0), FirstDayOfWeek.Monday) - 1
             ' Steps back to the day before the grid's Monday, because the loop adds one day before
@@ -398,7 +407,7 @@ FOUNDREC:
                             ' work day, but is also flagged in Wadia.
                             Mid(Whmer, I, 1) = "1"
                             Mid(Wadia, I, 1) = "1"
-                            If Trim(Wores(I, 0)) & Trim(Wores(I, 1)) & Trim(Wores(I, 2)) & Trim(Wores(I, 3)) <> "" Then
+                            If Trim(Wores(I + DatPos - 1, 0)) & Trim(Wores(I + DatPos - 1, 1)) & Trim(Wores(I + DatPos - 1, 2)) & Trim(Wores(I + DatPos - 1, 3)) <> "" Then
                                 Xdays(1) += 1
                             End If
                         End If
@@ -607,7 +616,7 @@ FOUNDREC:
                 ' complete the first week only when the month does not start on a Monday.
                 Zweek(0) = WlstWeekHours(0) / 10000
                 For J = I To I + 6
-                    If EnergDay(Wdate(0)) Then Zweek(0) += Xhours(J - 1, 0)
+                    If EnergDay(DateTime.FromOADate(Wdate(0).ToOADate() + J - I + 1)) Then Zweek(0) += Xhours(J - 1, 0)
                 Next
                 If Zweek(0) < IIf(PenthErg And Zdays > 5, 5, Zdays) * Wmo Then LstWeekDiff = IIf(PenthErg And Zdays > 5, 5, Zdays) * Wmo - Zweek(0)
             Else
@@ -739,6 +748,9 @@ FOUNDREC:
         Dim K As Byte
         WopenWin = True
         K = 0
+        Do While K < 59 AndAlso Wday(K) <> 0
+            K += 1
+        Loop
         EnhmOra(0) = Wores(J - 1, 1)
         EnhmOra(1) = Wores(J - 1, 3)
 
