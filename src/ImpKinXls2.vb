@@ -170,7 +170,7 @@ Find_End:
         XlsObjc.Application.Quit()
 
         GoTo C_XlsFile_End
-C_XlsFile: MsgBox(Err.Description, MsgBoxStyle.Critical) : Resume Next
+C_XlsFile: MsgBox(Err.Description, MsgBoxStyle.Critical) : W_Ok = False : CheckXlsFile = False : Resume Next
 C_XlsFile_End:
         XlsSheet = Nothing
         XlsObjc = Nothing
@@ -250,6 +250,8 @@ C_XlsFile_End:
 
 IXls_Err:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
+        If Not XlsBook Is Nothing Then XlsBook.Close(False)
+        If Not XlsObjc Is Nothing Then XlsObjc.Application.Quit()
 IXls_End:
         XlsSheet = Nothing
         XlsObjc = Nothing
@@ -399,7 +401,7 @@ IXls_End:
         Call UpdateKinsApd(Kin)
         Call UpdateKinsYper(Kin)
         GoTo C_KinVR_End
-C_KinVH: MsgBox(Err.Description) : Resume
+C_KinVH: MsgBox(Err.Description) : Resume C_KinVR_End
 C_KinVR_End:
         On Error GoTo 0
     End Sub
