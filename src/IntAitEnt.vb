@@ -57,7 +57,7 @@ Public Class IntAitEnt
                 DispOk = True
                 DocElSoft4 = WebBr(0).Document
                 Dim MyLink As MSHTML.HTMLAnchorElement = DocElSoft4.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                MyLink.click()
+                If MyLink IsNot Nothing Then MyLink.click()
                 Delay(3)
             End If
         End If
@@ -90,7 +90,7 @@ Public Class IntAitEnt
     End Sub
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
@@ -189,7 +189,7 @@ errhand:
             DocElSoft.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName").item(0).value = Trim(Rslt(12).Value)
             DocElSoft.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password").item(0).value = Trim(Rslt(13).Value)
             ' The branch check box is clicked only when the second character of Lmemo is 1.
-            If Val(Mid(Rslt(14).Value, 2, 1)) = 1 Then DocElSoft.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UsePararthmaBox").click()
+            If Val(Mid(Rslt(14).Value, 2, 1)) = 1 Then DocElSoft.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UsePararthmaBox").item(0).click()
             Dim MyLink As MSHTML.HTMLInputElement = DocElSoft.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Login").item(0)
             MyLink.click()
         End If
@@ -238,7 +238,7 @@ errhand:
                 If Rslt.RecordCount > 0 Then
                     If ergasim(103).Value <> 3 Then
                         CalcKin.Initialize()
-                        CalcKin.Ccode = ergasim(1).Value
+                        CalcKin.Ccode = ergasim("Ccode").Value
                         CalcKin.Ecode = ergasim(1).Value
                         CalcKin.Ketos = Year(Sdate)
                         CalcKin.Kmonth = Month(Sdate)
@@ -265,14 +265,14 @@ errhand:
                         GetApodoxes(ergasim, Year(Sdate), 0, Month(Sdate), 0, ergasim(58).Value, "", "", 0, 0, 0, "", "", forik)
                         ergasim.Close()
                         ' The rows are ordered by year and month, so stepping back from the last
-                        ' row finds the most recent one at or before the year of Sdate.
+                        ' row finds the most recent one at or before the month of Sdate.
                         ergasim.Open("Select * From ErgIst Where Ccode='" & Replace(Trim(Mid(Gcode(11), 1, 10)), "'", "''") & "' And Ecode='" & Replace(Trim(Mid(Gcode(11), 11, 10)), "'", "''") & "' And Ietos<=" & Year(Sdate) & " Order By Ccode,Ecode,Ietos,Imon", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
                         If ergasim.RecordCount > 0 Then
                             ergasim.MoveLast()
                             Do
                                 ' And binds tighter than Or here, so the test reads (same year and
-                                ' month reached) or (year reached).
-                                If Year(Sdate) = ergasim(2).Value And Month(Sdate) >= ergasim(3).Value Or Year(Sdate) >= ergasim(2).Value Then
+                                ' month reached) or (earlier year).
+                                If Year(Sdate) = ergasim(2).Value And Month(Sdate) >= ergasim(3).Value Or Year(Sdate) > ergasim(2).Value Then
                                     Select Case Rslt(18).Value
                                         Case 0
                                             If Rslt(17).Value = 0 And Rslt(22).Value = 0 And Not pzero = 6 And (Rslt(19).Value = 0 Or (Rslt(19).Value = 1 And Rslt(23).Value = 0 And Rslt(20).Value <= 2)) Then
@@ -387,9 +387,9 @@ errhand:
 errhand:
         Resume Next
     End Sub
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
-        ' When a script in WebBr0 closes the window, the site view comes back to the front and
-        ' WebBr1 is cleared.
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
+        ' When a script in WebBr0 or in the popup in WebBr1 closes its window, the site view comes
+        ' back to the front and WebBr1 is cleared.
         Zord = 0
         FixOrder()
         WebBr(1).Navigate("about:blank")
