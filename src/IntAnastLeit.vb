@@ -51,9 +51,11 @@ Public Class IntAnastLeit
                 ' return at once.
                 DispOk = True
                 aa = WebBr(0).Document
-                bb = aa.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                bb.click()
-                Delay(3)
+                If Not aa Is Nothing Then bb = aa.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If Not bb Is Nothing Then
+                    bb.click()
+                    Delay(3)
+                End If
             End If
         End If
 
@@ -105,7 +107,7 @@ Public Class IntAnastLeit
 		' Printing works only while the portal view is in front.
 		If Zord = 0 Then
 			With WebBr(0)
-				.Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+				.Document.Body.insertAdjacentHTML("BeforeEnd", "")
 				' Option 1 shows the print dialog to the user.
 				.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, 1, 0, 0)
 			End With
@@ -497,7 +499,7 @@ Webbr_NewWindow2_Error:
 	''' When page script closes its window, the portal view returns and the second browser is
 	''' cleared.
 	''' </summary>
-	Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+	Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
 		
 		Zord = 0
 		FixOrder()
