@@ -42,10 +42,12 @@ Public Class IntKykl
                 DispOk = True
 
                 hDoc = WebBr(0).Document
-                hlog = hDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                hlog.click()
-                ' Gives the logout request time to leave before the form is disposed.
-                Delay(3)
+                If Not hDoc Is Nothing Then hlog = hDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If Not hlog Is Nothing Then
+                    hlog.click()
+                    ' Gives the logout request time to leave before the form is disposed.
+                    Delay(3)
+                End If
             End If
         End If
 
@@ -79,7 +81,7 @@ Public Class IntKykl
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         Select Case Zord
             Case 0
-                WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+                WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
                 WebBr(0).ExecWB( _
                     SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End Select
@@ -358,7 +360,7 @@ L0:
 
     End Sub
 
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
 
         ' When the service closes its popup, the view returns to the e-service page and WebBr1 is
         ' cleared.
