@@ -6,7 +6,7 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Public Class IntWelberex
 
     Private Sub IntWelberex_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
 
     ''' <summary>
