@@ -33,9 +33,11 @@ Partial Public Class InterAdXen
                 ' second close comes from DocumentComplete when logout lands on login.aspx.
                 DispOk = True
                 ISOLD = WebBr(0).Document
-                CtrlObj = ISOLD.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                CtrlObj.click()
-                Delay(3)
+                If ISOLD IsNot Nothing Then CtrlObj = ISOLD.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If CtrlObj IsNot Nothing Then
+                    CtrlObj.click()
+                    Delay(3)
+                End If
             End If
         End If
 
@@ -69,7 +71,7 @@ Partial Public Class InterAdXen
     End Sub
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
@@ -224,7 +226,7 @@ erdoz:
                 Case 0 To 2
                     If FrstTm = 0 Then
                         ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$ApozhmeiwshAdeias12View$SKYpobolesList").item(0).value = 116
-                        ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$ApozhmeiwshAdeias12View$SKYpobolesList").items(0).OnChange()
+                        ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$ApozhmeiwshAdeias12View$SKYpobolesList").item(0).OnChange()
                     End If
                     FrstTm = FrstTm + 1
                     Exit Sub
@@ -234,14 +236,14 @@ erdoz:
                     ' The bank code is the first 3 characters of Cmemo, trimmed.
                     ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$StoixeiaApozhmeiwshAdeias12$StoixeiaApozhmeiwshAdeias12View$BankSelectionSelection$ParameterHidden").item(0).Value = Trim(Strings.Left(Rslt.Fields(5).Value, 3))
                     ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$StoixeiaApozhmeiwshAdeias12$StoixeiaApozhmeiwshAdeias12View$BankSelectionSelection$ParameterList").item(0).Value = Trim(Strings.Left(Rslt.Fields(5).Value, 3))
-                    ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$BankSelectionSelection$ParameterList").item(0).Focus()
-                    ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$BankSelectionSelection$ParameterList").item(0).onmouseover()
+                    ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$StoixeiaApozhmeiwshAdeias12$StoixeiaApozhmeiwshAdeias12View$BankSelectionSelection$ParameterList").item(0).Focus()
+                    ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$StoixeiaApozhmeiwshAdeias12$StoixeiaApozhmeiwshAdeias12View$BankSelectionSelection$ParameterList").item(0).onmouseover()
 
                     ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$StoixeiaApozhmeiwshAdeias12$StoixeiaApozhmeiwshAdeias12View$IBANBox").item(0).Focus()
                     ISOLD.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$ApozhmeiwshAdeias12Control$StoixeiaApozhmeiwshAdeias12$StoixeiaApozhmeiwshAdeias12View$IBANBox").item(0).Value = Rslt.Fields(4).Value
                     Application.DoEvents()
 
-                    CtrlObj = ISOLD.getElementsByName("StoixeiaApozhmeiwshAdeias12EkproswpouTabId").items(0)
+                    CtrlObj = ISOLD.getElementsByName("StoixeiaApozhmeiwshAdeias12EkproswpouTabId").item(0)
                     CtrlObj.click()
                     Application.DoEvents()
                     If Trim(Rslt.Fields(3).Value) <> "" Then
@@ -301,7 +303,7 @@ erdw:
     ''' <summary>
     ''' When the popup closes, the portal view returns and WebBr1 is blanked.
     ''' </summary>
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         Zord = 0
         Call FixOrder()
         Me.WebBr(1).Navigate("about:blank")
