@@ -67,7 +67,7 @@ Public Class InterAdia
                 Dim DocElm As mshtml.HTMLDocument = WebBr(0).Document
                 Dim AppElm As mshtml.HTMLAnchorElement
                 AppElm = DocElm.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                AppElm.click()
+                If AppElm IsNot Nothing Then AppElm.click()
                 Delay(3)
             End If
         End If
@@ -349,7 +349,7 @@ AdErr:
             ' FrstTm is the step on the leave page. 0 picks the branch and submission type. 1 sets
             ' the year and the representative. 2 opens the employee tab and presses Add. 3 fills
             ' one employee. Each step runs on the next completed load. Step 3 repeats on every
-            ' later load, and MoveNext at its end moves to the next record.
+            ' later load until the records run out, and MoveNext at its end moves to the next record.
             Select Case FrstTm
 
                 Case 0
@@ -441,7 +441,7 @@ AdErr:
                     ' Each number is written to the visible igtxt editor, the named input and the
                     ' hidden _p value, and is then focused.
                     DocElm.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DaysRightEdit").item(0).value = CStr(Dad)
-                    DocElm.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DaysRightEdit").item(0).Value = CStr(Dad)
+                    DocElm.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$YearHolidayControl$ErgazomenoiYearHolidayTab$ErgazomenosYearHoliday$ErgazomenosYearHolidayView$DaysRightEdit").item(0).Value = CStr(Dad)
                     DocElm.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DaysRightEdit_p").item(0).Value = CStr(Dad)
                     DocElm.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DaysRightEdit").item(0).focus()
 
@@ -487,13 +487,14 @@ AdErr:
                     ' Days owed beyond the days taken plus Lad(1) rounded are reported as carried
                     ' over. E.g. Dad 20, Lad(0) 12 and Lad(1) 3.4 give 20 - 12 - 3 = 5. Math.Round
                     ' rounds halves to even, so 2.5 becomes 2.
-                    If Dad > Lad(0) + Math.Round(Lad(1), 0) Then LstAd(2) = LstAd(2) & " ΤΟ ΥΠΟΛΟΙΠΟ ΤΗΣ ΑΔΕΙΑΣ ΜΕΤΑΦΕΡΕΤΑΙ ΣΤΟ 2021 (Ημέρες=" & Dad - Lad(0) - Math.Round(Lad(1), 0) & ")"
+                    If Dad > Lad(0) + Math.Round(Lad(1), 0) Then LstAd(2) = LstAd(2) & " ΤΟ ΥΠΟΛΟΙΠΟ ΤΗΣ ΑΔΕΙΑΣ ΜΕΤΑΦΕΡΕΤΑΙ ΣΤΟ " & CStr(Val(PrtBibAd.Etos.Text) + 1) & " (Ημέρες=" & Dad - Lad(0) - Math.Round(Lad(1), 0) & ")"
                     If LstAd(2) <> "" Then DocElm.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$YearHolidayControl$ErgazomenoiYearHolidayTab$ErgazomenosYearHoliday$ErgazomenosYearHolidayView$CommentsBox").item(0).Value = LstAd(2)
                     DocElm.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$YearHolidayControl$ErgazomenoiYearHolidayTab$ErgazomenosYearHoliday$ErgazomenosYearHolidayView$CommentsBox").item(0).focus()
 
                     ' Telos f8orton
 
                     Rslt.MoveNext()
+                    If Rslt.EOF Then FrstTm = 4
 
             End Select
 
@@ -549,7 +550,7 @@ Errh:
 
     End Sub
 
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
 
         Zord = 0
         FixOrder()
@@ -906,7 +907,7 @@ Errh:
         EaApod(1) = EaApod(1) - EaApod(0)
 
         ' When only paid-off leave pay exists, the whole allowance moves to index 1.
-        If AdApod(1) <> 0 And AdApod(0) = 0 And EaApod(0) <> 0 Then EaApod(1) = EaApod(0) : EaApod(0) = 0
+        If AdApod(1) <> 0 And AdApod(0) = 0 And EaApod(0) <> 0 Then EaApod(1) = EaApod(1) + EaApod(0) : EaApod(0) = 0
 
         Exit Sub
 
