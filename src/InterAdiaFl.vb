@@ -12,7 +12,9 @@ Public Class InterAdiaFl
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         ' Printing applies only to the main browser.
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "<THEAD style='display: table-header-group;'><TR><TD><DIV style='page-break-before: always; height: 5mm'></DIV></TD></TR></THEAD>")
+            If WebBr(0).Document.getElementById("PrtPageBrk") Is Nothing Then
+                WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "<THEAD style='display: table-header-group;'><TR><TD><DIV id='PrtPageBrk' style='page-break-before: always; height: 5mm'></DIV></TD></TR></THEAD>")
+            End If
 
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
@@ -45,8 +47,10 @@ Public Class InterAdiaFl
             DispOk = True
             Dim docAmk As MSHTML.HTMLDocument = WebBr(0).Document
             Dim objAElement As MSHTML.HTMLAnchorElement = docAmk.getElementById("ctl00_ctl00_ContentHolder_Logout")
-            objAElement.click()
-            Delay(3)
+            If Not objAElement Is Nothing Then
+                objAElement.click()
+                Delay(3)
+            End If
         End If
 
         Me.Dispose()
@@ -208,7 +212,7 @@ ErrorHandler:
     ''' <summary>
     ''' When the popup closes, the main browser comes back to the front and WebBr(1) is blanked.
     ''' </summary>
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         Zord = 0
         FixOrder()
         WebBr(1).Navigate("about:blank")
