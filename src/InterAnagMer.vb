@@ -30,7 +30,7 @@ Friend Class InterAnagMer
                 DispOk = True
                 Dim apeuth As MSHTML.HTMLDocument = WebBr(0).Document
                 Dim ApLnk As HTMLAnchorElement = apeuth.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                ApLnk.click()
+                If ApLnk IsNot Nothing Then ApLnk.click()
                 ' This waits so the logout request can be sent before the form and its browsers
                 ' are disposed.
                 Delay(3)
@@ -60,7 +60,7 @@ Friend Class InterAnagMer
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         ' The print button only prints the portal page, and only while that page is in front.
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
@@ -395,7 +395,7 @@ FinVar:
 SifVar:
         Resume Next
     End Sub
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         ' When the popup closes, the portal page comes back to the front and the popup browser is
         ' blanked for the next receipt.
         Zord = 0
