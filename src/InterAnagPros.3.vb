@@ -550,7 +550,7 @@ Partial Public Class InterAnagPros
                         ProErg.MoveLast()
 
                         Do
-                            If (Year(Sdate) = ProErg.Fields(2).Value And Month(Sdate) >= ProErg.Fields(3).Value) Or Year(Sdate) >= ProErg.Fields(2).Value Then
+                            If (Year(Sdate) = ProErg.Fields(2).Value And Month(Sdate) >= ProErg.Fields(3).Value) Or Year(Sdate) > ProErg.Fields(2).Value Then
                                 ' Hourly pay depends on category field Count - 39. Field 5 of the
                                 ' history row divided by 1000 is the divisor for cases 0 and 1.
                                 Select Case Rslt.Fields(Rslt.Fields.Count - 39).Value
@@ -857,7 +857,7 @@ Partial Public Class InterAnagPros
                         WbRl = WebBr(0).Document
                         WbRl.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).value = Val(Rslt.Fields(23).Value) 'perifereia
                         WbRl.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).focus()
-                        WbRl.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0)
+                        WbRl.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).fireevent("onchange")
                     Else
                         ' With no region on record the lists are skipped and Tmr is started with a
                         ' 5 second interval. FrstTm still moves on to 4.
