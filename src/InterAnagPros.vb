@@ -120,6 +120,7 @@ Partial Public Class InterAnagPros
     Dim FrstTm, YekaCod As Byte
     Dim DispOk As Boolean
     Dim WebBr() As AxSHDocVw.AxWebBrowser
+    Dim PrtDoc As Object
 
     Private Sub InterAnagPros_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If DispOk Then Exit Sub
@@ -135,7 +136,7 @@ Partial Public Class InterAnagPros
                 DispOk = True
                 Dim doc = CType(WebBr(0).Document, mshtml.HTMLDocument)
                 Dim Lbt As mshtml.HTMLAnchorElement = CType(doc.getElementById("ctl00_ctl00_ContentHolder_Logout"), mshtml.HTMLAnchorElement)
-                Lbt.click()
+                If Lbt IsNot Nothing Then Lbt.click()
                 ' This waits so the logout request can go out before the recordsets are released
                 ' and the form disposed.
                 Delay(3)
@@ -216,8 +217,11 @@ Partial Public Class InterAnagPros
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         ' Printing works only while Zord is 0.
         If Zord = 0 Then
-            ' A copy of the body is appended to itself, so the printout holds the page twice.
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0).Document.body.Innerhtml)
+            ' A copy of the body is appended to itself once per page, so the printout holds the page twice.
+            If PrtDoc IsNot WebBr(0).Document Then
+                WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0).Document.body.Innerhtml)
+                PrtDoc = WebBr(0).Document
+            End If
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
