@@ -3,7 +3,7 @@ Option Explicit On
 Public Class InterApd
 	Inherits System.Windows.Forms.Form
 	Dim Buffer As String
-	Dim Sums(3) As Integer
+	Dim Sums(3) As Long
 	Dim FldCnt As Short
 	Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click
 		Me.Close()
@@ -36,21 +36,22 @@ Public Class InterApd
 		FileName.Text = FlExtName
 		CountCtrls(Me, FldCnt)
 		ToolTip1.SetToolTip(FileName, "Πατήστε CTRL-C για αντιγραφή του αρχείου καί CTRL-V για επικόλληση στην σελίδας του ΙΚΑ στο πεδίο Αρχείο προς αποστολή")
-		Me.Top = CInt((MainClWid - Me.Height) / 3)
-		Me.Left = CInt((MainClHei - Me.Width) / 2)
+		Me.Top = CInt((MainClHei - Me.Height) / 3)
+		Me.Left = CInt((MainClWid - Me.Width) / 2)
 		SendData()
 	End Sub
 	
 	Private Sub SendData()
 		' Any error, such as a missing file, resumes at the next statement, so the totals may stay
 		' zero and the filing window still opens.
+		Dim FileErr As Boolean = False
 		On Error GoTo nofl
 		OikApd = False
 		UserName.Text = IkaCode
 		PassWord.Text = IkaPass
 		FileOpen(1, FlExtName, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
 		Buffer = New String(" "c, 414)
-		Input(1, Buffer)
+		Buffer = LineInput(1)
 		' The first record holds the totals in fixed columns: 8 characters from 337, then two
 		' 12-character amounts from 345 and 357.
 		Sums(0) = Val(Mid(Buffer, 337, 8))
@@ -58,8 +59,8 @@ Public Class InterApd
 		Sums(2) = Val(Mid(Buffer, 357, 12))
 		Sums(3) = 0
 		' Each later record starting with "2" counts as one employee.
-		Do Until EOF(1)
-			Input(1, Buffer)
+		Do Until FileErr OrElse EOF(1)
+			Buffer = LineInput(1)
 			If Strings.Left(Buffer, 1) = "2" Then
 				Sums(3) = Sums(3) + 1
 			End If
@@ -78,6 +79,7 @@ Public Class InterApd
 		GoTo done
 		
 nofl: 
+		FileErr = True
 		Resume Next
 done: 
 		On Error GoTo 0
