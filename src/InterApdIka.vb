@@ -101,7 +101,7 @@ Public Class InterApdIka
         Else
             Buffer = Space(614)
         End If
-        Input(1, Buffer)
+        Buffer = LineInput(1)
         '** Periehomeno Arxeiou
         ApdType = Val(Mid(Buffer, 17, 1)) : If ApdType = 4 Then ApdType = 2
         If Not OikApd Then
@@ -120,6 +120,7 @@ Public Class InterApdIka
         '* Testarisma error
 FileNotFound:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
         Me.Close()
     End Sub
     '***************************************************************************************
