@@ -96,7 +96,7 @@ Partial Class InterApdTeka
         Me.WebCtrl.Size = New System.Drawing.Size(537, 338)
         Me.WebCtrl.TabIndex = 9
         Me.WebCtrl.Text = "WebControl1"
-        Me.WebCtrl.WebView = Me.WebViewApod
+        Me.WebCtrl.WebView = Me.WebView
         '
         'InterApdTeka
         '
