@@ -99,7 +99,7 @@ Partial Friend Class InterApdTeka
         Else
             Buffer = New String(CChar(" "), 614)
         End If
-        Input(1, Buffer)
+        Buffer = LineInput(1)
         ' Character 17 holds the statement type. Type 4 is folded into 2, so every type other than
         ' 1 is sent as '04'.
         ApdType = Val(Mid(Buffer, 17, 1))
@@ -119,6 +119,7 @@ Partial Friend Class InterApdTeka
         Me.WebView.LoadUrl("https://apps.ika.gr/eAPDssoTEKA/faces/secureAll/index.xhtml")
         GoTo trylooopend
 errSendData:
+        FileClose(1)
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Me.Close()
 trylooopend:
