@@ -62,8 +62,10 @@ Partial Friend Class InterCovid
 			If (VB.Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebView(0).Url, 13) = "))/login.aspx") = False And (VB.Left(WebView(0).Url, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebView(0).Url, 27) = "))/login.aspx?ReturnUrl=%2f") = False Then
 				DispOk = True
                 Elem = WebView(0).GetDOMWindow().document.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                Elem.InvokeFunction("click")
-                Delay(3)
+                If Elem IsNot Nothing Then
+                    Elem.InvokeFunction("click")
+                    Delay(3)
+                End If
 			End If
 		End If
 		If Rslt.State = 1 Then Rslt.Close()
@@ -243,8 +245,8 @@ EXIT0:
             ' it.
             UniqeCon = Mid(WebView(0).Url, 30, 24)
 
-            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName')[0].value = '" & Trim(Rslt.Fields(2).Value) & "';")
-            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password')[0].value = '" & Trim(Rslt.Fields(3).Value) & "';")
+            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName')[0].value = '" & Replace(Replace(Trim(Rslt.Fields(2).Value), "\", "\\"), "'", "\'") & "';")
+            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password')[0].value = '" & Replace(Replace(Trim(Rslt.Fields(3).Value), "\", "\\"), "'", "\'") & "';")
             ' If the second character of Lmemo is 1, the branch checkbox is ticked before Login is
             ' clicked.
             If Val(Mid(Rslt.Fields(4).Value, 2, 1)) = 1 Then
@@ -539,8 +541,10 @@ FORGET:
         On Error GoTo FORGET
         WebView(1).LoadUrl("about:blank")
         Delay(3)
+        Dim OldView As EO.WebBrowser.WebView = WebCtrl(1).WebView
         WebCtrl(1).WebView = e.WebView
         WebView(1) = e.WebView
+        If OldView IsNot Nothing AndAlso OldView IsNot e.WebView Then OldView.Dispose()
         e.Accepted = True
         Zord = 1
         FixOrder()

@@ -43,6 +43,10 @@ Namespace EO.WebBrowser
             LoadTimer.Stop()
         End Sub
 
+        Public Sub Dispose()
+            LoadTimer.Dispose()
+        End Sub
+
         Public Function GetDOMWindow() As DOM.Window
             Return CurWindow
         End Function
