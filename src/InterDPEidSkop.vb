@@ -23,8 +23,8 @@ Public Class InterDPEidSkop
 			Else
 				DispOk = True
 				htmlDoc = WebBr.Document
-				htmlAnc = htmlDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-				htmlAnc.click()
+				If Not htmlDoc Is Nothing Then htmlAnc = htmlDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
+				If Not htmlAnc Is Nothing Then htmlAnc.click()
 				' Pauses before disposal so the logout click can reach the site.
 				Call Delay(3)
 			End If
@@ -45,7 +45,7 @@ Public Class InterDPEidSkop
 		End If
 	End Function
 	Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
-		WebBr.Document.Body.insertAdjacentHTML("BeforeEnd", WebBr)
+		WebBr.Document.Body.insertAdjacentHTML("BeforeEnd", "")
 		WebBr.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
 	End Sub
 	Private Sub InterDPEidSkop_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -172,6 +172,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        FileClose(1)
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
     End Sub
 
