@@ -37,8 +37,10 @@ Partial Public Class InterEmvol
             If (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(") And (VB.Right(WebBr(0).LocationURL, 13) = "))/login.aspx") Or (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(") And (VB.Right(WebBr(0).LocationURL, 27) = "))/login.aspx?ReturnUrl=%2f") Then
             Else
                 DispOk = True
-                Dim htmlElement As MSHTML.HTMLAnchorElement = CType(CType(WebBr(0).Document, MSHTML.HTMLDocument).getElementById("ctl00_ctl00_ContentHolder_Logout"), MSHTML.HTMLAnchorElement)
-                htmlElement.click()
+                Dim htmlDoc As MSHTML.HTMLDocument = TryCast(WebBr(0).Document, MSHTML.HTMLDocument)
+                Dim htmlElement As MSHTML.HTMLAnchorElement = Nothing
+                If htmlDoc IsNot Nothing Then htmlElement = CType(htmlDoc.getElementById("ctl00_ctl00_ContentHolder_Logout"), MSHTML.HTMLAnchorElement)
+                If htmlElement IsNot Nothing Then htmlElement.click()
                 Delay(3)
             End If
         End If
@@ -72,7 +74,7 @@ Partial Public Class InterEmvol
 
 	Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
 
-        If Zord = 0 Then WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+        If Zord = 0 Then WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
         WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
 
 	End Sub
