@@ -29,7 +29,7 @@ Public Class InterKatPros
         Doc = WebBr(0).Document
 		
 		Anch = Doc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-		Anch.click()
+		If Not Anch Is Nothing Then Anch.click()
 		Delay(3)
 Ok: 
         ' The export file is deleted on the first pass through FormClosing only, whether or not a
@@ -68,7 +68,7 @@ Ok:
 	
 	Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
 		
-		If Zord = 0 Then WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+		If Zord = 0 Then WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
 		' The print dialog is shown to the user, and only the main browser is ever printed.
 		If Zord = 0 Then WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
 		
@@ -571,7 +571,7 @@ Counter_Err:
 	''' When a page closes its window, the view returns to WebBr(0) and WebBr1 is cleared for the
 	''' next pop-up.
 	''' </summary>
-	Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+	Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
 		Zord = 0
 		Call FixOrder()
 		WebBr(1).Navigate("about:blank")
