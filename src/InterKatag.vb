@@ -140,10 +140,12 @@ Imports Norneto.Lbmodule
                 ' Set before the click so that a second FormClosing skips the logout.
                 DispOk = True
                 Dim htmlDoc As MSHTML.HTMLDocument = WebBr(0).Document
-                ' Requires the current page to hold the logout anchor with this id.
+                ' Clicks the logout anchor with this id when the current page holds it.
                 Dim htmlAnchor As MSHTML.HTMLAnchorElement = htmlDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                htmlAnchor.click()
-                Lbmodule.Delay(3)
+                If Not htmlAnchor Is Nothing Then
+                    htmlAnchor.click()
+                    Lbmodule.Delay(3)
+                End If
             End If
         End If
         ' State 1 is adStateOpen; Close is called only on an open recordset.
@@ -188,7 +190,7 @@ Imports Norneto.Lbmodule
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         ' Printing works only on the WebBr(0) view, which is selected when Zord is 0.
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
