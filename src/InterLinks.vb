@@ -65,6 +65,7 @@ Ok:
             Call Exodos()
             Exit Function
         End If
+        ProcessCmdKey = MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub InterLinks_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
