@@ -53,8 +53,8 @@ Public Class InterMath
 				' once.
 				DispOk = True
 				Cx = WebBr(0).Document
-				Celem = Cx.getElementById("ctl00_ctl00_ContentHolder_Logout")
-				Celem.click()
+				If Not Cx Is Nothing Then Celem = Cx.getElementById("ctl00_ctl00_ContentHolder_Logout")
+				If Not Celem Is Nothing Then Celem.click()
 				' This pauses after the click before the form and its browsers are disposed.
 				Delay(3)
 			End If
@@ -102,7 +102,7 @@ Public Class InterMath
 	Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
 		
 		If Zord = 0 Then
-			WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+			WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
 			' This prints the site page with the print dialog shown. It runs only while WebBr(0)
 			' is on top.
 			WebBr(0).ExecWB(OLECMDID.OLECMDID_PRINT, OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
@@ -122,7 +122,7 @@ Public Class InterMath
 	Private Sub InterMath_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		FrstTm = 0
 		YekaCod = 0
-		DispOk = True
+		DispOk = False
 		' This gives two elements, 0 and 1.
 		ReDim WebBr(1)
 		
@@ -640,7 +640,7 @@ L1:
 					Else
 						Mes = ""
 						For i = 0 To 6
-							If Trim(Mid(Rslt.Fields.Item(Rslt.Fields.Count - 50).Value, i * 10 + 1, 10) & Mid(Rslt.Fields.Item(Rslt.Fields.Count - 30).Value, i * 10 + 71, 10)) <> "" Then
+							If Trim(Mid(Rslt.Fields.Item(Rslt.Fields.Count - 50).Value, i * 10 + 1, 10)) <> "" Then
 								Select Case i
 									Case 0
 										Mes = Mes & "ΔΕ "
@@ -825,7 +825,7 @@ L0:
 	''' <summary>
 	''' The form switches back to WebBr(0) and clears WebBr(1) for the next popup.
 	''' </summary>
-	Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+	Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
 		Zord = 0
 		FixOrder()
 		WebBr(1).Navigate("about:blank")
