@@ -10,7 +10,7 @@ Partial Public Class InterMazSynB
     Dim UniqeCon As String
     Dim YekaCod As Byte
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
-        WebBr.Document.Body.insertAdjacentHTML("BeforeEnd", WebBr)
+        WebBr.Document.Body.insertAdjacentHTML("BeforeEnd", "")
         WebBr.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, _
             SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
     End Sub
@@ -118,9 +118,11 @@ ErrHand:
             Dim WinD As MSHTML.HTMLDocument
             WinD = WebBr.Document
             Dim Logoff As MSHTML.HTMLAnchorElement
-            Logoff = WinD.getElementById("ctl00_ctl00_ContentHolder_Logout")
-            Logoff.click()
-            Delay(3)
+            If Not WinD Is Nothing Then Logoff = WinD.getElementById("ctl00_ctl00_ContentHolder_Logout")
+            If Not Logoff Is Nothing Then
+                Logoff.click()
+                Delay(3)
+            End If
         End If
         MyBase.Dispose()
     End Sub
