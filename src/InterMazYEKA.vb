@@ -17,7 +17,7 @@ Public Class InterMazYEKA
         Dim txt As Object
         txt = WebBr.Document.Body
 
-        txt.insertAdjacentHTML("BeforeEnd", WebBr)
+        txt.insertAdjacentHTML("BeforeEnd", "")
 
         ''ΕΚΤΥΠΩΣΗ
         WebBr.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, _
@@ -166,10 +166,10 @@ ErrHand:
             Dim hd As MSHTML.HTMLDocument
             hd = WebBr.Document
             Dim dh As MSHTML.HTMLAnchorElement
-            dh = hd.getElementById("ctl00_ctl00_ContentHolder_Logout")
-            dh.click()
+            If Not hd Is Nothing Then dh = hd.getElementById("ctl00_ctl00_ContentHolder_Logout")
+            If Not dh Is Nothing Then dh.click()
             Delay(3)
         End If
-        Call MyBase.Dispose()
+        Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf MyBase.Dispose))
     End Sub
 End Class
