@@ -75,6 +75,8 @@ Partial Public Class InterOfeiles
     End Sub
     Private Sub Ccode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ccode.Leave
         If IsNothing(RstRslt) Then Exit Sub 'program is closing
+        IkaCode = ""
+        IkaPass = ""
         If Trim(Ccode.Text) = "" Then
             Cepon.Text = ""
         Else
