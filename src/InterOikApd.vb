@@ -4,7 +4,7 @@ Partial Public Class InterOikApd
 	Inherits System.Windows.Forms.Form
 	
 	Dim Buffer As String
-	Dim Sums(3) As Integer
+	Dim Sums(3) As Long
 	Dim I As Short
 	Dim FldCnt As Short
 	
@@ -51,7 +51,7 @@ Partial Public Class InterOikApd
 		PassWord.Text = OikIpass
 		FileOpen(1, FlExtName, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
 		Buffer = New String(CChar(" "), 614)
-		Input(1, Buffer)
+		Buffer = LineInput(1)
 		' Totals come from fixed 1-based columns of the first line: days 548-555, earnings
 		' 536-547, contributions 556-567.
 		Sums(0) = Val(Mid(Buffer, 548, 8))
@@ -59,7 +59,7 @@ Partial Public Class InterOikApd
 		Sums(2) = Val(Mid(Buffer, 556, 12))
 		Sums(3) = 0
 		Do Until EOF(1)
-			Input(1, Buffer)
+			Buffer = LineInput(1)
 			' Only lines starting with "2" are counted as employees; the first line was read
 			' above, so it is never counted.
 			If Microsoft.VisualBasic.Left(Buffer, 1) = "2" Then
@@ -75,7 +75,11 @@ Partial Public Class InterOikApd
 		InterApdIka.ShowDialog()
 		GoTo Telos
 Errori: 
-		Resume Next
+		MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+		Resume Kleise
+Kleise: 
+		On Error Resume Next
+		FileClose(1)
 Telos: 
 		On Error GoTo 0
 	End Sub
