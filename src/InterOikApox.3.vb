@@ -470,7 +470,7 @@ Partial Public Class InterOikApox
                 ErgCmd.Parameters.Append(ErgCmd.CreateParameter("Ccode", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Trim(Rslt.Fields(0).Value)))
                 ErgCmd.Parameters.Append(ErgCmd.CreateParameter("Ecode", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Trim(Rslt.Fields(1).Value)))
                 SqlErg.Open(ErgCmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
-                If Rslt.RecordCount > 0 Then
+                If SqlErg.RecordCount > 0 Then
                     GetApodoxes(SqlErg, Year(Sdate), 0, Month(Sdate), 0, SqlErg.Fields(58).Value, "", "", 0, 0, 0, "", "", N)
                 End If
                 SqlErg.Close()
