@@ -167,8 +167,9 @@ Partial Public Class InterOikApox
                 ' not click logout again.
                 DispOk = True
                 Dim Hdoc As MSHTML.HTMLDocument = WebBr(0).Document
-                Dim Alink As MSHTML.HTMLAnchorElement = Hdoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                Alink.click()
+                Dim Alink As MSHTML.HTMLAnchorElement = Nothing
+                If Hdoc IsNot Nothing Then Alink = Hdoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If Alink IsNot Nothing Then Alink.click()
                 Lbmodule.Delay(3)
             End If
         End If
@@ -198,7 +199,7 @@ Partial Public Class InterOikApox
         ' Printing acts only when Zord is 0.
         Select Case Zord
             Case 0
-                WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+                WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
                 WebBr(0).ExecWB(OLECMDID.OLECMDID_PRINT, OLECMDEXECOPT.OLECMDEXECOPT_DONTPROMPTUSER, 0, 0)
             Case 1
         End Select
