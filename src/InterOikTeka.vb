@@ -1,7 +1,7 @@
 Public Class InterOikTeka
 
     Dim Buffer As String
-    Dim Sums(3) As Integer
+    Dim Sums(3) As Long
     Dim I, FldCnt As Int16
 
     Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click
@@ -45,6 +45,7 @@ Public Class InterOikTeka
 
     Sub SendData()
         On Error GoTo ErrSub
+        Dim ReadFailed As Boolean = False
 
         OikApd = True
 
@@ -54,15 +55,15 @@ Public Class InterOikTeka
         FileOpen(1, FlExtName, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
 
         Buffer = Space(614)
-        Input(1, Buffer)
+        Buffer = LineInput(1)
         ' The first record holds totals at fixed 1-based columns: earnings 536-547, days 548-555,
         ' contributions 556-567.
         Sums(0) = Val(Mid(Buffer, 548, 8))
         Sums(1) = Val(Mid(Buffer, 536, 12))
         Sums(2) = Val(Mid(Buffer, 556, 12))
         Sums(3) = 0
-        While Not EOF(1)
-            Input(1, Buffer)
+        While Not ReadFailed AndAlso Not EOF(1)
+            Buffer = LineInput(1)
             If Strings.Left(Buffer, 1) = "2" Then
                 ' Only records after the first whose first character is "2" are counted as
                 ' employees.
@@ -82,6 +83,7 @@ Public Class InterOikTeka
 ErrSub:
         ' Any error continues at the next statement, so the submission window still opens with
         ' whatever totals were read.
+        ReadFailed = True
         Resume Next
 EndSub:
         On Error GoTo 0
