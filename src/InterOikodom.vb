@@ -21,8 +21,10 @@ Public Class InterOikodom
 			Dim pDoc As MSHTML.HTMLDocument : pDoc = WebBr1.Document
 			Dim EventTarget As HTMLAnchorElement
 			EventTarget = pDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-			EventTarget.click()
-			Delay(3)
+			If Not EventTarget Is Nothing Then
+				EventTarget.click()
+				Delay(3)
+			End If
 		End If
 		MyBase.Dispose()
 	End Sub
@@ -40,7 +42,7 @@ Public Class InterOikodom
 	
 	Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
 		If Zord = 0 Then
-			WebBr1.Document.Body.insertAdjacentHTML("BeforeEnd", WebBr1)
+			WebBr1.Document.Body.insertAdjacentHTML("BeforeEnd", "")
 			WebBr1.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
 		End If
 	End Sub
