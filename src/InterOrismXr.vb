@@ -41,11 +41,13 @@ Public Class InterOrismXr
 			' meaning a session is signed in.
 			If Not (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebBr(0).LocationURL, 13) = "))/login.aspx") And Not (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebBr(0).LocationURL, 27) = "))/login.aspx?ReturnUrl=%2f") Then
                 DispOk = True
-                KeepMyView = WebBr(0).Document
-                Lytra = KeepMyView.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                Lytra.click()
-                ' This gives the logout click time to be handled before the browsers are disposed.
-                Call Delay(3)
+                KeepMyView = TryCast(WebBr(0).Document, MSHTML.HTMLDocument)
+                If KeepMyView IsNot Nothing Then Lytra = TryCast(KeepMyView.getElementById("ctl00_ctl00_ContentHolder_Logout"), MSHTML.HTMLAnchorElement)
+                If Lytra IsNot Nothing Then
+                    Lytra.click()
+                    ' This gives the logout click time to be handled before the browsers are disposed.
+                    Call Delay(3)
+                End If
             End If
         End If
 		' Erslt is always opened and closed within a single stage, so it only needs to be released
@@ -89,7 +91,7 @@ Public Class InterOrismXr
 
 	Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
 		If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
 	End Sub
@@ -613,7 +615,8 @@ Errgron:
 				Else
 					' With no region code the location cascade never starts, so the remaining
 					' lists are set from the timer instead. The timer is armed here only when the
-					' region is empty, and at stage 6 only when it is set, so Tmr_Tick runs once.
+					' region is empty, and otherwise at the stage where the cascade stops, so
+					' Tmr_Tick runs once.
 					Tmr.Enabled = True
 					Tmr.Interval = 5000
 				End If
@@ -638,6 +641,7 @@ Errgron:
 								KeepMyView.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).value = CStr(AA)
 								KeepMyView.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).focus()
 								KeepMyView.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).fireevent("onchange")
+								AA = -1
 								Exit Do
 							End If
 							Erslt.MoveNext()
@@ -646,6 +650,11 @@ Errgron:
 					Erslt.Close()
 				End If
 				FrstTm = 5
+				If AA <> -1 And Trim(Rslt.Fields(23).Value) <> "" Then
+					FrstTm = 7
+					Tmr.Enabled = True
+					Tmr.Interval = 5000
+				End If
 				System.Windows.Forms.Application.DoEvents()
 				GoTo Errexit
 			ElseIf FrstTm = 5 Then
@@ -664,6 +673,7 @@ Errgron:
 								KeepMyView.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).value = CStr(AA)
 								KeepMyView.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).focus()
 								KeepMyView.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).fireevent("onchange")
+								AA = -1
 								Exit Do
 							End If
 							Erslt.MoveNext()
@@ -672,6 +682,11 @@ Errgron:
 					Erslt.Close()
 				End If
 				FrstTm = 6
+				If AA <> -1 And Trim(Rslt.Fields(23).Value) <> "" Then
+					FrstTm = 7
+					Tmr.Enabled = True
+					Tmr.Interval = 5000
+				End If
 				System.Windows.Forms.Application.DoEvents()
 				GoTo Errexit
 			ElseIf FrstTm = 6 Then
@@ -734,7 +749,7 @@ Errexit:
 		On Error GoTo 0
 	End Sub
 
-	Private Sub WebBr_BeforeNavigate2(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_BeforeNavigate2Event) Handles WebBr0.BeforeNavigate2, WebBr0.BeforeNavigate2
+	Private Sub WebBr_BeforeNavigate2(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_BeforeNavigate2Event) Handles WebBr0.BeforeNavigate2, WebBr1.BeforeNavigate2
 		Dim URL As String, TarFra As String, Cancel As String
 		URL = eventArgs.uRL.ToString()
 		TarFra = eventArgs.targetFrameName
@@ -760,7 +775,7 @@ Errgron:
 		Resume Next
 	End Sub
 
-	Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+	Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
 		' When the portal closes its window, the view returns to the portal and the second browser
 		' is cleared.
 		Zord = 0
