@@ -44,7 +44,7 @@ Errhand:
     End Function
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
 
-        WebBr.Document.Body.insertAdjacentHTML("BeforeEnd", WebBr)
+        WebBr.Document.Body.insertAdjacentHTML("BeforeEnd", "")
         WebBr.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
 
     End Sub
@@ -214,7 +214,7 @@ ErrHandler:
     Private Sub SendData()
 
         On Error GoTo ErrHandler
-        If Dir(FlExtName) = "" Then MsgBox("To αρχείο οριστικής δεν υπάρχει." & " (Εταιρεία:" & LbEktyp.CompCode & ")", MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ") : Close()
+        If Dir(FlExtName) = "" Then MsgBox("To αρχείο οριστικής δεν υπάρχει." & " (Εταιρεία:" & LbEktyp.CompCode & ")", MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ") : Close() : Exit Sub
 
         FileName.Text = FlExtName
         ' Resets the per-run counters; FrstIn lets the login page be filled once.
@@ -242,6 +242,7 @@ ErrHandler:
         Dim WbFld As MSHTML.HTMLInputElement
         PosNo = PosNo + 1
         Do
+NextFld:
             wbd = WebBr.Document
 
             If wbd.all.item(PosNo).tagname = "INPUT" Then
@@ -282,9 +283,9 @@ Errhand:
 
         PosNo = PosNo + 1
         If PosNo > wbd.all.length - 1 Then Exit Sub
-        ' An element that throws moves the cursor on by one and retries the failed line; past the
+        ' An element that throws moves the cursor on by one and resumes the scan from there; past the
         ' last element the field is skipped silently.
-        Resume
+        Resume NextFld
 
     End Sub
 
