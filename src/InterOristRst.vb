@@ -211,9 +211,9 @@ Proc_Exit:
                 ' Only InterLink 1 to 3 lead anywhere on this portal; other values leave the
                 ' console showing.
                 Select Case Lbmodule.InterLink
-                    Case 1 : WebView.LoadUrl("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displaySubmissionDetails.htm?year=2021&submissionId=apcPrivEp")
-                    Case 2 : WebView.LoadUrl("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displaySubmissionDetails.htm?year=2021&submissionId=apcPrivBus")
-                    Case 3 : WebView.LoadUrl("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displaySubmissionDetails.htm?year=2021&submissionId=apcPrivInt")
+                    Case 1 : WebView.LoadUrl("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displaySubmissionDetails.htm?year=" & Lbmodule.InterYear & "&submissionId=apcPrivEp")
+                    Case 2 : WebView.LoadUrl("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displaySubmissionDetails.htm?year=" & Lbmodule.InterYear & "&submissionId=apcPrivBus")
+                    Case 3 : WebView.LoadUrl("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displaySubmissionDetails.htm?year=" & Lbmodule.InterYear & "&submissionId=apcPrivInt")
                 End Select
             End If
         Else 'prokeitai gia ton neo trymo site logo 2019 onwards
