@@ -43,7 +43,7 @@ Friend Class InterPractice1
                 DispOk = True
                 doc2 = WebBr(0).Document
                 link2 = doc2.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                link2.click()
+                If link2 IsNot Nothing Then link2.click()
                 Delay(3)
             End If
         End If
@@ -84,7 +84,7 @@ Friend Class InterPractice1
 
         ' Only the main browser is printed, and only while it is in front.
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
 
@@ -610,7 +610,7 @@ ErrHnd:
                     System.Windows.Forms.Application.DoEvents()
                     ' Count-24 and Count-23 are Ergaz.Eodos and Ergaz.Earithm, joined with a
                     ' single space.
-                    .getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$VoucherPracticesControl$VoucherPracticesView$DieythinsiBox").item(0).item(0).value = Trim$(Rslt.Fields(Rslt.Fields.Count - 24).Value) & " " & Trim$(Rslt.Fields(Rslt.Fields.Count - 23).Value)
+                    .getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$VoucherPracticesControl$VoucherPracticesView$DieythinsiBox").item(0).value = Trim$(Rslt.Fields(Rslt.Fields.Count - 24).Value) & " " & Trim$(Rslt.Fields(Rslt.Fields.Count - 23).Value)
                     .getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$VoucherPracticesControl$VoucherPracticesView$DieythinsiBox").item(0).focus()
                     System.Windows.Forms.Application.DoEvents()
                     .getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$VoucherPracticesControl$VoucherPracticesView$TKBox").item(0).value = Trim$(Rslt.Fields(Rslt.Fields.Count - 25).Value)
@@ -696,7 +696,7 @@ ErrHnd:
                     Else
                         DateLin = "" : i = 0
                         Do
-                            If Trim$(Mid$(Rslt.Fields(Rslt.Fields.Count - 51).Value, i * 10 + 1, 10) & Mid$(Rslt.Fields(Rslt.Fields.Count - 30).Value, i * 10 + 71, 10)) <> "" Then
+                            If Trim$(Mid$(Rslt.Fields(Rslt.Fields.Count - 51).Value, i * 10 + 1, 10)) <> "" Then
                                 Select Case i
                                     Case 0 : DateLin = DateLin & "ΔΕ "
                                     Case 1 : DateLin = DateLin & "ΤΡ "
@@ -899,7 +899,7 @@ ErrHnd:
     ''' When the pop-up closes, the main browser returns to the front and the second browser is
     ''' cleared for the next pop-up.
     ''' </summary>
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr1.WindowClosing, WebBr0.WindowClosing
         Zord = 0 : FixOrder()
         WebBr(1).Navigate("about:blank")
 
