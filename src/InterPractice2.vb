@@ -34,8 +34,8 @@ Public Class InterPractice2
                 DispOk = True
                 Dim elem As MSHTML.HTMLAnchorElement
                 Dim doc As MSHTML.HTMLDocument = WebBr(0).Document
-                elem = doc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                elem.click()
+                If Not doc Is Nothing Then elem = doc.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If Not elem Is Nothing Then elem.click()
                 Delay(3)
             End If
 		End If
@@ -530,7 +530,7 @@ L1:
                     If Erslt.RecordCount > 0 Then
                         Erslt.MoveLast()
                         Do
-                            If (Year(Sdate) = Erslt.Fields(2).Value And Month(Sdate) >= Erslt.Fields(3).Value) Or Year(Sdate) >= Erslt.Fields(2).Value Then
+                            If (Year(Sdate) = Erslt.Fields(2).Value And Month(Sdate) >= Erslt.Fields(3).Value) Or Year(Sdate) > Erslt.Fields(2).Value Then
                                 ' EypalOrom (Count - 39) picks the hourly-rate formula. Values
                                 ' other than 0, 1 and 2 leave the field unset. The ErgIst
                                 ' Fields(5) value is divided by 1000 before it is used as the
@@ -741,7 +741,7 @@ L0:
         Resume Next
     End Sub
 
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         ' When the page closes its pop-up, the view returns to WebBr0 and WebBr1 is cleared for
         ' the next one.
         Zord = 0
