@@ -127,6 +127,7 @@ Err_:
             Select Case LbEktyp.TypSend
                 Case 0, 2
                     WebView.LoadUrl("https://www1.gsis.gr/taxisnet/deduction/protected/displayActorRoles.htm")
+                    Exit Sub
                 Case 1
                     WebView.EvalScript("document.getElementsByName('taxpayerVatNumberPattern')[0].value = '" & JsText(LbEktyp.TypAfm) & "';")
                     ElemArr = WebView.GetDOMWindow().document.getElementsByTagName("input")
@@ -334,6 +335,9 @@ Err_:
             WebView.LoadUrl("https://www1.gsis.gr/taxisnet/deduction/logout.htm")
             Delay(3)
         End If
+    End Sub
+
+    Private Sub InterProsor_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         MyBase.Dispose()
     End Sub
 
