@@ -22,9 +22,12 @@ Public Class InterSymplOrar
                 ' a second logout or dispose.
                 DispOk = True
                 Dim mHtmlDoc As MSHTML.HTMLDocument = WebBr(0).Document
-                Dim Mhtmlelem2 As MSHTML.HTMLAnchorElement = mHtmlDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                Mhtmlelem2.click()
-                Lbmodule.Delay(3)
+                Dim Mhtmlelem2 As MSHTML.HTMLAnchorElement = Nothing
+                If mHtmlDoc IsNot Nothing Then Mhtmlelem2 = mHtmlDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If Mhtmlelem2 IsNot Nothing Then
+                    Mhtmlelem2.click()
+                    Lbmodule.Delay(3)
+                End If
             End If
         End If
         If Rslt.State = 1 Then Rslt.Close()
@@ -207,7 +210,7 @@ ErrLoadForm:
     ''' <summary>
     ''' Raised when the page closes its window. This shows the main page again and clears WebBr1.
     ''' </summary>
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         Zord = 0
         FixOrder()
         WebBr(1).Navigate("about:blank")
@@ -217,7 +220,7 @@ ErrLoadForm:
         ' Printing only applies while the main page is in front, which FixOrder marks by enabling
         ' PrtBut.
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
