@@ -36,8 +36,8 @@ Public Class InterSynErg
                 DispOk = True
                 Dim UsDoc As MSHTML.HTMLDocument = WebBr(0).Document
                 Dim LogoBut As MSHTML.HTMLAnchorElement
-                LogoBut = UsDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                LogoBut.click()
+                If Not UsDoc Is Nothing Then LogoBut = UsDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If Not LogoBut Is Nothing Then LogoBut.click()
                 ' Waits before the recordset is closed and the form disposed, so the logout
                 ' navigation can run.
                 Lbmodule.Delay(3)
@@ -77,7 +77,7 @@ Payend:
         ' Printing works only while the portal browser is in front. The print dialog is shown to
         ' the user.
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
@@ -327,6 +327,7 @@ ErrLab1:
                             ' many digits the row number has. Rows 1–9 start at character 2, and
                             ' rows 10–99 start at character 3 unless the first character is a
                             ' space.
+                            Afm = ""
                             If Row <= 9 Then
                                 Afm = Mid(WebBr(0).Document.Forms(0).All("ctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_" & "SynergasiaTab__ctl2_ErgazomenoiSynergasiaTab_ErgazomenosSynergasiaGridControl_Grid_Grid").Rows(Row).innertext, 2, 9)
                             End If
@@ -406,7 +407,7 @@ ErrLab1:
         WebBr(0).Document.Forms(0).All("ctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_ReducedHoursEdit_p").Value = CStr(Int(leksi * ((10000 - Rslt.Fields(8).Value) / 10000)))
         System.Windows.Forms.Application.DoEvents()
         '
-        Drslt.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Trim(Wcode), "'", "''") & "' And Ecode='" & Replace(Rslt.Fields(9).Value & "", "'", "''") & "' And Left(Denerg,6)>='2020" & IIf(Val(Wmon) <= 9, "0" & CStr(Val(Wmon)), CStr(Val(Wmon))) & "' And Dtype=1 Order By Denerg", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+        Drslt.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Trim(Wcode), "'", "''") & "' And Ecode='" & Replace(Rslt.Fields(9).Value & "", "'", "''") & "' And Left(Denerg,6)>='" & Year(Sdate) & IIf(Val(Wmon) <= 9, "0" & CStr(Val(Wmon)), CStr(Val(Wmon))) & "' And Dtype=1 Order By Denerg", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Not Drslt.RecordCount <= 0 Then
             Drslt.MoveFirst()
             Do
@@ -414,9 +415,9 @@ ErrLab1:
                 ' example, "20200615" becomes "15/06/2020".
                 glog(0) = CDate(Mid(Drslt.Fields(0).Value, 7, 2) & "/" & Mid(Drslt.Fields(0).Value, 5, 2) & "/" & Mid(Drslt.Fields(0).Value, 1, 4))
                 glog(1) = CDate(Mid(Drslt.Fields(1).Value, 7, 2) & "/" & Mid(Drslt.Fields(1).Value, 5, 2) & "/" & Mid(Drslt.Fields(1).Value, 1, 4))
-                ' Only the month is compared, so a period is used when the selected month lies
+                ' The year and month are compared, so a period is used when the selected month lies
                 ' between its start month and its end month.
-                If Val(Wmon) >= Month(glog(0)) And Val(Wmon) <= Month(glog(1)) Then
+                If Year(Sdate) * 100 + Val(Wmon) >= Year(glog(0)) * 100 + Month(glog(0)) And Year(Sdate) * 100 + Val(Wmon) <= Year(glog(1)) * 100 + Month(glog(1)) Then
                     WebBr(0).Document.Forms(0).All("igtxtctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_FromDateEdit").focus()
                     WebBr(0).Document.Forms(0).All("igtxtctl00_ctl00_ContentHolder_ContentHolder_SynergasiaControl_ErgazomenoiSynergasiaTab_ErgazomenosSynergasia_ErgazomenosSynergasiaView_FromDateEdit").Value = Format(glog(0), "dd/MM/yyyy")
                     WebBr(0).Document.Forms(0).All("ctl00$ctl00$ContentHolder$ContentHolder$SynergasiaControl$ErgazomenoiSynergasiaTab$ErgazomenosSynergasia$ErgazomenosSynergasiaView$FromDateEdit").Value = Format(glog(0), "dd/MM/yyyy")
@@ -592,7 +593,7 @@ Eglabel:
         Resume Next
     End Sub
     '
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         ' When the popup closes, the portal view returns to the front and the second browser is
         ' cleared.
         Zord = 0
