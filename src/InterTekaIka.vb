@@ -104,7 +104,7 @@ Public Class InterTekaIka
         Else
             Buffer = New String(" "c, 614) 'Αποδοχές
         End If
-        Input(1, Buffer)
+        Buffer = LineInput(1)
         ' Find if the declaration is (ΑΠΔ) and not authoritative (ΤΡΟΠΟΠΟΙ?????)
         ApdType = Val(Mid(Buffer, 17, 1))
         ' Types 2 and 4 are treated alike. Only type 1 selects statement type '01'; any other
@@ -127,6 +127,7 @@ Public Class InterTekaIka
         Exit Sub
 Err_Handler:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
         Me.Close()
         Exit Sub
     End Sub
