@@ -21,8 +21,9 @@ Friend Class InterTheorKat
             Else
                 DispOk = True
                 Dim Doc As MSHTML.HTMLDocument = WebBr(0).Document
-                Dim Lbt As MSHTML.HTMLAnchorElement = Doc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                Lbt.click()
+                Dim Lbt As MSHTML.HTMLAnchorElement = Nothing
+                If Doc IsNot Nothing Then Lbt = Doc.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If Lbt IsNot Nothing Then Lbt.click()
                 ' The wait gives the logout request time to leave before the recordsets are
                 ' released.
                 Call Delay(3)
@@ -66,7 +67,7 @@ Friend Class InterTheorKat
         ' Printing only applies while the main browser is in front. The PROMPTUSER flag shows the
         ' print dialog.
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
@@ -637,7 +638,7 @@ exitSub:
                         Else
                             OutKat = ""
                             For i = 0 To 6
-                                If Trim(Mid(Rslt.Fields(Rslt.Fields.Count - 50).Value, i * 10 + 1, 10) & Mid(Rslt.Fields(Rslt.Fields.Count - 30).Value, i * 10 + 71, 10)) <> "" Then
+                                If Trim(Mid(Rslt.Fields(Rslt.Fields.Count - 50).Value, i * 10 + 1, 10) & Mid(Rslt.Fields(Rslt.Fields.Count - 50).Value, i * 10 + 71, 10)) <> "" Then
                                     Select Case i
                                         Case 0 : OutKat = OutKat & "ΔΕ "
                                         Case 1 : OutKat = OutKat & "ΤΡ "
@@ -805,7 +806,7 @@ L1:
 L0:
         Resume Next
     End Sub
-    Private Sub WebBr_WindowClosing(eventSender As System.Object, eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(eventSender As System.Object, eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         ' When the pop-up closes, the form browser comes back to the front and the second browser
         ' is cleared for the next pop-up.
         Zord = 0
