@@ -31,8 +31,7 @@ Partial Public Class InterTsay
 
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
 
-        WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr)
-        WebBr(0).Navigate("https://eservices.yeka.gr/logout")
+        WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
 
     End Sub
 
@@ -59,6 +58,8 @@ Partial Public Class InterTsay
             Case System.Windows.Forms.Keys.Escape
                 ProcessCmdKey = True
                 Exodos()
+            Case Else
+                ProcessCmdKey = MyBase.ProcessCmdKey(msg, keyData)
 
         End Select
 
@@ -232,9 +233,9 @@ TsayErrHndl:
 
         End If
 
-        ' 66 is the exact length of the print prefix. Matching print pages are loaded again in
-        ' WebBr(1).
-        If VB.Left(CurrentURL, 66) = "https://www.tsay.gr/Obligation/Actions/Obligation/PrintObligation/" Then
+        ' 66 is the exact length of the print prefix. Matching print pages loaded elsewhere are
+        ' loaded again in WebBr(1).
+        If eventSender IsNot WebBr(1) AndAlso VB.Left(CurrentURL, 66) = "https://www.tsay.gr/Obligation/Actions/Obligation/PrintObligation/" Then
             WebBr(1).Navigate(CurrentURL)
 
         End If
