@@ -33,8 +33,8 @@ Public Class InterYperor
             If Not (Microsoft.VisualBasic.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And Microsoft.VisualBasic.Right(WebBr(0).LocationURL, 13) = "))/login.aspx") And Not (Microsoft.VisualBasic.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And Microsoft.VisualBasic.Right(WebBr(0).LocationURL, 27) = "))/login.aspx?ReturnUrl=%2f") Then
                 DispOk = True
                 hDoc = WebBr(0).Document
-                oElement1 = hDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
-                oElement1.click()
+                If Not hDoc Is Nothing Then oElement1 = hDoc.getElementById("ctl00_ctl00_ContentHolder_Logout")
+                If Not oElement1 Is Nothing Then oElement1.click()
                 ' The Delay call comes between the logout click and the disposal of the browsers.
                 Delay(3)
             End If
@@ -75,7 +75,7 @@ Public Class InterYperor
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         ' Printing works only from the portal view and shows the print dialog.
         If Zord = 0 Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
 
@@ -189,13 +189,13 @@ Public Class InterYperor
         Dim oElement1 As MSHTML.HTMLInputElement
 
         hDoc = WebBr(0).Document
-        ' Errors are skipped one statement at a time. FrstTm is reset to 3 and the timer stops
+        ' Errors are skipped one statement at a time. FrstTm is set to 6 and the timer stops
         ' even if a click failed.
         oElement1 = hDoc.getElementsByName("ErgazomenoiOvertimeTabId").item(0)
         oElement1.click()
         oElement1 = hDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$OvertimeControl$ErgazomenoiOvertime$AddButton").item(0)
         oElement1.click()
-        FrstTm = 3
+        FrstTm = 6
         Tmr.Enabled = False
         On Error GoTo 0
         Exit Sub
@@ -295,8 +295,8 @@ Err_Renamed:
                     Application.DoEvents()
                 End If
                 FrstTm = FrstTm + 1
-                ' The timer interval becomes 5000 ms when FrstTm reaches 5.
-                If FrstTm = 5 Then Tmr.Interval = 5000
+                ' The timer is started with a 5000 ms interval when FrstTm reaches 5.
+                If FrstTm = 5 Then Tmr.Interval = 5000 : Tmr.Enabled = True
 
             End If
 
@@ -439,7 +439,7 @@ Errskin:
 Err_Renamed:
         Resume Next
     End Sub
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
 
         ' When the pop-up closes, the view returns to the portal and the receipt browser is
         ' cleared.
