@@ -274,6 +274,10 @@ L0:
                 Prt.PutLine(AdoRslt.Fields(0).Value & New String(CChar(" "), 8 - Len((AdoRslt.Fields(0).Value))) & AdoRslt.Fields(1).Value & New String(CChar(" "), 40 - Len((AdoRslt.Fields(1).Value))) & "1    ", AdoRslt.Fields(0).Value)
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
             Prt.FixTitles("Ευρετήριο Οικοδομικών Φάσεων", 0, False)
             Prt.FixTitles("Κωδικός|Περιγραφή                               |", 1, True)
             Prt.Initprint(49, 2, 0, 0, True, True, False, "", "Example Co", "")
