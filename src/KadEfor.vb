@@ -126,6 +126,7 @@ Public Class KadEfor
 	
 	Private Sub KadEfor_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
+		If AdoRslt.State = ADODB.ObjectStateEnum.adStateOpen Then Exit Sub
 		'Select Order
 		On Error GoTo L0
 		If Index = 0 Then
@@ -154,6 +155,8 @@ L0: Resume Next
 			Embros.MdiParent = Main
 			Embros.Show()
 			Embros.InitTitles("", "")
+			Dim CurBm As Object = Nothing
+			If Not AdoRslt.EOF Then CurBm = AdoRslt.Bookmark
 			AdoRslt.MoveFirst()
 			Do 
 			    ' The code is padded to 13 columns and up to 90 description characters to 100.
@@ -165,6 +168,7 @@ L0: Resume Next
 
 				AdoRslt.MoveNext()
 			Loop Until AdoRslt.EOF
+			If Not CurBm Is Nothing Then AdoRslt.Bookmark = CurBm
 			Embros.FixTitles("Ευρετήριο Κ.Α.Δ.", 0, False)
 			Embros.FixTitles("Κωδικός     |Περιγραφή                                                                                           |", 1, True)
 			Embros.Initprint(134, CShort(2), 0, 0, True, True, False,"","Demo Company Ltd","")
