@@ -157,6 +157,7 @@ Errhand:
 				Next 
 				AdoRslt.MoveNext()
 			Loop While Not AdoRslt.EOF
+			If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
 			PrtScr.FixTitles("Ευρετήριο Κ.Α.Δ.-Ειδικοτήτων",  , False)
 			PrtScr.FixTitles("Κ.Α.Δ.|Ειδ/τητα|Πακέτο|Περιγραφή                                         |", 1, True)
 			PrtScr.Initprint((74), (2))
@@ -226,6 +227,7 @@ Errhand:
 		Hscr.Maximum = Grd.Width - Me.ClientRectangle.Width
 		Hscr.LargeChange = Hscr.Maximum / 10
 		Hscr.SmallChange = Hscr.LargeChange
+		Hscr.Maximum = Hscr.Maximum + Hscr.LargeChange - 1
 	End Sub
 	
 	Private Sub NextPage()
@@ -374,6 +376,7 @@ Errhand:
 		Dim Button As Short = eventArgs.button
 		If Button = 2 Then
 			PopStr = "Επιλογή|Εκτύπωση|Εξοδος|"
+			Reload = False
 			LbPopUp.ShowDialog()
 			Select Case PopSelected
 				Case 1
