@@ -71,21 +71,23 @@ Public Class KadSrch
 	Private Sub KadSrch_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
 		On Error GoTo L0
-		' On the first activation the recordset is not open yet, so Close raises an error. The L0
-		' handler resumes past it.
+		' On the first activation the recordset is not open yet, so it is closed only when it is
+		' open.
 		If Reload Then
-			AdoRslt.Close()
+			If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 			AdoRslt.Open("Select * From Kad Order By KadCode", MisCon, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 			FixGrd()
 		End If
 		' This is re-armed on every activation, so only the one activation right after printing
-		' skips the reload.
+		' or an error message skips the reload.
 		Reload = True
 		SrchTxt.Focus()
 		On Error GoTo 0
 		Exit Sub
 L0:
-		Resume Next
+		Reload = False
+		MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+		Exit Sub
 	End Sub
 	' Χειρισμός πληκτρολογίων
 	' ======================'
@@ -169,6 +171,7 @@ L0:
 				Next I
 				AdoRslt.MoveNext()
 			Loop Until AdoRslt.EOF
+			If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
 			ObjPrint.FixTitles("Ευρετήριο Κ.Α.Δ.", 0, False)
 			ObjPrint.FixTitles("Κωδικός|Περιγραφή                                         |", 1, True)
 			ObjPrint.Initprint(59, 2)
