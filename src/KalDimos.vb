@@ -149,6 +149,11 @@ L0:
                   AdoRslt.Fields(1).Value & New String(" "c, 40 - Len(AdoRslt.Fields(1).Value)) & "1    ", "")
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            ' Puts the cursor back just past the last row shown, as GetNext left it.
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 
             Prt.FixTitles("Ευρετήριο Περιφερειών Ενοτήτων", 0, False)
             Prt.FixTitles("Κωδικός|Περιγραφή                               |", 1, True)
