@@ -196,6 +196,11 @@ L0:
                 P.PutLine(AdoRslt.Fields(0).Value & New String(CChar(" "), 8 - Len(AdoRslt.Fields(0).Value)) & Mid(AdoRslt.Fields(1).Value, 1, 60) & New String(CChar(" "), 60 - Len(Mid(AdoRslt.Fields(1).Value, 1, 60))) & "1    ", "")
 				AdoRslt.MoveNext()
 			Loop Until AdoRslt.EOF
+			' Puts the cursor back after the last record shown, where GetNext left it.
+			If RecNos(13) <> 0 Then
+				AdoRslt.Bookmark = RecNos(13)
+				AdoRslt.MoveNext()
+			End If
 			
 			P.FixTitles("Ευρετήριο Περιφερειών Ενοτήτων", 0, False)
 			P.FixTitles("Κωδικός |Περιγραφή                                                  |", 1, True)
