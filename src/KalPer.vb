@@ -74,9 +74,10 @@ Public Class KalPer
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' Close raises an error when the recordset is not open, as on the first activation. Resume
         ' Next lets the open still run.
-        On Error GoTo Xeth
+        On Error Resume Next
         If Reload Then
             AdoRslt.Close()                    ' ΣΤΕΓΑΕΙ ΑΠΟ ΤΗΝ ΜΕΤΑΒΗΤΗ
+            On Error GoTo Xeth
             AdoRslt.Open("Select * From KalPer Order By PerCode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             FixGrd()
         End If
@@ -85,7 +86,7 @@ Public Class KalPer
         SrchTxt.Focus()
         On Error GoTo 0 : Exit Sub
 
-Xeth:   Resume Next
+Xeth:   Reload = False : MsgBox(Err.Description, MsgBoxStyle.Exclamation) : Exit Sub
     End Sub
     Private Sub KalPer_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
@@ -146,6 +147,8 @@ Xeth:   Resume Next
                 PrtGrd.PutLine((AdoRslt.Fields(0).Value & (New String(" ", 8 - Len(AdoRslt.Fields(0).Value))) & AdoRslt.Fields(1).Value & New String(" ", 30 - Len(AdoRslt.Fields(1).Value)) & "1    "), "")
                 AdoRslt.MoveNext() : If AdoRslt.EOF Then Exit Do
             Loop
+            ' Returns the cursor to just after the last shown record, as GetNext left it.
+            If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
 
             PrtGrd.FixTitles("Ευρετήριο Περιφερειών", 0, False, New Object() {})
             PrtGrd.FixTitles("Κωδικός|Περιγραφή                     |", 1, True, New Object() {})
