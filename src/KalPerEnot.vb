@@ -60,7 +60,7 @@ Public Class KalPerEnot
     End Sub
 
     Private Sub KalPerEnot_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        AdoRslt.Close()
+        If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
         AdoRslt = Nothing
     End Sub
 
@@ -146,6 +146,8 @@ L0:
             L.MdiParent = Main
             L.Show()
             L.InitTitles("", "")
+            Dim Pos As Object = Nothing
+            If Not AdoRslt.EOF Then Pos = AdoRslt.Bookmark
             AdoRslt.MoveFirst()
             Do
                 ' Pads the code to 8 and the description to 30 characters, e.g. code "12" gets 6
@@ -153,6 +155,7 @@ L0:
                 L.PutLine(AdoRslt.Fields(0).Value & New String(" ", 8 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & New String(" ", 30 - Len(AdoRslt.Fields(1).Value)) & "1    ", "")
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If Pos IsNot Nothing Then AdoRslt.Bookmark = Pos
             L.FixTitles("Ευρετήριο Περιφερειών Ενοτήτων", 0, False)
             L.FixTitles("Κωδικός|Περιγραφή                     |", 1, True)
             L.Initprint(39, 2, 0, 0, True, True, False, "", "Example Company Ltd", "")
