@@ -366,6 +366,7 @@ Public Class KatEisf
                 ' first start date and Hm1 the last end date; both are stored as yyyymmdd and
                 ' rebuilt day first.
                 If Kindat.Kapod = 3 And Kindat.Ketos = 2020 And Kindat.KposMon <> 0 And Kindat.KposDec <> 0 Then
+                    Hm = Nothing : Hm1 = Nothing
                     RstTmp.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & RstRslt.Fields(0).Value & "' And Ecode='" & RstRslt.Fields(1).Value & "' And Left(Dapenerg,4)='" & Etos.Text & "' And Left(Dapenerg,6)<='" & Etos.Text & IIf(Kindat.Kmonth <= 9, "0" & Kindat.Kmonth, CStr(Kindat.Kmonth)) & "' And Dtype=1 Order By Ccode,Ecode,Dapenerg", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                     If RstTmp.RecordCount > 0 Then
                         RstTmp.MoveFirst()
@@ -374,21 +375,23 @@ Public Class KatEisf
                         Hm1 = Mid(RstTmp.Fields(1).Value, 7, 2) & "/" & Mid(RstTmp.Fields(1).Value, 5, 2) & "/" & Mid(RstTmp.Fields(1).Value, 1, 4)
                     End If
                     RstTmp.Close()
-                    RstTmp.Open("Select Count(*) From Kins Where Ccode='" & Kindat.Ccode & "' And Ecode='" & Kindat.Ecode & "' And Ketos=" & Kindat.Ketos & " And Kmonth<=" & Kindat.Kmonth & " And Kapod In (0,6) Group By Ccode,Ecode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                    RstTmp.Open("Select Count(*) From Kins Where Ccode='" & Kindat.Ccode & "' And Ecode='" & Kindat.Ecode & "' And Ketos=" & Kindat.Ketos & " And Kmonth<=" & Kindat.Kmonth & " And Kapod In (0,6)", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                     If Not IsDBNull(RstTmp.Fields(0).Value) Then Mnt = RstTmp.Fields(0).Value
                     RstTmp.Close()
                     ' dbl is the days covered divided by 30, capped at Mnt, the number of Kapod
                     ' 0/6 months up to this one. Example: 92 days gives 3.0667; with Mnt = 5, (5 -
                     ' 3.0667) / 5 * 10000 rounds to 3867, so KposMon = 6133, i.e. dbl / Mnt in
                     ' units of 1/10000.
-                    dbl = (Hm1.ToOADate - Hm.ToOADate + 1) / 30
-                    If Mnt < dbl Then dbl = Mnt
-                    Kindat.KposMon = RoundNum(((Mnt - dbl) / Mnt) * 10000, 0)
-                    Kindat.KposMon = 10000 - Kindat.KposMon
+                    If Mnt > 0 And Hm <> Nothing Then
+                        dbl = (Hm1.ToOADate - Hm.ToOADate + 1) / 30
+                        If Mnt < dbl Then dbl = Mnt
+                        Kindat.KposMon = RoundNum(((Mnt - dbl) / Mnt) * 10000, 0)
+                        Kindat.KposMon = 10000 - Kindat.KposMon
+                    End If
                 End If
 
                 ' Records whose KposDec is zero always take the PosEisf path below.
-                If Kindat.KposDec <> 0 And ((Kindat.Kapod = 0 Or Kindat.Kapod = 6) And (Kindat.Ketos = 2020 And Kindat.Kmonth >= 6 And Kindat.Kmonth <= 12 Or Kindat.Ketos = 2021 And Kindat.Kmonth <= 12 Or Kindat.Ketos = 2022 And Kindat.Kmonth <= 5) Or (Kindat.Kapod >= 1 Or Kindat.Kapod <= 3)) Then
+                If Kindat.KposDec <> 0 And ((Kindat.Kapod = 0 Or Kindat.Kapod = 6) And (Kindat.Ketos = 2020 And Kindat.Kmonth >= 6 And Kindat.Kmonth <= 12 Or Kindat.Ketos = 2021 And Kindat.Kmonth <= 12 Or Kindat.Ketos = 2022 And Kindat.Kmonth <= 5) Or (Kindat.Kapod >= 1 And Kindat.Kapod <= 3)) Then
                     Fnd = True
                     For j As Byte = 0 To 11
                         KOpt = 0
@@ -428,12 +431,14 @@ Public Class KatEisf
                                             RstTmp.MovePrevious()
                                             If RstTmp.BOF Then Exit Do
                                         Loop
-                                        Ch(0) = RstTmp.Fields(2).Value
-                                        Ch(1) = RstTmp.Fields(3).Value
+                                        If Not RstTmp.BOF Then
+                                            Ch(0) = RstTmp.Fields(2).Value
+                                            Ch(1) = RstTmp.Fields(3).Value
+                                        End If
                                     End If
                                     RstTmp.Close()
                                 End If
-                                FirstT = Kindat.Kmonth >= VB.Month(GlComp.CsynApo) And Kindat.Kmonth <= VB.Month(GlComp.CsynEos) And Kindat.Ketos >= VB.Year(GlComp.CsynApo) And Kindat.Ketos <= VB.Year(GlComp.CsynEos) And RstRslt.Fields(12).Value = 1 And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6)
+                                FirstT = CInt(Kindat.Ketos) * 100 + Kindat.Kmonth >= VB.Year(GlComp.CsynApo) * 100 + VB.Month(GlComp.CsynApo) And CInt(Kindat.Ketos) * 100 + Kindat.Kmonth <= VB.Year(GlComp.CsynEos) * 100 + VB.Month(GlComp.CsynEos) And RstRslt.Fields(12).Value = 1 And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6)
                                 If Trim(Kindat.Kpaket(j)) <> "025" And Trim(Kindat.Kpaket(j)) <> "047" Then
                                     ' Ch(0) is left out of the split and then added back to the
                                     ' kept part, so it is never deducted. Example: KergazAx 5000,
@@ -483,7 +488,7 @@ Public Class KatEisf
                     PosEisf = 1
                     ' PosEisf is the share of the employer part still charged: 1 means in full, 0
                     ' means fully covered inside the support window.
-                    If Kindat.Kmonth >= VB.Month(GlComp.CsynApo) And Kindat.Kmonth <= VB.Month(GlComp.CsynEos) And Kindat.Ketos >= VB.Year(GlComp.CsynApo) And Kindat.Ketos <= VB.Year(GlComp.CsynEos) And RstRslt.Fields(12).Value = 1 And Kindat.ProgCode <> "0001" And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6) Then
+                    If CInt(Kindat.Ketos) * 100 + Kindat.Kmonth >= VB.Year(GlComp.CsynApo) * 100 + VB.Month(GlComp.CsynApo) And CInt(Kindat.Ketos) * 100 + Kindat.Kmonth <= VB.Year(GlComp.CsynEos) * 100 + VB.Month(GlComp.CsynEos) And RstRslt.Fields(12).Value = 1 And Kindat.ProgCode <> "0001" And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6) Then
                         PosEisf = 0
                         If Kindat.Kmonth = VB.Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1 Then
                             ' A start month not beginning on day 1 keeps startday / monthdays.
