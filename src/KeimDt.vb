@@ -7,6 +7,7 @@ Partial Public Class KeimDt
     Dim KeimChng As Boolean 'Αλλαγή κειμένου
     Dim LoadFlName As String 'Name of Loaded file
     Dim SaveFlName As String 'Name of Saved file
+    Dim Activd As Boolean 'Window already activated
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
@@ -32,7 +33,7 @@ Partial Public Class KeimDt
 
     Private Sub SelColor()
         On Error GoTo Errl
-        If ComDlgColor.ShowDialog = System.Windows.Forms.DialogResult.OK Then Rkeim.SelectionColor = ComDlgColor.Color
+        If ComDlgColor.ShowDialog = System.Windows.Forms.DialogResult.OK Then Rkeim.SelectionColor = ComDlgColor.Color : KeimChng = True
 Errl:
         ' Both a normal finish and an error land here, so focus always returns to the text box.
         Rkeim.Focus()
@@ -49,15 +50,21 @@ Errl:
         Rkeim.SelectionFont = FontChangeSize(Rkeim.SelectionFont, ComDlgFont.Font.Size)
         Rkeim.SelectionFont = FontChangeItalic(Rkeim.SelectionFont, ComDlgFont.Font.Italic)
         Rkeim.SelectionFont = FontChangeUnderline(Rkeim.SelectionFont, ComDlgFont.Font.Underline)
+        KeimChng = True
+        Rkeim.Focus()
+        Exit Sub
 Errl:
+        MsgBox(Err.Description, vbCritical, "ΠΡΟΣΟΧΗ")
         Rkeim.Focus()
         On Error GoTo 0
     End Sub
 
     Private Sub KeimDt_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
-        ' This runs on every activation, and setting these indexes fires their change handlers, so
-        ' size 10 and left alignment are applied to the current selection again.
+        ' This runs on the first activation only; setting these indexes fires their change handlers, so
+        ' size 10 and left alignment are applied to the current selection.
+        If Activd Then Exit Sub
+        Activd = True
         Rwidth.SelectedIndex = 10
         ' Index 4 is the item "10".
         Rsize.SelectedIndex = 4
@@ -126,7 +133,7 @@ Errl:
 
     Private Sub Rkeim_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Rkeim.KeyPress
         Dim Keyascii As Short = Asc(eventArgs.KeyChar)
-        ' Only typed characters mark the text as changed; toolbar formatting never sets this flag.
+        ' Typed characters mark the text as changed; toolbar formatting sets this flag as well.
         KeimChng = True
         eventArgs.KeyChar = Chr(Keyascii)
         If Keyascii = 0 Then
@@ -135,7 +142,7 @@ Errl:
     End Sub
 
     Private Sub Rsize_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Rsize.SelectedIndexChanged
-        Rkeim.SelectionFont = FontChangeSize(Rkeim.SelectionFont, CDec(GetItemString(Rsize, Rsize.SelectedIndex)))
+        If Rkeim.SelectionFont IsNot Nothing Then Rkeim.SelectionFont = FontChangeSize(Rkeim.SelectionFont, CDec(GetItemString(Rsize, Rsize.SelectedIndex)))
         Rkeim.Focus()
     End Sub
     Private Sub Rwidth_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Rwidth.SelectedIndexChanged
@@ -164,13 +171,13 @@ Errl:
                 'Εμφάνιση κειμένου με επιλογές.
                 SelFont()
             Case 5
-                Rkeim.SelectionFont = FontChangeBold(Rkeim.SelectionFont, Not Rkeim.SelectionFont.Bold)
+                If Rkeim.SelectionFont IsNot Nothing Then Rkeim.SelectionFont = FontChangeBold(Rkeim.SelectionFont, Not Rkeim.SelectionFont.Bold) : KeimChng = True
                 Rkeim.Focus()
             Case 6
-                Rkeim.SelectionFont = FontChangeItalic(Rkeim.SelectionFont, Not Rkeim.SelectionFont.Italic)
+                If Rkeim.SelectionFont IsNot Nothing Then Rkeim.SelectionFont = FontChangeItalic(Rkeim.SelectionFont, Not Rkeim.SelectionFont.Italic) : KeimChng = True
                 Rkeim.Focus()
             Case 7
-                Rkeim.SelectionFont = FontChangeUnderline(Rkeim.SelectionFont, Not Rkeim.SelectionFont.Underline)
+                If Rkeim.SelectionFont IsNot Nothing Then Rkeim.SelectionFont = FontChangeUnderline(Rkeim.SelectionFont, Not Rkeim.SelectionFont.Underline) : KeimChng = True
                 Rkeim.Focus()
             Case 8
                 SelColor()
@@ -223,7 +230,7 @@ Errl:
                     ' Keeps the file name after the last backslash and puts it under GlbPath; a
                     ' name with no backslash is left as it is.
                     ComDlgOpen.FileName() = GlbPath + VB.Right(ComDlgOpen.FileName, Len(ComDlgOpen.FileName) - SPos)
-                    ComDlgSave.FileName() = GlbPath + VB.Right(ComDlgOpen.FileName, Len(ComDlgOpen.FileName) - SPos)
+                    ComDlgSave.FileName() = ComDlgOpen.FileName
                     Exit For
                 End If
             Next SPos
@@ -297,10 +304,10 @@ Errl:
             Next SPos
         End If
 
-        LoadFlName = ComDlgOpen.FileName
         ' Loading as rich text means a file that is not in that format raises an error, which Errl
         ' reports.
-        Rkeim.LoadFile(LoadFlName, System.Windows.Forms.RichTextBoxStreamType.RichText)
+        Rkeim.LoadFile(ComDlgOpen.FileName, System.Windows.Forms.RichTextBoxStreamType.RichText)
+        LoadFlName = ComDlgOpen.FileName
         KeimChng = False
         Exit Sub
 Errl:
