@@ -100,6 +100,9 @@ Public Class KeimPrt
 	
 	Private Sub Ecode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ecode.Leave
 		Dim Index As Short = Ecode.GetIndex(eventSender)
+		If VB.IsNothing(RstRslt) Then
+			Exit Sub
+		End If
 		
 		Select Case Index
 			Case 0, 1
@@ -370,7 +373,8 @@ Public Class KeimPrt
 			FlExtName = "C:\Prt.Rtf"
 			System.Windows.Forms.Application.DoEvents()
             If Not GetFile("", "") Then GoTo L1
-			flInd = InStr(1, FlExtName, ".")
+			flInd = InStrRev(FlExtName, ".")
+			If flInd < InStrRev(FlExtName, "\") Then flInd = 0
 		End If
 		
 		E(0) = Ecode(0).Text
@@ -434,8 +438,8 @@ Public Class KeimPrt
                     Else
                         Dim E_PdfFl As String
                         If flInd Then
-                            ' Inserts the record's second field before the first dot in the whole
-                            ' path. For example, "C:\Prt.Rtf" with the value 123 becomes
+                            ' Inserts the record's second field before the last dot of the file
+                            ' name. For example, "C:\Prt.Rtf" with the value 123 becomes
                             ' "C:\Prt123.Rtf".
                             E_PdfFl = VB.Left(FlExtName, flInd - 1) & Trim(RstRslt.Fields(1).Value) & VB.Right(FlExtName, Len(FlExtName) - flInd + 1)
                         Else
@@ -457,6 +461,7 @@ Public Class KeimPrt
 		
 L1: 
 		
+		If Err.Number <> 0 Then MsgBox(Err.Description, 0, "Πρόβλημα Εκτύπωσης")
 		' 1 is the ADO open state. An error jumps here with the recordset possibly still open, and
 		' the next Open on it would fail.
 		If RstRslt.State = 1 Then
@@ -486,14 +491,14 @@ L1:
         PrTop = ComDlgPrint.Document.DefaultPageSettings.Margins.Top
         PgSet = Nothing
 
-        LinesPerPage = CInt(Math.Round(PrHei / PrFont.Height))
+        LinesPerPage = CInt(Math.Floor(PrHei / PrFont.Height))
         PrRect = New Rectangle(PrLeft, PrTop, PrWid, PrHei)
 
         If Not Rkeim.WordWrap Then
             PrFormat = New StringFormat(StringFormatFlags.NoWrap)
             PrFormat.Trimming = StringTrimming.EllipsisWord
             Dim LineNo As Integer
-            For LineNo = StartLine To Math.Min(StartLine + LinesPerPage, Rkeim.Lines.Length - 1)
+            For LineNo = StartLine To Math.Min(StartLine + LinesPerPage - 1, Rkeim.Lines.Length - 1)
                 e.Graphics.DrawString(Rkeim.Lines(LineNo), PrFont, Brushes.Black, New RectangleF(PrLeft, PrTop + PrFont.Height * (LineNo - StartLine), PrWid, PrFont.Height), PrFormat)
             Next
             StartLine = StartLine + LinesPerPage
