@@ -145,7 +145,9 @@ Public Class KeimScr
             Case 3 'Exit
                 Me.Close()
         End Select
+        Exit Sub
 PrintError:
+        MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Σφάλμα")
         On Error GoTo 0
     End Sub
 
@@ -182,7 +184,7 @@ PrintError:
 
         LinHgt = prtAppearence.Height
         ' Lines per page, for example 900 / 15 = 60.
-        TextFit = CInt(Math.Round(PaperHgt / LinHgt))
+        TextFit = CInt(Math.Floor(PaperHgt / LinHgt))
         PrintRect = New Rectangle(PageLft, PageTop, PaperWdt, PaperHgt)
 
         If Rkeim.WordWrap = False Then
