@@ -53,6 +53,7 @@ Public Class Keimena
         FileClose(1)
         Exit Sub
 ErrLbl:
+        FileClose(1)
         ErrMess(10, "", "", 0)
         Exit Sub
 
@@ -74,6 +75,8 @@ ErrLbl:
         RemoveHandler ComDlgPrint.Document.PrintPage, AddressOf PrintPage
         Exit Sub
 ErrLbl:
+        n = 0
+        MsgBox("Λάθος εκτύπωσης: " & Err.Description, , "Πρόβλημα Εκτύπωσης")
         ComDlgPrint.Document.Dispose()
         Exit Sub
 
@@ -101,7 +104,7 @@ ErrLbl:
         strFormat = New StringFormat(StringFormatFlags.LineLimit)
         ' Mid is 1-based, so n + 1 starts at the same character as Substring(n). LineLimit keeps
         ' charsFitted to whole lines that fit the page area.
-        e.Graphics.MeasureString(Mid(KeimTxt.Text, n + 1), theFont, New SizeF(vizW, vizH), strFormat, charsFitted, linesFilled)
+        e.Graphics.MeasureString(Mid(KeimTxt.Text, n + 1), theFont, New SizeF(If(ComDlgPrint.Document.DefaultPageSettings.Landscape, vizH, vizW), If(ComDlgPrint.Document.DefaultPageSettings.Landscape, vizW, vizH)), strFormat, charsFitted, linesFilled)
         If ComDlgPrint.Document.DefaultPageSettings.Landscape Then
             e.Graphics.DrawString(KeimTxt.Text.Substring(n, charsFitted), theFont, Brushes.Black, _landTRect, strFormat)
         Else
