@@ -40,6 +40,7 @@ Public Class KeimenaDt
     Private Sub KeimenaDt_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         On Error GoTo bye
         Dim K As Byte
+        Dim InRec As Boolean
 
         Dim ControlList As New System.Collections.Generic.List(Of System.Windows.Forms.Control)
         Dim aControl As System.Windows.Forms.Control = GetNextControl(Me, True)
@@ -81,6 +82,7 @@ Public Class KeimenaDt
         If Ergasia(30) <> 1 Then
             ' Keyset cursor (1), read-only lock (1), so RecordCount below gives a real count
             ' instead of -1.
+            InRec = True
             AdoRslt.Open(SqlCmd("Select * From Keimena Where Kcode=?", Gcode(42)), , 1, 1, -1)
             If AdoRslt.RecordCount > 0 Then
                 ' Copy mode (4) leaves the code empty so a new one is typed; fields are read by
@@ -96,6 +98,7 @@ Public Class KeimenaDt
                 Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf Close))
             End If
             AdoRslt.Close()
+            InRec = False
         End If
         ' The code is editable only for insert and copy; for edit and delete it is the key used in
         ' the Where clause.
@@ -105,7 +108,12 @@ Public Class KeimenaDt
         Exit Sub
 bye:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-        ' Resume Next lets loading continue after the error message.
+        If InRec Then
+            If AdoRslt.State <> 0 Then AdoRslt.Close()
+            Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf Close))
+            Exit Sub
+        End If
+        ' Otherwise Resume Next lets loading continue after the error message.
         Resume Next
     End Sub
 	
