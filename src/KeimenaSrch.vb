@@ -241,10 +241,14 @@ L0:
 			Do
 				Call Prt.PutLine(AdoRslt.Fields(0).Value & New String(" ", 8 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & New String(" ", 31 - Len(AdoRslt.Fields(1).Value)) & "1    ", AdoRslt.Fields(0).Value)
 				For I = 0 To 4
-					Call Prt.PutLine(New String(" ", 8) & AdoRslt.Fields(2).Value & New String(" ", 220 - Len(AdoRslt.Fields(2).Value)) & AdoRslt.Fields(3).Value & New String(" ", 220 - Len(AdoRslt.Fields(3).Value)) & AdoRslt.Fields(4).Value & New String(" ", 220 - Len(AdoRslt.Fields(4).Value)) & AdoRslt.Fields(5).Value & New String(" ", 220 - Len(AdoRslt.Fields(5).Value)) & "2    ", AdoRslt.Fields(0).Value)
+					Call Prt.PutLine(New String(" ", 8) & AdoRslt.Fields(I + 2).Value & New String(" ", 220 - Len(AdoRslt.Fields(I + 2).Value)) & "2    ", AdoRslt.Fields(0).Value)
 				Next I
 				AdoRslt.MoveNext()
 			Loop Until AdoRslt.EOF
+			If RecNos(13) <> 0 Then
+				AdoRslt.Bookmark = RecNos(13)
+				AdoRslt.MoveNext()
+			End If
 			Call Prt.FixTitles("Ευρετήριο Κειμένων", 0, False)
 			Call Prt.FixTitles("Κωδικός|Τίτλος                        |", 1, True)
 			Call Prt.FixTitles("       |Κείμενο                                                                                                                                                                                                                     |", 2, True)
@@ -367,8 +371,15 @@ L0:
 			Grd.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Grd.Width) + Grd.get_ColWidth(I) + Grd.GridLineWidth * VB6.TwipsPerPixelY())
 		Next I
         If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
-        ' BOF and EOF together mean an empty recordset, which leaves the grid blank.
-        If Not (AdoRslt.BOF And AdoRslt.EOF) Then Call GetNext()
+        ' BOF and EOF together mean an empty recordset, which leaves the grid blank and no row
+        ' bookmarks.
+        If Not (AdoRslt.BOF And AdoRslt.EOF) Then
+            Call GetNext()
+        Else
+            For I = 0 To 13
+                RecNos(I) = 0
+            Next
+        End If
     End Sub
 	
 	''' <summary>
