@@ -38,8 +38,8 @@ Public Class KenaEnt
 		
 		If ByteDiff < 0 Then 'Move down
 			' Setting Value above Maximum throws, so the step is applied only while the result
-			' stays below Maximum.
-			If VScroll.Value + (ByteDiff * -1) < VScroll.Maximum Then
+			' stays below the last position at which the frame still shows image.
+			If VScroll.Value + (ByteDiff * -1) < (VScroll.Maximum - VScroll.LargeChange + 1) Then
 				VScroll.Value = VScroll.Value + (ByteDiff * -1)
 			End If
 		Else 'Move up
@@ -56,6 +56,7 @@ Public Class KenaEnt
 		
 		' The case numbers follow the order of EntEpil.Items in the designer. Inserting an item
 		' there shifts every case and the landscape list in PrtData.
+		Dim OldImg As Image = Pict.Image
 		Select Case EntEpil.SelectedIndex
 			Case 0 'Προσωρυηνή Δήλωση Φόρου
 				' The images are read from the application folder. Image.FromFile keeps the file
@@ -193,6 +194,7 @@ Public Class KenaEnt
 				
 		End Select
 		
+		If OldImg IsNot Nothing AndAlso OldImg IsNot Pict.Image Then OldImg.Dispose()
 		' -1 means nothing is selected, and Pict.Image may still be Nothing.
 		If EntEpil.SelectedIndex <> -1 Then
 			
@@ -299,6 +301,8 @@ L0:
 		Frame.Width = Me.ClientRectangle.Width - VScroll.Width - 1
 		Frame.Height = Me.ClientRectangle.Height - Tools.Height - HScroll.Height - 1
 		
+		HScroll.Value = 0
+		VScroll.Value = 0
 		Pict.Top = 0
 		Pict.Left = 0
 		
@@ -317,10 +321,12 @@ L0:
 	Private Sub KenaEnt_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 		' The pixel offsets and twip conversions here assume 96 DPI. Larger font settings close
 		' the form.
-		If Me.CreateGraphics.DpiY > 96 Then
-			MsgBox("Απαιτούνται μικρές γραμματοσειρές. Επικοινωνήστε με τη Examplesoft.", 0, "Πρόβλημα Εκτύπωσης")
-			Me.Close()
-		End If
+		Using G As Graphics = Me.CreateGraphics
+			If G.DpiY > 96 Then
+				MsgBox("Απαιτούνται μικρές γραμματοσειρές. Επικοινωνήστε με τη Examplesoft.", 0, "Πρόβλημα Εκτύπωσης")
+				Me.Close()
+			End If
+		End Using
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -429,12 +435,13 @@ L0:
             End If
 		End If
 		' Every path ends at Eoo, which disposes the document. An error other than 438 skips the
-		' rest of the print without a message.
+		' rest of the print and shows a message.
 		GoTo Eoo
 L0: 
 		If Err.Number = 438 Then
 			Resume Next
 		End If
+		MsgBox("Λάθος εκτύπωσης: " & Str(Err.Number) & " " & Err.Description, 0, "Πρόβλημα Εκτύπωσης")
 Eoo: 
 		PrtDlg.Document.Dispose()
 		
