@@ -316,12 +316,14 @@ Partial Public Class KinDt
 	
 	Private Sub LoadErgaz()
 		
-		' Any runtime error in this routine is dropped, and execution continues at the next
-		' statement. A failed step can leave the form partly loaded.
-		On Error GoTo Err
+		' A runtime error after the initial Close is reported and ends the routine. A failed step
+		' can leave the form partly loaded.
+		On Error Resume Next
 
-        ' If the recordset is already closed, this raises an error that the handler skips.
+        ' If the recordset is already closed, this raises an error that is skipped.
         RstRslt.Close()
+
+		On Error GoTo Err
 
 		' An empty company or employee code clears the employee fields and leaves no entry loaded.
 		If Trim(Ccode.Text) = "" Or Trim(Ecode.Text) = "" Then
@@ -400,7 +402,8 @@ Partial Public Class KinDt
 		Exit Sub
 		
 Err: 
-		Resume Next
+		MsgBox(Information.Err.Description, MsgBoxStyle.Critical)
+		Exit Sub
 	End Sub
 	
 End Class
