@@ -332,9 +332,9 @@ ProcSaveError:
 			MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
 		End If
 		
-		' Resume Next continues with the statement after the one that failed, so later updates,
-		' Reposition and NextKin still run after an error message.
-		Resume Next
+		' After an error message the save stops at ProcExit, so later updates, Reposition and
+		' NextKin do not run.
+		Resume ProcExit
 		
 ProcExit: 
 		On Error GoTo 0
