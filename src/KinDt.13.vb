@@ -185,6 +185,7 @@ Partial Public Class KinDt
             'ΤΜΗΜΑΤΑ
             If I <= 11 Then
                 KtamLekt(I).Text = ""
+                KtamLekt(I + 12).Text = ""
                 If Trim(Kin.KtamLekt(I)) <> "" Then
                     ' Pads the code to four characters before the dash, so "12" shows as "12  -"
                     ' followed by the name. A code longer than four characters gives a negative
@@ -305,6 +306,7 @@ Partial Public Class KinDt
         ' department that has a code and a KtamEpag other than 1. For example, 200000 - 15000 -
         ' 500 = 184500, which shows as 1845.
         Dim KApd As Integer = Kin.Sapod
+        Dim KPlhr As Integer = Kin.Splhr
 
         For I = 0 To 11
             If Kin.KtamCod(I) <> "" And Kin.KtamEpag(I) <> 1 Then
@@ -313,9 +315,9 @@ Partial Public Class KinDt
 
             If I <= 4 Then
                 If Kin.KepEidos(I) = 1 Then
-                    ' This lowers Kin.Splhr itself before it is shown as net pay below, once for
+                    ' This lowers a copy of Kin.Splhr before it is shown as net pay below, once for
                     ' each entry whose KepEidos is 1.
-                    Kin.Splhr = Kin.Splhr - Kin.KepidAxia(I)
+                    KPlhr = KPlhr - Kin.KepidAxia(I)
                 End If
             End If
         Next I
@@ -330,7 +332,7 @@ Partial Public Class KinDt
         'Κρατήσεις
         Kkrathseis.Text = Kin.Skrat / 100
         'Καθαρό Πληρωτέο
-        Kplhroteo.Text = Kin.Splhr / 100
+        Kplhroteo.Text = KPlhr / 100
 
         'Τρόπος Δημιουργίας
         Itsmede.SelectedIndex = Kin.Itsmede
