@@ -21,7 +21,7 @@ Partial Public Class KinDt
 		
 		Dim Index As Short = Apaket.GetIndex(eventSender)
 		' Editing any Apaket entry only marks the lock combo. Nothing is recalculated here.
-		If Apaket(Index).Text <> Kin.Apaket(Index) Then KlockApd.SelectedIndex = 1
+		If Apaket(Index).Text <> Kin.Apaket(KapdPage + Index) Then KlockApd.SelectedIndex = 1
 		
 	End Sub
 	
@@ -69,6 +69,7 @@ Partial Public Class KinDt
 	Private Sub DelBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DelBut.Click
 		
 		If Not DelBut.Enabled Then Exit Sub
+		Dim KinDeleted As Boolean = False
 		On Error GoTo ErrHand
 		AnaType = 0
 		If MsgBox("ΠΡΟΣΟΧΗ !!!" & vbCrLf & vbCr & "Να διαγραφή η εγγραφή." _
@@ -77,6 +78,7 @@ Partial Public Class KinDt
 			& Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos & " And Kmonth=" & Kin.Kmonth _
 			& " And Kapod=" & Kin.Kapod
 			MisCon.Execute(strSql)
+			KinDeleted = True
 			' The overtime and daily tables are keyed only by company, employee, year and month,
 			' so their rows are removed only with the Kapod 0 record.
 			If Kin.Kapod = 0 Then
@@ -123,8 +125,10 @@ ErrHand:
 		Else 
 			MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
 		End If 
-		' Resume Next continues with the statement after the failing one, so one failed delete
-		' shows its message and the remaining deletes still run.
+		' If the main record was not deleted, nothing else is removed. Otherwise Resume Next
+		' continues with the statement after the failing one, so one failed delete shows its
+		' message and the remaining deletes still run.
+		If Not KinDeleted Then Exit Sub
 		Resume Next
 		
 		
