@@ -183,7 +183,7 @@ Partial Public Class KinDt
                             ' 200 px give 1500 + 3000 + 500 = 5000. CShort throws
                             ' OverflowException once the sum passes 32767 twips.
                             Dim Col As Short = CShort(VB6.PixelsToTwipsX(Me.Left) + VB6.PixelsToTwipsX(IasfKlash.Left) + 500)
-                            Dim Row As Short = CShort(VB6.PixelsToTwipsY(Me.Top) + VB6.PixelsToTwipsX(IasfKlash.Left) - 1000)
+                            Dim Row As Short = CShort(VB6.PixelsToTwipsY(Me.Top) + VB6.PixelsToTwipsY(IasfKlash.Top) - 1000)
                             LbScroll.InitScroll(Col, Row, "Επιλογή Κλάσης", SelData, False)
                     End Select
                 Case System.Windows.Forms.Keys.F5
@@ -432,7 +432,7 @@ InactiveErrorHandler:
     Private Sub Aepik_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Aepik.Leave
         Dim Index As Short = Aepik.GetIndex(eventSender)
         KeysEnable = True
-        If Aepik.Item(Index).SelectedIndex <> Kin.Aepik(Index) Then
+        If Aepik.Item(Index).SelectedIndex <> Kin.Aepik(KapdPage + Index) Then
             KlockApd.SelectedIndex = 1
             Call LoadFrmToKin()
             Call RecChanged(True)
