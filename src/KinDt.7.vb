@@ -41,6 +41,8 @@ Partial Public Class KinDt
                         Wores(i - 1, 1) = Kin.Iores((Weekday(XDay, FirstDayOfWeek.Monday) - 1), 1)
                         Wores(i - 1, 2) = Kin.Iores((Weekday(XDay, FirstDayOfWeek.Monday) - 1), 2)
                         Wores(i - 1, 3) = Kin.Iores((Weekday(XDay, FirstDayOfWeek.Monday) - 1), 3)
+                    Else
+                        Wores((i - 1), 0) = "" : Wores((i - 1), 1) = "" : Wores((i - 1), 2) = "" : Wores((i - 1), 3) = ""
                     End If
                 Next i
             End If
