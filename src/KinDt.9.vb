@@ -254,8 +254,8 @@ Partial Public Class KinDt
         If Not HAns = "" And Not FixDate(HAns) Then HAns = ""
         If Not HAns = "" Then
             ' Characters 4-5 hold the month and 7-10 the year of the fixed date. A date whose
-            ' month is above Kmonth, or whose year is above Ketos, is cleared.
-            If Val(Mid(HAns, 4, 2)) > Val(Kmonth.Text) Or Val(Mid(HAns, 7, 4)) > Val(Ketos.Text) Then HAns = ""
+            ' year is above Ketos, or whose year equals Ketos and month is above Kmonth, is cleared.
+            If Val(Mid(HAns, 7, 4)) > Val(Ketos.Text) Or (Val(Mid(HAns, 7, 4)) = Val(Ketos.Text) And Val(Mid(HAns, 4, 2)) > Val(Kmonth.Text)) Then HAns = ""
         End If
         KasthDt(Index).Text = HAns
         ' The slashes are removed to match the ddMMyyyy form kept in Kin.
@@ -297,7 +297,7 @@ Partial Public Class KinDt
         HAns = Trim(Aapo(Index).Text)
         If Not HAns = "" And Not FixDate(HAns) Then HAns = ""
         Aapo(Index).Text = HAns
-        If Aapo.Item(Index).Text <> Kin.Aapo(Index) Then
+        If Aapo.Item(Index).Text <> Kin.Aapo(KapdPage + Index) Then
             ' The lock is set before LoadFrmToKin so it is stored with the record. A change here
             ' does not trigger any recalculation.
             KlockApd.SelectedIndex = 1
@@ -316,7 +316,7 @@ Partial Public Class KinDt
         HAns = Trim(Aeos(Index).Text)
         If Not HAns = "" And Not FixDate(HAns) Then HAns = ""
         Aeos(Index).Text = HAns
-        If Aeos.Item(Index).Text <> Kin.Aeos(Index) Then
+        If Aeos.Item(Index).Text <> Kin.Aeos(KapdPage + Index) Then
             KlockApd.SelectedIndex = 1
             LoadFrmToKin()
             RecChanged(True)
