@@ -52,10 +52,10 @@ NoErgaz:
             If AdoRslt.Fields(4).Value = 0 Then
                 LoadMoreDates(AdoRslt.Fields(0).Value, CStr(AdoRslt.Fields(1).Value), CShort(Val(Ketos.Text)), CByte(Val(Kmonth.Text)), ErgU, DtErgU, ThErgU, Kin.ImorePros)
                 J = 0
-                ' J is the highest slot holding both dates, and stays 0 when none does. Dates are
+                ' J is the highest slot holding a hiring date, and stays 0 when none does. Dates are
                 ' read as yyyymm from the left.
                 For PosThA = 9 To 0 Step -1
-                    If ErgU(PosThA) <> "" And DtErgU(PosThA) <> "" Then
+                    If ErgU(PosThA) <> "" Then
                         J = CByte(PosThA)
                         Exit For
                     End If
@@ -148,9 +148,9 @@ Swsto:
                 ' record of the year for this employee.
                 .Open("Select Sum(Kdiehours),Sum(Khours04),Sum(Iif(KhoursSyn1=140,Khours09,0)) From Kins Where Ccode='" & Replace(Kin.Ccode, "'", "''") & _
                     "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
-                ' DH09 is the yearly total multiplied by 10 so it can be compared against the
-                ' 15000 ceiling below.
-                WrH1 = .Fields(0).Value : DH09 = .Fields(1).Value * 10 : CalcDH09 = .Fields(2).Value * 10 : .Close()
+                ' DH09 is the yearly total, in the same units as the hours, so it can be compared
+                ' against the 15000 ceiling below.
+                WrH1 = .Fields(0).Value : DH09 = .Fields(1).Value : CalcDH09 = .Fields(2).Value * 10 : .Close()
             End With
             If WrH1 > 0 Then
                 ' The positive balance is entered negated, which closes it in this record.
