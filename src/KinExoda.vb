@@ -66,9 +66,10 @@ Partial Public Class KinExoda
 	Private Sub SaveBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveBut.Click
 		'Περνάει από την οθόνη πρός τις δηλώσεις
 		For I = 0 To 4
-			' Amounts are stored in cents, so "12.34" is saved as 1234. CDbl throws on text it
-			' cannot parse, such as an empty box. Disabled boxes still hold their loaded value, so
-			' they are saved unchanged.
+			' Amounts are stored in cents, so "12.34" is saved as 1234. A box not yet left (F10
+			' saves from inside it) is first fixed as its Leave does, so an empty box counts as 0.
+			' Disabled boxes still hold their loaded value, so they are saved unchanged.
+			If Not IsNumeric(Exodo(I).Text) Then Call FixNumTxt(Exodo(I), 2, True)
 			Wexodo(I) = CDbl(Exodo(I).Text) * 100
 		Next I
 		' Saving also closes and disposes the form.
