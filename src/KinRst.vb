@@ -52,7 +52,7 @@ Public Class KinRst
                         If Kin.Ketos >= 2022 Then GetPrevYpolEaAd(Kin.Ccode, Kin.Ecode, Kin.Ketos, PrevHm, PrevDay, PrevYpEa, PrevYpAd)
                         CalcDays(Kin, OldCount, OldFm, True, False, True, False, False, True, Kin.Ketos <> 2021, False)
                         If Kin.Khmeres <> 0 Then
-                            Kin.Khour = Kin.Khour * ((Kin.Khmeres + PrevHm) / Kin.Khmeres)
+                            Kin.Khour = Kin.Khour * ((Kin.Khmeres + PrevDay) / Kin.Khmeres)
                         End If
                         Kin.Khmeres = Kin.Khmeres + PrevDay
                         ' A negative day total becomes zero, and so does the hour total with it.
@@ -147,7 +147,7 @@ ErrLabel:
 
 ExitLabel:
         ' The form closes itself after one run, whether it succeeds or fails.
-        RstRslt.Close()
+        If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
         On Error GoTo 0
         RstRslt = Nothing
         KinRslt = Nothing
