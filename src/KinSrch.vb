@@ -145,7 +145,7 @@ Public Class KinSrch
         
 		' Stops the Deactivate event raised during closing from calling Close again.
 		Deactiv = False
-		AdoRslt.Close()
+		If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 		AdoRslt = Nothing
 	End Sub
 	
@@ -279,6 +279,7 @@ Public Class KinSrch
                     ENtEtos(0) = adoRslt.Fields(3).Value
                     EntApo = adoRslt.Fields(4).Value
                     EntEos = EntApo
+                    If ent.IsDisposed Then ent = New Entypa
                     ent.MdiParent = Main
                     ent.Show()
                 End If
@@ -393,8 +394,7 @@ Public Class KinSrch
 
     ''' <summary>
     ''' Fills the 14 rows from the current record and stores their bookmarks. It leaves the
-    ''' recordset after the last shown record, or at EOF, which is why NextPage only needs to call
-    ''' it again.
+    ''' recordset after the last shown record, or at EOF.
     ''' </summary>
     Private Sub GetNext()
         Cnt = 0
@@ -453,11 +453,17 @@ Public Class KinSrch
     End Sub
 	
 	Private Sub NextPage()
+		If RecNos(13) = 0 Then Exit Sub
+		AdoRslt.Bookmark = RecNos(13)
+		AdoRslt.MoveNext()
 		If AdoRslt.EOF Then Exit Sub
 		GetNext()
 	End Sub
 	
     Private Sub NextRec()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
         If AdoRslt.EOF Then Exit Sub
         ' Scrolls by one record: returns to the first shown row, then refills from the record
         ' after it.
