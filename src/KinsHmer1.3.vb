@@ -326,7 +326,7 @@ Partial Public Class KinsHmer1
         For i = 0 To 30
             ' Warns once that ticked days without hours will count as sick days. No cancels the
             ' save and keeps the dialog open. Yes stops checking further days.
-            If Xhmer(i).CheckState = System.Windows.Forms.CheckState.Checked And Trim(Xora1(i).Text & Xora1(i).Text & Xora2(i).Text & Xora3(i).Text) = "" Then
+            If Xhmer(i).CheckState = System.Windows.Forms.CheckState.Checked And Trim(Xora1(i).Text & Xora2(i).Text & Xora3(i).Text & Xora4(i).Text) = "" Then
                 If MsgBox("Υπάρχουν ημέρες παρουσίας χωρίς ωρες. Αυτές οι ημέρες θα θεωρηθούν ημέρες ασθενειας. Συνέχεια; ", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ") = MsgBoxResult.No Then
                     Exit Sub
                 Else
