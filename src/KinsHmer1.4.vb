@@ -219,7 +219,7 @@ Partial Public Class KinsHmer1
                     Xepipl.Text = Format(Xdays(0) * (Zyper - IIf(KinDt.Ihours.SelectedIndex <= 8, KinDt.Ihours.SelectedIndex, KinDt.Ihours.SelectedIndex - 8)), "##0.0")
                     If Xores(0) - Xdays(0) * Zyper * 100 > Xdays(0) * 100 Then
                         XyperErg.Text = Format(Xdays(0), "##0.0")
-                        Xyper.Text = Format((Xores(0) - Xores(1) - Xdays(0) * Zyper * 100 - Xdays(0) * 100) / 100, "##0.0")
+                        Xyper.Text = Format((Xores(0) - Xdays(0) * Zyper * 100 - Xdays(0) * 100) / 100, "##0.0")
                     Else
                         XyperErg.Text = Format((Xores(0) - Xdays(0) * Zyper * 100) / 100, "##0.0")
                     End If
@@ -269,6 +269,7 @@ Partial Public Class KinsHmer1
                 ' A start before midnight wraps into the day before: 01:00 minus 120 minutes is
                 ' -60, stored as 1380, or 23:00.
                 If Time < 0 Then Time = 1440 + Time
+                If Time >= 1440 Then Time = Time - 1440
                 H = Int(Time / 60)
                 M = Time Mod 60
                 Wyapo(EnhmPos) = New String("0", 2 - Len(CStr(H))) & H & ":" & New String("0", 2 - Len(CStr(M))) & M
@@ -287,6 +288,7 @@ Partial Public Class KinsHmer1
                 Time = Math.Round(Time - Zyper, 0)
                 Zyper = 0
                 If Time < 0 Then Time = 1440 + Time
+                If Time >= 1440 Then Time = Time - 1440
                 H = Int(Time / 60)
                 M = Time Mod 60
                 Wyapo(EnhmPos) = New String("0", 2 - Len(CStr(H))) & H & ":" & New String("0", 2 - Len(CStr(M))) & M
@@ -303,6 +305,7 @@ Partial Public Class KinsHmer1
                 Time = Math.Round(Time - ZyperErg, 0)
                 ZyperErg = 0
                 If Time < 0 Then Time = 1440 + Time
+                If Time >= 1440 Then Time = Time - 1440
                 H = Int(Time / 60)
                 M = Time Mod 60
                 Woapo(EnhmPos) = New String("0", 2 - Len(CStr(H))) & H & ":" & New String("0", 2 - Len(CStr(M))) & M
@@ -314,6 +317,7 @@ Partial Public Class KinsHmer1
                 Time = Math.Round(Time - ZyperErg, 0)
                 ZyperErg = 0
                 If Time < 0 Then Time = 1440 + Time
+                If Time >= 1440 Then Time = Time - 1440
                 H = Int(Time / 60)
                 M = Time Mod 60
                 Woapo(EnhmPos) = New String("0", 2 - Len(CStr(H))) & H & ":" & New String("0", 2 - Len(CStr(M))) & M
