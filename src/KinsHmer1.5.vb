@@ -136,6 +136,10 @@ Partial Public Class KinsHmer1
 
         Exit Sub
 ErrLabel:
+        PrtBut.Visible = True
+        ExitBut.Visible = True
+        Zerobut.Visible = True
+        SaveBut.Visible = True
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
     End Sub
