@@ -47,6 +47,10 @@ Partial Public Class KinsHmer2
 
         Exit Sub
 ErrorHandler:
+        PrtBut.Visible = True
+        ExitBut.Visible = True
+        Zerobut.Visible = True
+        SaveBut.Visible = True
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Exit Sub
 
@@ -190,9 +194,9 @@ ErrorHandler:
             Xora3(Index).Text = ""
             Xora4(Index).Text = ""
             Xadia(Index).CheckState = System.Windows.Forms.CheckState.Unchecked
-            ' Setting Checked runs Xasth_CheckStateChanged, which clears it again at once because
-            ' the day is unchecked, and that pass re-enables the four time boxes of the cell.
-            Xasth(Index).CheckState = System.Windows.Forms.CheckState.Checked
+            ' Clearing a checked box runs Xasth_CheckStateChanged, and that pass re-enables the
+            ' four time boxes of the cell.
+            Xasth(Index).CheckState = System.Windows.Forms.CheckState.Unchecked
         End If
         If Not FrmLoad Then CalcErg(False)
     End Sub
