@@ -40,6 +40,7 @@ Partial Public Class KinsHmer2
 						Wyapo(I) = Wyapo(J)
 						Wyeos(I) = Wyeos(J)
 						Wtypes(I) = Wtypes(J)
+						Wrepo(I) = Wrepo(J)
 						Wday(J) = 0
 						Wtypes(J) = 0
 						Wyapo(J) = ""
@@ -345,7 +346,7 @@ Partial Public Class KinsHmer2
 		SavDays = SavDays + Xdays(2)
 		
 		Xfull = 1
-		If Val(KinDt.Kmonth.Text) = 2 And SavDays + Xdays(2) >= 23 Then
+		If Val(KinDt.Kmonth.Text) = 2 And SavDays >= 23 Then
 			SavDays = 6
 		Else
 			' Turns the day count into days per week, and the Byte assignment rounds. 22 gives
@@ -415,7 +416,7 @@ Partial Public Class KinsHmer2
 		Plhres.CheckState = Xcnt
 		Penth.CheckState = XcntOr
 		Week.Text = SavDays
-		CalcYper(Day1, Yperorio, FixYper, XyperFix, Xcnt, XhoursEnh, kDayRes, kDayRes, Moures, Xfull, OnLine, Adate)
+		CalcYper(Day1, Yperorio, FixYper, XyperFix, Xcnt, XhoursEnh, kDayRes, XtypesCols, Moures, Xfull, OnLine, Adate)
 
 		ApotLbl.Text = "Ημερες Εργ.: " & Xdays(0) & " - " & "Ασθενεια: " & Xdays(1) & " - " & "Ωρες Εργ.: " & Format(Xores(0), "##0.00") & " - " & "Ωρες ωραρίου: " & Format(Xores(1), "##0.00")
 		If MasterCode = True Then
