@@ -6,6 +6,7 @@ Partial Public Class KinsHmer2
     Private Sub CalcYper(ByRef Wdate() As Date, ByRef PenthErg As Boolean, ByVal FixYper As Boolean, ByRef Zyper() As Single, ByRef Xplhres As Byte, ByRef ZyperErg As Byte, ByRef Zepipl As Single, ByRef Zapus As Single, ByRef EnhmYper() As Single, ByRef Xfull As Byte, ByRef CalcErg As Boolean, ByRef EnhmOra() As String)
 
         Dim I, L1, L2, Natol As Byte
+        Dim CarryWeek As Boolean
         Dim J As Short
         Dim WeekHour(2) As Single
         Dim Wyper(1) As Single
@@ -19,18 +20,21 @@ Partial Public Class KinsHmer2
         ' Six 7-day blocks over 42 day slots. L1 is 1-based, so slot L1 - 1 is the block's first
         ' day.
         For L1 = Alfa To 42 Step 7
+            L2 = 0
             ' CheckState.Checked is 1, so checked days are counted.
             Natol = Xhmer(L1 - 1).CheckState + Xhmer(L1).CheckState + Xhmer(L1 + 1).CheckState + Xhmer(L1 + 2).CheckState + Xhmer(L1 + 3).CheckState + Xhmer(L1 + 4).CheckState + Xhmer(L1 + 5).CheckState
             ' The first week may start mid-week. Then the hours carried from last month seed the
             ' week, stored times 10000 as at the end of the loop, and only enabled days are added.
             If L1 = 1 And Weekday(Date.FromOADate(Wdate(0).ToOADate + DatPos + 1), FirstDayOfWeek.Monday) <> 1 And Lbprog.WlstWeekHours(0) <> 0 And KinDt.IypalOrom.SelectedIndex <> 2 Then
                 WeekHour(0) = Lbprog.WlstWeekHours(0) / 10000
+                CarryWeek = True
                 For J = L1 To L1 + 6
                     If Xhmer(J - 1).Enabled Then WeekHour(0) = WeekHour(0) + Xhours(J - 1, 0)
                 Next
                 ' Expected hours are Natol times Wmo, with Natol capped at 5 when PenthErg.
                 If WeekHour(0) < IIf(PenthErg And Natol > 5, 5, Natol) * Lbprog.Wmo Then LstWeekDiff = IIf(PenthErg And Natol > 5, 5, Natol) * Lbprog.Wmo - WeekHour(0)
             Else
+                CarryWeek = False
                 WeekHour(0) = Xhours(L1 - 1, 0) + Xhours(L1, 0) + Xhours(L1 + 1, 0) + Xhours(L1 + 2, 0) + Xhours(L1 + 3, 0) + Xhours(L1 + 4, 0) + Xhours(L1 + 5, 0)
             End If
             WeekHour(1) = WeekHour(0)
@@ -66,7 +70,7 @@ Partial Public Class KinsHmer2
                     End If
                     ' Daily overtime is removed from the weekly total so it is not counted again
                     ' as excess work or extra hours.
-                    WeekHour(1) = WeekHour(1) - (Xhours(J - 1, 0) - IIf(PenthErg, 9, 8))
+                    If Xhmer(J - 1).Enabled Or Not CarryWeek Then WeekHour(1) = WeekHour(1) - (Xhours(J - 1, 0) - IIf(PenthErg, 9, 8))
                 End If
             Next J
             If L1 = 1 Then LstWeekDiff = LstWeekDiff + Zyper(0) + Zyper(1)
