@@ -17,6 +17,7 @@ Partial Public Class KinsHmer2
         ' A negative result wraps to the day before: "01:30" minus 2.5 hours is -60, which becomes
         ' 1380, written "23:00".
         If W < 0 Then W = 1440 + W
+        If W >= 1440 Then W = W - 1440
         H = Int(W / 60)
         M = W Mod 60
         EnhmOra(L1) = New String("0"c, 2 - Len(CStr(H))) + CStr(H) + ":" + New String("0"c, 2 - Len(CStr(M))) + CStr(M)
