@@ -51,6 +51,8 @@ Public Class KinsHmerApot
         End If
         GoTo OUT1
 ERR1:
+        PrtBut.Visible = True
+        ExitBut.Visible = True
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 OUT1:
         On Error GoTo 0
