@@ -169,6 +169,8 @@ Partial Public Class KinsYper
                 Repo.Item(I).Text = Mid(Lbprog.Wrepo((PageNo * 15) + I), 1, 2) & "/" & _
                     Mid(Lbprog.Wrepo((PageNo * 15) + I), 3, 2) & "/" & _
                     Mid(Lbprog.Wrepo((PageNo * 15) + I), 5, 4)
+            Else
+                Repo.Item(I).Text = ""
             End If
 
             I = I + 1
@@ -419,9 +421,9 @@ Partial Public Class KinsYper
 
                 eventArgs.Handled = True
 
-                If Me.ActiveControl.Name = "Day" Then
-                    Types(CShort(Mid(Me.ActiveControl.Name, 4, 2))).Focus()
+                If Me.ActiveControl.Name Like "Day#" Or Me.ActiveControl.Name Like "Day##" Then
                     Cindex = CShort(Mid(Me.ActiveControl.Name, 4, 2))
+                    Types(Cindex).Focus()
                 End If
                 PastePict_Click(PastePict, New System.EventArgs())
         End Select
