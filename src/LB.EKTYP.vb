@@ -215,7 +215,7 @@ Partial Module LbEktyp
                 ' The keys are saved before MoveNext so they can be compared with the next row.
                 Ecod = Rst.Fields(1).Value
                 Pcod = Rst.Fields(5).Value
-                YpoW = Rst.Fields(9).Value
+                YpoW = If(IsDBNull(Rst.Fields(9).Value), "", CStr(Rst.Fields(9).Value))
                 Rst.MoveNext()
                 If Not Rst.EOF Then
                     ' A change of employee or branch flushes the finished employee. In the
