@@ -78,8 +78,8 @@ Partial Module LbCalcMis
                                 Mid(Apd.Edate(Deikt), 1, 2) = "31"
                                 Ratio = 31 - Val(Mid(Kin.Kadeia(0), 1, 2)) + 1
                             Case 2
-                                Mid(Apd.Edate(Deikt), 1, 2) = "28"
-                                Ratio = 28 - Val(Mid(Kin.Kadeia(0), 1, 2)) + 1
+                                Mid(Apd.Edate(Deikt), 1, 2) = CStr(GetMaxMonthDay(Val(Mid(Kin.Kadeia(0), 5, 4)), 2))
+                                Ratio = GetMaxMonthDay(Val(Mid(Kin.Kadeia(0), 5, 4)), 2) - Val(Mid(Kin.Kadeia(0), 1, 2)) + 1
                             Case Else
                                 Mid(Apd.Edate(Deikt), 1, 2) = "30"
                                 Ratio = 30 - Val(Mid(Kin.Kadeia(0), 1, 2)) + 1
@@ -309,12 +309,14 @@ Partial Module LbCalcMis
             If (Apd.Types(I) = 0 Or Apd.Types(I) = 10) And Apd.Paketo(I) <> "025" Then
                 For J = 1 To 9
                     If Kin.Idays(J) <> 0 Then
-                        Apd.Days(I) = Apd.Days(I) - Apd.Days(K + J - 1)
-                        Apd.Apod(I) = Apd.Apod(I) - Apd.Apod(K + J - 1)
-                        Apd.Eisf(I, 0) = Apd.Eisf(I, 0) - Apd.Eisf(K + J - 1, 0)
-                        Apd.Eisf(I, 1) = Apd.Eisf(I, 1) - Apd.Eisf(K + J - 1, 1)
-                        Apd.Eee(I) = Apd.Eee(I) - Apd.Eee(K + J - 1)
-                        Apd.Mee(I) = Apd.Mee(I) - Apd.Mee(K + J - 1)
+                        Apd.Days(I) = Apd.Days(I) - Apd.Days(K)
+                        Apd.Apod(I) = Apd.Apod(I) - Apd.Apod(K)
+                        Apd.Eisf(I, 0) = Apd.Eisf(I, 0) - Apd.Eisf(K, 0)
+                        Apd.Eisf(I, 1) = Apd.Eisf(I, 1) - Apd.Eisf(K, 1)
+                        Apd.Eee(I) = Apd.Eee(I) - Apd.Eee(K)
+                        Apd.Mee(I) = Apd.Mee(I) - Apd.Mee(K)
+                        K = CByte(K + 1)
+                        If K > 18 Then Exit For
                     End If
                 Next J
                 Exit For
