@@ -143,7 +143,7 @@ Partial Module Lbmodule
     '************************************************************************************
     '***** NOTE: KeyBoard Buffer.............. HKEY_CURRENT_USER\Keyboard Layout\Toggle
     '************************************************************************************
-    Declare Function ActivateKeyboardLayout Lib "user32.dll" (ByVal myLanguage As Integer, ByRef Flag As Boolean) As Integer
+    Declare Function ActivateKeyboardLayout Lib "user32.dll" (ByVal myLanguage As Integer, ByVal Flag As Boolean) As Integer
 
     '*******************************************************************************
     '*****************************   Array Definitions *****************************
