@@ -646,6 +646,10 @@ err_:
                 End If
 
                 If Mid(Pars, LPars, 1) = Rights Then
+                    If OpenPar = 0 Then
+                        ErrNo = 8
+                        Exit For
+                    End If
                     Rec.Pend(OpenPar - 1, Rec.Pno(OpenPar - _
                                                   1) - 1) = LPars
                     OpenPar = OpenPar - 1
@@ -891,7 +895,6 @@ err_:
                             Exit Do
                         End If
                     End If
-                    Chars = 0
                     If Mid(Filt, LFilt, 1) <> Ands And Mid(Filt, LFilt, _
                       1) <> Ors And Mid(Filt, LFilt, 1) <> Isot And Mid(Filt, _
                       LFilt, 1) <> Maxs And Mid(Filt, LFilt, 1) <> Mins And _
@@ -980,6 +983,10 @@ err_:
                 End If
 
                 If Mid(Filt, LFilt, 1) = Rights Then
+                    If OpenPar = 0 Then
+                        ErrNo = 8
+                        Exit For
+                    End If
                     Rec.Pend(OpenPar - 1, Rec.Pno(OpenPar - 1) - 1) = LFilt
                     OpenPar = OpenPar - 1
                 End If
