@@ -178,8 +178,8 @@ Partial Module LbEktyp
                     If ErgRst.EOF = True Then Exit Do
                 Loop
 
-                ' Unlike pass "10", no FixTotal_Analyt2011 call is made before writing here.
-                If TotOrg(1) <> 0 Then Break = False : WrtErg_Analyt2011(ErgRst, Apalloipa, Kathgoria, TotOrg)
+                ' As in pass "10", FixTotal_Analyt2011 is called before writing here.
+                If TotOrg(1) <> 0 Then Break = False : FixTotal_Analyt2011(ErgRst, TotOrg, TotEKF, First, Break, Mis, Apalloipa, KefalArray, ApoMin) : WrtErg_Analyt2011(ErgRst, Apalloipa, Kathgoria, TotOrg)
 
                 ' Diorismoi oriwn klpa
                 ErgRst.Bookmark = Pk
@@ -233,6 +233,7 @@ ErrHand:
         Else
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         End If
+        FileClose(1)
 Telos:
         ErgRst.Close()
         ErgRst = Nothing
