@@ -172,6 +172,10 @@ L0:
                 AdoRslt.Fields(1).Value & New String(" ", 40 - Len(AdoRslt.Fields(1).Value)) & "1    ", "")
                 AdoRslt.MoveNext()
             Loop While AdoRslt.EOF = False
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 
             Call Prn.FixTitles("Ευρετήριο Περιφερειών", 0, False)
             Call Prn.FixTitles("Κωδικός|Περιγραφή                               |", 1, True)
