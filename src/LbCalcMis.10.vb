@@ -239,7 +239,7 @@ Partial Module LbCalcMis
                             KForo(I) = RoundNum(KForo(I) * (Kin.SumMon / 120), 0)
                             If I = 0 And ApodAdd Then
                                 If Forol > RoundNum(2000000 * (Kin.SumMon / 120), 0) Then
-                                    If Kin.SumMon <> 0 Then ApodAdd = ApodAdd - (((Forol * (12 / Kin.SumMon)) - 2000000) / 1000) * 10
+                                    If Kin.SumMon <> 0 Then ApodAdd = ApodAdd - (((Forol * (120 / Kin.SumMon)) - 2000000) / 1000) * 10
                                     If ApodAdd < 0 Then
                                         ApodAdd = 0
                                     End If
@@ -267,7 +267,7 @@ Partial Module LbCalcMis
                             KForo(I) = RoundNum(KForo(I) * ((Kin.Kdays * 10) / (Kin.IergMonth * 25)), 0)
                             If I = 0 And ApodAdd Then
                                 If ApodAdd AndAlso Forol > RoundNum(2000000 * ((Kin.Kdays * 10) / (Kin.IergMonth * 25)), 0) Then
-                                    If Kin.Kdays <> 0 Then ApodAdd = ApodAdd - (((Forol * ((Kin.IergMonth * 25) / Kin.Kdays * 10)) - 2000000) / 1000) * 10
+                                    If Kin.Kdays <> 0 Then ApodAdd = ApodAdd - (((Forol * ((Kin.IergMonth * 25) / (Kin.Kdays * 10))) - 2000000) / 1000) * 10
                                     If ApodAdd < 0 Then ApodAdd = 0
                                 End If
                                 ApodAdd = RoundNum(ApodAdd * ((Kin.Kdays * 10) / (Kin.IergMonth * 25)), 0)
@@ -276,7 +276,7 @@ Partial Module LbCalcMis
                             KForo(I) = RoundNum(KForo(I) * ((Kin.Kdays * 10) / (Kin.IergMonth * 26)), 0)
                             If I = 0 And ApodAdd Then
                                 If ApodAdd AndAlso Forol > RoundNum(2000000 * ((Kin.Kdays * 10) / (Kin.IergMonth * 26)), 0) Then
-                                    If Kin.Kdays <> 0 Then ApodAdd = ApodAdd - (((Forol * ((Kin.IergMonth * 26) / Kin.Kdays * 10)) - 2000000) / 1000) * 10
+                                    If Kin.Kdays <> 0 Then ApodAdd = ApodAdd - (((Forol * ((Kin.IergMonth * 26) / (Kin.Kdays * 10))) - 2000000) / 1000) * 10
                                     If ApodAdd < 0 Then ApodAdd = 0
                                 End If
                                 ApodAdd = RoundNum(ApodAdd * ((Kin.Kdays * 10) / (Kin.IergMonth * 26)), 0)
