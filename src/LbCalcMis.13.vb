@@ -225,7 +225,7 @@ Partial Module LbCalcMis
 				' before sharing Mee. The zero test prevents division by zero.
 				If (Kin.KergodAx(Index, 0) - IIf(Kin.EergTyp >= 1 And Kin.EergTyp <= 3, Kin.Kconst(Index, 1), 0) <> 0 And Kin.Kmee(0) <> 0) Then Apd.Mee(Deikt) = RoundNum(RoundNum(Kin.Kmee(0) * PosTam, 0) * (Apd.Eisf(Deikt, 1) / (Kin.KergodAx(Index, 0) - IIf(Kin.EergTyp >= 1 And Kin.EergTyp <= 3, Kin.Kconst(Index, 1), 0))), 0)
 				CheckYpolEisf(Kin, eisf(0), eisf(1), 4, 25, 0, Index)         '"Εργ.Συγκ-Αλλαγ."
-				If Kin.KergodAx(Index, 0) <> 0 Then Apd.Mee(5) = RoundNum(RoundNum(Kin.Kmee(0) * PosTam, 0) * (Apd.Eisf(5, 1) / Kin.KergodAx(Index, 0)), 0)
+				If Kin.KergodAx(Index, 0) <> 0 Then Apd.Mee(4) = RoundNum(RoundNum(Kin.Kmee(0) * PosTam, 0) * (Apd.Eisf(4, 1) / Kin.KergodAx(Index, 0)), 0)
 				CheckYpolEisf(Kin, eisf(0), eisf(1), 15, 25, 0, Index)         'Αναδρομικά
 				If Kin.KergodAx(Index, 0) <> 0 Then Apd.Mee(15) = RoundNum(RoundNum(Kin.Kmee(0) * PosTam, 0) * (Apd.Eisf(15, 1) / Kin.KergodAx(Index, 0)), 0)
 				CheckYpolEisf(Kin, eisf(0), eisf(1), 17, 25, 0, Index)         'Αποζημειωση απλής αδειας
@@ -297,10 +297,10 @@ Partial Module LbCalcMis
 					Next 
 					' Subtracting the parts instead of recomputing keeps every rounding residue on
 					' slot 0.
-					Apd.Days(0) = Apd.Days(0) - Apd.Days(1) - Apd.Days(2) - Apd.Days(3) - Apd.Days(4)
-					Apd.Apod(0) = Apd.Apod(0) - Apd.Apod(1) - Apd.Apod(2) - Apd.Apod(3) - Apd.Apod(4)
-					Apd.Eisf(0, 0) = Apd.Eisf(0, 0) - Apd.Eisf(1, 0) - Apd.Eisf(2, 0) - Apd.Eisf(3, 0) - Apd.Eisf(4, 0)
-					Apd.Eisf(0, 1) = Apd.Eisf(0, 1) - Apd.Eisf(1, 1) - Apd.Eisf(2, 1) - Apd.Eisf(3, 1) - Apd.Eisf(4, 1)
+					Apd.Days(0) = Apd.Days(0) - Apd.Days(1) - Apd.Days(2) - Apd.Days(3)
+					Apd.Apod(0) = Apd.Apod(0) - Apd.Apod(1) - Apd.Apod(2) - Apd.Apod(3)
+					Apd.Eisf(0, 0) = Apd.Eisf(0, 0) - Apd.Eisf(1, 0) - Apd.Eisf(2, 0) - Apd.Eisf(3, 0)
+					Apd.Eisf(0, 1) = Apd.Eisf(0, 1) - Apd.Eisf(1, 1) - Apd.Eisf(2, 1) - Apd.Eisf(3, 1)
 					Apd.Adate(0) = Kin.Odiast(0)
 					Apd.Edate(0) = Kin.Odiast(1)
 				End If
