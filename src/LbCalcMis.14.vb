@@ -58,7 +58,7 @@ Partial Module LbCalcMis
         Select Case Kin.Kapod
             Case 8
                 Apd.Types(Deikt) = 7
-                If Kin.Ketos <> 2016 And Kin.Kmonth <> 6 Then
+                If Kin.Ketos <> 2016 Or Kin.Kmonth <> 6 Then
                     ' Gross pay is rebuilt from the two contributions and their combined rate. For
                     ' example, (128 + 200) * 1000000 / (160000 + 250000) = 800. The guard skips
                     ' this when both rates are zero.
@@ -134,7 +134,7 @@ Partial Module LbCalcMis
                             End If
                             Apd.Adate(I + 7) = Kin.KasthDt(I * 2)
                             Apd.Edate(I + 7) = Kin.KasthDt(I * 2 + 1)
-                            If Kin.IypalOrom <> 1 Then Apd.Hmer(I + 7) = RoundNum(Apd.Apod(I + 7) / Apd.Days(I + 7), 0)
+                            If Kin.IypalOrom <> 1 And Apd.Days(I + 7) <> 0 Then Apd.Hmer(I + 7) = RoundNum(Apd.Apod(I + 7) / Apd.Days(I + 7), 0)
                         End If
                     Next
                 End If
@@ -291,8 +291,8 @@ Partial Module LbCalcMis
         sSql = "Select Ketos,Kmonth,Kapod,Korom" & _
                 " From Kins" & _
                 " Where OthPrg=0 And Ccode='" & Replace(AplKin.Ccode, "'", "''") & "' And Ecode='" & Replace(AplKin.Ecode, "'", "''") & "'" & _
-                " And Ketos>=" & An1 & " And Kmonth>=" & Ar1 & _
-                " And Ketos<=" & An2 & " And Kmonth<=" & Ar2
+                " And (Ketos>" & An1 & " Or (Ketos=" & An1 & " And Kmonth>=" & Ar1 & "))" & _
+                " And (Ketos<" & An2 & " Or (Ketos=" & An2 & " And Kmonth<=" & Ar2 & "))"
         If AplKin.Kapod <> 8 Then
             sSql += " And Kapod In (0,6,8)"
         Else
