@@ -74,6 +74,7 @@ Partial Module LbCalcMis
 					If ShowMess Then ErrMess(22, ApiKin.Ccode, ApiKin.Ecode, 0)
 					' With no stored rows the whole step stops, and the remaining slots are not
 					' reloaded.
+					Rst1.Close()
 					Exit Sub
 				End If
 				Rst1.Close()
@@ -85,6 +86,7 @@ Partial Module LbCalcMis
 					AddAnalysh(ApiKin, Rst1, AnadrXeir)
 				Else
 					If ShowMess Then ErrMess(22, ApiKin.Ccode, ApiKin.Ecode, 0)
+					Rst1.Close()
 					Exit Sub
 				End If
 				Rst1.Close()
@@ -96,6 +98,7 @@ Partial Module LbCalcMis
 					AddAnalysh(ApiKin, Rst1, AnadrXeir)
 				Else
 					If ShowMess Then ErrMess(22, ApiKin.Ccode, ApiKin.Ecode, 0)
+					Rst1.Close()
 					Exit Sub
 				End If
 				Rst1.Close()
