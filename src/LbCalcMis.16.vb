@@ -156,7 +156,10 @@ Partial Module LbCalcMis
                     Kin.Kapod -= 9
                 End If
 
-                If (Kin.Kscode = "0121" Or Kin.Kscode = "0183" Or Kin.Kscode = "0186" Or Kin.Kscode = "0187" Or Kin.Kscode = "0190" Or Kin.Kscode = "0998") Then Exit Sub
+                If (Kin.Kscode = "0121" Or Kin.Kscode = "0183" Or Kin.Kscode = "0186" Or Kin.Kscode = "0187" Or Kin.Kscode = "0190" Or Kin.Kscode = "0998") Then
+                    If IsOper Then Kin.Kapod += 9
+                    Exit Sub
+                End If
 
                 If Kin.Ketos <= 2016 Or GlComp.CdoroCalc = 0 Then
                     CalcOldDoro(Kin, Shmeres, Shour, _
