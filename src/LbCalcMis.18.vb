@@ -49,7 +49,7 @@ Partial Module LbCalcMis
             If Kin.Kmonth < StopMonth Then StopMonth = Kin.Kmonth
         End If
         ' Year sits in characters 1 to 4 and month in 5 to 6 of these date strings.
-        If Kin.Iproslipsi(0) <> "" And Force = True Then StartMonth = Val(Mid(Kin.Iproslipsi(0), 5, 2))
+        If Kin.Iproslipsi(0) <> "" And Force = True And Val(Left(Kin.Iproslipsi(0), 4)) = Kin.Ketos Then StartMonth = Val(Mid(Kin.Iproslipsi(0), 5, 2))
         If Kin.Iapoxorisi(0) <> "" And Val(Left(Kin.Iapoxorisi(0), 4)) = Kin.Ketos Then
             'Ίσως να έχει αποχωρήσει με το δώρο στα κονδύλια
             If Val(Mid(Kin.Iapoxorisi(0), 5, 2)) <= 4 And Kin.Kapod = 1 Or Val(Mid(Kin.Iapoxorisi(0), 5, 2)) >= 5 And Kin.Kapod = 2 Then
@@ -170,7 +170,7 @@ Partial Module LbCalcMis
                                 MissingHmeres += IIf((Nmer + Wkin.KdtAsth(0) + Wkin.KdtAsth(1) + Wkin.KdtAsth(2)) > 36, ((36 - Nmer) * 100), ((Wkin.KdtAsth(0) + Wkin.KdtAsth(1) + Wkin.KdtAsth(2)) * 100))
                             End If
                         Else
-                            MissingHmeres += IIf((Nmer + Wkin.KdtAsth(0) + Wkin.KdtAsth(1) + Wkin.KdtAsth(2)) > 30, ((30 - Nmer) * 100), ((Wkin.KdtAsth(0) + Wkin.KdtAsth(1) + Wkin.KdtAsth(2)) * 100))
+                            MissingHmeres += IIf((Nmer + Wkin.KdtAsth(0) + Wkin.KdtAsth(1) + Wkin.KdtAsth(2)) > 30, (Math.Max(30 - Nmer, 0L) * 100), ((Wkin.KdtAsth(0) + Wkin.KdtAsth(1) + Wkin.KdtAsth(2)) * 100))
                         End If
                         Nmer += Wkin.KdtAsth(0) + Wkin.KdtAsth(1) + Wkin.KdtAsth(2)
                         ' Once 36 days are reached, no further leave days are added in later rows.
@@ -270,7 +270,7 @@ Partial Module LbCalcMis
         If UpdKin = True Then
             If EidSkop = True And ((Kin.Kapod = 1 And StopMonth < 4) Or (Kin.Kapod = 2 And StopMonth < 12)) Then
                 ' Only the first matching row is read.
-                WkinR.Open("Select Khmeres,Khour From Kins Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos & " And Kmonth>" & StopMonth & " And Kapod=2", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                WkinR.Open("Select Khmeres,Khour From Kins Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos & " And Kmonth>" & StopMonth & " And Kapod=" & Kin.Kapod, MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 If WkinR.RecordCount > 0 Then
                     Kidoro = WkinR.Fields(0).Value
                     Erg = WkinR.Fields(1).Value
