@@ -33,7 +33,7 @@ Partial Module LbCalcMis
             Mon(I) = False
         Next
         If Kin.Ketos - Ypro >= 1 Or Ypro < Kin.Ketos Then Mon1 = 1
-        If (Kin.Iapoxorisi(0) = "" Or CDbl(Left(Kin.Iapoxorisi(0), 4)) > Kin.Ketos) And FullAdia Or Kin.Ketos - Ypro >= 2 Then
+        If (Kin.Iapoxorisi(0) = "" OrElse CDbl(Left(Kin.Iapoxorisi(0), 4)) > Kin.Ketos) And FullAdia Or Kin.Ketos - Ypro >= 2 Then
             If Mon2 = 0 Then Mon2 = 12
         Else
             If Mon2 = 0 Then Mon2 = Kin.Kmonth
@@ -152,8 +152,8 @@ Partial Module LbCalcMis
                 End Select
                 RsT.MoveNext()
             Loop Until RsT.EOF
-            RsT.Close()
         End If
+        RsT.Close()
         Trace(0) = "Σύνολο Ημερων=" & Format(Thmeres1 / 1000, "##0.000") & IIf(Thour <> 0, " Ημερ.Ωρομ.=" & Format(Thmeres2 / 1000, "##0.000") & " Σύνολο Ωρών=" & Format(Thour / 1000, "##0.000"), "")
         ' Thour2 keeps the paid hours before missing months are added or scaled, so the hourly
         ' rate below uses only paid hours.
@@ -207,7 +207,7 @@ Partial Module LbCalcMis
                 End If
             End If
         End If
-        If Kin.IypalOrom = 2 And (Kin.Kscode = "" And Kin.Kspin = "" Or Kin.IactSymb = 0) And Thour <> 0 Then Kin.Korom = RoundNum(Sums(1) / ((Thour2 + THmer) / 1000), 0)
+        If Kin.IypalOrom = 2 And (Kin.Kscode = "" And Kin.Kspin = "" Or Kin.IactSymb = 0) And Thour <> 0 And Thour2 + THmer <> 0 Then Kin.Korom = RoundNum(Sums(1) / ((Thour2 + THmer) / 1000), 0)
         If CntMon <> 0 And CntMon < 12 And Kin.Iapoxorisi(0) = "" And (Kin.Ifull = 0 And Kin.Iweek = 0) And FullAdia Then
             If Kin.Ketos - Ypro = 0 Then
                 ' In the first year, months run from Mpro to December; with Mpro 4 that is 9
