@@ -275,7 +275,7 @@ NxtMon:
                                     If VB.Left(Kindata.Iapoxorisi(0), 6) = SkepsAr Then
                                         AsthM = AsthM + 1
                                         If Kin.Ketos - Val(VB.Left(Kindata.Iproslipsi(0), 4)) >= 2 Then
-                                            Shmeres = Shmeres + (KbasLog * (12 - Kindata.Kmonth - 1))
+                                            Shmeres = Shmeres + (KbasLog * (12 - Kindata.Kmonth))
                                             If Kin.Kapod = 3 Then
                                                 Call FixDays_NewDays(Kin, Shmeres)
                                                 ProsAsthCount = ProsAsthCount + Shmeres
