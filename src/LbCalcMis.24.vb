@@ -42,9 +42,11 @@ Partial Module LbCalcMis
                 Rs.Open(CalcS, MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 If Rs.RecordCount > 0 Then
                     Rs.MoveLast()
-                    ' The record for the month being paid is skipped, so only earlier months feed
+                    ' The records for the month being paid are skipped, so only earlier months feed
                     ' the average.
-                    If Rs.Fields(2).Value = Kin.Ketos And Rs.Fields(3).Value = Kin.Kmonth Then Rs.MovePrevious()
+                    Do While Not Rs.BOF
+                        If Rs.Fields(2).Value = Kin.Ketos And Rs.Fields(3).Value = Kin.Kmonth Then Rs.MovePrevious() Else Exit Do
+                    Loop
                     If Not Rs.BOF Then
                         ' 3
                         Do
