@@ -549,7 +549,7 @@ Partial Module LbCalcMis
                         AsfD = ((Kin.Kprog(1).ToOADate - PrPer(0).ToOADate + 1) * 2) / (30 * (Kin.Khmeres / 1000))
                         If AsfD > 1 Then AsfD = 1
                     Else
-                        If PrPer(1) <> CDate("31/12/" & Kin.Ketos) Then Asfs = ((Kin.Kprog(1).ToOADate - PrPer(0).ToOADate + 1) * 2) / (30 * (Kin.Khmeres / 1000)) Else Asfs = (Kin.Kprog(1).ToOADate - PrPer(0).ToOADate + 1) * 2 * (30 * IIf(Kin.IypalOrom = 1, 12.5, 13))
+                        If PrPer(1) <> CDate("31/12/" & Kin.Ketos) Then Asfs = ((Kin.Kprog(1).ToOADate - PrPer(0).ToOADate + 1) * 2) / (30 * (Kin.Khmeres / 1000)) Else Asfs = ((Kin.Kprog(1).ToOADate - PrPer(0).ToOADate + 1) * 2) / (30 * IIf(Kin.IypalOrom = 1, 12.5, 13))
                         ' A negative share exits before any of Kin's amounts are written.
                         If Asfs < 0 Then Exit Sub
                         If Asfs > 1 Then Asfs = 1
