@@ -228,7 +228,7 @@ Partial Module LbCalcMis
         MinAllk(2, 0) = 3000000 + 100 : MinAllk(2, 1) = 2958000 + 97 : EisfPercK(2) = 2
         MinAllk(3, 0) = 5000000 + 100 : MinAllk(3, 1) = 4900000 + 97 : EisfPercK(3) = 4
         MinAllk(4, 0) = 10000000 + 100 : MinAllk(4, 1) = 9600000 + 95 : EisfPercK(4) = 6
-        MinAllk(5, 0) = 50000000 + 100 : MinAllk(5, 1) = 4700000 + 93 : EisfPercK(5) = 8
+        MinAllk(5, 0) = 50000000 + 100 : MinAllk(5, 1) = 47000000 + 93 : EisfPercK(5) = 8
         YpaxresG(0) = 1200000 : EisfpercG(0) = 2.2 '[0-1.200 ,   2,20%=26,4€  ]
         YpaxresG(1) = 2000000 : EisfpercG(1) = 5 + 0 '[1.201-2.000 ,   5,00%=100,00€]
         YpaxresG(2) = 3000000 : EisfpercG(2) = 6.5 + 0 '[2.001-4.000 ,   6,50%=195,00€]
