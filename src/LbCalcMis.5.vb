@@ -126,7 +126,9 @@ Partial Module LbCalcMis
         '00161 2021-03-30
         'ΜΕΚΤΑΚΤΕΣ ΑΡΓΙΕΣ ΑΣΘΕΝΕΙΑΣ 2004-10-10
         If (WorkDtAsth(0) + WorkDtAsth(1) + WorkDtAsth(2)) <> 0 Then 'Μέρες
-            If O2M(I) <> 0 Then WorkHrAsth(I) = (O2H(I) * WorkDtAsth(I)) / O2M(I)
+            For I = 0 To 2
+                If O2M(I) <> 0 And WorkHrAsth(I) <> 0 Then WorkHrAsth(I) = (O2H(I) * WorkDtAsth(I)) / O2M(I)
+            Next
 
             ' Hours are scaled to the days left after WdtAsth. For example, 40 hours over 5 days
             ' with WdtAsth = 2 gives 40 × 3 / 5 = 24.
@@ -307,9 +309,11 @@ Partial Module LbCalcMis
     End Sub
 
     Private Sub CalcCovid_CalcAsth(ByRef Kin As Lbprog.Kinrec, ByRef OdtAsth() As Integer, ByRef OhrAsth() As Integer, ByRef WorkDtasth() As Long, ByRef WorkHrasth() As Long)
-        Dim WdtTemp As Integer
-        For I = 0 To 5
-            OdtAsth(I) = Kin.KdtAsth(I) : OhrAsth(I) = Kin.KhrAsth(I) : WorkDtasth(I) = Kin.KdtAsth(I) : WorkHrasth(I) = Kin.KhrAsth(I)
+        Dim WdtTemp As Integer, WdtLeft As Integer = -1
+        For I = 0 To 2
+            If Kin.Kcovid(I) = 2 Then
+                OdtAsth(I) = Kin.KdtAsth(I) : OhrAsth(I) = Kin.KhrAsth(I) : WorkDtasth(I) = Kin.KdtAsth(I) : WorkHrasth(I) = Kin.KhrAsth(I)
+            End If
         Next
         WdtTemp = 0
         For I = 0 To 2
@@ -334,9 +338,18 @@ Partial Module LbCalcMis
                 End Select
                 ' CInt rounds halves to even, so 15 / 2 gives 8 and 13 / 2 gives 6.
                 WdtTemp = CInt((WdtTemp) / 2)
-                If Kin.KdtAsth(I) <> 0 Then Kin.KprAsth(I) -= WdtTemp
-                ' Adds to whatever WdtAsth already holds, once per covid slot.
-                WdtAsth += WdtTemp
+                ' Adds to whatever WdtAsth already holds, once for all covid slots.
+                If WdtLeft < 0 Then
+                    WdtLeft = WdtTemp
+                    WdtAsth += WdtTemp
+                End If
+                If Kin.KdtAsth(I) <> 0 Then
+                    If WdtLeft < Kin.KprAsth(I) Then
+                        Kin.KprAsth(I) -= WdtLeft : WdtLeft = 0
+                    Else
+                        WdtLeft -= Kin.KprAsth(I) : Kin.KprAsth(I) = 0
+                    End If
+                End If
             End If
         Next
     End Sub
