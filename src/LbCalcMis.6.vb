@@ -60,7 +60,7 @@ Partial Module LbCalcMis
 
                         Kin.Kmisthos = RoundNum((Kin.Khmeres / 100 * (Kin.IergHours / (WathrMis * 100)) - Kin.Khour / 10) * OrMisth, 0)
                         Kin.Kaxia3 = RoundNum(WdtAsth * (Kin.IergHours / (WathrMis * 100)) * OrMisth, 0)
-                        If Kin.IcalcType = 0 And Kin.Ifull = 0 And (Kin.Kapod = 0 Or Kin.Kapod = 3 Or Kin.Kapod >= 4) Then
+                        If Kin.IcalcType = 0 And Kin.Ifull = 0 And (Kin.Kapod = 0 Or Kin.Kapod = 3 Or Kin.Kapod >= 4) And Kin.Iweek <> 0 Then
                             ' Scales to the days worked per week. Iweek 3 gives 3/5, so 1000
                             ' becomes 600.
                             Kin.Kmisthos = RoundNum(Kin.Kmisthos * Kin.Iweek / 5, 0)
@@ -156,15 +156,15 @@ Partial Module LbCalcMis
                     ' 2300 and Wmere 0: 100 + (100 + 2300) / 24 = 200.
                     Kin.KprosDoro += RoundNum((Kin.KprosDoro + Kin.Kmisthos + Wmere) / 24, 0)
                     WprosDoro = RoundNum(Kin.SynYper / 8, 0)
-                    ' Adds 25/24 of itself. SynYper 800 gives 100, then 100 + 104 = 204.
-                    WprosDoro += RoundNum(WprosDoro * 25 / 24, 0)
+                    ' Scales by 25/24. SynYper 800 gives 100, then 104.
+                    WprosDoro = RoundNum(WprosDoro * 25 / 24, 0)
                 Case 3, 4, 6, 7
                     ' SynMhn 0 leaves the amount at 0 instead of dividing by zero.
                     If Kin.Iprosayx = 1 And Kin.SynMhn <> 0 Then
                         Kin.KprosDoro = RoundNum(Kin.SynRst * (Sdates / 1000) / (25 * Kin.SynMhn), 0)
                     End If
                     If Kin.SynMhn <> 0 Then
-                        WprosDoro = RoundNum(Kin.SynYper * (Sdates / 100) / (25 * Kin.SynMhn), 0)
+                        WprosDoro = RoundNum(Kin.SynYper * (Sdates / 1000) / (25 * Kin.SynMhn), 0)
                     End If
             End Select
         End If
@@ -289,7 +289,7 @@ Partial Module LbCalcMis
         If Anadr = True Then WapodEis(0) += Kin.KepidT
 
         WapodEis(1) = Kin.Kaxia3 + Kin.Kepidoma
-        For I = 0 To 28
+        For I = 0 To 29
             WsynApod += Kin.Ksposo(I, 0) + Kin.Ksposo(I, 1)
             ' Mid is 1-based, so I = 0 reads the second character of Kstype. Items flagged with
             ' that character count only in WsynApod.
