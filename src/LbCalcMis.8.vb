@@ -62,7 +62,7 @@ Partial Module LbCalcMis
                                         ' / 25 = 1000.
                                         Kin.Ksposo(I - 1, 0) = RoundNum(Kin.Ksepidomata(I) * (Kin.Khmeres / (CDbl(Hmer) * 1000)), 0)
                                         Kin.Ksposo(I - 1, 1) = RoundNum((Kin.Ksepidomata(I) * (WdtAsth)) / (CDbl(Hmer) * 10), 0)
-                                        If Kin.IcalcType = 0 And Kin.Ifull = 0 And (Kin.Kapod = 0 Or Kin.Kapod = 3 Or Kin.Kapod > 4) Then
+                                        If Kin.IcalcType = 0 And Kin.Ifull = 0 And (Kin.Kapod = 0 Or Kin.Kapod = 3 Or Kin.Kapod > 4) And Kin.Iweek <> 0 Then
                                             ' Part-time share: with Iweek 3 the amount is cut to
                                             ' 3/5.
                                             Kin.Ksposo(I - 1, 0) = RoundNum(Kin.Ksposo(I - 1, 0) * Kin.Iweek / 5#, 0)
@@ -157,7 +157,7 @@ Partial Module LbCalcMis
             I = 1
             Do
                 If Mid(Kin.Ksepid, I + 1, 1) = "1" And Mid(Kin.Kstype, I + 1, 1) = "Υ" Then
-                    Apod = Apod * RoundNum((10000 + Kin.Ksepidomata(I)) / 10000, 0)
+                    Apod = Apod * ((10000 + Kin.Ksepidomata(I)) / 10000)
                     ' Υ rates are in hundredths of a percent: 250 on a total of 100000 gives 2500.
                     Kin.Ksposo(I - 1, 0) = RoundNum(Sunor(0) * (Kin.Ksepidomata(I) / 10000), 0)
                     Kin.Ksposo(I - 1, 1) = RoundNum(Sunor(1) * (Kin.Ksepidomata(I) / 10000), 0)
