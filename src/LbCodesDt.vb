@@ -98,9 +98,9 @@ Partial Public Class LbCodesDt
                 Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             End If
             AdoRslt.Close()
-            ' Tables 6 and 7 are never checked for use. Gcode(1) is the full Ccode, and its last
+            ' Tables 0, 3, 6 and 7 are never checked for use. Gcode(1) is the full Ccode, and its last
             ' four characters are the code within the table.
-            If CodeSelected <> 6 And CodeSelected <> 7 Then
+            If CodeSelected <> 6 And CodeSelected <> 7 And CodeSelected <> 0 And CodeSelected <> 3 Then
                 Select Case CodeSelected
                     Case 0 : Exit Select
                     Case 1 : OpenWithCode("Select Count(*) From Ergaz Where Eeidik=?", VB.Right(Gcode(1), 4))
@@ -192,7 +192,7 @@ ErrLbl:
         Dim N As Short
         Dim w As String
         Dim C59 As String
-        Dim T5 As Single
+        Dim T5 As Double
         Dim ErrExe As Boolean = False
 
         mData = Trim(GenFld.Text)
@@ -219,7 +219,7 @@ ErrLbl:
                 Case 2
                     If IsNumeric(C59) Then
                         If Codes(CodeSelected).FldDec(I) = 0 Then
-                            Dim KeraioTmp As Short
+                            Dim KeraioTmp As Long
                             KeraioTmp = Val(C59)
                             C59 = CStr(KeraioTmp)
                         Else
