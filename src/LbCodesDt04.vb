@@ -161,8 +161,8 @@ Public Class LbCodesDt04
 		End If
 		
 		Ccode.Enabled = (Ergasia(1) = 1) Or (Ergasia(1) = 4)
-		' An entry that is in use can only be saved when MasterCode is set.
-		If RecUsed And Not MasterCode Then SaveBut.Enabled = False
+		' An entry that is in use can only be saved when MasterCode is set; a copy is a new entry.
+		If RecUsed And Not MasterCode And Ergasia(1) <> 4 Then SaveBut.Enabled = False
 		On Error GoTo 0
 		Exit Sub
 
