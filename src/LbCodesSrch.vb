@@ -251,6 +251,8 @@ L0:
                 PrtFrm.PutLine(AdoRslt.Fields(0).Value & "  " & AdoRslt.Fields(1).Value & New String(" ", 70 - Len(AdoRslt.Fields(1).Value)) & "1    ", CStr(AdoRslt.Fields(0).Value))
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            ' Puts the cursor back just past the last row shown, where GetNext left it.
+            If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
             PrtFrm.FixTitles("Ευρετήριο Πινάκων (" & Codes(CodeSelected).Ctitle & ")")
             PrtFrm.FixTitles("Κωδικός|" & Codes(CodeSelected).Ltitle & New String(" ", 70 - Len(Codes(CodeSelected).Ltitle)) & "|", 1, True)
             Call PrtFrm.Initprint(78, 2)
@@ -352,7 +354,13 @@ L0:
         If Grd.Width > Me.ClientRectangle.Width Then
             Me.Width = Grd.Width + 20
         End If
-        If Not (AdoRslt.BOF And AdoRslt.EOF) Then Call GetNext()
+        If Not (AdoRslt.BOF And AdoRslt.EOF) Then
+            Call GetNext()
+        Else
+            For I = 0 To 13
+                RecNos(I) = 0
+            Next
+        End If
         SrchTxt.Focus()
     End Sub
 
@@ -485,10 +493,10 @@ L0:
         ' the form's KeyDown, so moving through the grid does not rerun the search.
         If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = 27 Or KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34 Then Exit Sub
         Dim I As Short
-        ' Index 0 sorts by description, so field 1 is searched. Index 1 searches field 0, the
-        ' code.
+        ' Index 0 sorts by description, so field 1 is searched, except for tables 6 and 7, which
+        ' sort by code. Index 1 searches field 0, the code.
         Select Case Index
-            Case 0 : I = 1
+            Case 0 : I = IIf(CodeSelected = 6 Or CodeSelected = 7, 0, 1)
             Case 1 : I = 0
         End Select
 
