@@ -202,7 +202,7 @@ Partial Class LbCompDt
         Me.TsayPass.Name = "TsayPass"
         Me.TsayPass.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.TsayPass.Size = New System.Drawing.Size(100, 15)
-        Me.TsayPass.TabIndex = 1001
+        Me.TsayPass.TabIndex = 101
         Me.IkaPass.AcceptsReturn = True
         Me.IkaPass.BackColor = System.Drawing.SystemColors.Window
         Me.IkaPass.BorderStyle = System.Windows.Forms.BorderStyle.None
