@@ -47,7 +47,7 @@ Partial Public Class LbCompDt
             ' Space rejects a negative count, so text longer than its slot raises an error.
             For i As Byte = 0 To 9
                 If Trim(TamCod(i).Text) <> "" Then
-                    Mdrom = Mdrom & TamCod(i).Text & Space(4 - Len(Trim(TamCod(i).Text))) & Mhtroo(i).Text & Space(20 - Len(Trim(Mhtroo(i).Text)))
+                    Mdrom = Mdrom & Trim(TamCod(i).Text) & Space(4 - Len(Trim(TamCod(i).Text))) & Trim(Mhtroo(i).Text) & Space(20 - Len(Trim(Mhtroo(i).Text)))
                 Else
                     Mdrom = Mdrom & Space(24)
                 End If
@@ -70,7 +70,7 @@ Partial Public Class LbCompDt
                      Tcode(4).Text & Space(4 - Len(Tcode(4).Text)) & TkryptKey(4).Text & Space(16 - Len(TkryptKey(4).Text))
             ' Trimming drops trailing blanks, so all-empty pairs store an empty string and a
             ' partly filled list is shorter than 100.
-            Street = Trim(Street)
+            Street = RTrim(Street)
         End If
 
         Select Case Lbprog.Ergasia(0)
