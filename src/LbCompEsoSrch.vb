@@ -48,7 +48,7 @@ Public Class LbCompEsoSrch
         SrchTxt.AutoSize = False
         SrchTxt.Height = 20
         SrchTxt.BorderStyle = 1
-        For I = 2 To 6
+        For I = 1 To 5
             Tools.Items(I).Visible = False
         Next
         For I = 0 To 13
@@ -61,7 +61,7 @@ Public Class LbCompEsoSrch
     End Sub
 
     Private Sub LbCompEsoSrch_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        AdoRslt.Close()
+        If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
         AdoRslt = Nothing
     End Sub
 
@@ -69,7 +69,7 @@ Public Class LbCompEsoSrch
         If WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
 
         On Error GoTo L0
-        AdoRslt.Close()
+        If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
         ' EnergComp holds a CheckState: Checked (1) keeps rows with Cactive>=1, Unchecked (0)
         ' keeps rows with Cactive>=0.
         Dim Qry As String = "Select Ccode,Cepon,Conoma,C41,Cbiblio,Cactive,Cface,Clockkins,CtaxisCode,CtaxisPass,Cmemo From Company Where Cactive>=" & EnergComp
@@ -86,10 +86,14 @@ Public Class LbCompEsoSrch
         SrchTxt.Focus()
         On Error GoTo 0
         Exit Sub
-' Every error resumes at the next statement, including Close on a recordset not yet opened; for
-' this one error number the cursor is first moved to the last record when rows exist.
+' An error while the recordset is not open is shown and ends the activation; other errors resume
+' at the next statement, and for this one error number the cursor is first moved to the last
+' record when rows exist.
 L0:     If Err.Number = -2147217906 Then
             If AdoRslt.RecordCount > 0 Then AdoRslt.MoveLast()
+        ElseIf AdoRslt.State = ADODB.ObjectStateEnum.adStateClosed Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+            Exit Sub
         End If
         Resume Next
     End Sub
