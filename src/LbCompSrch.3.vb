@@ -9,8 +9,8 @@ Partial Public Class LbCompSrch
         Dim ff As Entypa, gg As Entypa, hh As Entypa, ii As Entypa
         Dim Dates(1) As Byte, Par(2) As String
 
-        ' From here on, a runtime error jumps to EndPrtData, whose Resume Next continues at the
-        ' statement after the failing one, so a failed step does not stop the rest of its branch.
+        ' From here on, a runtime error jumps to EndPrtData, which reports it and leaves the sub,
+        ' so a failed step stops the rest of its branch.
         On Error GoTo EndPrtData
 
         Reload = False
@@ -350,11 +350,12 @@ Partial Public Class LbCompSrch
             Case 21
                 Exit Sub
         End Select
-        ' Jumps past the handler so the normal path never reaches Resume Next, which raises its
+        ' Jumps past the handler so the normal path never reaches Resume, which raises its
         ' own error when no error is active.
         GoTo ExitPrtData
 EndPrtData:
-        Resume Next
+        MsgBox(Err.Description)
+        Resume ExitPrtData
 ExitPrtData:
         On Error GoTo 0
     End Sub
