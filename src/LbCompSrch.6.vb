@@ -66,7 +66,7 @@ Partial Public Class LbCompSrch
 							TotirPr = Format(Total(15, 0) / 100, "########0.0")
 							If Len(TotirPr) > 11 Then TotirPr = New String("*", 11)
 							TotirMnPr = TotirMnPr & New String(" ", 11 - Len(TotirPr)) & TotirPr & " "
-							PrintForm.PutLine(TotirMnPr & "2    ", Rs.Fields(0).Value & New String(" ", 47 - Len(Rs.Fields(0).Value)) & Rs.Fields(0).Value & New String(" ", 10 - Len(Rs.Fields(0).Value)) & Rs.Fields(1).Value & New String(" ", 10 - Len(Rs.Fields(1).Value)))
+							PrintForm.PutLine(TotirMnPr & "2    ", Rs.Fields(0).Value & New String(" ", 47 - Len(Rs.Fields(0).Value)) & Rs.Fields(0).Value & New String(" ", 10 - Len(Rs.Fields(0).Value)) & PrevCode & New String(" ", 10 - Len(PrevCode)))
 							
 							TotirMnPr = ""
 							For Cntr = 0 To 15
@@ -187,7 +187,7 @@ Partial Public Class LbCompSrch
 								TotirMnPr = TotirMnPr & New String(" ", 6 - Len(TotirPr)) & TotirPr & " "
 								Total(Cntr, 1) = Total(Cntr, 1) + Total(Cntr, 0)
 							Next Cntr
-							PrintForm.PutLine(TotirMnPr & "2    ", AdoRslt.Fields(0).Value & New String(" ", 47 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(0).Value & New String(" ", 10 - Len(AdoRslt.Fields(0).Value)) & Rs.Fields(0).Value & New String(" ", 10 - Len(Rs.Fields(0).Value)))
+							PrintForm.PutLine(TotirMnPr & "2    ", AdoRslt.Fields(0).Value & New String(" ", 47 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(0).Value & New String(" ", 10 - Len(AdoRslt.Fields(0).Value)) & PrevCode & New String(" ", 10 - Len(PrevCode)))
 							
 							TotirMnPr = ""
 							For Cntr = 0 To 12
