@@ -304,7 +304,7 @@ Proc2:
                     If brdoc.all.item(YrTxSc1).GetType().Name = "HTMLAnchorElementClass" Then
                         brAnch = brdoc.all.item(YrTxSc1)
                         'Βούλα btn btn-danger
-                        If Microsoft.VisualBasic.Left(brAnch.className, 10) = "btn-danger" Then
+                        If InStr(" " & brAnch.className & " ", " btn-danger ") > 0 Then
                             brAnch.click()
                             LogOut = True
                             Exit For
