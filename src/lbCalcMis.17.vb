@@ -42,9 +42,8 @@ Partial Module LbCalcMis
             KMonEnd = 12
             If Kin.Kmonth < KMonEnd Then KMonEnd = Kin.Kmonth
         End If
-        ' Iproslipsi and Iapoxorisi hold the year in characters 1-4 and the month in 5-6. The
-        ' start month is taken here without checking the year.
-        If Kin.Iproslipsi(0) <> "" And Force = True Then KMonStart = Val(Mid(Kin.Iproslipsi(0), 5, 2))
+        ' Iproslipsi and Iapoxorisi hold the year in characters 1-4 and the month in 5-6.
+        If Kin.Iproslipsi(0) <> "" And Force = True And Val(Left(Kin.Iproslipsi(0), 4)) = Kin.Ketos Then KMonStart = Val(Mid(Kin.Iproslipsi(0), 5, 2))
         ' A leaving date in this year ends the range at that month, never past 4 for Kapod 1. For
         ' Kapod 2 a month before 5 leaves an empty range.
         If Kin.Iapoxorisi(0) <> "" And Val(Left(Kin.Iapoxorisi(0), 4)) = Kin.Ketos Then
@@ -265,10 +264,10 @@ Partial Module LbCalcMis
                                 End If
                             Else
                                 ' Everyone else counts at most 30 absence days across the period.
-                                Shmeres = Shmeres + IIf(KmerMod + myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value > 30, (30 - KmerMod) * 100, ((myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value) * 100))
+                                Shmeres = Shmeres + IIf(KmerMod + myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value > 30, Math.Max(30 - KmerMod, 0L) * 100, ((myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value) * 100))
                                 ' Hourly staff get hours in proportion to the counted absence
                                 ' days: counted days times Khrasth1..3 over Kdtasth1..3.
-                                If Kin.IypalOrom = 2 Then Shour = Shour + (IIf(KmerMod + myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value > 30, (30 - KmerMod) * 100, ((myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value) * 100)) * (myRec.Fields(10).Value + myRec.Fields(11).Value + myRec.Fields(12).Value)) / (myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value)
+                                If Kin.IypalOrom = 2 Then Shour = Shour + (IIf(KmerMod + myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value > 30, Math.Max(30 - KmerMod, 0L) * 100, ((myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value) * 100)) * (myRec.Fields(10).Value + myRec.Fields(11).Value + myRec.Fields(12).Value)) / (myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value)
                             End If
                         End If
                         KmerMod = KmerMod + myRec.Fields(4).Value + myRec.Fields(5).Value + myRec.Fields(6).Value
