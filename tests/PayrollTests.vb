@@ -2,7 +2,7 @@
 ''' J20, the mass payroll calculation (YpolMis, run with its Calculate button) on a company and a
 ''' daily-wage employee made through J01 and J14, whose hiring date and pay history are typed into
 ''' the employee's own forms (ErgDatesDt, ErgApodDt). Also FixOria, which turns the form's company
-''' range into the bounds of its query.
+''' range into the bounds of its query, and CalcDays, which works out the days of a bonus or leave record.
 ''' </summary>
 Public Class PayrollTests
     ''' <summary>
@@ -123,6 +123,33 @@ Public Class PayrollTests
                 End Try
                 Assert.Equal({"Δεν επιτρέπονται περισσότερες εγγραφές."}, Shown)
                 Assert.Equal(0, CInt(Scalar("Select Count(*) From Kins Where Ccode='P04'")))
+            End Sub)
+    End Sub
+
+    ''' <summary>An employee record of company H7 for CalcDays, hired 01/01/2010, with no departure.</summary>
+    Private Shared Function Record(ByVal Etos As Short, ByVal Apod As Byte, ByVal Scode As String) As Lbprog.Kinrec
+        Dim Kin As New Lbprog.Kinrec
+        Kin.Initialize()
+        Kin.Ccode = "H7A1" : Kin.Ecode = "1" : Kin.Ketos = Etos : Kin.Kmonth = 6 : Kin.Kapod = Apod : Kin.Kscode = Scode
+        Kin.Iproslipsi(0) = "20100101"
+        Return Kin
+    End Function
+
+    <Fact>
+    Public Sub CalcDaysLeavesATeachersSpecialBonusItsType()
+        Run(Sub()
+                Dim Kin As Lbprog.Kinrec = Record(2022, 10, "0121")
+                CalcDays(Kin, 0, 0, False, False, False, False, False, True, True, False)
+                Assert.Equal(10, CInt(Kin.Kapod))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CalcDaysWorksOutA2017LeaveWithoutADeparture()
+        Run(Sub()
+                Dim Kin As Lbprog.Kinrec = Record(2017, 3, "")
+                CalcDays(Kin, 0, 0, False, True, False, True, True, True, True, False)
+                Assert.Empty(Shown)
             End Sub)
     End Sub
 
