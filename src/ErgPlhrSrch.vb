@@ -256,6 +256,11 @@ L1:
                 PrtLine = Space(88)
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            ' The cursor is put back after the last row shown, where GetNext left it.
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
             PrtFrm.FixTitles("Ευρετήριο Πληρωμών Εργαζομένων", 0, False)
             ' Each header column is as wide as the padding used for the printed line.
             PrtFrm.FixTitles("Εταιρεία                                |" & "Επώνυμο                       |" & "Ονομα          |Ετος|Μήνας|Πληρ.Ετους|Πληρ.Προηγ|", 1, True)
