@@ -256,6 +256,10 @@ L0:
 
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF()
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 
             Prn.FixTitles("Ημερολογιακό Ευρετήριο Υποχρεώσεων", 0, False)
             Prn.FixTitles("Ημερ/νια|Ετος|Εταιρεία                                |Υποχρέωση                                                                       |", 1, True)
