@@ -354,6 +354,10 @@ L0:
                 If Trim(AdoRslt.Fields(5).Value) <> "" Then PrtFil.PutLine(New String(" ", 70) & "Ωρες Διαλ.  " & Mid(AdoRslt.Fields(5).Value, 1, 5) & "-" & Mid(AdoRslt.Fields(5).Value, 6, 5) & " " & Mid(AdoRslt.Fields(5).Value, 11, 5) & "-" & Mid(AdoRslt.Fields(5).Value, 16, 5) & " " & Mid(AdoRslt.Fields(5).Value, 21, 5) & "-" & Mid(AdoRslt.Fields(5).Value, 26, 5) & " " & Mid(AdoRslt.Fields(5).Value, 31, 5) & "-" & Mid(AdoRslt.Fields(5).Value, 36, 5) & " " & Mid(AdoRslt.Fields(5).Value, 41, 5) & "-" & Mid(AdoRslt.Fields(5).Value, 46, 5) & " " & Mid(AdoRslt.Fields(5).Value, 51, 5) & "-" & Mid(AdoRslt.Fields(5).Value, 56, 5) & " " & Mid(AdoRslt.Fields(5).Value, 61, 5) & "-" & Mid(AdoRslt.Fields(5).Value, 66, 5) & "1    ", AdoRslt.Fields(0).Value)
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF = True
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 
             PrtFil.FixTitles("Ευρετήριο Ωραρίων", 0, False)
             PrtFil.FixTitles("Κωδικός|Περιγραφή                     |Παρατηρήσεις                  |Διάλειμμα  |Δευτέρα    |Τρίτη      |Τετάρτη    |Πέμπτη     |Παρασκευή  |Σάββατο    |Κυριακή    |", 1, True)
