@@ -395,6 +395,10 @@ L0:
                 TmpCompNme = AdoRslt.Fields(1).Value
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
             Lbprint.FixTitles("Ευρετήριο Οικοδομικών Εργων", 0, False)
             Lbprint.FixTitles("Εταιρεία                                 |", 1, True)
             Lbprint.FixTitles("Κωδικός   |Περιγραφή                                           |Κωδ.Λογ.|Χρήστης              |", 2, True)
