@@ -159,6 +159,10 @@ activatedErr:
                     .PutLine(AdoRslt.Fields(0).Value & New String(" "c, 10 - Len(AdoRslt.Fields(0).Value)) & VB.Left(CType(AdoRslt.Fields(1).Value, String), 100) & New String(" "c, 100 - Len(VB.Left(CType(AdoRslt.Fields(1).Value, String), 100))) & "1    ", "")
                     AdoRslt.MoveNext()
                 Loop Until AdoRslt.EOF
+                If RecNos(13) <> 0 Then
+                    AdoRslt.Bookmark = RecNos(13)
+                    AdoRslt.MoveNext()
+                End If
                 .FixTitles("Ευρετήριο Περιφερειών", 0)
                 .FixTitles("Κωδικός  |Περιγραφή                                                                                           |", 1, True)
                 .Initprint(111, 2, 0.0#, 0, True, True, False, "", "Example Trading Co", "")
