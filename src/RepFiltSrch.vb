@@ -266,6 +266,10 @@ L0:
                 Next J
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
             FormTxt.FixTitles("Ευρετήριο Φίλτρων Report", 0, False)
             FormTxt.FixTitles("Κωδικός|Περιγραφή                     |Αρχείο     |Φίλτρο                                                         |", 1, True)
             FormTxt.Initprint(116, 2, 0, 0, True, True, False, "", "Demo Company", "")
