@@ -336,6 +336,10 @@ UnHandledErr:
 
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 
             PrintOut.FixTitles("Ευρετήριο Τύπων Report", 0, False)
             PrintOut.FixTitles("Κωδικός|Περιγραφή                     |Αρχείο     |Τύπος                                                           |", 1, True)
