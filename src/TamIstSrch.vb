@@ -288,6 +288,10 @@ Private Sub PrtData()
             First = False
             AdoRslt.MoveNext()
         Loop Until AdoRslt.EOF = True
+        If RecNos(13) <> 0 Then
+            AdoRslt.Bookmark = RecNos(13)
+            AdoRslt.MoveNext()
+        End If
         PrtObj.FixTitles("Ευρετήριο Ιστορικού Ταμείων", 0, False)
         PrtObj.FixTitles("                                                     Σ τ α θ ε ρ ή      Δ ρ α χ μ ι κ ή   Π ο σ ο σ τ ι α ί α     Π λ α φ ό ν        Σ τ α θ ε ρ ή      Δ ρ α χ μ ι κ ή   Π ο σ ο σ τ ι α ί α     Π λ α φ ό ν     ", 1, False)
         PrtObj.FixTitles("Κωδικός|Περιγραφή                     |Ετος|Μήνας|Εργαζ/νου| Εργοδότη|Εργαζ/νου| Εργοδότη|Εργαζ/νου| " & "Εργοδότη|  Παλαιού|     Νέου|Εργαζ/νου| Εργοδότη|Εργαζ/νου| Εργοδότη|Εργαζ/νου| " & "Εργοδότη|  Παλαιού|     Νέου|", 2, True)
