@@ -390,6 +390,10 @@ L0:
                 FrmPrn.PutLine(LinStr & "3    ", AdoRslt.Fields(0).Value)
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 
             FrmPrn.FixTitles("Ευρετήριο Ταμείων", 0, False)
             FrmPrn.FixTitles("                                                        Σ τ α θ ε ρ ή      Δ ρ α χ μ ι κ ή   Π ο σ ο σ τ ι α ί α     Π λ α φ ό ν     ", 1, False)
