@@ -359,6 +359,10 @@ L0:
                 AdoRslt.MoveNext()
                 'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.EOF. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
             LbPrint.FixTitles("Ευρετήριο Τμημάτων Κυλιομένων Ωραρίων", 0, False)
             LbPrint.FixTitles("Εταιρεία                                |", 1, True)
             LbPrint.FixTitles("Κωδικός|Περιγραφή           |Βάρδιες                                                    |Αυτόματο|Ενημέρωση|", 2, True)
