@@ -168,6 +168,10 @@ L0:
                 lPrint.PutLine(AdoRslt.Fields(0).Value & New String(Chr(32), 8 - (Len(AdoRslt.Fields(0).Value))) & AdoRslt.Fields(1).Value & New String(Chr(32), 30 - Len(AdoRslt.Fields(1).Value)) & "1    " & "")
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
             lPrint.FixTitles("Ευρετήριο Περιφερειών", 0, False)
             lPrint.FixTitles("Κωδικός|Περιγραφή                     |", 1, True)
             lPrint.Initprint(39, 2, 0.0F, 0, True, True, False, "", "Example Company Ltd", "")
