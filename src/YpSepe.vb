@@ -158,6 +158,10 @@ L0:
                 
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+                AdoRslt.MoveNext()
+            End If
 			
 			PtBox.FixTitles("Ευρετήριο Περιφερειών", 0, False)
 			PtBox.FixTitles("Κωδικός|Περιγραφή                                         |", 1, True)
