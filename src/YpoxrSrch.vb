@@ -268,6 +268,10 @@ L0:
             Lb.PutLine(Strline & "1" & vbTab & vbTab, CStr(AdoRslt.Fields(0).Value & Space(47 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(0).Value & Space(10 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & Space(14 - Len(AdoRslt.Fields(1).Value))))
             AdoRslt.MoveNext()
         Loop Until AdoRslt.EOF
+        If RecNos(13) <> 0 Then
+            AdoRslt.Bookmark = RecNos(13)
+            AdoRslt.MoveNext()
+        End If
         Lb.FixTitles("Ευρετήριο Υπόχρεων", 0, False)
         Lb.FixTitles("Εταιρεία                                |Α.Φ.Μ.        |Επώνυμο                       |Τέκνα|Α.Μ.Κ.Α.   |Είδος Αμοιβής       |      Ποσό|", 1, True)
         Lb.Initprint(137, 2, 0, 0, True, True, False, "", "Contoso Ltd", "")
