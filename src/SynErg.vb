@@ -255,8 +255,8 @@ Public Class SynErg
         ' Item index 2 is Exit, which works with empty fields. The other buttons need a company
         ' and both dates.
         If (Trim(Ccode.Text) = "" Or Trim(HmDat0.Text) = "" Or Trim(HmDat1.Text) = "") And btn.Owner.Items.IndexOf(btn) <> 2 Then Exit Sub
-        ' Compares characters 4 and 5 of the dd/MM/yyyy text, which hold the month.
-        If Mid(HmDat0.Text, 4, 2) <> Mid(HmDat1.Text, 4, 2) Then
+        ' Compares characters 4 to 10 of the dd/MM/yyyy text, which hold the month and year.
+        If Mid(HmDat0.Text, 4, 7) <> Mid(HmDat1.Text, 4, 7) Then
             MsgBox("Οι ημερομηνίες πρέπει να είναι στον ίδιο μήνα.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
             Exit Sub
         End If
@@ -353,13 +353,13 @@ Public Class SynErg
                     If IsDBNull(RstRslt.Fields(3).Value) Then
                         ' The percentage is stored times 100 in DpHours, e.g. "12,50" becomes
                         ' 1250.
-                        MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & RstRslt.Fields(0).Value & "','" & RstRslt.Fields(1).Value & "','" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "','" & Format(CDate(HmDat1.Text), "yyyyMMdd") & "',0,0," & CDbl(Posost.Text) * 100 & ",0,1,0)")
+                        MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & RstRslt.Fields(0).Value & "','" & RstRslt.Fields(1).Value & "','" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "','" & Format(CDate(HmDat1.Text), "yyyyMMdd") & "',0,0," & CLng(CDbl(Posost.Text) * 100) & ",0,1,0)")
                     Else
                         ' Dates are stored as yyyyMMdd text, so string order is date order. A row
                         ' is added only when the employee's latest type 1 record starts before the
                         ' new start date, so saving the same period twice adds nothing.
                         If RstRslt.Fields(3).Value < Format(CDate(HmDat0.Text), "yyyyMMdd") Then
-                            MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & RstRslt.Fields(0).Value & "','" & RstRslt.Fields(1).Value & "','" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "','" & Format(CDate(HmDat1.Text), "yyyyMMdd") & "',0,0," & CDbl(Posost.Text) * 100 & ",0,1,0)")
+                            MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & RstRslt.Fields(0).Value & "','" & RstRslt.Fields(1).Value & "','" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "','" & Format(CDate(HmDat1.Text), "yyyyMMdd") & "',0,0," & CLng(CDbl(Posost.Text) * 100) & ",0,1,0)")
                         End If
                     End If
                 End If
