@@ -104,4 +104,24 @@ Public Class CompanyTests
                 Assert.Equal("05", Forms.DefLogsDt.LcostLog(0).Text)
             End Sub)
     End Sub
+
+    ' Bank keys (Tcode/TkryptKey) in the second pair only: the empty first pair keeps its place, so
+    ' the key comes back in the second pair when the company is opened again.
+    <Fact>
+    Public Sub J01KeepsABankKeyInItsPair()
+        Run(Sub()
+                EmployeeTests.AddRow("Codes", "Ccode='09H301'", "Cline='ΤΡΑΠΕΖΑ H3'")
+                Dim F As LbCompDt = OpenCompany(1)
+                TypeInto(F, F.Ccode, "H3C1")
+                TypeInto(F, F.Cepon, "ΤΡΑΠΕΖΙΚΗ H3")
+                TypeInto(F, F.CafmTayf, "099999999")
+                TypeInto(F, F.Tcode(1), "H301")
+                TypeInto(F, F.TkryptKey(1), "KEY123")
+                F.SaveBut.PerformClick()
+                F = OpenCompany(2, "H3C1")
+                Assert.Equal("", F.Tcode(0).Text)
+                Assert.Equal("H301", F.Tcode(1).Text)
+                Assert.Equal("KEY123", F.TkryptKey(1).Text)
+            End Sub)
+    End Sub
 End Class

@@ -128,4 +128,46 @@ Public Class EmployeeTests
                 Assert.Equal("ΝΕΟ", Trim(Scalar("Select Eepon From Ergaz Where Ccode='E03' And Ecode='1'")))
             End Sub)
     End Sub
+
+    ' Στοιχεία Ενιαίας Αρχής Πληρωμών (ErgEap, from the employee form): the code typed beside the
+    ' 16th ΚΑΕ (the right column's first row) is stored with that ΚΑΕ, in slot 15.
+    <Fact>
+    Public Sub J14StoresAPaymentCodeWithTheKaeOnItsRow()
+        Run(Sub()
+                CompanyTests.NewCompany("H3E1", "ΕΡΓΟΔΟΤΗΣ H3")
+                Scomp = "H3E1"
+                Dim F As ErgDt = OpenEmployee(1)
+                TypeInto(F, F.Ecode, "1")
+                F.Command1.PerformClick()
+                Dim E As ErgEap = Forms.ErgEap
+                E.Ekat.SelectedIndex = 0 : E.Ebathmos.SelectedIndex = 0 : E.Esymb.SelectedIndex = 0
+                TypeInto(E, E.AmKae(15), "123456")
+                For I As Short = 0 To 30
+                    If E.AmCode(I).Top = E.AmKae(15).Top Then TypeInto(E, E.AmCode(I), "H31")
+                Next
+                E.SaveBut.PerformClick()
+                Assert.True(E.IsDisposed)
+                Assert.Equal("123456", Mid(Scalar("Select AmKae From ErgRest Where Ccode='H3E1' And Ecode='1'"), 15 * 6 + 1, 6))
+                Assert.Equal("H31", Mid(Scalar("Select AmCode From ErgRest Where Ccode='H3E1' And Ecode='1'"), 15 * 3 + 1, 3))
+            End Sub)
+    End Sub
+
+    ' Ημερομηνίες Αναστολής Ανεμβολίαστων (ErgEmvolDt), insert: a start date cleared before saving
+    ' is refused with the form's message.
+    <Fact>
+    Public Sub J14RefusesASuspensionWithoutAStartDate()
+        Run(Sub()
+                Ergasia(33) = 1
+                Gcode(11) = "H3E2".PadRight(10) & "1"
+                Forms.ErgEmvolDt.MdiParent = Forms.Main
+                Forms.ErgEmvolDt.Show()
+                Dim F As ErgEmvolDt = Forms.ErgEmvolDt
+                TypeInto(F, F.Dapenerg, "")
+                TypeInto(F, F.Denerg, "31/03/2022")
+                F.SaveBut.PerformClick()
+                Assert.Equal({"Λανθασμένα ή ελλειπή στοιχεία."}, Shown)
+                Assert.False(F.IsDisposed)
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From ErgEnerg Where Ccode='H3E2'")))
+            End Sub)
+    End Sub
 End Class
