@@ -227,6 +227,7 @@ L0:
 		Hscr.Maximum = Grd.Width - Me.ClientRectangle.Width
 		Hscr.LargeChange = Hscr.Maximum / 10
 		Hscr.SmallChange = Hscr.LargeChange
+		Hscr.Maximum = Hscr.Maximum + Hscr.LargeChange - 1
 	End Sub
 	Private Sub NextPage()
 		If Not AdoRslt.EOF Then GetNext()
