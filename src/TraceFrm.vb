@@ -48,6 +48,8 @@ Public Class TraceFrm
         ExitBut.Visible = True
         Exit Sub
 Err_Renamed:
+        PrtBut.Visible = True
+        ExitBut.Visible = True
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
     End Sub
 End Class
