@@ -216,6 +216,11 @@ L0:
 		FlBut.Visible = True
 		GoTo L1
 L0: 
+		PrtBut.Visible = True
+		ExitBut.Visible = True
+		SaveBut.Visible = True
+		DelBut.Visible = True
+		FlBut.Visible = True
 		MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 L1: 
 		On Error GoTo 0
