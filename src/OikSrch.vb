@@ -226,6 +226,7 @@ Partial Public Class OikSrch
                     EntEtos(0) = AdoRslt.Fields(4).Value
                     EntApo = AdoRslt.Fields(5).Value
                     EntEos = EntApo
+                    If Ent.IsDisposed Then Ent = New Entypa
                     Ent.MdiParent = Main
                     Ent.Show()
                 End If
