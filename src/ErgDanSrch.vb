@@ -223,6 +223,7 @@ L0:
 				AdoRslt.MoveNext()
 				If AdoRslt.EOF Then Exit Do
 			Loop 
+			If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
 			PrtObj.FixTitles("Ευρετήριο Ημερομηνιών Εργαζομένων", 0, False)
 			PrtObj.FixTitles("Εταιρεία                                |Επώνυμο                       |Ονομα          |", 1, True)
 			PrtObj.FixTitles("  Α/Α|      Ποσό|      Δόση|Εναρξη Δόσεων|Λήξη Δόσεων|", 2, True)
