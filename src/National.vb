@@ -167,6 +167,7 @@ L0:
             AdoRslt.MoveNext()
             If AdoRslt.EOF Then Exit Do
         Loop
+        If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
         objprint.FixTitles("Ευρετήριο Περιφερειών", 0, False)
         objprint.FixTitles("Κωδικός|Περιγραφή                               |", 1, True)
         With objprint
