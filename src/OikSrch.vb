@@ -320,7 +320,7 @@ Partial Public Class OikSrch
 
     ''' <summary>
     ''' Fills grid rows 1 to 14 from the current record onward and leaves the cursor just past the
-    ''' last row shown, or at EOF. NextPage and NextRec rely on that position.
+    ''' last row shown, or at EOF.
     ''' </summary>
     Private Sub GetNext()
         Cnt = 0
@@ -379,6 +379,9 @@ Partial Public Class OikSrch
     End Sub
 
     Private Sub NextPage()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
         If Not AdoRslt.EOF Then GetNext()
     End Sub
 
@@ -386,6 +389,9 @@ Partial Public Class OikSrch
     ''' Moves the window down by one record: it starts again from the old first row plus one.
     ''' </summary>
     Private Sub NextRec()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
         If Not AdoRslt.EOF Then
             AdoRslt.Bookmark = RecNos(0)
             AdoRslt.MoveNext()
