@@ -185,4 +185,20 @@ Public Class PayrollTests
                 Assert.Equal(New String(Chr(255), 5), Eos)
             End Sub)
     End Sub
+
+    ' J19's expenses (KinExoda, opened by KinDt's Έξοδα): F10 saves from inside a box just emptied,
+    ' which counts as 0, as it does once the box is left.
+    <Fact>
+    Public Sub KinExodaSavesAnEmptiedBoxAsZero()
+        Run(Sub()
+                Wexodo(0) = 1234
+                Dim F As KinExoda = Forms.KinExoda
+                F.Show()
+                F.Exodo(0).Text = ""
+                Press(F, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.True(F.IsDisposed)
+                Assert.Equal(0L, Wexodo(0))
+            End Sub)
+    End Sub
 End Class

@@ -125,4 +125,39 @@ Public Class PickTests
                 Assert.Equal(2, CInt(Scalar("Select Count(*) From Kins Where Ccode='P37' And Ketos=2022 And Kmonth=3 And Kapod=0")))
             End Sub)
     End Sub
+
+    ' Εργαζόμενοι/Υποκαταστήματα › Περιφέρεια: the regions list (KalPer) printed from its toolbar,
+    ' then paged on: the next page starts with the 15th region.
+    <Fact>
+    Public Sub KalPerPagesOnAfterPrinting()
+        Run(Sub()
+                For I As Integer = 1 To 15
+                    If CInt(Scalar("Select Count(*) From KalPer Where PerCode='H6" & I.ToString("00") & "'")) = 0 Then
+                        EmployeeTests.AddRow("KalPer", "PerCode='H6" & I.ToString("00") & "'", "PerPer='ΠΕΡΙΦΕΡΕΙΑ " & I & "'")
+                    End If
+                Next
+                Dim Rs As New ADODB.Recordset
+                Rs.Open("Select PerCode From KalPer Order By PerCode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
+                For I As Integer = 1 To 14 : Rs.MoveNext() : Next
+                Dim Fifteenth As String = Trim(Rs.Fields(0).Value)
+                Rs.Close()
+                ' The MDI area the preview sizes itself from, as PrintTests sets it.
+                Dim Area As Short() = {MainClWid, MainClHei}
+                MainClWid = 1390 : MainClHei = 893
+                Try
+                    Forms.KalPer.MdiParent = Forms.Main : Forms.KalPer.Show()
+                    Dim F As KalPer = Forms.KalPer
+                    Application.DoEvents()
+                    ' Εκτύπωση, then Επόμενη Σελίδα.
+                    F.Tools.Items(4).PerformClick()
+                    F.Tools.Items(9).PerformClick()
+                    Assert.Empty(Shown)
+                    F.Grd.Row = 1
+                    F.Grd.Col = 0
+                    Assert.Equal(Fifteenth, Trim(F.Grd.Text))
+                Finally
+                    MainClWid = Area(0) : MainClHei = Area(1)
+                End Try
+            End Sub)
+    End Sub
 End Class
