@@ -201,4 +201,26 @@ Public Class PayrollTests
                 Assert.Equal(0L, Wexodo(0))
             End Sub)
     End Sub
+
+    ' J19's movement of March 2022 (KinDt, from the toolbar) for a paid employee: a sick leave that
+    ' began in December 2021 keeps its date.
+    <Fact>
+    Public Sub KinDtKeepsASickLeaveDateOfTheYearBefore()
+        Run(Sub()
+                Hire("H6K", "25,00", "50,00")
+                Calculate("H6K", 3)
+                Shown.Clear()
+                Scomp = "H6K"
+                Forms.Main.MainTools.Items(2).PerformClick()
+                Dim F As KinDt = Forms.KinDt
+                Assert.Equal("2022/3 1", F.Ketos.Text & "/" & F.Kmonth.Text & " " & F.Ecode.Text)
+                ' Typed on its tab, then left for the next date as Tab leaves it.
+                F.KinTab.SelectedTab = F.KinTabTabPage1
+                F.ActiveControl = F.KasthDt(0)
+                F.KasthDt(0).Text = "20/12/2021"
+                F.ActiveControl = F.KasthDt(1)
+                Assert.Empty(Shown)
+                Assert.Equal("20/12/2021", F.KasthDt(0).Text)
+            End Sub)
+    End Sub
 End Class
