@@ -170,4 +170,27 @@ Public Class EmployeeTests
                 Assert.Equal(0, CInt(Scalar("Select Count(*) From ErgEnerg Where Ccode='H3E2'")))
             End Sub)
     End Sub
+
+    ' J14's dates (ErgDatesDt, as ErgDatesSrch's Μεταβολή opens it): a leaving date another period
+    ' of the employee has already is refused with message 46 and the stored one is put back.
+    <Fact>
+    Public Sub J14PutsBackALeavingDateAnotherPeriodHas()
+        Run(Sub()
+                AddRow("ErgDates", "Ccode='H2B1'", "Ecode='1'", "Dpros='20200101'", "Dapol='20211231'", "ApolTyp=1")
+                AddRow("ErgDates", "Ccode='H2B1'", "Ecode='1'", "Dpros='20210101'", "Dapol='20210630'", "ApolTyp=1")
+                Gcode(11) = "H2B1".PadRight(10) & "1"
+                Gcode(14) = Gcode(11).PadRight(20) & "20210101"
+                Ergasia(14) = 2
+                Dim D As ErgDatesDt = Forms.ErgDatesDt
+                D.MdiParent = Forms.Main
+                D.Show()
+                ' Typed and left with Enter, as Dapol_Leave then takes it.
+                D.ActiveControl = D.Dapol
+                D.Dapol.Text = "31/12/2021"
+                Press(D, Keys.Enter)
+                D.SaveBut.PerformClick()
+                Assert.Contains("Η ημερομηνία αποχώρησης υπάρχει ήδη.", Shown)
+                Assert.Equal("20210630", Trim(Scalar("Select Dapol From ErgDates Where Ccode='H2B1' And Ecode='1' And Dpros='20210101'")))
+            End Sub)
+    End Sub
 End Class
