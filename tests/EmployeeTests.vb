@@ -193,4 +193,26 @@ Public Class EmployeeTests
                 Assert.Equal("20210630", Trim(Scalar("Select Dapol From ErgDates Where Ccode='H2B1' And Ecode='1' And Dpros='20210101'")))
             End Sub)
     End Sub
+
+    ' J14, an employee changed and saved while a required field is empty: the save is refused, and
+    ' closing the form afterwards still asks about the unsaved changes.
+    <Fact>
+    Public Sub J14AsksBeforeClosingAfterARefusedSave()
+        Run(Sub()
+                CompanyTests.NewCompany("H2C1", "ΕΡΓΟΔΟΤΗΣ Δ Α.Ε.")
+                AddReferences("H2C1")
+                Scomp = "H2C1"
+                TypeEmployee(OpenEmployee(1), "1", "ΠΑΛΙΟ")
+                Forms.ErgDt.SaveBut.PerformClick()
+                Dim F As ErgDt = OpenEmployee(2, "H2C1", "1")
+                F.ActiveControl = F.Eepon
+                Raise(F, "OnKeyPress", New KeyPressEventArgs("Ν"c))
+                TypeInto(F, F.Eepon, "")
+                F.SaveBut.PerformClick()
+                Assert.False(F.IsDisposed)
+                Shown.Clear()
+                F.Close()
+                Assert.Contains("Πιθανόν έγιναν αλλαγές στην εγγραφή.Θέλετε να κλείσετε την εργασία;", Shown)
+            End Sub)
+    End Sub
 End Class
