@@ -93,12 +93,12 @@ Public Class ErgApodSrch
 
 	Private Sub ErgApodSrch_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 
-		' Any error skips to the next statement. On first activation the recordset is not open
-		' yet, so the Close raises an error that is ignored here.
+		' On first activation the recordset is not open yet, so it is closed only when open. Any
+		' other error is shown.
 		On Error GoTo SkipAll
 
         If Reload Then
-            AdoRslt.Close()
+            If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 
             ' Gcode(11) holds a company code in characters 1-10 and an employee code in 11-20.
             ' Both are trimmed and have quotes doubled, and rows come back ordered by year, then
@@ -114,7 +114,7 @@ Public Class ErgApodSrch
         Exit Sub
 
 SkipAll:
-        Resume Next
+        MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
 	End Sub
 
 	Private Sub ErgApodSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -217,6 +217,7 @@ SkipAll:
     Private Sub PrtData()
         Reload = False
         Call LbEktyp.PrtErgApod(AdoRslt)
+        If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
     End Sub
     Private Sub Metabolh()
         If Grd.Row = 0 Then Exit Sub
@@ -314,6 +315,8 @@ SkipAll:
 
         If Not AdoRslt.BOF And Not AdoRslt.EOF Then
             GetNext()
+        Else
+            For I = 0 To 13 : RecNos(I) = 0 : Next I
         End If
 
     End Sub
