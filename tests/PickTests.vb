@@ -160,4 +160,39 @@ Public Class PickTests
                 End Try
             End Sub)
     End Sub
+
+    ' J07's allowance (EpiDt, computed type): an allowance picked with F3 in the allowances search
+    ' fills the field once; when the form is activated again before a key is pressed, the field
+    ' focus moved to keeps what it had.
+    <Fact>
+    Public Sub EpiDtTakesThePickedAllowanceOnce()
+        Run(Sub()
+                If CInt(Scalar("Select Count(*) From Epi Where Epcode='H2E1'")) = 0 Then
+                    EmployeeTests.AddRow("Epi", "Epcode='H2E1'", "Epper='ΕΠΙΔΟΜΑ Η2'", "Epnomos=' '", "Epvar=' '", "Epepi=' '")
+                End If
+                Ergasia(3) = 1 : Gcode(3) = ""
+                Forms.EpiDt.MdiParent = Forms.Main : Forms.EpiDt.Show()
+                Dim F As EpiDt = Forms.EpiDt
+                F.EpType.SelectedIndex = 2
+                F.EpiTab.SelectedIndex = 2
+                F.ActiveControl = F.Epepi(0)
+                Press(F, Keys.F3)
+                Dim S As EpiSrch = Application.OpenForms.OfType(Of EpiSrch)().Single()
+                Application.DoEvents()
+                ' Typed into the search box: the last key's KeyUp moves the page to the first match.
+                S.ActiveControl = S.SrchTxt
+                S.SrchTxt.Text = "ΕΠΙΔΟΜΑ Η2"
+                Raise(S.SrchTxt, "OnKeyUp", New KeyEventArgs(Keys.A))
+                S.Grd.Row = 1
+                Press(S, Keys.Enter)
+                Assert.True(S.IsDisposed)
+                Application.DoEvents()
+                Assert.Empty(Shown)
+                Assert.Equal("H2E1", F.Epepi(0).Text)
+                Assert.Same(F.Epepi(1), F.ActiveControl)
+                ' As when the user comes back to the form from another window.
+                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {EventArgs.Empty})
+                Assert.Equal("", F.Epepi(1).Text)
+            End Sub)
+    End Sub
 End Class
