@@ -166,6 +166,7 @@ Errfil:
             Else
                 Ccode(2).Focus()
             End If
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' A zero Keypr focuses the first code box. This happens on first activation and after
         ' Enter, Up, Down or F10, because those keys reset KeyCode to 0.
