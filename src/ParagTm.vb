@@ -119,6 +119,7 @@ Public Class ParagTm
                     TmCod(2).Focus()
                 End If
             End If
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' Keypr is 0 after load and after Enter, the arrow keys and F10, so focus returns to the
         ' first code.
