@@ -198,6 +198,7 @@ Public Class PrtBebEisf
                         End If
                     End If
             End Select
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If Keypr = 0 Then Ccode.Focus()
     End Sub
