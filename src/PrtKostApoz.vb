@@ -156,6 +156,7 @@ Public Class PrtKostApoz
                         If I = 0 Then Ycode(1).Focus() Else Ycode(2).Focus()
                     End If
             End Select
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' Keypr is 0 after Load or a report run, and then focus goes to the first field.
         If Keypr = 0 Then Ccode(0).Focus()
