@@ -127,6 +127,7 @@ Partial Public Class PrtMaz
                     Ycode(Index + 1).Focus()
                 End If
             End If
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If Keypr = 0 Then Ccode.Focus()
     End Sub
