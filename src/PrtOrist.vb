@@ -103,6 +103,7 @@ Partial Public Class PrtOrist
                     Ccode(2).Focus()
                 End If
             End If
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If Keypr = 0 Then Ccode(0).Focus()
     End Sub
