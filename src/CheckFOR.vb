@@ -89,6 +89,7 @@ Public Class CheckFOR
                     Ccode(2).Focus()
                 End If
             End If
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' Keypr is 0 after load, after navigation keys and after a report, so activation then
         ' lands on the first company box.
