@@ -113,6 +113,7 @@ Partial Public Class TmimaErg
             ' Index stays 0 if the active control is not an Ecode box; after row 9, focus wraps to
             ' row 0.
             If Coraria(Index).Enabled Then Coraria(Index).Focus() Else If Index < 9 Then Ecode(Index + 1).Focus() Else Ecode(0).Focus()
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If Keypr = 0 Then
             If Ecode(0).Enabled Then Ecode(0).Focus()
