@@ -189,6 +189,7 @@ Public Class MisEsoDt
                         If Index < 9 Then Mypo(Index + 1).Focus() Else Ccode1.Focus()
                     End If
             End Select
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' Keypr is 0 after Load, so the first activation starts on Ccode1.
         If Keypr = System.Windows.Forms.Keys.None Then Ccode1.Focus()
