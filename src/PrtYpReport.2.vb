@@ -115,6 +115,7 @@ Partial Public Class PrtYpReport
                     End If
                     Apo(Index).Focus()
             End Select
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' Keypr is 0 only before any key has been handled. The first activation after Load
         ' therefore puts focus on the from-company.
