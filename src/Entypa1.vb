@@ -31,6 +31,7 @@ Partial Public Class Entypa
         ' is used because a forward-only ADO cursor reports RecordCount as -1.
         RstRslt2.Open("Select Cepon,Ceidcomp,Codos,Cpolh,Ctk,Cthlef,CafmTayf,Cdoy,Yepon,Yonoma,Ypateras,Yodos,Ypolh,Ytk,Ythlef,Yafm,Ytayf,Ydoy From Company " & _
                     "Where Ccode='" & Replace(Trim(Mid(Lrec, 1, 10)), "'", "''") & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        Try
         ' When no company row matches, the blank form is shown with both scroll bars reset and
         ' nothing is drawn.
         If RstRslt2.RecordCount > 0 Then
@@ -431,9 +432,11 @@ Partial Public Class Entypa
                 PutOrario(1260)
             End If
         End If
-        ' The recordset is closed whether or not a company was found, so it can be opened again on
-        ' the next call.
+        Finally
+        ' The recordset is closed whether or not a company was found, and when drawing throws, so
+        ' it can be opened again on the next call.
         RstRslt2.Close()
+        End Try
     End Sub
 
 End Class
