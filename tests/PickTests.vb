@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The program's pick forms reaching their callers: the pick list (Lbscroll) and the codes search on
 ''' TrapDt's F3, the calendar (Lbcalendar) on ErgDatesDt's date pictures, the company search
-''' (LbCompSrch) grid, and the time clock's payroll update (RolEnhm) left free of a pick made in Ε9.
+''' (LbCompSrch) grid, and the time clock's payroll update (RolEnhm) left free of a pick made in Ε9;
+''' J06's change form (LbCodesDt) as the codes search's Μεταβολή opens it.
 ''' </summary>
 Public Class PickTests
     ' Μισθοδοσία/Εντ.Εισφορών/Παράμετροι Ταμείων: bank 0001's file layout, field picked with F3.
@@ -60,6 +61,22 @@ Public Class PickTests
                 Assert.Empty(Shown)
                 Assert.Equal("0001", F.Tcode.Text)
                 Assert.Same(F.Tfile, F.ActiveControl)
+            End Sub)
+    End Sub
+
+    ' Κύριες Εργασίες › Πίνακες: an Ειδικότητες code (table 0, never checked for use) opened for change.
+    <Fact>
+    Public Sub LbCodesDtOpensATableZeroCodeWithoutAnError()
+        Run(Sub()
+                If CInt(Scalar("Select Count(*) From Codes Where Ccode='00H1A1'")) = 0 Then
+                    EmployeeTests.AddRow("Codes", "Ccode='00H1A1'", "Cline='ΕΙΔΙΚΟΤΗΤΑ H1'")
+                End If
+                CodeSelected = 0 : Ergasia(1) = 2 : Gcode(1) = "00H1A1"
+                Forms.LbCodesDt.MdiParent = Forms.Main : Forms.LbCodesDt.Show()
+                Application.DoEvents()
+                Assert.Empty(Shown)
+                Assert.Equal("ΕΙΔΙΚΟΤΗΤΑ H1", Trim(Forms.LbCodesDt.GenFld.Text))
+                Assert.True(Forms.LbCodesDt.SaveBut.Enabled)
             End Sub)
     End Sub
 

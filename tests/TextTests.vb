@@ -2,7 +2,8 @@
 ''' J111, the text editor (Εκτυπώσεις › Κειμενογράφος, KeimDt): a letter merged with a company's
 ''' employees on the screen (KeimPrt's Οθόνη, KeimScr) and to files (Αρχείο Pdf), and a letter
 ''' saved and opened again; J93, a query saved as rich text in the same form, opened again and run;
-''' J14, an employee's notes (Σχόλια) saved with the employee and shown again.
+''' J14, an employee's notes (Σχόλια) saved with the employee and shown again; J112's list of
+''' templates (KeimenaSrch) paged on after its printout.
 ''' </summary>
 Public Class TextTests
     Const Letter As String = "Η εταιρεία @19 βεβαιώνει ότι ο/η @31 @32 (κωδ. @30)"
@@ -56,6 +57,33 @@ Public Class TextTests
                     Assert.Equal({False, True, True, False}, {0, 2, 9, 10}.Select(Function(I) BoldAt(R, I)))
                     File.Delete(Written)
                 Next
+            End Sub)
+    End Sub
+
+    ' The templates' list printed with F7, then PageDown: the next page starts at the 15th template.
+    <Fact>
+    Public Sub J112PagesOnAfterPrintingTheTemplates()
+        Run(Sub()
+                For N As Integer = 1 To 15
+                    If CInt(Scalar("Select Count(*) From Keimena Where Kcode='H1" & N.ToString("00") & "'")) = 0 Then
+                        EmployeeTests.AddRow("Keimena", "Kcode='H1" & N.ToString("00") & "'", "Ktitle='ΚΕΙΜΕΝΟ H1'")
+                    End If
+                Next
+                Dim Rs As New ADODB.Recordset
+                Rs.Open("Select Kcode From Keimena Order By Kcode", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+                For N As Integer = 1 To 14 : Rs.MoveNext() : Next
+                Dim Fifteenth As String = Trim(Rs.Fields(0).Value)
+                Rs.Close()
+                Dim S As KeimenaSrch = Forms.KeimenaSrch
+                S.MdiParent = Forms.Main : S.Show()
+                Application.DoEvents()
+                Press(S, Keys.F7)
+                Press(S, Keys.PageDown)
+                ' Lbprint shows message 10 in the tests' small main window (see ReportTests).
+                Assert.DoesNotContain(Shown, Function(M) M.StartsWith("Unhandled"))
+                S.Grd.Row = 1
+                S.Grd.Col = 0
+                Assert.Equal(Fifteenth, Trim(S.Grd.Text))
             End Sub)
     End Sub
 
