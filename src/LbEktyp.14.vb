@@ -34,9 +34,9 @@ Partial Module LbEktyp
         Eenoik = 0
         Expected = 0
 
-        ' Month and year are each checked against their own bounds, and the row must also carry 1
-        ' at Count-46. The same test is repeated before portion 0 is finished.
-        TrimeraMEE = RstRslt.Fields(3).Value >= VB.Month(Lbprog.GlComp.CsynApo) And RstRslt.Fields(3).Value <= VB.Month(Lbprog.GlComp.CsynEos) And RstRslt.Fields(2).Value >= VB.Year(Lbprog.GlComp.CsynApo) And RstRslt.Fields(2).Value <= VB.Year(Lbprog.GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1
+        ' Year and month are checked as one yyyymm number against the bounds, and the row must
+        ' also carry 1 at Count-46. The same test is repeated before portion 0 is finished.
+        TrimeraMEE = RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= VB.Year(Lbprog.GlComp.CsynApo) * 100 + VB.Month(Lbprog.GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= VB.Year(Lbprog.GlComp.CsynEos) * 100 + VB.Month(Lbprog.GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1
 
         For iis = 0 To 2
             MERESt(iis) = 0
@@ -85,7 +85,7 @@ Partial Module LbEktyp
             ' Counts this year's Kins months up to the current one with Kapod 0 or 6.
             Rst.Open("Select Count(*) From Kins Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & _
                "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Ketos=" & CStr(Etos) & _
-               " And Kmonth<=" & CStr(Emon) & " And Kapod In (0,6) Group By Ccode,Ecode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly, CommandTypeEnum.adCmdUnspecified)
+               " And Kmonth<=" & CStr(Emon) & " And Kapod In (0,6)", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly, CommandTypeEnum.adCmdUnspecified)
             If Not IsDBNull(Rst.Fields(0).Value) Then Eenoik = Rst.Fields(0).Value
             Rst.Close()
             ' The OA date difference is a whole number of days. The +1 counts both end days, and
@@ -96,7 +96,7 @@ Partial Module LbEktyp
             ' hundredths of a percent. Example: a span from 01/03/2020 to 29/05/2020 is 90 days,
             ' so Expected is 3. With Eenoik 4, NATO is (4 - 3) / 4 * 10000 = 2500. Capping
             ' Expected at Eenoik keeps NATO from going negative.
-            NATO = RoundNum((Eenoik - Expected) / Eenoik * 10000, 0)
+            If Eenoik > 0 Then NATO = RoundNum((Eenoik - Expected) / Eenoik * 10000, 0)
         End If
 
         ' From 2021 on, type 3 takes the same portion-0 share as types 1 and 2.
@@ -365,7 +365,7 @@ Partial Module LbEktyp
         If Dya1B(0) <> 0 Then
             ' This is the same test as TrimeraMEE. Portion 0's contribution becomes Dya3B(0) at
             ' rate 100 and is taken off the totals; otherwise portion 0 gets Eeee and Epos.
-            If RstRslt.Fields(3).Value >= VB.Month(Lbprog.GlComp.CsynApo) And RstRslt.Fields(3).Value <= VB.Month(Lbprog.GlComp.CsynEos) And RstRslt.Fields(2).Value >= VB.Year(Lbprog.GlComp.CsynApo) And RstRslt.Fields(2).Value <= VB.Year(Lbprog.GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
+            If RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= VB.Year(Lbprog.GlComp.CsynApo) * 100 + VB.Month(Lbprog.GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= VB.Year(Lbprog.GlComp.CsynEos) * 100 + VB.Month(Lbprog.GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
                 '---Arxegetos & Microtero
                 MeeDp1B(0) = Dya3B(0)
                 mmee1B(0) = 100
