@@ -23,9 +23,9 @@ Partial Module LbEktyp
         Dim teka As Boolean
 
         ' Most columns are addressed by offset from the end of the field list, so adding or
-        ' removing a trailing column in the query shifts every Count - n index here. Month and
-        ' year are each checked against the bounds of GlComp.CsynApo and CsynEos separately.
-        teka = RstRslt.Fields(3).Value >= Month(GlComp.CsynApo) And RstRslt.Fields(3).Value <= Month(GlComp.CsynEos) And RstRslt.Fields(2).Value >= Year(GlComp.CsynApo) And RstRslt.Fields(2).Value <= Year(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1
+        ' removing a trailing column in the query shifts every Count - n index here. Year and
+        ' month are checked as one yyyymm number against GlComp.CsynApo and CsynEos.
+        teka = RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1
         For N = 0 To 2
             Pdoror(N) = 0 : Dapod(N) = 0 : EnergazAx(N) = 0 : EnergodAx(N) = 0 : IapoDt(N) = Date.FromOADate(0) : NEee(N) = 0 : NmeeT(N) = 0 : NPos(N) = 0
         Next N
@@ -65,7 +65,7 @@ Partial Module LbEktyp
                 Loop While Not (RstErgEnerg.EOF)
             End If
             RstErgEnerg.Close()
-            RstErgEnerg.Open("Select Count(*) From Kins Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Ketos=" & Etos & " And Kmonth<=" & Emon & " And Kapod In (0,6) Group By Ccode,Ecode", MisCon, adOpenKeyset, adLockReadOnly)
+            RstErgEnerg.Open("Select Count(*) From Kins Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Ketos=" & Etos & " And Kmonth<=" & Emon & " And Kapod In (0,6)", MisCon, adOpenKeyset, adLockReadOnly)
             If Not (IsDBNull(RstErgEnerg.Fields(0).Value)) Then Pdteka = RstErgEnerg.Fields(0).Value
             RstErgEnerg.Close()
             ' Pfteka counts the 30-day months from the first start to the last end. With no
@@ -75,7 +75,7 @@ Partial Module LbEktyp
             If Pdteka < Pfteka Then Pfteka = Pdteka
             ' Posoror is bucket 0's share in ten-thousandths. Example: a Kins count of 5 and an
             ' ErgEnerg span of 60 days give Pfteka 2, so Posoror = (5 - 2) / 5 * 10000 = 6000.
-            Posoror = RoundNum(((Pdteka - Pfteka) / Pdteka) * 10000, 0)
+            If Pdteka > 0 Then Posoror = RoundNum(((Pdteka - Pfteka) / Pdteka) * 10000, 0)
         End If
         ' In June 2020 the scheme start is never earlier than 15 June.
         If RstRslt.Fields(3).Value = 6 And Etos = 2020 And IapoDt(0) < CDate("15/06/2020") Then IapoDt(0) = CDate("15/06/2020")
@@ -236,7 +236,7 @@ Partial Module LbEktyp
 
         If Dapod(0) <> 0 Then
             ' This repeats the condition that set teka, so both must change together.
-            If RstRslt.Fields(3).Value >= Month(GlComp.CsynApo) And RstRslt.Fields(3).Value <= Month(GlComp.CsynEos) And RstRslt.Fields(2).Value >= Year(GlComp.CsynApo) And RstRslt.Fields(2).Value <= Year(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
+            If RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
                 NmeeT(0) = EnergodAx(0) : NPos(0) = 100
             Else
                 NEee(0) = Eeee : NPos(0) = Epos
