@@ -144,7 +144,7 @@ Partial Module LbEktyp
                 ' inside the company's CsynApo to CsynEos limits, the program code is not "0001",
                 ' field 16 (EsynErg) is 1, and either IergMonth exceeds 100 or the pay type is not
                 ' 6.
-                If ShKinRec.Kmonth >= Month(GlComp.CsynApo) And ShKinRec.Kmonth <= Month(GlComp.CsynEos) And ShKinRec.Ketos >= Year(GlComp.CsynApo) And ShKinRec.Ketos <= Year(GlComp.CsynEos) And ShKinRec.ProgCode <> "0001" And Rs3.Fields(16).Value = 1 And (ShKinRec.IergMonth > 100 Or ShKinRec.Kapod <> 6) Then
+                If ShKinRec.Ketos * 100 + ShKinRec.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And ShKinRec.Ketos * 100 + ShKinRec.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And ShKinRec.ProgCode <> "0001" And Rs3.Fields(16).Value = 1 And (ShKinRec.IergMonth > 100 Or ShKinRec.Kapod <> 6) Then
                     FlPos = True
                     If ShKinRec.KposDec = 0 Then
                         PosEisf = 0
@@ -226,7 +226,7 @@ Partial Module LbEktyp
                 ' The current row's keys are saved before MoveNext so the tests below compare them
                 ' with the next row. Eknum keeps its previous value when field 13 is null.
                 Xcod1 = Trim$(Rs3.Fields(0).Value) : Lcod0 = Trim$(Rs3.Fields(1).Value) : Ycod1 = Trim$(Rs3.Fields(5).Value)
-                Ylcod1 = Rs3.Fields(9).Value
+                Ylcod1 = Rs3.Fields(9).Value & ""
                 Ecod = Rs3.Fields(4).Value : Kypo = Rs3.Fields(11).Value : Gcod2 = Rs3.Fields(12).Value
                 If Not IsDBNull(Rs3.Fields(13).Value) Then Eknum = Trim$(Rs3.Fields(13).Value)
 
