@@ -71,10 +71,10 @@ Partial Module LbEktyp
                             PosEisf = 1 - (Rs(0).Fields(250).Value / 10000) * (Rs(0).Fields(249).Value / 10000) * IIf(Rs(0).Fields(3).Value = 6 And Rs(0).Fields(2).Value = 2020, 0.6, 1)
                         End If
                         ZeroOutl = False
-                        ' Month and year are compared separately against CsynApo and CsynEos.
+                        ' Year and month are compared as yyyymm against CsynApo and CsynEos.
                         ' Fields.Count - 3 is IergMonth, the first of the three columns added
                         ' after Kins.*.
-                        If Rs(0).Fields(3).Value >= Month(GlComp.CsynApo) And Rs(0).Fields(3).Value <= Month(GlComp.CsynEos) And Rs(0).Fields(2).Value >= Year(GlComp.CsynApo) And Rs(0).Fields(2).Value <= Year(GlComp.CsynEos) And AdoRslt.Fields(171).Value = 1 And (Rs(0).Fields(Rs(0).Fields.Count - 3).Value > 100 Or Rs(0).Fields(4).Value <> 6) Then
+                        If Rs(0).Fields(2).Value * 100 + Rs(0).Fields(3).Value >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And Rs(0).Fields(2).Value * 100 + Rs(0).Fields(3).Value <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And AdoRslt.Fields(171).Value = 1 And (Rs(0).Fields(Rs(0).Fields.Count - 3).Value > 100 Or Rs(0).Fields(4).Value <> 6) Then
                             ZeroOutl = True
                             If Rs(0).Fields(249).Value = 0 Then
                                 PosEisf = 0
