@@ -428,9 +428,9 @@ Partial Public Class PrtYearAnal
                 End If
 
                 IsKep = False
-                ' Month and year are compared separately against CsynApo and CsynEos.
-                If Kin.Kmonth >= Month(GlComp.CsynApo) And Kin.Kmonth <= Month(GlComp.CsynEos) And _
-                    Kin.Ketos >= Year(GlComp.CsynApo) And Kin.Ketos <= Year(GlComp.CsynEos) And _
+                ' Year and month are compared as yyyymm against CsynApo and CsynEos.
+                If Kin.Ketos * 100 + Kin.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And _
+                    Kin.Ketos * 100 + Kin.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And _
                     Kin.ProgCode <> "0001" And RstRslt.Fields(10).Value = 1 And (Kin.IergMonth > 100 Or Kin.Kapod <> 6) Then
                     IsKep = True
                     If Kin.KposDec = 0 Then
