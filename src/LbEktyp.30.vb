@@ -140,14 +140,14 @@ Partial Module LbEktyp
     End Sub
     Private Sub CalcPosEisf(ByRef Prtkin As Lbprog.Kinrec, ByRef PosEisf As Single, ByRef InperD As Boolean, ByVal EsynErg As Byte)
         PosEisf = 1 : InperD = False
-        If Not Prtkin.KposDec = 0 And (((Prtkin.Kapod = 0 Or Prtkin.Kapod = 6) And ((Prtkin.Ketos = 2020 And Prtkin.Kmonth >= 6 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2021 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2022 And Prtkin.Kmonth <= 5))) Or (Prtkin.Kapod >= 1 Or Prtkin.Kapod <= 3)) Then
+        If Not Prtkin.KposDec = 0 And (((Prtkin.Kapod = 0 Or Prtkin.Kapod = 6) And ((Prtkin.Ketos = 2020 And Prtkin.Kmonth >= 6 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2021 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2022 And Prtkin.Kmonth <= 5))) Or (Prtkin.Kapod >= 1 And Prtkin.Kapod <= 3)) Then
             ' KposDec and KposMon are scaled by 10000. For example, 2500 and 10000 give 1 - 0.25 =
             ' 0.75. In June 2020 the reduction is multiplied by 0.6, giving 0.85.
             PosEisf = 1 - ((Prtkin.KposDec / 10000) * (Prtkin.KposMon / 10000) * IIf(Prtkin.Kmonth = 6 And Prtkin.Ketos = 2020, 0.6, 1))
         End If
         '
         '
-        If Prtkin.Kmonth >= Month(GlComp.CsynApo) And Prtkin.Kmonth <= Month(GlComp.CsynEos) And Prtkin.Ketos >= Year(GlComp.CsynApo) And Prtkin.Ketos <= Year(GlComp.CsynEos) And Not Prtkin.ProgCode = "0001" And EsynErg = 1 And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
+        If Prtkin.Ketos * 100 + Prtkin.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And Prtkin.Ketos * 100 + Prtkin.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And Not Prtkin.ProgCode = "0001" And EsynErg = 1 And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
             InperD = True
             ' With no reduction rate, the month inside the CsynApo to CsynEos range contributes
             ' nothing, except for part-month days.
