@@ -73,17 +73,17 @@ Partial Module LbEktyp
                     ' reduced.
                     PosEisf = 1
                     If .KposDec <> 0 And ((.Kapod = 0 Or .Kapod = 6) And
-                       ((.Ketos = 2020 And .Kmonth >= 6 And .Kmonth <= 12) Or (.Ketos = 2021 And .Kmonth <= 12) Or (.Ketos = 2022 And .Kmonth <= 5)) Or (.Kapod >= 1 Or .Kapod <= 3)) Then
+                       ((.Ketos = 2020 And .Kmonth >= 6 And .Kmonth <= 12) Or (.Ketos = 2021 And .Kmonth <= 12) Or (.Ketos = 2022 And .Kmonth <= 5)) Or (.Kapod >= 1 And .Kapod <= 3)) Then
                         ' KposDec and KposMon are scaled by 10000. With KposDec 5000 and KposMon
                         ' 10000 the factor is 1 - 0.5 * 1 = 0.5; for 6/2020 it is further
                         ' multiplied by 0.6, giving 1 - 0.3 = 0.7.
                         PosEisf = 1 - ((.KposDec / 10000) * (.KposMon / 10000) * IIf(.Kmonth = 6 And .Ketos = 2020, 0.6, 1))
                     End If
                     B = False
-                    ' B marks a row inside the company's subsidised period, checked separately
-                    ' against the month and year of GlComp.CsynApo and GlComp.CsynEos. When
+                    ' B marks a row inside the company's subsidised period, checked as one yyyymm
+                    ' number against the month and year of GlComp.CsynApo and GlComp.CsynEos. When
                     ' KposDec is 0, PosEisf becomes 0 unless the period starts or ends mid-month.
-                    If .Kmonth >= Month(GlComp.CsynApo) And .Kmonth <= Month(GlComp.CsynEos) And .Ketos >= Year(GlComp.CsynApo) And .Ketos <= Year(GlComp.CsynEos) And .ProgCode <> "0001" And Erg1rs("EsynErg").Value = 1 And (.IergMonth > 100 Or .Kapod <> 6) Then
+                    If .Ketos * 100 + .Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And .Ketos * 100 + .Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And .ProgCode <> "0001" And Erg1rs("EsynErg").Value = 1 And (.IergMonth > 100 Or .Kapod <> 6) Then
                         B = True
                         If .KposDec = 0 Then
                             PosEisf = 0
@@ -136,7 +136,7 @@ Partial Module LbEktyp
                         Next
                     Next
                     KcompOld = Trim(Erg1rs("Ccode").Value)
-                    WrkYpo = Trim(Erg1rs("Kypo").Value) : WrkCapo = Erg1rs("Yaddr").Value
+                    WrkYpo = Trim(Erg1rs("Kypo").Value) : WrkCapo = Erg1rs("Yaddr").Value & ""
                     KxrOld = Trim(Erg1rs("Ecode").Value)
                     Pedits = Mid(Trim(Erg1rs("Eepon").Value) & " " & Trim(Erg1rs("Eonoma").Value), 1, 29)
                     ' Space raises an error if a code is longer than the width it is padded to (47
