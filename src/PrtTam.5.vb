@@ -60,14 +60,14 @@ Partial Public Class PrtTam
 
             Dim KposDec As Single = 1
 
-            If (Prtkin.KposDec <> 0) And ((Prtkin.Kapod = 0 Or Prtkin.Kapod = 6) And ((Prtkin.Ketos = 2020 And Prtkin.Kmonth >= 6 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2021 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2022 And Prtkin.Kmonth <= 5)) Or (Prtkin.Kapod >= 1 Or Prtkin.Kapod <= 3)) Then
+            If (Prtkin.KposDec <> 0) And ((Prtkin.Kapod = 0 Or Prtkin.Kapod = 6) And ((Prtkin.Ketos = 2020 And Prtkin.Kmonth >= 6 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2021 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2022 And Prtkin.Kmonth <= 5)) Or (Prtkin.Kapod >= 1 And Prtkin.Kapod <= 3)) Then
                 ' Example: KposDec 5000 and KposMon 10000 give 1 - 0.5 * 1 = 0.5; for June 2020
                 ' the factor 0.6 gives 1 - 0.3 = 0.7.
                 KposDec = 1 - ((Prtkin.KposDec / 10000) * (Prtkin.KposMon / 10000) * IIf((Prtkin.Kmonth = 6 And Prtkin.Ketos = 2020), 0.6, 1))
             End If
 
             BadMonth = False
-            If Prtkin.Kmonth >= Month(Lbprog.GlComp.CsynApo) And Prtkin.Kmonth <= Month(Lbprog.GlComp.CsynEos) And Prtkin.Ketos >= VB.Year(Lbprog.GlComp.CsynApo) And Prtkin.Ketos <= VB.Year(Lbprog.GlComp.CsynEos) And Not Prtkin.ProgCode = "0001" And RstRslt.Fields(10).Value = 1 And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
+            If Prtkin.Ketos * 100 + Prtkin.Kmonth >= VB.Year(Lbprog.GlComp.CsynApo) * 100 + Month(Lbprog.GlComp.CsynApo) And Prtkin.Ketos * 100 + Prtkin.Kmonth <= VB.Year(Lbprog.GlComp.CsynEos) * 100 + Month(Lbprog.GlComp.CsynEos) And Not Prtkin.ProgCode = "0001" And RstRslt.Fields(10).Value = 1 And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
                 BadMonth = True
                 ' A month wholly inside the CsynApo to CsynEos period scales to zero; only a
                 ' partial first or last month keeps a share.
