@@ -341,6 +341,7 @@ Public Class Ypoxr
                 ' days, giving 2.033 months. With KeeErg=4 that yields round(1.967/4*10000)=4917,
                 ' so KposMon=5083. Axia is capped at KeeErg.
                 If KinX.Kapod = 3 And KinX.Ketos = 2020 And KinX.KposMon <> 0 And KinX.KposDec <> 0 Then
+                    DateDiaf = Nothing : DateDiat = Nothing
                     Rst1.Open("Select Dapenerg,Denerg From ErgEnerg Where " & _
                               "Ccode='" & RstRslt.Fields(0).Value & "' And " & _
                               "Ecode='" & RstRslt.Fields(1).Value & "' And " & _
@@ -360,23 +361,25 @@ Public Class Ypoxr
                     Rst1.Close()
                     Rst1.Open("Select Count(*) From Kins Where Ccode='" & KinX.Ccode & "' And Ecode='" & KinX.Ecode & "' And " & _
                               "Ketos=" & CStr(KinX.Ketos) & " And Kmonth<=" & CStr(KinX.Kmonth) & " And " & _
-                              "Kapod In (0,6) Group By Ccode,Ecode", MisCon, 3, 1)
+                              "Kapod In (0,6)", MisCon, 3, 1)
                     If Not IsDBNull(Rst1.Fields(0).Value) Then KeeErg = Rst1.Fields(0).Value
                     Rst1.Close()
                     Dim Axia As Single
                     ' The +1 makes the day count inclusive of both ends, and dividing by 30 turns
                     ' days into months.
-                    Axia = CSng((DateDiat.ToOADate - DateDiaf.ToOADate + 1) / 30)
-                    If KeeErg < Axia Then Axia = KeeErg
-                    KinX.KposMon = RoundNum((KeeErg - Axia) / KeeErg * 10000, 0)
-                    KinX.KposMon = 10000 - KinX.KposMon
+                    If KeeErg > 0 And DateDiaf <> Nothing Then
+                        Axia = CSng((DateDiat.ToOADate - DateDiaf.ToOADate + 1) / 30)
+                        If KeeErg < Axia Then Axia = KeeErg
+                        KinX.KposMon = RoundNum((KeeErg - Axia) / KeeErg * 10000, 0)
+                        KinX.KposMon = 10000 - KinX.KposMon
+                    End If
                 End If
 
                 ' PosEisf is reset for every row; only the else branch below changes it.
                 PosEisf = 1
                 If KinX.KposDec <> 0 And ((KinX.Kapod = 0 Or KinX.Kapod = 6) And ((KinX.Ketos = 2020 And KinX.Kmonth >= 6 And _
                 KinX.Kmonth <= 12) Or (KinX.Ketos = 2021 And KinX.Kmonth <= 12) Or (KinX.Ketos = 2022 And KinX.Kmonth <= 5)) _
-                Or KinX.Kapod >= 1 Or KinX.Kapod <= 3) Then
+                Or KinX.Kapod >= 1 And KinX.Kapod <= 3) Then
                     ADiafKe = True
                     For J = 0 To 11
                         K = 0
@@ -424,12 +427,11 @@ Public Class Ypoxr
                                                     Rst1.MovePrevious()
                                                     If Rst1.BOF Then Exit Do
                                                 Loop
-                                                Cst(0) = Rst1.Fields(2).Value
-                                                Cst(1) = Rst1.Fields(3).Value
+                                                If Not Rst1.BOF Then Cst(0) = Rst1.Fields(2).Value : Cst(1) = Rst1.Fields(3).Value
                                             End If
                                             Rst1.Close()
                                         End If
-                                        Dim XmilPan1 As Boolean = KinX.Kmonth >= Month(GlComp.CsynApo) And KinX.Kmonth <= Month(GlComp.CsynEos) And KinX.Ketos >= Year(GlComp.CsynApo) And KinX.Ketos <= Year(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
+                                        Dim XmilPan1 As Boolean = KinX.Ketos * 100 + KinX.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And KinX.Ketos * 100 + KinX.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                                         ' The constant Cst(0) is taken out before scaling and
                                         ' added back unscaled to the first non-zero part. Take
                                         ' KergazAx=5000, Cst(0)=1000, KposMon=2500, KposDec=0:
@@ -485,7 +487,7 @@ Public Class Ypoxr
                         Next N
                     Next J
                 Else
-                    Dim XmilPan1 As Boolean = KinX.Kmonth >= Month(GlComp.CsynApo) And KinX.Kmonth <= Month(GlComp.CsynEos) And KinX.Ketos >= Year(GlComp.CsynApo) And KinX.Ketos <= Year(GlComp.CsynEos) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
+                    Dim XmilPan1 As Boolean = KinX.Ketos * 100 + KinX.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And KinX.Ketos * 100 + KinX.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                     If XmilPan1 Then
                         PosEisf = 0
                         ' Prorates the employer share by day. CsynApo on 10 March gives
@@ -756,6 +758,7 @@ Public Class Ypoxr
                 KinX.Kapod = RstRslt.Fields(4).Value
                 Call LoadKinKin(KinX, False, False, True, False, False, False, False, False)
                 If KinX.Kapod = 3 And KinX.Ketos = 2020 And KinX.KposMon <> 0 And KinX.KposDec <> 0 Then
+                    DateDiaf = Nothing : DateDiat = Nothing
                     Rst1.Open("Select Dapenerg,Denerg From ErgEnerg Where " & _
                               "Ccode='" & RstRslt.Fields(0).Value & "' And " & _
                               "Ecode='" & RstRslt.Fields(1).Value & "' And " & _
@@ -771,21 +774,23 @@ Public Class Ypoxr
                     Rst1.Close()
                     Rst1.Open("Select Count(*) From Kins Where Ccode='" & KinX.Ccode & "' And Ecode='" & KinX.Ecode & "' And " & _
                               "Ketos=" & CStr(KinX.Ketos) & " And Kmonth<=" & CStr(KinX.Kmonth) & " And " & _
-                              "Kapod In (0,6) Group By Ccode,Ecode", MisCon, 1, 1)
+                              "Kapod In (0,6)", MisCon, 1, 1)
                     If Not IsDBNull(Rst1.Fields(0).Value) Then KeeErg = Rst1.Fields(0).Value
                     Rst1.Close()
                     Dim Axia As Single
-                    Axia = CSng((DateDiat.ToOADate - DateDiaf.ToOADate + 1) / 30)
-                    If KeeErg < Axia Then Axia = KeeErg
-                    KinX.KposMon = RoundNum((KeeErg - Axia) / KeeErg * 10000, 0)
-                    KinX.KposMon = 10000 - KinX.KposMon
+                    If KeeErg > 0 And DateDiaf <> Nothing Then
+                        Axia = CSng((DateDiat.ToOADate - DateDiaf.ToOADate + 1) / 30)
+                        If KeeErg < Axia Then Axia = KeeErg
+                        KinX.KposMon = RoundNum((KeeErg - Axia) / KeeErg * 10000, 0)
+                        KinX.KposMon = 10000 - KinX.KposMon
+                    End If
                 End If
 
 
                 PosEisf = 1
                 If KinX.KposDec <> 0 And ((KinX.Kapod = 0 Or KinX.Kapod = 6) And ((KinX.Ketos = 2020 And KinX.Kmonth >= 6 And _
                 KinX.Kmonth <= 12) Or (KinX.Ketos = 2021 And KinX.Kmonth <= 12) Or (KinX.Ketos = 2022 And KinX.Kmonth <= 5)) _
-                Or KinX.Kapod >= 1 Or KinX.Kapod <= 3) Then
+                Or KinX.Kapod >= 1 And KinX.Kapod <= 3) Then
                     ADiafKe = True
                     For J = 0 To 11
                         K = 0
@@ -815,12 +820,11 @@ Public Class Ypoxr
                                             Rst1.MovePrevious()
                                             If Rst1.BOF Then Exit Do
                                         Loop
-                                        Cst(0) = Rst1.Fields(2).Value
-                                        Cst(1) = Rst1.Fields(3).Value
+                                        If Not Rst1.BOF Then Cst(0) = Rst1.Fields(2).Value : Cst(1) = Rst1.Fields(3).Value
                                     End If
                                     Rst1.Close()
                                 End If
-                                Dim XmilPan1 As Boolean = KinX.Kmonth >= Month(GlComp.CsynApo) And KinX.Kmonth <= Month(GlComp.CsynEos) And KinX.Ketos >= Year(GlComp.CsynApo) And KinX.Ketos <= Year(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
+                                Dim XmilPan1 As Boolean = KinX.Ketos * 100 + KinX.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And KinX.Ketos * 100 + KinX.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                                 KeeTam(0) = RoundNum((KinX.KergazAx(J, 0) - Cst(0)) * IIf(EKtot, (10000 - KinX.KposMon) / 10000, 1), 0)
                                 KeeTam(1) = RoundNum((KinX.KergazAx(J, 0) - KeeTam(0) - Cst(0)) * IIf(EKtot, (10000 - KinX.KposDec) / 10000, 1), 0)
                                 If KeeTam(0) <> 0 Then
@@ -869,7 +873,7 @@ Public Class Ypoxr
                         End If
                     Next J
                 Else
-                    Dim XmilPan1 As Boolean = KinX.Kmonth >= Month(GlComp.CsynApo) And KinX.Kmonth <= Month(GlComp.CsynEos) And KinX.Ketos >= Year(GlComp.CsynApo) And KinX.Ketos <= Year(GlComp.CsynEos) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
+                    Dim XmilPan1 As Boolean = KinX.Ketos * 100 + KinX.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And KinX.Ketos * 100 + KinX.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                     If XmilPan1 Then
                         PosEisf = 0
                         If KinX.Kmonth = Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1 Then PosEisf = 1 - CDbl(GetMaxMonthDay(KinX.Ketos, KinX.Kmonth) - VB.Day(GlComp.CsynApo)) / GetMaxMonthDay(KinX.Ketos, KinX.Kmonth)
