@@ -695,7 +695,7 @@ LbErrorHandler:
 				ApodTot(1) = ApodTot(1) + KinKin.Kfmy(0) + KinKin.Kfmy(1)
 				ApodTot(2) = ApodTot(2) + KinKin.KeisfAll
 				Genkvot = KinKin.Sapod - KinKin.Skrat - KinKin.Kdaneio
-				If KinKin.KposDec <> 0 And ((KinKin.Kapod = 0 Or KinKin.Kapod = 6) And (KinKin.Ketos = 2020 And KinKin.Kmonth >= 6 And KinKin.Kmonth <= 12 Or KinKin.Ketos = 2021 And KinKin.Kmonth <= 12 Or KinKin.Ketos = 2022 And KinKin.Kmonth <= 5) Or (KinKin.Kapod >= 1 Or KinKin.Kapod <= 3)) Then
+				If KinKin.KposDec <> 0 And ((KinKin.Kapod = 0 Or KinKin.Kapod = 6) And (KinKin.Ketos = 2020 And KinKin.Kmonth >= 6 And KinKin.Kmonth <= 12 Or KinKin.Ketos = 2021 And KinKin.Kmonth <= 12 Or KinKin.Ketos = 2022 And KinKin.Kmonth <= 5) Or (KinKin.Kapod >= 1 And KinKin.Kapod <= 3)) Then
 					' KposMon and KposDec are scaled by 10000. With M=5000, D=2000 and an amount
 					' of 900, the divisor is 0.5+0.5*0.8=0.9, giving 1000*0.5*0.2=100. Of that, 60
 					' goes here and 40 to ApodTot(5).
