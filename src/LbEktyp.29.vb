@@ -164,10 +164,12 @@ Partial Module LbEktyp
             End If
             Rstapof.Close()
             Rstapof.Open("Select Count(*) From Kins Where Ccode='" & Replace(Prtkin.Ccode, "'", "''") & "' And Ecode='" & Replace(Prtkin.Ecode, "'", "''") & "' And Ketos=" & Prtkin.Ketos & _
-                         " And Kmonth<=" & Prtkin.Kmonth & " And Kapod In (0,6) Group By Ccode,Ecode", MisCon, 1, 1)
+                         " And Kmonth<=" & Prtkin.Kmonth & " And Kapod In (0,6)", MisCon, 1, 1)
             ' Ea counts the months up to Kmonth that have Kapod 0 or 6.
             If Not IsDBNull(Rstapof.Fields(0).Value) Then Ea = Rstapof.Fields(0).Value
             Rstapof.Close()
+            ' With no periods or no such months KposMon keeps its value.
+            If Ea = 0 Or RstDK = Nothing Then Exit Sub
             ' Days are converted to months of 30 days. For example, 01/03/2020 to 29/05/2020 is 90
             ' days, so Rems = 3.
             Rems = (RstDT.ToOADate - RstDK.ToOADate + 1) / 30
@@ -201,7 +203,7 @@ Partial Module LbEktyp
                     RstCst.MovePrevious()
                     If RstCst.BOF Then Exit Do
                 Loop
-                Cst(0) = RstCst.Fields(2).Value : Cst(1) = RstCst.Fields(3).Value
+                If Not RstCst.BOF Then Cst(0) = RstCst.Fields(2).Value : Cst(1) = RstCst.Fields(3).Value
             End If
             RstCst.Close()
         End If
