@@ -70,7 +70,7 @@ Lstafdio:
 			End If
 			rsn.Close()
 			
-			rsn.Open("Select Count(*) From Kins Where Ccode='" & Replace(Prtkin.Ccode, "'", "''") & "' And Ecode='" & Replace(Prtkin.Ecode, "'", "''") & "' And Ketos=" & Val(Etos.Text) & " And Kmonth<=" & Val(Mon(0).Text) & " And Kapod In (0,6) Group By Ccode,Ecode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+			rsn.Open("Select Count(*) From Kins Where Ccode='" & Replace(Prtkin.Ccode, "'", "''") & "' And Ecode='" & Replace(Prtkin.Ecode, "'", "''") & "' And Ketos=" & Val(Etos.Text) & " And Kmonth<=" & Val(Mon(0).Text) & " And Kapod In (0,6)", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
 			If Not IsDBNull(rsn.Fields(0).Value) Then
 				Kend = rsn.Fields(0).Value
 			End If
@@ -84,7 +84,7 @@ Lstafdio:
 			End If
 			
 			' 10000 means 100%; Kend = 6 and Apoxi = 3 give 5000.
-			EaPosMon = RoundNum(((Kend - Apoxi) / Kend) * 10000, 0)
+			If Kend > 0 Then EaPosMon = RoundNum(((Kend - Apoxi) / Kend) * 10000, 0)
 		End If
 		If Apods(3, Y) And Val(Etos.Text) >= 2021 Then
 			EaPosMon = 10000 - PosMon(3)
