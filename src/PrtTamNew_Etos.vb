@@ -158,7 +158,7 @@ Partial Public Class PrtTam
 
                 'ΣΥΜΦΩΝΩ ΠΟΣΟΣΤΟ ΜΗΝΟΣ ΠΑΥΣΗΣ ΕΡΓΑΣΙΑΚΩΝ ΣΧΕΣΕΩΝ
                 Rs.Open("Select Count(*) From Kins Where Ccode='" & Replace(Prtkin.Ccode, "'", "''") & "' And Ecode='" & Replace(Prtkin.Ecode, "'", "''") & "' And Ketos=" & Val(Etos.Text) _
-                        & " And Kmonth<=" & Val(Mon(0).Text) & " And Kapod In (0,6) Group By Ccode,Ecode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                        & " And Kmonth<=" & Val(Mon(0).Text) & " And Kapod In (0,6)", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 If Not IsDBNull(Rs.Fields(0).Value) Then MonAldik = Rs.Fields(0).Value
                 Rs.Close()
 
@@ -167,7 +167,7 @@ Partial Public Class PrtTam
                 ' 6 give 2.03, then (6−2.03)/6·10000 = 6611.
                 Dim MovePerc As Single = (((Ed.ToOADate - Sd.ToOADate) + 1) / 30) 'ΔΙΑΣΤΗΜΑ ΜΕΤΑΚΙΝΗΣΗΣ
                 If MonAldik < MovePerc Then MovePerc = MonAldik
-                EaPosMon = RoundNum(((MonAldik - MovePerc) / MonAldik) * 10000, 0)
+                If MonAldik > 0 Then EaPosMon = RoundNum(((MonAldik - MovePerc) / MonAldik) * 10000, 0)
             End If
             ' From 2021 on, the period-based share is replaced by the complement of PosMon(3),
             ' which SumOne takes from the Kapod 3 record.
