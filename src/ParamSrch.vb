@@ -815,8 +815,15 @@ L0:     Resume Next
 			Grd.Width = TwipsToPixelsX(PixelsToTwipsX(Grd.Width) + Grd.get_ColWidth(I) + Grd.GridLineWidth * TwipsPerPixelY())
 		Next 
 		If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
-		' BOF and EOF together mean an empty set, and then only the header is drawn.
-		If Not (AdoRslt.BOF And AdoRslt.EOF) Then GetNext()
+		' BOF and EOF together mean an empty set, and then only the header is drawn and no row
+		' keeps a bookmark.
+		If Not (AdoRslt.BOF And AdoRslt.EOF) Then
+			GetNext()
+		Else
+			For I = 0 To 13
+				RecNos(I) = 0
+			Next
+		End If
 		Grd.Focus()
 	End Sub
 	'Εμφάνιση Επόμενης Σελίδας (14 Εγγραφών)
