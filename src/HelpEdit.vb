@@ -4,6 +4,7 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Public Class HelpEdit
     Private KeimChng As Boolean
+    Private Activd As Boolean 'Window already activated
     Public Sub New()
 
         'This call is required by the designer.
@@ -23,12 +24,14 @@ Public Class HelpEdit
         On Error GoTo L0
         ComDlgColor.ShowDialog()
         Rhelp.SelectionColor = ComDlgColor.Color
+        KeimChng = True
 L0:
         Rhelp.Focus()
         On Error GoTo 0
     End Sub
     Private Sub SelFont()
-        ' Any error skips the remaining font changes and still returns focus to the editor.
+        ' Any error skips the remaining font changes, is shown, and still returns focus to the
+        ' editor.
         On Error GoTo L0
         ComDlgFont.ShowDialog()
         Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeName(Rhelp.SelectionFont, ComDlgFont.Font.Name)
@@ -37,15 +40,21 @@ L0:
         Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeItalic(Rhelp.SelectionFont, ComDlgFont.Font.Italic)
 
         Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeUnderline(Rhelp.SelectionFont, ComDlgFont.Font.Underline)
+        KeimChng = True
+        Rhelp.Focus()
+        Exit Sub
 L0:
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Rhelp.Focus()
         On Error GoTo 0
     End Sub
 
     Private Sub HelpEdit_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-        ' Runs on every Activated event. Setting these indexes raises their SelectedIndexChanged
-        ' handlers, so margin and size are reapplied to the current selection. Index 10 is "90"
-        ' and index 4 is "10".
+        ' Runs on the first Activated event only. Setting these indexes raises their
+        ' SelectedIndexChanged handlers, so margin and size are applied to the current selection.
+        ' Index 10 is "90" and index 4 is "10".
+        If Activd Then Exit Sub
+        Activd = True
         Rwidth.SelectedIndex = 10
         Ralign.SelectedIndex = 0
         Rsize.SelectedIndex = 4
@@ -96,7 +105,8 @@ L0:
     End Sub
     Private Sub Rhelp_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Rhelp.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        ' Only typed characters set the flag. Toolbar and list formatting leave it unchanged.
+        ' Typed characters set the flag, and so does toolbar formatting. List formatting leaves it
+        ' unchanged.
         KeimChng = True
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
@@ -104,7 +114,7 @@ L0:
         End If
     End Sub
     Private Sub Rsize_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Rsize.SelectedIndexChanged
-        Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeSize(Rhelp.SelectionFont, CDec(Microsoft.VisualBasic.Compatibility.VB6.Support.GetItemString(Rsize, Rsize.SelectedIndex)))
+        If Rhelp.SelectionFont IsNot Nothing Then Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeSize(Rhelp.SelectionFont, CDec(Microsoft.VisualBasic.Compatibility.VB6.Support.GetItemString(Rsize, Rsize.SelectedIndex)))
         Rhelp.Focus()
     End Sub
     Private Sub Rwidth_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Rwidth.SelectedIndexChanged
@@ -125,13 +135,13 @@ L0:
             Case 2
                 SelFont()
             Case 3 'bold
-                Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeBold(Rhelp.SelectionFont, Not Rhelp.SelectionFont.Bold)
+                If Rhelp.SelectionFont IsNot Nothing Then Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeBold(Rhelp.SelectionFont, Not Rhelp.SelectionFont.Bold) : KeimChng = True
                 Rhelp.Focus()
             Case 4 'italic
-                Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeItalic(Rhelp.SelectionFont, Not Rhelp.SelectionFont.Italic)
+                If Rhelp.SelectionFont IsNot Nothing Then Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeItalic(Rhelp.SelectionFont, Not Rhelp.SelectionFont.Italic) : KeimChng = True
                 Rhelp.Focus()
             Case 5 'underline
-                Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeUnderline(Rhelp.SelectionFont, Not Rhelp.SelectionFont.Underline)
+                If Rhelp.SelectionFont IsNot Nothing Then Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeUnderline(Rhelp.SelectionFont, Not Rhelp.SelectionFont.Underline) : KeimChng = True
                 Rhelp.Focus()
             Case 6
                 SelColor()
