@@ -522,6 +522,7 @@ ErrHandl:
 		Else
 			MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 		End If
+		FileClose(1)
 
 
 Continue1:
