@@ -32,7 +32,7 @@ Partial Public Class IntMoto
         If (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebBr(0).LocationURL, 27) = "))/login.aspx?ReturnUrl=%2f") Then GoTo Exx
         DispOk = True
         IDoc = WebBr(0).Document()
-        ILgText = IDoc.getElementById("ctl00_ctl00_ContentHolder_Logout") : ILgText.click()
+        ILgText = IDoc.getElementById("ctl00_ctl00_ContentHolder_Logout") : If ILgText IsNot Nothing Then ILgText.click()
         ' Pauses so the browser can process the logout click before the form is disposed.
         Delay(3)
 Exx:
@@ -68,7 +68,7 @@ Exx:
         ' Printing works only while the portal view (Zord = 0) is in front.
         Dim CmdID As Boolean = (Zord = 0)
         If CmdID Then
-            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", WebBr(0))
+            WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
     End Sub
@@ -289,7 +289,7 @@ Err_:
         Resume Next
     End Sub
 
-    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         ' When the pop-up closes, the portal view returns and the second browser is blanked.
         Zord = 0 : Call FixOrder()
         WebBr(1).Navigate("about:blank")
