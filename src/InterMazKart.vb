@@ -20,7 +20,7 @@ Public Class InterMazKart
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         Dim txt As Object
         txt = WebBr.Document.Body
-        txt.insertAdjacentHTML("BeforeEnd", WebBr)
+        txt.insertAdjacentHTML("BeforeEnd", "")
         WebBr.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, _
         SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
     End Sub
@@ -135,7 +135,7 @@ ErrHand:
             hd = WebBr.Document
             Dim dh As mshtml.HTMLAnchorElement
             dh = hd.getElementById("ctl00_ctl00_ContentHolder_Logout")
-            dh.click()
+            If dh IsNot Nothing Then dh.click()
             Delay(3)
         End If
         Call MyBase.Dispose()
