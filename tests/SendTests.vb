@@ -45,4 +45,32 @@ Public Class SendTests
                 Assert.Equal("https://www1.gsis.gr/sgsisapps/apcpriv/", Url)
             End Sub)
     End Sub
+
+    ' ΑΠΔ › Ηλεκτρονική Υποβολή for a company whose name holds a comma: the send form shows the
+    ' totals of the file's first record.
+    <Fact>
+    Public Sub J31ShowsTheApdTotalsOfACompanyWithACommaInItsName()
+        Run(Sub()
+                PayrollTests.Hire("H4A1", "25,00", "50,00")
+                PayrollTests.Calculate("H4A1", 3)
+                EmployeeTests.AddRow("Ika", "Icode='0041'", "Iper='ΠΕΙΡΑΙΑ'")
+                MisCon.Execute("Update Company Set CypokIka='0041',CnomMorf='Ο.Ε.',Cepon='ΠΑΠΑΣ, ΚΑΙ ΣΙΑ',CikaCode='ΧΡΗΣΤΗΣ',CikaPass='ΚΛΕΙΔΙ',Ctk='18531' Where Ccode='H4A1'")
+                EmployeeTests.AddRow("KinsApd", "Ccode='H4A1'", "Ecode='1'", "Aetos=2022", "Amonth=3", "Adays=25", "Aapod=125000", "Apaket='101'")
+                Scomp = "H4A1"
+                ApdSel = 2
+                Dim A As PrtApd = Forms.PrtApd
+                A.MdiParent = Forms.Main
+                A.Show()
+                FileTests.Answer("")
+                Dim Files As Func(Of Form, Boolean) = AnswerForm, Sums As String = ""
+                AnswerForm = Function(D As Form)
+                                 ' Left alone while its Load waits on the submission window, as no user can close it then.
+                                 If TypeOf D Is InterApd AndAlso Application.OpenForms.OfType(Of InterApdIka)().Any() Then Return True
+                                 If TypeOf D Is InterApd Then Sums = String.Join(" ", Enumerable.Range(0, 4).Select(Function(I) CType(D, InterApd).Ssum(I).Text))
+                                 Return Files(D)
+                             End Function
+                A.Button2.PerformClick()
+                Assert.Equal("25 1.250,00 0,00 1", Sums)
+            End Sub)
+    End Sub
 End Class
