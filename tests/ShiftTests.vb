@@ -125,4 +125,23 @@ Public Class ShiftTests
                 End Try
             End Sub)
     End Sub
+
+    ' J99, the overtime import, of a sheet whose row for employee 2 holds a time typed as text:
+    ' the sheet is refused as a whole, so employee 1's month gets no overtime from it either.
+    <Fact>
+    Public Sub J99RefusesAnOvertimeSheetWithATimeTypedAsText()
+        Run(Sub()
+                StatementTests.Hire("H4A3")
+                MisCon.Execute("Update Ergaz Set Eafm='098765430' Where Ccode='H4A3' And Ecode='2'")
+                Dim Sheet As String = Path.Combine(Path.GetTempPath(), "H4A3.xls")
+                File.WriteAllText(Sheet, "ΑΦΜ" & vbTab & vbTab & "ΗΜΕΡΟΜΗΝΙΑ" & vbCrLf &
+                                  "123456783" & vbTab & vbTab & "2022-03-10" & vbTab & "1" & vbTab & "0.75" & vbTab & "0.875" & vbCrLf &
+                                  "'098765430" & vbTab & vbTab & "2022-03-10" & vbTab & "1" & vbTab & "'18:00" & vbTab & "0.875" & vbCrLf)
+                Dim X As ImpKinXls2 = Forms.ImpKinXls2
+                X.Show()
+                X.XlsFile.Text = Sheet
+                X.UpdBut.PerformClick()
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From KinsYper Where Ccode='H4A3'")))
+            End Sub)
+    End Sub
 End Class
