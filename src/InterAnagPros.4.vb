@@ -46,7 +46,7 @@ F:
         Resume Next
     End Sub
 
-    Private Sub WebBr_WindowClosing(ByVal eventSender As Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
 
         Zord = 0
         FixOrder()
