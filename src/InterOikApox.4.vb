@@ -27,7 +27,7 @@ Partial Public Class InterOikApox
         Resume Next
     End Sub
 
-    Private Sub WebBr_WindowClosing(ByVal eventSender As Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing
+    Private Sub WebBr_WindowClosing(ByVal eventSender As Object, ByVal eventargs As AxSHDocVw.DWebBrowserEvents2_WindowClosingEvent) Handles WebBr0.WindowClosing, WebBr1.WindowClosing
         Zord = 0
         FixOrder()
         WebBr(1).Navigate("about:blank")
