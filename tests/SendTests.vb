@@ -73,4 +73,35 @@ Public Class SendTests
                 Assert.Equal("25 1.250,00 0,00 1", Sums)
             End Sub)
     End Sub
+
+    ' The same annual send, for 2022, goes on from the portal's console (where its sign-in and role
+    ' pages lead) to the submission of 2022, the year the certificates are for.
+    <Fact>
+    Public Sub J42OpensTheSubmissionOfTheYearSent()
+        Run(Sub()
+                PayrollTests.Hire("H5Y", "25", "50,00")
+                PayrollTests.Calculate("H5Y", 3)
+                MisCon.Execute("Update Company Set CtaxisCode='ΛΟΓΙΣΤΗΣ',CtaxisPass='ΚΛΕΙΔΙ' Where Ccode='H5Y'")
+                MisCon.Execute("Update Ergaz Set Efmy=1 Where Ccode='H5Y'")
+                ProgramMenu(432)
+                Dim P As PrtOrist = Forms.PrtOrist
+                TypeInto(P, P.Ccode(0), "H5Y")
+                TypeInto(P, P.Ccode(1), "H5Y")
+                TypeInto(P, P.Etos, "2022")
+                FileTests.Answer("", 1)
+                Dim Files As Func(Of Form, Boolean) = AnswerForm, Url As String = "", Loads As Integer = 0
+                AnswerForm = Function(D As Form)
+                                 If Not TypeOf D Is InterOristRst Then Return Files(D)
+                                 With CType(D, InterOristRst).WebView
+                                     If .Url.Contains("displaySubmissionDetails") Then Url = .Url
+                                     If Url <> "" Or Loads = 5 Then Return False
+                                     Loads += 1
+                                     .LoadUrl("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displayConsole.htm")
+                                 End With
+                                 Return True
+                             End Function
+                P.Tools.Items(1).PerformClick()
+                Assert.Equal("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displaySubmissionDetails.htm?year=2022&submissionId=apcPrivEp", Url)
+            End Sub)
+    End Sub
 End Class
