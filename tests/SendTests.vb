@@ -104,4 +104,31 @@ Public Class SendTests
                 Assert.Equal("https://www1.gsis.gr/sgsisapps/apcpriv/protected/displaySubmissionDetails.htm?year=2022&submissionId=apcPrivEp", Url)
             End Sub)
     End Sub
+
+    ' Πίνακας Χρεών Οφειλέτη for a company with a user of the insurance site, then a code that no
+    ' company has, then F10 (send): the site's login page is given no user, not the first company's.
+    <Fact>
+    Public Sub J33SendsNoUserOfAnotherCompany()
+        Run(Sub()
+                CompanyTests.NewCompany("H5A", "ΟΦΕΙΛΕΣ Α.Ε.")
+                MisCon.Execute("Update Company Set CikaCode='ΧΡΗΣΤΗΣ',CikaPass='ΚΛΕΙΔΙ' Where Ccode='H5A'")
+                ProgramMenu(445)
+                Dim F As InterOfeiles = Forms.InterOfeiles
+                ' Each code is typed and Enter pressed, which looks the company up.
+                TypeInto(F, F.Ccode, "H5A")
+                Press(F, Keys.Enter)
+                TypeInto(F, F.Ccode, "H5X")
+                Press(F, Keys.Enter)
+                Assert.Equal("", F.Cepon.Text)
+                Press(F, Keys.F10)
+                ' The debts page leads to the site's login page.
+                F.WebView.LoadUrl("https://apps.ika.gr/eAccess/login.xhtml")
+                For I As Integer = 1 To 20
+                    Thread.Sleep(10)
+                    Application.DoEvents()
+                Next
+                Dim User As Object = F.WebView.GetDOMWindow().document.getElementById("j_username")
+                Assert.Equal("", User.GetType().GetField("Value", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(User))
+            End Sub)
+    End Sub
 End Class
