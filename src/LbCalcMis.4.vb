@@ -236,7 +236,7 @@ err_:
                     Select Case Mid(Kin.Kstype, I + 1, 1)
                         Case "Α", "Δ", "Τ", "Σ" : Sapod = Sapod + Kin.Ksepidomata(I)
                         ' These allowances are prorated when not flagged in Ksypol and the base is
-                        ' not above the pay: 10000 with base 100000 and pay 80000 adds 8000.
+                        ' not above the pay: 10000 with base 100000 and pay 120000 adds 12000.
                         Case "Π", "Μ", "Ξ", "Ρ" : If (Mid(Kin.Ksypol, I + 1, 1) = "1") Or (Kin.Ksepidomata(0) > Apodoxes) Then Sapod = Sapod + Kin.Ksepidomata(I) _
                             Else Sapod = Sapod + RoundNum(Kin.Ksepidomata(I) / Kin.Ksepidomata(0) * Apodoxes, 0)
                     End Select
