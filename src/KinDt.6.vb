@@ -18,7 +18,7 @@ Partial Public Class KinDt
 		FixNumTxt(Ahmer(Index), 2, True)
 		' "12.34" times 100 rounds to 1234, the unit Kin keeps. This check must come before
 		' LoadFrmToKin, which would copy the box into Kin and hide the change.
-		If RoundNum(CDbl(Ahmer(Index).Text) * 100, 0) <> Kin.Ahmer(Index) Then
+		If RoundNum(CDbl(Ahmer(Index).Text) * 100, 0) <> Kin.Ahmer(KapdPage + Index) Then
 			' Any change sets KlockApd to its second entry before the record is reloaded and
 			' flagged.
 			KlockApd.SelectedIndex = 1
@@ -39,7 +39,7 @@ Partial Public Class KinDt
 	Private Sub Aapod_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Aapod.Leave
 		Dim Index As Short = Aapod.GetIndex(eventSender)
 		FixNumTxt(Aapod(Index), 2, True)
-		If RoundNum(CDbl(Aapod(Index).Text) * 100, 0) <> Kin.Aapod(Index) Then
+		If RoundNum(CDbl(Aapod(Index).Text) * 100, 0) <> Kin.Aapod(KapdPage + Index) Then
 			KlockApd.SelectedIndex = 1
 			LoadFrmToKin()
 			RecChanged(True)
@@ -55,7 +55,7 @@ Partial Public Class KinDt
 	Private Sub AergazAx_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AergazAx.Leave
 		Dim Index As Short = AergazAx.GetIndex(eventSender)
 		FixNumTxt(AergazAx(Index), 2, True)
-		If RoundNum(CDbl(AergazAx(Index).Text) * 100, 0) <> Kin.AergazAx(Index) Then
+		If RoundNum(CDbl(AergazAx(Index).Text) * 100, 0) <> Kin.AergazAx(KapdPage + Index) Then
 			KlockApd.SelectedIndex = 1
 			LoadFrmToKin()
 			RecChanged(True)
@@ -71,7 +71,7 @@ Partial Public Class KinDt
 	Private Sub AergodAx_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AergodAx.Leave
 		Dim Index As Short = AergodAx.GetIndex(eventSender)
 		FixNumTxt(AergodAx(Index), 2, True)
-		If RoundNum(CDbl(AergodAx(Index).Text) * 100, 0) <> Kin.AergodAx(Index) Then
+		If RoundNum(CDbl(AergodAx(Index).Text) * 100, 0) <> Kin.AergodAx(KapdPage + Index) Then
 			KlockApd.SelectedIndex = 1
 			LoadFrmToKin()
 			RecChanged(True)
@@ -87,7 +87,7 @@ Partial Public Class KinDt
 	Private Sub Aeee_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Aeee.Leave
 		Dim Index As Short = Aeee.GetIndex(eventSender)
 		FixNumTxt(Aeee(Index), 2, True)
-		If RoundNum(CDbl(Aeee(Index).Text) * 100, 0) <> Kin.Aeee(Index) Then
+		If RoundNum(CDbl(Aeee(Index).Text) * 100, 0) <> Kin.Aeee(KapdPage + Index) Then
 			KlockApd.SelectedIndex = 1
 			LoadFrmToKin()
 			RecChanged(True)
@@ -103,7 +103,7 @@ Partial Public Class KinDt
 	Private Sub Amee_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Amee.Leave
 		Dim Index As Short = Amee.GetIndex(eventSender)
 		FixNumTxt(Amee(Index), 2, True)
-		If RoundNum(CDbl(Amee(Index).Text) * 100, 0) <> Kin.Amee(Index) Then
+		If RoundNum(CDbl(Amee(Index).Text) * 100, 0) <> Kin.Amee(KapdPage + Index) Then
 			KlockApd.SelectedIndex = 1
 			LoadFrmToKin()
 			RecChanged(True)
@@ -122,7 +122,7 @@ Partial Public Class KinDt
 	Private Sub Apos_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Apos.Leave
 		Dim Index As Short = Apos.GetIndex(eventSender)
 		FixNumTxt(Apos(Index), 0, False)
-		If Val(Apos(Index).Text) <> Kin.Apos(Index) Then
+		If Val(Apos(Index).Text) <> Kin.Apos(KapdPage + Index) Then
 			KlockApd.SelectedIndex = 1
 			LoadFrmToKin()
 			RecChanged(True)
