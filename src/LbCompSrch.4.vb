@@ -228,8 +228,7 @@ Partial Public Class LbCompSrch
                 Next I
                 'EDO PETAMAI TO TELEYTEO TAB
                 Grd.Clip = VB.Left(LinStr, Len(LinStr) - 1)
-                ' After the loop the recordset sits just past the last shown row. NextPage and
-                ' NextRec rely on this position.
+                ' After the loop the recordset sits just past the last shown row.
                 AdoRslt.MoveNext()
             Else
                 RecNos(Cnt - 1) = 0
@@ -266,12 +265,18 @@ Partial Public Class LbCompSrch
     End Sub
 
     Private Sub NextPage()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
         If Not AdoRslt.EOF Then
             GetNext()
         End If
     End Sub
 
     Private Sub NextRec()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
         ' EOF here means the current page already reached the end, so there is no row to scroll
         ' in.
         If AdoRslt.EOF Then Exit Sub
