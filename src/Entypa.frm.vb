@@ -48,8 +48,6 @@ Partial Public Class Entypa
 					'ΤΟ ΒΑΡΟΣ ΩΡΩΝ ΟΠΟΥ ΥΠΑΡΧΕΙ
                     s = s & New String(" ", 174 - Len(s)) & Mid(RstRslt2.Fields(1).Value, 1, 22)
 					CurrentX = 37
-                    g.Dispose()
-                    g = Graphics.FromImage(Pict0.Image)
                     g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 					
 					CurrentY = CurrentY + 10
@@ -63,8 +61,6 @@ Partial Public Class Entypa
 						Next 
                         s = s & New String(" ", 174 - Len(s)) & "Ωρες Διαλείμματος     "
 						CurrentX = 37
-                        g.Dispose()
-                        g = Graphics.FromImage(Pict0.Image)
                         g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 						CurrentY = CurrentY + 8
 					End If
@@ -83,8 +79,8 @@ Partial Public Class Entypa
 			CurrentY = CurrentY + 10
 			
 			CurrentX = 37
-            g = Graphics.FromImage(Pict0.Image)
             g.DrawString(Lpar(1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            g.Dispose()
 		End If
 		If (RstRslt2.State And ObjectStateEnum.adStateOpen) <> 0 Then RstRslt2.Close()
 	End Sub
