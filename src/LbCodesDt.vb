@@ -102,10 +102,8 @@ Partial Public Class LbCodesDt
             ' four characters are the code within the table.
             If CodeSelected <> 6 And CodeSelected <> 7 And CodeSelected <> 0 And CodeSelected <> 3 Then
                 Select Case CodeSelected
-                    Case 0 : Exit Select
                     Case 1 : OpenWithCode("Select Count(*) From Ergaz Where Eeidik=?", VB.Right(Gcode(1), 4))
                     Case 2 : OpenWithCode("Select Count(*) From Ergaz Where Ekathg=?", VB.Right(Gcode(1), 4))
-                    Case 3 : Exit Select
                     Case 4 : OpenWithCode("Select Count(*) From Ergaz Where Eepid=?", VB.Right(Gcode(1), 4))
                     ' InStr counts any occurrence of the code inside EcostCod as a use.
                     Case 5 : OpenWithCode("Select Count(*) From Ergaz Where Instr(1,EcostCod,?)", VB.Right(Gcode(1), 4))
