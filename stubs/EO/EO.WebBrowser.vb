@@ -73,8 +73,9 @@ Namespace EO.WebBrowser
         End Function
 
         Private Shared Function JsUnescape(ByVal S As String) As String
-            Return System.Text.RegularExpressions.Regex.Replace(S, "\\(.)",
-                Function(E) If(E.Groups(1).Value = "n", vbLf, If(E.Groups(1).Value = "r", vbCr, E.Groups(1).Value)))
+            Return System.Text.RegularExpressions.Regex.Replace(S, "\\(u[0-9a-fA-F]{4}|.)",
+                Function(E) If(E.Groups(1).Value.Length = 5, ChrW(Convert.ToInt32(E.Groups(1).Value.Substring(1), 16)),
+                    If(E.Groups(1).Value = "n", vbLf, If(E.Groups(1).Value = "r", vbCr, E.Groups(1).Value))))
         End Function
 
         ' Nothing is rendered, so there is no page to print.
