@@ -50,10 +50,6 @@ Public Class IntAnebol
         Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf Close))
     End Sub
 
-    Private Function JsEsc(ByVal S As String) As String
-        Return Replace(Replace(S, "\", "\\"), "'", "\'")
-    End Function
-
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Select Case keyData
             Case Keys.Escape
@@ -170,8 +166,8 @@ L1:     On Error GoTo 0
             ' The URL prefix is 29 characters long, so the session part starts at character 30.
             ' The 24 characters taken there are reused to build the Rapid.aspx address.
             UniqeCon = Mid(WebView(0).Url, 30, 24)
-            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName')[0].value = '" & JsEsc(Trim(Rslt(0).Value)) & "';")
-            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password')[0].value = '" & JsEsc(Trim(Rslt(1).Value)) & "';")
+            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName')[0].value = '" & JsEscape(Trim(Rslt(0).Value)) & "';")
+            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password')[0].value = '" & JsEscape(Trim(Rslt(1).Value)) & "';")
             ElemArr = WebView(0).GetDOMWindow.document.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Login")
             ElemArr(0).InvokeFunction("click")
         End If

@@ -245,8 +245,8 @@ EXIT0:
             ' it.
             UniqeCon = Mid(WebView(0).Url, 30, 24)
 
-            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName')[0].value = '" & Replace(Replace(Trim(Rslt.Fields(2).Value), "\", "\\"), "'", "\'") & "';")
-            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password')[0].value = '" & Replace(Replace(Trim(Rslt.Fields(3).Value), "\", "\\"), "'", "\'") & "';")
+            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName')[0].value = '" & JsEscape(Trim(Rslt.Fields(2).Value)) & "';")
+            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password')[0].value = '" & JsEscape(Trim(Rslt.Fields(3).Value)) & "';")
             ' If the second character of Lmemo is 1, the branch checkbox is ticked before Login is
             ' clicked.
             If Val(Mid(Rslt.Fields(4).Value, 2, 1)) = 1 Then

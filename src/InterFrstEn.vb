@@ -50,9 +50,6 @@ Public Class InterFrstEn
         ' returns rather than from inside it.
         Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf Me.Close))
     End Sub
-    Private Function JsStr(ByVal s As String) As String
-        Return Replace(Replace(s, "\", "\\"), "'", "\'")
-    End Function
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ProcessCmdKey = False
         ' Returning True keeps Escape from reaching the focused control, including the browser.
@@ -176,8 +173,8 @@ Fault:
             If YekaCod = 1 Then Exit Sub
             YekaCod = YekaCod + 1
             UniqeCon = Mid$(WebView(0).Url, 30, 24)
-            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName')[0].value = '" & JsStr(Trim(Rslt.Fields(2).Value)) & "';")
-            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password')[0].value = '" & JsStr(Trim(Rslt.Fields(3).Value)) & "';")
+            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName')[0].value = '" & JsEscape(Trim(Rslt.Fields(2).Value)) & "';")
+            WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password')[0].value = '" & JsEscape(Trim(Rslt.Fields(3).Value)) & "';")
             ' The UsePararthmaBox checkbox is clicked before Login only when the second character
             ' of field 4 is 1.
             If Val(Mid(Rslt.Fields(4).Value, 2, 1)) = 1 Then
@@ -223,9 +220,9 @@ Fault:
                     '--------------------------------------------
                     WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$AmkaEdit')[0].value = '" & Rslt.Fields(5).Value & "';")
                     FindViewFld(WebView(0), Rslt, "ctl00_ctl00_ContentHolder_ContentHolder_SupportEmploymentProgramControl_SupportEmploymentProgramView_EponimoBox", 8)
-                    WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$OnomaBox')[0].value = '" & JsStr("" & Rslt.Fields(7).Value) & "';")
-                    WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$OnomaPateraBox')[0].value = '" & JsStr("" & Rslt.Fields(8).Value) & "';")
-                    WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$OnomaMiterasBox')[0].value = '" & JsStr("" & Rslt.Fields(9).Value) & "';")
+                    WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$OnomaBox')[0].value = '" & JsEscape("" & Rslt.Fields(7).Value) & "';")
+                    WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$OnomaPateraBox')[0].value = '" & JsEscape("" & Rslt.Fields(8).Value) & "';")
+                    WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$OnomaMiterasBox')[0].value = '" & JsEscape("" & Rslt.Fields(9).Value) & "';")
                     '--------------------------------------------
                     WebView(0).EvalScript("document.getElementById('igtxtctl00_ctl00_ContentHolder_ContentHolder_SupportEmploymentProgramControl_SupportEmploymentProgramView_DateBirthEdit').value = '" & Mid(Rslt.Fields(10).Value, 1, 2) & "/" & Mid(Rslt.Fields(10).Value, 3, 2) & "/" & Mid(Rslt.Fields(10).Value, 5, 4) & "';")
                     WebView(0).EvalScript("document.getElementsByName('ctl00$ctl00$ContentHolder$ContentHolder$SupportEmploymentProgramControl$SupportEmploymentProgramView$DateBirthEdit')[0].value = '" & Mid(Rslt.Fields(10).Value, 1, 2) & "/" & Mid(Rslt.Fields(10).Value, 3, 2) & "/" & Mid(Rslt.Fields(10).Value, 5, 4) & "';")

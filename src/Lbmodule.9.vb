@@ -314,7 +314,7 @@ Exit_Sub:
 
 End Sub
 
-Private Function JsEscape(ByVal S As String) As String
+Public Function JsEscape(ByVal S As String) As String
     If S Is Nothing Then Return ""
     Dim Sb As New System.Text.StringBuilder(S.Length)
     For Each Ch As Char In S
