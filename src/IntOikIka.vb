@@ -83,8 +83,8 @@ L0:
         ' after the login is not filled and submitted again.
         If FrstTm = True Then
 
-            WebView.EvalScript("document.getElementById('j_username').value = '" & Trim$(WikaCode).Replace("\", "\\").Replace("'", "\'") & "';")
-            WebView.EvalScript("document.getElementById('j_password').value = '" & Trim$(WikaPass).Replace("\", "\\").Replace("'", "\'") & "';")
+            WebView.EvalScript("document.getElementById('j_username').value = '" & JsEscape(Trim$(WikaCode)) & "';")
+            WebView.EvalScript("document.getElementById('j_password').value = '" & JsEscape(Trim$(WikaPass)) & "';")
             Elem = WebView.GetDOMWindow().document.getElementById("j_idt31")
             Elem.InvokeFunction("click")
 
