@@ -438,7 +438,7 @@ Public Class KatEisf
                                     End If
                                     RstTmp.Close()
                                 End If
-                                FirstT = CInt(Kindat.Ketos) * 100 + Kindat.Kmonth >= VB.Year(GlComp.CsynApo) * 100 + VB.Month(GlComp.CsynApo) And CInt(Kindat.Ketos) * 100 + Kindat.Kmonth <= VB.Year(GlComp.CsynEos) * 100 + VB.Month(GlComp.CsynEos) And RstRslt.Fields(12).Value = 1 And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6)
+                                FirstT = InSynPeriod(Kindat.Ketos, Kindat.Kmonth) And RstRslt.Fields(12).Value = 1 And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6)
                                 If Trim(Kindat.Kpaket(j)) <> "025" And Trim(Kindat.Kpaket(j)) <> "047" Then
                                     ' Ch(0) is left out of the split and then added back to the
                                     ' kept part, so it is never deducted. Example: KergazAx 5000,
@@ -488,7 +488,7 @@ Public Class KatEisf
                     PosEisf = 1
                     ' PosEisf is the share of the employer part still charged: 1 means in full, 0
                     ' means fully covered inside the support window.
-                    If CInt(Kindat.Ketos) * 100 + Kindat.Kmonth >= VB.Year(GlComp.CsynApo) * 100 + VB.Month(GlComp.CsynApo) And CInt(Kindat.Ketos) * 100 + Kindat.Kmonth <= VB.Year(GlComp.CsynEos) * 100 + VB.Month(GlComp.CsynEos) And RstRslt.Fields(12).Value = 1 And Kindat.ProgCode <> "0001" And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6) Then
+                    If InSynPeriod(Kindat.Ketos, Kindat.Kmonth) And RstRslt.Fields(12).Value = 1 And Kindat.ProgCode <> "0001" And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6) Then
                         PosEisf = 0
                         If Kindat.Kmonth = VB.Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1 Then
                             ' A start month not beginning on day 1 keeps startday / monthdays.

@@ -92,7 +92,7 @@ Partial Module LbEktyp
         '3 ΠΟΥ ΔΕΝ ΤΡΕΧΕΙ
         '4 ΔΕΝ ΠΡΕΠΕΙ ΝΑ ΕΙΜΑΙ ΠΡΩΤΟ ΠΑΚΕΤΟ
         'ΟΜΩΣ ΜΕΣΑ ΣΤΑ 0 ΜΕ 7 ΠΟΥ ΞΕΡΩ ΟΤΙ ΠΡΕΠΕΙ ΝΑ ΜΗΝ ΕΚΤΥΠΩΣΩ ΤΗΝ ΤΕΚΑ 
-        If RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And TestPos = 0 And RstRslt.Fields(RstRslt.Fields.Count - 42).Value = 0 And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 And RstRslt.Fields(5).Value <> 5 Then
+        If InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And TestPos = 0 And RstRslt.Fields(RstRslt.Fields.Count - 42).Value = 0 And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 And RstRslt.Fields(5).Value <> 5 Then
             ' For specialty "0001" the employer charge is lowered only when the stint from
             ' Tdate(0) to Tdate(1) reaches outside the period month. A stint that starts in or
             ' after the period month and ends in or before it keeps the charge.

@@ -91,7 +91,7 @@ Partial Module LbEktyp
 
         ' Year and month are compared as one yyyymm number against the bounds. Skipped when
         ' MnhnProg = 1 or when field 5 = 5.
-        If (RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo)) And (RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos)) And MnhnProg = 0 And RstRslt.Fields(RstRslt.Fields.Count - 42).Value = 0 And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 And RstRslt.Fields(5).Value <> 5 Then
+        If InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And MnhnProg = 0 And RstRslt.Fields(RstRslt.Fields.Count - 42).Value = 0 And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 And RstRslt.Fields(5).Value <> 5 Then
             ' For program "0001", an empty start date always satisfies the first test, because
             ' year 1899 is before any period.
             If (CProgStart <> "0001") Or (CProgStart = "0001" And ((Year(CprogEnd(0)) < RstRslt.Fields(2).Value Or (Year(CprogEnd(0)) = RstRslt.Fields(2).Value And Month(CprogEnd(0)) < RstRslt.Fields(3).Value)) Or (Year(CprogEnd(1)) > RstRslt.Fields(2).Value Or (Year(CprogEnd(1)) = RstRslt.Fields(2).Value And Month(CprogEnd(1)) > RstRslt.Fields(3).Value)))) Then

@@ -36,7 +36,7 @@ Partial Module LbEktyp
 
         ' Year and month are checked as one yyyymm number against the bounds, and the row must
         ' also carry 1 at Count-46. The same test is repeated before portion 0 is finished.
-        TrimeraMEE = RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= VB.Year(Lbprog.GlComp.CsynApo) * 100 + VB.Month(Lbprog.GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= VB.Year(Lbprog.GlComp.CsynEos) * 100 + VB.Month(Lbprog.GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1
+        TrimeraMEE = InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1
 
         For iis = 0 To 2
             MERESt(iis) = 0
@@ -365,7 +365,7 @@ Partial Module LbEktyp
         If Dya1B(0) <> 0 Then
             ' This is the same test as TrimeraMEE. Portion 0's contribution becomes Dya3B(0) at
             ' rate 100 and is taken off the totals; otherwise portion 0 gets Eeee and Epos.
-            If RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= VB.Year(Lbprog.GlComp.CsynApo) * 100 + VB.Month(Lbprog.GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= VB.Year(Lbprog.GlComp.CsynEos) * 100 + VB.Month(Lbprog.GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
+            If InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
                 '---Arxegetos & Microtero
                 MeeDp1B(0) = Dya3B(0)
                 mmee1B(0) = 100

@@ -25,7 +25,7 @@ Partial Module LbEktyp
         ' Most columns are addressed by offset from the end of the field list, so adding or
         ' removing a trailing column in the query shifts every Count - n index here. Year and
         ' month are checked as one yyyymm number against GlComp.CsynApo and CsynEos.
-        teka = RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1
+        teka = InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1
         For N = 0 To 2
             Pdoror(N) = 0 : Dapod(N) = 0 : EnergazAx(N) = 0 : EnergodAx(N) = 0 : IapoDt(N) = Date.FromOADate(0) : NEee(N) = 0 : NmeeT(N) = 0 : NPos(N) = 0
         Next N
@@ -236,7 +236,7 @@ Partial Module LbEktyp
 
         If Dapod(0) <> 0 Then
             ' This repeats the condition that set teka, so both must change together.
-            If RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And RstRslt.Fields(2).Value * 100 + RstRslt.Fields(3).Value <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
+            If InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
                 NmeeT(0) = EnergodAx(0) : NPos(0) = 100
             Else
                 NEee(0) = Eeee : NPos(0) = Epos

@@ -144,7 +144,7 @@ Partial Module LbEktyp
                 ' inside the company's CsynApo to CsynEos limits, the program code is not "0001",
                 ' field 16 (EsynErg) is 1, and either IergMonth exceeds 100 or the pay type is not
                 ' 6.
-                If ShKinRec.Ketos * 100 + ShKinRec.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And ShKinRec.Ketos * 100 + ShKinRec.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And ShKinRec.ProgCode <> "0001" And Rs3.Fields(16).Value = 1 And (ShKinRec.IergMonth > 100 Or ShKinRec.Kapod <> 6) Then
+                If InSynPeriod(ShKinRec.Ketos, ShKinRec.Kmonth) And ShKinRec.ProgCode <> "0001" And Rs3.Fields(16).Value = 1 And (ShKinRec.IergMonth > 100 Or ShKinRec.Kapod <> 6) Then
                     FlPos = True
                     If ShKinRec.KposDec = 0 Then
                         PosEisf = 0

@@ -27,7 +27,7 @@ Partial Module LbEktyp
             End If
 
             AdeiaMh = False
-            If Prtkin.Ketos * 100 + Prtkin.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And Prtkin.Ketos * 100 + Prtkin.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And (Prtkin.ProgCode <> "0001") And (Rstrslt.Fields(170).Value = 1) And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
+            If InSynPeriod(Prtkin.Ketos, Prtkin.Kmonth) And (Prtkin.ProgCode <> "0001") And (Rstrslt.Fields(170).Value = 1) And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
                 AdeiaMh = True
 
                 If Prtkin.KposDec = 0 Then

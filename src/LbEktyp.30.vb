@@ -147,7 +147,7 @@ Partial Module LbEktyp
         End If
         '
         '
-        If Prtkin.Ketos * 100 + Prtkin.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And Prtkin.Ketos * 100 + Prtkin.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And Not Prtkin.ProgCode = "0001" And EsynErg = 1 And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
+        If InSynPeriod(Prtkin.Ketos, Prtkin.Kmonth) And Not Prtkin.ProgCode = "0001" And EsynErg = 1 And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
             InperD = True
             ' With no reduction rate, the month inside the CsynApo to CsynEos range contributes
             ' nothing, except for part-month days.

@@ -83,7 +83,7 @@ Partial Module LbEktyp
                     ' B marks a row inside the company's subsidised period, checked as one yyyymm
                     ' number against the month and year of GlComp.CsynApo and GlComp.CsynEos. When
                     ' KposDec is 0, PosEisf becomes 0 unless the period starts or ends mid-month.
-                    If .Ketos * 100 + .Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And .Ketos * 100 + .Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And .ProgCode <> "0001" And Erg1rs("EsynErg").Value = 1 And (.IergMonth > 100 Or .Kapod <> 6) Then
+                    If InSynPeriod(.Ketos, .Kmonth) And .ProgCode <> "0001" And Erg1rs("EsynErg").Value = 1 And (.IergMonth > 100 Or .Kapod <> 6) Then
                         B = True
                         If .KposDec = 0 Then
                             PosEisf = 0

@@ -66,7 +66,7 @@ Partial Module LbEktyp
                         ' Fields are read by position from the end of the select list: Count-4 is
                         ' IergMonth, Count-3 EsynErg, Count-2 Camt and Count-1 CsynErg. Reordering
                         ' that list breaks this. Year and month are compared as one yyyymm number.
-                        If (MKinep.Ketos * 100 + MKinep.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And MKinep.Ketos * 100 + MKinep.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos)) And AdoKinsC.Fields(AdoKinsC.Fields.Count - 3).Value = 1 And (AdoKinsC.Fields(AdoKinsC.Fields.Count - 4).Value > 100 Or Not MKinep.Kapod = 6) Then
+                        If InSynPeriod(MKinep.Ketos, MKinep.Kmonth) And AdoKinsC.Fields(AdoKinsC.Fields.Count - 3).Value = 1 And (AdoKinsC.Fields(AdoKinsC.Fields.Count - 4).Value > 100 Or Not MKinep.Kapod = 6) Then
                             BrPar = True
                             If MKinep.KposDec = 0 Then
                                 PosEisf = 0

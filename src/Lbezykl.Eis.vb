@@ -74,7 +74,7 @@ Partial Module LbEktyp
                         ' Year and month are compared as yyyymm against CsynApo and CsynEos.
                         ' Fields.Count - 3 is IergMonth, the first of the three columns added
                         ' after Kins.*.
-                        If Rs(0).Fields(2).Value * 100 + Rs(0).Fields(3).Value >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And Rs(0).Fields(2).Value * 100 + Rs(0).Fields(3).Value <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And AdoRslt.Fields(171).Value = 1 And (Rs(0).Fields(Rs(0).Fields.Count - 3).Value > 100 Or Rs(0).Fields(4).Value <> 6) Then
+                        If InSynPeriod(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value) And AdoRslt.Fields(171).Value = 1 And (Rs(0).Fields(Rs(0).Fields.Count - 3).Value > 100 Or Rs(0).Fields(4).Value <> 6) Then
                             ZeroOutl = True
                             If Rs(0).Fields(249).Value = 0 Then
                                 PosEisf = 0

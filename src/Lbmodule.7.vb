@@ -16,6 +16,15 @@ Partial Module Lbmodule
         End Select
     End Function
 
+    ''' <summary>
+    ''' True when the month lies in the company's support period (GlComp.CsynApo to CsynEos),
+    ''' year and month compared as one yyyymm number, so a period across a year end matches.
+    ''' </summary>
+    Public Function InSynPeriod(ByVal Etos As Integer, ByVal Mon As Integer) As Boolean
+        Return Etos * 100 + Mon >= Year(Lbprog.GlComp.CsynApo) * 100 + Month(Lbprog.GlComp.CsynApo) And
+            Etos * 100 + Mon <= Year(Lbprog.GlComp.CsynEos) * 100 + Month(Lbprog.GlComp.CsynEos)
+    End Function
+
     Public Function GetFldPer(ByVal FldCod As String) As String
 
         Dim fndx As Byte

@@ -67,7 +67,7 @@ Partial Public Class PrtTam
             End If
 
             BadMonth = False
-            If Prtkin.Ketos * 100 + Prtkin.Kmonth >= VB.Year(Lbprog.GlComp.CsynApo) * 100 + Month(Lbprog.GlComp.CsynApo) And Prtkin.Ketos * 100 + Prtkin.Kmonth <= VB.Year(Lbprog.GlComp.CsynEos) * 100 + Month(Lbprog.GlComp.CsynEos) And Not Prtkin.ProgCode = "0001" And RstRslt.Fields(10).Value = 1 And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
+            If InSynPeriod(Prtkin.Ketos, Prtkin.Kmonth) And Not Prtkin.ProgCode = "0001" And RstRslt.Fields(10).Value = 1 And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
                 BadMonth = True
                 ' A month wholly inside the CsynApo to CsynEos period scales to zero; only a
                 ' partial first or last month keeps a share.

@@ -429,8 +429,7 @@ Partial Public Class PrtYearAnal
 
                 IsKep = False
                 ' Year and month are compared as yyyymm against CsynApo and CsynEos.
-                If Kin.Ketos * 100 + Kin.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And _
-                    Kin.Ketos * 100 + Kin.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And _
+                If InSynPeriod(Kin.Ketos, Kin.Kmonth) And _
                     Kin.ProgCode <> "0001" And RstRslt.Fields(10).Value = 1 And (Kin.IergMonth > 100 Or Kin.Kapod <> 6) Then
                     IsKep = True
                     If Kin.KposDec = 0 Then

@@ -431,7 +431,7 @@ Public Class Ypoxr
                                             End If
                                             Rst1.Close()
                                         End If
-                                        Dim XmilPan1 As Boolean = KinX.Ketos * 100 + KinX.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And KinX.Ketos * 100 + KinX.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
+                                        Dim XmilPan1 As Boolean = InSynPeriod(KinX.Ketos, KinX.Kmonth) And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                                         ' The constant Cst(0) is taken out before scaling and
                                         ' added back unscaled to the first non-zero part. Take
                                         ' KergazAx=5000, Cst(0)=1000, KposMon=2500, KposDec=0:
@@ -487,7 +487,7 @@ Public Class Ypoxr
                         Next N
                     Next J
                 Else
-                    Dim XmilPan1 As Boolean = KinX.Ketos * 100 + KinX.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And KinX.Ketos * 100 + KinX.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
+                    Dim XmilPan1 As Boolean = InSynPeriod(KinX.Ketos, KinX.Kmonth) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                     If XmilPan1 Then
                         PosEisf = 0
                         ' Prorates the employer share by day. CsynApo on 10 March gives
@@ -824,7 +824,7 @@ Public Class Ypoxr
                                     End If
                                     Rst1.Close()
                                 End If
-                                Dim XmilPan1 As Boolean = KinX.Ketos * 100 + KinX.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And KinX.Ketos * 100 + KinX.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
+                                Dim XmilPan1 As Boolean = InSynPeriod(KinX.Ketos, KinX.Kmonth) And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                                 KeeTam(0) = RoundNum((KinX.KergazAx(J, 0) - Cst(0)) * IIf(EKtot, (10000 - KinX.KposMon) / 10000, 1), 0)
                                 KeeTam(1) = RoundNum((KinX.KergazAx(J, 0) - KeeTam(0) - Cst(0)) * IIf(EKtot, (10000 - KinX.KposDec) / 10000, 1), 0)
                                 If KeeTam(0) <> 0 Then
@@ -873,7 +873,7 @@ Public Class Ypoxr
                         End If
                     Next J
                 Else
-                    Dim XmilPan1 As Boolean = KinX.Ketos * 100 + KinX.Kmonth >= Year(GlComp.CsynApo) * 100 + Month(GlComp.CsynApo) And KinX.Ketos * 100 + KinX.Kmonth <= Year(GlComp.CsynEos) * 100 + Month(GlComp.CsynEos) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
+                    Dim XmilPan1 As Boolean = InSynPeriod(KinX.Ketos, KinX.Kmonth) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                     If XmilPan1 Then
                         PosEisf = 0
                         If KinX.Kmonth = Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1 Then PosEisf = 1 - CDbl(GetMaxMonthDay(KinX.Ketos, KinX.Kmonth) - VB.Day(GlComp.CsynApo)) / GetMaxMonthDay(KinX.Ketos, KinX.Kmonth)
