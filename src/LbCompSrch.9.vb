@@ -55,7 +55,7 @@ ZZ1:
             ss = Microsoft.VisualBasic.Left(Xreh(1, qq), 51) & New String(" "c, 52 - Len(Microsoft.VisualBasic.Left(Xreh(1, qq), 51)))
             ss = ss & New String(" "c, 12 - Len(Format(XrehAx(1, qq), "#,###,###.00"))) & Format(XrehAx(1, qq), "#,###,###.00") & " " & IIf(IsDate(Xreh(1, qq)) = False, Taytot(1, kk) & New String(" "c, 33 - Len(Taytot(1, kk))), New String(" "c, 33))
             If IsDate(Xreh(1, qq)) = False Then kk = kk + 1
-            If IsDate(Xreh(1, qq + 1)) = False Then
+            If qq < 199 AndAlso IsDate(Xreh(1, qq + 1)) = False Then
                 Pr.PutLine(ss & "2^   ")
             Else
                 Pr.PutLine(ss & "2    ")
