@@ -149,7 +149,7 @@ Partial Module LbEktyp
                 ' the first day of Emon/Etos.
                 If SynDates(2).ToOADate <> 0 Then Lin(0) = Lin(0) & Format(SynDates(2), "dd/MM/yyyy") _
                               Else If SynDates(0).Day <> 1 And SynDates(0).ToOADate <> 0 Then _
-                                                 Lin(0) = Lin(0) & CDate("01/" & IIf(Emon <= 9, ("0" & CStr(Emon)), CStr(Emon)) & "/" & CStr(Etos))
+                                                 Lin(0) = Lin(0) & Format(New Date(Etos, Emon, 1), "dd/MM/yyyy")
             Else
                 ' When M is not 0, date 2 is used only if it falls after date 0. Otherwise date 0
                 ' is printed, if set.
