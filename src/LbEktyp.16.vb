@@ -137,7 +137,7 @@ Partial Module LbEktyp
 
             EnergodAx(0) = RoundNum((EergodAx - Napod(1)) * ((10000 - RstRslt.Fields(RstRslt.Fields.Count - 40).Value) / 10000), 0)
             If EnergodAx(0) <> 0 Then
-                EnergodAx(1) = RoundNum((EergodAx - EnergodAx(0)) * ((10000 - RstRslt.Fields(RstRslt.Fields.Count - 41).Value) / 10000), 0)
+                EnergodAx(1) = RoundNum((EergodAx - EnergodAx(0) - Napod(1)) * ((10000 - RstRslt.Fields(RstRslt.Fields.Count - 41).Value) / 10000), 0)
             Else
                 EnergodAx(1) = RoundNum((EergodAx - Napod(1)) * ((10000 - RstRslt.Fields(RstRslt.Fields.Count - 41).Value) / 10000), 0)
             End If
