@@ -70,7 +70,7 @@ Partial Module LbEktyp
                 Burned = False
                 'Recorder
                 DiscRecorder = CreateObject("IMAPI2.MsftDiscRecorder2")
-                DiscRecorder.InitializeDiscRecorder(DiscMaster.Item(DiscMaster.Count - 1))
+                DiscRecorder.InitializeDiscRecorder(DiscMaster.Item(i))
                 'FileSystemImage
                 IFileSystemImage = CreateObject("IMAPI2FS.MsftFileSystemImage")
                 IFileSystemImage.ChooseImageDefaults(DiscRecorder.ActiveDiscRecorder)
