@@ -136,7 +136,7 @@ Partial Module LbEktyp
                 ' starting with '02'.
                 Sql1 = "Select * From Codes Where Ccode>='05" & Replace(Akk, "'", "''") &
                                     "' And Ccode<='05" & Replace(Ekk, "'", "''") & "'"
-                If Mkk <> "" And Mkk <> New String("*", 4) Then Sql1 = Sql1 & " And Ccode Like '" &
+                If Mkk <> "" And Mkk <> New String("*", 4) Then Sql1 = Sql1 & " And Ccode Like '05" &
                                            Replace(Trim(Mkk), "'", "''") & "'"
             Else
                 Sql1 = "Select * From Codes Where Left(Ccode,2)='02'"
