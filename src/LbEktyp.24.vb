@@ -434,6 +434,12 @@ Partial Module LbEktyp
                 Wstr = Format(Wlong / 100, "###,##0.00")
                 Lin(0) = Lin(0) & New String(" ", 10 - Len(Wstr)) & Wstr & " "
                 Sums(0, 0) = Sums(0, 0) + Wlong
+                If K_SymbT <= 11 Then PrtTam_MisthKat(Prtkin, RstRslt1, Sums, Pososto, Pos, Wlong, K_SymbT, OstrTam, Katanomh)
+                If K_SymbP <= 3 Then PrtProk_MisthKat(Prtkin, Sums, Wlong, K_SymbP, Pososto)
+                Lin(0) = Lin(0) + New String(" ", 183 - Len(Lin(0)))
+                If Synola = False Then
+                    Prt.PutLine(Lin(0) + "3    ", OstrTam & Katanomh)
+                End If
             End If
         End If
 
@@ -524,7 +530,7 @@ Partial Module LbEktyp
             If Trim(Prtkin.Kadeia(4)) <> "" Then Lin(0) = Lin(0) & Mid(Prtkin.Kadeia(4), 1, 2) & "/" & Mid(Prtkin.Kadeia(4), 3, 2) & "/" & Mid(Prtkin.Kadeia(4), 5, 4) & "-"
             If Trim(Prtkin.Kadeia(5)) <> "" Then Lin(0) = Lin(0) & Mid(Prtkin.Kadeia(5), 1, 2) & "/" & Mid(Prtkin.Kadeia(5), 3, 2) & "/" & Mid(Prtkin.Kadeia(5), 5, 4) & " "
             Lin(0) = Lin(0) + New String(" ", 183 - Len(Lin(0)))
-            Prt.PutLine(Lin(0) + "3    ", OstrTam & Katanomh)
+            If Synola = False Then Prt.PutLine(Lin(0) + "3    ", OstrTam & Katanomh)
         End If
 
         ' ================================================
@@ -586,6 +592,7 @@ Partial Module LbEktyp
         ' instead.
         If Prtkin.Kaxia3 = 0 And Prtkin.KprAsth(0) + Prtkin.KprAsth(1) + Prtkin.KprAsth(2) + Prtkin.KprAsth(3) + Prtkin.KprAsth(4) + Prtkin.KprAsth(5) = 0 Then
             Sums(13, 0) = Sums(13, 1)
+            Sums(13, 1) = 0
             Sums(3, 0) = Sums(3, 0) - Sums(13, 0)
             Sums(9, 0) = Sums(9, 0) - Sums(13, 0)
         End If
@@ -614,6 +621,7 @@ Partial Module LbEktyp
             If AsfHm = True Then
                 ' This is the complement of the days-worked share, so the two figures add up to
                 ' Kdays apart from rounding: the example above gives 5 here.
+                Wstr = "0"
                 If Prtkin.Kdays <> 0 Then Wstr = CStr(RoundNum(Prtkin.Kdays * (Prtkin.KdtAsth(0) + Prtkin.KdtAsth(1) + Prtkin.KdtAsth(2) + Prtkin.KdtAsth(3) + Prtkin.KdtAsth(4) + Prtkin.KdtAsth(5)) / (Prtkin.KdtAsth(0) + Prtkin.KdtAsth(1) + Prtkin.KdtAsth(2) + Prtkin.KdtAsth(3) + Prtkin.KdtAsth(4) + Prtkin.KdtAsth(5) + Prtkin.Khmeres / 100), 0))
                 Sums(14, 0) = Sums(14, 0) + Wstr
             Else
