@@ -189,11 +189,11 @@ Partial Module LbEktyp
 						Lin(0) = "Σύνολα Φασόν"
 				End Select
 			Else
-				Lin(0) = OkathgLekt
+				Lin(0) = Mid(OkathgLekt, 1, 54)
 			End If
 			' The label area is 54 columns. This matches the employee line prefix (28 + 11 + field
-			' 10 + 1 + 10) when field 10 is four characters. A label over 54 characters makes the
-			' pad count negative.
+			' 10 + 1 + 10) when field 10 is four characters. The caller's label is cut to 54
+			' characters first.
 			Lin(0) = Lin(0) & New String(" ", 54 - Len(Lin(0)))
 			' ΗΜΕΡΟΜΙΣΘΙΑ
 			Wstr = Format(KatSums(0) / 1000, "###0.00")
