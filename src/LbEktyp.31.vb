@@ -68,11 +68,11 @@ Partial Module LbEktyp
                 For I = 0 To 11
                     ' Slots with a blank KtamCod are skipped. Up to 12 funds are handled.
                     If Trim(Prtkin.KtamCod(I)) <> "" Then
+                        ' The fields are addressed by distance from the last column, Count -
+                        ' 17 and Count - 16. Adding or removing trailing columns in the query
+                        ' shifts which values are read.
+                        ObjTam = TamSynErg(Prtkin.KtamCod(I), Prtkin.Ktameio(I), RstRslt1.Fields(RstRslt1.Fields.Count - 17).Value, RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value)
                         If Prtkin.Ktameio(I) = "0001" Then
-                            ' The fields are addressed by distance from the last column, Count -
-                            ' 17 and Count - 16. Adding or removing trailing columns in the query
-                            ' shifts which values are read.
-                            ObjTam = TamSynErg(Prtkin.KtamCod(I), Prtkin.Ktameio(I), RstRslt1.Fields(RstRslt1.Fields.Count - 17).Value, RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value)
                             ' InperD = 0 holds when InperD is False. In that case the employer
                             ' part KergodAx(I, 0) is multiplied by PosEisf when TamSynErg returned
                             ' True, and by 1 otherwise. When InperD is True the employer part is
