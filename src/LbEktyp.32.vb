@@ -29,6 +29,8 @@ Partial Module LbEktyp
             Rs.Open("Select Cline From Codes Where Ccode='05" & Replace(Trim(Kk), "'", "''") & "'", MisCon, 1, 1)
             If Rs.RecordCount > 0 Then
                 Llin = DatKin & ";" & Trim(Log) & ";" & Left(CStr(Rs.Fields(0).Value), 10) & ";"
+            Else
+                Llin = DatKin & ";" & Trim(Log) & ";" & Kk & ";"
             End If
             Rs.Close()
         Else
