@@ -351,8 +351,8 @@ Partial Module LbEktyp
         ' The header amount is the plain sum of these 26 cells, e.g. a text amount of 1000 plus
         ' VAT of 240 with all others zero gives 1240. Keep this list in step with the detail
         ' inserts below.
-        Cminetai = Arth.DypaAxia(I, 0) + Arth.DypaAxia(I, 10) + Arth.DypaAxia(8, 0) + Arth.DypaAxia(9, 0) + Arth.DypaAxia(I, 1) + Arth.DypaAxia(I, 2) + Arth.DypaAxia(I, 3) + Arth.DypaAxia(I, 4) _
-                   + Arth.DhmAxia(I, 0) + Arth.DhmAxia(I, 10) + Arth.DhmAxia(8, 0) + Arth.DhmAxia(9, 0) + Arth.DhmAxia(I, 1) + Arth.DhmAxia(I, 2) + Arth.DhmAxia(I, 3) + Arth.DhmAxia(I, 4) _
+        Cminetai = Arth.DypaAxia(I, 0) + Arth.DypaAxia(I, 10) + If(I = 0, Arth.DypaAxia(8, 0) + Arth.DypaAxia(9, 0), 0) + Arth.DypaAxia(I, 1) + Arth.DypaAxia(I, 2) + Arth.DypaAxia(I, 3) + Arth.DypaAxia(I, 4) _
+                   + Arth.DhmAxia(I, 0) + Arth.DhmAxia(I, 10) + If(I = 0, Arth.DhmAxia(8, 0) + Arth.DhmAxia(9, 0), 0) + Arth.DhmAxia(I, 1) + Arth.DhmAxia(I, 2) + Arth.DhmAxia(I, 3) + Arth.DhmAxia(I, 4) _
                    + Arth.DempAxia(I, 0) + Arth.DempAxia(I, 1) + Arth.DempAxia(I, 2) + Arth.DempAxia(I, 3) + Arth.DempAxia(I, 4) _
                    + Arth.DtritAxia(I, 0) + Arth.DtritAxia(I, 1) + Arth.DtritAxia(I, 2) + Arth.DtritAxia(I, 3) + Arth.DtritAxia(I, 4)
 
@@ -529,6 +529,7 @@ L0:
 L1:
         ' Every exit path ends here, whether it succeeds or fails a check, so EsoDisCon always
         ' runs.
+        If EsoRs.State <> ADODB.ObjectStateEnum.adStateClosed Then EsoRs.Close()
         EsoDisCon()
         On Error GoTo 0
 
