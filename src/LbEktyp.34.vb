@@ -161,6 +161,7 @@ Partial Module LbEktyp
                         If KCccNam <> "" Then
                             If KMiktro(1) <> 0 Or KKratMain(1) <> 0 Or PrtOne = True Then PrtErg_AnalytMisth(Mprint, RstRslt1, KMiktro, KConds, _
                                                  KKratiseis, KHoursPeriod, KKratMain, EpildComp, Etos, TotConds, KFrom, KTo)
+                            PrtOne = False
                             Exit Do
                         End If
                         KCccNam = Trim(RstRslt1.Fields(0).Value)
@@ -217,6 +218,7 @@ Partial Module LbEktyp
             Mprint.Initprint(214, 4, 0, 0, False, False, False, "", "", "")
             Mprint.PictPages()
         Else
+            RstRslt1.Close()
             ErrMess(18, "", "", 0)
         End If
         RstRslt1 = Nothing
