@@ -82,20 +82,22 @@ Partial Module LbEktyp
 				Rstplhr.Close()
 			Next Pmon
 			If Esumprv_Renamed > 0 Then
-				' The reduction runs only when the earlier total is above 1. Otherwise Esums is
-				' left as it was.
+				' The reduction runs only when the earlier total is above 1 and the current net
+				' is not zero. Otherwise Esums is left as it was.
 				If Esumprv_Renamed > 1 Then
 					EsumKtoAll = Esums(1) - Esums(2) - Esums(3) - Esums(4) - Esums(5)
-					' Shrinks the pay so that the net after deductions equals what earlier
-					' employers already paid. Deductions 3 and 5 keep the share
-					' Esumprv/EsumKtoAll. For example, with 10000, 1000, 500, 0, 500 and Esumprv
-					' 2000: EsumKtoAll is 8000 and the factor is 0.75, so 375 comes off each of
-					' items 3 and 5. Esums(1) becomes 10000-(6000+375+375)=3250, and the net is
-					' 3250-1000-125-0-125=2000.
-					Esums(1) = Esums(1) - (EsumKtoAll - Esumprv_Renamed + RoundNum(Esums(3) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0) + RoundNum(Esums(5) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0))
-					Esums(3) = Esums(3) - RoundNum(Esums(3) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0)
-					Esums(4) = Esums(4) - RoundNum(Esums(4) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0)
-					Esums(5) = Esums(5) - RoundNum(Esums(5) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0)
+					If EsumKtoAll <> 0 Then
+						' Shrinks the pay so that the net after deductions equals what earlier
+						' employers already paid. Deductions 3 and 5 keep the share
+						' Esumprv/EsumKtoAll. For example, with 10000, 1000, 500, 0, 500 and Esumprv
+						' 2000: EsumKtoAll is 8000 and the factor is 0.75, so 375 comes off each of
+						' items 3 and 5. Esums(1) becomes 10000-(6000+375+375)=3250, and the net is
+						' 3250-1000-125-0-125=2000.
+						Esums(1) = Esums(1) - (EsumKtoAll - Esumprv_Renamed + RoundNum(Esums(3) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0) + RoundNum(Esums(5) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0))
+						Esums(3) = Esums(3) - RoundNum(Esums(3) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0)
+						Esums(4) = Esums(4) - RoundNum(Esums(4) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0)
+						Esums(5) = Esums(5) - RoundNum(Esums(5) * ((EsumKtoAll - Esumprv_Renamed) / EsumKtoAll), 0)
+					End If
 				End If
 			End If
 		End If
