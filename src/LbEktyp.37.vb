@@ -87,6 +87,9 @@ Partial Module LbEktyp
                     ' them all.
                     If KinCcode <> Left(RstRslt.Fields(RstRslt.Fields.Count - 1).Value, 9) Or Efm <> RstRslt.Fields(RstRslt.Fields.Count - 9).Value Or KinCcode = "" Then 'Αλλαγή εργαζομενου
                         If KinCcode <> "" And Esums(0) <> 0 Then PrtErg_AnalytRst(Prt, RstRslt, Aa, Ysums, Esums, XarPos)
+                        For I = 0 To 5
+                            Esums(I) = 0
+                        Next I
                         ' An employee is keyed by the first 9 characters of Eafm plus EapodType.
                         ' Each pay type gets its own line.
                         KinCcode = Left(RstRslt.Fields(RstRslt.Fields.Count - 1).Value, 9)
@@ -115,6 +118,7 @@ Partial Module LbEktyp
             Prt.Initprint(182, 3, 0, 0, False, False, False, "", "", "")
             Prt.PictPages()
         Else
+            RstRslt.Close()
             ErrMess(18, "", "", 0)
         End If
         RstRslt = Nothing
