@@ -117,7 +117,7 @@ Partial Module LbEktyp
                         If CompCode <> Trim(Sqlx.Fields(0).Value) And CompCode <> "" Then
                             OneTime = True
                             Call FixTotal_Analyt2012(Sqlx, ArrAtom, Arr, OneTot, OneTime, KWDIK, Taxis, KiriosEisrov, PostMin, ErgEpil)
-                            Call WrtErg_Analyt2012(Sqlx, Taxis, Plhroma, ArrAtom, ArrCalc, ErgEpil)
+                            If Arr(1) <> 0 Then Call WrtTotal_Analyt2012(Sqlx, Arr, Etos)
                             Exit Do
                         End If
                         CompCode = Trim(Sqlx.Fields(0).Value)
@@ -285,8 +285,8 @@ Partial Module LbEktyp
 
                     ' The file has to be closed before 7za reads it.
                     FileClose(1)
-                    ' Shell is not told to wait, so Delay comes before the submission step runs.
-                    Shell(My.Application.Info.DirectoryPath & "\7za a " & FlExtName & ".zip " & FlExtName, AppWinStyle.Hide, False)
+                    ' Shell waits for 7za to finish before the submission step runs.
+                    Shell(My.Application.Info.DirectoryPath & "\7za a " & FlExtName & ".zip " & FlExtName, AppWinStyle.Hide, True)
                     Delay(3)
                     Call Transfer_Analyt2012()
                 Else
@@ -306,6 +306,7 @@ WrtErr:
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         End If
 WrtEnd:
+        FileClose(1)
         Sqlx.Close()
         Sqlx = Nothing
         On Error GoTo 0
