@@ -143,11 +143,11 @@ Partial Module LbEktyp
             Wstr = Format(Esums(1, 1), "#########0")
             Wstr = New String("0", 10 - Len(Wstr)) & Wstr
             Lin(0) = Lin(0) & Wstr
-            ' Column 1 has no deductions, so this field is always nine zeros and net equals gross.
-            Wstr = ""
+            ' Column 1 deduction comes from row 2, and net is gross minus that deduction.
+            Wstr = Format(Esums(2, 1), "########0")
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
             Lin(0) = Lin(0) & Wstr
-            Wstr = Format(Esums(1, 1), "#########0")
+            Wstr = Format(Esums(1, 1) - Esums(2, 1), "#########0")
             Wstr = New String("0", 10 - Len(Wstr)) & Wstr
             Lin(0) = Lin(0) & Wstr
             Wstr = Format(Esums(3, 1), "########0")
