@@ -24,6 +24,7 @@ Partial Module LbEktyp
         Dim ApoKin As Boolean
         Dim Timi As String
         Dim PosoPoso As Integer
+        Dim EpilSave As String = EpilComp
 
         On Error GoTo hditer
 
@@ -118,6 +119,7 @@ Partial Module LbEktyp
         End If
 
         If ErgEpil = 1 Then
+            EpilComp = EpilSave
             virtual = virtual & " Union "
             ' This branch adds employees listed in ErgPlhr for the year who have no Kins row for
             ' it other than Kapod 5. Their Ketos, Kmonth and Kapod come back as 0, which is how
@@ -206,12 +208,12 @@ Partial Module LbEktyp
                         ' and 2 share category 0 and 4 stays 4. For pensioners, EapodType is the
                         ' category itself.
                         If (OldKat <> IIf(ErgEpil = 1, IIf(rsA.Fields(rsA.Fields.Count - 7).Value <= 2, 0, 4), rsA.Fields(rsA.Fields.Count - 7).Value) Or _
-                              OldXr <> Microsoft.VisualBasic.Left(rsA.Fields(rsA.Fields.Count - 3).Value, 9)) And Not (OldXr = "") Then
+                              OldXr <> Microsoft.VisualBasic.Left(rsA.Fields(rsA.Fields.Count - 3).Value, 9) Or CompCode <> Trim(rsA.Fields(0).Value)) And Not (OldXr = "") Then
                             If ErgEpil = 1 Then
                                 Call GetPlhr_Analyt2014(rsA, Movplhr, Mpon, Etos, teliko, PosoPoso)
                             End If
                             Call FixTotal_Analyt2014(rsA, Movplhr, Totals, elef, RecsChk, ErgEpil)
-                            If OldXr <> Microsoft.VisualBasic.Left(rsA.Fields(rsA.Fields.Count - 3).Value, 9) And ErgEpil = 1 Then
+                            If (OldXr <> Microsoft.VisualBasic.Left(rsA.Fields(rsA.Fields.Count - 3).Value, 9) Or CompCode <> Trim(rsA.Fields(0).Value)) And ErgEpil = 1 Then
                                 Call GetRestApod_Analyt2014(rsA, Movplhr, RecsChk, Mpon, Totals, Etos, elef, ErgEpil, Timi)
                             End If
                         End If
@@ -432,9 +434,9 @@ Partial Module LbEktyp
                     ' The file must be closed before 7za reads it.
                     FileClose(1)
 
-                    ' Paths are quoted so spaces survive. Shell does not wait for 7za, and
-                    ' Delay(3) is the only pause before Transfer_Analyt2014 uses the archive.
-                    Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, False)
+                    ' Paths are quoted so spaces survive. Shell waits for 7za to finish
+                    ' before Transfer_Analyt2014 uses the archive.
+                    Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
                     Delay(3)
                     Call Transfer_Analyt2014()
                 Else
@@ -459,7 +461,8 @@ hditer:
             MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         End If
 ex:
-        rsA.Close()
+        FileClose(1)
+        If rsA.State <> 0 Then rsA.Close()
         rsA = Nothing
         On Error GoTo 0
     End Sub
