@@ -494,9 +494,9 @@ Partial Module LbEktyp
 
 				' The file must be closed before the archiver reads it.
 				FileClose(1)
-				' Shell returns without waiting for 7za, so Delay(3) gives it time before the zip
-				' is transferred. The quotes keep paths with spaces intact.
-				Call Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide)
+				' Shell waits for 7za to finish before the zip is transferred. The quotes keep
+				' paths with spaces intact.
+				Call Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
 				Call Delay(3)
 
 
@@ -527,6 +527,7 @@ ErrHandl:
 
 Continue1:
 
+		FileClose(1)
 		Cnt.Close()
 		Cnt = Nothing
 		On Error GoTo 0
