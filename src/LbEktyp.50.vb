@@ -94,7 +94,7 @@ Partial Module LbEktyp
                     Esums(5, 1) = RoundNum(Esums(5, 0) * ((SumNoPlhr - SumPlhr) / SumNoPlhr), 0)
                     Esums(6, 1) = RoundNum(Esums(6, 0) * ((SumNoPlhr - SumPlhr) / SumNoPlhr), 0)
                     Esums(7, 1) = RoundNum(Esums(7, 0) * ((SumNoPlhr - SumPlhr) / SumNoPlhr), 0)
-                    Esums(1, 1) = SumNoPlhr - SumPlhr + Esums(4, 1) + Esums(5, 1)
+                    Esums(1, 1) = SumNoPlhr - SumPlhr + Esums(4, 1) + Esums(5, 1) + Esums(6, 1) + Esums(7, 1)
                     ' Column 1 amounts are taken out of column 0, so the two columns together
                     ' still hold the original totals.
                     Esums(1, 0) = Esums(1, 0) - Esums(1, 1)
