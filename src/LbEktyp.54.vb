@@ -162,14 +162,14 @@ Partial Module LbEktyp
                 End If
 
                 If ErgEcode <> Trim(CStr(KinRs.Fields(KinRs.Fields.Count - 9).Value)) Or ErgCompCode <> Trim(CStr(KinRs.Fields(KinRs.Fields.Count - 10).Value)) Then
-                    Apov = Etos
+                    If Apov <> Etos Then LoadDtComp(KinRs.Fields(0).Value, Etos) : Apov = Etos
                     Ekfolio = Ekfolio + 1
 
                     PrtLine = New String(" ", 4 - Len(CStr(Ekfolio))) & CStr(Ekfolio) & " "
                     ErgTspXrCode = Mid(Trim(CStr(KinRs.Fields(2).Value)) & " " & Trim(CStr(KinRs.Fields(3).Value)), 1, 24)
                     PrtLine = PrtLine & ErgTspXrCode & New String(" ", 25 - Len(ErgTspXrCode))
 
-                    PrtLine = PrtLine & Trim(Left(CStr(KinRs.Fields(KinRs.Fields.Count - 11).Value), Codes(1).FldLen(0) - IIf(Right(Appl.SerialNo, 5) = "51482", 50, 0))) & New String(",", 21 - Len(Trim(Left(CStr(KinRs.Fields(KinRs.Fields.Count - 11).Value), Codes(1).FldLen(0) - IIf(Right(Appl.SerialNo, 5) = "51482", 50, 0)))))
+                    PrtLine = PrtLine & Trim(Left(CStr(KinRs.Fields(KinRs.Fields.Count - 11).Value), Codes(1).FldLen(0) - IIf(Right(Appl.SerialNo, 5) = "51482", 50, 0))) & New String(" ", 21 - Len(Trim(Left(CStr(KinRs.Fields(KinRs.Fields.Count - 11).Value), Codes(1).FldLen(0) - IIf(Right(Appl.SerialNo, 5) = "51482", 50, 0)))))
                     PrtLine = PrtLine & Mid(CStr(KinRs.Fields(18).Value), 5, 4) & " "
                     ' Iproslipsi(0) is read by position. "20150304" prints "04/03/15".
                     PrtLine = PrtLine & Mid(TmpRec(0).Iproslipsi(0), 7, 2) & "/" & Mid(TmpRec(0).Iproslipsi(0), 5, 2) & "/" & Mid(TmpRec(0).Iproslipsi(0), 3, 2) & " "
@@ -416,7 +416,7 @@ Partial Module LbEktyp
                 KinRs.MoveNext()
                 If KinRs.EOF = False Then
                     Do
-                        If ErgEcode <> Trim(CStr(KinRs.Fields(KinRs.Fields.Count - 9).Value)) Then
+                        If ErgEcode <> Trim(CStr(KinRs.Fields(KinRs.Fields.Count - 9).Value)) Or ErgCompCode <> Trim(CStr(KinRs.Fields(KinRs.Fields.Count - 10).Value)) Then
                             ' Load the next employee's next-year balances before the test below,
                             ' because the values held still belong to the previous employee.
                             GetPrevYpolEaAd(KinRs.Fields(0).Value, KinRs.Fields(1).Value, Etos + 1, ErgPrEtChng(1), ErgPrYpoSk(1), ErgPrYpoYarg(1), ErgPrMhnYarg(1))
