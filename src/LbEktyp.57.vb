@@ -84,6 +84,9 @@ Partial Module LbEktyp
                     lastF17 = rsApd.Fields(17).Value
                 End If
                 rsRest.Open("Select ProgCode,EstProg,EendProg From ErgRest Inner Join Ergaz On ErgRest.Ccode=Ergaz.Ccode And ErgRest.Ecode=Ergaz.Ecode Where ErgRest.Ccode='" & Replace(rsApd.Fields(0).Value, "'", "''") & "' And ErgRest.Ecode='" & Replace(rsApd.Fields(1).Value, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+                progCode = Nothing
+                progDates(0) = Nothing
+                progDates(1) = Nothing
                 If rsRest.RecordCount > 0 Then
                     progCode = Trim(rsRest.Fields(0).Value)
                     If Trim(rsRest.Fields(1).Value) <> "" Then
