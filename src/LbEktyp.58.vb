@@ -99,7 +99,7 @@ Partial Module LbEktyp
                     Lins(9) = Lins(9) & IIf(Len(CodKin) = 2, "0" & CodKin, CodKin)
 
                 ElseIf Trim(RstRslt.Fields(14).Value) = "242" And Appl.Quanetia Then
-                    Lin(9) = Lin(9) & "020"
+                    Lins(9) = Lins(9) & "020"
                 Else
                     Lins(9) = Lins(9) & "015"
                 End If
