@@ -28,9 +28,8 @@ Partial Module LbEktyp
         Else
             Aact = "   "
         End If
-        ' Lekt must be at most 30 characters after trimming, because New String rejects a negative
-        ' count.
-        Lin(0) = Aact & " " & Trim(Lekt) & New String(" ", 30 - Len(Trim(Lekt)))
+        ' Lekt is trimmed and cut to 30 characters so the column keeps its width.
+        Lin(0) = Aact & " " & Mid(Trim(Lekt), 1, 30) & New String(" ", 30 - Len(Mid(Trim(Lekt), 1, 30)))
 
         'Mikta---------------------------------------------------------------------
         For I = 0 To 8
@@ -192,7 +191,7 @@ Partial Module LbEktyp
                               "Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod,Kins.Kypo," & _
                               "Ergaz.Eepon,Ergaz.Eonoma,EcostCod,EcostPos1,EcostPos2,EcostPos3,EcostPos4 " & _
                               "From Kins Inner Join Ergaz On (Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode) " & _
-                              "Where Kins.Ketos>=" & Aetos & " And Kins.Kmonth>=" & Amonth & " And Kins.Ketos<=" & Eetos & " And Kins.Kmonth<=" & Emonth & " And Kins.Ccode='" & SqlStr(Trim(Acomp)) & _
+                              "Where Kins.Ketos*100+Kins.Kmonth>=" & (CInt(Aetos) * 100 + Amonth) & " And Kins.Ketos*100+Kins.Kmonth<=" & (CInt(Eetos) * 100 + Emonth) & " And Kins.Ccode='" & SqlStr(Trim(Acomp)) & _
                               "' And Kins.Ecode>='" & SqlStr(Trim(Aerg)) & "' And Kins.Ecode<='" & SqlStr(Trim(Eerg)) & "' And Kins.Kypo='" & Rslt(2).Fields(0).Value & "'"
 
                         If Apod <> -1 Then
@@ -278,6 +277,7 @@ Partial Module LbEktyp
             LbPrint.PictPages()
         Else
             ' Message 18 is shown when no branch matches the selection.
+            Rslt(2).Close()
             ErrMess(18, "", "", 0)
         End If
         '------------------------------------------------------------------------------------------------------
