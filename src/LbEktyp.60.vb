@@ -247,7 +247,7 @@ Partial Module LbEktyp
 		If CodOld = CodKin And ProgEpid = "0001" Then
 			' EpidDt must hold at least two dates. With a window from 11/2019 to 2/2020, records
 			' for 11/2019, 12/2019, 1/2020 and 2/2020 qualify. Fields(12) must also be non-zero.
-			If ((RstRslt.Fields(2).Value = Year(EpidDt(0)) And RstRslt.Fields(3).Value >= Month(EpidDt(0))) Or (RstRslt.Fields(2).Value = Year(EpidDt(1)) And RstRslt.Fields(3).Value <= Month(EpidDt(1)))) And RstRslt.Fields(12).Value <> 0 Then
+			If (RstRslt.Fields(2).Value * 12 + RstRslt.Fields(3).Value >= Year(EpidDt(0)) * 12 + Month(EpidDt(0)) And RstRslt.Fields(2).Value * 12 + RstRslt.Fields(3).Value <= Year(EpidDt(1)) * 12 + Month(EpidDt(1))) And RstRslt.Fields(12).Value <> 0 Then
 				Select Case RstRslt.Fields(5).Value
 					Case 0
 						CodKin = "901"
