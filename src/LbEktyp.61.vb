@@ -41,16 +41,17 @@ Partial Module LbEktyp
         ' And binds before Or. The company filter is added when either range bound is given, or
         ' when a mask other than all asterisks is given.
         If Acomp <> "" Or Ecomp <> "" Or Mcomp <> "" And Mcomp <> New String("*", 10) Then
-            Sql = Sql & "And Ergaz.Ccode>='" & Replace(Trim(Acomp), "'", "''") & "' And Ergaz.Ccode<='" & Replace(Trim(Ecomp), "'", "''") & "'"
+            If Acomp <> "" Then Sql = Sql & "And Ergaz.Ccode>='" & Replace(Trim(Acomp), "'", "''") & "'"
+            If Ecomp <> "" Then Sql = Sql & " And Ergaz.Ccode<='" & Replace(Trim(Ecomp), "'", "''") & "'"
             If Mcomp <> "" And Mcomp <> New String("*", 10) Then Sql = Sql & " And Ergaz.Ccode Like '" & Replace(Trim(Mcomp), "'", "''") & "'"
-            If Aerg <> "" Or Eerg <> "" Or Merg <> "" And Merg <> New String("*", 10) Then
-                Sql = Sql & " And Ergaz.Ecode>='" & Replace(Trim(Aerg), "'", "''") & "' And Ergaz.Ecode<='" & Replace(Trim(Eerg), "'", "''") & "'"
-                If Merg <> "" And Merg <> New String("*", 10) Then Sql = Sql & " And Ergaz.Ecode Like '" & Replace(Trim(Merg), "'", "''") & "'"
-            End If
-            If Aypo <> "" Or Eypo <> "" Or Mypo <> "" And Mypo <> New String("*", 4) Then
-                Sql = Sql & " And Ergaz.Eypo>='" & Replace(Trim(Aypo), "'", "''") & "' And Ergaz.Eypo<='" & Replace(Trim(Eypo), "'", "''") & "'"
-                If Mypo <> "" And Mypo <> New String("*", 4) Then Sql = Sql & " And Ergaz.Eypo Like '" & Replace(Trim(Mypo), "'", "''") & "'"
-            End If
+        End If
+        If Aerg <> "" Or Eerg <> "" Or Merg <> "" And Merg <> New String("*", 10) Then
+            Sql = Sql & " And Ergaz.Ecode>='" & Replace(Trim(Aerg), "'", "''") & "' And Ergaz.Ecode<='" & Replace(Trim(Eerg), "'", "''") & "'"
+            If Merg <> "" And Merg <> New String("*", 10) Then Sql = Sql & " And Ergaz.Ecode Like '" & Replace(Trim(Merg), "'", "''") & "'"
+        End If
+        If Aypo <> "" Or Eypo <> "" Or Mypo <> "" And Mypo <> New String("*", 4) Then
+            Sql = Sql & " And Ergaz.Eypo>='" & Replace(Trim(Aypo), "'", "''") & "' And Ergaz.Eypo<='" & Replace(Trim(Eypo), "'", "''") & "'"
+            If Mypo <> "" And Mypo <> New String("*", 4) Then Sql = Sql & " And Ergaz.Eypo Like '" & Replace(Trim(Mypo), "'", "''") & "'"
         End If
         ' Unless MetDik is set, employees with EergTyp = 1 are excluded.
         If Not MetDik Then Sql = Sql & " And EergTyp<>1"
@@ -315,7 +316,11 @@ Partial Module LbEktyp
                         PrintLine(1, "<f_onoma_patera>" & ConvStrUtf(Trim(Rs.Fields(5).Value)) & "</f_onoma_patera>")
                         PrintLine(1, "<f_onoma_miteras>" & ConvStrUtf(Trim(Rs.Fields(7).Value)) & "</f_onoma_miteras>")
                         PrintLine(1, "<f_sex>" & Rs.Fields(20).Value & "</f_sex>")
-                        PrintLine(1, "<f_birthdate>" & Mid(Rs.Fields(18).Value, 1, 2) & "/" & Mid(Rs.Fields(18).Value, 3, 2) & "/" & Mid(Rs.Fields(18).Value, 5, 4) & "</f_birthdate>")
+                        If Trim(Rs.Fields(18).Value) <> "" Then
+                            PrintLine(1, "<f_birthdate>" & Mid(Rs.Fields(18).Value, 1, 2) & "/" & Mid(Rs.Fields(18).Value, 3, 2) & "/" & Mid(Rs.Fields(18).Value, 5, 4) & "</f_birthdate>")
+                        Else
+                            PrintLine(1, "<f_birthdate/>")
+                        End If
                         ' The XML code swaps 0 and 1 against the stored status: stored 0 (printed
                         ' Eγγ) is written as 1, and stored 1 (Aγαμ) as 0. Codes 2 and 3 pass
                         ' through unchanged.
@@ -471,7 +476,7 @@ Partial Module LbEktyp
                                     ' first row passing the year/month test is used. If no row
                                     ' passes, no f_apodoxes element is written for this employee.
                                     Do
-                                        If ((Val(Mid(Mdate, 1, 4)) = Rs1.Fields(2).Value And Val(Mid(Mdate, 5, 2)) >= Rs1.Fields(3).Value) Or Val(Mid(Mdate, 1, 4)) >= Rs1.Fields(2).Value) Then
+                                        If ((Val(Mid(Mdate, 1, 4)) = Rs1.Fields(2).Value And Val(Mid(Mdate, 5, 2)) >= Rs1.Fields(3).Value) Or Val(Mid(Mdate, 1, 4)) > Rs1.Fields(2).Value) Then
                                             Select Case Rs.Fields(58).Value
                                                 Case 0
                                                     If Rs.Fields(103).Value = 0 And Rs.Fields(68).Value = 0 And Pign <> 6 And (Rs.Fields(87).Value = 0 Or (Rs.Fields(87).Value = 1 And Rs.Fields(88).Value = 0 And Rs.Fields(89).Value <= 2)) Then
@@ -564,7 +569,7 @@ Partial Module LbEktyp
                             If Rs1.RecordCount > 0 Then
                                 Rs1.MoveLast()
                                 Do
-                                    If ((Val(Mid(Mdate, 1, 4)) = Rs1.Fields(2).Value And Val(Mid(Mdate, 5, 2)) >= Rs1.Fields(3).Value) Or Val(Mid(Mdate, 1, 4)) >= Rs1.Fields(2).Value) Then
+                                    If ((Val(Mid(Mdate, 1, 4)) = Rs1.Fields(2).Value And Val(Mid(Mdate, 5, 2)) >= Rs1.Fields(3).Value) Or Val(Mid(Mdate, 1, 4)) > Rs1.Fields(2).Value) Then
                                         Select Case Rs.Fields(58).Value
                                             Case 0
                                                 If Rs.Fields(103).Value = 0 And Rs.Fields(68).Value = 0 And Pign <> 6 And (Rs.Fields(87).Value = 0 Or (Rs.Fields(87).Value = 1 And Rs.Fields(88).Value = 0 And Rs.Fields(89).Value <= 2)) Then
@@ -639,6 +644,7 @@ Partial Module LbEktyp
                             PrintLine(1, "</Ergazomenoi>")
                             FileClose(1)
                             InterKatPros.ShowDialog()
+                            Pflag = False
                         End If
                     End If
                 End If
