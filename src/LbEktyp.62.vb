@@ -45,7 +45,8 @@ Partial Module LbEktyp
         Prt.PutLine("A/A Επώνυμο                        Πατέρα     Α.Φ.Μ.    Γέννησης Οικ. Αρ. Ειδικότητα     Ημ.Τροπ. Προυπ. Ημ/νία     Αρ.Μητρ.  A.M.K.A.    Α/Α Βιβλ.  Α/Α Αδείας           Ωρες         Αποδοχές Ωράριο   0    ", "")
         Prt.PutLine("    Ονομα                          Μητέρας    Ιδιότητα  Φύλο     Κατ. Τεκ.               Αποδοχών Ετ.Μην.αν.ΟΕΑΔ    ΙΚΑ                   Ανηλίκου   Αλλοδαπού            Διαλ/τος                       0^   ", "")
         ' Twelve lines are printed above: the title, six detail lines, one blank, the section
-        ' title and three heading lines.
-        LinNo = 12
+        ' title and three heading lines. The section title and last heading line are double
+        ' height, so they use fourteen lines.
+        LinNo = 14
     End Sub
 End Module
