@@ -40,7 +40,7 @@ Partial Module LbEktyp
                 With AdoRslt2
                     ' A static cursor reports an exact RecordCount. Employees with no rows in the
                     ' period get no header and no totals.
-                    If .RecordCount > 0 Then
+                    If .RecordCount > 0 AndAlso Not (.Fields(2).Value > Etos2 Or (.Fields(2).Value = Etos2 And .Fields(3).Value > Mon2)) Then
                         IOprint.PutLine(IIf(CompEpon = "", AdoRslt.Fields(0).Value & New String(" ", 41 - Len(AdoRslt.Fields(0).Value)), CompEpon & New String(" ", 41 - Len(CompEpon))) & AdoRslt.Fields(3 - OneEmpl).Value & New String(" ", 31 - Len(AdoRslt.Fields(3 - OneEmpl).Value)) & AdoRslt.Fields(4 - OneEmpl).Value & New String(" ", 15 - Len(AdoRslt.Fields(4 - OneEmpl).Value)) & "1^   ", AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)))
                         .MoveFirst()
                         Do
@@ -123,7 +123,7 @@ Partial Module LbEktyp
                             ' codes, then Ccode, Ecode, year, two-digit month and Kapod. For
                             ' example, 2023, month 5, Kapod 3 gives "2023053". The month is
                             ' zero-padded here but space-padded in the visible text.
-                            IOprint.PutLine(TmpStrD2 & "2    ", AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & New String(" ", 47 - Len(AdoRslt.Fields(1).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)))) & .Fields(0).Value & New String(" ", 10 - Len(.Fields(0).Value)) & .Fields(1).Value & New String(" ", 10 - Len(.Fields(1).Value)) & .Fields(2).Value & IIf(.Fields(3).Value <= 9, "0", "") & .Fields(3).Value & .Fields(4).Value)
+                            IOprint.PutLine(TmpStrD2 & "2    ", AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)))) & .Fields(0).Value & New String(" ", 10 - Len(.Fields(0).Value)) & .Fields(1).Value & New String(" ", 10 - Len(.Fields(1).Value)) & .Fields(2).Value & IIf(.Fields(3).Value <= 9, "0", "") & .Fields(3).Value & .Fields(4).Value)
                             '    Αρχική αποθήκευση για εκτύπωση 
                             TmpStrD2 = New String(" ", 8)
                             ' Days worked go in a 3-character left-aligned column. Anything longer
@@ -172,14 +172,14 @@ Partial Module LbEktyp
                             If Len(TmpStrD1) > 9 Then TmpStrD1 = New String("*", 9)
                             TmpStrD2 = TmpStrD2 & New String(" ", 9 - Len(TmpStrD1)) & TmpStrD1 & " "
                             Call GetEpid(AdoRslt2, EpiPrint, TmpStrD2, CmSums(11))
-                            IOprint.PutLine(TmpStrD2 & "3    ", AdoRslt.Fields(1).Value & New String(" ", 47 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(1).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & New String(" ", 47 - Len(AdoRslt.Fields(1).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)))) & .Fields(0).Value & New String(" ", 10 - Len(.Fields(0).Value)) & .Fields(1).Value & New String(" ", 10 - Len(.Fields(1).Value)) & .Fields(2).Value & IIf(.Fields(3).Value <= 9, "0", "") & .Fields(3).Value & .Fields(4).Value)
+                            IOprint.PutLine(TmpStrD2 & "3    ", AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)))) & .Fields(0).Value & New String(" ", 10 - Len(.Fields(0).Value)) & .Fields(1).Value & New String(" ", 10 - Len(.Fields(1).Value)) & .Fields(2).Value & IIf(.Fields(3).Value <= 9, "0", "") & .Fields(3).Value & .Fields(4).Value)
                             '    Αρχική αποθήκευση για εκτύπωση 
                             If EpiPrint < 4 Then
                                 Do
                                     TmpStrD2 = New String(" ", 5 + 102)
                                     Call GetEpid(AdoRslt2, EpiPrint, TmpStrD2, CmSums(11))
                                     If Trim(TmpStrD2) <> "" Then
-                                        IOprint.PutLine(TmpStrD2 & "3    ", AdoRslt.Fields(1).Value & New String(" ", 47 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(1).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & New String(" ", 47 - Len(AdoRslt.Fields(1).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)))) & .Fields(0).Value & New String(" ", 10 - Len(.Fields(0).Value)) & .Fields(1).Value & New String(" ", 10 - Len(.Fields(1).Value)) & .Fields(2).Value & IIf(.Fields(3).Value <= 9, "0", "") & .Fields(3).Value & .Fields(4).Value)
+                                        IOprint.PutLine(TmpStrD2 & "3    ", AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)))) & .Fields(0).Value & New String(" ", 10 - Len(.Fields(0).Value)) & .Fields(1).Value & New String(" ", 10 - Len(.Fields(1).Value)) & .Fields(2).Value & IIf(.Fields(3).Value <= 9, "0", "") & .Fields(3).Value & .Fields(4).Value)
                                     End If
                                 Loop Until Trim(TmpStrD2) = ""
                             End If
@@ -228,7 +228,7 @@ Partial Module LbEktyp
                         TmpStrD1 = Format(CmSums(12) / 100, "#####0.00")
                         If Len(TmpStrD1) > 9 Then TmpStrD1 = New String("*", 9)
                         TmpStrD2 = TmpStrD2 & New String(" ", 9 - Len(TmpStrD1)) & TmpStrD1
-                        IOprint.PutLine(TmpStrD2 & "2    ", AdoRslt.Fields(1).Value & New String(" ", 47 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(1).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)))
+                        IOprint.PutLine(TmpStrD2 & "2    ", AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)))
                         TmpStrD2 = New String(" ", 8)
                         TmpStrD1 = CmSums(23)
                         If Len(TmpStrD1) > 3 Then
@@ -265,7 +265,7 @@ Partial Module LbEktyp
                             ' stays the same length.
                             TmpStrD2 = TmpStrD2 & New String(" ", 29)
                         End If
-                        IOprint.PutLine(TmpStrD2 & "3#   ", AdoRslt.Fields(1).Value & New String(" ", 47 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(1).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)))
+                        IOprint.PutLine(TmpStrD2 & "3#   ", AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 47 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(1 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)) & AdoRslt.Fields(2 - OneEmpl).Value & New String(" ", 10 - Len(AdoRslt.Fields(1 - OneEmpl).Value)))
                     End If
                     ' Closing is required before the next employee's Open reuses this recordset.
                     .Close()
