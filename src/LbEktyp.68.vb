@@ -282,6 +282,7 @@ Partial Module LbEktyp
             Prt.Initprint(103, 4, 0, 0, True, True, False, "", "Example Company", "")
             Prt.PictPages()
         Else
+            RstEmf.Close()
             ErrMess(18, "", "", 0)
         End If
         RstEmf = Nothing
