@@ -128,7 +128,7 @@ Partial Module LbEktyp
                     " And SubString(AutDat2,3,2)>='" + StrDup(2 - Len(CStr(Mon)), "0") + CStr(Mon) + "')) And " + _
                     "Ergaz.Ecode Not In (Select Ecode From Kins Where Kins.Ccode=Ergaz.Ccode" + _
                     " And Ketos=" + CStr(Etos) + " And Kmonth=" + CStr(Mon) + " And Kapod<=8)))"
-            If ErgazNo = 1 Then
+            If SlctErg <> "" Then
                 Slct = Slct + " Union "
                 Slct = Slct + "Select 0,Kins.Kapod,Ergaz.Ccode,Ergaz.Ecode,EypalOrom,Eamk" + _
                      ",Etekna,EapodType2,Eepon,Eonoma,EonomPat,Eafm,Cepon,CtaxisCode,CtaxisPass,Cpateras" + _
@@ -139,7 +139,7 @@ Partial Module LbEktyp
                       ") Inner Join Company On Ergaz.Ccode=Company.Ccode Where " + _
                      IIf(Nayt = True, "", "EergTyp<=3 And ") + _
                      IIf(Oikodom = False, "Eoikodom=0 And ", "") + _
-                     " Ergaz.Ccode='" + CcodeSql + "' And Ergaz.EypalOrom In (0,1,2,4) And Ergaz.Efmy=1 And Kapod=9 And " + _
+                     " Ergaz.Ccode='" + CcodeSql + "' And " + SlctErg + " And Ergaz.Efmy=1 And Kapod=9 And " + _
                      "(Ergaz.Ecode Not In (Select Ecode From Kins Where Kins.Ccode=Ergaz.Ccode" + _
                      " And Ketos=" + CStr(Etos) + " And Kmonth=" + CStr(Mon) + " And Kapod<=8)) "
             End If
@@ -296,10 +296,10 @@ Partial Module LbEktyp
             If ErgNo >= 2 Then
                 FileClose(1)
 
-                ' Shell is called with Wait set to False, so the Delay is what gives 7za time to
-                ' write the archive before Transfer runs. The quotes keep paths that contain
+                ' Shell is called with Wait set to True, so 7za finishes writing the archive
+                ' before Transfer runs. The quotes keep paths that contain
                 ' spaces intact.
-                Shell("""" + My.Application.Info.DirectoryPath + "\7za"" a """ + FlExtName + ".zip"" """ + FlExtName + """", AppWinStyle.Hide, False, -1)
+                Shell("""" + My.Application.Info.DirectoryPath + "\7za"" a """ + FlExtName + ".zip"" """ + FlExtName + """", AppWinStyle.Hide, True, -1)
                 Delay(5)
 
                 CompCode = Ccode
@@ -319,7 +319,11 @@ Partial Module LbEktyp
 ERR1:   MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Resume NX4
 NX4:
-        Rss(0).Close() : RsE = Nothing
+        On Error Resume Next
+        If ErgNo >= 2 Then FileClose(1)
+        Rss(0).Close()
+        RsE.Close()
+        RsE = Nothing
         On Error GoTo 0
 
     End Sub
