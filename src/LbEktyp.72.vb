@@ -83,6 +83,7 @@ Partial Module LbEktyp
 
         End If
 
+        Dim Esums6Prev As Integer = Esums(6)
         If Not (PrtKin.Kapod = 8 And PrtKin.KanEt(1) <> PrtKin.Ketos) Then
             If Rslt(0).Fields(4).Value <> 3 And Rslt(0).Fields(4).Value <> 5 _
                     Or PrtKin.Kfmy(0) + PrtKin.Kfmy(1) <> 0 Then
@@ -166,10 +167,9 @@ Partial Module LbEktyp
                               (ipoly * ((PrtKin.KposMon) / 10000) * ((10000 - PrtKin.KposDec) / 10000)), 0)
                 Esums(0) = Esums(0) - RoundNum(ipoly - (ipoly * ((10000 - PrtKin.KposMon) / 10000)) - _
                               (ipoly * ((PrtKin.KposMon) / 10000) * ((10000 - PrtKin.KposDec) / 10000)), 0)
-                ' This scales the whole running Esums(6) total, not only this record's share, by
-                ' the kept fraction. With 5000 and 2000 it keeps 90%. Assigning the Double back to
-                ' Integer rounds it.
-                Esums(6) = Esums(6) * ((10000 - PrtKin.KposMon) / 10000) + Esums(6) * ((PrtKin.KposMon) / 10000) * ((10000 - PrtKin.KposDec) / 10000)
+                ' This scales only this record's share of Esums(6) by the kept fraction. With
+                ' 5000 and 2000 it keeps 90%. Assigning the Double back to Integer rounds it.
+                Esums(6) = Esums6Prev + (Esums(6) - Esums6Prev) * ((10000 - PrtKin.KposMon) / 10000) + (Esums(6) - Esums6Prev) * ((PrtKin.KposMon) / 10000) * ((10000 - PrtKin.KposDec) / 10000)
             End If
 
             Esums(2) = Esums(2) + PrtKin.Kfmy(0)
