@@ -52,7 +52,7 @@ Partial Module LbEktyp
                     Lin(0) = Space(11)
                     PosStr = InStr(1, RstErg.Fields(2).Value, " ")
                     If PosStr <> 0 Then
-                        Lin(0) += Left(RstErg.Fields(2).Value, PosStr - 1) + Space(26 - Len(Left(RstErg.Fields(2).Value, PosStr - 1)))
+                        Lin(0) += Left(Left(RstErg.Fields(2).Value, PosStr - 1), 25) + Space(26 - Len(Left(Left(RstErg.Fields(2).Value, PosStr - 1), 25)))
                         If Len(RstErg.Fields(2).Value) - PosStr <= 10 Then
                             Lin(0) += Right(RstErg.Fields(2).Value, Len(RstErg.Fields(2).Value) - PosStr) + Space(11 - Len(Right(RstErg.Fields(2).Value, Len(RstErg.Fields(2).Value) - PosStr)))
                         Else
