@@ -33,6 +33,7 @@ Partial Module LbEktyp
                     Exit For
                 End If
             Next
+            If I = 0 Then Lin(0) = Lin(0) & Mid(Rslt(0).Fields(12).Value, 1, 18) & StrDup(18 - Len(Mid(Rslt(0).Fields(12).Value, 1, 18)), " ") & StrDup(9, " ")
             Lin(0) = Lin(0) & Mid(Rslt(0).Fields(15).Value, 1, 3) & StrDup(3 - Len(Mid(Rslt(0).Fields(15).Value, 1, 3)), " ") & "1"
         End If
 #End If
@@ -55,6 +56,7 @@ Partial Module LbEktyp
                 Exit For
             End If
         Next
+        If I = 0 Then Lin(0) = Lin(0) & StrDup(16, " ")
         Lin(0) = Lin(0) & Wstr & StrDup(5 - Len(Wstr), " ")
         Lin(0) = Lin(0) & Rslt(0).Fields(20).Value & StrDup(5 - Len(Rslt(0).Fields(20).Value), " ")
         ' The month is zero-padded to two digits, so 3 becomes "03".
@@ -108,7 +110,7 @@ Partial Module LbEktyp
         FileClose(1)
         ' The Shell call does not wait for 7za, so Delay(5) gives the archive time to be written
         ' before the transfer.
-        Shell(My.Application.Info.DirectoryPath & "\7za a " & FlExtName & ".zip " & FlExtName, AppWinStyle.Hide, False)
+        Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, False)
         Delay(5)
         CompCode = Ccode
         Call Transfer_CalcProsMonth(Rslt, Etos, Month, ErgazNo, ErgNo)
