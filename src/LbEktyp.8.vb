@@ -349,8 +349,8 @@ Partial Module LbEktyp
                     ' added on top of the row values.
                     If Trim(.Fields(14).Value) = "1720" And Etos = 2014 And Emon = 2 Then
                         Call SumPak1720(EApod, ErgsEpid, EmiPrt, Synol, synEpid, TelT)
-                        SynolApod(.Fields(3).Value - Amon, 1) += EmiPrt 'Eργαζομενου Epikuriki Eisfora Tam. Epik.
-                        SynolApod(.Fields(3).Value - Amon, 2) = SynolApod(.Fields(3).Value - Amon, 2) + Synol + synEpid ' Εργοδοτης Epikuriki Eisfora
+                        SynolApod(If(PrtFree, 0, Eapd - Amon), 1) += EmiPrt 'Eργαζομενου Epikuriki Eisfora Tam. Epik.
+                        SynolApod(If(PrtFree, 0, Eapd - Amon), 2) = SynolApod(If(PrtFree, 0, Eapd - Amon), 2) + Synol + synEpid ' Εργοδοτης Epikuriki Eisfora
                         SynolEpid(IIf(.Fields(4).Value >= 10, .Fields(4).Value - 9, .Fields(4).Value)) += EmiPrt
                         EpidMikto_Mon(IIf(.Fields(4).Value >= 10, .Fields(4).Value - 9, .Fields(4).Value)) = EpidMikto_Mon(IIf(.Fields(4).Value >= 10, .Fields(4).Value - 9, .Fields(4).Value)) + Synol + synEpid
                     End If
@@ -615,7 +615,7 @@ Err_:
         End If
 Exit_:
         ' This runs after both a normal finish and a handled error.
-        TelT.Close()
+        If TelT.State <> ObjectStateEnum.adStateClosed Then TelT.Close()
         TelT = Nothing
         On Error GoTo 0
     End Sub
