@@ -79,15 +79,15 @@ Partial Module LbEktyp
 
             AdoRslt.MoveFirst()
             Do
-                ' A group breaks only when the trimmed employee code changes, so rows of one
+                ' A group breaks when the trimmed company or employee code changes, so rows of one
                 ' employee must arrive consecutively.
-                If Pcomp <> Trim(AdoRslt.Fields(1).Value) Then
+                If Pcomp <> Trim(AdoRslt.Fields(0).Value) & "|" & Trim(AdoRslt.Fields(1).Value) Then
                     ' The "2^" line separates groups and is skipped before the first one.
                     If Pcomp <> "" Then Ct.PutLine(New String(" ", 118) & "2^   ", "")
                     ' Quotes are doubled so codes containing "'" keep the SQL valid.
                     AdoErg.Open("Select Company.Cepon,Ergaz.Eepon,Ergaz.Eonoma From Ergaz Inner Join Company On Ergaz.Ccode=Company.Ccode Where Ergaz.Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(AdoRslt.Fields(1).Value & "", "'", "''") & "'", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
                     If AdoErg.RecordCount > 0 Then Ct.PutLine(AdoErg.Fields(0).Value & New String(" ", 41 - Len(AdoErg.Fields(0).Value)) & AdoErg.Fields(1).Value & New String(" ", 31 - Len(AdoErg.Fields(1).Value)) & AdoErg.Fields(2).Value & New String(" ", 15 - Len(AdoErg.Fields(2).Value)) & "1^   ", AdoRslt.Fields(0).Value & New String(" ", 47 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(0).Value & New String(" ", 10 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & New String(" ", 10 - Len(AdoRslt.Fields(1).Value)))
-                    AdoErg.Close() : Pcomp = Trim(AdoRslt.Fields(1).Value)
+                    AdoErg.Close() : Pcomp = Trim(AdoRslt.Fields(0).Value) & "|" & Trim(AdoRslt.Fields(1).Value)
                 End If
                 Lin(0) = CStr(AdoRslt.Fields(2).Value) & " " & CStr(AdoRslt.Fields(3).Value) & New String(" ", 6 - Len(CStr(AdoRslt.Fields(3).Value)))
                 ' Amounts are stored in hundredths, so 123456 prints as "1,234.56". A value wider
