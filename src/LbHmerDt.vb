@@ -202,6 +202,7 @@ Eof_Renamed:
                 ' window stays on the error message.
                 If AdoRslt.Fields(0).Value = 1 Then
                     Call Lbmodule.ErrMess(7)
+                    BackUp = True
                 Else
                     MisCon.Execute("Insert Into Hmerol (Hdate,Hetos,Ccode,Hsxol) Values ('" & SqlText(Mid(Hdate.Text, 4, 2) & Mid(Hdate.Text, 1, 2)) & "','" & SqlText(Hetos.Text) & "','" & SqlText(Ccode.Text) & "','" & SqlText(Hsxol.Text) & "')", , ADODB.CommandTypeEnum.adCmdText)
                 End If
@@ -212,8 +213,8 @@ Eof_Renamed:
 				MisCon.Execute("Delete From Hmerol Where Hdate='" & SqlText(Mid(Lbprog.Gcode(29), 1, 4)) & "' And Rtrim(Hetos)='" & SqlText(Mid(Lbprog.Gcode(29), 5, 4)) & "' And Ccode='" & SqlText(Mid(Lbprog.Gcode(29), 9, 10)) & "'", , ADODB.CommandTypeEnum.adCmdText)
 		End Select
         On Error GoTo 0
-		' BackUp is set only by the error handler, so the window stays open after an error code it
-		' treats as a duplicate.
+		' BackUp is set by the duplicate count check and by the error handler, so the window stays
+		' open after a duplicate.
 		If Not BackUp Then
 			Me.Close()
 		End If
