@@ -251,6 +251,7 @@ L0:
                         BlankStr = Strings.Left(BlankStr, PosPbrk - 1) + " " + Mid(BlankStr, PosPbrk + 2, 80)
                     End If
                 Loop While PosPbrk <> 0
+                BlankStr = Strings.Left(BlankStr, 80)
                 OutStr = OutStr & BlankStr & New String(" ", 80 - Len(BlankStr))
                 Prn.PutLine(OutStr & "1    ", IIf(Trim(AdoRslt.Fields(2).Value) = "", "", AdoRslt.Fields(2).Value))
 
