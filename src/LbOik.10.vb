@@ -27,7 +27,7 @@ Partial Module LbOik
             Lin = Lin & IIf(RstRslt.Fields(RstRslt.Fields.Count - 12).Value = 0, "2", "1")
             PrintLine(1, Lin)
         End If
-        Oerg = Mid(RstRslt.Fields(RstRslt.Fields.Count - 14).Value, 1, 10)
+        Oerg = Trim(Mid(RstRslt.Fields(RstRslt.Fields.Count - 14).Value, 1, 10))
         Cvsn = 0
         I = 0
         Do
@@ -42,7 +42,7 @@ Partial Module LbOik
         Lin = Lin & Right(RstRslt.Fields(50).Value, 1)
         Lin = Lin & RstRslt.Fields(Cvsn + 53).Value
         If Trim(RstRslt.Fields(13).Value) = "4162" Then
-            Lin = Lin & New String("0", 6 - Len(Trim(Mid(RstRslt.Fields(RstRslt.Fields.Count - 21).Value, 5, 4)))) & Trim(RstRslt.Fields(RstRslt.Fields.Count - 21).Value)
+            Lin = Lin & New String("0", 6 - Len(Trim(Mid(RstRslt.Fields(RstRslt.Fields.Count - 21).Value, 5, 4)))) & Trim(Mid(RstRslt.Fields(RstRslt.Fields.Count - 21).Value, 5, 4))
         Else
             Lin = Lin & New String("0", 6 - Len(Trim(RstRslt.Fields(52).Value))) & Trim(RstRslt.Fields(52).Value)
         End If
