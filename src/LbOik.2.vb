@@ -73,9 +73,10 @@ Partial Module LbOik
                     Prn.PutLine(Lin & New String(" ", 92 - Len(Lin)) & "1^   ", Rs.Fields(0).Value & New String(" ", 47 - Len(Rs.Fields(0).Value)) & Rs.Fields(0).Value & New String(" ", 10 - Len(Rs.Fields(0).Value)) & Rs.Fields(1).Value & New String(" ", 10 - Len(Rs.Fields(1).Value)))
                     Oik = Rs.Fields(0).Value
                     Job = Rs.Fields(1).Value
+                    Per = ""
                 End If
-                ' Per is not reset when the project changes. The phase name prints only when the
-                ' phase code differs from the previous row's.
+                ' Per is reset when the company or project changes. The phase name prints only when
+                ' the phase code differs from the previous row's.
                 If Per <> Rs.Fields(2).Value Then
                     Rc.Open("Select Jper From Jobs Where Jcode='" & EscSql(Rs.Fields(2).Value) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rc.RecordCount > 0 Then
@@ -144,19 +145,19 @@ Partial Module LbOik
         Dim Sel As String = "Select Oik.*,Company.Cepon,Ergaz.Eepon,Ergaz.Eonoma,Ergaz.EonomPat,Ergaz.EariMhtr,(Select Pper From Project Where Project.Ccode=Oik.Ccode And Project.Pcode=Oik.Pcode) As Pper " &
                             "From (Oik Inner Join Ergaz On Oik.Ccode=Ergaz.Ccode And Oik.Ecode=Ergaz.Ecode) Inner Join Company On Company.Ccode=Oik.Ccode " &
                             "Where Oik.Oetos=" & Etos & " And Oik.Omonth=" & Month
-        ' And binds tighter than Or. The project and worker filters are nested here and apply only
-        ' when some company limit is given.
+        ' And binds tighter than Or. The project and worker filters apply whenever their own limits
+        ' are given.
         If Acomp <> "" Or Ecomp <> "" Or Mcomp <> "" And Not Mcomp = New String("*", 10) Then
             Sel += " And OIk.Ccode>='" & EscSql(Trim(Acomp)) & "' And Oik.Ccode<='" & EscSql(Trim(Ecomp)) & "'"
             If Mcomp <> "" And Not Mcomp = New String("*", 10) Then Sel += " And Oik.Ccode Like '" & EscSql(Trim(Mcomp)) & "'"
-            If Aproj <> "" Or Eproj <> "" Or Mproj <> "" And Not Mproj = New String("*", 10) Then
-                Sel += " And Oik.Pcode>='" & EscSql(Trim(Aproj)) & "' And Oik.Pcode<='" & EscSql(Trim(Eproj)) & "'"
-                If Mproj <> "" And Not Mproj = New String("*", 10) Then Sel += " And Oik.Pcode Like '" & EscSql(Trim(Mproj)) & "'"
-            End If
-            If Aergaz <> "" Or Eergaz <> "" Or Mergaz <> "" And Not Mergaz = New String("*", 10) Then
-                Sel += " And Oik.Ecode>='" & EscSql(Trim(Aergaz)) & "' And Oik.Ecode<='" & EscSql(Trim(Eergaz)) & "'"
-                If Mergaz <> "" And Not Mergaz = New String("*", 10) Then Sel += " And Oik.Ecode Like '" & EscSql(Trim(Mergaz)) & "'"
-            End If
+        End If
+        If Aproj <> "" Or Eproj <> "" Or Mproj <> "" And Not Mproj = New String("*", 10) Then
+            Sel += " And Oik.Pcode>='" & EscSql(Trim(Aproj)) & "' And Oik.Pcode<='" & EscSql(Trim(Eproj)) & "'"
+            If Mproj <> "" And Not Mproj = New String("*", 10) Then Sel += " And Oik.Pcode Like '" & EscSql(Trim(Mproj)) & "'"
+        End If
+        If Aergaz <> "" Or Eergaz <> "" Or Mergaz <> "" And Not Mergaz = New String("*", 10) Then
+            Sel += " And Oik.Ecode>='" & EscSql(Trim(Aergaz)) & "' And Oik.Ecode<='" & EscSql(Trim(Eergaz)) & "'"
+            If Mergaz <> "" And Not Mergaz = New String("*", 10) Then Sel += " And Oik.Ecode Like '" & EscSql(Trim(Mergaz)) & "'"
         End If
         ' With EidosKin, rows are grouped by Oapod before worker, so Oapod changes close groups.
         ' Without it, each worker's Oapod values stay together.
