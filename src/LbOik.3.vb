@@ -24,7 +24,7 @@ Partial Module LbOik
         End If
 
         '2 grammh
-        Lin = RstRslt1.Fields(3).Value & New String(" "c, 11 - Len(RstRslt1.Fields(1).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value & New String(" "c, 31 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value & New String(" "c, 16 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value & New String(" "c, 16 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value)) & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 1, 10) & New String(" "c, 11 - Len(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 1, 10))) & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 11, 10) & New String(" "c, 11 - Len(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 11, 10)))
+        Lin = RstRslt1.Fields(3).Value & New String(" "c, 11 - Len(RstRslt1.Fields(3).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value & New String(" "c, 31 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 5).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value & New String(" "c, 16 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value & New String(" "c, 16 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value)) & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 1, 10) & New String(" "c, 11 - Len(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 1, 10))) & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 11, 10) & New String(" "c, 11 - Len(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, 11, 10)))
 
         ' The tag at column 171 marks the line type. Every padded field must be shorter than its
         ' width, or New String throws.
@@ -64,7 +64,7 @@ Partial Module LbOik
             Lin = Lin & New String(" "c, 10 - Len(Wstr)) & Wstr & " "
             Sums(0, 0) = Sums(0, 0) + PrtKin.Kmisthos
         Else
-            Lin = Lin & New String(" "c, 39)
+            Lin = Lin & New String(" "c, 40)
         End If
 
         ' These counters are passed to the column printers. Calls stop once they pass 1 and 3.
@@ -213,14 +213,16 @@ Partial Module LbOik
 
         ' Each pass starts with an 18-blank line, so it prints only when a column printer adds to
         ' it.
-        If TamTotPos <= 1 Then
-            J = TamTotPos
+        If TamTotPos <= 1 Or ProkTotPos <= 3 Then
+            J = If(ProkTotPos < TamTotPos, ProkTotPos, TamTotPos)
             For I = J To 3
                 Lin = New String(" "c, 18)
                 If TamTotPos <= 1 Then
                     PrtTam_OikMisthKat(PrtKin, Sums, TamTotPos, Pos)
                 End If
-                PrtProk_OikMisthKat(PrtKin, Sums, ProkTotPos)
+                If ProkTotPos <= 3 Then
+                    PrtProk_OikMisthKat(PrtKin, Sums, ProkTotPos)
+                End If
                 If Trim(Lin) <> "" Then
                     Lin = Lin & New String(" "c, 171 - Len(Lin))
 
