@@ -235,6 +235,13 @@ Partial Module LbOik
                         ' record. The record is then tested again under the new key. Without it,
                         ' the first record of every following worker would be skipped.
                         RstRslt1.MovePrevious()
+                    ElseIf Not ((Ocomp = RstRslt1.Fields(0).Value) _
+                        And (Oproj = RstRslt1.Fields(1).Value) _
+                        And (Oerg = RstRslt1.Fields(3).Value)) Then
+                        Ocomp = RstRslt1.Fields(0).Value
+                        Oproj = RstRslt1.Fields(1).Value
+                        Oerg = RstRslt1.Fields(3).Value
+                        RstRslt1.MovePrevious()
                     End If
                 End If
                 RstRslt1.MoveNext()
