@@ -262,7 +262,7 @@ Err1:
             MsgBox(Err.Description, vbCritical, "ΠΡΟΣΟΧΗ")
         End If
 OK:
-        Rstmis.Close()
+        If Rstmis.State <> ObjectStateEnum.adStateClosed Then Rstmis.Close()
         Rstmis = Nothing
         On Error GoTo 0
     End Sub
