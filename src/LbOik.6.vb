@@ -50,7 +50,9 @@ Partial Module LbOik
 
         'Σύνολα ΑΠΔ
         Lin = New String(CChar(" "), 32)
-        Lin = Lin & "ΣΥΝΟΛΑ ΑΔΠ"
+        Lin = Lin & "ΣΥΝΟΛΑ ΑΠΔ"
+        Lin = Lin & New String(CChar(" "), 80 - Len(Lin))
+        Prt.PutLine(Lin & "0    ", "")
         Lin = "ΑΠΟΔΟΧΩΝ: "
         ' Sums hold hundredths, so 123456 prints as "1,234.56". Any value wider than 14 characters
         ' becomes 14 asterisks, which keeps the next column in place.
