@@ -30,7 +30,8 @@ Partial Module LbOik
         Lin = Lin & New String(Chr(32), 80 - Len(Lin))
         Prt.PutLine(Lin & "0    ", S)
         'Row 23
-        Lin = "   " & "ΕΚΤΕΛΕΣΗΣ ΕΡΓΟΥ" & New String(Chr(32), 65)
+        Lin = "   " & "ΕΚΤΕΛΕΣΗΣ ΕΡΓΟΥ"
+        Lin = Lin & New String(Chr(32), 80 - Len(Lin))
         Prt.PutLine(Lin & "0    ", S)
         'Row 24
         Lin = "22 " & "ΑΡΙΘΜ.ΜΗΤΡΩΟΥ.ΑΣΦ:   "
