@@ -90,10 +90,10 @@ Partial Public Class Lbprint
                     CType(OutMsg, Outlook._MailItem).Send()
                 Case 3
                     ToFile(1, 1, Dirs)
-                    ' The name is cut at its first dot, keeping the dot, so "Prt.Txt" becomes
-                    ' "Prt.Zip".
-                    ZipItem = InStr(1, Dirs, ".")
-                    If ZipItem <> 0 Then
+                    ' The name is cut at the last dot of the file name, keeping the dot, so "Prt.Txt"
+                    ' becomes "Prt.Zip".
+                    ZipItem = InStrRev(Dirs, ".")
+                    If ZipItem > InStrRev(Dirs, "\") Then
                         ZipName = Strings.Left(Dirs, ZipItem) & "Zip"
                     Else
                         ZipName = Dirs & ".Zip"
@@ -101,9 +101,9 @@ Partial Public Class Lbprint
 
                     ' Both paths are quoted so folders with spaces reach 7za intact.
                     DosCmd = """" & My.Application.Info.DirectoryPath & "\7za"" a """ & ZipName & """ """ & Dirs & """"
-                    ' Shell returns without waiting for 7za, so the delay gives the archive time
-                    ' to exist before it is attached.
-                    Shell(DosCmd, AppWinStyle.Hide)
+                    ' Shell waits for 7za to finish, so the archive is complete before it is
+                    ' attached.
+                    Shell(DosCmd, AppWinStyle.Hide, True)
                     Delay(10)
 
                     Attachments = OutMsg.Attachments.Add(ZipName, Outlook.OlAttachmentType.olByValue)
@@ -230,6 +230,7 @@ ExitLbl:
         ErrMess(43, "", "", 0)       ' Message for media generation
         GoTo ExitLbl
 ErrLbl:
+        If Not ShowMess Then Err.Raise(Err.Number, Err.Source, Err.Description)
         MsgBox(Err.Description, MsgBoxStyle.Critical)
 ExitLbl:
         On Error GoTo 0
