@@ -68,18 +68,20 @@ Partial Module LbEktyp
                 RstInd.MoveNext()
             Loop Until RstInd.EOF
             Soka = KinSums(0) - KinSums(1) - KinSums(3) - KinSums(4) - KinSums(5) - KinSums(6)
-            ' Scales each total to ProPlhr. For example, 2000 with Soka 1000 and ProPlhr 500 gives
-            ' 1000.
-            KinSums(0) = RoundNum(KinSums(0) * (ProPlhr / Soka), 0)
-            KinSums(1) = RoundNum(KinSums(1) * (ProPlhr / Soka), 0)
-            ' PosEkp is in hundredths of a percent. For example, 94 with PosEkp 600 and a factor
-            ' of 1 gives 94*100/94 = 100.
-            KinSums(2) = RoundNum((KinSums(3) * 100) / (100 - PosEkp / 100) * (ProPlhr / Soka), 0)
-            If KinSums(2) <> 0 Then If CInt(((KinSums(2) - KinSums(3)) / KinSums(2)) * 10000) > PosEkp Then KinSums(2) = KinSums(2) - 1
-            KinSums(3) = RoundNum(KinSums(3) * (ProPlhr / Soka), 0)
-            KinSums(4) = RoundNum(KinSums(4) * (ProPlhr / Soka), 0)
-            KinSums(5) = RoundNum(KinSums(5) * (ProPlhr / Soka), 0)
-            KinSums(6) = RoundNum(KinSums(6) * (ProPlhr / Soka), 0)
+            If Soka <> 0 Then
+                ' Scales each total to ProPlhr. For example, 2000 with Soka 1000 and ProPlhr 500
+                ' gives 1000.
+                KinSums(0) = RoundNum(KinSums(0) * (ProPlhr / Soka), 0)
+                KinSums(1) = RoundNum(KinSums(1) * (ProPlhr / Soka), 0)
+                ' PosEkp is in hundredths of a percent. For example, 94 with PosEkp 600 and a factor
+                ' of 1 gives 94*100/94 = 100.
+                KinSums(2) = RoundNum((KinSums(3) * 100) / (100 - PosEkp / 100) * (ProPlhr / Soka), 0)
+                KinSums(3) = RoundNum(KinSums(3) * (ProPlhr / Soka), 0)
+                If KinSums(2) <> 0 Then If CInt(((KinSums(2) - KinSums(3)) / KinSums(2)) * 10000) > PosEkp Then KinSums(2) = KinSums(2) - 1
+                KinSums(4) = RoundNum(KinSums(4) * (ProPlhr / Soka), 0)
+                KinSums(5) = RoundNum(KinSums(5) * (ProPlhr / Soka), 0)
+                KinSums(6) = RoundNum(KinSums(6) * (ProPlhr / Soka), 0)
+            End If
         End If
         RstInd.Close()
         RstInd = Nothing
