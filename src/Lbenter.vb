@@ -32,6 +32,8 @@ Partial Public Class Lbenter
 
     Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click
 
+        Main.Ones(0) = False
+        Main.Ones(1) = False
         Dispose()
     End Sub
 
@@ -78,6 +80,7 @@ Partial Public Class Lbenter
 
     Private Sub InterEnable_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles InterEnable.CheckStateChanged
 
+        Dim OldImg As Image = News.IntImg.Image
         If InterEnable.CheckState = System.Windows.Forms.CheckState.Checked Then
             Main.IntTmr0.Enabled = True
             News.NewsTmr.Interval = 30000
@@ -89,6 +92,7 @@ Partial Public Class Lbenter
             News.IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/IntStop.png")
             News.IntImg.Refresh()
         End If
+        If OldImg IsNot Nothing AndAlso OldImg IsNot News.IntImg.Image Then OldImg.Dispose()
         News.IntImg.Enabled = (InterEnable.CheckState = System.Windows.Forms.CheckState.Checked)
         News.RefImg.Enabled = (InterEnable.CheckState = System.Windows.Forms.CheckState.Checked)
     End Sub
