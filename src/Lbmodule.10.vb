@@ -82,6 +82,7 @@ ESETnacd:
     ''' EsoAppl before this runs.
     ''' </summary>
     Public Sub EsoConn()
+        Dim PwdRetry As Boolean
         On Error GoTo EsCoErr
         EsoCon.CommandTimeout = 0
         EsoCon.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -100,9 +101,10 @@ ESETnacd:
 EsCoErr: 
         ' On a password failure the Access connection string is rebuilt with Lstr as the password,
         ' and Resume runs the failed Open again.
-        If InStr(1, Err.Description, "password") <> 0 Or InStr(1, Err.Description, "πρόσβασης") <> 0 Then
+        If (InStr(1, Err.Description, "password") <> 0 Or InStr(1, Err.Description, "πρόσβασης") <> 0) And Not PwdRetry Then
             EsoCon.ConnectionString = "pwd=" & Lstr & ";" & "DBQ=" & EsoPath & "\EsoAna.mdb" & _
                         ";Driver={Driver do Microsoft Access (*.mdb)};DriverId=25;"
+            PwdRetry = True
             Resume
         End If
         ErrMess(110, "", "", 0)
@@ -158,7 +160,7 @@ EsCoEnd:
                         Else
                             Num2 = CByte(Strings.Mid(Ostr, 3, 1))
                         End If
-                        Ostr = VB.IIf(Num1 <= 9, "0" & CStr(Num1), CStr(Num1)) & ":" & _
+                        If Ostr <> "" Then Ostr = VB.IIf(Num1 <= 9, "0" & CStr(Num1), CStr(Num1)) & ":" & _
                                VB.IIf(Num2 <= 9, "0" & CStr(Num2), CStr(Num2))
                     Case 1
                         Num2 = CByte(Strings.Mid(Ostr, 2, 2))
@@ -195,6 +197,7 @@ EsCoEnd:
                         If Num1 > 24 Then Ostr = "" Else Ostr = Strings.Mid(Ostr, 1, 2) & ":0" & Strings.Mid(Ostr, 4, 1)
                 End Select
             Case 5
+                If I <> 3 Then Ostr = "" : Exit Select
                 Num1 = CByte(Strings.Mid(Ostr, 1, 2))
                 Num2 = CByte(Strings.Mid(Ostr, 4, 2))
                 If Num1 > 24 Or Num2 > 60 Then Ostr = ""
