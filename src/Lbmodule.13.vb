@@ -101,6 +101,11 @@ ErrorH:
         ' Slots loaded before the failure stay in Deyar.
         MsgBox(Err.Description, MsgBoxStyle.Critical)
 
+        ' GoTo -1 ends the handled error, so On Error Resume Next can skip a failing close.
+        On Error GoTo -1
+        On Error Resume Next
+        If wb IsNot Nothing Then wb.Close(SaveChanges:=False)
+        If Ea IsNot Nothing Then Ea.Application.Quit()
         Ws = Nothing
         Ea = Nothing
         Exit Sub
