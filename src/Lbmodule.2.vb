@@ -19,9 +19,10 @@ Partial Module Lbmodule
         ' this one binary file, laid out as Colors, PassWrd, MnuJobs, KinUpd, Filler with nothing
         ' between them.
         FileOpen(1, My.Application.Info.DirectoryPath & "\Param.Bt", OpenMode.Binary, OpenAccess.ReadWrite, OpenShare.Shared)
-        ' A file shorter than the full record is taken to be the older layout, which ends after
-        ' MnuJobs. Only the first three blocks are read from it.
-        If LOF(1) < Param.Colors.Length * Len(Param.Colors(0)) + Param.PassWrd.Length * Len(Param.PassWrd(0)) + Param.MnuJobs.Length * Len(Param.MnuJobs(0, 0)) + Param.KinUpd.Length * Len(Param.KinUpd(0)) + Len(Param.Filler) Then
+        ' A file that holds at least the first three blocks but is shorter than the full record
+        ' is taken to be the older layout, which ends after MnuJobs. Only the first three blocks
+        ' are read from it.
+        If LOF(1) >= Param.Colors.Length * Len(Param.Colors(0)) + Param.PassWrd.Length * Len(Param.PassWrd(0)) + Param.MnuJobs.Length * Len(Param.MnuJobs(0, 0)) AndAlso LOF(1) < Param.Colors.Length * Len(Param.Colors(0)) + Param.PassWrd.Length * Len(Param.PassWrd(0)) + Param.MnuJobs.Length * Len(Param.MnuJobs(0, 0)) + Param.KinUpd.Length * Len(Param.KinUpd(0)) + Len(Param.Filler) Then
             FileGet(1, Param.Colors, 1, , )
             ' The True flag reads the passwords as fixed-length strings without length prefixes.
             ' Each one takes the length of the 10-space blank already in the element.
