@@ -71,11 +71,11 @@ AccessExit:
                 FileGet(1, .SqlPass, 63, True)
                 FileGet(1, .Oikodom, 75)
                 FileGet(1, .Kyliom, 77)
-                FileGet(1, .SqlPath, 79, False)
+                FileGet(1, .SqlPath, 79, True)
                 FileGet(1, .IpAddr2, 119, True)
                 FileGet(1, .Quanetia, 134)
                 FileGet(1, .Roloi, 136)
-                FileGet(1, .QuanetiaNo, 139)
+                FileGet(1, .QuanetiaNo, 138)
                 FileGet(1, .MnuToolTip, 139, False, True)
                 ' The 13 tooltips of 30 characters take 390 bytes from 139, which ends at 528.
                 ' MnuIndex therefore starts at 529 and ends at 554, just before InterEnable at
@@ -226,22 +226,22 @@ Public Function Connect() As Boolean
 		GoTo ConnectExit
 
 SQL_Err: 
-		' A password error on the Access file retries the same statement with Lstr as the database
-		' password.
-		If (InStr(1, Err.Description, "password") <> 0 Or InStr(1, Err.Description, "πρόσβασης") <> 0) And Appl.AccSql = 0 Then 'Bad Password of MisAna base set by user
+		' A password error on the Access file retries the same statement once with Lstr as the
+		' database password.
+		If (InStr(1, Err.Description, "password") <> 0 Or InStr(1, Err.Description, "πρόσβασης") <> 0) And Appl.AccSql = 0 And InStr(1, MisCon.ConnectionString, "pwd=") = 0 Then 'Bad Password of MisAna base set by user
             MisCon.ConnectionString = "pwd=" & Lstr & ";" & "DBQ=" & My.Application.Info.DirectoryPath & "\MisAna.mdb;" & "Driver={Driver do Microsoft Access (*.mdb)};" & "DriverId=25;"
             Resume
         End If
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 		' For SQL Server the settings dialog is shown. If ContCon comes back True, the connect is
-		' retried against master, and otherwise the program ends.
+		' retried against the database that failed, and otherwise the program ends.
 		If Appl.AccSql Then 'If Sql
 			MasterCode = True
 			SqlParam.ShowDialog()
 			SqlParam.Close()
 			MasterCode = False
             If ContCon Then
-                MisCon.ConnectionString = "uid=" & Trim(Appl.SqlUser) & ";pwd=" & Trim(Appl.SqlPass) & ";" & "driver={SQL Server};server=" & Trim(Appl.IpAddr1) & Trim(Appl.IpAddr2) & ";" & "database=master;"
+                MisCon.ConnectionString = "uid=" & Trim(Appl.SqlUser) & ";pwd=" & Trim(Appl.SqlPass) & ";" & "driver={SQL Server};server=" & Trim(Appl.IpAddr1) & Trim(Appl.IpAddr2) & ";" & "database=" & IIf(InStr(1, MisCon.ConnectionString, "database=MisAna;") <> 0, "MisAna", "master") & ";"
                 Resume
             End If
 			End
