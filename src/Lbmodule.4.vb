@@ -123,8 +123,8 @@ Hell: Ri = 0 : Resume Next
         Frm.BackColor = ColorTranslator.FromHtml("#dedede")
         Dim i, i1, i2, i3, i4 As Short
         For i = 0 To Frm.Controls.Count - 1
-            ' Stepping i past a web browser makes the checks below run on the control after it.
-            If TypeOf Frm.Controls.Item(i) Is AxSHDocVw.AxWebBrowser Then i += 1
+            ' A web browser is passed over, so the checks below run on the control after it.
+            If TypeOf Frm.Controls.Item(i) Is AxSHDocVw.AxWebBrowser Then Continue For
             ' Because And evaluates both sides, Name.Substring(0, 3) runs for every control on the
             ' form, not only labels. Each control name therefore needs at least three characters,
             ' or an ArgumentOutOfRangeException reaches the caller. Labels named with "Lbl" get
@@ -223,10 +223,7 @@ Hell: Ri = 0 : Resume Next
                                 ' One or two browsers in a row are stepped past the same way
                                 ' inside a tab page.
                                 If TypeOf TP.Controls.Item(i2) Is AxSHDocVw.AxWebBrowser Then
-                                    If TypeOf TP.Controls.Item(i2 + 1) Is AxSHDocVw.AxWebBrowser Then
-                                        i2 += 2
-                                    Else : i2 += 1
-                                    End If
+                                    Continue For
                                 End If
                                 If (TypeOf TP.Controls.Item(i2) Is Label And TP.Controls.Item(i2).Name.Substring(0, 3) = "Lbl") Or _
                                 TypeOf TP.Controls.Item(i2) Is CheckBox Then
