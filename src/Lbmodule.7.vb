@@ -57,7 +57,9 @@ Partial Module Lbmodule
         For i = 1 To Len(Afm)
             If (Mid(Afm, i, 1) < "0" Or Mid(Afm, i, 1) > "9") And i <= 9 Then
 
-                MsgBox("Λανθασμένο ΑΦΜ", vbInformation, "ΠΡΟΣΟΧΗ")
+                If ShowMess Then
+                    MsgBox("Λανθασμένο ΑΦΜ", vbInformation, "ΠΡΟΣΟΧΗ")
+                End If
                 Exit Function
             End If
         Next i
