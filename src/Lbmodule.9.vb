@@ -95,7 +95,7 @@ Public Sub FixAthrhoQuanetia(ByRef Prtkin As Kinrec, ByRef Ltot() As Integer, By
                     End If
                     Ltot(8) = Ltot(8) - Prtkin.Kmee(0) - Prtkin.Kmee(1)
                 End If
-                If Prtkin.Ktameio(I) = "9999" Or Prtkin.Kpaket(I) = "027" Or Prtkin.Kpaket(I) = "024" Then Ltot(27) = Ltot(27) + Prtkin.KergazAx(I, 0) + Prtkin.KergazAx(I, 1)
+                If Prtkin.Ktameio(I) = "9999" Or Trim(Prtkin.Kpaket(I)) = "027" Or Trim(Prtkin.Kpaket(I)) = "024" Then Ltot(27) = Ltot(27) + Prtkin.KergazAx(I, 0) + Prtkin.KergazAx(I, 1)
             Else
                 Select Case Prtkin.KtamCod(I)
                     Case "0402", "0412"
@@ -157,6 +157,7 @@ Public Sub InterReport()
     IntConn.CursorLocation = ADODB.CursorLocationEnum.adUseClient
     IntConn.ConnectionString = "uid=sa;pwd=<password>;driver={SQL Server};server=203.0.113.10;database=Tracking_Db;"
     IntConn.Open()
+    Try
 
     ' Any other InterLink value leaves ProgDesc Nothing. Trim then gives "", so ReadArt is stored
     ' as a single space.
@@ -190,13 +191,15 @@ Public Sub InterReport()
      "Values (?,?,?,?,?,?,?)"
     DbCmd.Parameters.Append(DbCmd.CreateParameter("RecordNum", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, RecNo))
     DbCmd.Parameters.Append(DbCmd.CreateParameter("DateOfRead", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Format(Now, "dd/MM/yyyy")))
-    DbCmd.Parameters.Append(DbCmd.CreateParameter("TimeOfRead", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Format(Now, "hh:mm:ss")))
+    DbCmd.Parameters.Append(DbCmd.CreateParameter("TimeOfRead", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Format(Now, "HH:mm:ss")))
     DbCmd.Parameters.Append(DbCmd.CreateParameter("Program", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, "Ergasia " & Appl.PrgVer))
     DbCmd.Parameters.Append(DbCmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Microsoft.VisualBasic.Right(Appl.SerialNo, 5)))
     DbCmd.Parameters.Append(DbCmd.CreateParameter("ProgramUser", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, "0"))
     DbCmd.Parameters.Append(DbCmd.CreateParameter("ReadArt", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Trim(ProgDesc) & " "))
     DbCmd.Execute()
+    Finally
     IntConn.Close()
+    End Try
     Rslt = Nothing
     IntConn = Nothing
 End Sub
