@@ -2,6 +2,7 @@ Partial Public Class Lbpass
 	
 	Dim I As Byte
     Dim FldCnt As Short
+    Dim Inited As Boolean
 
     Private Sub Enebl_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Enebl.CheckStateChanged
         If eventSender.CheckState = 1 Then
@@ -47,16 +48,23 @@ Partial Public Class Lbpass
         Me.Top = CInt((Lbmodule.MainClHei - Me.Height) / 2)
         Lbmodule.FixColors(Me)
         FldCnt = 0
-        For I = 0 To 9
-            If Lbmodule.MasterCode Then
-                Pass(I).Text = Trim(Lbmodule.Param.PassWrd(I))
-            Else
-                Pass(I).Text = New String("*", 10)
-            End If
-            Enebl(I).CheckState = Lbmodule.Param.KinUpd(I)
-        Next I
-        Pass(0).Focus()
-        SaveBut.Enabled = False
+        If Not Inited Then
+            Inited = True
+            For I = 0 To 9
+                If Lbmodule.MasterCode Then
+                    Pass(I).Text = Trim(Lbmodule.Param.PassWrd(I))
+                Else
+                    Pass(I).Text = New String("*", 10)
+                End If
+                Enebl(I).CheckState = Lbmodule.Param.KinUpd(I)
+            Next I
+            Pass(0).Focus()
+            SaveBut.Enabled = False
+        End If
+    End Sub
+
+    Private Sub Lbpass_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Inited = False
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -95,7 +103,7 @@ Partial Public Class Lbpass
 
     Private Sub SaveBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveBut.Click
         For I = 0 To 8
-            If Trim(Pass(I).Text) <> "" And Pass(9).Text = "" Then
+            If Trim(Pass(I).Text) <> "" And Trim(Pass(9).Text) = "" Then
                 MsgBox("Θα πρέπει να ορίσετε και τον Κύριο Κωδικό.", MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
                 Exit Sub
             End If
@@ -115,6 +123,9 @@ Partial Public Class Lbpass
             Next I
             SaveBut.Enabled = True
         ElseIf Lbmodule.MasterCode Then
+            For I = 0 To 9
+                Pass(I).Text = Trim(Lbmodule.Param.PassWrd(I))
+            Next I
             SaveBut.Enabled = True
         End If
         Scode.Visible = False
