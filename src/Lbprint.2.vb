@@ -80,6 +80,7 @@ Partial Public Class Lbprint
             PictFont(3) = New Font(Pict.Font.Name, PrtFontSize, FontStyle.Underline, Pict.Font.Unit)
         End If
         If PictFont(0).SizeInPoints > 10 Then
+            DeleteFonts()
             PictFont(0) = New Font(Pict.Font.Name, 10, FontStyle.Regular, Pict.Font.Unit)
             PictFont(1) = New Font(Pict.Font.Name, 10, FontStyle.Bold, Pict.Font.Unit)
             PictFont(2) = New Font(Pict.Font.Name, 10, FontStyle.Italic, Pict.Font.Unit)
@@ -195,6 +196,7 @@ L0:
 
         bg = Graphics.FromImage(Pict.Image)
         bg.Clear(Color.White)
+        bg.Dispose()
         PictLin = 0
         PictTitles(True)
         FirstLine = True
