@@ -84,6 +84,7 @@ Partial Public Class Lbprint
 
     Private Sub PictOneLine(ByVal Ln As Integer, ByVal Bar As Boolean)
         Dim Pen As Pen, C As Short
+        Dim G As Graphics = Graphics.FromImage(Pict.Image)
 
         ' Every line must be at least five characters long, because its last characters are read
         ' as markers. The row is drawn unless the text is blank and the separator marker is "^".
@@ -99,7 +100,7 @@ Partial Public Class Lbprint
                     MarkLin = PictLin - 1
                     Vert.Value = 0
                     FirstLine = False
-                    Graphics.FromImage(Pict.Image).FillRectangle(Brush, 23, CurrentY, Pict.Width - 46, PictChrHei)
+                    G.FillRectangle(Brush, 23, CurrentY, Pict.Width - 46, PictChrHei)
                 Else
                     ' Even and odd lines alternate background colours 12/13 and text colours 5/6.
                     If Ln Mod 2 = 0 Then
@@ -109,14 +110,16 @@ Partial Public Class Lbprint
                         Brush = New SolidBrush(ColorTranslator.FromOle(Param.Colors(13)))
                         Pen = New Pen(ColorTranslator.FromOle(Param.Colors(13)))
                     End If
-                    Graphics.FromImage(Pict.Image).FillRectangle(Brush, 23, CurrentY, Pict.Width - 46, PictChrHei)
+                    G.FillRectangle(Brush, 23, CurrentY, Pict.Width - 46, PictChrHei)
                 End If
             Else
                 Brush = New SolidBrush(ColorTranslator.FromOle(QBColor(14)))
                 Pen = New Pen(ColorTranslator.FromOle(QBColor(14)))
-                Graphics.FromImage(Pict.Image).FillRectangle(Brush, 23, CurrentY, Pict.Width - 46, PictChrHei)
+                G.FillRectangle(Brush, 23, CurrentY, Pict.Width - 46, PictChrHei)
             End If
-            Graphics.FromImage(Pict.Image).DrawLine(Pen, 23, CurrentY, Pict.Width - 23, CurrentY)
+            G.DrawLine(Pen, 23, CurrentY, Pict.Width - 23, CurrentY)
+            Pen.Dispose()
+            Brush.Dispose()
             CurrentX = 23
             If Bar = False Then
                 If Ln Mod 2 = 0 Then
@@ -156,7 +159,7 @@ Partial Public Class Lbprint
                     If (WinTitles.Attr(C, J) >= 4 Or AllBoxes) And Not PrtBoxes Then
                     End If
 
-                    Graphics.FromImage(Pict.Image).DrawString(Mid(PrtLines(Ln), WinTitles.FldStart(C, J), WinTitles.FldLen(C, J)) & " ", PictFont(WinTitles.Attr(C, J)), Brush, CurrentX, CurrentY)
+                    G.DrawString(Mid(PrtLines(Ln), WinTitles.FldStart(C, J), WinTitles.FldLen(C, J)) & " ", PictFont(WinTitles.Attr(C, J) Mod 4), Brush, CurrentX, CurrentY)
                     ' Each field advances by its length plus one character, less 1 pixel for lines
                     ' over 132 characters and less 2 pixels otherwise.
                     If FlLen > 132 Then
@@ -172,8 +175,9 @@ Partial Public Class Lbprint
             Pict.Font = FontChangeItalic(Pict.Font, False)
             Pict.Font = FontChangeUnderline(Pict.Font, False)
             AllBoxes = False
+            Pen.Dispose()
             If PrtPageLines = 0 Then
-                Graphics.FromImage(Pict.Image).DrawString(" ", PictFont(0), New SolidBrush(Color.Black), CurrentX, CurrentY)
+                G.DrawString(" ", PictFont(0), Brushes.Black, CurrentX, CurrentY)
             Else
                 CurrentX = 23
             End If
@@ -183,9 +187,9 @@ Partial Public Class Lbprint
 
         ' The "^" marker draws a rule under the line and uses one row of height.
         If Mid(PrtLines(Ln), Len(PrtLines(Ln)) - 3, 1) = "^" Then
-            Graphics.FromImage(Pict.Image).DrawLine(Pens.Black, 23, CurrentY, Pict.Width - 23, CurrentY)
+            G.DrawLine(Pens.Black, 23, CurrentY, Pict.Width - 23, CurrentY)
             If PrtPageLines = 0 Then
-                Graphics.FromImage(Pict.Image).DrawString(" ", PictFont(0), New SolidBrush(Color.Black), CurrentX, CurrentY)
+                G.DrawString(" ", PictFont(0), Brushes.Black, CurrentX, CurrentY)
             Else
                 CurrentX = 23
             End If
@@ -194,6 +198,7 @@ Partial Public Class Lbprint
 
         End If
         Brush.Dispose()
+        G.Dispose()
     End Sub
 
     Private Sub PictAllLines()
@@ -323,6 +328,7 @@ Partial Public Class Lbprint
                         PictPages()
                     Loop Until PictPageNo = Val(ApoSel.Text)
                 End If
+                SaveInd = PrtIndex
                 PrtPageNo = PictPageNo - 1
                 For I = 0 To 99
                     If PlstNo(PrtPageNo, I) > -1 Then
@@ -344,6 +350,7 @@ Partial Public Class Lbprint
         End If
 
 EndPrt:
+        PrtIndex = SaveInd
         On Error GoTo 0
     End Sub
 
@@ -381,6 +388,7 @@ EndPrt:
                 If DoPrt Then
                     PrtOneLine(e)
                 Else
+                    C = Val(Mid(PrtLines(PrtIndex), Len(PrtLines(PrtIndex)) - 4, 1))
                     FoundBold = False
                     For X = 0 To 29
                         If WinTitles.FldStart(C, X) <> 0 And WinTitles.FldLen(C, X) <> 0 Then
@@ -410,7 +418,7 @@ EndPrt:
                     ' that many rows no longer fit, the page ends here.
                     Case "*"
                         s = Mid(PrtLines(PrtIndex), Len(PrtLines(PrtIndex)) - 2, 2)
-                        If ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Height - 37 < CurrentY + s * PrtChSize Then
+                        If IIf(ComDlgPrint.Document.DefaultPageSettings.Landscape, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Width, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Height) - 37 < CurrentY + s * PrtChSize Then
                             PrtIndex = PrtIndex + 1
                             Exit Do
                         End If
