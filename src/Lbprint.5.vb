@@ -252,7 +252,7 @@ PrtEnd:
                         If FlLinNo Then _
                         Call ExportTitlesToFile(False, Gram)
                     Case "*"
-                        If Val(Mid(PrtLines(PrtIndex), Len(PrtLines(PrtIndex)) - 2, 2)) < 63 - FlLinNo Then
+                        If Val(Mid(PrtLines(PrtIndex), Len(PrtLines(PrtIndex)) - 2, 2)) > 63 - FlLinNo Then
                             For I = FlLinNo To 65
                                 PrintLine(1, " ")
                             Next I
