@@ -17,7 +17,7 @@ Partial Public Class Lbprint
 
         On Error GoTo ErrHandl
 
-        ' The el-GR culture also makes IsNumeric and CSng below read the comma as the decimal
+        ' The el-GR culture also makes IsNumeric and CDbl below read the comma as the decimal
         ' separator.
         Thread.CurrentThread.CurrentCulture = CultureInfo.CreateSpecificCulture("el-GR") ' Αποφυγή προβλημάτων με την Ημερομηνία
 
@@ -109,7 +109,7 @@ Partial Public Class Lbprint
                         Else
                             XlWksht.Cells(PrtIndex + Cc + 1, J + 1).NumberFormat = "####0"
                         End If
-                        XlWksht.Cells(PrtIndex + Cc + 1, J + 1).Value = CSng(Mid(PrtLines(PrtIndex), WinTitles.FldStart(Col, J), WinTitles.FldLen(Col, J)))
+                        XlWksht.Cells(PrtIndex + Cc + 1, J + 1).Value = CDbl(Mid(PrtLines(PrtIndex), WinTitles.FldStart(Col, J), WinTitles.FldLen(Col, J)))
                     Else
                         XlWksht.Cells(PrtIndex + Cc + 1, J + 1).Value = Mid(PrtLines(PrtIndex), WinTitles.FldStart(Col, J), WinTitles.FldLen(Col, J))
                     End If
@@ -127,11 +127,19 @@ Partial Public Class Lbprint
         XlWksht.SaveAs(FlExtName)
         XlSheet.Close()
         Selex.Application.Quit()
+        Selex = Nothing
         MsgBox("Η μεταφορά ολοκληρώθηκε.", MsgBoxStyle.Information, "Εξαγωγή στοιχείων")
         GoTo Exitp
 ErrHandl:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
 Exitp:
+        ' GoTo -1 ends a handled error, so On Error Resume Next can skip a failing close.
+        On Error GoTo -1
+        On Error Resume Next
+        If Selex IsNot Nothing Then
+            If XlSheet IsNot Nothing Then XlSheet.Close(False)
+            Selex.Quit()
+        End If
         XlWksht = Nothing
         XlSheet = Nothing
         Selex = Nothing
@@ -198,7 +206,7 @@ Exitp:
             PopStr = "Συνημμένο|Συμπιεσμένο|Pdf|Έξοδος|"
             LbPopUp.ShowDialog()
             ' 4 is Exit, and 0 means no choice was made.
-            If PopSelected = 4 Or PopSelected = 0 Then Exit Sub
+            If PopSelected = 4 Or PopSelected = 0 Then GoTo Exitp
             Select Case PopSelected
                 Case 1
                     ToFile(1, 1, TFile)
@@ -213,9 +221,8 @@ Exitp:
                         Cmd1Fle = TFile & ".Zip"
                     End If
                     Cmd1Str = My.Application.Info.DirectoryPath & "\7za a " & Chr(34) & Cmd1Fle & Chr(34) & " " & Chr(34) & TFile & Chr(34)
-                    Shell(Cmd1Str, AppWinStyle.Hide, , )
-                    ' Shell returns at once, so the pause gives 7za time to finish the archive
-                    ' before it is attached.
+                    Shell(Cmd1Str, AppWinStyle.Hide, True)
+                    ' Shell waits for 7za to finish the archive before it is attached.
                     Delay(10)
                 Case 3
                     ExportToPdf(False)
@@ -247,6 +254,7 @@ ErrHand:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
 Exitp:
         On Error GoTo 0
+        If Rs.State <> ObjectStateEnum.adStateClosed Then Rs.Close()
         Rs = Nothing
     End Sub
 
