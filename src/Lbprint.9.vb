@@ -45,7 +45,10 @@ Partial Public Class Lbprint
         Else
             FrmSel = 0
         End If
-        If FrmSel = -1 Then Exit Sub
+        If FrmSel = -1 Then
+            PopSelected = s
+            Exit Sub
+        End If
 
         ' A screen of the same name that is already open is closed first, so it reopens showing
         ' the newly chosen record.
