@@ -98,8 +98,8 @@ Partial Module Lbprog
         Else
 
 
-            If All = True Then Splhr = Splhr - RstRslt.Fields(90).Value - RstRslt.Fields(91).Value - _
-                        RstRslt.Fields(92).Value - RstRslt.Fields(93).Value - RstRslt.Fields(110).Value
+            ' Fields 90 to 93 were already taken off in the loop above.
+            If All = True Then Splhr = Splhr - RstRslt.Fields(110).Value
 
         End If
 
