@@ -158,6 +158,7 @@ Partial Module Lbprog
                 ' add 5000.
                 Kin.KposMon += (TtDate(1).ToOADate() - TtDate(0).ToOADate() + 1) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) * 10000
             End If
+            Tbpe.Close()
         End If
     End Sub
 
@@ -179,6 +180,7 @@ Partial Module Lbprog
                 If SynErg(Month - 1, 0) <> -1 Then SynErg(Month - 1, 0) = TtDate(1).ToOADate() - TtDate(0).ToOADate() + 1
                 If SynErg(Month - 1, 1) <> -1 Then SynErg(Month - 1, 1) = Tbpe.Fields(2).Value
             End If
+            Tbpe.Close()
         End If
     End Sub
 
@@ -323,21 +325,22 @@ Partial Module Lbprog
                             Lad(0) += Hmeres / 1000
                         Case 3
                             ' Ead is compared with Khmeres as it is, with no thousandths scaling,
-                            ' and it is not reduced from row to row.
+                            ' and it is used up from row to row.
                             If Kin.Khmeres >= Ead Then
                                 EaApod(0) += RoundNum(Kin.Sapod * (Ead / Kin.Khmeres), 0)
                                 EaApod(1) += RoundNum(Kin.Sapod * (Ead / Kin.Khmeres), 0)
+                                Ead = 0
                             Else
                                 EaApod(0) += Kin.Sapod
                                 EaApod(1) += Kin.Sapod
+                                Ead -= Kin.Khmeres
                             End If
                         Case Else
                             If Kin.Ipenth Then
-                                Hmeres = Math.Round(Kin.Khmeres / 1200, 3)
+                                Hmeres = Math.Round(Kin.Khmeres / 1200, 3) * 1000
                             Else
-                                Hmeres = Math.Round(Kin.Khmeres / 1000, 3)
+                                Hmeres = Math.Round(Kin.Khmeres / 1000, 3) * 1000
                             End If
-                            Hmeres *= 1000
                             If Hmeres >= Add And Hmeres <> 0 Then
                                 Adapod(1) += RoundNum(Kin.Sapod * (Add / Hmeres), 0)
                                 Hmeres = Add
