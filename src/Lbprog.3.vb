@@ -192,6 +192,8 @@ Partial Module Lbprog
                     Kin.Kscode = ""
                     Kin.Kspin = ""
                     Kin.KsymbLekt = ""
+                    Mrs.Close()
+                    Mrs = Nothing
                     Exit Sub
                 End If
 
@@ -266,7 +268,7 @@ Partial Module Lbprog
                             ' This walks from the top down to the first row whose Imon column is
                             ' under Imk*100, then steps forward one. If no row matches, the first
                             ' row is used.
-                            If Mrs.Fields(Imon + 5).Value / (Kosth + Imon + 1) < Kin.Imk(ImkPed) * 100 Then
+                            If Mrs.Fields(Imon + 5).Value / (Kosth + Imon + 1) < Kin.Imk(ImkPed) * 100 And Price = 1 Or Mrs.Fields(Imon + 5).Value < Kin.Imk(ImkPed) * 100 And Price = 0 Then
                                 Mrs.MoveNext()
                                 If Mrs.EOF Then Mrs.MoveLast()
                                 iApoMHNA = Mrs.Fields(4).Value
@@ -316,6 +318,7 @@ Partial Module Lbprog
                     ' For 0180, element 1 is recomputed from the Saxia03 column, with the row
                     ' chosen by IgenProyp seniority. Kosth + 2 is the column-1 divisor.
                     Kanonas = (Kin.IgenProyp + Kin.IsumDays) / 300
+                    ThereIsRST = False
                     Mrs.Open("Select Saxia01,Saxia03 From SymbRst Where Scode='" & Replace(Kin.Kscode, "'", "''") & "' And Spin='" & Replace(Kin.Kspin, "'", "''") & "' And Setos=" & Kin.Ksetos & " And Smon=" & Kin.Ksmon & " Order By Scode,Spin,Setos,Smon,Saxia01", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If Mrs.RecordCount > 0 Then
                         Mrs.MoveFirst()
