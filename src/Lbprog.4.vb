@@ -120,7 +120,7 @@ Partial Module Lbprog
                 ads.MovePrevious()
             Loop Until ads.BOF
             ' No row is valid for the period, so the fund is cleared.
-            If ads.BOF Then Kin.KtamCod(Index) = "" : Kin.KtamLekt(Index) = "" : Exit Sub
+            If ads.BOF Then Kin.KtamCod(Index) = "" : Kin.KtamLekt(Index) = "" : ads.Close() : ads = Nothing : Exit Sub
             Kin.Keisf(Index, 0) = ads.Fields(3).Value
             Kin.Keisf(Index, 1) = ads.Fields(4).Value
             Kin.Kconst(Index, 0) = ads.Fields(5).Value
@@ -136,7 +136,7 @@ Partial Module Lbprog
             Kin.Kconst(Index, 3) = ads.Fields(14).Value
             Kin.Kplaf(Index, 2) = ads.Fields(15).Value
             Kin.Kplaf(Index, 3) = ads.Fields(16).Value
-            Kin.Kposost(Index, 2) = ads.Fields(Max4d40hDays).Value
+            Kin.Kposost(Index, 2) = ads.Fields(17).Value
             Kin.Kposost(Index, 3) = ads.Fields(18).Value
 
             Kin.KtamLekt(Index) = ads.Fields(ads.Fields.Count - 14).Value
