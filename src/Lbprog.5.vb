@@ -86,7 +86,7 @@ Partial Module Lbprog
 						Else
 							If ((Rs.Fields(15).Value = 0) And (Rs.Fields(9).Value <> 0) And (Mid(Rs.Fields(8).Value, 1, 1) = "0")) Or ((Rs.Fields(16).Value = 0) And (Rs.Fields(10).Value <> 0) And (Mid(Rs.Fields(8).Value, 2, 1) = "0")) Or ((Rs.Fields(Max4d40hDays).Value = 0) And (Rs.Fields(11).Value <> 0) And (Mid(Rs.Fields(8).Value, 3, 1) = "0")) Then Kin.MoreThree += 1
 							Kin.SynAsth += Rs.Fields(9).Value + Rs.Fields(10).Value + Rs.Fields(11).Value + Rs.Fields(12).Value + Rs.Fields(13).Value + Rs.Fields(14).Value
-							If (Rs.Fields(1).Value = Kin.Kmonth - 1) Then
+							If Rs.Fields(1).Value = IIf(Kin.Kmonth = 1, 12, Kin.Kmonth - 1) Then
 								For iA = 0 To 2
 									If ((Rs.Fields(iA + 9).Value <> 0) And (Mid(Rs.Fields(8).Value, iA + 1, 1) = "0")) Then Kin.PrevAsth += Rs.Fields(iA + 9).Value
 								Next 
