@@ -14,15 +14,17 @@ Partial Module Lbprog
         ' Mode 1 (keyset) is needed for RecordCount and for the MovePrevious walk below. Each
         ' Do...Loop Until EOF assumes at least one row, which this check guarantees.
         If Rs(0).RecordCount > 0 Then
+            If Kin.Iekath = 0 Then
+                Kin.SumMon = 0
+                Kin.SumAxia = 0
+                Kin.SumForos = 0
+                Kin.SumApod = 0
+            End If
             Rs(0).MoveFirst()
             Do
                 ' These totals are only read from the database when Iekath is 0. ZeroKinRec sets
                 ' Iekath to 0.
                 If Kin.Iekath = 0 Then
-                    Kin.SumMon = 0
-                    Kin.SumAxia = 0
-                    Kin.SumForos = 0
-                    Kin.SumApod = 0
                     Rs(1).Open("Select KapodTakt,Kfmy1,KeisfAll From Kins Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" &
                                Replace(Rs(0).Fields(0).Value & "", "'", "''") & "' And Ketos=" & CStr(Kin.Ketos) _
                                      & " And Kmonth=" & CStr(Kin.Kmonth) & " And Kapod In (0,6)", MisCon, 1, 1, -1)
