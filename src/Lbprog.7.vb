@@ -161,7 +161,7 @@ Partial Module Lbprog
       For I = 28 To 1 Step -1
         If Mid(Kin.Kstype, I, 1) = "Μ" Then
           If Mid(Kin.Ksepid, I, 1) <= 1 Then
-            J = 0 : Months = 1
+            J = 0 : Months = 1 : EM = ""
             Do While Months <= 13
               ' J gathers every digit in the first 13 characters into one number, e.g. "1x2" gives
               ' 12. EM keeps the last "@" or "*" seen.
