@@ -431,7 +431,7 @@ Partial Module Lbprog
             Rs.Close()
         End If
         ' And binds tighter than Or here, so the IypalOrom test applies only to Kapod 7.
-        If LoadCalc And (Kin.Kapod = 1 Or Kin.Kapod = 2 Or Kin.Kapod = 3 And Kin.Kapod = 4 Or Kin.Kapod = 6 Or Kin.Kapod = 7 And Kin.IypalOrom <= 2) Then
+        If LoadCalc And (Kin.Kapod = 1 Or Kin.Kapod = 2 Or Kin.Kapod = 3 Or Kin.Kapod = 4 Or Kin.Kapod = 6 Or Kin.Kapod = 7 And Kin.IypalOrom <= 2) Then
             CalcDays(Kin, j, m, False, False, True, True, False, False, False, False)
         End If
         Rs.Open("Select ProgCode From ErgRest Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
