@@ -292,7 +292,7 @@ Partial Module Lbprog
             End If
         Next
 
-        If Kin.Ktakt(Max4d40hDays) = 0 Then Kin.SnoTakt = Kin.SnoTakt + Kin.Kanadrom
+        If Kin.Ktakt(17) = 0 Then Kin.SnoTakt = Kin.SnoTakt + Kin.Kanadrom
         If Kin.Ktakt(18) = 0 Then Kin.SnoTakt = Kin.SnoTakt + Kin.Kprim
         If Kin.Ktakt(19) = 0 Then Kin.SnoTakt = Kin.SnoTakt + Kin.Kisol
 
