@@ -189,11 +189,11 @@ Partial Module Lbprog
                         .Eee(0, I) = Reca.Fields(I + 15).Value
                         .Eee(1, I) = Reca.Fields(I + 91).Value
                         .XarPos(I) = Reca.Fields(I + 21).Value
+                        .Eee(2, I) = Reca.Fields(I + 117).Value
+                        .Eee(3, I) = Reca.Fields(I + 120).Value
                     End If
                     If I < 4 Then
                         .Tekna(I) = Reca.Fields(I + 24).Value
-                        .Eee(2, I) = Reca.Fields(I + 117).Value
-                        .Eee(3, I) = Reca.Fields(I + 120).Value
                     End If
                     .Klash(0, I + 1) = Reca.Fields(I + 31).Value
                     .Klash(1, I + 1) = Reca.Fields(I + 62).Value
