@@ -144,9 +144,10 @@ Partial Public Class Main
                     Application.DoEvents()
                 Loop
             End If
-            If Len(Res) > 50 Then
+            If Len(Res) = 0 Or Len(Res) > 50 Then
                 sUrl = "http://mirror.example/norneto/mis.ver"
                 Res = ""
+                If J Then Call InternetCloseHandle(J)
                 J = InternetOpenUrl(I, sUrl, vbNullString, 0, INTERNET_FLAG_RELOAD, 0)
                 If J Then
                     Do
@@ -189,6 +190,7 @@ Partial Public Class Main
             If Len(Res) <> 13 Then
                 sUrl = "http://mirror.example/norneto/symb.ver"
                 Res = ""
+                If J Then Call InternetCloseHandle(J)
                 J = InternetOpenUrl(I, sUrl, vbNullString, 0, INTERNET_FLAG_RELOAD, 0)
                 If J Then
                     Do
@@ -308,7 +310,7 @@ AftNe:
             If K Then Call InternetCloseHandle(K)
 
             ' If I found on web page a date of liveupd.exe smaller that mine do not update it
-            If (Len(Res) < 15) Then
+            If (Len(Res) < 15) AndAlso IsDate(Microsoft.VisualBasic.Left(Res, 10)) Then
                 If CDate(Microsoft.VisualBasic.Left(Res, 10)) > Dte_2 Then
                     ' Downlod it
                     sUrl = "http://updates.example/norneto/liveupd.exe"
@@ -345,7 +347,7 @@ AftNe:
                 End If
                 If K Then Call InternetCloseHandle(K)
 
-                If (Len(Res) < 15) Then
+                If (Len(Res) < 15) AndAlso IsDate(Microsoft.VisualBasic.Left(Res, 10)) Then
                     If CDate(Microsoft.VisualBasic.Left(Res, 10)) > Dte_2 Then
                         ' Downlod it
                         sUrl = "http://mirror.example/norneto/liveupd.exe"
