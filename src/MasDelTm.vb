@@ -242,6 +242,7 @@ Partial Public Class MasDelTm
 ErrPol:
         MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
 ExitPol:
+        If RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
         ProBar.Value = 0
         On Error GoTo 0
     End Sub
