@@ -345,7 +345,15 @@ ErrorHandler:
             ErrMess(11, "", "", 0)
             Exit Sub
         End If
-        ' Exists reflects the last LoadRest for the current Ccode1.
+        ' Exists is read again for the current Ccode1, since the field may have changed after
+        ' the last LoadRest.
+        Dim Cmd As New ADODB.Command
+        Cmd.ActiveConnection = MisCon
+        Cmd.CommandText = "Select Ccode1 From MisEso Where Ccode1=?"
+        Cmd.Parameters.Append(Cmd.CreateParameter("Ccode1", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Trim(Ccode1.Text)))
+        Rslt.Open(Cmd, , 1, 1)
+        Exists = Rslt.RecordCount > 0
+        Rslt.Close()
         If Exists Then
             MisCon.Execute("Update MisEso Set Ccode2='" & SqlTxt(Ccode2.Text) & "',Pcode='" & SqlTxt(Pcode.Text) & "',ParCod='" & SqlTxt(ParCod.Text) & "',MisYpo='" & SqlTxt(Mypos) & "',EsoYpo='" & SqlTxt(Eypos) & "' Where Ccode1='" & SqlTxt(Ccode1.Text) & "'", , 1)
         Else
