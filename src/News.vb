@@ -127,6 +127,7 @@ Public Class News
 
     Private Sub IntImg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles IntImg.Click
 
+        If Not IntImg.Image Is Nothing Then IntImg.Image.Dispose()
         If OnOff Then
             IntImg.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/IntStop.png")
             ToolTip1.SetToolTip(IntImg, "Εναρξη Ενημέρωσης")
@@ -221,13 +222,12 @@ Public Class News
 
                     End If
 
-                    If Cnt > 199 Then Exit Do Else RecNos(Cnt) = (Rs("Record").Value)
                     If Rs("Priority").Value <= 6 Then
+                        If Cnt > 199 Then Exit Do Else RecNos(Cnt) = (Rs("Record").Value)
                         NewsLst.Items.Add(Rs("Title").Value & " " & Rs("DateStart").Value)
 
+                        Cnt = Cnt + 1
                     End If
-
-                    Cnt = Cnt + 1
 
                 End If
                 Rs.MoveNext()
@@ -241,7 +241,9 @@ Public Class News
         GoTo 2
 
 1:
-        IntImg_Click(IntImg, New System.EventArgs())
+        If Rs.State <> ADODB.ObjectStateEnum.adStateClosed Then Rs.Close()
+        If Cnx.State <> ADODB.ObjectStateEnum.adStateClosed Then Cnx.Close()
+        If OnOff Then IntImg_Click(IntImg, New System.EventArgs())
 2:
         On Error GoTo 0
         Rs = Nothing
