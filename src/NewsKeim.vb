@@ -58,6 +58,7 @@ Public Class NewsKeim
         DbLangue.ConnectionTimeout = 15
         DbLangue.ConnectionString = "uid=sa;pwd=<password>;driver={SQL Server};server=203.0.113.10;database=Fabrikam_Sa;"
         DbLangue.Open()
+        Try
         Cmd = New ADODB.Command
         Cmd.ActiveConnection = DbLangue
         Cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
@@ -101,15 +102,18 @@ Public Class NewsKeim
         Cmd.CommandText = "Insert Into ReadingTracing (RecordNum,DateOfRead,TimeOfRead,Program,SerialNum,ProgramUser,ReadArt) " & "Values (?,?,?,?,?,'0',?)"
         Cmd.Parameters.Append(Cmd.CreateParameter("RecordNum", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , l))
         Cmd.Parameters.Append(Cmd.CreateParameter("DateOfRead", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Format(Now, "dd/MM/yyyy")))
-        Cmd.Parameters.Append(Cmd.CreateParameter("TimeOfRead", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 8, Format(Now, "hh:mm:ss")))
+        Cmd.Parameters.Append(Cmd.CreateParameter("TimeOfRead", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 8, Format(Now, "HH:mm:ss")))
         Cmd.Parameters.Append(Cmd.CreateParameter("Program", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 4000, "Ergasia " & Appl.PrgVer))
         Cmd.Parameters.Append(Cmd.CreateParameter("SerialNum", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 4000, VB.Right(Appl.SerialNo, 5)))
         ' Position 6 skips the five-character "Θέμα:" prefix that the designer puts in front of
         ' the title.
-        Cmd.Parameters.Append(Cmd.CreateParameter("ReadArt", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 4000, "Θεματα " & Norneto.News.Recno.Text & " " & Trim(Mid(ThemLbl.Text, 6, Len(ThemLbl.Text) - 6)) & " "))
+        Cmd.Parameters.Append(Cmd.CreateParameter("ReadArt", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 4000, "Θεματα " & Norneto.News.Recno.Text & " " & Trim(Mid(ThemLbl.Text, 6, Len(ThemLbl.Text) - 5)) & " "))
         Cmd.Execute()
         Cmd = Nothing
-        DbLangue.Close()
+        Finally
+            If Rst.State <> ADODB.ObjectStateEnum.adStateClosed Then Rst.Close()
+            DbLangue.Close()
+        End Try
         Rst = Nothing
         DbLangue = Nothing
 	End Sub
@@ -214,8 +218,9 @@ Public Class NewsKeim
         Exit Sub
 
 PrtBut_Err:
-        ' Any error skips the failing statement and carries on with the next one.
-        Resume Next
+        ' Any error stops printing and is shown to the user.
+        y = 0
+        MsgBox("Λάθος εκτύπωσης: " & Err.Description,, "Πρόβλημα Εκτύπωσης")
     End Sub
 
 
@@ -251,7 +256,7 @@ PrtBut_Err:
 
         ' With LineLimit, rechDernier gets the count of characters that fit in whole lines only.
         ' Mid is 1-based, so Mid(text, y + 1) starts at the same character as Substring(y).
-        e.Graphics.MeasureString(Mid(NewsTxt.Text, y + 1), f, New SizeF(w, s), crayon, rechDernier, lignesRemplies)
+        e.Graphics.MeasureString(Mid(NewsTxt.Text, y + 1), f, New SizeF(If(ComDlgPrint.Document.DefaultPageSettings.Landscape, s, w), If(ComDlgPrint.Document.DefaultPageSettings.Landscape, w, s)), crayon, rechDernier, lignesRemplies)
 
         If ComDlgPrint.Document.DefaultPageSettings.Landscape Then
             e.Graphics.DrawString(NewsTxt.Text.Substring(y, rechDernier), f, Brushes.Black, rectLandscape, crayon)
