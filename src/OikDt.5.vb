@@ -336,14 +336,14 @@ Partial Public Class OikDt
 	
 	Private Sub OprAsth_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OprAsth.Leave
         Dim Index As Short = OprAsth.GetIndex(eventSender)
-		' The field is forced to 0 whenever Kin.KdtAsth(Index) is zero, before it is normalized
+		' The field is forced to 0 whenever Kin.KdtAsth(Index * 3) is zero, before it is normalized
 		' and compared.
-		If Kin.KdtAsth(Index) = 0 Then
+		If Kin.KdtAsth(Index * 3) = 0 Then
 			OprAsth.Item(Index).Text = "0"
 		End If
 		FixNumTxt(OprAsth.Item(Index), 1, False)
 		' The rate is kept in tenths: 12.5 compares as 125.
-		If Not (RoundNum(CDbl(OprAsth.Item(Index).Text) * 10, 0) = Kin.KprAsth(Index)) Then
+		If Not (RoundNum(CDbl(OprAsth.Item(Index).Text) * 10, 0) = Kin.KprAsth(Index * 3)) Then
 			LoadFrmToKin()
 			CalcMis(Kin, 1, False, True, True)
 			LoadKinToFrm()
