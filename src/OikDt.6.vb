@@ -40,7 +40,7 @@ Partial Public Class OikDt
                 ' a month starting on Wednesday gives m = 2, so day 1 sits in Wores(2). The grid
                 ' has 42 slots, six weeks, so it always holds m, up to 31 days and the tail.
                 m = Weekday(d, FirstDayOfWeek.Monday) - 1
-                d = System.DateTime.FromOADate(d.ToOADate - m + 1)
+                d = System.DateTime.FromOADate(d.ToOADate - m - 1)
                 For i = 1 To m
                     d = System.DateTime.FromOADate(d.ToOADate + 1)
                     If Trim(Kin.Iores(Weekday(d, FirstDayOfWeek.Monday) - 1, 0)) <> "" And Trim(Kin.Iores(Weekday(d, FirstDayOfWeek.Monday) - 1, 1)) <> "" Then
