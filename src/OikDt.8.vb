@@ -116,8 +116,8 @@ Partial Public Class OikDt
                         ' Both ends are inclusive, so two ranges sharing only one day count as
                         ' overlapping. An empty entered slot (OADate 0) and an empty stored slot
                         ' (far-future sentinel) never overlap each other.
-                        If (D01(act1, 0) >= D02(act1, 0) And D01(act1, 0) <= D02(act1, 1)) Or (D01(act1, 1) >= D02(act1, 0) And D01(act1, 1) <= D02(act1, 1)) _
-                        Or (D02(act1, 0) >= D01(act1, 0) And D02(act1, 0) <= D01(act1, 1)) Or (D02(act1, 1) >= D01(act1, 0) And D02(act1, 1) <= D01(act1, 1)) Then
+                        If (D01(act1, 0) >= D02(act2, 0) And D01(act1, 0) <= D02(act2, 1)) Or (D01(act1, 1) >= D02(act2, 0) And D01(act1, 1) <= D02(act2, 1)) _
+                        Or (D02(act2, 0) >= D01(act1, 0) And D02(act2, 0) <= D01(act1, 1)) Or (D02(act2, 1) >= D01(act1, 0) And D02(act2, 1) <= D01(act1, 1)) Then
                             ' Answering Yes keeps True, and No returns False. flgint then ends
                             ' every loop, so the user is asked at most once.
                             ChkIdent = (MsgBox("Υπάρχει επικάλυψη ημερομηνιών. Σενέχεια;", vbInformation + vbYesNo, "ΠΡΟΣΟΧΗ") = vbYes)
