@@ -179,23 +179,27 @@ Partial Public Class OikHmer
 
 	Private Sub SaveBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveBut.Click
 		Dim I As Byte
+		Dim W As String
 
 		' Whmer is rebuilt with one digit for each of 31 cells from DatPos, so it is always 31
 		' characters long, even in shorter months.
-		Whmer = ""
+		W = ""
 		For I = 0 To 41
 			If I <= 30 Then
-				Whmer = Whmer & Xhmer(I + DatPos).CheckState
+				W = W & Xhmer(I + DatPos).CheckState
 				' A ticked day needs both a start and an end time. Otherwise an error is shown and
 				' the form stays open.
 				If Xhmer(I + DatPos).CheckState = System.Windows.Forms.CheckState.Checked And (Trim(Xora1(I + DatPos).Text) = "" Or Trim(Xora2(I + DatPos).Text) = "") Then
 					Call ErrMess(11, "", "", 0) : Exit Sub
 				End If
 			End If
+		Next
+		For I = 0 To 41
 			' Times are kept by grid cell, not by day of month, for all 42 cells.
 			Wores(I, 0) = Xora1(I).Text
 			Wores(I, 1) = Xora2(I).Text
 		Next
+		Whmer = W
 		Me.Dispose()
 	End Sub
 
