@@ -287,7 +287,7 @@ Partial Class OikHmer
         Me.Xora127.Name = "Xora127"
         Me.Xora127.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Xora127.Size = New System.Drawing.Size(50, 15)
-        Me.Xora127.TabIndex = 72
+        Me.Xora127.TabIndex = 82
         '
         'Xora227
         '
