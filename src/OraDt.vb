@@ -352,12 +352,12 @@ L0:
 	Private Sub Oeos1_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Oeos1.Leave
 		Dim Index As Short = Oeos1.GetIndex(eventSender)
 		FixOra(Oeos1(Index), False)
-		FixOrar()
 		If Index = 0 Then
 			For I = 1 To 4
 				If Trim(Oeos1(I).Text) = "" And Trim(Oeos1(0).Text) <> "ΡΕΠΟ" And Trim(Oeos1(0).Text) <> "ΑΡΓΙΑ" Then Oeos1(I).Text = Oeos1(0).Text
 			Next I
 		End If
+		FixOrar()
 	End Sub
 	
 	Private Sub Oeos2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Oeos2.Enter
@@ -369,12 +369,12 @@ L0:
 	Private Sub Oeos2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Oeos2.Leave
 		Dim Index As Short = Oeos2.GetIndex(eventSender)
 		FixOra(Oeos2(Index), False)
-		FixOrar()
 		If Index = 0 Then
 			For I = 1 To 4
 				If Trim(Oeos2(I).Text) = "" And Trim(Oeos2(0).Text) <> "ΡΕΠΟ" And Trim(Oeos2(0).Text) <> "ΑΡΓΙΑ" Then Oeos2(I).Text = Oeos2(0).Text
 			Next I
 		End If
+		FixOrar()
 	End Sub
 	
 	Private Sub SaveBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveBut.Click
