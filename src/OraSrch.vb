@@ -62,7 +62,7 @@ Partial Public Class OraSrch
         If Val(HourWeek.Text) = Hweek Then Exit Sub ' Αν δεν άλλαξε τίποτα
         Hweek = Val(HourWeek.Text)
         ' A changed filter restarts the listing from the first record.
-        AdoRslt.MoveFirst()
+        If AdoRslt.RecordCount > 0 Then AdoRslt.MoveFirst()
         GetNext()
     End Sub
 	
@@ -81,7 +81,7 @@ Partial Public Class OraSrch
         If Val(DaysWeek.Text) > 6 Or Trim(DaysWeek.Text) = "" Then DaysWeek.Text = "0"
         If Val(DaysWeek.Text) = Dweek Then Exit Sub ' Αν δεν άλλαξε τίποτα
         Dweek = Val(DaysWeek.Text)
-        AdoRslt.MoveFirst()
+        If AdoRslt.RecordCount > 0 Then AdoRslt.MoveFirst()
         GetNext()
 
     End Sub
