@@ -73,17 +73,18 @@ Partial Public Class Oristik
 
         ' After returning from the F3 search, a non-blank Gcode(0) is copied into the code box and
         ' validated, then focus moves to the next field.
-        If Keypr = System.Windows.Forms.Keys.F3 AndAlso Me.ActiveControl.Name = "Ccode" Then
-            Dim Index As Short = Ccode.GetIndex(eventSender)
+        If Keypr = System.Windows.Forms.Keys.F3 AndAlso Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
+            Dim Index As Short = Ccode.GetIndex(Me.ActiveControl)
             If Trim(Gcode(0)) <> "" Then
-                Ccode.Item(Ccode.GetIndex(eventSender)).Text = Trim(Gcode(0))
-                Ccode_Leave(Ccode.Item(Ccode.GetIndex(eventSender)), New System.EventArgs())
+                Ccode.Item(Index).Text = Trim(Gcode(0))
+                Ccode_Leave(Ccode.Item(Index), New System.EventArgs())
             End If
             If Index = 0 Then
                 Ccode.Item(1).Focus()
             Else
                 Ccode.Item(2).Focus()
             End If
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' Keypr is 0 only before any key has been recorded, so the first activation puts focus on
         ' the first code box.
@@ -143,7 +144,7 @@ Partial Public Class Oristik
                 Me.Text = Me.Text & " Προσωρινής Δήλωσης"
                 ' Example for an odd month such as 5: (5-1)/2 = 2, then 2*2+1 = 5, giving months 5
                 ' to 6.
-                Mon.Item(0).Text = CStr((Month(Sdate) - 1) / 2)
+                Mon.Item(0).Text = CStr((Month(Sdate) - 1) \ 2)
                 Mon.Item(0).Text = CStr(Val(Mon.Item(0).Text) * 2 + 1)
                 Mon.Item(1).Text = CStr(Val(Mon.Item(0).Text) + 1)
             Case 1
@@ -209,7 +210,7 @@ Partial Public Class Oristik
                     Exodos()
                 Case System.Windows.Forms.Keys.F3
                     eventArgs.Handled = True
-                    If Me.ActiveControl.Name = "Ccode" AndAlso Ccode.GetIndex(eventSender) <= 1 Then
+                    If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" AndAlso Ccode.GetIndex(Me.ActiveControl) <= 1 Then
                         LbCompSrch.MdiParent = Main
                         LbCompSrch.Show()
                     End If
