@@ -7,6 +7,7 @@ Public Class ParagTm
     Dim RstRslt As New Recordset
     Dim Keypr, FldCnt As Int16
     Dim Wdate As Date
+    Dim ChkLast As Date
     Dim DayWeek, I As Byte
 
     ''' <summary>
@@ -29,16 +30,18 @@ Public Class ParagTm
 
         FixNumTxt(Mon(Index), 0, False)
         ' Leaving the start month proposes an end five months later, and the end is capped at five
-        ' months after the start. A value of 0 or above 12 falls back to the month of Sdate.
-        ' Example: start 9 proposes 14, which becomes Month(Sdate).
+        ' months after the start and at 12. A start of 0 or above 12 falls back to the month of
+        ' Sdate; an end before the start becomes the start. Example: start 9 proposes 14, which
+        ' becomes 12.
+        If Val(Mon(0).Text) = 0 Or Val(Mon(0).Text) > 12 Then Mon(0).Text = Month(Sdate)
         If Index = 0 Then Mon(1).Text = Val(Mon(0).Text) + 5
         If Index = 1 Then
             If Val(Mon(1).Text) - Val(Mon(0).Text) > 5 Then
                 Mon(1).Text = Val(Mon(0).Text) + 5
             End If
         End If
-        If Val(Mon(0).Text) = 0 Or Val(Mon(0).Text) > 12 Then Mon(0).Text = Month(Sdate)
-        If Val(Mon(1).Text) = 0 Or Val(Mon(1).Text) > 12 Then Mon(1).Text = Month(Sdate)
+        If Val(Mon(1).Text) > 12 Then Mon(1).Text = 12
+        If Val(Mon(1).Text) < Val(Mon(0).Text) Then Mon(1).Text = Mon(0).Text
     End Sub
 
     Private Sub Etos_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Etos.Enter
@@ -252,6 +255,7 @@ Public Class ParagTm
         Dim Yperw As String
         Dim LastData As Date
         Dim Answer As Boolean
+        Dim InTrans As Boolean
         Dim Rst As New ADODB.Recordset
         Dim TmRange(2) As String
         Dim TmDates(1) As Date
@@ -299,6 +303,9 @@ Public Class ParagTm
             Do
                 ChkTm(Rst, TmDates, Answer)
                 If Answer = True Then
+                    LastData = ChkLast
+                    MisCon.BeginTrans()
+                    InTrans = True
                     FindEnd(LastData, Rst)
                     ' TmcDays − TmeDays, then TmEpil, picks the generator. Combinations not listed
                     ' write nothing for that department, although ChkTm and FindEnd have already
@@ -324,6 +331,8 @@ Public Class ParagTm
                                     Bardia(TmDates, Prg, Bard)
                             End Select
                     End Select
+                    MisCon.CommitTrans()
+                    InTrans = False
                 End If
                 RstRslt.MoveNext()
                 ProBar.Value = ProBar.Value + 1
@@ -338,6 +347,9 @@ Public Class ParagTm
 ' Any error ends the loop, skips the remaining departments and reports the error number and text.
 Err_Renamed:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+        If InTrans Then MisCon.RollbackTrans()
+        If RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
+        If Rst.State <> ObjectStateEnum.adStateClosed Then Rst.Close()
 L1:
         ProBar.Value = 0
         On Error GoTo 0
@@ -373,6 +385,7 @@ L1:
                 Ok = False
             End If
         End If
+        ChkLast = LastData
         Rslt.Close()
 
 
@@ -384,7 +397,7 @@ L1:
     ''' none of the opening Sunday turns in the generators fire.
     ''' </summary>
     Private Sub FindEnd(ByRef LastDat As Date, ByRef Rslt As ADODB.Recordset)
-        Dim Prg() As String
+        Dim Prg(4) As String
 
         DayWeek = 0
 
