@@ -266,6 +266,9 @@ Partial Public Class ParamDt
         LastIndex = EpiTab.SelectedIndex
     End Sub
     Private Sub ParamDt_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+        Static FirstDone As Boolean
+        If FirstDone Then Exit Sub
+        FirstDone = True
         EpiTab.SelectedIndex = 0
         If Etos.Enabled Then
             Etos.Focus()
@@ -489,6 +492,7 @@ ErrorHandler:
             ' Delete mode (Ergasia(12) = 3) skips this check. Otherwise the year must be four
             ' characters, and the lock year must be four characters or 0. The zero value "0" is
             ' what the year Leave handlers produce for any bad input.
+            LockEtos_Leave(LockEtos, New System.EventArgs())
             If Len(VB.Trim(Etos.Text)) <> 4 Or (Len(VB.Trim(LockEtos.Text)) <> 4 And CShort(LockEtos.Text) <> 0) Then
                 ErrMess(11, "", "", 0) : Exit Sub
             End If
