@@ -744,6 +744,13 @@ L0:     Resume Next
             Prt.FixTitles("Περιγραφή Πεδίου                        |      Αξία|   Ποσοστό|   Κλάσεις|   Κλάσεις|", 1, True)
             Prt.Initprint(85, 2, 0, 0, True, True, False, "", "Sample Firm Ltd", "")
             Prt.PictPages()
+            ' Put the cursor back after the last shown record, where GetNext left it.
+            If RecNos(13) <> 0 Then
+                AdoRslt.Bookmark = RecNos(13)
+            Else
+                AdoRslt.MoveLast()
+            End If
+            AdoRslt.MoveNext()
         Else
             ' A blank row has nothing to print, so message 18 is shown instead.
             ErrMess(18, "", "", 0)
