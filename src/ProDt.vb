@@ -384,9 +384,10 @@ ERR_LOAD:
         If Not IsErr Then Me.Close()
         Exit Sub
 SAVE_ERR:
-        ' For error -2147217900, IsErr keeps the form open. For any other error the message is
-        ' shown and the form still closes after Resume Next.
+        ' For error -2147217900, ErrMess(7) is shown. For any other error the message is
+        ' shown. In both cases IsErr keeps the form open.
         If Err.Number = -2147217900 Then ErrMess(7, "", "", 0) : IsErr = True Else MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+        IsErr = True
         Resume Next
     End Sub
     Private Sub LoadIka()
