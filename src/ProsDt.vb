@@ -14,8 +14,11 @@ Partial Public Class ProsDt
 	Private Sub ProsDt_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
 
-        ' The boxes are refilled from the arrays on every activation. Text typed since the last
-        ' SaveData is replaced by the stored values.
+        ' The boxes are filled from the arrays on the first activation only, so text typed
+        ' since the last SaveData is kept when the form is activated again.
+        Static Filled As Boolean
+        If Filled Then Exit Sub
+        Filled = True
         Call LoadData()
     End Sub
 
@@ -156,7 +159,7 @@ L0:
 
             Case System.Windows.Forms.Keys.F10
                 eventArgs.Handled = True
-                Call SaveBut_Click(SaveBut, New System.EventArgs())
+                If SaveBut.Enabled Then Call SaveBut_Click(SaveBut, New System.EventArgs())
                 KeyCode = 0
         End Select
         ' KeyPr keeps the last key. It is 0 for Enter, Down, Up and F10.
@@ -280,14 +283,14 @@ L0:
         Me.Close()
         Exit Sub
 L0:
-        ' This error number gets its own message through ErrMess. Resume then runs the failed
-        ' Execute statement again.
+        ' This error number gets its own message through ErrMess. The form then stays open so
+        ' the user can save again.
         If Err.Number = -2147217900 Then
             Call ErrMess(7, "", "", 0)
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         End If
-        Resume
+        Exit Sub
     End Sub
 
 End Class
