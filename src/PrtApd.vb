@@ -31,7 +31,7 @@ Partial Public Class PrtApd
 		' A year shorter than 4 digits falls back to the year of Sdate.
 		If Len(Trim(Etos.Text)) < 4 Then Etos.Text = CStr(Year(Sdate))
 		FixAll()
-		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606
+		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606 Else PrtFree.Enabled = True
 	End Sub
 	
 	Private Sub HlpImg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles HlpImg.Click
@@ -94,7 +94,7 @@ Partial Public Class PrtApd
 					Find(d + 6).Enabled = False
 				Else
 					If Apods(d).Text = "" Then
-                        Apod(d) = "0,1,2,3,6,8,9"
+                        Apod(d) = "0,1,2,3,6,8,12"
                         Apods(d).Text = "ΤΑ,ΔΠ,ΔΧ,ΕΑ,ΑΛ,ΑΝ,ΑΣ"
                     End If
                     Find(d + 6).Enabled = True
@@ -110,7 +110,7 @@ Partial Public Class PrtApd
 		End If
 		' The same check runs on leaving the year, the month and the declaration type, so it
 		' applies whichever is edited last. It narrows slot 0 to code 8 and turns off free months.
-		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606
+		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606 Else PrtFree.Enabled = True
 	End Sub
 	
 	Private Sub PrtFree_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtFree.CheckStateChanged
@@ -134,7 +134,7 @@ Partial Public Class PrtApd
 		' print never receives it.
 		PrtAllEpid.Enabled = Eidos.SelectedIndex = 2
 		If Not PrtAllEpid.Enabled Then PrtAllEpid.CheckState = System.Windows.Forms.CheckState.Unchecked
-		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606
+		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606 Else PrtFree.Enabled = True
 	End Sub
 	
 	Private Sub Eidos_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Eidos.DropDown
@@ -572,7 +572,7 @@ Partial Public Class PrtApd
                 Loop Until RstRslt.EOF = True
             End If
             RstRslt.Close()
-            EpilSt = Microsoft.VisualBasic.Left(EpilSt, Len(EpilSt) - 1)
+            If Len(EpilSt) > 0 Then EpilSt = Microsoft.VisualBasic.Left(EpilSt, Len(EpilSt) - 1)
         End If
         ' ApdSel 2 becomes 2 or 3 by the popup entry (1 or 2) and is set back to 2 after the call.
         If ApdSel = 2 Then ApdSel = (ApdSel + PopSelected) - 1
