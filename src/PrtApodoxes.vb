@@ -81,10 +81,11 @@ Public Class PrtApodoxes
         If IsNothing(RstRslt) Then Exit Sub
         Select Case index
             Case 0, 1
-                ' A blank code only clears the name and returns before FixAll, so the branch and
-                ' employee fields keep their current state.
+                ' A blank code clears the name and runs FixAll before returning, so the branch and
+                ' employee fields follow the new company range.
                 If Trim(Ccode(index).Text) = "" Then
                     Cepon(index).Text = ""
+                    FixAll()
                     Exit Sub
                 Else
                     With RstRslt
@@ -271,6 +272,7 @@ Public Class PrtApodoxes
                     End If
                     Ccode(0).Focus()
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 on first load and after Enter, arrows or F10, so activation then puts focus
         ' back on the first company box.
@@ -352,16 +354,16 @@ Public Class PrtApodoxes
                     Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True)
                     KeyCode = 0
                 Case eKeys.ArrowUp
-                    eventArgs.Handled = True
                     ' While the kind combo is dropped down, the arrows stay with its list instead
                     ' of moving between fields.
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyUp(Me, FldCnt, ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
                 Case eKeys.ArrowDown
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
