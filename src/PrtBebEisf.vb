@@ -101,9 +101,9 @@ Public Class PrtBebEisf
                 RstRslt.Close()
             Case 2
                 Ycode(2).Text = Trim(Ycode(2).Text)
-                ' Pads the mask to 10 characters with "*". For example, "12" becomes "12********".
+                ' Pads the mask to 4 characters with "*". For example, "12" becomes "12**".
                 ' The trim on the line above makes Len count only real characters.
-                Ycode(2).Text = Trim(Ycode(2).Text) & New String("*", 10 - Len(Ycode(2).Text))
+                Ycode(2).Text = Trim(Ycode(2).Text) & New String("*", 4 - Len(Ycode(2).Text))
         End Select
         FixAll()
     End Sub
