@@ -381,7 +381,7 @@ Partial Public Class PrtEpidEisf
 			If EntypaArr(2) <> "" And EntypaArr(2) <> New String("*"c, 10) Then Query = Query & " And Ecode Like '" & SqlText(Trim(EntypaArr(2))) & "'"
 		End If
 		' This row order defines the positions matched against ErgStr.
-		Query = Query & " Order By Eepon"
+		Query = Query & " Order By Eepon,Ecode"
 		RstRslt.Open(Query, (MisCon), CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
 		
 		If RstRslt.RecordCount > 0 Then
