@@ -186,8 +186,8 @@ Public Class PrtEpidot
 		Dim CallPrt As New Entypa
 		' Rejects a span of more than three months or an empty company. Example: 2023/11 to 2024/1
 		' gives (1)*12 + 1 - 11 = 2 and is accepted. An end before the start gives a negative span
-		' and passes this check.
-		If (Val(EosEtos.Text) - Val(ApoEtos.Text)) * 12 + Val(EosMon.Text) - Val(ApoMon.Text) > 2 Or Trim(Ccode.Text) = "" Then
+		' and is rejected too.
+		If (Val(EosEtos.Text) - Val(ApoEtos.Text)) * 12 + Val(EosMon.Text) - Val(ApoMon.Text) > 2 Or (Val(EosEtos.Text) - Val(ApoEtos.Text)) * 12 + Val(EosMon.Text) - Val(ApoMon.Text) < 0 Or Trim(Ccode.Text) = "" Then
 			ErrMess(11, "", "", 0)
 			Exit Sub
 		End If
@@ -241,9 +241,9 @@ Public Class PrtEpidot
 		Exit Sub
 ErrorHandler: 
 		MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-		' Resume Next continues after the failing line, so the report window can still open after
-		' an error.
-		Resume Next
+		' After an error the recordset is closed and the report window is not opened.
+		If RstRslt.State = ObjectStateEnum.adStateOpen Then RstRslt.Close()
+		Exit Sub
 	End Sub
 	
 	Private Sub ApoMon_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ApoMon.Enter
