@@ -144,6 +144,7 @@ Public Class PrtKartPlhr
 				
 				If Trim(Ccode(Cindex).Text) = "" Then
 					Cepon(Cindex).Text = ""
+					FixAll()
 					Exit Sub
 				Else
 					OpenRslt("Select Cepon From Company Where Ccode=?", Trim(Ccode(Cindex).Text))
@@ -194,7 +195,7 @@ Public Class PrtKartPlhr
 				
 			Case 2 ' Μάσκα
 				Ycode(2).Text = Trim(Ycode(2).Text)
-				Ycode(2).Text = Ycode(2).Text & New String("*", 10 - Len(Ycode(2).Text))
+				Ycode(2).Text = Ycode(2).Text & New String("*", 4 - Len(Ycode(2).Text))
 		End Select
 		
 		FixAll()
