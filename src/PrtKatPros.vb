@@ -28,6 +28,7 @@ Partial Public Class PrtKatPros
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
+                    fixall()
                     Exit Sub
                 Else
                     ' An unknown code clears both the code and its name, so a range bound is never
@@ -65,8 +66,9 @@ Partial Public Class PrtKatPros
         ' The branch range is applied only when some branch field is set. An all-'*' mask means no
         ' mask.
         If Ycode(0).Text <> "" Or Ycode(1).Text <> "" Or (Ycode(2).Text <> "" And Ycode(2).Text <> StrDup(4, "*")) Then
-            Sql &= " And Ergaz.Eypo>='" & SqlStr(Trim(Ycode(0).Text)) & "' And Ergaz.Eypo<='" & SqlStr(Trim(Ycode(1).Text)) & "'"
-            If Ycode(2).Text <> "" And Ycode(2).Text <> StrDup(4, "*") Then Sql &= " And Ergaz.Eypo Like '" & SqlStr(Trim(Ycode(2).Text)) & "'"
+            If Trim(Ycode(0).Text) <> "" Then Sql &= " And Ergaz.Eypo>='" & SqlStr(Trim(Ycode(0).Text)) & "'"
+            If Trim(Ycode(1).Text) <> "" Then Sql &= " And Ergaz.Eypo<='" & SqlStr(Trim(Ycode(1).Text)) & "'"
+            If Ycode(2).Text <> "" And Ycode(2).Text <> StrDup(4, "*") Then Sql &= " And Ergaz.Eypo Like '" & SqlStr(Replace(Trim(Ycode(2).Text), "*", "%")) & "'"
         End If
         Sql &= " Order By Ergaz.Ccode,Ergaz.Eypo,Ergaz.Eepon,Ergaz.Eonoma"
         RstRslt.Open(Sql, MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
