@@ -48,6 +48,7 @@ Public Class PrtKostApoz
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
+                    FixAll()
                     Exit Sub
                 Else
                     AdoRs.Open("Select Cepon From Company Where Ccode='" + Replace(Trim(Ccode(Index).Text), "'", "''") + "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
@@ -614,7 +615,7 @@ Errorhandler:
                             Wstr = New String(" ", 11 - Len(Wstr)) + Wstr
                             Lin = Lin & Wstr
                             Prt.PutLine(Lin & "2    ", AdoRs.Fields(0).Value & New String(" ", 47 - Len(AdoRs.Fields(0).Value)) & AdoRs.Fields(0).Value & New String(" ", 10 - Len(AdoRs.Fields(0).Value)) & AdoRs.Fields(1).Value & New String(" ", 10 - Len(AdoRs.Fields(1).Value)))
-                            YpoSum = YpoSum + NewRec.Sapod
+                            YpoSum = YpoSum + CInt(NewRec.Sapod * rate)
                         End If
                     End If
                 End If
