@@ -1376,13 +1376,15 @@ Partial Public Class PrtMazYEKA
                         PrintLine(1, "<f_comments/>")
 
                         ' Lepon is split at its first space, with the text before it as surname
-                        ' and the text after it as first name. If there is no space, SpPos is 0,
-                        ' and Left with length -1 raises an error that ends the run.
+                        ' and the text after it as first name. If there is no space, the whole
+                        ' text is the surname and the first name is empty.
                         SpPos = InStr(1, RstDat(0).Fields(RstDat(0).Fields.Count - 4).Value, " ")
+
+                        If SpPos = 0 Then SpPos = Len(RstDat(0).Fields(RstDat(0).Fields.Count - 4).Value) + 1
 
                         PrintLine(1, "<f_eponymo_idiotitas>" & ConvStrUtf(Trim(Strings.Left(RstDat(0).Fields(RstDat(0).Fields.Count - 4).Value, SpPos - 1))) & "</f_eponymo_idiotitas>")
 
-                        PrintLine(1, "<f_onoma_idiotitas>" & ConvStrUtf(Trim(Strings.Right(RstDat(0).Fields(RstDat(0).Fields.Count - 4).Value, Len(RstDat(0).Fields(RstDat(0).Fields.Count - 4).Value) - SpPos))) & "</f_onoma_idiotitas>")
+                        PrintLine(1, "<f_onoma_idiotitas>" & ConvStrUtf(Trim(Mid(RstDat(0).Fields(RstDat(0).Fields.Count - 4).Value, SpPos + 1))) & "</f_onoma_idiotitas>")
 
                         PrintLine(1, "<f_idiotita_idiotitas>" & ConvStrUtf("ΛΟΓΙΣΤΗΣ") & "</f_idiotita_idiotitas>")
 
@@ -1478,7 +1480,7 @@ ExitSub:
         If RstDat(0).State = 1 Then RstDat(0).Close()
 
 
-        RstRslt.Close()
+        If RstRslt.State = 1 Then RstRslt.Close()
 
         RstDat(0) = Nothing
 
