@@ -691,7 +691,12 @@ WrtApolOrismErxEx:
             MyRecSt(0).Close()
         End If
 
-        RstRslt.Close()
+        If RstRslt.State = 1 Then
+            RstRslt.Close()
+        End If
+        If MyRecSt(1).State = 1 Then
+            MyRecSt(1).Close()
+        End If
         MyRecSt(1) = Nothing
 
         On Error GoTo 0
