@@ -301,9 +301,9 @@ Partial Public Class PrtMazYEKA
                         Lb.PutLine(MinPr & "2    ", RstRslt.Fields(0).Value & New String(" ", 47 - Len(RstRslt.Fields(0).Value)) & RstRslt.Fields(0).Value & New String(" ", 10 - Len(RstRslt.Fields(0).Value)) & RstRslt.Fields(1).Value & New String(" ", 10 - Len(RstRslt.Fields(1).Value)))
                     End If
                     ' The first character of Eflags marks the ID type, and a character code of 1
-                    ' counts as unset. Eflags must not be empty here, because Asc on the empty
-                    ' string that Mid returns raises an error.
-                    If Asc(Mid(Rsyp.Fields(1).Value, 1, 1)) - 1 = 0 Then
+                    ' counts as unset. An empty Eflags is also reported as unset, and Asc is not
+                    ' called on the empty string that Mid returns, since that raises an error.
+                    If Mid(Rsyp.Fields(1).Value, 1, 1) = "" OrElse Asc(Mid(Rsyp.Fields(1).Value, 1, 1)) - 1 = 0 Then
                         LnDat = "Κενός τύπος ταυτότητας"
                         LnDat = LnDat & New String(" ", 40 - Len(LnDat))
                         'Employee ID
