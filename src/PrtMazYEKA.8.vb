@@ -43,6 +43,7 @@ BL0:
                             ' The file and its header are created only when the first employee
                             ' with a detail row is found, so an empty selection produces no file.
                             FlHeader(Rslt, OneFnd)
+                            If Not OneFnd Then GoTo EndHere
                             OneFnd = True
                         End If
                         IkaCode = Rslt(0).Fields(Rslt(0).Fields.Count - 6).Value
@@ -93,6 +94,10 @@ BL0:
                         PrintLine(1, "<f_comments>" & ConvStrUtf(Trim(Parat.Text)) & "</f_comments>")
                         PrintLine(1, "</ErgazomenoiE9>")
                     Else : ErrMess(99, "", "", 0)
+                        If OneFnd Then
+                            FileClose(1)
+                            Kill(FlExtName)
+                        End If
                         GoTo EndHere
                     End If
                     Rslt(0).Close()
@@ -119,7 +124,7 @@ EndHere:
         ' State 1 means open; the detail recordset can still be open after an abort or an error
         ' inside the loop.
         If Rslt(0).State = 1 Then Rslt(0).Close()
-        RstRslt.Close()
+        If RstRslt.State = 1 Then RstRslt.Close()
         Erase Rslt
         On Error GoTo 0
     End Sub
@@ -189,7 +194,7 @@ EndHere:
         ComDlgOpen.FileName = ""
         ComDlgOpen.Filter = "Κείμενα (Txt, Rtf, Pdf, Doc, Xls)|*.txt;*.rtf;*.pdf;*.doc;*.xls;*.docx;*.xlsx"
         ComDlgOpen.FilterIndex = 1
-        ComDlgOpen.ShowDialog()
+        If ComDlgOpen.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then GoTo EndHere
         ' Paths longer than 50 characters are rejected, and FlName keeps its previous value.
         If VB.Len(ComDlgOpen.FileName) > 50 Then
             ErrMess(15, "", "", 0)
