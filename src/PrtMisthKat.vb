@@ -517,7 +517,7 @@ Public Class PrtMisthKat
         Ecode(2).Enabled = Ycode(0).Enabled
         Find(2).Enabled = Ycode(0).Enabled : Find(3).Enabled = Ycode(0).Enabled
         Find(4).Enabled = Ycode(0).Enabled : Find(5).Enabled = Ycode(0).Enabled
-        If Ccode(0).Text <> Ccode(1).Text Then
+        If Not Ycode(0).Enabled Then
             Ycode(0).Text = "" : Ycode(1).Text = "" : Ycode(2).Text = New String("*", Ycode(2).MaxLength)
             Yaddr(0).Text = "" : Yaddr(1).Text = ""
             Ecode(0).Text = "" : Ecode(1).Text = "" : Ecode(2).Text = New String("*", Ecode(2).MaxLength)
