@@ -405,7 +405,7 @@ Partial Public Class PrtOik
                     Else
                         OikChLn = New String(" ", 41)
                     End If
-                    If OldPcode <> RstRslt.Fields(10).Value Then OikChLn = OikChLn & RstRslt.Fields(1).Value & New String(" ", 51 - Len(RstRslt.Fields(1).Value))
+                    If OldComp <> RstRslt.Fields(9).Value Or OldPcode <> RstRslt.Fields(10).Value Then OikChLn = OikChLn & RstRslt.Fields(1).Value & New String(" ", 51 - Len(RstRslt.Fields(1).Value))
                     ' A header line fills only the first two key slots: the company code padded to
                     ' 47, then company+project. Every printed line is 119 text columns followed by
                     ' a 5-character marker ("1^   ", "1#   " or "2    ").
@@ -447,6 +447,7 @@ Partial Public Class PrtOik
         On Error GoTo 0
         Exit Sub
 ErrorHandler:
+        If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
         ' Error 364 is not shown to the user.
         If Err.Number <> 364 Then MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
     End Sub
@@ -493,14 +494,19 @@ ErrorHandler:
         Find(3).Enabled = Pcode(0).Enabled
         Find(4).Enabled = Pcode(0).Enabled
         Find(5).Enabled = Pcode(0).Enabled
-        ' When the company range differs, the project selection is reset and its mask goes back to
-        ' all stars. Worker fields keep their text and are only disabled.
+        ' When the company range differs, the project and worker selections are reset and their
+        ' masks go back to all stars.
         If Ccode(0).Text <> Ccode(1).Text Then
             Pcode(0).Text = ""
             Pcode(1).Text = ""
             Pcode(2).Text = New String("*", Pcode(2).MaxLength)
             Pper(0).Text = ""
             Pper(1).Text = ""
+            Ecode(0).Text = ""
+            Ecode(1).Text = ""
+            Ecode(2).Text = New String("*", Ecode(2).MaxLength)
+            Eepon(0).Text = ""
+            Eepon(1).Text = ""
         End If
     End Sub
 
