@@ -433,7 +433,7 @@ Public Class PrtOikApd
 			
             RstRslt.Close()
             ' Drops the trailing comma after the last quoted code.
-            ErgSel = Strings.Left(ErgSel, Len(ErgSel) - 1)
+            If ErgSel <> "" Then ErgSel = Strings.Left(ErgSel, Len(ErgSel) - 1)
         End If
 		
         LbOik.PrtOikApd(Ccode0(0), Ccode0(1), Ccode0(2), Pcode0(0), Pcode0(1), Pcode0(2), Val(Etos.Text), Val(Mon.Text), Eidos.SelectedIndex, Apod(0).SelectedIndex, Apod(1).SelectedIndex, ErgSel, PrtTeka.CheckState = CheckState.Checked)
