@@ -49,6 +49,7 @@ Partial Public Class PrtOikApod
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
+                    FixAll()
                     Exit Sub
                 Else
                     ' An unknown code clears both the field and its name, so a stale code cannot
@@ -152,7 +153,7 @@ Partial Public Class PrtOikApod
                         If Index = 0 Then Pcode(1).Focus() Else Pcode(2).Focus()
                     End If
             End Select
-
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
 
         End If
         If KeyPr = 0 Then Ccode(0).Focus()
@@ -256,6 +257,7 @@ Partial Public Class PrtOikApod
                     End If
                 Case 121 'F10
                     eventArgs.Handled = True
+                    PopSelected = 1 ' F10 runs the first button, the screen.
                     Call PrtData()
                     KeyCode = 0
             End Select
