@@ -58,9 +58,10 @@ Public Class PrtOikBeb
 
         Select Case Index
             Case 0, 1
-                ' Empty input clears the name and returns before FixAll.
+                ' Empty input clears the name, runs FixAll and returns.
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
+                    FixAll()
                     Exit Sub
                 End If
                 Rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
@@ -382,14 +383,19 @@ Public Class PrtOikBeb
         Find(4).Enabled = Ecode(0).Enabled
         Find(5).Enabled = Ecode(0).Enabled
 
-        ' A changed company range drops any project selection and restores the match-all mask.
-        ' Employee fields are kept as they are.
+        ' A changed company range drops any project and employee selection and restores the
+        ' match-all masks.
         If Ccode(0).Text <> Ccode(1).Text Then
             Pcode(0).Text = ""
             Pcode(1).Text = ""
             Pcode(2).Text = New String("*", Pcode(2).MaxLength)
             Pper(0).Text = ""
             Pper(1).Text = ""
+            Ecode(0).Text = ""
+            Ecode(1).Text = ""
+            Ecode(2).Text = New String("*", Ecode(2).MaxLength)
+            Eepon(0).Text = ""
+            Eepon(1).Text = ""
         End If
     End Sub
     Private Sub PrtData()
