@@ -448,13 +448,13 @@ Public Class PrtOikOraria
             Loop Until RstRslt.EOF
             PrintLine(1, "</Amoes>")
         Else
-            ErrMess(18, "", "", 0)
+            ErrMess(18, "", "", 0) : RstRslt.Close() : FileClose(1) : Exit Sub
         End If
         RstRslt.Close()
         FileClose(1)
 
 
-        ' The upload dialog needs both codes. This check runs even after the no-data message.
+        ' The upload dialog needs both codes. This check runs only when records were written.
         If Trim(ProjCode) <> "" And Trim(ProjPass) <> "" _
             Then InterOikodom.ShowDialog() Else ErrMess(81, "", "", 0)
 
@@ -462,6 +462,8 @@ Public Class PrtOikOraria
         Exit Sub
 FoErr1:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
+        FileClose(1)
+        If (RstRslt.State And ObjectStateEnum.adStateOpen) <> 0 Then RstRslt.Close()
         On Error GoTo 0
     End Sub
     ''' <summary>
@@ -589,7 +591,7 @@ FoErr1:
             Loop Until RstRslt.EOF
             PrintLine(1, "</Amoes>")
         Else
-            ErrMess(18, "", "", 0)
+            ErrMess(18, "", "", 0) : RstRslt.Close() : FileClose(1) : Exit Sub
         End If
         RstRslt.Close()
         FileClose(1)
@@ -600,6 +602,8 @@ FoErr1:
         Exit Sub
 FoErr2:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
+        FileClose(1)
+        If (RstRslt.State And ObjectStateEnum.adStateOpen) <> 0 Then RstRslt.Close()
         On Error GoTo 0
     End Sub
 End Class
