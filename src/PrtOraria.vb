@@ -381,6 +381,7 @@ Public Class PrtOraria
         FixOria(TmpCcode, TmpLcode, TmpCrit, 10)
         FixOria(TmpEcode, TmpLecode, TmpEcrit, 10)
         FixOria(TmpYpo, TmpLypo, TmpYcrit, 4)
+        If Trim(Hmer(0).Text) = "" Or Trim(Hmer(1).Text) = "" Then ErrMess(11, "", "", 0) : Return
         Dates(0) = CDate(Hmer(0).Text) : Dates(1) = CDate(Hmer(1).Text)
         ' Only spans inside one year whose months differ by at most one pass: 15/03 to 10/04 is
         ' accepted, while 01/01 to 31/03 and 20/12 to 05/01 are refused.
@@ -408,7 +409,7 @@ Public Class PrtOraria
                 Loop
             End If
             RstRslt.Close()
-            IsErg = Microsoft.VisualBasic.Left(IsErg, Len(IsErg) - 1)
+            If IsErg <> "" Then IsErg = Microsoft.VisualBasic.Left(IsErg, Len(IsErg) - 1)
         End If
         SqlStr = "Select KinsHmer.*,Kins.Kypo,Ypo.Yaddr,Ergaz.Eepon,Ergaz.Eonoma,Cepon From (((KinsHmer Inner Join Kins On KinsHmer.Ccode=Kins.Ccode And KinsHmer.Ecode=Kins.Ecode And KinsHmer.Xetos=Kins.Ketos And Kinshmer.Xmonth=Kins.Kmonth) Inner Join Ypo On Ypo.Ccode=Kins.Ccode And Ypo.Ycode=Kins.Kypo) Inner Join Ergaz On Kins.Ccode=Ergaz.Ccode And Ergaz.Ecode=Kins.Ecode) Inner Join Company On Company.Ccode=Kins.Ccode " & _
                 "Where KinsHmer.Xetos=" & Year(Dates(0)) & " And (KinsHmer.Xmonth=" & Month(Dates(0)) & " Or KinsHmer.Xmonth=" & Month(Dates(1)) & ") " & _
