@@ -206,6 +206,7 @@ Partial Public Class PrtOrist
                     Epilbut_Click(Epilbut, New System.EventArgs())
                 Case System.Windows.Forms.Keys.F10
                     eventArgs.Handled = True
+                    PopSelected = 1 ' F10 runs the first button, the screen.
                     PrtData()
                     KeyCode = 0
             End Select
@@ -241,7 +242,7 @@ Partial Public Class PrtOrist
         End If
         ' For transfers the toolbar button is folded into the mode: the screen button (PopSelected
         ' 1) keeps OristSel at 2, and the printer button (PopSelected 2) makes it 3.
-        If OristSel = 2 Then OristSel = OristSel + PopSelected - 1
+        If OristSel = 2 And PopSelected = 2 Then OristSel = 3
         If OristSel = 1 Then
             'μισθωτές,ελευθερ επαγγελ και τέλος
             PopStr = "Μισθωτές Υπηρ.|Ελεύθερα Επαγγ.|Έξοδος|"
@@ -267,17 +268,17 @@ Partial Public Class PrtOrist
                         PopStr = "Μισθωτές Υπηρ.|Ελεύθερα Επαγγ.|Αμοιβές ΔΣ|Έξοδος|"
                         LbPopUp.ShowDialog()
                         ' A PopSelected of 0 means no choice was made, so the run stops.
-                        If PopSelected = 0 Then Exit Sub
+                        If PopSelected = 0 Then OristSel = 2 : Exit Sub
                         If PopSelected <> 4 Then WrtAnalyt2012(CurCode(0), CurCode(1), CurCode(2), CShort(Val(Etos.Text)), Oikodom.CheckState = CheckState.Checked, Comps, WrtAuto.CheckState = CheckState.Checked, PopSelected)
                     Case 2014
                         PopStr = "Μισθωτές Υπηρ.|Ελεύθερα Επαγγ.|Έξοδος|"
                         LbPopUp.ShowDialog()
-                        If PopSelected = 0 Then Exit Sub
+                        If PopSelected = 0 Then OristSel = 2 : Exit Sub
                         If PopSelected <> 3 Then WrtAnalyt2014(CurCode(0), CurCode(1), CurCode(2), CShort(Val(Etos.Text)), Oikodom.CheckState = CheckState.Checked, Comps, WrtAuto.CheckState = CheckState.Checked, PopSelected)
                     Case Is >= 2015
                         PopStr = "Μισθωτές Υπηρ.|Ελεύθερα Επαγγ.|Έξοδος|"
                         LbPopUp.ShowDialog()
-                        If PopSelected = 0 Then Exit Sub
+                        If PopSelected = 0 Then OristSel = 2 : Exit Sub
                         If PopSelected <> 3 Then WrtAnalyt2015(CurCode(0), CurCode(1), CurCode(2), CShort(Val(Etos.Text)), Oikodom.CheckState = CheckState.Checked, Comps, WrtAuto.CheckState = CheckState.Checked, PopSelected, PrtZero.CheckState = CheckState.Checked, MetAll.CheckState = CheckState.Checked)
                 End Select
 
