@@ -423,6 +423,7 @@ NextRst:
 			CalcMis(Prtkin, 0, False, False, False)
 		Else
             If (Prtkin.Kscode = "" And Prtkin.Kspin = "") Or Prtkin.IactSymb = 0 Then
+                Wpos = 0
                 For I = 0 To 199
                     If Mid(CStr(RstRslt.Fields(21).Value), 1, 4) = Ccod(I) Then
                         Wpos = Cpos(I) / 100 : Exit For
@@ -438,8 +439,8 @@ NextRst:
 			Do
 				Prtkin.Kmisthos = CInt(Prtkin.Kmisthos + Wnum / 2)
 				Call CalcMis(Prtkin, 0, False, False, False)
-				Wnum = Math.Abs(Prtkin.Splhr - Wplhr)
-				If Wnum <= 10 Then Exit Do
+				Wnum = Wplhr - Prtkin.Splhr
+				If Math.Abs(Wnum) <= 10 Then Exit Do
 			Loop While True
 		End If
 	End Sub
