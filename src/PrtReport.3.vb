@@ -164,6 +164,7 @@ Partial Public Class PrtReport
                     Kk.MoveFirst()
                     Do
                         KkFnd = False
+                        Ocomp = "" : Oerg = "" : Oypo = "" : Oepon = "" : Oafm = ""
                         ' Each cost centre rescans the whole result from the first row. An
                         ' employee appears under every centre it matches.
                         Erg.MoveFirst()
