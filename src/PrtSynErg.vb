@@ -79,8 +79,13 @@ Public Class PrtSynErg
     Private Sub Epilbut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Epilbut.Click
         Dim WPopStr, Templin As String
         Dim CurCol, CurRow As Short
+        Dim Tmp(2) As String
 
         WPopStr = ""
+        Tmp(0) = Ecode(0).Text
+        Tmp(1) = Ecode(1).Text
+        Tmp(2) = Ecode(2).Text
+        Call FixOria(Tmp(0), Tmp(1), Tmp(2), 10)
         ' The month key is the year of Sdate followed by Mon padded to two digits, e.g. Mon "3"
         ' gives year & "03". It is compared with the first six characters of the yyyyMMdd date
         ' columns. Mon_Leave keeps Mon at 1 to 12, so the pad count is never negative.
@@ -91,6 +96,8 @@ Public Class PrtSynErg
         "(Left(Denerg,6)='" & VB.Year(Sdate) & New String("0", 2 - Len(Trim(Mon.Text))) & Trim$(Mon.Text) & "')) And ErgEnerg.Ccode=Ergaz.Ccode And " & _
         "ErgEnerg.Ecode=Ergaz.Ecode And Dtype=1)"
         Sql = Sql & "And Ccode='" & SqlText(Trim(Ccode.Text)) & "'"
+        Sql = Sql & " And Ergaz.Ecode>='" & SqlText(Tmp(0)) & "' And Ergaz.Ecode<='" & SqlText(Tmp(1)) & "'"
+        If Tmp(2) <> New String("*", 10) Then Sql = Sql & " And Ergaz.Ecode Like '" & SqlText(Trim(Tmp(2))) & "'"
         If Ycode.Text <> "" And Fash.SelectedIndex = 0 Then Sql = Sql & " And Ergaz.Eypo='" & SqlText(Trim(Ycode.Text)) & "'"
         Sql = Sql & " Order By Ergaz.Ccode,Ergaz.Eypo,Ergaz.Eepon,Ergaz.Eonoma"
         RstRslt.Open(Sql, MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
@@ -382,6 +389,7 @@ Public Class PrtSynErg
         Tmp(1) = Ecode(1).Text
         Tmp(2) = Ecode(2).Text
         Call FixOria(Tmp(0), Tmp(1), Tmp(2), 10)
+        EntRst = ""
 
         ' In phase A only the employees flagged in the pick list are sent. Phase B reaches the
         ' dialog even with no selection.
@@ -691,6 +699,8 @@ RefError:
 
 PrintError:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
+        If RstRslt.State = ObjectStateEnum.adStateOpen Then RstRslt.Close()
         On Error GoTo 0
     End Sub
 
