@@ -20,21 +20,20 @@ Partial Public Class PrtTam
                          ByRef LinNo As Short, _
                          ByRef L As Byte)
 
-        Dim OldTam As Byte
-        Dim OldCompcod As String
-        Dim OldYpocod As String
-        Dim L1 As Short
-        Dim L2 As Byte
+        Static OldTam As Byte
+        Static OldCompcod As String
+        Static OldYpocod As String
+        Static L1 As Short
+        Static L2 As Byte
 
-        L1 = 0
-        L2 = 0
-        OldCompcod = ""
-        OldTam = 255
-        OldYpocod = ""
-
-        ' Runs only for the first printed row: it opens the print form and sets the group titles
-        ' once, and RowFnd then stops it from running again.
+        ' Runs only for the first printed row: it resets the counters and group values, opens the
+        ' print form and sets the group titles once, and RowFnd then stops it from running again.
         If Not RowFnd Then
+            L1 = 0
+            L2 = 0
+            OldCompcod = ""
+            OldTam = 255
+            OldYpocod = ""
             Prt.MdiParent = Main
             Prt.Show()
             Prt.InitTitles("LbCompDt  ErgDt     KinDt     YpoDt     TamDt", _
