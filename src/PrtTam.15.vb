@@ -257,9 +257,9 @@ Partial Public Class PrtTam
                         RstRslt.MoveNext()
                         If RstRslt.EOF Then Exit Do
                         ' Ends the company's pass at end of data or when the next row's Ccode
-                        ' differs from Tmp. Tmp is cleared between passes so the second pass
-                        ' starts fresh.
-                        If Tmp <> RstRslt.Fields(0).Value Then
+                        ' differs from the Ccode of the row just processed. Tmp is cleared between
+                        ' passes so the second pass starts fresh.
+                        If Prtkin.Ccode <> RstRslt.Fields(0).Value Then
                             Exit Do
                         End If
                         FoundRec = False
