@@ -11,28 +11,29 @@ Partial Public Class PrtTam
 	
 	Private Sub PrtOne_PrtTATTA(ByRef RowFnd As Boolean, ByRef Prt As Lbprint, ByRef Ocomp As String, ByRef RstRslt As ADODB.Recordset, ByRef Prtkin As Lbprog.Kinrec, ByRef K As Byte, ByRef Sums() As Object, ByRef Cnt As Byte, ByRef Ssum() As Object, ByRef LinNo As Short)
 		
-		Dim Cntt As Short
-		Dim Ftom As Byte
-		Dim Otom As String
+		Static Cntt As Short
+		Static Ftom As Byte
+		Static Otom As String
 		Dim VarDays As Object
 		Dim VarTotals As Object
 		
-		Cntt = 0
-		Otom = ""
-		Ftom = 255
 		' The report window is shown and titled only for the first row. RowFnd stays True
 		' afterwards.
 		If Not RowFnd Then
+			Otom = ""
+			Ftom = 255
 			Prt.MdiParent = Main
 			Prt.Show()
 			Prt.InitTitles("LbCompDt  ErgDt     KinDt     YpoDt", "Εταιρεία  Εργ/μενος Κιν.Μισθ. Υποκ/μα")
 		End If
 		RowFnd = True
 		' And binds tighter than Or, so this reads as "Ftom differs, or (Otom differs and SumYpo
-		' is unchecked)". Ftom is reset to 255 on every call.
-		If Ftom <> RstRslt.Fields(4).Value Or Otom <> RstRslt.Fields(5).Value And SumYpo.CheckState = 0 Then
+		' is unchecked), or Ocomp is empty or differs". Ocomp is cleared by the caller before each
+		' pass, so each company's pass starts a new statement, numbered from 1.
+		If Ftom <> RstRslt.Fields(4).Value Or Otom <> RstRslt.Fields(5).Value And SumYpo.CheckState = 0 Or Ocomp = "" Or Ocomp <> RstRslt.Fields(0).Value Then
 			PrtSums_PrtTATTA(Prt, Sums, LinNo, RstRslt, Prtkin, K, Ssum, Cnt)
 			PrtComp_PrtTATTA(Prt, Prtkin, Cnt, LinNo)
+			Cntt = 0
 			Ocomp = RstRslt.Fields(0).Value
 			Otom = RstRslt.Fields(5).Value
 			Ftom = RstRslt.Fields(4).Value
@@ -220,7 +221,7 @@ Partial Public Class PrtTam
 			Prt.PutLine(New String(" ", 179) & "0    ", "")
 			
 			Prt.PutLine("             ΗΜΕΡΟΜΗΝΙΑ " & Format(Sdate, "dd/MM/yyyy") & New String(" ", 145) & "0    ", "")
-			Prt.PutLine("                  Ο ΕΡΓΟΔΟΤΗΣ" & New String(" ", 179) & "0#   ", "")
+			Prt.PutLine("                  Ο ΕΡΓΟΔΟΤΗΣ" & New String(" ", 150) & "0#   ", "")
 			' After the signature line the line counter restarts at 1.
 			LinNo = 1
 		End If
