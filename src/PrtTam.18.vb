@@ -3,10 +3,12 @@ Partial Public Class PrtTam
     Inherits System.Windows.Forms.Form
 
     Private Sub PrtOne_PrtTEAYFE(ByRef Prtkin As Lbprog.Kinrec, ByRef K As Byte, ByRef Days() As Short, ByRef Apods() As Integer, ByRef Eisf(,,) As Integer, ByRef RowFnd As Boolean, ByRef Prt As Lbprint, ByRef RstRslt As Recordset, ByRef Seisf(,) As Integer, ByRef LinNo As Short, ByRef Sdays As Integer, ByRef Sapods As Integer, ByRef L As Byte)
-        Dim Erg_Afm As String = "", Eponym As String = ""
-        Dim Asfal As Byte = 255, N As Short = 0
+        Static Erg_Afm As String = "", Eponym As String = ""
+        Static Asfal As Byte = 255
+        Dim N As Short = 0
 
         If Not RowFnd Then
+            Erg_Afm = ""
             Prt.MdiParent = Main : Prt.Show()
             Prt.InitTitles("LbCompDt  ErgDt     KinDt     YpoDt", "Εταιρεία  Εργ/μενος Κιν.Μισθ. Υποκ/μα")
         End If
@@ -99,7 +101,7 @@ Partial Public Class PrtTam
         Prt.PutLine("ΚΟΙΝΩΝΙΚΗΣ ΠΡΟΣΤΑΣΙΑΣ" & New String(" ", 27) & "ΚΑΤΑΣΤΑΣΗ ΑΣΦΑΛΙΣΤΡΩΝ" & New String(" ", 68) & "0    ", "")
         Lin = "TΑΜΕΙΟ ΕΠΙΚΟΥΡΙΚΗΣ ΑΣΦΑΛΙΣΕΩΣ" & New String(" ", 19) & "ΤΥΠΟΣ ΔΗΛΩΣΗΣ :" & Lbprog.FixApod(Prtkin.Kapod)
         Lin = Lin & New String(" ", 138 - Len(Lin)) : Prt.PutLine(Lin & "0    ", "")
-        Lin = "ΥΠΑΛΛΗΛΩΝ ΦΑΡΜΑΚΕΥΤΙΚΩΝ ΕΡΓΑΣΙΩΝ                ΜΙΣΘΟΛΟΓΙΚΗ ΠΕΡΙΟΔΟΣ : ΑΠΟ 1/" & Val(Mon(0).Text) & "/" & Val(Etos.Text) & " ΕΩΣ " & GetMaxMonthDay(Val(Etos.Text), Val(Mon(0).Text)) & "/" & Val(Mon(0).Text) & "/" & Val(Etos.Text) : Lin = Lin & New String(" ", 138 - Len(Lin)) & "0    " : Prt.PutLine(Lin & "0    ", "")
+        Lin = "ΥΠΑΛΛΗΛΩΝ ΦΑΡΜΑΚΕΥΤΙΚΩΝ ΕΡΓΑΣΙΩΝ                ΜΙΣΘΟΛΟΓΙΚΗ ΠΕΡΙΟΔΟΣ : ΑΠΟ 1/" & Val(Mon(0).Text) & "/" & Val(Etos.Text) & " ΕΩΣ " & GetMaxMonthDay(Val(Etos.Text), Val(Mon(0).Text)) & "/" & Val(Mon(0).Text) & "/" & Val(Etos.Text) : Lin = Lin & New String(" ", 138 - Len(Lin)) : Prt.PutLine(Lin & "0    ", "")
         Prt.PutLine("ΤΜΗΜΑ ΕΣΟΔΩΝ          " & New String(" ", 115) & "0    ", "")
         Prt.PutLine("ΧΑΛΚΟΚΟΝΔΥΛΗ 56 10432 ΑΘΗΝΑ  " & New String(" ", 108) & "0    ", "")
         Prt.PutLine("ΤΗΛ. 2105289543-9 / FAX 2105289577" & New String(" ", 103) & "0    ", "")
