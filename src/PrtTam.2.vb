@@ -36,6 +36,8 @@ Partial Public Class PrtTam
 			Lf = (MainClWid - Lbscroll.Width) / 2
 			Tp = (MainClHei - Lbscroll.Height) / 2
 			Lbscroll.InitScroll(Lf, Tp, Prompt, Str, True)
+		Else
+			ErgPress = False
 		End If
 		' vbKeyF4 rather than vbKeyF3 keeps PrtTam_Activated from treating the return as a
 		' single-code lookup.
