@@ -10,7 +10,7 @@ Partial Public Class PrtTam
     Private Sub PrtOne_PrtTEAPOZO(ByRef RowFnd As Boolean, ByRef Prt As Lbprint, ByRef RstRslt As ADODB.Recordset, ByRef Prtkin As Lbprog.Kinrec,
                                   ByRef Tpers() As String, ByRef Sums() As Integer, ByRef LinNo As Short, ByRef K As Byte, ByRef L As Byte, ByRef J As Byte)
 
-        Dim SerialNoP As String = "", YpoSer As String = "", ItemA As Byte = 255
+        Static SerialNoP As String = "", YpoSer As String = "", ItemA As Byte = 255
 
         ' Shows the print form and sets its titles on the first row only. RowFnd then stays True,
         ' so later calls skip this.
@@ -18,6 +18,9 @@ Partial Public Class PrtTam
             Prt.MdiParent = Main
             Prt.Show()
             Prt.InitTitles("LbCompDt  ErgDt     KinDt     YpoDt", "Εταιρεία  Εργ/μενος Κιν.Μισθ. Υποκ/μα")
+            SerialNoP = ""
+            YpoSer = ""
+            ItemA = 255
         End If
 
         RowFnd = True
