@@ -262,8 +262,9 @@ Partial Public Class PrtTam
 		
 ErrorHandler: 
 		MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+		FileClose(1)
 Finish: 
-		RstRslt.Close()
+		If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
 		RstRslt = Nothing
 		
 		On Error GoTo 0
