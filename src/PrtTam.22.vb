@@ -17,6 +17,7 @@ Partial Public Class PrtTam
 		Lin = ""
 		For M = 0 To 9
 			If Eisf(M, 0) + Eisf(M, 1) <> 0 Or Apods(M) <> 0 Then
+				Lin = ""
 				For K = 0 To 9
                     ' The last field holds up to ten 24-character slots: a 4-character fund id,
                     ' then the code at offset 5.
@@ -194,7 +195,7 @@ Partial Public Class PrtTam
 			Do 
 				' Rows are ordered by company then employee, so a change of Ecode means the
 				' previous employee's totals are complete and must be written now.
-				If OldErgCod <> "" And OldErgCod <> KinsRslt.Fields(1).Value And MergFnd Then
+				If OldErgCod <> "" And (OldErgCod <> KinsRslt.Fields(1).Value Or OldComCod <> KinsRslt.Fields(0).Value) And MergFnd Then
 					CatKin2(PrtKin, Days, Apods)
 					WrtOne_WrtNewTEAYET(Wstr, Days, Apods, M, KinsRslt, MergFnd, PrtKin, KinRslt, Warea)
 					
@@ -207,7 +208,7 @@ Partial Public Class PrtTam
 						Transfer_WrtNewTEAYET(SthlFnd)
 					End If
                     FlExtName = "C:\Feisf.xml"
-                    If Not GetFile(IIf(OldComCod = "", KinsRslt.Fields(0).Value, OldComCod), "") Then GoTo Exit_Renamed
+                    If Not GetFile(KinsRslt.Fields(0).Value, "") Then GoTo Exit_Renamed
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite, -1)
                     ' These three characters correspond to the UTF-8 byte-order mark EF BB BF.
                     PrintLine(1, Chr(239) & Chr(187) & Chr(191) & "<?xml version=""1.0"" encoding=""utf-8""?>")
@@ -280,6 +281,7 @@ Partial Public Class PrtTam
         GoTo Exit_Renamed
 Err_Renamed:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
 Exit_Renamed:
         KinsRslt.Close()
         KinsRslt = Nothing
