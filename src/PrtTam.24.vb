@@ -57,12 +57,12 @@ Partial Public Class PrtTam
             Do
                 ' The finished employee is written before the company check below, so its lines go
                 ' to the previous company's file before that file is closed.
-                If ArShmer <> "" And ArShmer <> Rst1.Fields(1).Value Then WrtOne_WrtTATTA(ArMhtr, Days, Apods, Eisf, Rst1, Eid, ApodK, Barea, Prtkin)
+                If ArShmer <> "" And (ArShmer <> Rst1.Fields(1).Value Or ComCod <> Rst1.Fields(0).Value) Then WrtOne_WrtTATTA(ArMhtr, Days, Apods, Eisf, Rst1, Eid, ApodK, Barea, Prtkin)
                 'Check Diafores Etarias
                 If ComCod = "" Or (ComCod <> Rst1.Fields(0).Value And ComFnd) Then
                     If ComFnd Then Transfer_WrtTATTA(ComFnd)
                     FlExtName = "C:\Feisf-El"
-                    If Not GetFile(IIf(ComCod = "", Rst1.Fields(0).Value, ComCod), "") Then GoTo Leave
+                    If Not GetFile(Rst1.Fields(0).Value, "") Then GoTo Leave
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 End If
                 ComCod = Rst1.Fields(0).Value : ArShmer = Rst1.Fields(1).Value
@@ -100,6 +100,7 @@ Partial Public Class PrtTam
         GoTo Leave
 Leave_Forced:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
 Leave:
         Rst1.Close() : Rst1 = Nothing
         On Error GoTo 0
@@ -176,6 +177,7 @@ Other:
         Lin = ""
         For M = 0 To 5
             If Eisf(M, 0) + Eisf(M, 1) <> 0 Or Apods(M) <> 0 Then
+                Lin = ""
                 For K = 0 To 9
                     ' Camt holds up to 10 entries of 24 characters. The first 4 are compared with
                     ' the fund code, and the next 5 are zero-padded and followed by "0000".
