@@ -54,10 +54,14 @@ Partial Public Class PrtTam
             Do
                 ' The totals are written when the employee code changes, so the row just fetched
                 ' must not be summed into the previous employee.
-                If YpoCode <> "" And YpoCode <> Rst.Fields(1).Value Then WrtOne_WrtTEAX(ArMhtr, Barea, Dayos, Apoos, M, Eispak, Rst, K, Prtkin, Posost)
+                If YpoCode <> "" And (YpoCode <> Rst.Fields(1).Value Or EcoCode <> Rst.Fields(0).Value) Then WrtOne_WrtTEAX(ArMhtr, Barea, Dayos, Apoos, M, Eispak, Rst, K, Prtkin, Posost)
                 '
-                If EcoCode = "" Or (EcoCode <> Rst.Fields(0).Value And ComFnd = True) Then
-                    If ComFnd = True Then Transfer_WrtTEAX(ComFnd)
+                If EcoCode = "" Or EcoCode <> Rst.Fields(0).Value Then
+                    If ComFnd = True Then
+                        Transfer_WrtTEAX(ComFnd)
+                    ElseIf EcoCode <> "" Then
+                        FileClose(1) : Kill(FlExtName)
+                    End If
                     FlExtName = "C:\Feisf"
                     ' If no file is chosen, the whole export stops.
                     If Not GetFile(IIf(EcoCode = "", Rst.Fields(0).Value, EcoCode), "") Then GoTo NoErr
@@ -198,7 +202,7 @@ NoErr:
         Lin = "" : M = 0
         Do
             If Eisf(M, 0) + Eisf(M, 1) Then
-                K = 0
+                Lin = "" : K = 0
                 Do
                     ' Company.Camt holds up to 10 entries of 24 characters: a 4-character fund
                     ' code, then a 7-character account number.
