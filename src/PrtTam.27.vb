@@ -93,8 +93,8 @@ Partial Public Class PrtTam
             If .RecordCount > 0 Then
                 .MoveFirst()
                 Do
-                    ' An employee break compares only Ecode.
-                    If Cont <> "" And Cont <> .Fields(1).Value Then
+                    ' An employee break compares Ecode and Ccode.
+                    If Cont <> "" And (Cont <> .Fields(1).Value Or Conp <> .Fields(0).Value) Then
                         Call WrtOne_WrtOldTSMEDE( _
                                        ArMhtrErg, _
                                        KtamAp, _
@@ -109,9 +109,8 @@ Partial Public Class PrtTam
                                        Cpwd, _
                                        J)
                     End If
-                    ' Parsed as Conp = "" Or (Conp <> Ccode And ComFnd), so a new file starts only
-                    ' for the first row or after a company that had matched fund rows.
-                    If Conp = "" Or Conp <> .Fields(0).Value And ComFnd Then
+                    ' A new file starts for the first row and at every change of company.
+                    If Conp = "" Or Conp <> .Fields(0).Value Then
                         If Conp <> "" Then
                             Call WrtSums_WrtOldTSMEDE( _
                                             P, _
@@ -161,6 +160,7 @@ Partial Public Class PrtTam
                         Me.Apod.SelectedIndex = 3 Then
                         Call LoadKinKin(Prtkin, _
                                         False, True, True, True, False, False, False, False)
+                        Added = False
                         ' Each record has 12 fund slots. A slot counts only if its code is
                         ' non-blank, appears in the funds on file, and has non-zero contributions.
                         For I = 0 To 11
@@ -206,8 +206,9 @@ Partial Public Class PrtTam
 ' After the message, control falls through so the recordset is still closed.
 ErrHnle:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
 ExitHere:
-        RstRslt.Close()
+        If RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
         RstRslt = Nothing
         On Error GoTo 0
 

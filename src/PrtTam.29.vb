@@ -109,7 +109,6 @@ Partial Public Class PrtTam
         FileClose(1)
         ErrMess(43, "", "", 0)
 
-        ' Resetting the flag makes the next company open its own file.
         ComFnd = 0
     End Sub
 
