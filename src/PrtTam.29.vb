@@ -242,7 +242,7 @@ Partial Public Class PrtTam
                 Do
                     ' On an employee change, the previous employee's line is written before the
                     ' new row is read.
-                    If curAq <> "" And curAq <> RstRslt.Fields(1).Value Then
+                    If curAq <> "" And (curAq <> RstRslt.Fields(1).Value Or curAr <> RstRslt.Fields(0).Value) Then
                         WrtOne_WrtNewTSMEDE(ApodIder, Lapods, Eisf, RstRslt, curKd, KinNumAll, K, Ai, Seisf, Prtkin, Stam, J, J1)
                     End If
 
@@ -275,7 +275,10 @@ Partial Public Class PrtTam
                             & Strings.Right(Etos.Text, 2) & CStr(RstRslt.Fields(4).Value) & ".Txt"
 
                         ' A False result from GetFile ends the whole export.
-                        If Not GetFile(IIf(curAr = "", RstRslt.Fields(0).Value, curAr), "") Then GoTo EndSub
+                        If Not GetFile(IIf(curAr = "", RstRslt.Fields(0).Value, curAr), "") Then
+                            RstRslt.Close()
+                            GoTo EndSub
+                        End If
                         FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                     End If
 
@@ -295,6 +298,7 @@ Partial Public Class PrtTam
 
                     End With
 
+                    CheckKins = False
                     For I = 0 To 11
                         For J = 0 To 99
                             If Prtkin.KtamCod(I) = Atamnam(J) And Trim(Prtkin.KtamCod(I)) <> "" And Prtkin.KergazAx(I, 0) + Prtkin.KergodAx(I, 0) + Prtkin.KergazAx(I, 1) + Prtkin.KergodAx(I, 1) <> 0 Then
