@@ -66,73 +66,73 @@ Partial Public Class PrtTam
         Wstr = Format((Sapods / 100), "######0.00")
         If Len(Wstr) < 10 Then
             Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(0, 0) / 100), "#####0.00")
         If Len(Wstr) < 9 Then
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(0, 1) / 100), "#####0.00")
         If Len(Wstr) < 9 Then
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(2, 0) / 100), "#####0.00")
         If Len(Wstr) < 9 Then
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(1, 0) / 100), "#####0.00")
         If Len(Wstr) < 9 Then
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(1, 1) / 100), "#####0.00")
         If Len(Wstr) < 9 Then
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(3, 0) / 100), "#####0.00")
         If Len(Wstr) < 9 Then
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(4, 0) / 100), "#####0.00")
         If Len(Wstr) < 9 Then
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(4, 1) / 100), "#####0.00")
         If Len(Wstr) < 9 Then
             Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(0, 2) / 100), "#####0.00")
         If Len(Wstr) < 8 Then
             Wstr = New String("0", 8 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(2, 2) / 100), "#####0.00")
         If Len(Wstr) < 8 Then
             Wstr = New String("0", 8 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(1, 2) / 100), "#####0.00")
         If Len(Wstr) < 8 Then
             Wstr = New String("0", 8 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(3, 2) / 100), "#####0.00")
         If Len(Wstr) < 8 Then
             Wstr = New String("0", 8 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Wstr = Format((Seisf(4, 2) / 100), "#####0.00")
         If Len(Wstr) < 8 Then
             Wstr = New String("0", 8 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         ' Adds all three columns of rows 0 to 4, so the grand total includes the column-2 sums.
         Lapods = 0
         K = 0
@@ -143,8 +143,8 @@ Partial Public Class PrtTam
         Wstr = Format((Lapods / 100), "######0.00")
         If Len(Wstr) < 10 Then
             Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
         Lin = Lin & Format(Sdate, "yyyyMMdd") _
                   & New String(" ", 18)
         Lin = Lin & Trim(VB6.GetItemString(Plhr, Plhr.SelectedIndex))
@@ -153,12 +153,13 @@ Partial Public Class PrtTam
         Lin = Lin & New String(" ", 330 - Len(Lin))
         PrintLine(1, Lin)
 
-        ' Only columns 0 and 1 are cleared, so column 2 keeps its value for the next employer.
+        ' All three columns are cleared for the next employer.
         Sapods = 0
         I = 0
         Do
             Seisf(I, 0) = 0
             Seisf(I, 1) = 0
+            Seisf(I, 2) = 0
             I = I + 1
         Loop While I <= 4
         RstRslt.MoveNext()
