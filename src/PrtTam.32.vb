@@ -154,10 +154,12 @@ Partial Public Class PrtTam
                         End If
                         FsrcRec.MoveNext()
                     End If
-                    If KodOld = "" Or (KodOld <> FsrcRec.Fields(0).Value And Change = True) Then
-                        If KodOld <> "" Then
+                    If KodOld = "" Or KodOld <> FsrcRec.Fields(0).Value Then
+                        If KodOld <> "" And Change = True Then
                             Call WrtSums_WrtNew2014TSMEDE(rt, Sums, FsrcRec, RecCnt, Ia, Kod)
                             Call Transfer_WrtNew2014TSMEDE(Change)
+                        ElseIf KodOld <> "" Then
+                            FileClose(1)
                         End If
                         Ia = 0
                         ' Camt holds ten 24-character slots. Each starts with a 4-character fund
@@ -176,12 +178,17 @@ Partial Public Class PrtTam
                         ' each period in a multi-pass run gets its own file.
                         FlExtName = "C:\Tsmede" & IIf(Val(Mon(0).Text) <= 9, "0" & Trim(Mon(0).Text), Mon(0).Text) & VB.Right(Etos.Text, 2) & FsrcRec.Fields(4).Value & ".Txt"
                         ' If GetFile returns False, the whole run stops.
-                        If GetFile(IIf(KodOld = "", FsrcRec.Fields(0).Value, KodOld), "") = False Then GoTo GoOut
+                        If GetFile(IIf(KodOld = "", FsrcRec.Fields(0).Value, KodOld), "") = False Then
+                            FileClose(1)
+                            FsrcRec.Close()
+                            GoTo GoOut
+                        End If
                         FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                     End If
                     KodOld = FsrcRec.Fields(0).Value
                     ErgOld = FsrcRec.Fields(1).Value
                     Ncid = ""
+                    Added = False
                     ' These are stored in Byte, so the Tsmede01 to Tsmede05 values must lie
                     ' between 0 and 255.
                     Perigrafes(0) = FsrcRec.Fields(11).Value
