@@ -92,9 +92,10 @@ Partial Module LbEktyp
         ' Year and month are compared as one yyyymm number against the bounds. Skipped when
         ' MnhnProg = 1 or when field 5 = 5.
         If InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And MnhnProg = 0 And RstRslt.Fields(RstRslt.Fields.Count - 42).Value = 0 And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 And RstRslt.Fields(5).Value <> 5 Then
-            ' For program "0001", an empty start date always satisfies the first test, because
-            ' year 1899 is before any period.
-            If (CProgStart <> "0001") Or (CProgStart = "0001" And ((Year(CprogEnd(0)) < RstRslt.Fields(2).Value Or (Year(CprogEnd(0)) = RstRslt.Fields(2).Value And Month(CprogEnd(0)) < RstRslt.Fields(3).Value)) Or (Year(CprogEnd(1)) > RstRslt.Fields(2).Value Or (Year(CprogEnd(1)) = RstRslt.Fields(2).Value And Month(CprogEnd(1)) > RstRslt.Fields(3).Value)))) Then
+            ' For program "0001" the override applies only to a period outside the program's
+            ' dates; an empty end date always satisfies the second test, because year 1899 is
+            ' before any period.
+            If (CProgStart <> "0001") Or (CProgStart = "0001" And ((Year(CprogEnd(0)) > RstRslt.Fields(2).Value Or (Year(CprogEnd(0)) = RstRslt.Fields(2).Value And Month(CprogEnd(0)) > RstRslt.Fields(3).Value)) Or (Year(CprogEnd(1)) < RstRslt.Fields(2).Value Or (Year(CprogEnd(1)) = RstRslt.Fields(2).Value And Month(CprogEnd(1)) < RstRslt.Fields(3).Value)))) Then
                 Emee = EergodAx
                 Epos = 100
             End If
