@@ -23,8 +23,8 @@ Partial Module LbEktyp
         TestPos = 0
         DwrNewStr = ""
         ' OADate 0 is 30 December 1899, so a blank start or end date reads as year 1899. In the
-        ' check further down, a blank start therefore counts as starting before the period, and a
-        ' blank end never counts as ending after it.
+        ' check further down, a blank start therefore never counts as starting after the period,
+        ' and a blank end always counts as ending before it.
         Tdate(0) = Date.FromOADate(0)
         Tdate(1) = Date.FromOADate(0)
 
@@ -93,10 +93,9 @@ Partial Module LbEktyp
         '4 ΔΕΝ ΠΡΕΠΕΙ ΝΑ ΕΙΜΑΙ ΠΡΩΤΟ ΠΑΚΕΤΟ
         'ΟΜΩΣ ΜΕΣΑ ΣΤΑ 0 ΜΕ 7 ΠΟΥ ΞΕΡΩ ΟΤΙ ΠΡΕΠΕΙ ΝΑ ΜΗΝ ΕΚΤΥΠΩΣΩ ΤΗΝ ΤΕΚΑ 
         If InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And TestPos = 0 And RstRslt.Fields(RstRslt.Fields.Count - 42).Value = 0 And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 And RstRslt.Fields(5).Value <> 5 Then
-            ' For specialty "0001" the employer charge is lowered only when the stint from
-            ' Tdate(0) to Tdate(1) reaches outside the period month. A stint that starts in or
-            ' after the period month and ends in or before it keeps the charge.
-            If DwrNewStr <> "0001" Or (DwrNewStr = "0001" And (Year(Tdate(0)) < RstRslt.Fields(2).Value Or (Year(Tdate(0)) = RstRslt.Fields(2).Value And Month(Tdate(0)) < RstRslt.Fields(3).Value) Or Year(Tdate(1)) > RstRslt.Fields(2).Value Or (Year(Tdate(1)) = RstRslt.Fields(2).Value And Month(Tdate(1)) > RstRslt.Fields(3).Value))) Then
+            ' For program "0001" the employer charge is lowered only when the period month lies
+            ' outside the program's Tdate(0) to Tdate(1); inside it the charge is kept.
+            If DwrNewStr <> "0001" Or (DwrNewStr = "0001" And (Year(Tdate(0)) > RstRslt.Fields(2).Value Or (Year(Tdate(0)) = RstRslt.Fields(2).Value And Month(Tdate(0)) > RstRslt.Fields(3).Value) Or Year(Tdate(1)) < RstRslt.Fields(2).Value Or (Year(Tdate(1)) = RstRslt.Fields(2).Value And Month(Tdate(1)) < RstRslt.Fields(3).Value))) Then
                 If FixSums Then
                     Sums = Sums - EergodAx
                     ' Skata is indexed by pay kind. Kinds 1-3 go to slots 1-3, kinds 10 and 11
