@@ -70,10 +70,10 @@ Partial Module LbEktyp
                 meraeos = CDate(Mid(Rst.Fields(1).Value, 7, 2) & "/" & Mid(Rst.Fields(1).Value, 5, 2) & "/" & Mid(Rst.Fields(1).Value, 1, 4))
                 Rst.MoveFirst()
                 Do
-                    ' Only the month digits are compared. The row that starts in this month
+                    ' The year and month digits are compared. The row that starts in this month
                     ' supplies this period's dates; if none matches, ElehmA(0) and ElehmA(1) stay
                     ' at the zero date.
-                    If Val(Mid(Rst.Fields(0).Value, 5, 2)) = Emon Then
+                    If Val(Mid(Rst.Fields(0).Value, 1, 6)) = CInt(Etos) * 100 + Emon Then
                         ElehmA(0) = CDate(Mid(Rst.Fields(0).Value, 7, 2) & "/" & Mid(Rst.Fields(0).Value, 5, 2) & "/" & Mid(Rst.Fields(0).Value, 1, 4))
                         ElehmA(1) = CDate(Mid(Rst.Fields(1).Value, 7, 2) & "/" & Mid(Rst.Fields(1).Value, 5, 2) & "/" & Mid(Rst.Fields(1).Value, 1, 4))
                         Exit Do
@@ -134,15 +134,17 @@ Partial Module LbEktyp
                     Do
                         ' Rows come ordered by year then month, and all have Ietos <= Etos, so
                         ' this stops at the latest row whose year and month are not after the
-                        ' period.
+                        ' period. If every row is after it, veh and Dpaket stay 0 and "".
                         If Rst.Fields(0).Value < Etos Or Rst.Fields(1).Value <= Emon Then
                             Exit Do
                         End If
                         Rst.MovePrevious()
                     Loop While Not Rst.BOF
-                    veh(0) = Rst.Fields(2).Value
-                    veh(1) = Rst.Fields(3).Value
-                    Dpaket = Trim(Rst.Fields(4).Value)
+                    If Not Rst.BOF Then
+                        veh(0) = Rst.Fields(2).Value
+                        veh(1) = Rst.Fields(3).Value
+                        Dpaket = Trim(Rst.Fields(4).Value)
+                    End If
                 End If
                 Rst.Close()
             End If
