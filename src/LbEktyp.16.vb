@@ -54,9 +54,9 @@ Partial Module LbEktyp
                 SumEos = Mid(RstErgEnerg.Fields(1).Value, 7, 2) & "/" & Mid(RstErgEnerg.Fields(1).Value, 5, 2) & "/" & Mid(RstErgEnerg.Fields(1).Value, 1, 4)
                 RstErgEnerg.MoveFirst()
                 Do
-                    ' Only the month digits are compared, and the loop keeps the first row that
-                    ' matches.
-                    If Val(Mid(RstErgEnerg.Fields(0).Value, 5, 2)) = Emon Then
+                    ' The year and month digits are compared, and the loop keeps the first row
+                    ' that matches.
+                    If Val(Mid(RstErgEnerg.Fields(0).Value, 1, 6)) = CInt(Etos) * 100 + Emon Then
                         IapoDt(0) = Mid(RstErgEnerg.Fields(0).Value, 7, 2) & "/" & Mid(RstErgEnerg.Fields(0).Value, 5, 2) & "/" & Mid(RstErgEnerg.Fields(0).Value, 1, 4)
                         IapoDt(1) = Mid(RstErgEnerg.Fields(1).Value, 7, 2) & "/" & Mid(RstErgEnerg.Fields(1).Value, 5, 2) & "/" & Mid(RstErgEnerg.Fields(1).Value, 1, 4)
                         Exit Do
@@ -105,7 +105,7 @@ Partial Module LbEktyp
                         If RstErgEnerg.Fields(0).Value < Etos Or RstErgEnerg.Fields(1).Value <= Emon Then Exit Do
                         RstErgEnerg.MovePrevious()
                     Loop While Not (RstErgEnerg.BOF)
-                    Napod(0) = RstErgEnerg.Fields(2).Value : Napod(1) = RstErgEnerg.Fields(3).Value : Dapoapt = RstErgEnerg.Fields(4).Value
+                    If Not RstErgEnerg.BOF Then Napod(0) = RstErgEnerg.Fields(2).Value : Napod(1) = RstErgEnerg.Fields(3).Value : Dapoapt = RstErgEnerg.Fields(4).Value
                 End If
                 RstErgEnerg.Close()
             End If
