@@ -304,6 +304,7 @@ Partial Module LbEktyp
             PrtGrp.PictPages()
         Else
             ' When no rows match, message 18 is shown and no report window opens.
+            Rs3.Close()
             ErrMess(18, "", "", 0)
         End If
         Rs3 = Nothing
