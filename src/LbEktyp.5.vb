@@ -257,6 +257,7 @@ Partial Module LbEktyp
             LbPrn1.PictPages()
         Else
             ' No matching rows: only the message is shown and no print form is opened.
+            Erg1rs.Close()
             ErrMess(18, "", "", 0)
         End If
         Erg1rs = Nothing
