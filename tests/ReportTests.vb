@@ -77,6 +77,23 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ' J21 of one company without the analysis: the gift increase of an entry gets its own line.
+    <Fact>
+    Public Sub J21SummaryPrintsTheGiftIncrease()
+        Run(Sub()
+                PayrollTests.Hire("V1A", "25,00", "50,00")
+                PayrollTests.Calculate("V1A", 3)
+                MisCon.Execute("Update Kins Set KprosDoro=12345 Where Ccode='V1A'")
+                Scomp = "V1A"
+                ProgramMenu(220)
+                Forms.PrtMisthKat.Analysh.CheckState = CheckState.Unchecked
+                Shown.Clear()
+                Forms.PrtMisthKat.Button1.PerformClick()
+                NoneUnhandled()
+                Assert.Single(Report("PrtLines").Where(Function(L) L.Contains("ΠΡΟΣΑΥΞΗΣΗ ΔΩΡΟΥ") And L.Contains("123,45")))
+            End Sub)
+    End Sub
+
     ' J72 printed with the focus left in a project code just typed.
     <Fact>
     Public Sub J72PrintsWithTheFocusInAProjectCode()
