@@ -170,6 +170,25 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ' Οριστική Δήλωση/Αναλυτική Κατάσταση Μισθωτών (PrtAnalytMisth) of two companies whose
+    ' employees have no payroll in the year, only a company car: each is counted once.
+    <Fact>
+    Public Sub J42ListsAnEmployeeWithoutPayrollOnce()
+        Run(Sub()
+                For Each C As String In {"V1B", "V1C"}
+                    AddCompany(C)
+                    MisCon.Execute("Update Ergaz Set Efmy=1,Eafm='123456783' Where Ccode='" & C & "'")
+                    EmployeeTests.AddRow("ErgAuto", "Ccode='" & C & "'", "Ecode='1'", "AutDat1='01012022'", "AutEisod=50000")
+                Next
+                LbEktyp.PrtAnalytMisth("V1B", "V1C", "", 2022, False, "")
+                NoneUnhandled()
+                ' Each company's totals count its one employee.
+                Dim Totals As String() = Report("PrtLines").Where(Function(L) L.StartsWith("Γενικά Σύνολα")).ToArray()
+                Assert.Equal(2, Totals.Length)
+                Assert.All(Totals, Sub(L) Assert.StartsWith("Γενικά Σύνολα (   1)", L))
+            End Sub)
+    End Sub
+
     ' Ελέγχου/Προθεσμίες ΥΕΚΑ (CheckYEKA): the search key in the reference date opens no search.
     <Fact>
     Public Sub J57SearchKeyInTheDateFieldDoesNothing()
