@@ -109,7 +109,7 @@ Partial Module LbEktyp
                         ' Columns here are counted from the end of the select list: Count-3 is
                         ' Eafm, Count-16/17 the Taxis pass/code, Count-8 Cmon, Count-18 Dats,
                         ' Count-19 Arth. Adding or removing a column shifts them all.
-                        If Eafm <> Left(Sqlx.Fields(Sqlx.Fields.Count - 3).Value, 9) And Eafm <> "" Then
+                        If (Eafm <> Left(Sqlx.Fields(Sqlx.Fields.Count - 3).Value, 9) Or CompCode <> Trim(Sqlx.Fields(0).Value)) And Eafm <> "" Then
                             OneTime = True
                             If ErgEpil = 1 Then Call GetPlhr_Analyt2012(Sqlx, ArrAtom, ArrCalc, CShort(Etos), TotDone, PostMin, CalcBook)
                             Call FixTotal_Analyt2012(Sqlx, ArrAtom, Arr, OneTot, OneTime, KWDIK, Taxis, KiriosEisrov, PostMin, ErgEpil)
@@ -286,7 +286,7 @@ Partial Module LbEktyp
                     ' The file has to be closed before 7za reads it.
                     FileClose(1)
                     ' Shell waits for 7za to finish before the submission step runs.
-                    Shell(My.Application.Info.DirectoryPath & "\7za a " & FlExtName & ".zip " & FlExtName, AppWinStyle.Hide, True)
+                    Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
                     Delay(3)
                     Call Transfer_Analyt2012()
                 Else
@@ -307,7 +307,7 @@ WrtErr:
         End If
 WrtEnd:
         FileClose(1)
-        Sqlx.Close()
+        If Sqlx.State <> 0 Then Sqlx.Close()
         Sqlx = Nothing
         On Error GoTo 0
     End Sub
