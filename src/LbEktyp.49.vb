@@ -189,13 +189,13 @@ Partial Module LbEktyp
 					' for ErgEpil 1, EypalOrom folded to 0 when 2 or less and to 4 otherwise, so
 					' values 1 and 2 share a group. The group is flushed when this key changes
 					' within the company.
-					If (RstXrhsh <> IIf(ErgEpil = 1, IIf(Cnt.Fields.Item(Cnt.Fields.Count - 7).Value <= 2, 0, 4), Cnt.Fields.Item(Cnt.Fields.Count - 7).Value) Or RstPerig <> Left(Cnt.Fields.Item(Cnt.Fields.Count - 3).Value, 9)) And RstPerig <> "" Then
+					If (RstXrhsh <> IIf(ErgEpil = 1, IIf(Cnt.Fields.Item(Cnt.Fields.Count - 7).Value <= 2, 0, 4), Cnt.Fields.Item(Cnt.Fields.Count - 7).Value) Or RstPerig <> Left(Cnt.Fields.Item(Cnt.Fields.Count - 3).Value, 9) Or CompCode <> VB.Trim(Cnt.Fields.Item(0).Value)) And RstPerig <> "" Then
 						If ErgEpil = 1 Then
 							Call GetPlhr_Analyt2015(Cnt, ColSum, KndLogi, Wres, Etos, Aporia)
 						End If
 
 						Call FixTotal_Analyt2015(Cnt, ErgEpil, FrstTime, ColTot, ColSum, ColKinRst)
-						If RstPerig <> Left(Cnt.Fields.Item(Cnt.Fields.Count - 3).Value, 9) And ErgEpil = 1 Then
+						If (RstPerig <> Left(Cnt.Fields.Item(Cnt.Fields.Count - 3).Value, 9) Or CompCode <> VB.Trim(Cnt.Fields.Item(0).Value)) And ErgEpil = 1 Then
 							Call GetRestApod_Analyt2015(Cnt, FrstTime, ColSum, ColTot, KndLogi, Etos, ColKinRst, ErgEpil, RstCode, LnCtyp)
 						End If
 					End If
@@ -528,7 +528,7 @@ ErrHandl:
 Continue1:
 
 		FileClose(1)
-		Cnt.Close()
+		If Cnt.State <> 0 Then Cnt.Close()
 		Cnt = Nothing
 		On Error GoTo 0
 
