@@ -76,7 +76,7 @@ Partial Module LbEktyp
                 If Lbmodule.GetFile(ErgRst.Fields(0).Value, "") = False Then GoTo Telos
                 FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 Do
-                    If MisID <> Left(ErgRst.Fields(ErgRst.Fields.Count - 1).Value, 9) And MisID <> "" Then Break = True : FixTotal_Analyt2011(ErgRst, TotOrg, TotEKF, First, Break, Mis, Apalloipa, KefalArray, ApoMin)
+                    If (MisID <> Left(ErgRst.Fields(ErgRst.Fields.Count - 1).Value, 9) Or CompCode <> Trim(ErgRst.Fields(0).Value)) And MisID <> "" Then Break = True : FixTotal_Analyt2011(ErgRst, TotOrg, TotEKF, First, Break, Mis, Apalloipa, KefalArray, ApoMin)
                     ' This runs after the employee break above, so the last employee is totalled
                     ' before the company totals are written. The row is left unconsumed and
                     ' becomes the start of the next company.
@@ -235,7 +235,7 @@ ErrHand:
         End If
         FileClose(1)
 Telos:
-        ErgRst.Close()
+        If ErgRst.State <> 0 Then ErgRst.Close()
         ErgRst = Nothing
         On Error GoTo 0
     End Sub
