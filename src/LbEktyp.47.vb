@@ -113,7 +113,7 @@ Partial Module LbEktyp
         Else
             Slen = Len(Trim$(RstRslt.Fields(RstRslt.Fields.Count - 15).Value))
             ' The name is split at its last space: "AAAA BBB" gives "AAAA " padded to 18 and "BBB"
-            ' padded to 9. With no space, neither part is written.
+            ' padded to 9. With no space, the name fills the 18 and the 9 are blank.
             For I = Slen To 1 Step -1
                 If Mid$(Trim$(RstRslt.Fields(RstRslt.Fields.Count - 15).Value), I, 1) = " " Then
                     If I < 18 Then
@@ -125,6 +125,7 @@ Partial Module LbEktyp
                     Exit For
                 End If
             Next I
+            If I = 0 Then Lin(0) = Lin(0) & Mid$(RstRslt.Fields(RstRslt.Fields.Count - 15).Value, 1, 18) & New String(" ", 18 - Len(Mid$(RstRslt.Fields(RstRslt.Fields.Count - 15).Value, 1, 18))) & New String(" ", 9)
             Lin(0) = Lin(0) & Mid$(RstRslt.Fields(RstRslt.Fields.Count - 14).Value, 1, 3) & New String(" ", 3 - Len(Mid$(RstRslt.Fields(RstRslt.Fields.Count - 14).Value, 1, 3))) & "1"
         End If
 
