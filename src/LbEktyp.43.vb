@@ -164,6 +164,7 @@ Partial Module LbEktyp
                 End If
                 I = I - 1
             Loop
+            If I = 0 Then Lin(0) = Lin(0) & Mid(RstRslt.Fields(RstRslt.Fields.Count - 15).Value, 1, 18) & Space(18 - Len(Mid(RstRslt.Fields(RstRslt.Fields.Count - 15).Value, 1, 18))) & Space(9)
             Lin(0) = Lin(0) & Mid(RstRslt.Fields(RstRslt.Fields.Count - 14).Value, 1, 3) _
                        & Space(3 - Len(Mid(RstRslt.Fields(RstRslt.Fields.Count - 14).Value, 1, 3))) _
                        & "1"
@@ -189,6 +190,7 @@ Partial Module LbEktyp
             End If
             I = I - 1
         Loop
+        If I = 0 Then Lin(0) = Lin(0) & Space(16)
         Lin(0) = Lin(0) & Wstr & Space(5 - Len(Wstr))
         Lin(0) = Lin(0) & RstRslt.Fields(RstRslt.Fields.Count - 9).Value & Space(5 - Len(RstRslt.Fields(RstRslt.Fields.Count - 9).Value))
         Lin(0) = Lin(0) & Space(120 - Len(Lin(0)))
