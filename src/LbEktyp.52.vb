@@ -103,7 +103,7 @@ Partial Module LbEktyp
         Lin(0) = "1" & Etos
         ' With a blank field Count-14, the name goes out whole with flag "0". Otherwise it is
         ' split at its last space into 18 + 9 characters with flag "1". If there is no space,
-        ' neither part is written.
+        ' the name fills the 18 and the 9 are blank.
         If Trim(RstRslt.Fields(RstRslt.Fields.Count - 14).Value) = "" Then
             Lin(0) = Lin(0) & Mid(RstRslt.Fields(RstRslt.Fields.Count - 15).Value, 1, 18) & New String(" ", 18 - Len(Mid(RstRslt.Fields(RstRslt.Fields.Count - 15).Value, 1, 18))) & New String(" ", 12) & "0"
         Else
@@ -119,6 +119,7 @@ Partial Module LbEktyp
                     Exit For
                 End If
             Next
+            If I = 0 Then Lin(0) = Lin(0) & Mid(RstRslt.Fields(RstRslt.Fields.Count - 15).Value, 1, 18) & New String(" ", 18 - Len(Mid(RstRslt.Fields(RstRslt.Fields.Count - 15).Value, 1, 18))) & New String(" ", 9)
             Lin(0) = Lin(0) & Mid(RstRslt.Fields(RstRslt.Fields.Count - 14).Value, 1, 3) & New String(" ", 3 - Len(Mid(RstRslt.Fields(RstRslt.Fields.Count - 14).Value, 1, 3))) & "1"
         End If
 
@@ -128,7 +129,7 @@ Partial Module LbEktyp
         ' Wstr is module-level and must not carry over from an earlier line.
         Wstr = ""  '13/11/2014
         ' Trailing digits go into a 5-wide field and the text before them into 16. For example,
-        ' "MAIN ST 12" gives "MAIN ST " and "12". An all-digit value writes no text part.
+        ' "MAIN ST 12" gives "MAIN ST " and "12". An all-digit value leaves the 16 blank.
         Dim Len0 As Short = Len(Trim(RstRslt.Fields(RstRslt.Fields.Count - 11).Value))
         For I = Len0 To 1 Step -1
             If Mid(Trim(RstRslt.Fields(RstRslt.Fields.Count - 11).Value), I, 1) >= "0" And Mid(Trim(RstRslt.Fields(RstRslt.Fields.Count - 11).Value), I, 1) <= "9" Then
@@ -142,6 +143,7 @@ Partial Module LbEktyp
                 Exit For
             End If
         Next
+        If I = 0 Then Lin(0) = Lin(0) & New String(" ", 16)
         Lin(0) = Lin(0) & Wstr & New String(" ", 5 - Len(Wstr))
         ' This field is not cut, so it must be at most 5 characters.
         Lin(0) = Lin(0) & RstRslt.Fields(RstRslt.Fields.Count - 9).Value & New String(" ", 5 - Len(RstRslt.Fields(RstRslt.Fields.Count - 9).Value))
