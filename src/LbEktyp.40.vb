@@ -42,6 +42,7 @@ Partial Module LbEktyp
                 Exit For
             End If
         Next I
+        If I = 0 Then Lin(0) = Lin(0) & New String(" ", 16)
         Lin(0) = Lin(0) & Wstr & New String(" ", 5 - Len(Wstr))
         Lin(0) = Lin(0) & RstRslt.Fields(RstRslt.Fields.Count - 10).Value & New String(" ", 5 - Len(RstRslt.Fields(RstRslt.Fields.Count - 10).Value))
         Lin(0) = Lin(0) & New String(" ", 170 - Len(Lin(0)))
