@@ -21,7 +21,7 @@ Partial Module LbEktyp
         SqlStr = "Select Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod,Kins.Kypo,Ergaz.Eepon,Ergaz.Eonoma," &
         "Cepon,(Select Yaddr From Ypo Where Ypo.Ccode=Kins.Ccode And Ypo.Ycode=Kins.Kypo) As Yaddr,Camt,CsynErg,EsynErg" &
         " From (Kins Inner Join Ergaz On Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode) Inner Join Company On Company.Ccode=Kins.Ccode" &
-        " Where Kins.Ketos>=" & Aetos & " And Kins.Kmonth>=" & Amonth & " And Kins.Ketos<=" & Eetos & " And Kins.Kmonth<=" & Emonth &
+        " Where Kins.Ketos*100+Kins.Kmonth>=" & (CInt(Aetos) * 100 + Amonth) & " And Kins.Ketos*100+Kins.Kmonth<=" & (CInt(Eetos) * 100 + Emonth) &
         " And Kins.Ccode>='" & Replace(Trim(Acomp), "'", "''") & "' And Kins.Ccode<='" & Replace(Trim(Ecomp), "'", "''") & "'" &
         " And Kins.Kypo>='" & Replace(Trim(Aypo), "'", "''") & "' And Kins.Kypo<='" & Replace(Trim(Eypo), "'", "''") & "'" &
         " And Kins.Ecode>='" & Replace(Trim(Aerg), "'", "''") & "' And Kins.Ecode<='" & Replace(Trim(Eerg), "'", "''") & "'"
