@@ -108,9 +108,8 @@ Partial Module LbEktyp
         Rslt(0).Open("Select 0,0,'','',0,'',0,0,'','','','',Cepon,CtaxisCode,CtaxisPass,Cpateras,CafmTayf,CeidComp,Codos,Cpolh,Ctk,Lafm,Lmemo From Company Where Ccode='" & Replace(Ccode, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         WrtTotal_CalcProsMonth(Rslt, Etos, Month, EntSums)
         FileClose(1)
-        ' The Shell call does not wait for 7za, so Delay(5) gives the archive time to be written
-        ' before the transfer.
-        Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, False)
+        ' The Shell call waits for 7za, so the archive is written before the transfer.
+        Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
         Delay(5)
         CompCode = Ccode
         Call Transfer_CalcProsMonth(Rslt, Etos, Month, ErgazNo, ErgNo)
