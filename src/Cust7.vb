@@ -368,9 +368,8 @@ PrintErr:
 
             If ErgNo >= 2 Then
                 FileClose(1)
-                ' Shell returns without waiting for 7za to finish. Delay(5) is the only wait
-                ' before Transfer uses the .zip.
-                Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide)
+                ' Shell waits for 7za to finish before Transfer uses the .zip.
+                Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
                 Delay(5)
                 LbEktyp.CompCode = Ccode
                 Transfer(Rsrv, Etos, Mon, ErgNo)
@@ -639,6 +638,7 @@ ExitProc:
             ' 909.
             EntSums(3, 10) = EntSums(3, 10) - PrtKin.Keee - IIf(PrtKin.Itsmede = 1, PrtKin.Kmee(0) + PrtKin.Kmee(1), 0)
         End If
+       Dim Esums6Prev As Integer = Esums(6)
        ' A Kapod 8 movement adds to Esums only when KanEt(1) equals the movement year.
        If PrtKin.Kapod <> 8 Or PrtKin.KanEt(1) = PrtKin.Ketos Then
             ' The SnoTakt part leaves the main gross and goes to slot 7, the "02" row.
@@ -767,11 +767,11 @@ ExitProc:
             If PrtKin.KposDec <> 0 And ((PrtKin.Kapod = 0 Or PrtKin.Kapod = 6) And (PrtKin.Ketos = 2020 And PrtKin.Kmonth >= 6 And PrtKin.Kmonth <= 12 Or PrtKin.Ketos = 2021 And PrtKin.Kmonth <= 12 Or PrtKin.Ketos = 2022 And PrtKin.Kmonth <= 5) Or (PrtKin.Kapod >= 1 And PrtKin.Kapod <= 3)) Then
                 Pgen = PrtKin.Sapod - PrtKin.Skrat
                 ' The expression reduces to Pgen * KposMon/10000 * KposDec/10000. Example: Pgen
-                ' 100000, KposMon 5000 and KposDec 2000 remove 10000. Esums(6) is scaled by 1 -
-                ' 0.5 * 0.2 = 0.9.
+                ' 100000, KposMon 5000 and KposDec 2000 remove 10000. This record's share of
+                ' Esums(6) is scaled by 1 - 0.5 * 0.2 = 0.9.
                 EntSums(1, 0) = EntSums(1, 0) - RoundNum(Pgen - Pgen * ((10000 - PrtKin.KposMon) / 10000) - Pgen * (PrtKin.KposMon / 10000) * ((10000 - PrtKin.KposDec) / 10000), 0)
                 Esums(0) = Esums(0) - RoundNum(Pgen - Pgen * ((10000 - PrtKin.KposMon) / 10000) - Pgen * (PrtKin.KposMon / 10000) * ((10000 - PrtKin.KposDec) / 10000), 0)
-                Esums(6) = CInt(Esums(6) * ((10000 - PrtKin.KposMon) / 10000) + Esums(6) * (PrtKin.KposMon / 10000) * ((10000 - PrtKin.KposDec) / 10000))
+                Esums(6) = CInt(Esums6Prev + (Esums(6) - Esums6Prev) * ((10000 - PrtKin.KposMon) / 10000) + (Esums(6) - Esums6Prev) * (PrtKin.KposMon / 10000) * ((10000 - PrtKin.KposDec) / 10000))
             End If
 
             Esums(2) = Esums(2) + PrtKin.Kfmy(0)
@@ -1170,8 +1170,8 @@ ExitProc:
         Lin = "1" & Etos
         ' With no father's name, the company name fills 18 columns, then 12 blanks and flag "0".
         ' Otherwise the name is split at its last space into surname (up to 18) and first name (up
-        ' to 9), then father (3) and flag "1". A name with no space appends nothing for the name
-        ' parts.
+        ' to 9), then father (3) and flag "1". A name with no space fills the 18 and leaves the 9
+        ' blank.
         If Trim(Rslt(0).Fields(15).Value) = "" Then
             Lin = Lin & Mid(Rslt(0).Fields(12).Value, 1, 18) & Space(18 - Len(Mid(Rslt(0).Fields(12).Value, 1, 18))) & Space(12) & "0"
         Else
@@ -1187,6 +1187,7 @@ ExitProc:
                     Exit For
                 End If
             Next
+            If ir = 0 Then Lin = Lin & Mid(Rslt(0).Fields(12).Value, 1, 18) & Space(18 - Len(Mid(Rslt(0).Fields(12).Value, 1, 18))) & Space(9)
             Lin = Lin & Mid(Rslt(0).Fields(15).Value, 1, 3) & Space(3 - Len(Mid(Rslt(0).Fields(15).Value, 1, 3))) & "1"
         End If
         Lin = Lin & Mid(Rslt(0).Fields(16).Value, 1, 9) & Space(9 - Len(Mid(Rslt(0).Fields(16).Value, 1, 9)))
@@ -1195,7 +1196,7 @@ ExitProc:
         Estr = ""
         ' Trailing digits of the street field become the number, padded to 5, and the text before
         ' them is padded to 16. Example: "Main 12" gives "Main " plus 11 blanks, then "12" plus 3
-        ' blanks. An all-digit street field writes no street text.
+        ' blanks. An all-digit street field leaves the 16 blank.
         Alen = Len(Trim(Rslt(0).Fields(18).Value))
         For ir = Alen To 1 Step -1
             If Mid(Trim(Rslt(0).Fields(18).Value), ir, 1) >= "0" And Mid(Trim(Rslt(0).Fields(18).Value), ir, 1) <= "9" Then
@@ -1209,6 +1210,7 @@ ExitProc:
                 Exit For
             End If
         Next
+        If ir = 0 Then Lin = Lin & Space(16)
         Lin = Lin & Estr & Space(5 - Len(Estr))
         Lin = Lin & Rslt(0).Fields(20).Value & Space(5 - Len(Rslt(0).Fields(20).Value))
         Lin = Lin & StrDup(2 - Len(CStr(Month)), "0") & CStr(Month)
@@ -1251,7 +1253,7 @@ ExitProc:
         ' The zero pass found no rows, so every total in this record is zero.
         WrtTotal(Rslt, Etos, Month, EntSums)
         FileClose(1)
-        Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide)
+        Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
         Delay(5)
         LbEktyp.CompCode = Ccode
         Transfer(Rslt, Etos, Month, ErgNo)
