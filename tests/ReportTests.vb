@@ -5,7 +5,8 @@
 ''' with the focus in a code field, whose Leave runs while the report holds the form's recordset
 ''' open, as Lbprint takes the focus.
 ''' Also J42's tax differences (CheckFOR) over companies whose employees share a code, and J57's
-''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date.
+''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date, and J25's earnings statement
+''' (PrtKatApod) over a period across the year end.
 ''' </summary>
 Public Class ReportTests
     ''' <summary>A company saved through J01 with employee 1, as the reports below read them.</summary>
@@ -91,6 +92,20 @@ Public Class ReportTests
                 Forms.PrtMisthKat.Button1.PerformClick()
                 NoneUnhandled()
                 Assert.Single(Report("PrtLines").Where(Function(L) L.Contains("ΠΡΟΣΑΥΞΗΣΗ ΔΩΡΟΥ") And L.Contains("123,45")))
+            End Sub)
+    End Sub
+
+    ' Μισθοδοσία/Εκτυπώσεις/Κατάσταση Αποδοχών (PrtKatApod) from 11/2022 to 2/2023: the December
+    ' movement lies inside the period, whose months run across the year end.
+    <Fact>
+    Public Sub J25ListsAPeriodAcrossTheYearEnd()
+        Run(Sub()
+                AddCompany("V2A")
+                EmployeeTests.AddRow("Kins", "Ccode='V2A'", "Ecode='1'", "Ketos=2022", "Kmonth=12", "Kapod=0")
+                EmployeeTests.AddRow("KinsIst", "Ccode='V2A'", "Ecode='1'", "Ietos=2022", "Imonth=12", "Iapod=0", "IergMonth=10")
+                LbEktyp.PrtKatApod("V2A", "V2A", New String("*"c, 10), 2022, 2023, 11, 2, -1, "", "", New String("*"c, 4), "1", "1", New String("*"c, 10))
+                NoneUnhandled()
+                Assert.Contains(Report("PrtLines"), Function(L) L.Contains("ΕΠΩΝΥΜΟ"))
             End Sub)
     End Sub
 
