@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The text files the program writes and reads with FileOpen, in the code page of Greek Windows
 ''' (1253), as TextFiles.FileOpen gives them under Mono: J30's SEPA file, J31's ΑΠΔ file, J50's
-''' ΕΡΓΑΝΗ XML, J12's bank layout export and import, J09's agreement text.
+''' ΕΡΓΑΝΗ XML, J42's earnings certificates file, J12's bank layout export and import, J09's agreement
+''' text.
 ''' </summary>
 Public Class FileTests
     Private Shared ReadOnly Greek As Text.Encoding = Text.Encoding.GetEncoding(1253)
@@ -107,6 +108,28 @@ Public Class FileTests
                 Assert.Equal(414, Csl01(0).Length)
                 Assert.StartsWith("10101CSL01   0101001ΑΘΗΝΩΝ ", Csl01(0))
                 Assert.Contains("ΜΙΣΘΩΤΟΣ    ", Csl01(1))
+            End Sub)
+    End Sub
+
+    ' Οριστική Δήλωση Φόρου › Αρχείο Βεβαιώσεων Αποδοχών for 2022 of a company with no street entered:
+    ' record 1 keeps the street's 16 columns, so the postcode stays at column 93.
+    <Fact>
+    Public Sub J42WritesTheCompanyRecordOfACompanyWithNoStreet()
+        Run(Sub()
+                PayrollTests.Hire("V2B", "25", "50,00")
+                PayrollTests.Calculate("V2B", 3)
+                MisCon.Execute("Update Company Set Codos='',Ctk='18531' Where Ccode='V2B'")
+                MisCon.Execute("Update Ergaz Set Efmy=1 Where Ccode='V2B'")
+                ProgramMenu(432)
+                Dim P As PrtOrist = Forms.PrtOrist
+                TypeInto(P, P.Ccode(0), "V2B")
+                TypeInto(P, P.Ccode(1), "V2B")
+                TypeInto(P, P.Etos, "2022")
+                Answer(Path.Combine(Folder, "V2B.JL10"), 1)
+                File.Delete(Path.Combine(Folder, "V2B.JL10"))
+                P.Tools.Items(1).PerformClick()
+                Dim Jl10 As String() = Lines("V2B.JL10")
+                Assert.Equal("18531", Mid(Jl10(1), 93, 5))
             End Sub)
     End Sub
 
