@@ -202,6 +202,23 @@ Public Class PayrollTests
             End Sub)
     End Sub
 
+    ' J19's overtime (KinsYper, opened by KinDt's Ημ.Υπερ.): a start time typed with its colon out
+    ' of place, as 1:234, is cleared when its box is left.
+    <Fact>
+    Public Sub KinsYperClearsATimeWithItsColonOutOfPlace()
+        Run(Sub()
+                Dim F As KinsYper = Forms.KinsYper
+                F.Show()
+                Try
+                    F.Apo(0).Text = "1:234"
+                    Raise(F.Apo(0), "OnLeave", EventArgs.Empty)
+                    Assert.Equal("", F.Apo(0).Text)
+                Finally
+                    F.Close()
+                End Try
+            End Sub)
+    End Sub
+
     ' J19's movement of March 2022 (KinDt, from the toolbar) for a paid employee: a sick leave that
     ' began in December 2021 keeps its date.
     <Fact>
