@@ -31,6 +31,23 @@ Public Class StartTests
             End Sub)
     End Sub
 
+    ' Param.Bt missing (the start makes it empty): the users' defaults, every menu right and the
+    ' default colours, rather than a record of zeros.
+    <Fact>
+    Public Sub LoadParamWithoutParamBtGivesEveryUserEveryMenu()
+        Run(Sub()
+                File.Delete(Path.Combine(ProgDir, "Param.Bt"))
+                Try
+                    Lbmodule.LoadParam()
+                    Assert.Equal(1, CInt(Param.MnuJobs(0, 0)))
+                    Assert.Equal(12, CInt(Param.Colors(5)))
+                Finally
+                    Restore("Param.Bt")
+                    Lbmodule.LoadParam()
+                End Try
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ConnectOpensTheShippedDatabase()
         Run(Sub()
