@@ -29,7 +29,7 @@ INSERT INTO Appl VALUES
   (119, 'IpAddr2',     CAST(printf('%15s', '') AS BLOB)),   -- String(15): SQL Server name, part 2
   (134, 'Quanetia',    X'0000'),                            -- Boolean: module licence off
   (136, 'Roloi',       X'0000'),                            -- Boolean: module licence off
-  (138, 'QuanetiaNo',  X'00'),                              -- Byte (LoadAppl reads QuanetiaNo from 139, the first tool-tip byte)
+  (138, 'QuanetiaNo',  X'00'),                              -- Byte: 0
   (139, 'MnuToolTip',  CAST(printf('%390s', '') AS BLOB)),  -- String(30) x 13: blank tool-tips
   (529, 'MnuIndex',    zeroblob(26)),                       -- Short x 13: 0
   (555, 'InterEnable', X'00');                              -- Byte: 0 (LoadAppl sets 1 in memory when the file is 555 bytes long)
