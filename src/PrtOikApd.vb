@@ -222,6 +222,7 @@ Public Class PrtOikApd
                         End If
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
 
 		End If
 		
