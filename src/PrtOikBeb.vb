@@ -205,6 +205,7 @@ Public Class PrtOikBeb
                         End If
                     End If
             End Select
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If Keypr = 0 Then Ccode(0).Focus()
     End Sub
