@@ -286,6 +286,7 @@ Public Class PrtOikOraria
                         If Index = 0 Then Ecode(1).Focus() Else Ecode(2).Focus()
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 after Load, so the first activation puts focus on the company code.
         If KeyPr = 0 Then Ccode.Focus()
