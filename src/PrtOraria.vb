@@ -329,6 +329,7 @@ Public Class PrtOraria
                         End If
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
