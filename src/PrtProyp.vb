@@ -90,6 +90,7 @@ Public Class PrtProyp
                 If Trim(Gcode(0)) <> "" Then Ccode(CShort(Ccode.GetIndex(Me.ActiveControl))).Text = Gcode(0) : Call Ccode_Leave(Ccode(CShort(Ccode.GetIndex(Me.ActiveControl))), New System.EventArgs())
                 If CShort(Ccode.GetIndex(Me.ActiveControl)) = 0 Then Ccode(1).Focus() Else Ccode(2).Focus()
             End If
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr 0 means a first activation or a return after Enter or printing, so focus goes back
         ' to the first code.
