@@ -209,6 +209,7 @@ Partial Class PrtReport
                         If Index = 0 Then Ecode(1).Focus() Else Ecode(2).Focus()
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 on first activation. Enter, Up, Down and F10 also leave it 0, so reactivation
         ' after them returns focus to the first company field.
