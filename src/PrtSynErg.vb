@@ -247,6 +247,7 @@ Public Class PrtSynErg
                         End If
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 only after Load or after a print or send, so focus returns to the company
         ' field.
