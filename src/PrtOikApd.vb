@@ -103,6 +103,7 @@ Public Class PrtOikApd
 
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
+                    FixAll()
                     Exit Sub
                 End If
 
