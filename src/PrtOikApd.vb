@@ -375,6 +375,7 @@ Public Class PrtOikApd
 
                 Case System.Windows.Forms.Keys.F10
                     eventArgs.Handled = True
+                    PopSelected = 1 ' F10 runs the first button, unless the popup below picks another.
 
                     If ApdSel = 2 Then
                         PopStr = "Αρχείο ΑΠΔ" & "|" & "Ηλεκτρονική Υποβολή" & "|" & "Εξοδος" & "|"
@@ -413,7 +414,7 @@ Public Class PrtOikApd
 		Pcode0(2) = Pcode(2).Text
 		FixOria(Pcode0(0), Pcode0(1), Pcode0(2), 10)
 
-        If ApdOikSel = 2 Then ApdOikSel = ApdOikSel + PopSelected - 1
+        If ApdOikSel = 2 And PopSelected = 2 Then ApdOikSel = 3
 
 		If Trim(ScrStr) <> "" Then
             RstRslt.Open("Select Ecode From Ergaz Where Ergaz.EypalOrom<=2 And Eoikodom=1 And Ccode='" & Replace(Trim(Ccode(0).Text), "'", "''") & "' Order By Ergaz.Eepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
