@@ -93,6 +93,7 @@ Partial Public Class PrtTeait
 			Case 0, 1
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
+					FixAll()
 					Exit Sub
 				End If
 				rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
