@@ -33,6 +33,7 @@ Partial Public Class PrtYearAnal
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
+                    FixAll()
                     Exit Sub
                 End If
 
