@@ -206,7 +206,8 @@ Public Class PrtLogArth
 				If Trim(Ccode(Index).Text) = "" Then
 					
 					Cepon(Index).Text = ""
-					' An empty code clears its description and returns without calling FixAll.
+					' An empty code clears its description, runs FixAll and returns.
+					FixAll()
 					Exit Sub
 					
 				Else
