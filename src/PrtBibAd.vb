@@ -228,6 +228,7 @@ Public Class PrtBibAd
                         If I = 0 Then Ecode(1).Focus() Else Ecode(2).Focus()
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
