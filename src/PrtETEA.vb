@@ -56,6 +56,7 @@ Partial Public Class PrtETEA
 						TamEpil.Focus()
 					End If
 			End Select
+			KeyPr = -1 ' The pick is taken once, not again at a later activation.
 		End If
 		' KeyPr is 0 at load and after keys this handler consumed by setting KeyCode to 0. In
 		' those cases activation puts focus in Ccode.
