@@ -246,6 +246,7 @@ Partial Public Class PrtErgEkt
                         End If
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If KeyPr = 0 Then Ccode.Focus()
 	End Sub
