@@ -475,6 +475,7 @@ Partial Public Class PrtKeimena
                 Case "Parat"
                     Call Parat_Leave(Parat.Item(0), New System.EventArgs())
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
 
         End If
 
