@@ -382,6 +382,7 @@ Public Class PrtLogArth
                     Call LoadKathg()
                     Ccode(0).Focus()
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
 
         ' KeyPr is 0 after the form loads or after PrtData, so focus goes back to the first
