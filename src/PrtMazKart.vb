@@ -100,6 +100,7 @@ Public Class PrtMazKart
                     End If
                     Dats0.Focus()
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         If KeyPr = 0 Then Ccode.Focus()
     End Sub
