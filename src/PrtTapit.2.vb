@@ -208,6 +208,7 @@ Partial Public Class PrtTapit
                     If Not VB.Trim(Gcode(1)) = "" Then EidTam.Text = VB.Trim(Gcode(1)) : EidTam_Leave(EidTam, New System.EventArgs())
                     If SumYpo.Visible Then SumYpo.Focus() Else Ccode(0).Focus()
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 on first activation and after PrtData, so focus goes back to the first
         ' company field.
