@@ -277,6 +277,7 @@ Partial Public Class PrtTeait
 					End If
 					SumYpo.Focus()
 			End Select
+			KeyPr = -1 ' The pick is taken once, not again at a later activation.
 		End If
 		' A KeyPr of 0 sends focus back to the first company field.
 		If KeyPr = 0 Then
