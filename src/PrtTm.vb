@@ -130,6 +130,7 @@ Public Class PrtTm
                         TmCod(2).Focus()
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 on first activation and after Enter or arrow keys, which send focus back to
         ' the first department code.
