@@ -94,6 +94,7 @@ Public Class PrtTrapApod
                 LoadTrap()
                 Pperiod(0).Focus()
             End If
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
 		End If
         ' Keypr is 0 on first show and after printing, so focus goes to the first company box.
         If Keypr = 0 Then Ccode(0).Focus()
