@@ -149,6 +149,7 @@ Partial Public Class PrtYearAnal
                         End If
                     End If
             End Select
+            Keypr = -1 ' The pick is taken once, not again at a later activation.
         End If
 
         ' Keypr is 0 after load and after printing, so the focus goes back to the first company
