@@ -90,6 +90,7 @@ Public Class PrtYperor
                         If Indx = 0 Then Ecode(1).Focus() Else Ecode(2).Focus()
                     End If
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 after loading, after a report, and after Enter or arrow navigation. The F4
         ' set by Epilbut_Click keeps focus where it is.
