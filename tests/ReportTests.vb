@@ -125,6 +125,36 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ' J72 over two companies whose projects share the code P1: each company's heading names its project.
+    <Fact>
+    Public Sub J72HeadsEachCompanyWithItsProject()
+        Run(Sub()
+                AddMovement("V7A") : AddMovement("V7B")
+                Scomp = ""
+                ProgramMenu(607)
+                Dim F As PrtOik = Forms.PrtOik
+                F.Ccode(0).Text = "V7A"
+                F.Ccode(1).Text = "V7B"
+                F.Button1.PerformClick()
+                NoneUnhandled()
+                Assert.Contains("ΕΡΓΟ V7B", Report("PrtLines").Single(Function(L) L.StartsWith("ΕΚΤΥΠΩΣΗ V7B")))
+            End Sub)
+    End Sub
+
+    ' Εκτυπώσεις/Μισθοδοσία/Εκτύπωση Μηνιαίων Ωραρίων (J28) printed with the from-date left empty.
+    <Fact>
+    Public Sub J28PrintsNothingWithAnEmptyDate()
+        Run(Sub()
+                Scomp = ""
+                ProgramMenu(234)
+                Dim F As PrtOraria = Forms.PrtOraria
+                F.Hmer(0).Text = ""
+                F.Button1.PerformClick()
+                NoneUnhandled()
+                Assert.False(Application.OpenForms.OfType(Of Lbprint)().Any())
+            End Sub)
+    End Sub
+
     ' Βοηθητικές/Υπολ/μος Αποζημίωσης Αδείας Ξενοδ/λων printed with the focus in the company code.
     <Fact>
     Public Sub J101PrintsWithTheFocusInTheCompanyCode()
