@@ -491,8 +491,8 @@ L0:
     Private Sub Exodos()
         If Sproj <> "" Then
             ' Reads the current record, so this relies on Epilogh having just moved to the picked
-            ' row. Escape and the popup's exit clear Sproj first, which empties the status text
-            ' instead.
+            ' row. Escape, the popup's exit and the toolbar's exit clear Sproj first, which
+            ' empties the status text instead.
             Main.Stbar.Items(2).Text = "Οικ.Εργο:" & Trim(AdoRslt.Fields(2).Value) & " " & Trim(AdoRslt.Fields(3).Value)
         Else
             Main.Stbar.Items(2).Text = ""
@@ -670,7 +670,7 @@ L0:
                 Grd.Col = 0
                 Grd.ColSel = 2
             Case 9 : Call NextPage()
-            Case 10 : Lbprog.Gcode(18) = "" : Call Exodos()
+            Case 10 : Lbprog.Gcode(18) = "" : Sproj = "" : Call Exodos()
         End Select
     End Sub
 
