@@ -70,13 +70,13 @@ Public Class ProgOAED
         If WindowState = FormWindowState.Minimized Then
             Exit Sub
         End If
-        ' Errors here are skipped, including the Close on the first activation when the recordset
-        ' is not yet open.
+        ' Errors here are reported once; the recordset is closed only when open, as it is not yet
+        ' on the first activation.
         On Error GoTo activatedErr
         ' Re-queries and rebuilds the grid on every activation, except the one right after
         ' printing, which clears the flag so the current page is kept.
         If Reload Then
-            AdoRslt.Close()
+            If AdoRslt.State = ObjectStateEnum.adStateOpen Then AdoRslt.Close()
             AdoRslt.Open("Select * From ProgOAED Order By ProgCode", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
             FixGrd()
         End If
@@ -85,7 +85,11 @@ Public Class ProgOAED
         On Error GoTo 0
         Exit Sub
 activatedErr:
-        Resume Next
+        ' The message's own close activates the form again; Reload False keeps that activation
+        ' from querying again, and the one after it retries.
+        Reload = False
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        Exit Sub
     End Sub
 
     Private Sub ProgOAED_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
