@@ -99,9 +99,10 @@ Public Class PrtApodixi
 		Dim Rslt As New ADODB.Recordset
 		Select Case Index
 			Case 0, 1
-				' An empty code returns before FixAll runs.
+				' An empty code clears the name, runs FixAll and returns.
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
+					Call FixAll()
 					Exit Sub
 				Else
 					Rslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
@@ -195,10 +196,10 @@ Public Class PrtApodixi
 	End Sub
 	
 	Private Sub SygPrt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SygPrt.Click
-		Tools.Items(1).Enabled = False
-		Tools.Items(2).Enabled = False
+		Tools.Items(1).Enabled = SygPrt.CheckState = System.Windows.Forms.CheckState.Unchecked
+		Tools.Items(2).Enabled = Tools.Items(1).Enabled
 		' The summary covers a single month, so the end month is set equal to the start month, and
-		' printer and PDF output are turned off.
+		' printer and PDF output are turned off while it is ticked.
 		Mon(1).Text = Mon(0).Text
 	End Sub
 	
@@ -753,11 +754,11 @@ LbErrorHandler:
 		TxtLine = New String(" ", 41) & "Εργασιακή Σχέση "
 		Select Case Rslt.Fields(10).Value
 			Case 0 : TxtLine = TxtLine & "Ημερομίσθιος"
-			Case 0 : TxtLine = TxtLine & "Υπαλληλος"
-			Case 0 : TxtLine = TxtLine & "Ωρομισθιος"
-			Case 0 : TxtLine = TxtLine & "Ελευθ.Επαγγ."
-			Case 0 : TxtLine = TxtLine & "Αμοιβές ΔΣ"
-			Case 0 : TxtLine = TxtLine & "Τρίτοι"
+			Case 1 : TxtLine = TxtLine & "Υπαλληλος"
+			Case 2 : TxtLine = TxtLine & "Ωρομισθιος"
+			Case 3 : TxtLine = TxtLine & "Ελευθ.Επαγγ."
+			Case 4 : TxtLine = TxtLine & "Αμοιβές ΔΣ"
+			Case 5 : TxtLine = TxtLine & "Τρίτοι"
 		End Select
 		Call Prt.PutLine(TxtLine & "0    ", Rslt.Fields(0).Value)
 		If Not IsDBNull(Rslt.Fields(11).Value) Then
