@@ -72,9 +72,10 @@ Public Class KeimPrt
 		
 		Select Case Index
 			Case 0, 1
-				' An empty code returns before FixAll runs.
+				' An empty code clears the name, runs FixAll and returns.
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
+					FixAll()
 					Exit Sub
 				Else
                     RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
