@@ -188,9 +188,9 @@ Partial Public Class PrtApd
                 RstRslt.Close()
             Case 2
                 Ycode(2).Text = Trim(Ycode(2).Text)
-                ' The mask is padded with "*" to 10 characters, so "12" becomes "12********". On
+                ' The mask is padded with "*" to 4 characters, so "12" becomes "12**". On
                 ' load it holds only MaxLength stars.
-                Ycode(2).Text = Ycode(2).Text & New String("*"c, 10 - Len(Ycode(2).Text))
+                Ycode(2).Text = Ycode(2).Text & New String("*"c, 4 - Len(Ycode(2).Text))
         End Select
 		FixAll()
 	End Sub
