@@ -283,7 +283,7 @@ Public Class PrtLogArth
 			Case 2
 				
 				Ycode(2).Text = Trim(Ycode(2).Text)
-				Ycode(2).Text = Ycode(2).Text & New String("*", 10 - Len(Ycode(2).Text))
+				Ycode(2).Text = Ycode(2).Text & New String("*", 4 - Len(Ycode(2).Text))
 				
 		End Select 
 		
