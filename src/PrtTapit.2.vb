@@ -113,7 +113,7 @@ Partial Public Class PrtTapit
                     Rs.Close()
                 End If
             Case 2
-                Ycode(2).Text = VB.Trim(Ycode(2).Text) : Ycode(2).Text = Ycode(2).Text & New String("*", 10 - Len(Ycode(2).Text))
+                Ycode(2).Text = VB.Trim(Ycode(2).Text) : Ycode(2).Text = Ycode(2).Text & New String("*", 4 - Len(Ycode(2).Text))
         End Select
         FixAll() : Rs = Nothing
     End Sub
