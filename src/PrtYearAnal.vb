@@ -81,7 +81,7 @@ Partial Public Class PrtYearAnal
 
             Case 2
                 Ycode(2).Text = Trim(Ycode(2).Text)
-                Ycode(2).Text = Ycode(2).Text & New String("*", 10 - Len(Ycode(2).Text))
+                Ycode(2).Text = Ycode(2).Text & New String("*", 4 - Len(Ycode(2).Text))
         End Select
         FixAll()
         Rstr = Nothing
