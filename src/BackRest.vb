@@ -255,15 +255,15 @@ L1:
                 eventReturnValue = 0
                 KeysEnable = True
             Case System.Windows.Forms.Keys.Down '*** DOWN
-                eventArgs.Handled = True
                 If KeysEnable Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     eventReturnValue = 0
                 End If
 
             Case System.Windows.Forms.Keys.Up '*** UP
-                eventArgs.Handled = True
                 If KeysEnable Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     eventReturnValue = 0
                 End If
