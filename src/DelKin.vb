@@ -138,14 +138,14 @@ Public Class DelKin
 					Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 					KeyCode = 0
 				Case System.Windows.Forms.Keys.Up
-					eventArgs.Handled = True
 					If KeysEnable Then
+						eventArgs.Handled = True
 						Call Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 						KeyCode = 0
 					End If
 				Case System.Windows.Forms.Keys.Down
-					eventArgs.Handled = True
 					If KeysEnable Then
+						eventArgs.Handled = True
 						Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 						KeyCode = 0
 					End If
