@@ -411,15 +411,15 @@ ErrorHandler:
                 KeyCode = 0
                 KeysEnable = True
             Case 40 'Down
-                eventArgs.Handled = True
                 If KeysEnable Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     FindTab()
                     KeyCode = 0
                 End If
             Case 38 'Up
-                eventArgs.Handled = True
                 If KeysEnable Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     FindTab()
                     KeyCode = 0
