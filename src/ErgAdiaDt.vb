@@ -116,14 +116,14 @@ ErrorHandler:
 				KeyCode = 0
 				KeysEnable = True
 			Case System.Windows.Forms.Keys.Up 'Up arrow
-				eventArgs.Handled = True
 				If KeysEnable = True Then
+					eventArgs.Handled = True
 					Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 					KeyCode = 0
 				End If
 			Case System.Windows.Forms.Keys.Down 'Down arrow
-				eventArgs.Handled = True
 				If KeysEnable = True Then
+					eventArgs.Handled = True
 					Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 					KeyCode = 0
 				End If
