@@ -200,14 +200,14 @@ ERR0:
 				KeysEnabled = True
 				eventArgs.Handled = True
 			Case System.Windows.Forms.Keys.Down
-				eventArgs.Handled = True
 				If KeysEnabled = True Then
+					eventArgs.Handled = True
 					Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 					KeyCode = 0
 				End If
 			Case System.Windows.Forms.Keys.Up
-				eventArgs.Handled = True
 				If KeysEnabled = True Then
+					eventArgs.Handled = True
 					Call Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 					KeyCode = 0
 				End If
