@@ -26,18 +26,18 @@ Partial Public Class ErgRest
                 KeysEnabled = True
                 'ΒΕΛΑΚΙ ΚΑΤΩ
             Case 40
-                eventArgs.Handled = True
-                ' Arrow keys do nothing until Enter or Page Up/Down has set KeysEnabled.
+                ' While KeysEnabled is off (a list dropped down) the arrow keys stay with the list.
                 If KeysEnabled = True Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     FindTab()
                     KeyCode = 0
                 End If
                 'ΒΕΛΑΚΙ ΑΝΩ
             Case 38
-                eventArgs.Handled = True
                 'CALL GO UPS
                 If KeysEnabled = True Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     FindTab()
 
