@@ -249,8 +249,8 @@ L0:
 					KeyCode = 0
 				End If
 			Case System.Windows.Forms.Keys.Up '\Lines\
-				eventArgs.Handled = True
 				If KeysEnable Then
+					eventArgs.Handled = True
 					If VScroll.Value > VScroll.SmallChange Then
 						VScroll.Value = VScroll.Value - VScroll.SmallChange
 					Else
@@ -271,8 +271,8 @@ L0:
 					KeyCode = 0
 				End If
 			Case System.Windows.Forms.Keys.Down '/Lines/
-				eventArgs.Handled = True
 				If KeysEnable Then
+					eventArgs.Handled = True
 					If (VScroll.Value + VScroll.SmallChange) < (VScroll.Maximum - VScroll.LargeChange + 1) Then
 						VScroll.Value = VScroll.Value + VScroll.SmallChange
 					Else
