@@ -23,15 +23,15 @@ Partial Public Class KinDt
                     ' navigate again even if no Leave has fired yet.
                     KeysEnable = True
                 Case System.Windows.Forms.Keys.Down
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         Call FindTab()
                         KeyCode = 0
                     End If
                 Case System.Windows.Forms.Keys.Up
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Call Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         Call FindTab()
                         KeyCode = 0
