@@ -389,15 +389,14 @@ Partial Public Class KinsYper
 
                 KeysEnabled = True
             Case System.Windows.Forms.Keys.Down
-                eventArgs.Handled = True
                 If KeysEnabled Then
+                    eventArgs.Handled = True
                     Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 End If
             Case System.Windows.Forms.Keys.Up
-                eventArgs.Handled = True
-                eventArgs.Handled = True
                 If KeysEnabled Then
+                    eventArgs.Handled = True
                     Call Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 End If
