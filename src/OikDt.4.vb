@@ -413,17 +413,17 @@ Partial Public Class OikDt
                     KeyCode = 0
                     KeysEnable = True
                 Case System.Windows.Forms.Keys.Down
-                    eventArgs.Handled = True
                     If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ecode" Then Call FixLocks()
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         FindTab()
                         KeyCode = 0
                     End If
                 Case System.Windows.Forms.Keys.Up
-                    eventArgs.Handled = True
                     If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ecode" Then Call FixLocks()
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         FindTab()
                         KeyCode = 0
