@@ -562,17 +562,17 @@ Partial Public Class PrtKeimena
                     KeyCode = 0
 
                 Case System.Windows.Forms.Keys.Up
-                    eventArgs.Handled = True
                     ' KeysEnable is cleared while the document list is dropped down and set again
                     ' on selection, so arrows then move in the list, not between fields.
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
 
                 Case System.Windows.Forms.Keys.Down
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
