@@ -478,16 +478,16 @@ Public Class PrtLogArth
                 ' KeyCode is zeroed so that KeyPr does not keep this key.
                 KeyCode = 0
             Case System.Windows.Forms.Keys.Up
-                eventArgs.Handled = True
                 ' KeysEnable is False while the Apod list is dropped, so the arrows move inside
                 ' the list instead of between fields.
                 If KeysEnable Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 End If
             Case System.Windows.Forms.Keys.Down
-                eventArgs.Handled = True
                 If KeysEnable Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 End If
