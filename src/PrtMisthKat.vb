@@ -373,11 +373,9 @@ Public Class PrtMisthKat
                     ' drop-down.
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0 : KeysEnable = True
                 Case VB6.KeyCodeConstants.vbKeyUp
-                    eventArgs.Handled = True
-                    If KeysEnable = True Then Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
+                    If KeysEnable = True Then eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
                 Case VB6.KeyCodeConstants.vbKeyDown
-                    eventArgs.Handled = True
-                    If KeysEnable = True Then Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
+                    If KeysEnable = True Then eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
                 Case VB6.KeyCodeConstants.vbKeyEscape
                     eventArgs.Handled = True
                     Exodos()
