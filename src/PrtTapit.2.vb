@@ -280,11 +280,9 @@ Partial Public Class PrtTapit
                     ' arrow navigation back on.
                     Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0 : KeysEnable = True
                 Case 38
-                    eventArgs.Handled = True
-                    If KeysEnable Then Lbmodule.KeyUp(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
+                    If KeysEnable Then eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
                 Case 40
-                    eventArgs.Handled = True
-                    If KeysEnable Then Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
+                    If KeysEnable Then eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
                 Case 27
                     eventArgs.Handled = True : Exodos()
                 Case 114
