@@ -362,16 +362,16 @@ Partial Public Class PrtTeait
 					KeyCode = 0
 					KeysEnable = True
 				Case System.Windows.Forms.Keys.Up
-					eventArgs.Handled = True
 					' KeysEnable is False while the Apod list is dropped down, so Up and Down move
 					' through the list instead of between fields.
 					If KeysEnable = True Then
+						eventArgs.Handled = True
 						Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 						KeyCode = 0
 					End If
 				Case System.Windows.Forms.Keys.Down
-					eventArgs.Handled = True
 					If KeysEnable = True Then
+						eventArgs.Handled = True
 						Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 						KeyCode = 0
 					End If
