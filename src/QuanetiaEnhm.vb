@@ -78,14 +78,14 @@ Friend Class QuanetiaEnhm
 					Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 					KeyCode = 0
 				Case System.Windows.Forms.Keys.Up
-					eventArgs.Handled = True
 					If KeysEnabled Then
+						eventArgs.Handled = True
 						Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 						KeyCode = 0
 					End If
 				Case System.Windows.Forms.Keys.Down
-					eventArgs.Handled = True
 					If KeysEnabled Then
+						eventArgs.Handled = True
 						Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 						KeyCode = 0
 					End If
