@@ -126,11 +126,9 @@ Public Class QuanetiaLog
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 Case System.Windows.Forms.Keys.Up
-                    eventArgs.Handled = True
-                    If KeysEnabled Then Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
+                    If KeysEnabled Then eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
                 Case System.Windows.Forms.Keys.Down
-                    eventArgs.Handled = True
-                    If KeysEnabled Then Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
+                    If KeysEnabled Then eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
                 Case System.Windows.Forms.Keys.Escape
                     eventArgs.Handled = True
                     Exodos()
