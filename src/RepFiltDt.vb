@@ -200,13 +200,13 @@ L0:
 				End If
 				'Βελάκια πάνω και κάτω
 			Case System.Windows.Forms.Keys.Up
-				eventArgs.Handled = True
 				If KeysEnable Then
+					eventArgs.Handled = True
 					Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyAsc = 0
 				End If
 			Case System.Windows.Forms.Keys.Down
-				eventArgs.Handled = True
 				If KeysEnable Then
+					eventArgs.Handled = True
 					Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyAsc = 0
 				End If
 			Case System.Windows.Forms.Keys.Escape
