@@ -141,11 +141,9 @@ DtlErr: MsgBox(Err.Number & " " & Err.Description, vbCritical, "ΠΡΟΣΟΧΗ !
                 Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True)
                 KeyCode = 0 : KeysEnable = True
             Case System.Windows.Forms.Keys.Up
-                eventArgs.Handled = True
-                If KeysEnable Then Lbmodule.KeyUp(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
+                If KeysEnable Then eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
             Case System.Windows.Forms.Keys.Down
-                eventArgs.Handled = True
-                If KeysEnable Then Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
+                If KeysEnable Then eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
             Case System.Windows.Forms.Keys.PageUp
                 eventArgs.Handled = True
                 If Vscr.Value - 15 >= 0 Then Vscr.Value = Vscr.Value - 15 Else Vscr.Value = 0
