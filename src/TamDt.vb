@@ -271,15 +271,15 @@ ErrHnd:
 				KeyCode = 0
 				KeysEnable = True
 			Case Keys.Down
-				eventArgs.Handled = True
 				If KeysEnable = True Then
+					eventArgs.Handled = True
 					Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True)
 					FindTab()
 					KeyCode = 0
 				End If
 			Case Keys.Up
-				eventArgs.Handled = True
 				If KeysEnable = True Then
+					eventArgs.Handled = True
 					Lbmodule.KeyUp(Me, FldCnt, ActiveControl.TabIndex, True)
 					FindTab()
 					KeyCode = 0
