@@ -265,16 +265,16 @@ err_:
                 KeyCode = 0
                 KeysEnable = True
             Case 38, System.Windows.Forms.Keys.Up
-                eventArgs.Handled = True
                 ' Arrows do not move focus while the option list has been dropped; leaving the
                 ' list or pressing Enter turns them back on.
                 If KeysEnable Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 End If
             Case 40, System.Windows.Forms.Keys.Down
-                eventArgs.Handled = True
                 If KeysEnable Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 End If
