@@ -209,16 +209,16 @@ ErrorHandler:
                 KeysEnable = True
 
             Case System.Windows.Forms.Keys.Down
-                eventArgs.Handled = True
                 If KeysEnable = True Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     FindTab()
                     KeyCode = 0
                 End If
 
             Case System.Windows.Forms.Keys.Up
-                eventArgs.Handled = True
                 If KeysEnable = True Then
+                    eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     FindTab()
                     KeyCode = 0
