@@ -261,15 +261,15 @@ Partial Public Class WrtTrap20022
                         ' are kept, so Activated can tell that a search window was opened.
                         KeyCode = 0
                     Case System.Windows.Forms.Keys.Up
-                        eventArgs.Handled = True
                         ' While KeysEnable is False, Up and Down do not move between fields.
                         If KeysEnable = True Then
+                            eventArgs.Handled = True
                             Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                             KeyCode = 0
                         End If
                     Case System.Windows.Forms.Keys.Down
-                        eventArgs.Handled = True
                         If KeysEnable = True Then
+                            eventArgs.Handled = True
                             Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                             KeyCode = 0
                         End If
