@@ -237,16 +237,16 @@ ErrHnd:
 				End If 
 			Case System.Windows.Forms.Keys.Up
 				' Up arrow
-				eventArgs.Handled = True
 				If KeysEnable Then
+					eventArgs.Handled = True
 					LbModule.KeyUp((Me), FldCnt, Me.ActiveControl.TabIndex, True)
 					FindTab()
 					KeyCode = 0
 				End If 
 			Case System.Windows.Forms.Keys.Down
 				' Down arrow
-				eventArgs.Handled = True
 				If KeysEnable Then
+					eventArgs.Handled = True
 					LbModule.KeyDown((Me), FldCnt, Me.ActiveControl.TabIndex, True)
 					FindTab()
 					KeyCode = 0
