@@ -201,12 +201,10 @@ Public Class YpolMis
                     KeysEnable = True
 
                 Case System.Windows.Forms.Keys.Up
-                    eventArgs.Handled = True
-                    If KeysEnable Then Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
+                    If KeysEnable Then eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
 
                 Case System.Windows.Forms.Keys.Down
-                    eventArgs.Handled = True
-                    If KeysEnable Then Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
+                    If KeysEnable Then eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
 
                 Case System.Windows.Forms.Keys.Escape
                     eventArgs.Handled = True : Exodos()
