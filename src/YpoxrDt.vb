@@ -214,16 +214,16 @@ L0:
 				KeyCode = 0
 				KeysEnable = True
 			Case System.Windows.Forms.Keys.Up
-				eventArgs.Handled = True
 				' KeysEnable is False while a list is dropped down, so Up and Down move within the
 				' list instead of between fields.
 				If KeysEnable Then
+					eventArgs.Handled = True
 					Lbmodule.KeyUp(Me, FldCnt, ActiveControl.TabIndex, True)
 					KeyCode = 0
 				End If
 			Case System.Windows.Forms.Keys.Down
-				eventArgs.Handled = True
 				If KeysEnable Then
+					eventArgs.Handled = True
 					Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True)
 					KeyCode = 0
 				End If
