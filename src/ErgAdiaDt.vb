@@ -201,13 +201,14 @@ ErrorHandler:
 		Exit Sub
 		
 ErrorHandler: 
-		' This error code shows message 7 and keeps the form open. Any other error is shown, and
-		' the form still closes.
+		' This error code shows message 7; any other error is shown. Either way the form stays
+		' open.
 		If Err.Number = -2147217900 Then
 			ErrMess(7, "", "", 0)
 			Bypass = True
 		Else
 			MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+			Bypass = True
 		End If
 		Resume Next
 L99999: 
