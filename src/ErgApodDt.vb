@@ -350,13 +350,14 @@ RoutineErr:
         Exit Sub
 
 RoutineErr:
-        ' This error number shows ErrMess(7) and keeps the form open. Any other error still closes
-        ' it, because Resume Next reaches the ExitSub check with ExitSub False.
+        ' This error number shows ErrMess(7); any other error shows its number and text. Either
+        ' way ExitSub keeps the form open.
         If Err.Number = -2147217900 Then
             Lbmodule.ErrMess(7, "", "", 0)
             ExitSub = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "ΠΡΟΣΟΧΗ !!!")
+            ExitSub = True
         End If
 
         Resume Next
