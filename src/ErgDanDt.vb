@@ -212,12 +212,13 @@ L0:
         If DoClose = False Then Me.Close()
         Exit Sub
 L0:
-        ' This error number shows message 7 and leaves the form open. After any other error,
-        ' Resume Next carries on and the form closes.
+        ' This error number shows message 7; any other error shows its number and text. Either
+        ' way the form stays open.
         If Err.Number = -2147217900 Then
             Call ErrMess(7, "", "", 0) : DoClose = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+            DoClose = True
         End If
         Resume Next
     End Sub
