@@ -434,13 +434,14 @@ ERR0:
         If Not SBol Then Me.Close()
         Exit Sub
 ERR0:
-        ' Only this error code shows message 7 and keeps the form open through SBol. Any other
-        ' error is shown raw, Resume Next carries on, and the form still closes.
+        ' Only this error code shows message 7; any other error is shown raw. Either way SBol
+        ' keeps the form open.
         If Err.Number = -2147217900 Then
             Call ErrMess(7, "", "", 0)
             SBol = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+            SBol = True
         End If
         Resume Next
     End Sub
