@@ -266,8 +266,8 @@ ERR0:
         ' From here on, errors are no longer caught by Err_Save.
         On Error GoTo 0 ' Ala an pesei perno troma !!!!!!!
 
-        ' EntryOk becomes True only on error -2147217900, and then the form stays open. In every
-        ' other case the form closes.
+        ' EntryOk becomes True when the save raised an error, and then the form stays open. In
+        ' every other case the form closes.
         If EntryOk = False Then Me.Close()
 
         Exit Sub
@@ -279,6 +279,7 @@ Err_Save:
             EntryOk = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+            EntryOk = True
         End If
         Resume Next
 
