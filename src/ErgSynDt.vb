@@ -185,10 +185,10 @@ ErgSynDt_Load_Error:
         On Error GoTo 0 : If Not HasErr Then : Me.Close()
         End If : Exit Sub
 SaveBut_Click_Error:
-        ' Only this error number sets HasErr and keeps the dialog open. Any other error is shown,
-        ' execution resumes at the next statement, and the dialog still closes.
+        ' This error number shows message 7; any other error is shown. Either way HasErr keeps
+        ' the dialog open.
         If Err.Number = -2147217900 Then : ErrMess(7, "", "", 0) : HasErr = True
-        Else : MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!") : End If : Resume Next
+        Else : MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!") : HasErr = True : End If : Resume Next
     End Sub
 
     Public Sub ErgSynDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
