@@ -470,6 +470,7 @@ L0:
 			SndErr = True
 		Else
 			MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+			SndErr = True
 		End If
 		Resume Next
 	End Sub
