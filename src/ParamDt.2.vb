@@ -507,13 +507,14 @@ ErrorHandler:
         If Not StopIt Then Close()
         Exit Sub
 ErrorHandler:
-        ' This one error number shows message 7 and sets StopIt, which keeps the form open. Any
-        ' other error is shown, but StopIt stays False and the form still closes. Because of
-        ' Resume Next, LoadParam also runs after a failed Execute.
+        ' This one error number shows message 7; any other error is shown. Either way StopIt
+        ' keeps the form open. Because of Resume Next, LoadParam also runs after a failed
+        ' Execute.
         If Err.Number = -2147217900 Then
             ErrMess(7, "", "", 0) : StopIt = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!")
+            StopIt = True
         End If
         Resume Next
     End Sub
