@@ -243,7 +243,7 @@ LoadErr:
 				End Select
 			Case System.Windows.Forms.Keys.F10
 				eventArgs.Handled = True
-				Call SaveBut_Click(SaveBut, New System.EventArgs())
+				If SaveBut.Enabled Then Call SaveBut_Click(SaveBut, New System.EventArgs())
 				KeyCode = 0
 		End Select
 		' Activated reads the last key from here. F3 leaves 114, while keys that set KeyCode to 0
