@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Jobs that ended in a wrong result (issue 26, items 1-6): J11's new year of parameters, J14's
 ''' payable amounts list, J22's payslips mailed through Outlook, J50's and J51's employee lists,
-''' and J71's transfer of construction movements into payroll.
+''' and J71's transfer of construction movements into payroll; J22's summary's employment relation
+''' (issue 46).
 ''' </summary>
 Public Class SlipTests
     ''' <summary>An employee of Company with the rows the lists below read, as AddRow stores them.</summary>
@@ -83,6 +84,23 @@ Public Class SlipTests
                 Assert.Contains("Attachment: ", Mail)
                 ' The mail choice stays for the next caller of Entypa that sets none (J40's statement).
                 EntEmail = 0
+            End Sub)
+    End Sub
+
+    ' Αποδείξεις Πληρωμών, Συγκεντρωτική, on screen: a salaried employee's (EypalOrom 1) employment
+    ' relation is printed.
+    <Fact>
+    Public Sub J22SummaryPrintsASalariedEmploymentRelation()
+        Run(Sub()
+                PayrollTests.Hire("V6B", "25,00", "50,00")
+                PayrollTests.Calculate("V6B", 3)
+                MisCon.Execute("Update Ergaz Set EypalOrom=1 Where Ccode='V6B'")
+                Scomp = "V6B"
+                Dim F As PrtApodixi = Forms.PrtApodixi
+                F.Show()
+                F.SygPrt.Checked = True
+                F.Button1.PerformClick()
+                Assert.Contains(CType(Preview("PrtLines"), String()), Function(L) L IsNot Nothing AndAlso L.Contains("Εργασιακή Σχέση Υπαλληλος"))
             End Sub)
     End Sub
 
