@@ -1,5 +1,6 @@
 ''' <summary>
-''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J76's
+''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J48's Ε3
+''' file of a company whose accountant is one word, J76's
 ''' payroll update of shifts starting at 06:00, and J92's user tool bar after changes of user
 ''' (Main's toolbar 13), each run from its menu or button as the program opens it.
 ''' </summary>
@@ -41,6 +42,26 @@ Public Class ShiftTests
                 Dim Xml As String = StatementTests.SaveAs("e9.xml")
                 P.Tools.Items(1).PerformClick()
                 Assert.Equal(2, File.ReadAllLines(Xml).Count(Function(L) L = "<ErgazomenoiE9>"))
+            End Sub)
+    End Sub
+
+    ' Μαζικές Αναγγελίες Πρόσληψης (Ε3), Αποστολή, for the hirings of January (no flags set in Eflags)
+    ' of a company whose accountant (Lepon) is one word: the file is written to its end.
+    <Fact>
+    Public Sub J48E3WithAOneWordAccountantWritesTheWholeFile()
+        Run(Sub()
+                HirePartTime("V6C")
+                MisCon.Execute("Update Company Set Lepon='ΛΟΓΙΣΤΗΣ' Where Ccode='V6C'")
+                MisCon.Execute("Update ErgRest Set Eflags='" & New String(Chr(1), 21) & "' Where Ccode='V6C'")
+                ProgramMenu(252)
+                Dim P As PrtMazYEKA = Forms.PrtMazYEKA
+                TypeInto(P, P.HmPros(0), "01/01/2022")
+                TypeInto(P, P.HmPros(1), "31/01/2022")
+                Dim Xml As String = StatementTests.SaveAs("e3.xml")
+                P.Tools.Items(1).PerformClick()
+                Dim Lines As String() = File.ReadAllLines(Xml)
+                Assert.Equal(2, Lines.Count(Function(L) L = "</AnaggeliaE3>"))
+                Assert.Equal("</AnaggeliesE3>", Lines.Last())
             End Sub)
     End Sub
 
