@@ -140,11 +140,11 @@ Partial Module LbOik
             If Mcomp <> "" And Mcomp <> New String("*", 10) Then
                 Sel = Sel & " And OikApd.Ccode Like '" & Replace(Trim(Mcomp), "'", "''") & "'"
             End If
-            If Aproj <> "" Or Eproj <> "" Or (Mproj <> "" And Mproj <> New String("*", 10)) Then
-                Sel = Sel & " And OikApd.Pcode>='" & Replace(Trim(Aproj), "'", "''") & "' And OikApd.Pcode<='" & Replace(Trim(Eproj), "'", "''") & "'"
-                If Mproj <> "" And Mproj <> New String("*", 10) Then
-                    Sel = Sel & " And OikApd.Pcode Like '" & Replace(Trim(Mproj), "'", "''") & "'"
-                End If
+        End If
+        If Aproj <> "" Or Eproj <> "" Or (Mproj <> "" And Mproj <> New String("*", 10)) Then
+            Sel = Sel & " And OikApd.Pcode>='" & Replace(Trim(Aproj), "'", "''") & "' And OikApd.Pcode<='" & Replace(Trim(Eproj), "'", "''") & "'"
+            If Mproj <> "" And Mproj <> New String("*", 10) Then
+                Sel = Sel & " And OikApd.Pcode Like '" & Replace(Trim(Mproj), "'", "''") & "'"
             End If
         End If
         If ErgSel <> "" Then
