@@ -115,14 +115,14 @@ Partial Module LbOik
 		If Acomp <> "" Or Ecomp <> "" Or (Mcomp <> "" And Mcomp <> New String("*", 10)) Then
 			SqlStmt = SqlStmt & " And Oik.Ccode>='" & Replace(Trim(Acomp), "'", "''") & "'" & " And Oik.Ccode<='" & Replace(Trim(Ecomp), "'", "''") & "'"
 			If Mcomp <> "" And Mcomp <> New String("*", 10) Then SqlStmt = SqlStmt & " And Oik.Ccode Like '" & Replace(Trim(Mcomp), "'", "''") & "'"
-			If Aproj <> "" Or Eproj <> "" Or (Mproj <> "" And Mproj <> New String("*", 10)) Then
-				SqlStmt = SqlStmt & " And Oik.Pcode>='" & Replace(Trim(Aproj), "'", "''") & "' And Oik.Pcode<='" & Replace(Trim(Eproj), "'", "''") & "'"
-				If Mproj <> "" And Mproj <> New String("*", 10) Then SqlStmt = SqlStmt & " And Oik.Pcode Like '" & Replace(Trim(Mproj), "'", "''") & "'"
-			End If
-			If Aergaz <> "" Or Eergaz <> "" Or (Mergaz <> "" And Mergaz <> New String("*", 10)) Then
-				SqlStmt = SqlStmt & " And Oik.Ecode>='" & Replace(Trim(Aergaz), "'", "''") & "'" & " And Oik.Ecode<='" & Replace(Trim(Eergaz), "'", "''") & "'"
-				If Mergaz <> "" And Mergaz <> New String("*", 10) Then SqlStmt = SqlStmt & " And Oik.Ecode Like '" & Replace(Trim(Mergaz), "'", "''") & "'"
-			End If
+		End If
+		If Aproj <> "" Or Eproj <> "" Or (Mproj <> "" And Mproj <> New String("*", 10)) Then
+			SqlStmt = SqlStmt & " And Oik.Pcode>='" & Replace(Trim(Aproj), "'", "''") & "' And Oik.Pcode<='" & Replace(Trim(Eproj), "'", "''") & "'"
+			If Mproj <> "" And Mproj <> New String("*", 10) Then SqlStmt = SqlStmt & " And Oik.Pcode Like '" & Replace(Trim(Mproj), "'", "''") & "'"
+		End If
+		If Aergaz <> "" Or Eergaz <> "" Or (Mergaz <> "" And Mergaz <> New String("*", 10)) Then
+			SqlStmt = SqlStmt & " And Oik.Ecode>='" & Replace(Trim(Aergaz), "'", "''") & "'" & " And Oik.Ecode<='" & Replace(Trim(Eergaz), "'", "''") & "'"
+			If Mergaz <> "" And Mergaz <> New String("*", 10) Then SqlStmt = SqlStmt & " And Oik.Ecode Like '" & Replace(Trim(Mergaz), "'", "''") & "'"
 		End If
 		' The company and project breaks in the loop below depend on this order, so each group's
 		' rows arrive together.
