@@ -78,8 +78,8 @@ Partial Public Class Lbprint
                         If FlLinNo <> 0 Then ExportTitlesToWord(False, SizePerPage, MyDoc, MyRng)
                     Case "*"
                         ' For "*", the two characters after the marker are read as a number. A new
-                        ' page starts when that number is less than the lines left on the page.
-                        If Val(Mid(PrtLines(PrtIndex), Len(PrtLines(PrtIndex)) - 2, 2)) < (Size - FlLinNo) Then
+                        ' page starts when that number is more than the lines left on the page.
+                        If Val(Mid(PrtLines(PrtIndex), Len(PrtLines(PrtIndex)) - 2, 2)) > (Size - FlLinNo) Then
                             ExportTitlesToWord(True, SizePerPage, MyDoc, MyRng)
                             FlLinNo = 0
                         End If
