@@ -155,6 +155,22 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ' J72's Μισθοδοτική Κατάσταση of an employee with one earnings item (overtime) and an advance in
+    ' the fourth slot, more advances than lines: the advance gets a line of its own and is summed
+    ' for the employee and the project.
+    <Fact>
+    Public Sub J72PayrollRegisterListsAnAdvanceLeftOver()
+        Run(Sub()
+                AddMovement("V3A")
+                MisCon.Execute("Update Oik Set Ohmeres1=5000,Oaxia01=10000,Oprokat4=5000 Where Ccode='V3A'")
+                Scomp = "V3A"
+                ProgramMenu(608)
+                Forms.PrtOik.Button1.PerformClick()
+                NoneUnhandled()
+                Assert.Equal(3, Report("PrtLines").Count(Function(L) Trim(Mid(L, 152, 8)) = "50,00"))
+            End Sub)
+    End Sub
+
     ' Βοηθητικές/Υπολ/μος Αποζημίωσης Αδείας Ξενοδ/λων printed with the focus in the company code.
     <Fact>
     Public Sub J101PrintsWithTheFocusInTheCompanyCode()
