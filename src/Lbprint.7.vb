@@ -215,7 +215,7 @@ Exitp:
                     ToFile(1, 1, TFile)
                     ' "C:\Prt\Rep.txt" becomes "C:\Prt\Rep.Zip". The dot is kept.
                     TDot = InStrRev(TFile, ".")
-                    If TDot Then
+                    If TDot > InStrRev(TFile, "\") Then
                         Cmd1Fle = Microsoft.VisualBasic.Left(TFile, TDot) & "Zip"
                     Else
                         Cmd1Fle = TFile & ".Zip"
