@@ -276,6 +276,7 @@ Partial Public Class Lbprint
     Private Sub PictTitles(ByVal DoAll As Boolean)
         'Εδώ κάνει το draw τους τίτλους της Profoma
         'Αν DoAll =False κάνει μόνο τους τίτλους των πεδίων
+        Dim G As Drawing.Graphics = Drawing.Graphics.FromImage(Pict.Image)
         Brush = New Drawing.SolidBrush(Color.Black)
         ' A freshly drawn page starts with no marked line.
         MarkLin = -1
@@ -285,25 +286,25 @@ Partial Public Class Lbprint
             CurrentY = 37
             Pict.BackColor = ColorTranslator.FromOle(Param.Colors(11)) ' Το Πίσω χρώμα της σελίδας
             If PrtIcon <> "" Then 'Αν έχει Πρόβλημα το Icon να μην προσπαθήσει να το βάλει
-                Drawing.Graphics.FromImage(Pict.Image).DrawImageUnscaledAndClipped(Ipict.Image, New Rectangle(CurrentX, CurrentY, Ipict.Width, Ipict.Height))
+                G.DrawImageUnscaledAndClipped(Ipict.Image, New Rectangle(CurrentX, CurrentY, Ipict.Width, Ipict.Height))
                 Pict.CreateGraphics()
                 CurrentY += Ipict.Height
             End If
             PictPageNo += 1
-            If PrtCode <> "" Or PrtEpon <> "" Then Drawing.Graphics.FromImage(Pict.Image).DrawString(PrtCode + " " + PrtEpon, PictFont(1), Brush, CurrentX, CurrentY)
+            If PrtCode <> "" Or PrtEpon <> "" Then G.DrawString(PrtCode + " " + PrtEpon, PictFont(1), Brush, CurrentX, CurrentY)
 
             If PrtDate Then
                 ' Centres the text between the two 23-pixel margins. For example, on a 762-wide
                 ' page with 10 characters of width 8: (716 - 80) / 2 = 318.
                 CurrentX = ((Pict.Width - 46) - Len(Format(Sdate, "dd/MM/yyyy")) * PictChrWid) / 2
-                Drawing.Graphics.FromImage(Pict.Image).DrawString(Format(Sdate, "dd/MM/yyyy"), PictFont(1), Brush, CurrentX, CurrentY)
+                G.DrawString(Format(Sdate, "dd/MM/yyyy"), PictFont(1), Brush, CurrentX, CurrentY)
             End If
             If PrtPage = True Then
                 ' Right-aligns the page label, reserving nine character widths beyond the digits
                 ' of the page number.
                 CurrentX = Pict.Width - 23 - (Len(CStr(PictPageNo)) + 9) * PictChrWid
                 If ZoomNo = 2 Then CurrentX -= 8
-                Drawing.Graphics.FromImage(Pict.Image).DrawString("Σελίδα:" & CStr(PictPageNo), PictFont(1), Brush, CurrentX, CurrentY)
+                G.DrawString("Σελίδα:" & CStr(PictPageNo), PictFont(1), Brush, CurrentX, CurrentY)
             End If
             FindLineHei()
             If PrtCode <> "" Or PrtDate = True Or PrtPage = True Then
@@ -324,20 +325,20 @@ Partial Public Class Lbprint
                 ln = True
                 If I = 0 Then
                     CurrentX = ((Pict.Width - 46) - PictChrWid * Len(Trim(WinTitles.Tit(0)))) / 2
-                    Drawing.Graphics.FromImage(Pict.Image).DrawString(WinTitles.Tit(0), PictFont(1), Brush, CurrentX, CurrentY)
+                    G.DrawString(WinTitles.Tit(0), PictFont(1), Brush, CurrentX, CurrentY)
                     CurrentX = 23
                     CurrentY += PictChrHei
                 Else
                     CurrentX = 23
                     If PrtBoxes = True Then CurrentX += PictChSize
-                    Drawing.Graphics.FromImage(Pict.Image).DrawString(WinTitles.Tit(I), PictFont(1), Brush, CurrentX, CurrentY)
+                    G.DrawString(WinTitles.Tit(I), PictFont(1), Brush, CurrentX, CurrentY)
                     CurrentX = 23
                     CurrentY += PictChrHei
                 End If
                 PictLin += 1
                 PlstNo(PictPageNo - 1, PictLin - 1) = -1
                 If I = 0 Or I = PrtTit - 1 Then
-                    Drawing.Graphics.FromImage(Pict.Image).DrawLine(Pens.Black, 23, CurrentY, Pict.Width - 23, CurrentY)
+                    G.DrawLine(Pens.Black, 23, CurrentY, Pict.Width - 23, CurrentY)
                     CurrentX = 23
                     CurrentY += PictChrHei
                     PictLin += 1
@@ -348,7 +349,7 @@ Partial Public Class Lbprint
         ' When the last title slot is blank, the loop drew no closing rule, so one is drawn here
         ' if any title was printed.
         If Len(Trim(WinTitles.Tit(PrtTit - 1))) = 0 And ln Then
-            Drawing.Graphics.FromImage(Pict.Image).DrawLine(Pens.Black, 23, CurrentY, Pict.Width - 23, CurrentY)
+            G.DrawLine(Pens.Black, 23, CurrentY, Pict.Width - 23, CurrentY)
             CurrentX = 23
             CurrentY += PictChrHei
             PictLin += 1
@@ -359,6 +360,7 @@ Partial Public Class Lbprint
         ' was.
         If DoAll = True Then PictTitHei = CurrentY
         Brush.Dispose()
+        G.Dispose()
     End Sub
     Private Sub FindLineHei()
         Brush = New Drawing.SolidBrush(Color.Black)
@@ -366,12 +368,14 @@ Partial Public Class Lbprint
         If PrtPageLines = 0 Then
             Picthei = CurrentY
             Dim tempY As Integer = CurrentY
-            Drawing.Graphics.FromImage(Pict.Image).DrawString(" ", PictFont(0), Brush, CurrentX, CurrentY)
+            Dim G As Drawing.Graphics = Drawing.Graphics.FromImage(Pict.Image)
+            G.DrawString(" ", PictFont(0), Brush, CurrentX, CurrentY)
             Picthei = CurrentY - Picthei
             Picthei = CurrentY
-            Drawing.Graphics.FromImage(Pict.Image).DrawString(" ", PictFont(0), Brush, CurrentX, CurrentY)
+            G.DrawString(" ", PictFont(0), Brush, CurrentX, CurrentY)
             Picthei = CurrentY - Picthei
             CurrentY = tempY
+            G.Dispose()
         End If
     End Sub
     Private Sub FixScrollBars()
