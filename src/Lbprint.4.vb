@@ -204,6 +204,7 @@ Partial Public Class Lbprint
     Private Sub PictAllLines()
         Dim PictLinHei As Short
         Dim aRect As Rectangle
+        Dim G As Graphics = Graphics.FromImage(Pict.Image)
         ' This is the bottom of the last whole row. Example: title height 100, picture height
         ' 1090, row height 25 give 100 + Int(953/25)*25 = 1050.
         PictLinHei = PictTitHei + Int((Pict.Height - PictTitHei - 37) / PictChrHei) * PictChrHei
@@ -211,22 +212,23 @@ Partial Public Class Lbprint
         For I = 0 To 29
             If WinTitles.VerLin(I) <> 0 Or I = 0 Then
                 If WinTitles.VerLin(I + 1) <> 0 Then
-                    Graphics.FromImage(Pict.Image).DrawLine(Pens.Black, WinTitles.VerLin(I) * PictChSize + 23, PictTitHei - PictChrHei, WinTitles.VerLin(I) * PictChSize + 23, PictLinHei)
+                    G.DrawLine(Pens.Black, WinTitles.VerLin(I) * PictChSize + 23, PictTitHei - PictChrHei, WinTitles.VerLin(I) * PictChSize + 23, PictLinHei)
                 Else
-                    Graphics.FromImage(Pict.Image).DrawLine(Pens.Black, Pict.Width - 23, PictTitHei - PictChrHei, Pict.Width - 23, PictLinHei)
+                    G.DrawLine(Pens.Black, Pict.Width - 23, PictTitHei - PictChrHei, Pict.Width - 23, PictLinHei)
                 End If
             End If
         Next I
 
         If WinTitles.VerLin(30) <> 0 Then
-            Graphics.FromImage(Pict.Image).DrawLine(Pens.Black, Pict.Width - 23, PictTitHei - PictChrHei, Pict.Width - 23, PictLinHei)
+            G.DrawLine(Pens.Black, Pict.Width - 23, PictTitHei - PictChrHei, Pict.Width - 23, PictLinHei)
         End If
         CurrentY = PictTitHei
         Do
             CurrentY = CurrentY + PictChrHei
-            Graphics.FromImage(Pict.Image).DrawLine(Pens.Black, 23, CurrentY, Pict.Width - 23, CurrentY)
+            G.DrawLine(Pens.Black, 23, CurrentY, Pict.Width - 23, CurrentY)
             aRect = Pict.ClientRectangle
         Loop Until PixelsToTwipsY(aRect.Height) - 37 < CurrentY + PictChrHei
+        G.Dispose()
     End Sub
 
     Private Sub PrtPages()
