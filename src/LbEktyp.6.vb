@@ -177,7 +177,7 @@ Partial Module LbEktyp
                 '-----
                 Sql = "Select Ccode,Cline From Codes Where Left(Ccode,2)='05' And Ccode>='05" & SqlStr(Acst) & "' And ccode<='05" & SqlStr(Ecst) & "'"
 
-                If Mcst <> New String("*", 4) Then Sql = Sql & " And Ccode Like '" & SqlStr(Trim(Mcst)) & "'"
+                If Mcst <> New String("*", 4) Then Sql = Sql & " And Ccode Like '05" & SqlStr(Trim(Mcst)) & "'"
 
                 Sql = Sql & "Order By Ccode"
                 Rslt(1).Open(Sql, MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
