@@ -67,6 +67,8 @@ Partial Public Class PrtTam
 			Lf = (MainClWid - Lbscroll.Width) / 2
 			Tp = (MainClHei - Lbscroll.Height) / 2
 			Lbscroll.InitScroll(Lf, Tp, "Επιλογή Εταιρειών", Prompt, True)
+		Else
+			CompPress = False
 		End If
 
 		KeyPr = System.Windows.Forms.Keys.F4
@@ -113,6 +115,8 @@ Partial Public Class PrtTam
 			Lf = (MainClWid - Lbscroll.Width) / 2
 			Tp = (MainClHei - Lbscroll.Height) / 2
 			Lbscroll.InitScroll(Lf, Tp, "Επιλογή Ταμείων", Prompt, True)
+		Else
+			TamPress = False
 		End If
 		KeyPr = System.Windows.Forms.Keys.F4
 		Rs = Nothing
