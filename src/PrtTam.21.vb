@@ -211,15 +211,18 @@ Partial Public Class PrtTam
 			Do 
 				' The previous employee's totals are written before the next employee's rows are
 				' loaded.
-				If Apomp <> "" And Apomp <> RstRslt.Fields(1).Value Then
+				If Apomp <> "" And (Apomp <> RstRslt.Fields(1).Value Or FlPname <> RstRslt.Fields(0).Value) Then
 					WrtOne_WrtOldTEAYET(Barea, Prtkin, ArMhtr, RstRslt, K, M, Days, Apods, Eisf)
 				End If
-				If FlPname = "" Or (FlPname <> RstRslt.Fields(0).Value And ComFnd) Then
+				If FlPname = "" Or FlPname <> RstRslt.Fields(0).Value Then
 					If ComFnd Then
 						Call Transfer_WrtOldTEAYET(ComFnd)
+					ElseIf FlPname <> "" Then
+						FileClose(1)
+						Kill((FlExtName))
 					End If
 					FlExtName = "C:\Feisf"
-					If Not GetFile(IIf(FlPname = "", RstRslt.Fields(0).Value, FlPname), "") Then
+					If Not GetFile(RstRslt.Fields(0).Value, "") Then
 						GoTo Finish
 					End If
 					' File number 1 is reused, so only one employer file is open at a time.

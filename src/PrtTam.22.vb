@@ -104,7 +104,7 @@ Partial Public Class PrtTam
 	End Sub
 
 	''' <summary>
-	''' Clearing ComFnd makes the next company start a new file.
+	''' Clearing ComFnd means the next company's file is deleted unless a row is written to it.
 	''' </summary>
 	Private Sub Transfer_WrtOldTEAYET(ByRef ComFnd As Boolean)
 		
