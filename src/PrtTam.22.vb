@@ -201,11 +201,14 @@ Partial Public Class PrtTam
 					
 				End If
 				
-				' And binds tighter than Or, so a new file starts on the first row, or on a
-				' company change only when the previous company wrote at least one insured.
-				If OldComCod = "" Or OldComCod <> KinsRslt.Fields(0).Value And SthlFnd Then
+				' A new file starts on the first row and at every change of company. The previous
+				' company's file is deleted when it wrote no insured.
+				If OldComCod = "" Or OldComCod <> KinsRslt.Fields(0).Value Then
 					If SthlFnd Then
 						Transfer_WrtNewTEAYET(SthlFnd)
+					ElseIf OldComCod <> "" Then
+						FileClose(1)
+						Kill(FlExtName)
 					End If
                     FlExtName = "C:\Feisf.xml"
                     If Not GetFile(KinsRslt.Fields(0).Value, "") Then GoTo Exit_Renamed
@@ -283,7 +286,7 @@ Err_Renamed:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         FileClose(1)
 Exit_Renamed:
-        KinsRslt.Close()
+        If KinsRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then KinsRslt.Close()
         KinsRslt = Nothing
         On Error GoTo 0
 
