@@ -59,8 +59,12 @@ Partial Public Class PrtTam
                 ' to the previous company's file before that file is closed.
                 If ArShmer <> "" And (ArShmer <> Rst1.Fields(1).Value Or ComCod <> Rst1.Fields(0).Value) Then WrtOne_WrtTATTA(ArMhtr, Days, Apods, Eisf, Rst1, Eid, ApodK, Barea, Prtkin)
                 'Check Diafores Etarias
-                If ComCod = "" Or (ComCod <> Rst1.Fields(0).Value And ComFnd) Then
-                    If ComFnd Then Transfer_WrtTATTA(ComFnd)
+                If ComCod = "" Or ComCod <> Rst1.Fields(0).Value Then
+                    If ComFnd Then
+                        Transfer_WrtTATTA(ComFnd)
+                    ElseIf ComCod <> "" Then
+                        FileClose(1) : Kill(FlExtName)
+                    End If
                     FlExtName = "C:\Feisf-El"
                     If Not GetFile(Rst1.Fields(0).Value, "") Then GoTo Leave
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
@@ -102,7 +106,8 @@ Leave_Forced:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         FileClose(1)
 Leave:
-        Rst1.Close() : Rst1 = Nothing
+        If Rst1.State <> ADODB.ObjectStateEnum.adStateClosed Then Rst1.Close()
+        Rst1 = Nothing
         On Error GoTo 0
     End Sub
 
