@@ -64,7 +64,7 @@ Partial Public Class PrtTam
                     End If
                     FlExtName = "C:\Feisf"
                     ' If no file is chosen, the whole export stops.
-                    If Not GetFile(IIf(EcoCode = "", Rst.Fields(0).Value, EcoCode), "") Then GoTo NoErr
+                    If Not GetFile(Rst.Fields(0).Value, "") Then GoTo NoErr
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 End If
                 EcoCode = Rst.Fields(0).Value : YpoCode = Rst.Fields(1).Value
@@ -105,7 +105,8 @@ WrtTEAXErr:
         MsgBox(Err.Description, vbCritical, "ΠΡΟΣΟΧΗ")
         FileClose(1)
 NoErr:
-        Rst.Close() : Rst = Nothing
+        If Rst.State <> ObjectStateEnum.adStateClosed Then Rst.Close()
+        Rst = Nothing
         On Error GoTo 0
     End Sub
     '*************************************************************************************
