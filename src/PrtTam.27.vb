@@ -133,10 +133,7 @@ Partial Public Class PrtTam
                         Next K
                         ' Eidop ending "07" and Etos ending "15" give C:\Tsmede0715.Txt.
                         FlExtName = "C:\Tsmede" & Microsoft.VisualBasic.Right(Me.Eidop.Text, 2) & Microsoft.VisualBasic.Right(Me.Etos.Text, 2) & ".Txt"
-                        If Not GetFile(IIf(Conp = "", _
-                                   .Fields(0).Value, _
-                                   Conp), _
-                               "") Then
+                        If Not GetFile(.Fields(0).Value, "") Then
                             GoTo ExitHere
                         End If
                         FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
