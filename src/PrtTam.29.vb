@@ -246,13 +246,15 @@ Partial Public Class PrtTam
                         WrtOne_WrtNewTSMEDE(ApodIder, Lapods, Eisf, RstRslt, curKd, KinNumAll, K, Ai, Seisf, Prtkin, Stam, J, J1)
                     End If
 
-                    ' And binds first. A file opens on the first row, or on a company change only
-                    ' if the previous company wrote a row.
-                    If curAr = "" Or curAr <> RstRslt.Fields(0).Value And TamRowOne Then
-                        If curAr <> "" Then
+                    ' A file opens on the first row and at every change of company. The previous
+                    ' company's totals are written only if it wrote a row.
+                    If curAr = "" Or curAr <> RstRslt.Fields(0).Value Then
+                        If curAr <> "" And TamRowOne Then
                             WrtSums_WrtNewTSMEDE(KinNumAll, Seisf, Stam, RstRslt, K, J1)
 
                             Transfer_WrtNewTSMEDE(TamRowOne)
+                        ElseIf curAr <> "" Then
+                            FileClose(1)
                         End If
 
                         K = 0
@@ -275,7 +277,7 @@ Partial Public Class PrtTam
                             & Strings.Right(Etos.Text, 2) & CStr(RstRslt.Fields(4).Value) & ".Txt"
 
                         ' A False result from GetFile ends the whole export.
-                        If Not GetFile(IIf(curAr = "", RstRslt.Fields(0).Value, curAr), "") Then
+                        If Not GetFile(RstRslt.Fields(0).Value, "") Then
                             RstRslt.Close()
                             GoTo EndSub
                         End If
