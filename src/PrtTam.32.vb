@@ -132,7 +132,7 @@ Partial Public Class PrtTam
                 Do
                     ' On an employee change, the cursor steps back to the previous employee's row
                     ' for writing, then MoveNext returns to the current row.
-                    If ErgOld <> "" And ErgOld <> FsrcRec.Fields(1).Value Then
+                    If ErgOld <> "" And (ErgOld <> FsrcRec.Fields(1).Value Or KodOld <> FsrcRec.Fields(0).Value) Then
                         If FsrcRec.EOF = True Then
                             FsrcRec.MoveLast()
                         Else
@@ -178,7 +178,7 @@ Partial Public Class PrtTam
                         ' each period in a multi-pass run gets its own file.
                         FlExtName = "C:\Tsmede" & IIf(Val(Mon(0).Text) <= 9, "0" & Trim(Mon(0).Text), Mon(0).Text) & VB.Right(Etos.Text, 2) & FsrcRec.Fields(4).Value & ".Txt"
                         ' If GetFile returns False, the whole run stops.
-                        If GetFile(IIf(KodOld = "", FsrcRec.Fields(0).Value, KodOld), "") = False Then
+                        If GetFile(FsrcRec.Fields(0).Value, "") = False Then
                             FileClose(1)
                             FsrcRec.Close()
                             GoTo GoOut
