@@ -89,6 +89,20 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' Κατάσταση ΤΑΤΤΑ: one statement of the employees' contributions, then one of the employer's,
+    ' each with its heading once and its rows numbered from 1.
+    <Fact>
+    Public Sub J34PrintsTheTattaStatementsOncePerCompany()
+        Run(Sub()
+                Insure("V8T", "0017")
+                Statement(415).Button1.PerformClick()
+                Dim Lines As String() = Printed()
+                Assert.Equal(1, Lines.Count(Function(L) L.Contains("Κατάσταση εργατικών εισφορών")))
+                Assert.Equal(1, Lines.Count(Function(L) L.Contains("Κατάσταση εργοδοτικών εισφορών")))
+                Assert.Equal({"  1", "  2", "  1", "  2"}, Lines.Where(Function(L) L.Contains("ΕΡΓΑΖΟΜΕΝΟΣ")).Select(Function(L) L.Substring(0, 3)))
+            End Sub)
+    End Sub
+
     ' The same fund's file (Αρχείο): each employee's lines of wages and contributions.
     <Fact>
     Public Sub J34WritesTheTeayfeFile()
