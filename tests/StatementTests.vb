@@ -145,6 +145,32 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' Αρχείο ΤΕΑΧ for two companies, the second one's first employee paid being 2, as the first
+    ' one's last: each company's file, asked for under its own code, holds its own employees.
+    <Fact>
+    Public Sub J34WritesATeaxFileForEachCompany()
+        Run(Sub()
+                Insure("V8A", "0014")
+                Insure("V8B", "0014")
+                MisCon.Execute("Delete From Kins Where Ccode='V8B' And Ecode='1'")
+                File.Delete(Path.Combine(ProgDir, "teax-V8A.txt")) : File.Delete(Path.Combine(ProgDir, "teax-V8B.txt"))
+                AnswerForm = Function(D As Form)
+                                 If Not TypeOf D Is DumFrm Then Return False
+                                 FlExtName = Path.Combine(ProgDir, "teax-" & Trim(FlCcode) & ".txt")
+                                 D.Close()
+                                 Return True
+                             End Function
+                Scomp = "V8A"
+                Dim P As PrtTam = Statement(416)
+                TypeInto(P, P.Ccode(1), "V8B")
+                P.Button2.PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε.", "Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                For Each C As String In {"V8A", "V8B"}
+                    Assert.Equal(If(C = "V8A", 2, 1), File.ReadAllLines(Path.Combine(ProgDir, "teax-" & C & ".txt")).Count(Function(L) L.Contains("02710001350000000405000004050")))
+                Next
+            End Sub)
+    End Sub
+
     ' Αρχείο ΤΕΑΠΕΠ: the master file _3.xml of the three it writes, for employees saved through the
     ' employee form alone (no other data in ErgRest, which the insured file reads).
     <Fact>
