@@ -62,10 +62,9 @@ Partial Public Class PrtTam
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
             Do Until RstRslt.EOF
-                ' And binds tighter than Or. A new file starts on the first row or on a change of
-                ' Kapod. On a change of company it starts only after the open file has received a
-                ' detail row.
-                If LastApod <> -1 And LastApod <> RstRslt.Fields(4).Value Or LastCod = "" Or (LastCod <> RstRslt.Fields(0).Value And ComFnd) Then
+                ' And binds tighter than Or. A new file starts on the first row, on a change of
+                ' Kapod and on a change of company.
+                If LastApod <> -1 And LastApod <> RstRslt.Fields(4).Value Or LastCod = "" Or LastCod <> RstRslt.Fields(0).Value Then
                     If LastCod <> "" Then
                         WrtSums_WrtTEAPOZO(ArMhtrCom1, Seisf, A, B, ApodTyp)
                         Transfer_WrtTEAPOZO(ComFnd)
@@ -82,7 +81,7 @@ Partial Public Class PrtTam
                     Next WApod
                     FixApodType_WrtTEAPOZO(RstRslt, ApodTyp)
                     FlExtName = "C:\K" & VB.Right(Etos.Text, 2) & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), Mon(0).Text) & ApodTyp & Trim(ArMhtrCom1)
-                    If GetFile(IIf(LastCod = "", RstRslt.Fields(0).Value, LastCod), "") Then
+                    If GetFile(RstRslt.Fields(0).Value, "") Then
                         FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                     Else
                         GoTo ExitSub
@@ -124,8 +123,9 @@ Partial Public Class PrtTam
         GoTo ExitSub
 ErrorHand:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
 ExitSub:
-        RstRslt.Close()
+        If RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
         RstRslt = Nothing
         On Error GoTo 0
     End Sub
