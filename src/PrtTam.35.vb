@@ -89,12 +89,16 @@ Partial Public Class PrtTam
             PrtRst.MoveFirst()
             Do
                 ' BarEpon is empty only on the first row. Afterwards the previous employee's
-                ' totals are written when the employee or payment type changes.
-                If BarEpon <> "" And (BarEpon <> PrtRst.Fields(1).Value Or PrevCom <> PrtRst.Fields(4).Value) Then
+                ' totals are written when the employee, payment type or company changes.
+                If BarEpon <> "" And (BarEpon <> PrtRst.Fields(1).Value Or PrevCom <> PrtRst.Fields(4).Value Or Comp <> PrtRst.Fields(0).Value) Then
                     WrtOne_WrtTEAYFE(CompEisf, EarMhtr, Days, Apods, Eisf, PrtRst, Kapod, Prtkin, BarArea, CurrEmp, BarOnom, CompAEpid, CompEpid, CompDhlEisf)
                 End If
-                If Comp = "" Or ((Comp <> PrtRst.Fields(0).Value Or PrevCom <> PrtRst.Fields(4).Value) And FndCom) Then
-                    If FndCom Then Transfer_WrtTEAYFE(CompAEpid, CompEpid, CompDhlEisf, FndCom, Kapod, PrevCom, BarOnom)
+                If Comp = "" Or Comp <> PrtRst.Fields(0).Value Or PrevCom <> PrtRst.Fields(4).Value Then
+                    If FndCom Then
+                        Transfer_WrtTEAYFE(CompAEpid, CompEpid, CompDhlEisf, FndCom, Kapod, PrevCom, BarOnom)
+                    ElseIf Comp <> "" Then
+                        FileClose(1) : Kill(FlExtName)
+                    End If
                     ' The name is "C:\K", the last two digits of Ketos, then Kmonth padded to two
                     ' digits (7 gives "07"), then the type code, then the employer number.
                     FlExtName = "C:\K" & Microsoft.VisualBasic.Right(PrtRst.Fields(2).Value, 2) & IIf(PrtRst.Fields(3).Value <= 9, "0" & CStr(PrtRst.Fields(3).Value), CStr(PrtRst.Fields(3).Value))
@@ -117,7 +121,7 @@ Partial Public Class PrtTam
                         End If
                     Next CurrEmp
                     ' If GetFile fails, no file is opened and only the recordset is closed.
-                    If GetFile(IIf(Comp = "", PrtRst.Fields(0).Value, Comp), "") = False Then GoTo ExitHere
+                    If GetFile(PrtRst.Fields(0).Value, "") = False Then GoTo ExitHere
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 End If
                 Comp = PrtRst.Fields(0).Value
