@@ -296,13 +296,17 @@ NxM_WrtTEAYFE:
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
             Do
-                If Wepon <> "" And Wepon <> RstRslt.Fields(1).Value Then WrtOne_WrtOldTEAPEP(Posost, Prtkin, RstRslt, EarMhtr, Days, Apods, Eisf, M)
-                ' And binds tighter than Or, so a new file opens on the first row, or when the
-                ' company changes after at least one row was written.
-                If Lcode = "" Or Lcode <> RstRslt.Fields(0).Value And RowFnd Then
-                    If RowFnd Then Transfer_WrtOldTEAPEP(RowFnd)
+                If Wepon <> "" And (Wepon <> RstRslt.Fields(1).Value Or Lcode <> RstRslt.Fields(0).Value) Then WrtOne_WrtOldTEAPEP(Posost, Prtkin, RstRslt, EarMhtr, Days, Apods, Eisf, M)
+                ' A new file opens on the first row and at every change of company. The previous
+                ' company's file is deleted when no row was written to it.
+                If Lcode = "" Or Lcode <> RstRslt.Fields(0).Value Then
+                    If RowFnd Then
+                        Transfer_WrtOldTEAPEP(RowFnd)
+                    ElseIf Lcode <> "" Then
+                        FileClose(1) : Kill(FlExtName)
+                    End If
                     ' If GetFile fails, processing stops and the recordset is closed.
-                    If Not GetFile(IIf(Lcode = "", RstRslt.Fields(0).Value, Lcode), "") Then GoTo OutOfHere
+                    If Not GetFile(RstRslt.Fields(0).Value, "") Then GoTo OutOfHere
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 End If
                 Lcode = RstRslt.Fields(0).Value
