@@ -242,7 +242,7 @@ Partial Public Class PrtTam
             Do
                 ' The previous employee is written before the next one is loaded. TamPos = -1
                 ' means that employee matched no fund and is not written.
-                If LastEcode <> "" And LastEcode <> RstAno.Fields(1).Value And Not Me.TamPos = -1 Then Call WrtOne_WrtNewTEAPEP(LinArtxt, Mnainio, SumSif, KanP, Posotos, Anor, Eisfer, Apodho, PosParT, Anarithm, Posost, SumCnt, RstAno, Artype, Days, EarMhtr, Kr)
+                If LastEcode <> "" And (LastEcode <> RstAno.Fields(1).Value Or LastCcode <> RstAno.Fields(0).Value) And Not Me.TamPos = -1 Then Call WrtOne_WrtNewTEAPEP(LinArtxt, Mnainio, SumSif, KanP, Posotos, Anor, Eisfer, Apodho, PosParT, Anarithm, Posost, SumCnt, RstAno, Artype, Days, EarMhtr, Kr)
                 ' New files are started on the first row, or when the company changes after output
                 ' was found.
                 If LastCcode = "" Or (LastCcode <> RstAno.Fields(0).Value And ComFnd) Then
@@ -250,7 +250,7 @@ Partial Public Class PrtTam
                     ' Names follow C:\<EarMhtr>_<year><MM>_3.xml.
                     FlExtName = "C:\" & EarMhtr & "_" & Etos.Text & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), CStr(Val(Mon(0).Text))) & "_3.xml"
                     If Dir(FlExtName, vbNormal) <> "" Then Kill(FlExtName)
-                    If Not GetFile(IIf(LastCcode = "", RstAno.Fields(0).Value, LastCcode), "") Then GoTo Close_
+                    If Not GetFile(RstAno.Fields(0).Value, "") Then GoTo Close_
                     FileOpen(1, FlExtName, OpenMode.Binary, OpenAccess.Write, OpenShare.LockWrite)
                     ' Len-4 is the digit before ".xml", so file 2 gets _4 and file 3 gets _1.
                     Mid(FlExtName, Len(FlExtName) - 4, 1) = "4"
