@@ -108,9 +108,9 @@ Partial Public Class PrtTam
             Do
 
                 ' A new file starts on the first row, when the payment type changes, or when the
-                ' company changes after a row of the previous company matched a fund. The Order By
-                ' keeps each company's rows of one payment type together.
-                If (Not LastApod = -1 And LastApod <> RstRslt.Fields(4).Value) Or (LastCom = "" Or (LastCom <> RstRslt.Fields(0).Value And NewKin)) Then
+                ' company changes. The Order By keeps each company's rows of one payment type
+                ' together.
+                If (Not LastApod = -1 And LastApod <> RstRslt.Fields(4).Value) Or (LastCom = "" Or LastCom <> RstRslt.Fields(0).Value) Then
                     If LastCom <> "" Then
                         ' The open group's totals are written before its file is handed over, so
                         ' they land in the file they describe.
@@ -137,7 +137,7 @@ Partial Public Class PrtTam
                                  ApodTyp & Trim(ArMhtrCom)
                     ' When GetFile returns False, nothing is written and control goes straight to
                     ' cleanup.
-                    If GetFile(IIf(LastCom = "", RstRslt.Fields(0).Value, LastCom), "") Then
+                    If GetFile(RstRslt.Fields(0).Value, "") Then
                         FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                     Else
                         GoTo FilEnded_WrtTAISYT
