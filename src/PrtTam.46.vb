@@ -85,19 +85,23 @@ Partial Public Class PrtTam
         If RstRslt.RecordCount > 0 Then 'ΕΠΙΛΕΓΗΚΑΝ  ΕΓΓΡΑΦΕΣ
             RstRslt.MoveFirst()
             Do While True
-                If CcodeCur <> "" And CcodeCur <> RstRslt.Fields(1).Value And TamFnd = True Then
+                If CcodeCur <> "" And (CcodeCur <> RstRslt.Fields(1).Value Or CcodeFl <> RstRslt.Fields(0).Value) And TamFnd = True Then
                     WrtOne_WrtOldEDOEAP(RstRslt, L, Asf, AAsf, Day, Pos)
                 End If
-                ' A file opens on the first record, and on a company change only after the
-                ' previous company wrote at least one row.
-                If CcodeFl = "" Or (CcodeFl <> RstRslt.Fields(0).Value And ComFnd = True) Then
-                    If ComFnd = True Then Transfer_WrtOldEDOEAP(ComFnd)
+                ' A file opens on the first record and at every company change. The previous
+                ' company's file is deleted when it wrote no row.
+                If CcodeFl = "" Or CcodeFl <> RstRslt.Fields(0).Value Then
+                    If ComFnd = True Then
+                        Transfer_WrtOldEDOEAP(ComFnd)
+                    ElseIf CcodeFl <> "" Then
+                        FileClose(1) : Kill(FlExtName)
+                    End If
                     ' Month 3 becomes "03", so the name is C:\, the first 10 characters of Cepon,
                     ' two month digits and the year text.
                     FlExtName = "C:\" & Mid(RstRslt.Fields(RstRslt.Fields.Count - 1).Value, 1, 10) _
                         & IIf(Val(Mon(0).Text) <= 9, "0" & Trim(Mon(0).Text), Mon(0).Text) _
                         & Etos.Text
-                    If GetFile(IIf(CcodeFl = "", RstRslt.Fields(0).Value, CcodeFl), "") = False Then GoTo out
+                    If GetFile(RstRslt.Fields(0).Value, "") = False Then GoTo out
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 End If
                 CcodeFl = RstRslt.Fields(0).Value
@@ -147,7 +151,8 @@ Partial Public Class PrtTam
 
         GoTo out
 Err:    MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
-out:    RstRslt.Close()
+        FileClose(1)
+out:    If RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
         RstRslt = Nothing
         On Error GoTo 0
     End Sub
@@ -283,7 +288,7 @@ out:    RstRslt.Close()
     End Sub
 
     ''' <summary>
-    ''' Clearing ComFnd lets the next company open its own file.
+    ''' Clearing ComFnd means the next company's file is deleted unless a row is written to it.
     ''' </summary>
     Private Sub Transfer_WrtOldEDOEAP(ByRef ComFnd As Boolean)
         FileClose(1)
