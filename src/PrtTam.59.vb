@@ -176,9 +176,9 @@ Partial Public Class PrtTam
 			
 			ged.MoveFirst()
 			Do Until ged.EOF
-				' When the employee changes, or the previous row had no pay record, the previous
-				' employee's totals are written first.
-				If (CgCode <> "" And CgCode <> ged.Fields(1).Value) Or StartRec Then WrtOne_WrtTEA(Comma, ged, CgMonth, CmAmk, GrM, CmnId, CmMonth, GrL, GrEePo, OmM, GrE, OmE, Oma, OmeePo, Agr, MyErgaz)
+				' When the employee or company changes, or the previous row had no pay record, the
+				' previous employee's totals are written first.
+				If (CgCode <> "" And (CgCode <> ged.Fields(1).Value Or CmCode <> ged.Fields(0).Value)) Or StartRec Then WrtOne_WrtTEA(Comma, ged, CgMonth, CmAmk, GrM, CmnId, CmMonth, GrL, GrEePo, OmM, GrE, OmE, Oma, OmeePo, Agr, MyErgaz)
 				If CmCode = "" Or (CmCode <> ged.Fields(0).Value And EArgoR) Then
 					If EArgoR Then Transfer_WrtTEA(Comma, EArgoR)
 					' The name is built as C:\<id>_<year><2-digit month>_3.xml; any existing file
@@ -186,7 +186,7 @@ Partial Public Class PrtTam
 					FlExtName = "C:\" & CmnId & "_" & Etos.Text & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), Val(Mon(0).Text)) & "_3.xml"
 					If Dir(FlExtName) <> "" Then Kill(FlExtName)
 					
-					If GetFile(IIf(CmCode = "", ged.Fields(0).Value, CmCode), "") = False Then GoTo ByeBye
+					If GetFile(ged.Fields(0).Value, "") = False Then GoTo ByeBye
 					FileOpen(1, FlExtName, OpenMode.Binary, OpenAccess.Write, OpenShare.LockWrite)
 					
 					' COMMON PART
