@@ -78,10 +78,10 @@ Partial Public Class PrtTapit
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
             ' A new group starts on the first row, when the pay type changes, or when the company
-            ' changes after at least one line was written for the previous company.
+            ' changes.
             Do
                 '******************************START OF BREAK PROCESSING********************************
-                If ((Oapod <> 255 And Oapod <> RstRslt.Fields.Item(4).Value) Or (Ocomp = "" Or (Ocomp <> RstRslt.Fields.Item(0).Value And ComFnd))) Then
+                If ((Oapod <> 255 And Oapod <> RstRslt.Fields.Item(4).Value) Or (Ocomp = "" Or Ocomp <> RstRslt.Fields.Item(0).Value)) Then
                     ' Totals on Break_Row
                     '*******************************WRITE SUMS FOR NOT BROKEN LEVELS************************
                     If Ocomp <> "" Then
@@ -110,7 +110,7 @@ Partial Public Class PrtTapit
                     ' code and the company number; month 3 with pay type 1 gives "03" then "04".
                     FlExtName = "C:\K" & VB.Right(Etos.Text, 2) & IIf(Val(Mon.Text) <= 9, "0" & Val(Mon.Text), Mon.Text) & ApodTyp & Trim(ArMhtrCom)
                     ' If GetFile returns False, the export stops at cleanup.
-                    If Not GetFile(IIf(Ocomp = "", RstRslt.Fields.Item(0).Value, Ocomp), "") Then GoTo Cls
+                    If Not GetFile(RstRslt.Fields.Item(0).Value, "") Then GoTo Cls
                     ' Every writer uses file number 1, so only one group file is open at a time.
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 End If
@@ -153,8 +153,9 @@ Partial Public Class PrtTapit
         GoTo Cls
 Err_Renamed:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
 Cls:
-        RstRslt.Close()
+        If RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
         RstRslt = Nothing
         On Error GoTo 0
 	End Sub
@@ -410,8 +411,6 @@ Cls:
     Private Sub Transfer_WrtTEAIGE(ByRef ComFnd As Boolean)
         FileClose(1)
         Call ErrMess(43, "", "", 0)
-        ' ComFnd is cleared so that a company change opens a new file only after that company has
-        ' written a line.
         ComFnd = False
     End Sub
 End Class
