@@ -132,9 +132,9 @@ Partial Public Class PrtTapit
 
             Do
                 ' Starts a new output file on the first row, when the pay type in column 4
-                ' changes, or when the company changes after something was summed. Oapod 255 marks
-                ' that no type has been read yet.
-                If Not Oapod = 255 And Oapod <> RstRslt.Fields(4).Value Or KinName = "" Or (KinName <> RstRslt.Fields(0).Value And FoundCom) Then
+                ' changes, or when the company changes. Oapod 255 marks that no type has been read
+                ' yet.
+                If Not Oapod = 255 And Oapod <> RstRslt.Fields(4).Value Or KinName = "" Or KinName <> RstRslt.Fields(0).Value Then
 
                     If KinName <> "" Then
                         WrtSums_WrtTAPIT(KprName, IRPrt, ICol, GrandTotal, ApodTyp)
@@ -160,7 +160,7 @@ Partial Public Class PrtTapit
                     ' "C:\K230301000012345".
                     FlExtName = "C:\K" & Strings.Right(Etos.Text, 2) & IIf(Val(Mon.Text) <= 9, "0" & Val(Mon.Text), Mon.Text) & ApodTyp & Trim(KprName)
 
-                    If Not GetFile(IIf(KinName = "", RstRslt.Fields(0).Value, KinName), "") Then GoTo EndOfProc
+                    If Not GetFile(RstRslt.Fields(0).Value, "") Then GoTo EndOfProc
 
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
 
@@ -264,9 +264,10 @@ PrevCont:
 
 ErrHandler:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        FileClose(1)
 EndOfProc:
 
-        RstRslt.Close()
+        If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
         RstRslt = Nothing
         On Error GoTo 0
 
