@@ -115,10 +115,10 @@ Partial Public Class PrtTeait
             RstRslt.MoveFirst()
 
             Do
-                ' Flush the previous employee's totals when the employee code or pay type changes.
-                ' This runs before the file switch below, so they are written under the previous
-                ' company and pay type.
-                If (EcodeTmp <> "") And ((EcodeTmp <> RstRslt.Fields(1).Value) Or (LastKapod <> RstRslt.Fields(4).Value)) Then
+                ' Flush the previous employee's totals when the employee code, pay type or company
+                ' changes. This runs before the file switch below, so they are written under the
+                ' previous company and pay type.
+                If (EcodeTmp <> "") And ((EcodeTmp <> RstRslt.Fields(1).Value) Or (LastKapod <> RstRslt.Fields(4).Value) Or (CcodeTmp <> RstRslt.Fields(0).Value)) Then
                     Call WrtOne(TotApods, RstRslt, DayCom, Adeis, PostED, _
                                 ENAME, ObjRec, LastCick, Kind, SumDays, _
                                 Epi, Pope, AreaCom)
@@ -126,11 +126,16 @@ Partial Public Class PrtTeait
 
                 'gt ean alla3ei to ccode h to kapod pame se allo arxeio
                 If ((LastKapod <> -1) And (LastKapod <> RstRslt.Fields(4).Value)) Or _
-                    ((CcodeTmp = "") Or ((CcodeTmp <> RstRslt.Fields(0).Value) And ComFnd)) Then
+                    ((CcodeTmp = "") Or (CcodeTmp <> RstRslt.Fields(0).Value)) Then
 
                     If CcodeTmp <> "" Then
                         'Τελευταίο record της εταιρίας.
-                        Call Transfer(Epi, SumDays, ComFnd, Pope, PostED, LastKapod)
+                        If ComFnd Or CcodeTmp = RstRslt.Fields(0).Value Then
+                            Call Transfer(Epi, SumDays, ComFnd, Pope, PostED, LastKapod)
+                        Else
+                            ' A company with no contributing row leaves no file, as at the end.
+                            FileClose(1) : Kill(FlExtName)
+                        End If
                     End If
 
                     'FLEXTNAME=C:\K
@@ -167,7 +172,7 @@ Partial Public Class PrtTeait
                     Next
 
                     ' If this fails, skip to cleanup without opening a file for this group.
-                    If Not GetFile(IIf(CcodeTmp = "", RstRslt.Fields(0).Value, CcodeTmp), "") Then GoTo CloseRst
+                    If Not GetFile(RstRslt.Fields(0).Value, "") Then GoTo CloseRst
 
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 End If
