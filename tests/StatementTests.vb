@@ -77,12 +77,15 @@ Public Class StatementTests
         Return File
     End Function
 
-    ' Εκτυπώσεις/Μισθοδοσία/Κατάσταση Ασφάλισης/Κατάσταση ΤΕΑΥΦΕ, printed for two employees.
+    ' Εκτυπώσεις/Μισθοδοσία/Κατάσταση Ασφάλισης/Κατάσταση ΤΕΑΥΦΕ, printed for two employees: the
+    ' statement heads them once and totals them once, both employees' contributions together.
     <Fact>
     Public Sub J34PrintsTheTeayfeStatementOfOrdinaryWages()
         Run(Sub()
                 Insure("T01", "0013")
                 Statement(417).Button1.PerformClick()
+                Assert.Equal(1, Printed().Count(Function(L) L.StartsWith("ΕΛΛΗΝΙΚΗ ΔΗΜΟΚΡΑΤΙΑ")))
+                Assert.Single(Printed(), Function(L) L.Contains("162,00"))
                 Dim Lines As String() = Printed().Where(Function(L) L.Contains("ΕΡΓΑΖΟΜΕΝΟΣ")).ToArray()
                 Assert.Equal(2, Lines.Length)
                 Assert.All(Lines, Sub(L) Assert.Matches("1350,00 +17,36 +40,50 +23,14 +81,00", L))
