@@ -202,9 +202,9 @@ Partial Public Class PrtTam
 		Dim Rs As New ADODB.Recordset
 		Select Case Index
 			Case 0, 1
-				' An empty code exits before FixAll runs.
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
+					FixAll()
 					Exit Sub
 				End If
 				Rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
