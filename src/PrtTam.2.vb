@@ -245,7 +245,7 @@ Partial Public Class PrtTam
 				Rs.Close()
 			Case 2
 				Ycode(2).Text = Trim(Ycode(2).Text)
-				Ycode(2).Text = Ycode(2).Text & New String("*"c, 10 - Len(Ycode(2).Text))
+				Ycode(2).Text = Ycode(2).Text & New String("*"c, 4 - Len(Ycode(2).Text))
 		End Select
 		FixAll()
 		Rs = Nothing
