@@ -390,6 +390,7 @@ Partial Public Class PrtTam
 						End If
 					End If
 			End Select
+			KeyPr = -1 ' The pick is taken once, not again at a later activation.
 		End If
 
 		' Each pressed flag is set by its list button. The list selection in ScrStr is stored for
