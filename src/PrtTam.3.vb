@@ -304,8 +304,8 @@ Partial Public Class PrtTam
         Find(7).Enabled = Ycode(0).Enabled
         Find(8).Enabled = Ycode(0).Enabled
 
-        ' When the company range changes, the employer bounds and pattern are reset so a filter
-        ' from the previous company is not carried over.
+        ' When the company range changes, the employer and employee bounds and patterns are reset
+        ' so a filter from the previous company is not carried over.
         If (Ccode(0).Text <> Ccode(1).Text) Then
             Ycode(0).Text = ""
             Ycode(1).Text = ""
@@ -313,6 +313,11 @@ Partial Public Class PrtTam
 
             Yaddr(0).Text = ""
             Yaddr(1).Text = ""
+            Ecode(0).Text = ""
+            Ecode(1).Text = ""
+            Ecode(2).Text = StrDup(Ecode(2).MaxLength, "*")
+            Eepon(0).Text = ""
+            Eepon(1).Text = ""
         End If
 
     End Sub
