@@ -193,14 +193,14 @@ Partial Public Class PrtTam
                     KeyCode = 0
                     KeysEnable = True
                 Case System.Windows.Forms.Keys.Up
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
                 Case System.Windows.Forms.Keys.Down
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
