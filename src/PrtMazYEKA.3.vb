@@ -139,6 +139,7 @@ Partial Public Class PrtMazYEKA
                 Ccode_Leave(Ccode, New System.EventArgs())
             End If
             HmPros(0).Focus()
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
 
         ' Keys.None is 0, so this also runs after Return, Up, Down or F10, which leave KeyPr at 0.
