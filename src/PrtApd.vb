@@ -346,6 +346,7 @@ Partial Public Class PrtApd
                     End If
                     ScrStr = ""
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
 		' KeyPr 0 follows load or a consumed key, and focus then goes to the company code.
 		If KeyPr = 0 Then Ccode.Focus()
