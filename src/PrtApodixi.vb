@@ -242,6 +242,7 @@ Public Class PrtApodixi
 					End If
 					Ccode(0).Focus()
 			End Select
+			KeyPr = -1 ' The pick is taken once, not again at a later activation.
 		End If
 		' KeyPr is zero only on first activation or after a print, and focus then returns to the
 		' first company field.
