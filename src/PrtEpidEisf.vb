@@ -194,6 +194,7 @@ Partial Public Class PrtEpidEisf
 						End If
 					End If
 			End Select
+			Keypr = -1 ' The pick is taken once, not again at a later activation.
 		End If
 		
 		' Keypr is 0 only before any key press or after printing.
