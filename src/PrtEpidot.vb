@@ -72,6 +72,7 @@ Public Class PrtEpidot
 				End If
 				Ccode.Focus()
 			End If
+			Keypr = -1 ' The pick is taken once, not again at a later activation.
 		End If
 		' Keypr is 0 on the first activation and after printing.
 		If Keypr = 0 Then
