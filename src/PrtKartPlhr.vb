@@ -278,6 +278,7 @@ L1:
 						End If
 					End If
 			End Select
+			KeyPr = -1 ' The pick is taken once, not again at a later activation.
 		End If
 		
 		' KeyPr is 0 after Load, PrtData, and Return/Up/Down/F10, so reactivation then returns
