@@ -245,6 +245,7 @@ Partial Public Class PrtKatPros
                     If Index = 0 Then Ecode(1).Focus() Else Ecode(2).Focus()
                 End If
             End If
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 after Load and after output, so activation then returns focus to Ccode(0).
         If KeyPr = 0 Then Ccode(0).Focus()
