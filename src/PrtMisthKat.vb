@@ -301,6 +301,7 @@ Public Class PrtMisthKat
                     End If
                     Ccode(0).Focus()
             End Select
+            KeyPr = -1 ' The pick is taken once, not again at a later activation.
         End If
         ' KeyPr is 0 after load and after printing. Any other value, such as 115 from the
         ' selection list, leaves focus where it is.
