@@ -353,6 +353,7 @@ Public Class PrtApodixi
                     End Select
                 Case System.Windows.Forms.Keys.F10
                     eventArgs.Handled = True
+                    PopSelected = 1 ' F10 runs the first button, the screen.
                     Call PrtData()
                     KeyCode = 0
             End Select
