@@ -517,14 +517,19 @@ L1:
 		Find(4).Enabled = Ycode(0).Enabled
 		Find(5).Enabled = Ycode(0).Enabled
 		
-		' When the companies differ, the branch range and mask are reset so old branch codes do
-		' not reach PrtData.
+		' When the companies differ, the branch and employee ranges and masks are reset so old
+		' codes do not reach PrtData.
 		If Ccode(0).Text <> Ccode(1).Text Then
 			Ycode(0).Text = ""
 			Ycode(1).Text = ""
 			Ycode(2).Text = New String("*", Ycode(2).MaxLength)
 			Yaddr(0).Text = ""
 			Yaddr(1).Text = ""
+			Ecode(0).Text = ""
+			Ecode(1).Text = ""
+			Ecode(2).Text = New String("*", Ecode(2).MaxLength)
+			Eepon(0).Text = ""
+			Eepon(1).Text = ""
 		End If
 	End Sub
 End Class
