@@ -119,7 +119,7 @@ Partial Class PrtReport
 
             Case 2
                 Ycode(2).Text = Trim(Ycode(2).Text)
-                Ycode(2).Text = Ycode(2).Text & StrDup(10 - Len(Ycode(2).Text), "*")
+                Ycode(2).Text = Ycode(2).Text & StrDup(4 - Len(Ycode(2).Text), "*")
 
         End Select
         FixAll()
