@@ -337,17 +337,17 @@ Public Class PrtOikApd
                     KeysEnable = True
 
                 Case System.Windows.Forms.Keys.Up
-                    eventArgs.Handled = True
                     ' KeysEnable is False while a list is dropped down, so Up/Down do not move
                     ' focus. Leave or Return sets it back.
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
 
                 Case System.Windows.Forms.Keys.Down
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
