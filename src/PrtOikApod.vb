@@ -227,14 +227,14 @@ Partial Public Class PrtOikApod
                     KeysEnable = True
                     Exit Select 'Enter
                 Case 38 ' Arrow Up
-                    eventArgs.Handled = True
                     If KeysEnable = True Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
                 Case 40 'Arrow_Down
-                    eventArgs.Handled = True
                     If KeysEnable = True Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
