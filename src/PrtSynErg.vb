@@ -123,8 +123,8 @@ Public Class PrtSynErg
         KeyPr = 115
     End Sub
     Private Sub Fash_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Fash.DropDown
-        ' While the list is open, Up and Down are still marked handled but no longer move to
-        ' another field.
+        ' While the list is open, Up and Down stay with it and no longer move to another
+        ' field.
         KeysEnable = False
     End Sub
     Private Sub Fash_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Fash.Leave
@@ -327,15 +327,15 @@ Public Class PrtSynErg
                     KeyCode = 0
 
                 Case System.Windows.Forms.Keys.Up
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
 
                 Case System.Windows.Forms.Keys.Down
-                    eventArgs.Handled = True
                     If KeysEnable Then
+                        eventArgs.Handled = True
                         Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
