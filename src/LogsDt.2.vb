@@ -347,16 +347,16 @@ err_Error:
                         CodeSelected = 8
                         LbCodesSrch.MdiParent = Main
                         LbCodesSrch.show()
-                    Case System.Windows.Forms.Keys.F10
-                        eventArgs.Handled = True
-                        SaveBut_Click(SaveBut, New System.EventArgs())
-                        KeyAscii = 0
                 End Select
                 If VB.Left(ActiveControl.Name, 8) = "LcostCod" Then
                     CodeSelected = 5
                     LbCodesSrch.MdiParent = Main
                     LbCodesSrch.show()
 				End If
+            Case System.Windows.Forms.Keys.F10
+                eventArgs.Handled = True
+                If SaveBut.Enabled Then SaveBut_Click(SaveBut, New System.EventArgs())
+                KeyAscii = 0
 		End Select
 		
 		' Activated reads this to tell a return from a search form apart from other activations.
