@@ -335,7 +335,7 @@ Partial Public Class OikSrch
                 For I = 0 To Grd.Cols - 1
                     Select Case I
                         Case 0, 1, 2, 3
-                            If AdoRslt.Fields(I).Value <> "" Then LinStr = LinStr + AdoRslt.Fields(I).Value
+                            If Not IsDBNull(AdoRslt.Fields(I).Value) AndAlso AdoRslt.Fields(I).Value <> "" Then LinStr = LinStr + AdoRslt.Fields(I).Value
                         Case 4
                             ' Oapod 0 means regular pay; any other value is shown as back pay.
                             If AdoRslt.Fields(6).Value = 0 Then
