@@ -1,8 +1,8 @@
 ''' <summary>
 ''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J48's Ε3
-''' file of a company whose accountant is one word, J76's
-''' payroll update of shifts starting at 06:00, and J92's user tool bar after changes of user
-''' (Main's toolbar 13), each run from its menu or button as the program opens it.
+''' file of a company whose accountant is one word, J76's payroll update of shifts starting at
+''' 06:00 and its roster from August, and J92's user tool bar after changes of user (Main's
+''' toolbar 13), each run from its menu or button as the program opens it.
 ''' </summary>
 Public Class ShiftTests
     ''' <summary>Company's part-time employees 1 and 2 (StatementTests.Hire) with their other data (ErgRest).</summary>
@@ -99,6 +99,24 @@ Public Class ShiftTests
                 Forms.EnhmTm.Button1.PerformClick()
                 Assert.Equal({"H εργασία εκτελέστηκε κανονικά."}, Shown)
                 Assert.Equal({800, 800}, Enumerable.Select(Of String, Integer)({"1", "2"}, Function(E) CInt(Scalar("Select Khours07 From Kins Where Ccode='K06' And Ecode='" & E & "' And Ketos=2022 And Kmonth=3 And Kapod=0"))))
+            End Sub)
+    End Sub
+
+    ' Κυλιόμενα Ωράρια › Παραγωγή Προγράμματος from August: the end month proposed is December (not
+    ' March, the working date's, before the start), so the department's days of August to December
+    ' are written.
+    <Fact>
+    Public Sub J76BuildsARosterFromAugustToDecember()
+        Run(Sub()
+                CompanyTests.NewCompany("V5A", "ΒΑΡΔΙΕΣ V5A")
+                Scomp = "V5A"
+                EmployeeTests.AddRow("Tmima", "Ccode='V5A'", "TmCod='0001'", "TmPer='ΠΡΩΙΝΗ'", "TmcDays=5", "TmeDays=5", "TmBard=1", "TmdCom='1111100'", "TmAuto=1", "TmEnerg=1")
+                ProgramMenu(701)
+                Dim F As ParagTm = Forms.ParagTm
+                TypeInto(F, F.Mon(0), "8")
+                F.ActiveControl = F.Mon(1)
+                Press(F, Keys.F10)
+                Assert.Equal(153, CInt(Scalar("Select Count(*) From Kyliom1 Where Ccode='V5A' And TmCod='0001' And Kdate>='20220801' And Kdate<='20221231'")))
             End Sub)
     End Sub
 
