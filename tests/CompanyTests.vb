@@ -105,6 +105,20 @@ Public Class CompanyTests
             End Sub)
     End Sub
 
+    ' The company's accounting accounts (LogsDt): F10 saves them, as the save button does.
+    <Fact>
+    Public Sub J01SavesTheCompanyAccountsWithF10()
+        Run(Sub()
+                Ergasia(0) = 2 : Gcode(0) = "V5B"
+                Forms.LogsDt.MdiParent = Forms.Main : Forms.LogsDt.Show()
+                Dim F As LogsDt = Forms.LogsDt
+                TypeInto(F, F.LempLog(0), "60.00")
+                Press(F, Keys.F10)
+                Assert.True(F.IsDisposed)
+                Assert.StartsWith("60.00 ", CStr(Scalar("Select LempLogs From Logs Where Ccode='V5B'")))
+            End Sub)
+    End Sub
+
     ' Bank keys (Tcode/TkryptKey) in the second pair only: the empty first pair keeps its place, so
     ' the key comes back in the second pair when the company is opened again.
     <Fact>
