@@ -207,6 +207,7 @@ Partial Public Class EnhmTm
 Errs:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
 Telos:
+        If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
         Probar.Value = 0
         On Error GoTo 0
     End Sub
