@@ -24,9 +24,9 @@ Partial Public Class Main
         Stbar.Items(2).Text = IIf(My.Computer.Keyboard.CapsLock = True, "Caps", "")
         ' Num Lock follows the same rule as Caps Lock, so an empty panel means the key is off.
         Stbar.Items(3).Text = IIf(My.Computer.Keyboard.NumLock = True, "Num", "")
-        ' "hh" is a 12-hour clock with no AM/PM marker, so 14:05 shows as 02:05. The time
-        ' refreshes only as often as StTmr ticks.
-        Stbar.Items(4).Text = DateTime.Now.ToString("hh:mm")
+        ' "HH" is the 24-hour clock, so 14:05 shows as 14:05. The time refreshes only as often as
+        ' StTmr ticks.
+        Stbar.Items(4).Text = DateTime.Now.ToString("HH:mm")
 
 
     End Sub
