@@ -457,8 +457,7 @@ L0:
 
     ''' <summary>
     ''' Fills the 14 data rows from the current cursor position and leaves the cursor just past the
-    ''' last row shown, or at EOF. NextPage relies on this and only needs to call GetNext again. A
-    ''' row with no record gets bookmark 0 in RecNos.
+    ''' last row shown, or at EOF. A row with no record gets bookmark 0 in RecNos.
     ''' </summary>
     Private Sub GetNext()
         Cnt = 0
@@ -512,10 +511,16 @@ L0:
     End Sub
 
     Private Sub NextPage()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
         If Not AdoRslt.EOF Then GetNext()
     End Sub
 
     Private Sub NextRec()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
         If Not AdoRslt.EOF Then
             ' Scrolls the window by one record by starting the page at the second shown record.
             ' When the page already reached EOF there is nothing further, so nothing moves.
