@@ -522,7 +522,7 @@ L0:     MsgBox(VB.Err.Number & " " & VB.Err.Description, MsgBoxStyle.Critical, "
     ''' <summary>
     ''' Fills grid rows 1 to 14 from the current cursor and keeps each row's bookmark in RecNos.
     ''' Rows past EOF get bookmark 0 and blank cells. The cursor is left just after the last shown
-    ''' record, which is what NextPage and the EOF checks rely on.
+    ''' record.
     ''' </summary>
     Private Sub GetNext()
 
@@ -584,11 +584,17 @@ L0:     MsgBox(VB.Err.Number & " " & VB.Err.Description, MsgBoxStyle.Critical, "
     End Sub
 
     Private Sub NextPage()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
         If AdoRslt.EOF Then Exit Sub
         GetNext()
     End Sub
 
     Private Sub NextRec()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
 
 
         If AdoRslt.EOF Then Exit Sub
