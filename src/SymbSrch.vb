@@ -448,7 +448,7 @@ L0:
 	''' <summary>
 	''' Fills grid rows 1 to 14 from the current recordset position. Row 0 is the header, so grid
 	''' row n keeps its bookmark in RecNos(n - 1). Afterwards the cursor sits just past the last row
-	''' shown, which NextPage relies on.
+	''' shown.
 	''' </summary>
 	Private Sub GetNext()
 		Cnt = 0
@@ -510,10 +510,16 @@ L0:
 	End Sub
 	
 	Private Sub NextPage()
+		If RecNos(13) = 0 Then Exit Sub
+		AdoRslt.Bookmark = RecNos(13)
+		AdoRslt.MoveNext()
 		If Not AdoRslt.EOF Then GetNext()
 	End Sub
 	
 	Private Sub NextRec()
+		If RecNos(13) = 0 Then Exit Sub
+		AdoRslt.Bookmark = RecNos(13)
+		AdoRslt.MoveNext()
 		' EOF here means the last page is already showing, so there is nothing to scroll in.
 		If AdoRslt.EOF Then Exit Sub
 		' Moves the window down by one record: it starts again from the record after the current
