@@ -641,6 +641,9 @@ Err_:
     End Sub
 
     Private Sub NextPage()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
 
         'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.EOF. Click for more: 'ms-help://MS.VSCC.7.1.1033/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         If Not (AdoRslt.EOF) Then GetNext()
@@ -649,7 +652,7 @@ Err_:
 
     ''' <summary>
     ''' Fills grid rows 1 to 14 from the current cursor, which afterwards points just past the last
-    ''' row shown, or at EOF. NextPage depends on this to continue from there.
+    ''' row shown, or at EOF.
     ''' </summary>
     Private Sub GetNext()
 
@@ -764,6 +767,9 @@ Err_:
     End Sub
 
     Private Sub NextRec()
+        If RecNos(13) = 0 Then Exit Sub
+        AdoRslt.Bookmark = RecNos(13)
+        AdoRslt.MoveNext()
 
         'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.EOF. Click for more: 'ms-help://MS.VSCC.7.1.1033/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         If Not (AdoRslt.EOF) Then
