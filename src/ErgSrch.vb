@@ -472,7 +472,7 @@ L0:
 	''' <summary>
 	''' Fills grid rows 1 to 14 from the current cursor position and keeps each row's bookmark in
 	''' RecNos. Rows past the end get 0 and blank cells. It leaves the cursor just after the last
-	''' shown record, or at EOF, which is where NextPage continues from.
+	''' shown record, or at EOF.
 	''' </summary>
 	Private Sub GetNext()
 		Cnt = 0
@@ -584,9 +584,12 @@ L0:
         Call GetNext()
     End Sub
     ''' <summary>
-    ''' This depends on GetNext having left the cursor after the last shown record.
+    ''' Continues from the record after the last shown row (RecNos(13)), wherever the cursor is.
     ''' </summary>
     Private Sub NextPage()
+        If RecNos(13) = 0 Then Exit Sub
+        ErgRslt.Bookmark = RecNos(13)
+        ErgRslt.MoveNext()
         If Not ErgRslt.EOF Then GetNext()
     End Sub
     ''' <summary>
@@ -594,6 +597,9 @@ L0:
     ''' does nothing when that would pass the end.
     ''' </summary>
     Private Sub NextRec()
+        If RecNos(13) = 0 Then Exit Sub
+        ErgRslt.Bookmark = RecNos(13)
+        ErgRslt.MoveNext()
         If ErgRslt.EOF Then Exit Sub
         ErgRslt.Bookmark = RecNos(0)
         ErgRslt.MoveNext()
