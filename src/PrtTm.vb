@@ -296,6 +296,7 @@ Public Class PrtTm
 PrtError:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!")
 PrtExit:
+        If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
         On Error GoTo 0
         RstEtr = Nothing
         RstTm = Nothing
