@@ -234,7 +234,8 @@ Partial Module LbEktyp
 
               If CostCate = 1 Or CostCate = 5 Or CostCate = 9 Or CostCate = 13 Then
                 ' CostCate 1, 5, 9 and 13 give (CostCate+3)\4 = 1 to 4, which selects EcostPos1 to
-                ' EcostPos4 (Count-10 to Count-7). A stored 25 becomes a share of 0.25.
+                ' EcostPos4 (Count-10 to Count-7). ErgDt stores the percentage × 100, so a stored
+                ' 2500 becomes a share of 25, on the scale of the 100 used for a full share.
                 MeroKmerTot = MisReg.Fields(MisReg.Fields.Count - 11 + (CostCate + 3) \ 4).Value / 100
                 ' A row with a zero share in this centre is skipped entirely and adds nothing to
                 ' the entry.
