@@ -1434,6 +1434,8 @@ Partial Public Class PrtMazYEKA
 
                         ErrMess(99, "", "", 0)
 
+                        FileClose(1)
+                        Kill(FlExtName)
                         GoTo ExitSub
 
                     End If
