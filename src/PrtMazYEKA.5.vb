@@ -650,6 +650,8 @@ Partial Public Class PrtMazYEKA
 
                         Else
                             Lbmodule.ErrMess(99)
+                            FileClose(1)
+                            Kill(FlExtName)
                             GoTo WrtApolOrismErxEx
                         End If
 
