@@ -58,8 +58,8 @@ Partial Public Class PrtTam
                     ' are written as zero here.
                     If Len(Wstr) < 10 Then
                         Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' ΠΟΣΟ ΕΙΣΓΩΓΩΝ
                     'a. Προμήθειες εμπορευμάτων - Τεχνήτή Α' Ύλη
                     Wstr = Format(IIf(Eisf(M, 0, 0) > 0, Eisf(M, 0, 0), 0) / 100, "#####0.00")
@@ -67,50 +67,50 @@ Partial Public Class PrtTam
                     ' and then "000050.00".
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'β. Έξοδα, παροχή υπηρεσιών  
                     Wstr = Format(IIf(Eisf(M, 0, 1) > 0, Eisf(M, 0, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'γ. Πάγια
                     Wstr = Format(IIf(Eisf(M, 2, 0) > 0, Eisf(M, 2, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'δ. Αποθέματα
                     Wstr = Format(IIf(Eisf(M, 1, 0) > 0, Eisf(M, 1, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'ε. Τέλη, φόρους, κρατήσεις κ.λ.π.
                     Wstr = Format(IIf(Eisf(M, 1, 1) > 0, Eisf(M, 1, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'ς.Λοιπές αμοιβές 
                     Wstr = Format(IIf(Eisf(M, 3, 0) > 0, Eisf(M, 3, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'η.Πάγια τιμολογημένα
                     Wstr = Format(IIf(Eisf(M, 4, 0) > 0, Eisf(M, 4, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' β. ΠΟΣΟΣΤΟΣ ΣΥΜΜΕΤΟΧΗΣ
                     Wstr = Format(IIf(Eisf(M, 4, 1) > 0, Eisf(M, 4, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' ΠΟΣΟ ΕΚΠΩΡΟΥΜΕΝΟΥ Φ.Π.Α
                     Lapods = 0
                     '  Σενάριο με ΤΕΛΗ ΠΑΓΙΩΝΈπειδή μπαίνει ελευθερία στην Νέα Έκδοση για την εισαγωγή του ποσού του Φ.Π.Α
@@ -202,8 +202,8 @@ Partial Public Class PrtTam
                     Wstr = Format(Lapods / 100, "######0.00")
                     If Len(Wstr) < 10 Then
                         Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'ΗΜ/ΝΙΑ ΤΙΜΟΛ. ΕΚΔΟΣΗΣ (6ης  μήνες στην έκδοση της υπηρεσίας μόνον για τιμολόγια μετά τις 05/06/2013)
                     Lin = Lin & Format(Sdate, "yyyyMMdd")
                     ' M selects the period code and the two reference dates. Codes are 0:
@@ -348,57 +348,57 @@ Partial Public Class PrtTam
                     ' example, -123456 is written as "0001234.56".
                     If Len(Wstr) < 10 Then
                         Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' ΠΟΣΟ ΕΙΣΓΩΓΩΝ
                     'Α. Προμήθειες εμπορευμάτων
                     Wstr = Format(IIf(Eisf(M, 0, 0) < 0, -1 * Eisf(M, 0, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Β. Εξοδα, παροχή υπηρεσιών
                     Wstr = Format(IIf(Eisf(M, 0, 1) < 0, -1 * Eisf(M, 0, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' Γ. Πάγια
                     Wstr = Format(IIf(Eisf(M, 2, 0) < 0, -1 * Eisf(M, 2, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' Δ. Αποθέματα
                     Wstr = Format(IIf(Eisf(M, 1, 0) < 0, -1 * Eisf(M, 1, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' ε. Τέλη, φόροι, κρατήσεις
                     Wstr = Format(IIf(Eisf(M, 1, 1) < 0, -1 * Eisf(M, 1, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' !Τλοιπές αμοιβές 
                     Wstr = Format(IIf(Eisf(M, 3, 0) < 0, -1 * Eisf(M, 3, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' Η.Πάγια τιμολογημένα
                     Wstr = Format(IIf(Eisf(M, 4, 0) < 0, -1 * Eisf(M, 4, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' β Πόσοστό συμμετοχής
                     Wstr = Format(IIf(Eisf(M, 4, 1) < 0, -1 * Eisf(M, 4, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
 
                     '  ΠΟΣΟ ΕΚΠΩΡΟΥΜΕΝΟΥ Φ.Π.Α
                     Lin = Lin & "00000,0000000,0000000,0000000,0000000,00"
@@ -414,8 +414,8 @@ Partial Public Class PrtTam
                     Wstr = Format(Lapods / 100, "######0.00")
                     If Len(Wstr) < 10 Then
                         Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'ΗΜ/ΝΙΑ ΤΙΜΟΛ. ΕΚΔΟΣΗΣ (8ης ημερομηνία στην έκδοση της υπηρεσίας μόνον για τιμολόγια μετά τις 05/06/2013)
                     Lin = Lin & Format(Sdate, "yyyyMMdd")
                     ' Every reversal record gets code "07" whatever the category. The Select below
