@@ -55,8 +55,8 @@ Partial Public Class PrtTam
                     ' negative value is written as zero.
                     If Len(Wstr) < 10 Then
                         Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Enimer 11-0
                     Wstr = Format(IIf(Eisf(M, 0, 0) > 0, Eisf(M, 0, 0), 0) / 100, "#####0.00")
                     ' Each contribution field is 9 characters of zero-padded cents, and only the
@@ -64,56 +64,56 @@ Partial Public Class PrtTam
                     ' layout, not by the index order.
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Enimer 16-65
                     Wstr = Format(IIf(Eisf(M, 0, 1) > 0, Eisf(M, 0, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Enimer 11-1
                     Wstr = Format(IIf(Eisf(M, 2, 0) > 0, Eisf(M, 2, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Enimer1
                     Wstr = Format(IIf(Eisf(M, 5, 0) > 0, Eisf(M, 5, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis Spitioy 11-0
                     Wstr = Format(IIf(Eisf(M, 1, 0) > 0, Eisf(M, 1, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis Spitioy 16-65
                     Wstr = Format(IIf(Eisf(M, 1, 1) > 0, Eisf(M, 1, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis TEBA
                     Wstr = Format(IIf(Eisf(M, 3, 0) > 0, Eisf(M, 3, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis PGH
                     Wstr = Format(IIf(Eisf(M, 4, 0) > 0, Eisf(M, 4, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis EKAS
                     Wstr = Format(IIf(Eisf(M, 4, 1) > 0, Eisf(M, 4, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' Lapods first collects the surcharges below and then, at the K loop, the
                     ' positive contributions. The written total therefore includes the surcharges.
                     Lapods = 0
@@ -193,8 +193,8 @@ Partial Public Class PrtTam
                     Wstr = Format(Lapods / 100, "######0.00")
                     If Len(Wstr) < 10 Then
                         Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
 
                     '32-34
                     Lin = Lin & Format(Sdate, "yyyyMMdd")
@@ -358,62 +358,62 @@ Partial Public Class PrtTam
                     ' becomes "000025,00". Positive cells are written as zero.
                     If Len(Wstr) < 10 Then
                         Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Enimer 11-0
                     Wstr = Format(IIf(Eisf(M, 0, 0) < 0, -1 * Eisf(M, 0, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Enimer 16-65
                     Wstr = Format(IIf(Eisf(M, 0, 1) < 0, -1 * Eisf(M, 0, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Enimer 11-1
                     Wstr = Format(IIf(Eisf(M, 2, 0) < 0, -1 * Eisf(M, 2, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Enimer1
                     Wstr = Format(IIf(Eisf(M, 5, 0) < 0, -1 * Eisf(M, 5, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis Spitioy 11-0
                     Wstr = Format(IIf(Eisf(M, 1, 0) < 0, -1 * Eisf(M, 1, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis Spitioy 16-65
                     Wstr = Format(IIf(Eisf(M, 1, 1) < 0, -1 * Eisf(M, 1, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis TEBA
                     Wstr = Format(IIf(Eisf(M, 3, 0) < 0, -1 * Eisf(M, 3, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis PGH
                     Wstr = Format(IIf(Eisf(M, 4, 0) < 0, -1 * Eisf(M, 4, 0), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     'Prostimis EKAS
                     Wstr = Format(IIf(Eisf(M, 4, 1) < 0, -1 * Eisf(M, 4, 1), 0) / 100, "#####0.00")
                     If Len(Wstr) < 9 Then
                         Wstr = New String("0", 9 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     ' Refund lines carry five zero surcharge fields of 8 characters each.
                     ' Surcharges are computed only on charge lines.
                     Lin = Lin & "00000,0000000,0000000,0000000,0000000,00"
@@ -426,8 +426,8 @@ Partial Public Class PrtTam
                     Wstr = Format(Lapods / 100, "######0.00")
                     If Len(Wstr) < 10 Then
                         Wstr = New String("0", 10 - Len(Wstr)) & Wstr
-                        Lin = Lin & Wstr
                     End If
+                    Lin = Lin & Wstr
                     '32-34
                     Lin = Lin & Format(Sdate, "yyyyMMdd")
 
