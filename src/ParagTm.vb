@@ -7,7 +7,6 @@ Public Class ParagTm
     Dim RstRslt As New Recordset
     Dim Keypr, FldCnt As Int16
     Dim Wdate As Date
-    Dim ChkLast As Date
     Dim DayWeek, I As Byte
 
     ''' <summary>
@@ -301,9 +300,8 @@ Public Class ParagTm
             ProBar.Maximum = RstRslt.RecordCount
             RstRslt.MoveFirst()
             Do
-                ChkTm(Rst, TmDates, Answer)
+                ChkTm(Rst, TmDates, Answer, LastData)
                 If Answer = True Then
-                    LastData = ChkLast
                     MisCon.BeginTrans()
                     InTrans = True
                     FindEnd(LastData, Rst)
@@ -358,11 +356,11 @@ L1:
 
     ''' <summary>
     ''' Sets Ok to False and warns when the stored rosters of the current RstRslt department leave a
-    ''' gap before the range in Dats, or overlap it. Rslt must be closed on entry and is closed
-    ''' again on exit.
+    ''' gap before the range in Dats, or overlap it, and gives their last day in LastData (day 0
+    ''' when there is none), where FindEnd continues from. Rslt must be closed on entry and is
+    ''' closed again on exit.
     ''' </summary>
-    Private Sub ChkTm(ByRef Rslt As ADODB.Recordset, ByRef Dats() As Date, ByRef Ok As Boolean)
-        Dim LastData As Date
+    Private Sub ChkTm(ByRef Rslt As ADODB.Recordset, ByRef Dats() As Date, ByRef Ok As Boolean, ByRef LastData As Date)
 
         Ok = True
         LastData = Date.FromOADate(0)
@@ -385,7 +383,6 @@ L1:
                 Ok = False
             End If
         End If
-        ChkLast = LastData
         Rslt.Close()
 
 
