@@ -2,7 +2,6 @@ Partial Public Class Lbpass
 	
 	Dim I As Byte
     Dim FldCnt As Short
-    Dim Inited As Boolean
 
     Private Sub Enebl_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Enebl.CheckStateChanged
         If eventSender.CheckState = 1 Then
@@ -48,6 +47,9 @@ Partial Public Class Lbpass
         Me.Top = CInt((Lbmodule.MainClHei - Me.Height) / 2)
         Lbmodule.FixColors(Me)
         FldCnt = 0
+        ' The boxes are filled on the first activation only, so edits are kept when the form is
+        ' activated again, as in ProsDt. Close disposes the form, so a reopened one fills them anew.
+        Static Inited As Boolean
         If Not Inited Then
             Inited = True
             For I = 0 To 9
@@ -61,10 +63,6 @@ Partial Public Class Lbpass
             Pass(0).Focus()
             SaveBut.Enabled = False
         End If
-    End Sub
-
-    Private Sub Lbpass_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Inited = False
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
