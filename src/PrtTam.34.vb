@@ -131,8 +131,8 @@ Partial Public Class PrtTam
         Wstr = Format((Lapods * IIf(Lapods < 0, -1, 1)) / 100, "######0.00")
         If Len(Wstr) < 10 Then
             Wstr = New String(CChar("0"), 10 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr
         End If
+        Lin = Lin & Wstr
 
         Lin = Lin & Format(Sdate, "yyyyMMdd") & New String(CChar(" "), 18)
 
