@@ -212,6 +212,7 @@ Partial Public Class PrtTam
         Next
         TaApod = 0
         AsApod = 0
+        Yper = 0
         YpApod(0) = 0
         YpApod(1) = 0
         ' This leaves the cursor on the record after the one just written, or at EOF when that
