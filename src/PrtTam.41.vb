@@ -11,7 +11,7 @@ Partial Public Class PrtTam
         ByRef Prtkin As Lbprog.Kinrec, ByRef Oapod As Byte, ByRef Ocomp As String, ByRef Oypo As String, ByRef Sums() As Integer, _
         ByRef LinNo As Short, ByRef L As Byte)
         Dim Vsapod(3) As Integer, EData(1) As Integer, Sapods(3) As Integer
-        Dim OvrCnt As Short = 0
+        Static OvrCnt As Short = 0
 
         ' The print form is shown and titled only for the first row. RowFnd is set right after, so
         ' later calls skip this.
@@ -31,6 +31,8 @@ Partial Public Class PrtTam
             Oypo = RstRslt.Fields(5).Value
             Oapod = RstRslt.Fields(4).Value
             PrtComp_PrtTAISYT(LinNo, RstRslt, Prtkin, Prt, L)
+            ' Each group's statement numbers its rows from 1, as the ΤΑΤΤΑ statement does.
+            OvrCnt = 0
         Else ' just change page if necessary
             ' Same group, so a new page is started only when the current one is full.
             ChgPage_PrtTAISYT(LinNo, Prt, Prtkin, RstRslt, L)
@@ -106,7 +108,7 @@ Partial Public Class PrtTam
                             Vsapod(0) = (Prtkin.KergazAx(I, 0) + Prtkin.KergazAx(I, 1)) - EData(0) - EData(1) - Vsapod(2) - Vsapod(3)
                         End If
                         Sapods(0) = RoundNum((Prtkin.KergodAx(I, 0) + Prtkin.KergodAx(I, 1)) * 8.96 / Prtkin.Kposost(I, 1) * 10000, 0)
-                        Sapods(1) = RoundNum((Prtkin.KergodAx(I, 0) + Prtkin.KergodAx(I, 1)) * 3.5 / Prtkin.Kposost(I, 2) * 10000, 0)
+                        Sapods(1) = RoundNum((Prtkin.KergodAx(I, 0) + Prtkin.KergodAx(I, 1)) * 3.5 / Prtkin.Kposost(I, 1) * 10000, 0)
                         Sapods(2) = 0
                         Sapods(3) = RoundNum((Prtkin.KergodAx(I, 0) + Prtkin.KergodAx(I, 1)) * 4.55 / Prtkin.Kposost(I, 1) * 10000, 0)
                         Vsapod(1) = (Prtkin.KergodAx(I, 0) + Prtkin.KergodAx(I, 1)) - Sapods(0) - Sapods(1) - Sapods(2) - Sapods(3)
