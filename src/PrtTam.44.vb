@@ -288,6 +288,7 @@ FilEnded_WrtTAISYT:
     End Sub
     Private Sub WrtOne_WrtTAISYT(ByRef Prtkin As Kinrec, ByRef Posost() As Integer, ByRef ArMhtrErg$, ByRef Days() As Short, ByRef Apods() As Integer, ByRef M As Byte, ByRef Eisf(,,) As Integer, ByRef L As Byte, ByRef Barea As Byte, ByRef RstRslt As Recordset, ByRef ArMhtrCom$, ByRef Sdays%, ByRef Sapods%, ByRef Seisf(,) As Integer)
         Dim EisTot As Integer
+        Dim MCounted As Boolean
 
         ' Earnings for buckets 1-5 and 10 are rebuilt from their contributions. With contributions
         ' of 250 and rates totalling 25000, the result is 250 × 40 = 10000.
@@ -321,6 +322,7 @@ FilEnded_WrtTAISYT:
         Lin = ""
         ' One line is written for each bucket and column with non-zero contributions.
         For M = 0 To 10
+            MCounted = False
             For L = 0 To 3
                 If Eisf(M, L, 0) + Eisf(M, L, 1) <> 0 Then
                     ' The layout is: "1", the company number (9), 9 zeros, the employee number
@@ -422,10 +424,11 @@ FilEnded_WrtTAISYT:
                     Lin = Lin & RstRslt.Fields(RstRslt.Fields.Count - 4).Value & New String(" ", 30 - Len(RstRslt.Fields(RstRslt.Fields.Count - 4).Value))
                     Lin = Lin & RstRslt.Fields(RstRslt.Fields.Count - 3).Value & New String(" ", 20 - Len(RstRslt.Fields(RstRslt.Fields.Count - 3).Value))
                     PrintLine(1, Lin)
-                    ' Days and earnings are added to the totals only with the column 0 line, so a
-                    ' bucket is not counted once per column.
-                    If L = 0 Then
+                    ' Days and earnings are added to the totals only with the first line written
+                    ' for a bucket, so a bucket is not counted once per column.
+                    If Not MCounted Then
                         Sdays = Sdays + Days(M) : Sapods = Sapods + Apods(M)
+                        MCounted = True
                     End If
                     Seisf(L, 0) = Seisf(L, 0) + Eisf(M, L, 0) : Seisf(L, 1) = Seisf(L, 1) + Eisf(M, L, 1)
                 End If
