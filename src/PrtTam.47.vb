@@ -326,7 +326,7 @@ ErrHandler:
     ' After the message, control falls through so the recordset is still closed.
     MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 WrapUp:
-    Trst.Close()
+    If Trst.State <> ADODB.ObjectStateEnum.adStateClosed Then Trst.Close()
     Trst = Nothing
     On Error GoTo 0
   End Sub
