@@ -396,6 +396,9 @@ Partial Public Class PrtTam
 
             End If
 
+            Dim PrevApod As Integer = Apods(5, Thesh) + Apods(6, Thesh) + Apods(7, Thesh)
+            Dim PrevEisf0 As Integer = Eisf(5, 0, Thesh) + Eisf(6, 0, Thesh) + Eisf(7, 0, Thesh)
+            Dim PrevEisf1 As Integer = Eisf(5, 1, Thesh) + Eisf(6, 1, Thesh) + Eisf(7, 1, Thesh)
             If Prtkin.Kprim <> 0 Then
                 Apods(5, Thesh) = Apods(5, Thesh) + Prtkin.Kprim
                 ' Gives Kprim its share of the contribution in proportion to Kprim/Y. For
@@ -427,15 +430,15 @@ Partial Public Class PrtTam
 
             End If
 
-            ' For row 0, the amounts already booked in rows 5, 6 and 7 are taken out so they are
+            ' For row 0, the amounts this record booked in rows 5, 6 and 7 are taken out so they are
             ' not counted twice.
-            Apods(K, Thesh) = CInt((Apods(K, Thesh) + Y) - (IIf(K = 0, Apods(5, Thesh) + Apods(6, Thesh) + Apods(7, Thesh), 0)))
+            Apods(K, Thesh) = CInt((Apods(K, Thesh) + Y) - (IIf(K = 0, Apods(5, Thesh) + Apods(6, Thesh) + Apods(7, Thesh) - PrevApod, 0)))
 
 
-            Eisf(K, 0, Thesh) = CInt(Eisf(K, 0, Thesh) + Prtkin.KergazAx(I, 0) - (IIf(K = 0, Eisf(5, 0, Thesh) + Eisf(6, 0, Thesh) + Eisf(7, 0, Thesh), 0)))
+            Eisf(K, 0, Thesh) = CInt(Eisf(K, 0, Thesh) + Prtkin.KergazAx(I, 0) - (IIf(K = 0, Eisf(5, 0, Thesh) + Eisf(6, 0, Thesh) + Eisf(7, 0, Thesh) - PrevEisf0, 0)))
 
 
-            Eisf(K, 1, Thesh) = CInt(Eisf(K, 1, Thesh) + Prtkin.KergodAx(I, 0) - (IIf(K = 0, Eisf(5, 1, Thesh) + Eisf(6, 1, Thesh) + Eisf(7, 1, Thesh), 0)))
+            Eisf(K, 1, Thesh) = CInt(Eisf(K, 1, Thesh) + Prtkin.KergodAx(I, 0) - (IIf(K = 0, Eisf(5, 1, Thesh) + Eisf(6, 1, Thesh) + Eisf(7, 1, Thesh) - PrevEisf1, 0)))
 
 
         Else
