@@ -44,7 +44,7 @@ Partial Public Class PrtTam
 
                         ' The month is zero-padded to two digits, followed by the year.
                         Lin = Lin & IIf(Val(Mon(0).Text) <= 9, "0" & Trim(Mon(0).Text), Mon(0).Text) & Etos.Text
-                        If I = 0 And I = 7 Then
+                        If I = 0 Or I = 7 Then
                             If Microsoft.VisualBasic.Left(Prtkin.Iproslipsi(0), 6) = RstRslt.Fields(2).Value & IIf(RstRslt.Fields(3).Value <= 9, "0" & RstRslt.Fields(3).Value, RstRslt.Fields(3).Value) Then
                                 Lin = Lin & Mid(Prtkin.Iproslipsi(0), 7, 2) & Mid(Prtkin.Iproslipsi(0), 5, 2) & Mid(Prtkin.Iproslipsi(0), 1, 4)
                             Else
