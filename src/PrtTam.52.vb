@@ -299,6 +299,8 @@ Partial Public Class PrtTam
         If Not FirstRec Then
             FileClose(1)
             ErrMess(18, "", "", 0)
+            Prt.Close()
+            GoTo LabEnd
         End If
 
         Prt.FixTitles(New String(" ", 80) & "|", 0, True)
@@ -310,7 +312,7 @@ OnError:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 LabEnd:
         ' This runs after both normal completion and a handled error.
-        K1.Close()
+        If K1.State <> ADODB.ObjectStateEnum.adStateClosed Then K1.Close()
         K1 = Nothing
         On Error GoTo 0
     End Sub
