@@ -76,7 +76,7 @@ Partial Public Class PrtTam
         Lin = Lin & New String(Chr(32), 80 - Len(Lin))
         Prt.PutLine(Lin + "0    ", "")
         ' Field 4 equal to 1 or 2 marks a bonus record. With the bonus answer Yes, month 4 of type
-        ' 1 prints as period 5, and month 12 of type 2 prints as 1/Etos.Text. Otherwise the
+        ' 1 prints as period 5, and month 12 of type 2 prints as 1 of the record's next year. Otherwise the
         ' record's own month/year is used.
         If GetDoro And (RstRslt.Fields(4).Value = 1 Or RstRslt.Fields(4).Value = 2) Then
             If RstRslt.Fields(4).Value = 1 Then
@@ -88,7 +88,7 @@ Partial Public Class PrtTam
             End If
             If RstRslt.Fields(4).Value = 2 Then
                 If RstRslt.Fields(3).Value = 12 Then
-                    Lin = "ΜΙΣΘΟΛ.ΠΕΡΙΟΔΟΣ:     1/" & Etos.Text
+                    Lin = "ΜΙΣΘΟΛ.ΠΕΡΙΟΔΟΣ:     1/" & (Val(RstRslt.Fields(2).Value) + 1)
                 Else
                     Lin = "ΜΙΣΘΟΛ.ΠΕΡΙΟΔΟΣ:     " & RstRslt.Fields(3).Value & "/" & RstRslt.Fields(2).Value
                 End If
