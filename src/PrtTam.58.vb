@@ -12,11 +12,12 @@ Partial Public Class PrtTam
                                ByRef RowFnd As Boolean, ByRef Ocomp As String, ByRef Oapod As Byte)                                                   'Μερικά σύνολα ΤΣΑΥ
 
         Dim TasKer, TasEir As Integer
-        Dim ErgNum As Short
+        Static ErgNum As Short
 
         ' The print window is opened and titled only for the first employee. RowFnd stays True for
         ' the later calls.
         If RowFnd = False Then
+            ErgNum = 0
             Prt.MdiParent = Main
             Prt.Show()
             Prt.InitTitles("LbCompDt  ErgDt     KinDt     YpoDt     TamDt", "Εταιρεία  Εργ/μενος Κιν.Μισθ. Υποκ/μα   Ταμείο")
