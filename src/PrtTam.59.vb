@@ -250,10 +250,11 @@ Partial Public Class PrtTam
 		GoTo ByeBye
 Err_Renamed: 
 		MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
-		' An error is shown and execution carries on with the next statement.
-		Resume Next
+		' An error is shown and the export ends, closing the output file and the recordset.
+		FileClose(1)
+		Resume ByeBye
 ByeBye: 
-		ged.Close()
+		If ged.State <> ObjectStateEnum.adStateClosed Then ged.Close()
 		ged = Nothing
 		On Error GoTo 0
 	End Sub
