@@ -111,9 +111,9 @@ Partial Public Class PrtTam
                 If N > 11 Then Semes = N Else Semes = Prtkin.Ymonth(N)
                 If Prtkin.IorioAsf = 0 Then AeisTyp(Ap, Semes) = 4 Else AeisTyp(Ap, Semes) = 3
                 AsApod(Ap, Semes) += Prtkin.Ymisthos(N) + Prtkin.YprosDoro(N) + Prtkin.Yaxia3(N)
+                AsApod(Ap, Semes) += Prtkin.Ysposo(N)
                 M = 0
                 Do
-                    AsApod(Ap, Semes) += Prtkin.Ysposo(N)
                     If M <= 11 Then
                         AsApod(Ap, Semes) += Prtkin.Yaxia(N, M)
                     End If
@@ -133,9 +133,9 @@ Partial Public Class PrtTam
                     End If
             Else
                 Sapod(Pos, K) += Prtkin.Ymisthos(N) + Prtkin.YprosDoro(N) + Prtkin.Yaxia3(N)
+                Sapod(Pos, K) += Prtkin.Ysposo(N)
                 M = 0
                 Do
-                    Sapod(Pos, K) += Prtkin.Ysposo(N)
                     If M <= 11 Then
                         Sapod(Pos, K) += Prtkin.Yaxia(N, M)
                     End If
