@@ -277,7 +277,7 @@ Partial Public Class PrtTam
 
         ' The totals arrays are passed ByRef, so they are cleared here to keep this record's
         ' amounts out of the next record.
-        For I = 0 To 14
+        For I = 0 To 23
 
             If I <= 23 Then
 
@@ -297,17 +297,19 @@ Partial Public Class PrtTam
 
             End If
 
-            AsApod(0, I) = 0
-            Aaapod(0, I) = 0
-            AeisTyp(0, I) = 0
-            Aeisf(0, I, 0) = 0
-            Aeisf(0, I, 1) = 0
+            If I <= 14 Then
+                AsApod(0, I) = 0
+                Aaapod(0, I) = 0
+                AeisTyp(0, I) = 0
+                Aeisf(0, I, 0) = 0
+                Aeisf(0, I, 1) = 0
 
-            AsApod(1, I) = 0
-            Aaapod(1, I) = 0
-            AeisTyp(1, I) = 0
-            Aeisf(1, I, 0) = 0
-            Aeisf(1, I, 1) = 0
+                AsApod(1, I) = 0
+                Aaapod(1, I) = 0
+                AeisTyp(1, I) = 0
+                Aeisf(1, I, 0) = 0
+                Aeisf(1, I, 1) = 0
+            End If
 
         Next I
         RstRslt.MoveNext()
