@@ -163,7 +163,8 @@ Partial Public Class PrtTam
             Wstr = Format(Snum / 100, "##,##0.00")
             If Len(Wstr) > 10 Then Wstr = New String("*", 10)
             Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-            Lin = Lin & Wstr & New String(" ", 190 - Len(Lin))
+            Lin = Lin & Wstr
+            Lin = Lin & New String(" ", 190 - Len(Lin))
             Prt.PutLine(Lin & "0    ", "")
         End If
         Prt.PutLine(New String(" ", 145) & ".........." & Val(Etos.Text) & New String(" ", 34) & "0    ", "")
