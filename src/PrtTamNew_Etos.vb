@@ -71,6 +71,7 @@ Partial Public Class PrtTam
                 Next J
             End If
 
+            Dim PrevA As Integer = Apods(5, Thesh) + Apods(6, Thesh) + Apods(7, Thesh), PrevG As Integer = Eisf(5, 0, Thesh) + Eisf(6, 0, Thesh) + Eisf(7, 0, Thesh), PrevD As Integer = Eisf(5, 1, Thesh) + Eisf(6, 1, Thesh) + Eisf(7, 1, Thesh)
             If Prtkin.Kprim <> 0 Then
                 Apods(5, Thesh) = Apods(5, Thesh) + Prtkin.Kprim
                 ' The Kprim share of the contribution is in proportion Kprim/KA. For example, 300
@@ -94,12 +95,12 @@ Partial Public Class PrtTam
                 Eisf(7, 0, Thesh) = Eisf(7, 0, Thesh) + RoundNum(Prtkin.KergazAx(I, 0) * (EA / KA), 0)
                 Eisf(7, 1, Thesh) = Eisf(7, 1, Thesh) + RoundNum(Prtkin.KergodAx(I, 0) * (EA / KA), 0)
             End If
-            ' KA already includes the amounts booked to buckets 5, 6 and 7. For bucket 0 their
-            ' running totals for this Thesh are therefore subtracted so they are not counted
+            ' KA already includes the amounts booked to buckets 5, 6 and 7. For bucket 0 the
+            ' amounts this record added to them are therefore subtracted so they are not counted
             ' twice. The two contribution lines below do the same.
-            Apods(K, Thesh) = Apods(K, Thesh) + KA - IIf(K = 0, Apods(5, Thesh) + Apods(6, Thesh) + Apods(7, Thesh), 0)
-            Eisf(K, 0, Thesh) = Eisf(K, 0, Thesh) + Prtkin.KergazAx(I, 0) - IIf(K = 0, Eisf(5, 0, Thesh) + Eisf(6, 0, Thesh) + Eisf(7, 0, Thesh), 0)
-            Eisf(K, 1, Thesh) = Eisf(K, 1, Thesh) + Prtkin.KergodAx(I, 0) - IIf(K = 0, Eisf(5, 1, Thesh) + Eisf(6, 1, Thesh) + Eisf(7, 1, Thesh), 0)
+            Apods(K, Thesh) = Apods(K, Thesh) + KA - IIf(K = 0, Apods(5, Thesh) + Apods(6, Thesh) + Apods(7, Thesh) - PrevA, 0)
+            Eisf(K, 0, Thesh) = Eisf(K, 0, Thesh) + Prtkin.KergazAx(I, 0) - IIf(K = 0, Eisf(5, 0, Thesh) + Eisf(6, 0, Thesh) + Eisf(7, 0, Thesh) - PrevG, 0)
+            Eisf(K, 1, Thesh) = Eisf(K, 1, Thesh) + Prtkin.KergodAx(I, 0) - IIf(K = 0, Eisf(5, 1, Thesh) + Eisf(6, 1, Thesh) + Eisf(7, 1, Thesh) - PrevD, 0)
         Else
             ' Kapod 8 replaces bucket 4 rather than adding to it, and sets no PosDec or PosMon
             ' entry.
