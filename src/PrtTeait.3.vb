@@ -81,11 +81,11 @@ Partial Public Class PrtTeait
                 Prtkin.Kmonth = rs.Fields(3).Value
                 Prtkin.Kapod = rs.Fields(4).Value
                 LoadKinKin(Prtkin, False, True, True, True, False, False, False, False)
-                ' The 8-character value is split into 2, 2 and 4 characters joined by slashes, and
-                ' CDate then reads it using the current culture.
+                ' The 8-character value is split into 2, 2 and 4 characters (day, month, year), and
+                ' DateSerial builds the date from them whatever the current culture.
                 If Prtkin.ProgCode = "0001" Then
-                    Prtkin.Kprog(0) = CDate(Mid(rs.Fields(11).Value, 1, 2) & "/" & Mid(rs.Fields(11).Value, 3, 2) & "/" & Mid(rs.Fields(11).Value, 5, 4))
-                    Prtkin.Kprog(1) = CDate(Mid(rs.Fields(12).Value, 1, 2) & "/" & Mid(rs.Fields(12).Value, 3, 2) & "/" & Mid(rs.Fields(12).Value, 5, 4))
+                    Prtkin.Kprog(0) = DateSerial(CInt(Mid(rs.Fields(11).Value, 5, 4)), CInt(Mid(rs.Fields(11).Value, 3, 2)), CInt(Mid(rs.Fields(11).Value, 1, 2)))
+                    Prtkin.Kprog(1) = DateSerial(CInt(Mid(rs.Fields(12).Value, 5, 4)), CInt(Mid(rs.Fields(12).Value, 3, 2)), CInt(Mid(rs.Fields(12).Value, 1, 2)))
                 End If
                 ' A row is summed and printed once for each of its 12 fund codes that appears in
                 ' the fund list and has a non-zero contribution.
