@@ -322,7 +322,13 @@ Partial Public Class PrtTeait
                 End If
             Else
                 If Microsoft.VisualBasic.Month(Prtkin.Kprog(0)) < 5 Then
-                    oiallimeres(1) = (Prtkin.Kprog(1).ToOADate - CDate("01/05/" & Microsoft.VisualBasic.Year(Prtkin.Kprog(1))).ToOADate) / 30 / 8
+                    If Microsoft.VisualBasic.Year(Prtkin.Kprog(1)) > Prtkin.Ketos Then
+                        oiallimeres(1) = 1
+                    ElseIf Microsoft.VisualBasic.Month(Prtkin.Kprog(1)) < 5 Then
+                        oiallimeres(1) = 0
+                    Else
+                        oiallimeres(1) = (Prtkin.Kprog(1).ToOADate - CDate("01/05/" & Microsoft.VisualBasic.Year(Prtkin.Kprog(1))).ToOADate) / 30 / 8
+                    End If
                 Else
                     If Microsoft.VisualBasic.Year(Prtkin.Kprog(1)) > Prtkin.Ketos Then
                         oiallimeres(1) = 1
