@@ -48,13 +48,16 @@ Public Class PrtTm
                 Mon(1).Text = Val(Mon(0).Text) + 5
             End If
         End If
-        ' A month of 0 or above 12, including Mon(0)+5 past December, falls back to the month of
-        ' Sdate.
+        ' A start month of 0 or above 12 falls back to the month of Sdate. An end month past
+        ' December is capped at 12, and one below the start month is raised to it.
         If Val(Mon(0).Text) = 0 Or Val(Mon(0).Text) > 12 Then
             Mon(0).Text = Month(Sdate)
         End If
-        If Val(Mon(1).Text) = 0 Or Val(Mon(1).Text) > 12 Then
-            Mon(1).Text = Month(Sdate)
+        If Val(Mon(1).Text) > 12 Then
+            Mon(1).Text = 12
+        End If
+        If Val(Mon(1).Text) < Val(Mon(0).Text) Or Val(Mon(1).Text) - Val(Mon(0).Text) > 5 Then
+            Mon(1).Text = Mon(0).Text
         End If
     End Sub
 
@@ -462,7 +465,7 @@ PrtExit:
                     Next
                     ErgNo = ErgNo + 1
                     ' Kyl2 holds at most 100 employees per department.
-                    If ErgNo > 99 Then Exit Do
+                    If ErgNo > 99 Then KylRslt.Close() : Exit Do
                 End If
                 KylRslt.Close()
                 RstEtr.MoveNext()
@@ -474,20 +477,20 @@ PrtExit:
             Do
                 LinNo = 0 : Call PrtTop(LinNo, Prt, Titles)
                 For K = I To I + ErgNo - 1
-                    If Trim(Kyl2(K).Ergaz) = "" Then Exit For
+                    If K > 99 OrElse Trim(Kyl2(K).Ergaz) = "" Then Exit For
                     Call Prt.PutLine(Microsoft.VisualBasic.Left(Kyl2(K).Ergaz, 35) & New String(" ", 35 - Len(Microsoft.VisualBasic.Left(Kyl2(K).Ergaz, 35))) & Kyl2(K).Eprg(0) & "6    ", "")
                 Next K
                 Call Prt.PutLine(New String(" ", 231) & "6^   ", "")
                 If More Then
                     LinNo = 4 : Call PrtTop(LinNo, Prt, Titles)
                     For K = I To I + ErgNo - 1
-                        If Trim(Kyl2(K).Ergaz) = "" Then Exit For
+                        If K > 99 OrElse Trim(Kyl2(K).Ergaz) = "" Then Exit For
                         Call Prt.PutLine(Microsoft.VisualBasic.Left(Kyl2(K).Ergaz, 35) & New String(" ", 35 - Len(Microsoft.VisualBasic.Left(Kyl2(K).Ergaz, 35))) & Kyl2(K).Eprg(1) & "6    ", "")
                     Next K
                 End If
                 Call PrtBotton(More, Prt)
                 I = I + ErgNo
-            Loop Until I > RstEtr.RecordCount - 1
+            Loop Until I > RstEtr.RecordCount - 1 Or I > 99
         End If
         RstEtr.Close()
     End Sub
