@@ -575,7 +575,10 @@ PrtEnd:
             If TrapRslt.RecordCount > 0 Then
                 LoadTrap(TrapRslt, RstRslt, MaxLen)
                 FlExtName = "C:\" & Trap.Tfile
-                If Not GetFile(Ocomp, "") Then Exit Sub
+                If Not GetFile(Ocomp, "") Then
+                    TrapRslt.Close()
+                    Exit Sub
+                End If
                 FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
 
                 ' Per-branch account totals, with at most 100 distinct codes per group.
@@ -648,6 +651,7 @@ PrtEnd:
             Else
                 ' A bank with no layout stops the whole run, not just this group.
                 ErrMess(8, "", "", 0)
+                TrapRslt.Close()
                 Exit Do
             End If
 
@@ -803,7 +807,7 @@ PrtEnd:
                     ' Zero-padded: TaaNo 42 in a 6-char slot gives "000042".
                     Out2 = Format(Trap.TaaNo, "#########0")
                     If Len(Out2) > Trap.Tlen(I, J) Then
-                        Outp &= Mid(Out2, Len(Out2) - Trap.Tlen(I, J), Trap.Tlen(I, J))
+                        Outp &= Mid(Out2, Len(Out2) - Trap.Tlen(I, J) + 1, Trap.Tlen(I, J))
                     Else
                         Outp &= New String("0", Trap.Tlen(I, J) - Len(Out2)) & Out2
                     End If
