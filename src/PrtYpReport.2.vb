@@ -48,9 +48,9 @@ Partial Public Class PrtYpReport
         End Select
     End Sub
     Private Sub Find_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Find.Click
-        ' The index is read from the fifth character of the sender's name, the character right
+        ' The index is read from the sender's name, from the fifth character on, the digits right
         ' after "Find". It is not taken from the control array.
-        Dim Index As Short = CShort(Mid(eventSender.name, 5, 1))
+        Dim Index As Short = CShort(Mid(eventSender.name, 5))
         Select Case Index
             Case 0, 1
                 Ccode(Index).Focus()
@@ -195,6 +195,7 @@ Partial Public Class PrtYpReport
         Else
             ErrMess(8, "", "", 0)
             Me.Close()
+            Exit Sub
         End If
         Text = Text & " (" & Trim(RepRslt.Fields(1).Value) & ")"
         For I = 0 To 2
@@ -279,7 +280,7 @@ Partial Public Class PrtYpReport
                     End If
                 Case System.Windows.Forms.Keys.Delete
                     eventArgs.Handled = True
-                    If Me.ActiveControl.Name = "FldFilt" Then
+                    If VB.Left(Me.ActiveControl.Name, 5) = "FldFi" Then
                         Dim Index As Short = FldFilt.GetIndex(Me.ActiveControl)
                         Select Case Index
                             Case 0, 1, 2
@@ -314,7 +315,6 @@ Partial Public Class PrtYpReport
                                         FldFilt(I).Text = FldFilt(I + 1).Text
                                         Apo(I).Text = Apo(I + 1).Text
                                         Eos(I).Text = Eos(I + 1).Text
-                                        Msk(I).Text = Msk(I + 1).Text
                                     Next I
                                 End If
                                 FldFilt(8).Text = ""
