@@ -207,7 +207,7 @@ Partial Public Class PrtYpReport
             Call MyRep.FixTitles(Titles, 1, True, CStr(FldAttr(0)), CStr(FldAttr(1)), CStr(FldAttr(2)), CStr(FldAttr(3)), CStr(FldAttr(4)), CStr(FldAttr(5)), CStr(FldAttr(6)), CStr(FldAttr(7)), CStr(FldAttr(8)), CStr(FldAttr(9)), CStr(FldAttr(10)), CStr(FldAttr(11)), CStr(FldAttr(12)), CStr(FldAttr(13)), CStr(FldAttr(14)), CStr(FldAttr(15)), CStr(FldAttr(16)), CStr(FldAttr(17)), CStr(FldAttr(18)), CStr(FldAttr(19)), CStr(FldAttr(20)), CStr(FldAttr(21)), CStr(FldAttr(22)), CStr(FldAttr(23)), CStr(FldAttr(24)), CStr(FldAttr(25)), CStr(FldAttr(26)), CStr(FldAttr(27)), CStr(FldAttr(28)), CStr(FldAttr(29)))
             MyRep.Initprint(LineLen, 2, 0, 0, True, True, False, "", "Sample Trading Ltd", "")
             MyRep.PictPages()
-            If Not AtleastOne Then System.Windows.Forms.Application.DoEvents()
+            If Not AtleastOne Then System.Windows.Forms.Application.DoEvents() : MyRep.Close()
         End If
         Rslt(0).Close()
         ' Message 18 is shown when no record passed the relations and filters, including when the
