@@ -34,16 +34,16 @@ Partial Public Class PrtYpReport
                         Case 3, 4, 5
                             Select Case Rep(TmpFilpos).FldDec(TmpFldpos)
                                 Case 0
-                                    Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & CDbl(Apo(I).Text) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & CDbl(Eos(I).Text) & " And "
+                                    Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & Str(CDbl(Apo(I).Text)) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & Str(CDbl(Eos(I).Text)) & " And "
                                 Case 1
-                                    Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & CDbl(Apo(I).Text) * 10 & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & CDbl(Eos(I).Text) * 10 & " And "
+                                    Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & Str(CDbl(Apo(I).Text) * 10) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & Str(CDbl(Eos(I).Text) * 10) & " And "
                                 Case 2
-                                    Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & CDbl(Apo(I).Text) * 100 & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & CDbl(Eos(I).Text) * 100 & " And "
+                                    Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & Str(CDbl(Apo(I).Text) * 100) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & Str(CDbl(Eos(I).Text) * 100) & " And "
                                 Case 3
-                                    Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & CDbl(Apo(I).Text) * 1000 & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & CDbl(Eos(I).Text) * 1000 & " And "
+                                    Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & Str(CDbl(Apo(I).Text) * 1000) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & Str(CDbl(Eos(I).Text) * 1000) & " And "
                             End Select
                         Case 6, 7, 8
-                            Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">='" & SqlText(Format(Apo(I).Text, "yyyyMMdd")) & "' And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<='" & SqlText(Format(Eos(I).Text, "yyyyMMdd")) & "' And "
+                            Sql(0) = Sql(0) & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">='" & SqlText(Format(CDate(Apo(I).Text), "yyyyMMdd")) & "' And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<='" & SqlText(Format(CDate(Eos(I).Text), "yyyyMMdd")) & "' And "
                     End Select
                 End If
             End If
@@ -122,9 +122,9 @@ Partial Public Class PrtYpReport
                             Sql(I + 1) = Sql(I + 1) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">='" & SqlText(Trim(TmpCcode(0))) & "' And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<='" & SqlText(Trim(TmpCcode(1))) & "'"
                             If TmpCcode(2) <> New String("*", 20) Then Sql(I + 1) = Sql(I + 1) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & " Like '" & SqlText(TmpCcode(2)) & "'"
                         Case 3, 4, 5
-                            Sql(I + 1) = Sql(I + 1) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & CDbl(Apo(J).Text) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & CDbl(Eos(J).Text)
+                            Sql(I + 1) = Sql(I + 1) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">=" & Str(CDbl(Apo(J).Text) * 10 ^ Rep(TmpFilpos).FldDec(TmpFldpos)) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<=" & Str(CDbl(Eos(J).Text) * 10 ^ Rep(TmpFilpos).FldDec(TmpFldpos))
                         Case 6, 7, 8
-                            Sql(I + 1) = Sql(I + 1) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">='" & SqlText(Format(Apo(J).Text, "yyyyMMdd")) & "' And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<='" & SqlText(Format(Eos(J).Text, "yyyyMMdd")) & "'"
+                            Sql(I + 1) = Sql(I + 1) & " And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & ">='" & SqlText(Format(CDate(Apo(J).Text), "yyyyMMdd")) & "' And " & Trim(Rep(TmpFilpos).FldName(TmpFldpos, 1)) & "<='" & SqlText(Format(CDate(Eos(J).Text), "yyyyMMdd")) & "'"
                     End Select
                 End If
             End If
