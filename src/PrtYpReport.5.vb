@@ -124,7 +124,7 @@ Partial Public Class PrtYpReport
             ' repetition position, not by the field's value.
             If Trim(Lbreport.Rep(FileNo - 1).FldLekt(FldNo - 1, 0)) <> "" And RepCnt(K) <= Lbreport.Rep(FileNo - 1).FldRep(FldNo - 1) Then
                 If Lbreport.Rep(FileNo - 1).FldDec(FldNo - 1) <> 0 Then
-                    Fnum = New String(" ", 10 - Len(Fnum)) & Fnum
+                    Fnum = New String(" ", Math.Max(0, 10 - Len(Fnum))) & Fnum
                 Else
                     Fnum = " " & Fnum
                 End If
