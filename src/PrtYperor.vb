@@ -311,7 +311,7 @@ EdwEnd1:
                     End If
                     ' This drops the trailing comma and wraps the list, e.g. 'A','B', becomes
                     ' ('A','B').
-                    RstRslt.Close() : EntRst = "(" & Strings.Left(EntRst, Len(EntRst) - 1) & ")"
+                    RstRslt.Close() : If EntRst <> "" Then EntRst = "(" & Strings.Left(EntRst, Len(EntRst) - 1) & ")"
                 End If
                 ' The management type, or "electronic submission" under the declaration type,
                 ' opens InterYperor. Only "use XML file" builds the XML here.
@@ -358,8 +358,9 @@ EdwEnd1:
         Sql = Sql & " And KinsYper.Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And KinsYper.Yetos=" & Val(Etos.Text) & " And Ymonth=" & Val(Mon.Text)
         Sql = Sql & " And Yday>=" & Val(ApoDay.Text) & " And Yday<=" & Val(EosDay.Text)
         ' FixYperXML is only called from Tools_ButtonClick, after EntRst has been rebuilt there as
-        ' a quoted IN list, e.g. ('A1','B2').
-        If Trim(ScrStr) <> "" Then
+        ' a quoted IN list, e.g. ('A1','B2'). With no picked row in the list it stays empty and the
+        ' range fields apply, as in InterYperor.
+        If EntRst <> "" Then
             Sql = Sql & " And KinsYper.Ecode In " & EntRst
         Else
             ' And binds tighter than Or. The test is therefore true when Str2 or Str3 is
