@@ -80,13 +80,14 @@ Partial Public Class PrtTam
             ErrMess(18, "", "", 0)
         End If
 
+CloseRs:
         On Error GoTo 0
+        If Trs.State <> ADODB.ObjectStateEnum.adStateClosed Then Trs.Close()
         Exit Sub
 Error_Renamed:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "")
-        ' Resume Next continues after the failing statement, so an error does not abort the
-        ' report.
-        Resume Next
+        ' Resume CloseRs ends the report after an error and closes the recordset.
+        Resume CloseRs
     End Sub
 
     Private Sub AddOne_PrtEpistTsmede(ByRef Prtkin As Lbprog.Kinrec, ByRef EpistSum As Integer, ByRef Tcod() As String)
