@@ -14,6 +14,7 @@ Public Class QuanetiaApd
     Private OneCnt As Byte             'για ελεγχο εκτυπωσης
     Private FldCnt As Short            'ελεγχος πεδιων
     Private KeysEnable As Boolean      'enable/disable ελεγχου πλήκτρων
+    Private ExpOpen As Boolean         'file number 1 opened by PutFrstPg
     Private Sub Etos_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Etos.Enter
         Etos.SelectionStart = 0
         Etos.SelectionLength = Etos.MaxLength
@@ -290,6 +291,7 @@ lab2:
         Dim Skad(11) As String
         Dim Seid(11) As String
         KeyPr = 0
+        Prtkin.Initialize()
         ' OneCnt must start at 0 for each report, since PrtOne uses it to place headings and
         ' trailers.
         OneCnt = 0
@@ -882,7 +884,7 @@ lab10:
         s = s & Space(80 - Len(s))
         Prt.PutLine(s & "0    ", Rslt.Fields(0).Value)
         If ApdSel = 1 Then
-            s = "Τ.Π.Τ.Ε. ΙΚΑ     :   " & Rslt.Fields(13).Value
+            s = "Τ.Π.Τ.Ε. ΙΚΑ     :   " & Rslt.Fields(12).Value
             s = s & Space(80 - Len(s))
             Prt.PutLine(s & "0    ", Rslt.Fields(0).Value)
         End If
@@ -912,14 +914,14 @@ lab10:
         End If
         On Error GoTo lab10
         ' Same column order as the detailed print query, which PutFrstPg and PutOne read by
-        ' position, but without a Kapod filter.
+        ' position, with a Kapod filter that also keeps 4.
         s = "Select CypokIka,Ika.Iper,CnomMorf,Yepon,Yonoma,Ypateras,Cepon,Camt,CafmTayf,Codos,Cpolh,Ctk,EariMhtr,Eamk,Eepon,Eonoma,EonomPat,EonomMht,EhmGenDt,Ypar,Eplhres,Efull,EypalOrom,Eafm,Kins.Ecode,Kins.Ketos,Kmonth,Kapod " _
             & "From (((Kins " _
             & "Inner Join Company On Kins.Ccode = Company.Ccode) " _
             & "Inner Join Ika On Company.CypokIka = Ika.Icode) " _
             & "Inner Join Ypo On Kins.Ccode = Ypo.Ccode And Kins.Kypo = Ypo.Ycode) " _
             & "Inner Join Ergaz On Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode " _
-            & "Where Kins.Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Kins.Ketos=" & Val(Etos.Text) _
+            & "Where Kins.Kapod In (0,1,2,3,4,6) And Kins.Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Kins.Ketos=" & Val(Etos.Text) _
             & " And Kins.Kmonth>=" & Val(Mon(0).Text) & " And Kins.Kmonth<=" & Val(Mon(1).Text)
         s = s & " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod"
         Rslt.Open(s, misCon, 3, 1)
@@ -967,6 +969,10 @@ lab10:
             ' loop starts there.
             Rslt.MoveFirst()
             Call PutFrstPg(Rslt, Sums)
+            If ExpOpen = False Then
+                Rslt.Close()
+                Exit Sub
+            End If
 
             r = ""
             c = 0
@@ -1021,7 +1027,7 @@ lab10:
                 CalcKinSums(Prtkin)
                 ' m picks the matrix row by Kapod, with 6 folded into 0 so both land on one line.
                 ' m must stay within 0 to 4, the first bound of Sdays, Sapod and Skata. This query
-                ' has no Kapod filter, so that range depends on the stored rows.
+                ' has a Kapod filter that keeps m in that range.
                 m = Prtkin.Kapod
                 If m = 6 Then m = 0
                 For Cnt = 0 To 11
@@ -1124,13 +1130,16 @@ lab10:
 lab10:
         MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
+        FileClose(1)
+        If Rslt.State <> 0 Then Rslt.Close()
     End Sub
     Private Sub PutFrstPg(ByRef Rslt As ADODB.Recordset, ByRef Sums() As Integer)
         Dim s, r As String
         ' FlExtName is set before GetFile is called. When GetFile returns False, this record is
         ' not written.
         FlExtName = "C:\CSL01"
-        If GetFile(LbEktyp.CompCode, "") = False Then Exit Sub
+        ExpOpen = GetFile(LbEktyp.CompCode, "")
+        If ExpOpen = False Then Exit Sub
         ' File number 1 stays open across all PutOne calls and is closed only by PutLastPg, after
         ' the EOF line. LockWrite keeps other writers out while it is open.
         FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite, -1)
