@@ -6,6 +6,7 @@ Friend Class QuanetiaEnhm
 	Dim KeyPr As Short
 	Dim FldCnt As Short
 	Dim KeysEnabled As Boolean
+	Dim Wdate As String
 	
 	Private Sub Exodos()
 		Me.Close()
@@ -162,7 +163,6 @@ Friend Class QuanetiaEnhm
 		Dim Bafe(30), Liksi(30) As String
 		Dim K As Byte
 		Dim J As Short
-		Dim Wdate As String
 		Dim AsthCnt(1) As Byte
 		
 		If Not Demo Then Exit Sub
@@ -284,7 +284,6 @@ Friend Class QuanetiaEnhm
 					' counter through the ByRef array.
 					If Liksi(K) = "" And Hmeres(0) <> 0 Then FixAsth(Rslt, Ergs, Kin, K, LongAsth, Hmeres, AsthCnt)
 				Next K
-				K = K - 1
 				' A run reaching the last slot has no empty slot after it, so it is closed here.
 				If Hmeres(0) <> 0 Then FixAsth(Rslt, Ergs, Kin, K, LongAsth, Hmeres, AsthCnt)
 				CalcHmErg(Kin(0))
@@ -387,6 +386,7 @@ ErrHand:
     End If
     Hmeres(0) = 0
     Wdate = ""
+    LongAsth = False
   End Sub
 	Private Sub EnhmDora()
 		Dim Kin As Kinrec
@@ -413,7 +413,7 @@ ErrHand:
 				MisCon.Execute("Delete From KinsApd Where Ccode='" & SqlText(Ccode.Text) & "' And Ecode='" & SqlText(Rslt.Fields(1).Value) & "' And Aetos=" & CStr(Val(Etos.Text)) & " And Amonth=" & CStr(Val(Mon.Text)) & " And AapodType=" & CStr(Apod.SelectedIndex))
 				MisCon.Execute("Delete From Kins Where Ccode='" & SqlText(Ccode.Text) & "' And Ecode='" & SqlText(Rslt.Fields(1).Value) & "' And Ketos=" & CStr(Val(Etos.Text)) & " And Kmonth=" & CStr(Val(Mon.Text)) & " And Kapod=" & CStr(Apod.SelectedIndex))
 				Kin.Ccode = Ccode.Text
-				Kin.Ecode = CStr(Rslt.Fields(0).Value)
+				Kin.Ecode = CStr(Rslt.Fields(1).Value)
 				Kin.Ketos = CShort(Val(Etos.Text))
 				Kin.Kmonth = CByte(Val(Mon.Text))
 				' The Apod index is used as Kapod, so the three bonuses are types 1-3. Type 0 is
