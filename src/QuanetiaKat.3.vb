@@ -9,6 +9,8 @@ Partial Public Class QuanetiaKat
         Dim SqlState As String
         Dim Ans As MsgBoxResult
 
+        If Not RstRslt.RecordCount > 0 Then Exit Sub
+
         Ans = MsgBox("Να διαγραφεί η εγγραφή;", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Πρόγραμμα Ωρών Εργασίας")
         If Ans = MsgBoxResult.No Then Exit Sub
         ' Quotes in Ccode are doubled. Ecode is taken from the recordset row, not from the Ecode
@@ -284,6 +286,7 @@ Partial Public Class QuanetiaKat
     End Sub
 	
 	Private Sub ExitBut_Click(eventSender As System.Object, eventArgs As System.EventArgs) Handles ExitBut.Click
+		If Not IsNothing(RstRslt) AndAlso RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
 		RstRslt = Nothing
 		Me.Close() 
 	End Sub
