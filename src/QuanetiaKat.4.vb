@@ -38,12 +38,12 @@ Partial Public Class QuanetiaKat
         Do
             ' One-digit values are right-aligned in their slot, so "8" is stored as " 8" and "10"
             ' as "10".
-            S1Val = S1Val & IIf(Len(Trim(L1(I).Text)) = 2, L1(I).Text, " " & Trim(L1(I).Text))
-            S2Val = S2Val & IIf(Len(Trim(L2(I).Text)) = 2, L2(I).Text, " " & Trim(L2(I).Text))
-            S3Val = S3Val & IIf(Len(Trim(L3(I).Text)) = 2, L3(I).Text, " " & Trim(L3(I).Text))
-            S4Val = S4Val & IIf(Len(Trim(L4(I).Text)) = 2, L4(I).Text, " " & Trim(L4(I).Text))
-            S5Val = S5Val & IIf(Len(Trim(L5(I).Text)) = 2, L5(I).Text, " " & Trim(L5(I).Text))
-            S6Val = S6Val & IIf(Len(Trim(L6(I).Text)) = 2, L6(I).Text, " " & Trim(L6(I).Text))
+            S1Val = S1Val & IIf(Len(Trim(L1(I).Text)) = 2, L1(I).Text, IIf(Len(Trim(L1(I).Text)) = 0, "  ", " " & Trim(L1(I).Text)))
+            S2Val = S2Val & IIf(Len(Trim(L2(I).Text)) = 2, L2(I).Text, IIf(Len(Trim(L2(I).Text)) = 0, "  ", " " & Trim(L2(I).Text)))
+            S3Val = S3Val & IIf(Len(Trim(L3(I).Text)) = 2, L3(I).Text, IIf(Len(Trim(L3(I).Text)) = 0, "  ", " " & Trim(L3(I).Text)))
+            S4Val = S4Val & IIf(Len(Trim(L4(I).Text)) = 2, L4(I).Text, IIf(Len(Trim(L4(I).Text)) = 0, "  ", " " & Trim(L4(I).Text)))
+            S5Val = S5Val & IIf(Len(Trim(L5(I).Text)) = 2, L5(I).Text, IIf(Len(Trim(L5(I).Text)) = 0, "  ", " " & Trim(L5(I).Text)))
+            S6Val = S6Val & IIf(Len(Trim(L6(I).Text)) = 2, L6(I).Text, IIf(Len(Trim(L6(I).Text)) = 0, "  ", " " & Trim(L6(I).Text)))
             ' L7 and L8 hold at most one character per day, stored as " X", or two spaces when the
             ' day is empty.
             S7Val = S7Val & IIf(Len(Trim(L7(I).Text)) = 1, " " & L7(I).Text, "  ")
