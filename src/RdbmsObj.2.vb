@@ -13,6 +13,7 @@ Partial Public Class RdbmsObj
     ''' stay behind.
     ''' </summary>
     Private Sub RdbmsObj_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+        RemoveHandler Me.Activated, AddressOf RdbmsObj_Activated
         ' From here on any error jumps to ErrHandler, including a failed Open or any single
         ' CREATE. There is no per-statement recovery, so one failing statement ends the whole
         ' build.
@@ -480,14 +481,14 @@ ErrHandler:
         ' raised during cleanup would not be trapped by it.
         Resume EndTag
 EndTag:
-        LoadCon.Close()
+        If LoadCon.State = ADODB.ObjectStateEnum.adStateOpen Then LoadCon.Close()
         LoadCon = Nothing
         ' This turns error trapping off before the form is disposed, so an error raised after this
         ' point is not trapped by ErrHandler.
         On Error GoTo 0
         ' Disposing ends the form whether the build succeeded or failed. Activated fires every
-        ' time the form is activated, and disposing here is what keeps the build from running a
-        ' second time.
+        ' time the form is activated, and the handler detaches itself on entry so the build does
+        ' not run a second time.
         MyBase.Dispose()
     End Sub
 
