@@ -12,6 +12,15 @@ Partial Public Class RdbmsObj
     End Function
 
     ''' <summary>
+    ''' Formats a value for an unquoted numeric SQL position: Null stays Null, anything else is
+    ''' written in the invariant culture so a decimal point is always a dot.
+    ''' </summary>
+    Private Shared Function SqlNum(ByVal Value As Object) As String
+        If IsDBNull(Value) Then Return "Null"
+        Return Convert.ToString(Value, System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>
     ''' Copies the tables one after another, reading each from LoadCon and writing it row by row
     ''' into MisCon. Every source column is addressed by position, so each old table's column order
     ''' must match the indices used here.
@@ -32,75 +41,75 @@ Partial Public Class RdbmsObj
             Do While Not LoadRslt.EOF()
 
                 ' The Insert must run first. The three Updates that follow match on Ccode and
-                ' Ecode and change nothing if this row is missing. Trim(CType(..., String)) raises
-                ' InvalidCastException on a Null in column 128 or 129, which ends the copy.
+                ' Ecode and change nothing if this row is missing. A Null in column 128 or 129 is
+                ' stored as an empty string.
                 MisCon.Execute("Insert Into Ergaz (Ccode,Ecode,ExOraria,Eroloi) Values ('" & EscSql(LoadRslt(0).Value) & "','" & EscSql(LoadRslt(1).Value) &
-                               "','" & EscSql(Trim(CType(LoadRslt(128).Value, String))) & "','" & EscSql(Trim(CType(LoadRslt(129).Value, String))) & "')", , CommandTypeEnum.adCmdText)
+                               "','" & EscSql(Trim(LoadRslt(128).Value & "")) & "','" & EscSql(Trim(LoadRslt(129).Value & "")) & "')", , CommandTypeEnum.adCmdText)
 
-                ' Numeric columns go in unquoted through CStr, which raises InvalidCastException
-                ' on a Null source value. Text columns go through EscSql and are quoted. If MisCon
+                ' Numeric columns go in unquoted through SqlNum, which writes Null for a Null
+                ' source value. Text columns go through EscSql and are quoted. If MisCon
                 ' already holds more than one row with this Ccode and Ecode, each Update writes to
                 ' all of them.
                 MisCon.Execute("Update Ergaz Set Eepon='" & EscSql(LoadRslt(2).Value) & "',Eonoma='" & EscSql(LoadRslt(3).Value) & "',Eonoma1='" & EscSql(LoadRslt(154).Value) & "',EeponPat='" & EscSql(LoadRslt(4).Value) &
                                "',EonomPat='" & EscSql(LoadRslt(5).Value) & "',EeponMht='" & EscSql(LoadRslt(6).Value) & "',EonomMht='" & EscSql(LoadRslt(7).Value) & "',Etaft='" & EscSql(LoadRslt(8).Value) &
                                "',EtoposGen='" & EscSql(LoadRslt(9).Value) & "',Eodos='" & EscSql(LoadRslt(10).Value) & "',Earithm='" & EscSql(LoadRslt(11).Value) & "',Epolh='" & EscSql(LoadRslt(12).Value) &
                                "',Etk='" & EscSql(LoadRslt(13).Value) & "',Ethl1='" & EscSql(LoadRslt(14).Value) & "',Ethl2='" & EscSql(LoadRslt(15).Value) & "',EgramGnos='" & EscSql(LoadRslt(16).Value) &
-                               "',Eyphk='" & EscSql(LoadRslt(17).Value) & "',EhmGenDt='" & EscSql(LoadRslt(18).Value) & "',Eoikokat=" & CStr(LoadRslt(19).Value) & ",Egenos=" & CStr(LoadRslt(20).Value) &
-                               ",EcostCod='" & EscSql(LoadRslt(21).Value) & "',EcostPos1=" & CStr(LoadRslt(22).Value) & ",EcostPos2=" & CStr(LoadRslt(23).Value) & ",EcostPos3=" & CStr(LoadRslt(24).Value) &
-                               ",EcostPos4=" & CStr(LoadRslt(25).Value) & ",ElogPlhr='" & EscSql(LoadRslt(26).Value) & "',ElogProk='" & EscSql(LoadRslt(27).Value) & "',ElogDan='" & EscSql(LoadRslt(28).Value) &
+                               "',Eyphk='" & EscSql(LoadRslt(17).Value) & "',EhmGenDt='" & EscSql(LoadRslt(18).Value) & "',Eoikokat=" & SqlNum(LoadRslt(19).Value) & ",Egenos=" & SqlNum(LoadRslt(20).Value) &
+                               ",EcostCod='" & EscSql(LoadRslt(21).Value) & "',EcostPos1=" & SqlNum(LoadRslt(22).Value) & ",EcostPos2=" & SqlNum(LoadRslt(23).Value) & ",EcostPos3=" & SqlNum(LoadRslt(24).Value) &
+                               ",EcostPos4=" & SqlNum(LoadRslt(25).Value) & ",ElogPlhr='" & EscSql(LoadRslt(26).Value) & "',ElogProk='" & EscSql(LoadRslt(27).Value) & "',ElogDan='" & EscSql(LoadRslt(28).Value) &
                                "',Esxolia='" & EscSql(LoadRslt(29).Value) & "',Ekathg='" & EscSql(LoadRslt(30).Value) & "',Etrap='" & EscSql(LoadRslt(31).Value) & "',EtrapLog='" & EscSql(LoadRslt(32).Value) &
-                               "',EtrapYpo='" & EscSql(LoadRslt(33).Value) & "',Tsmede01=" & CStr(LoadRslt(155).Value) &
-                               ",Tsmede02=" & CStr(LoadRslt(156).Value) & ",Tsmede03=" & CStr(LoadRslt(157).Value) & ",Tsmede04=" & CStr(LoadRslt(158).Value) & ",Tsmede05=" & CStr(LoadRslt(159).Value) &
+                               "',EtrapYpo='" & EscSql(LoadRslt(33).Value) & "',Tsmede01=" & SqlNum(LoadRslt(155).Value) &
+                               ",Tsmede02=" & SqlNum(LoadRslt(156).Value) & ",Tsmede03=" & SqlNum(LoadRslt(157).Value) & ",Tsmede04=" & SqlNum(LoadRslt(158).Value) & ",Tsmede05=" & SqlNum(LoadRslt(159).Value) &
                                ",EariMhtr1='" & EscSql(CStr(LoadRslt(160).Value)) & "',Ewarn='" & EscSql(LoadRslt(34).Value) & "',EwarnDt='" & EscSql(LoadRslt(35).Value) & "',EwarnMon='" & EscSql(LoadRslt(36).Value) &
                                "',EtekaKad='" & EscSql(LoadRslt(171).Value) & "' Where Ccode='" & EscSql(LoadRslt(0).Value) & "' And Ecode='" & EscSql(LoadRslt(1).Value) & "'", , CommandTypeEnum.adCmdText)
 
-                ' Columns 130, 136 and 137 are trimmed the same way as 128 and 129, so a Null in
-                ' any of them also raises an error. Column 148 is not written here; the next
+                ' Columns 130, 136 and 137 are trimmed through CType, so a Null in any of them
+                ' raises an error. Column 148 is not written here; the next
                 ' Update stores it as EergStart.
-                MisCon.Execute("Update Ergaz Set Eoikodom=" & CStr(LoadRslt(37).Value) & ",Etriet=" & CStr(LoadRslt(38).Value) & ",Ekyliom=" & CStr(LoadRslt(39).Value) &
+                MisCon.Execute("Update Ergaz Set Eoikodom=" & SqlNum(LoadRslt(37).Value) & ",Etriet=" & SqlNum(LoadRslt(38).Value) & ",Ekyliom=" & SqlNum(LoadRslt(39).Value) &
                                ",Eypo='" & EscSql(LoadRslt(40).Value) & "',Efoto='" & EscSql(LoadRslt(41).Value) & "',Evitae='" & EscSql(LoadRslt(42).Value) & "',Eafm='" & EscSql(LoadRslt(43).Value) &
-                               "',Edoy='" & EscSql(LoadRslt(44).Value) & "',Etekna=" & CStr(LoadRslt(45).Value) & ",EsyntFmy=" & CStr(LoadRslt(46).Value) & ",Echild=" & CStr(LoadRslt(47).Value) &
-                               ",EaaOaed='" & EscSql(LoadRslt(48).Value) & "',EaaAnhl='" & EscSql(LoadRslt(49).Value) & "',EaaAlod='" & EscSql(LoadRslt(50).Value) & "',Eekath=" & CStr(LoadRslt(51).Value) &
-                               ",EyperTekm=" & CStr(LoadRslt(52).Value) & ",EyperCalc=" & CStr(LoadRslt(53).Value) &
-                               ",Eprokat=" & CStr(LoadRslt(54).Value) & ",Ekad='" & EscSql(LoadRslt(55).Value) &
-                               "',EkadEid='" & EscSql(LoadRslt(56).Value) & "',EasfHm=" & CStr(LoadRslt(57).Value) & ",EypalOrom=" & CStr(LoadRslt(58).Value) & ",Eepag='" & EscSql(LoadRslt(59).Value) &
+                               "',Edoy='" & EscSql(LoadRslt(44).Value) & "',Etekna=" & SqlNum(LoadRslt(45).Value) & ",EsyntFmy=" & SqlNum(LoadRslt(46).Value) & ",Echild=" & SqlNum(LoadRslt(47).Value) &
+                               ",EaaOaed='" & EscSql(LoadRslt(48).Value) & "',EaaAnhl='" & EscSql(LoadRslt(49).Value) & "',EaaAlod='" & EscSql(LoadRslt(50).Value) & "',Eekath=" & SqlNum(LoadRslt(51).Value) &
+                               ",EyperTekm=" & SqlNum(LoadRslt(52).Value) & ",EyperCalc=" & SqlNum(LoadRslt(53).Value) &
+                               ",Eprokat=" & SqlNum(LoadRslt(54).Value) & ",Ekad='" & EscSql(LoadRslt(55).Value) &
+                               "',EkadEid='" & EscSql(LoadRslt(56).Value) & "',EasfHm=" & SqlNum(LoadRslt(57).Value) & ",EypalOrom=" & SqlNum(LoadRslt(58).Value) & ",Eepag='" & EscSql(LoadRslt(59).Value) &
                                "',EtamCod='" & EscSql(LoadRslt(60).Value) & "',EariMhtr='" & EscSql(LoadRslt(61).Value) & "',Eamk='" & EscSql(LoadRslt(62).Value) & "',EeidAsf='" & EscSql(LoadRslt(63).Value) &
-                               "',Eperiod='" & EscSql(LoadRslt(64).Value) & "',Eorario='" & EscSql(LoadRslt(65).Value) & "',EorioAsf=" & CStr(LoadRslt(66).Value) & ",EeisfTekm=" & CStr(LoadRslt(67).Value) &
-                               ",EamoibTekm=" & CStr(LoadRslt(68).Value) & ",EasfKlash=" & CStr(LoadRslt(69).Value) & ",Eepox=" & CStr(LoadRslt(70).Value) & ",Eeee=" & CStr(LoadRslt(71).Value) &
-                               ",Emee=" & CStr(LoadRslt(72).Value) & ",Eprosayx=" & CStr(LoadRslt(73).Value) &
-                               ",EactSymb=" & CStr(LoadRslt(74).Value) & ",Eentoli='" & EscSql(Trim(CType(LoadRslt(130).Value, String))) & "',EstProg='" & EscSql(Trim(CType(LoadRslt(136).Value, String))) &
-                               "',EendProg='" & EscSql(Trim(CType(LoadRslt(137).Value, String))) & "',Efmy=" & CStr(LoadRslt(138).Value) & ",Eapd=" & CStr(LoadRslt(139).Value) &
-                               ",Efor=" & CStr(LoadRslt(140).Value) & ",Eorism=" & CStr(LoadRslt(141).Value) & ",Efile1='" & EscSql(LoadRslt(142).Value) & "',Efile2='" & EscSql(LoadRslt(143).Value) &
-                               "',EeisfAll=" & CStr(LoadRslt(144).Value) & ",EorMhn=" & CStr(LoadRslt(145).Value) & ",EorEtos=" & CStr(LoadRslt(146).Value) &
-                               ",Edaskal=" & CStr(LoadRslt(147).Value) &
-                               ",Eaitia=" & CStr(LoadRslt(149).Value) & ",EwrkArg=" & CStr(LoadRslt(150).Value) & ",Emoto='" & EscSql(LoadRslt(168).Value) & "',Eown=" & CStr(LoadRslt(169).Value) &
-                               ",EsynErg=" & CStr(LoadRslt(170).Value) & " Where Ccode='" & EscSql(LoadRslt(0).Value) & "' And Ecode='" & EscSql(LoadRslt(1).Value) & "'", , CommandTypeEnum.adCmdText)
+                               "',Eperiod='" & EscSql(LoadRslt(64).Value) & "',Eorario='" & EscSql(LoadRslt(65).Value) & "',EorioAsf=" & SqlNum(LoadRslt(66).Value) & ",EeisfTekm=" & SqlNum(LoadRslt(67).Value) &
+                               ",EamoibTekm=" & SqlNum(LoadRslt(68).Value) & ",EasfKlash=" & SqlNum(LoadRslt(69).Value) & ",Eepox=" & SqlNum(LoadRslt(70).Value) & ",Eeee=" & SqlNum(LoadRslt(71).Value) &
+                               ",Emee=" & SqlNum(LoadRslt(72).Value) & ",Eprosayx=" & SqlNum(LoadRslt(73).Value) &
+                               ",EactSymb=" & SqlNum(LoadRslt(74).Value) & ",Eentoli='" & EscSql(Trim(CType(LoadRslt(130).Value, String))) & "',EstProg='" & EscSql(Trim(CType(LoadRslt(136).Value, String))) &
+                               "',EendProg='" & EscSql(Trim(CType(LoadRslt(137).Value, String))) & "',Efmy=" & SqlNum(LoadRslt(138).Value) & ",Eapd=" & SqlNum(LoadRslt(139).Value) &
+                               ",Efor=" & SqlNum(LoadRslt(140).Value) & ",Eorism=" & SqlNum(LoadRslt(141).Value) & ",Efile1='" & EscSql(LoadRslt(142).Value) & "',Efile2='" & EscSql(LoadRslt(143).Value) &
+                               "',EeisfAll=" & SqlNum(LoadRslt(144).Value) & ",EorMhn=" & SqlNum(LoadRslt(145).Value) & ",EorEtos=" & SqlNum(LoadRslt(146).Value) &
+                               ",Edaskal=" & SqlNum(LoadRslt(147).Value) &
+                               ",Eaitia=" & SqlNum(LoadRslt(149).Value) & ",EwrkArg=" & SqlNum(LoadRslt(150).Value) & ",Emoto='" & EscSql(LoadRslt(168).Value) & "',Eown=" & SqlNum(LoadRslt(169).Value) &
+                               ",EsynErg=" & SqlNum(LoadRslt(170).Value) & " Where Ccode='" & EscSql(LoadRslt(0).Value) & "' And Ecode='" & EscSql(LoadRslt(1).Value) & "'", , CommandTypeEnum.adCmdText)
 
-                ' ExOraria is written again here from column 128 without Trim. This later value
-                ' replaces the trimmed one stored by the Insert.
+                ' ExOraria is written again here from column 128, trimmed the same way as in the
+                ' Insert.
                 MisCon.Execute("Update Ergaz Set Escode='" & EscSql(LoadRslt(75).Value) & "',Espin='" & EscSql(LoadRslt(76).Value) &
-                               "',Esepid='" & EscSql(LoadRslt(77).Value) & "',Esypol='" & EscSql(LoadRslt(78).Value) & "',Emk=" & CStr(LoadRslt(79).Value) & ",EsymbStart='" & EscSql(LoadRslt(80).Value) &
-                               "',EergStart='" & EscSql(LoadRslt(148).Value) & "',EepidCod='" & EscSql(LoadRslt(81).Value) & "',EepidPoso1=" & CStr(LoadRslt(82).Value) &
-                               ",EepidPoso2=" & CStr(LoadRslt(83).Value) & ",EepidPoso3=" & CStr(LoadRslt(84).Value) & ",EepidPoso4=" & CStr(LoadRslt(85).Value) & ",EepidPoso5=" & CStr(LoadRslt(86).Value) &
-                               ",Eplhres=" & CStr(LoadRslt(87).Value) & ",Efull=" & CStr(LoadRslt(88).Value) &
-                               ",Eweek=" & CStr(LoadRslt(89).Value) & ",Ehours=" & CStr(LoadRslt(90).Value) & ",EgenProyp=" & CStr(LoadRslt(91).Value) & ",EkladProyp=" & CStr(LoadRslt(92).Value) &
-                               ",EapolProyp=" & CStr(LoadRslt(93).Value) & ",EsumDays=" & CStr(LoadRslt(94).Value) & ",Eepid='" & EscSql(LoadRslt(95).Value) &
-                               "',EepidAxia=" & CStr(LoadRslt(96).Value) & ",EstEt=" & CStr(LoadRslt(97).Value) & ",EendEt=" & CStr(LoadRslt(98).Value) &
-                               ",EstMhn=" & CStr(LoadRslt(99).Value) & ",EendMhn=" & CStr(LoadRslt(100).Value) & ",Emin=" & CStr(LoadRslt(101).Value) &
-                               ",Emax=" & CStr(LoadRslt(102).Value) & ",EcalcType=" & CStr(LoadRslt(103).Value) & ",Pperiod='" & EscSql(LoadRslt(104).Value) &
-                               "',Phmeres=" & CStr(LoadRslt(105).Value) & ",Pdays=" & CStr(LoadRslt(106).Value) & ",Phours01=" & CStr(LoadRslt(107).Value) &
-                               ",Phours02=" & CStr(LoadRslt(108).Value) & ",Phours03=" & CStr(LoadRslt(109).Value) & ",Phours04=" & CStr(LoadRslt(110).Value) &
-                               ",Phours05=" & CStr(LoadRslt(111).Value) & ",Phours06=" & CStr(LoadRslt(112).Value) & ",Phours07=" & CStr(LoadRslt(113).Value) &
-                               ",Phours08=" & CStr(LoadRslt(114).Value) & ",Phours09=" & CStr(LoadRslt(115).Value) & ",Phours10=" & CStr(LoadRslt(116).Value) &
-                               ",Phours11=" & CStr(LoadRslt(117).Value) & ",Phours12=" & CStr(LoadRslt(118).Value) & ",Ptakt='" & EscSql(LoadRslt(119).Value) &
-                               "',PhoursSyn1=" & CStr(LoadRslt(120).Value) & ",PhoursSyn2=" & CStr(LoadRslt(121).Value) & ",PhoursSyn3=" & CStr(LoadRslt(122).Value) &
-                               ",PhoursSyn4=" & CStr(LoadRslt(123).Value) & ",LastUpd='" & EscSql(LoadRslt(124).Value) & "',Eeidik='" & EscSql(LoadRslt(125).Value) &
-                               "',Phour=" & CStr(LoadRslt(126).Value) & ",EapolTyp=" & CStr(LoadRslt(127).Value) & ",ExOraria='" & EscSql(LoadRslt(128).Value) & "',Etsmede=" & CStr(LoadRslt(131).Value) &
+                               "',Esepid='" & EscSql(LoadRslt(77).Value) & "',Esypol='" & EscSql(LoadRslt(78).Value) & "',Emk=" & SqlNum(LoadRslt(79).Value) & ",EsymbStart='" & EscSql(LoadRslt(80).Value) &
+                               "',EergStart='" & EscSql(LoadRslt(148).Value) & "',EepidCod='" & EscSql(LoadRslt(81).Value) & "',EepidPoso1=" & SqlNum(LoadRslt(82).Value) &
+                               ",EepidPoso2=" & SqlNum(LoadRslt(83).Value) & ",EepidPoso3=" & SqlNum(LoadRslt(84).Value) & ",EepidPoso4=" & SqlNum(LoadRslt(85).Value) & ",EepidPoso5=" & SqlNum(LoadRslt(86).Value) &
+                               ",Eplhres=" & SqlNum(LoadRslt(87).Value) & ",Efull=" & SqlNum(LoadRslt(88).Value) &
+                               ",Eweek=" & SqlNum(LoadRslt(89).Value) & ",Ehours=" & SqlNum(LoadRslt(90).Value) & ",EgenProyp=" & SqlNum(LoadRslt(91).Value) & ",EkladProyp=" & SqlNum(LoadRslt(92).Value) &
+                               ",EapolProyp=" & SqlNum(LoadRslt(93).Value) & ",EsumDays=" & SqlNum(LoadRslt(94).Value) & ",Eepid='" & EscSql(LoadRslt(95).Value) &
+                               "',EepidAxia=" & SqlNum(LoadRslt(96).Value) & ",EstEt=" & SqlNum(LoadRslt(97).Value) & ",EendEt=" & SqlNum(LoadRslt(98).Value) &
+                               ",EstMhn=" & SqlNum(LoadRslt(99).Value) & ",EendMhn=" & SqlNum(LoadRslt(100).Value) & ",Emin=" & SqlNum(LoadRslt(101).Value) &
+                               ",Emax=" & SqlNum(LoadRslt(102).Value) & ",EcalcType=" & SqlNum(LoadRslt(103).Value) & ",Pperiod='" & EscSql(LoadRslt(104).Value) &
+                               "',Phmeres=" & SqlNum(LoadRslt(105).Value) & ",Pdays=" & SqlNum(LoadRslt(106).Value) & ",Phours01=" & SqlNum(LoadRslt(107).Value) &
+                               ",Phours02=" & SqlNum(LoadRslt(108).Value) & ",Phours03=" & SqlNum(LoadRslt(109).Value) & ",Phours04=" & SqlNum(LoadRslt(110).Value) &
+                               ",Phours05=" & SqlNum(LoadRslt(111).Value) & ",Phours06=" & SqlNum(LoadRslt(112).Value) & ",Phours07=" & SqlNum(LoadRslt(113).Value) &
+                               ",Phours08=" & SqlNum(LoadRslt(114).Value) & ",Phours09=" & SqlNum(LoadRslt(115).Value) & ",Phours10=" & SqlNum(LoadRslt(116).Value) &
+                               ",Phours11=" & SqlNum(LoadRslt(117).Value) & ",Phours12=" & SqlNum(LoadRslt(118).Value) & ",Ptakt='" & EscSql(LoadRslt(119).Value) &
+                               "',PhoursSyn1=" & SqlNum(LoadRslt(120).Value) & ",PhoursSyn2=" & SqlNum(LoadRslt(121).Value) & ",PhoursSyn3=" & SqlNum(LoadRslt(122).Value) &
+                               ",PhoursSyn4=" & SqlNum(LoadRslt(123).Value) & ",LastUpd='" & EscSql(LoadRslt(124).Value) & "',Eeidik='" & EscSql(LoadRslt(125).Value) &
+                               "',Phour=" & SqlNum(LoadRslt(126).Value) & ",EapolTyp=" & SqlNum(LoadRslt(127).Value) & ",ExOraria='" & EscSql(Trim(LoadRslt(128).Value & "")) & "',Etsmede=" & SqlNum(LoadRslt(131).Value) &
                                ",EdtAlod='" & EscSql(LoadRslt(132).Value) & "',ErolCod='" & EscSql(LoadRslt(133).Value) &
-                               "',Eapok=" & CStr(LoadRslt(134).Value) & ",Ebard='" & EscSql(LoadRslt(135).Value) &
-                               "',EapodType=" & LoadRslt(151).Value & ",Exart=" & LoadRslt(152).Value & ",E45=" & LoadRslt(153).Value &
-                               ",EapodType2=" & LoadRslt(161).Value & ",Egdbr=" & LoadRslt(162).Value & ",E4690=" & CStr(LoadRslt(163).Value) &
-                               ",EergTyp=" & CStr(LoadRslt(164).Value) & ",DkadEid='" & EscSql(CStr(LoadRslt(165).Value)) & "',Eship='" & EscSql(CStr(LoadRslt(166).Value)) &
+                               "',Eapok=" & SqlNum(LoadRslt(134).Value) & ",Ebard='" & EscSql(LoadRslt(135).Value) &
+                               "',EapodType=" & SqlNum(LoadRslt(151).Value) & ",Exart=" & SqlNum(LoadRslt(152).Value) & ",E45=" & SqlNum(LoadRslt(153).Value) &
+                               ",EapodType2=" & SqlNum(LoadRslt(161).Value) & ",Egdbr=" & SqlNum(LoadRslt(162).Value) & ",E4690=" & SqlNum(LoadRslt(163).Value) &
+                               ",EergTyp=" & SqlNum(LoadRslt(164).Value) & ",DkadEid='" & EscSql(CStr(LoadRslt(165).Value)) & "',Eship='" & EscSql(CStr(LoadRslt(166).Value)) &
                                "',Exora='" & EscSql(CStr(LoadRslt(167).Value)) & "' Where Ccode='" & EscSql(LoadRslt(0).Value) & "' And Ecode='" & EscSql(LoadRslt(1).Value) & "'", , CommandTypeEnum.adCmdText)
                 ' The cursor moves before RowNo is counted, so the label and the bar show how many
                 ' rows have already been written.
@@ -180,11 +189,12 @@ Partial Public Class RdbmsObj
             Progbar.Maximum = LoadRslt.RecordCount
             LoadRslt.MoveFirst()
             Do While Not LoadRslt.EOF()
-                ' Every value after Ecode is an unquoted number, so a Null in any of columns 2 to
-                ' 8 stops the transfer.
+                ' Every value after Ecode is an unquoted number, written through SqlNum in the
+                ' invariant culture, so a decimal point stays a dot. These columns are NOT NULL,
+                ' so a Null in any of columns 2 to 8 still stops the transfer.
                 MisCon.Execute("Insert Into ErgDan (Ccode,Ecode,Daa,Dposo,Ddosh,DstEt,DendEt,DstMon,DendMon) Values ('" & EscSql(LoadRslt(0).Value) & "','" & EscSql(LoadRslt(1).Value) & "'," &
-                               CStr(LoadRslt(2).Value) & "," & CStr(LoadRslt(3).Value) & "," & CStr(LoadRslt(4).Value) & "," & CStr(LoadRslt(5).Value) & "," &
-                               CStr(LoadRslt(6).Value) & "," & CStr(LoadRslt(7).Value) & "," & CStr(LoadRslt(8).Value) & ")", , CommandTypeEnum.adCmdText)
+                               SqlNum(LoadRslt(2).Value) & "," & SqlNum(LoadRslt(3).Value) & "," & SqlNum(LoadRslt(4).Value) & "," & SqlNum(LoadRslt(5).Value) & "," &
+                               SqlNum(LoadRslt(6).Value) & "," & SqlNum(LoadRslt(7).Value) & "," & SqlNum(LoadRslt(8).Value) & ")", , CommandTypeEnum.adCmdText)
                 LoadRslt.MoveNext()
                 RowNo = RowNo + 1
                 Lbl.Text = "Μεταφορά δανείων εργαζομένων..." & RowNo & "/" & LoadRslt.RecordCount
