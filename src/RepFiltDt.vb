@@ -59,8 +59,10 @@ Public Class RepFiltDt
 			' from offset 4. For example, ScrSel = 3 reads characters 52 to 71.
 			TmpQuery = Mid(FldEpil, ((Lbprog.ScrSel - 1) * 24) + 4, 20)
 			Lbreport.FindFld(TmpQuery, FldType, PosAdd)
+			Dim CurrPos As Short = Ftype.SelectionStart - (Len(Ftype.Text) - Len(LTrim(Ftype.Text)))
 			Ftype.Text = Trim(Ftype.Text)
-			Dim CurrPos As Short = Ftype.SelectionStart
+			If CurrPos < 0 Then CurrPos = 0
+			If CurrPos > Len(Ftype.Text) Then CurrPos = Len(Ftype.Text)
 			' The field is inserted only if the trimmed text plus the name still fits within
 			' Ftype.MaxLength. Fields whose FindFld type is 14 are never inserted.
 			If (FldType <> 14) And ((Len(Ftype.Text) + Len(Trim(TmpQuery))) <= Ftype.MaxLength) Then
