@@ -139,7 +139,7 @@ Partial Public Class RepYpDt
                     End If
                     IdxYpo.Focus()
                 Case "Oflds"
-                    Dim Index As Short = Oflds.GetIndex(eventSender)
+                    Dim Index As Short = Oflds.GetIndex(Me.ActiveControl)
                     If ScrSel <> 0 Then
                         ' Picking an order field clears the index, the reverse of the rule above.
                         IdxNo.Text = "0"
@@ -159,7 +159,7 @@ Partial Public Class RepYpDt
                         OrdYpo.Focus()
                     End If
                 Case "Fflds"
-                    Dim Index As Short = Fflds.GetIndex(eventSender)
+                    Dim Index As Short = Fflds.GetIndex(Me.ActiveControl)
                     If ScrSel <> 0 Then
                         Fflds(Index).Text = Mid(FldEpil, (ScrSel - 1) * 24 + 4, 20)
                         FindFld(Fflds(Index).Text, FileNo, FldNo)
@@ -176,7 +176,7 @@ Partial Public Class RepYpDt
                     End If
                     Ftit(Index).Focus()
                 Case "Ffilt"
-                    Dim Index As Short = Ffilt.GetIndex(eventSender)
+                    Dim Index As Short = Ffilt.GetIndex(Me.ActiveControl)
                     If Trim(Gcode(21)) <> "" Then
                         Ffilt(Index).Text = Trim(Gcode(21))
                         Ffilt_Leave(Ffilt(Index), New System.EventArgs())
@@ -192,7 +192,7 @@ Partial Public Class RepYpDt
                         End If
                     End If
                 Case "Fpars"
-                    Dim Index As Short = Fpars.GetIndex(eventSender)
+                    Dim Index As Short = Fpars.GetIndex(Me.ActiveControl)
                     If Trim(Gcode(22)) <> "" Then
                         Fpars(Index).Text = Trim(Gcode(22))
                         Fpars_Leave(Fpars(Index), New System.EventArgs())
