@@ -346,7 +346,7 @@ Partial Public Class RepYpDt
                 ' Quotes are doubled in text values so they stay inside the SQL literals. Rfile is
                 ' stored as the 0-based list index.
                 MisCon.Execute("Insert Into Rep (Rcode,Rper,Rfile,Rtit,Rfilt,IdxNo,IdxYpo,OrdFl1,OrdFld1,OrdFl2,OrdFld2,OrdFl3,OrdFld3,OrdYpo,OrdType) " & "Values ('" & Replace(Rcode.Text, "'", "''") & "','" & Replace(Rper.Text, "'", "''") & "'," & Rfile.SelectedIndex & ",'" & Replace(Rtit.Text, "'", "''") & "','" & Replace(Rfilt.Text, "'", "''") & "'," & Val(IdxNo.Text) & "," & IdxYpo.CheckState & "," & OrdFl(0) & "," & OrdFld(0) & "," & OrdFl(1) & "," & OrdFld(1) & "," & OrdFl(2) & "," & OrdFld(2) & "," & OrdYpo.CheckState & "," & OrdType.CheckState & ")")
-                SaveRepDet(Rcode.Text, DtRep)
+                If Not Stop1 Then SaveRepDet(Rcode.Text, DtRep)
             Case 2
                 MisCon.Execute("Update Rep Set Rper='" & Replace(Rper.Text, "'", "''") & "',Rfile=" & Rfile.SelectedIndex & ",Rtit='" & Replace(Rtit.Text, "'", "''") & "',Rfilt='" & Replace(Rfilt.Text, "'", "''") & "',Idxno=" & Val(IdxNo.Text) & ",Idxypo=" & Val(IdxYpo.CheckState) & ",OrdFl1=" & OrdFl(0) & ",OrdFld1=" & OrdFld(0) & ",OrdFl2=" & OrdFl(1) & ",OrdFld2=" & OrdFld(1) & ",OrdFl3=" & OrdFl(2) & ",OrdFld3=" & OrdFld(2) & ",OrdYpo=" & OrdYpo.CheckState & ",OrdType=" & OrdType.CheckState & " Where Rcode='" & Replace(Rcode.Text, "'", "''") & "'")
                 SaveRepDet(Rcode.Text, DtRep)
