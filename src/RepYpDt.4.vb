@@ -9,7 +9,7 @@ Partial Public Class RepYpDt
             DtRep.RfldTit(PageNo * 5 + I) = "" : DtRep.RfldLen(PageNo * 5 + I) = 0
             DtRep.RfldRep(PageNo * 5 + I) = 0 : DtRep.RfldFilt(PageNo * 5 + I) = ""
             DtRep.RfldPars(PageNo * 5 + I) = "" : DtRep.RfldTot(PageNo * 5 + I) = 0
-            DtRep.RfldAttr(PageNo * 5 + I) = 0
+            DtRep.RfldAttr(PageNo * 5 + I) = 0 : DtRep.RfldDec(PageNo * 5 + I) = 0
             If Trim(Fflds(I).Text) <> "" Then
                 FindFld(Fflds(I).Text, FileNo, FldNo)
                 ' File and field numbers are stored one-based, which leaves 0 to mean an empty
