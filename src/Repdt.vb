@@ -56,6 +56,8 @@ Public Class RepDt
 				Rper.Focus()
 			End If
 			CheckKins()
+			' The pick has been used, so a later activation leaves focus where it is.
+			KeyPr = -1
 		End If
 		' KeyPr is 0 after load and after Enter, F10, or an Up/Down that moved focus. Activation
 		' then returns focus to the first editable field.
