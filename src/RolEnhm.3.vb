@@ -276,7 +276,7 @@ Partial Public Class RolEnhm
                             ' Line lengths are compared after this cut here and in
                             ' ReadAsc/ReadDelim.
                             Do
-                                If Not IsNumeric(Strings.Right(WrkLine, 1)) Then
+                                If WrkLine <> "" AndAlso Not IsNumeric(Strings.Right(WrkLine, 1)) Then
                                     WrkLine = Strings.Left(WrkLine, Len(WrkLine) - 1)
                                 Else
                                     Exit Do
@@ -309,6 +309,7 @@ Partial Public Class RolEnhm
                             ' 0 and 5 (Εξοδος) leave without output. 1-2 print detailed or
                             ' summary, 3-4 attendance or unclear records.
                             Case 0, 5
+                                ImpRslt.Close()
                                 Exit Sub
                             Case Is <= 2
                                 Call PrtEnhm()
@@ -346,7 +347,7 @@ Partial Public Class RolEnhm
             Aline = LineInput(1)
             If Trim(Aline) <> "" Then
                 Do
-                    If Not IsNumeric(Strings.Right(Aline, 1)) Then
+                    If Aline <> "" AndAlso Not IsNumeric(Strings.Right(Aline, 1)) Then
                         Aline = Strings.Left(Aline, Len(Aline) - 1)
                     Else
                         Exit Do
@@ -402,7 +403,7 @@ Partial Public Class RolEnhm
             Aline = LineInput(1)
             If Trim(Aline) <> "" Then
                 Do
-                    If Not IsNumeric(Strings.Right(Aline, 1)) Then
+                    If Aline <> "" AndAlso Not IsNumeric(Strings.Right(Aline, 1)) Then
                         Aline = Strings.Left(Aline, Len(Aline) - 1)
                     Else
                         Exit Do
