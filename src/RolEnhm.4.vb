@@ -18,70 +18,74 @@ Partial Public Class RolEnhm
         Dim LoopCntr As Long
 
         ExcelApplication = CreateObject("Excel.Application")
-        ExcelWorkbookReq = ExcelApplication.Workbooks.Open(ImpRslt.Fields(3).Value)
-        ExcelWorksheetReq = ExcelApplication.Worksheets(1)
+        Try
+            ExcelWorkbookReq = ExcelApplication.Workbooks.Open(ImpRslt.Fields(3).Value)
+            ExcelWorksheetReq = ExcelApplication.Worksheets(1)
 
-        ' Row 2 is read unconditionally as the first data row. Counting stops at the first row
-        ' whose column 4 is blank, so TotRecs ends as rows minus one.
-        LoopCntr = 2
-        TotRecs = -1
-        Do While True
-            TotRecs = TotRecs + 1
-            LoopCntr = LoopCntr + 1
-            If ExcelWorksheetReq.Cells(LoopCntr, 4).value = "" Then
-                Exit Do
-            End If
-        Loop
-
-        Progbar.Minimum = 0
-        Progbar.Maximum = TotRecs + 1
-        Progbar.value = 0
-
-        ' Two records per row: 3 rows give TotRecs 2, and 2*2+1 = 5 is the last index of six
-        ' slots.
-        TotRecs = TotRecs * 2 + 1
-        ReDim Recs(TotRecs)
-        LoopCntr = 2
-        TotRecs = -1
-        Do While True
-            Progbar.value = Progbar.value + 1
-            TotRecs = TotRecs + 1
-            Recs(TotRecs).Code = Trim(ExcelWorksheetReq.Cells(LoopCntr, 2).value)
-            ' CDate throws on a blank or non-date cell, so every data row needs a date in column
-            ' 5.
-            Recs(TotRecs).Idate = Format(CDate(ExcelWorksheetReq.Cells(LoopCntr, 5).value), "yyyyMMdd")
-            ' Keeps the first two and last two characters, so "08:30" becomes "0830". The
-            ' four-digit form is what the sort key expects.
-            Recs(TotRecs).Itime = VB.Left(ExcelWorksheetReq.Cells(LoopCntr, 6).value, 2) + VB.Right(ExcelWorksheetReq.Cells(LoopCntr, 6).value, 2)
-
-            TotRecs = TotRecs + 1
-            Recs(TotRecs).Code = Trim(ExcelWorksheetReq.Cells(LoopCntr, 2).value)
-            Recs(TotRecs).Idate = Format(CDate(ExcelWorksheetReq.Cells(LoopCntr, 5).value), "yyyyMMdd")
-            Recs(TotRecs).Itime = VB.Left(ExcelWorksheetReq.Cells(LoopCntr, 7).value, 2) + VB.Right(ExcelWorksheetReq.Cells(LoopCntr, 7).value, 2)
-
-            ' Looks up the clock code by the spreadsheet value. If it is not found or blank, a
-            ' message is shown and both records keep the spreadsheet value.
-            TmpRst.Open("Select ErolCod From Ergaz Where Eafm='" & Replace(Recs(TotRecs).Code, "'", "''") & "'", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
-            If TmpRst.RecordCount > 0 Then
-                If Trim(TmpRst.Fields(0).Value) <> "" Then
-                    Recs(TotRecs - 1).Code = Trim(TmpRst.Fields(0).Value)
-                    Recs(TotRecs).Code = Trim(TmpRst.Fields(0).Value)
-                Else
-                    MsgBox("Ο εργαζόμενος με ΑΦΜ=" & Recs(TotRecs).Code & " δεν έχει σύνδεση με το ρολοί.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ")
+            ' Row 2 is read unconditionally as the first data row. Counting stops at the first row
+            ' whose column 4 is blank, so TotRecs ends as rows minus one.
+            LoopCntr = 2
+            TotRecs = -1
+            Do While True
+                TotRecs = TotRecs + 1
+                LoopCntr = LoopCntr + 1
+                If ExcelWorksheetReq.Cells(LoopCntr, 4).value = "" Then
+                    Exit Do
                 End If
-            Else
-                MsgBox("Ο εργαζόμενος με ΑΦΜ=" & Recs(TotRecs).Code & " δεν υπάρχει.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ")
-            End If
-            TmpRst.Close()
+            Loop
 
-            LoopCntr = LoopCntr + 1
-            If ExcelWorksheetReq.Cells(LoopCntr, 4).value = "" Then
-                Exit Do
-            End If
-        Loop
+            Progbar.Minimum = 0
+            Progbar.Maximum = TotRecs + 1
+            Progbar.value = 0
 
-        ExcelApplication.Workbooks.Close()
-        ExcelApplication.Application.Quit()
+            ' Two records per row: 3 rows give TotRecs 2, and 2*2+1 = 5 is the last index of six
+            ' slots.
+            TotRecs = TotRecs * 2 + 1
+            ReDim Recs(TotRecs)
+            LoopCntr = 2
+            TotRecs = -1
+            Do While True
+                Progbar.value = Progbar.value + 1
+                TotRecs = TotRecs + 1
+                Recs(TotRecs).Code = Trim(ExcelWorksheetReq.Cells(LoopCntr, 2).value)
+                ' CDate throws on a blank or non-date cell, so every data row needs a date in column
+                ' 5.
+                Recs(TotRecs).Idate = Format(CDate(ExcelWorksheetReq.Cells(LoopCntr, 5).value), "yyyyMMdd")
+                ' Keeps the first two and last two characters, so "08:30" becomes "0830". The
+                ' four-digit form is what the sort key expects.
+                Recs(TotRecs).Itime = VB.Left(ExcelWorksheetReq.Cells(LoopCntr, 6).value, 2) + VB.Right(ExcelWorksheetReq.Cells(LoopCntr, 6).value, 2)
+
+                TotRecs = TotRecs + 1
+                Recs(TotRecs).Code = Trim(ExcelWorksheetReq.Cells(LoopCntr, 2).value)
+                Recs(TotRecs).Idate = Format(CDate(ExcelWorksheetReq.Cells(LoopCntr, 5).value), "yyyyMMdd")
+                Recs(TotRecs).Itime = VB.Left(ExcelWorksheetReq.Cells(LoopCntr, 7).value, 2) + VB.Right(ExcelWorksheetReq.Cells(LoopCntr, 7).value, 2)
+
+                ' Looks up the clock code by the spreadsheet value. If it is not found or blank, a
+                ' message is shown and both records keep the spreadsheet value.
+                TmpRst.Open("Select ErolCod From Ergaz Where Eafm='" & Replace(Recs(TotRecs).Code, "'", "''") & "'", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
+                If TmpRst.RecordCount > 0 Then
+                    If Trim(TmpRst.Fields(0).Value) <> "" Then
+                        Recs(TotRecs - 1).Code = Trim(TmpRst.Fields(0).Value)
+                        Recs(TotRecs).Code = Trim(TmpRst.Fields(0).Value)
+                    Else
+                        MsgBox("Ο εργαζόμενος με ΑΦΜ=" & Recs(TotRecs).Code & " δεν έχει σύνδεση με το ρολοί.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ")
+                    End If
+                Else
+                    MsgBox("Ο εργαζόμενος με ΑΦΜ=" & Recs(TotRecs).Code & " δεν υπάρχει.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ")
+                End If
+                TmpRst.Close()
+
+                LoopCntr = LoopCntr + 1
+                If ExcelWorksheetReq.Cells(LoopCntr, 4).value = "" Then
+                    Exit Do
+                End If
+            Loop
+
+        Finally
+            If TmpRst.State <> ObjectStateEnum.adStateClosed Then TmpRst.Close()
+            ExcelApplication.Workbooks.Close()
+            ExcelApplication.Application.Quit()
+        End Try
 
         Progbar.value = 0
     End Sub
@@ -125,8 +129,9 @@ Partial Public Class RolEnhm
     End Sub
 
     ''' <summary>
-    ''' Writes HHmm into Recs(TotRecs). Even types with a marker read it after HH:mm:ss or HHmmss,
-    ''' odd ones after HH:mm or HHmm. Hr24 0 looks for the Greek afternoon marker "μμ", 1 for "PM".
+    ''' Writes HHmm into Recs(TotRecs). Types 4 and 7 read the marker after HH:mm:ss or HHmmss,
+    ''' 5 and 6 after HH:mm or HHmm, as RolImport lists them. Hr24 0 looks for the Greek afternoon
+    ''' marker "μμ", 1 for "PM". With a marker, 12 is the hour after midnight or noon.
     ''' </summary>
     Private Sub FixTime(ByVal TimeTyp As Byte, ByVal StartPos As Short, ByVal Hr24 As Byte, ByRef Buffer As String)
 
@@ -137,6 +142,7 @@ Partial Public Class RolEnhm
                 Recs(TotRecs).Itime = Trim(Mid(Buffer, StartPos, 2)) & Trim(Mid(Buffer, StartPos + 2, 2))
             Case 4, 5
                 Recs(TotRecs).Itime = Trim(Mid(Buffer, StartPos, 2)) & Trim(Mid(Buffer, StartPos + 3, 2))
+                If Val(Mid(Recs(TotRecs).Itime, 1, 2)) = 12 Then Mid(Recs(TotRecs).Itime, 1, 2) = "00"
                 If TimeTyp = 4 Then
                     ' Adds 12 to the hour when the marker is present, so "05:30:00 PM" becomes
                     ' "1730".
@@ -146,6 +152,7 @@ Partial Public Class RolEnhm
                 End If
             Case 6, 7
                 Recs(TotRecs).Itime = Trim(Mid(Buffer, StartPos, 2)) & Trim(Mid(Buffer, StartPos + 2, 2))
+                If Val(Mid(Recs(TotRecs).Itime, 1, 2)) = 12 Then Mid(Recs(TotRecs).Itime, 1, 2) = "00"
                 If TimeTyp = 6 Then
                     If (Hr24 = 0 And Mid(Buffer, StartPos + 5, 2) = "μμ") Or (Hr24 = 1 And Mid(Buffer, StartPos + 5, 2) = "PM") Then Mid(Recs(TotRecs).Itime, 1, 2) = 12 + Val(Mid(Recs(TotRecs).Itime, 1, 2))
                 Else
