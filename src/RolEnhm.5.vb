@@ -124,7 +124,7 @@ Partial Public Class RolEnhm
             Oyper(I, 0) = 0
             Oyper(I, 1) = 0
             Oyper(I, 2) = 0
-            For J = 0 To 2 Step 2
+            For J = 0 To 0 Step 2
                 If Oores(I, J, 0) Or Oores(I, J + 1, 0) Then
                     If Oores(I, J, 0) > Oores(I, J + 1, 0) Then Oores(I, J + 1, 0) += 24
                     'ΝΥΧΤΕΡΙΝΗ ΕΡΓΑΣΙΑ
