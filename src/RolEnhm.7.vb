@@ -222,7 +222,7 @@ Ton:
         ' The whole difference counts as night only when both times fall on the same side of a
         ' night boundary. The later checks replace this when the boundary lies between them.
         If OrHr >= 22 And RolHr >= 22 Or OrHr < 6 And RolHr < 6 Or OrHr < 30 And RolHr < 30 And Hr30 Then
-            DiffNyxt = DiffTm
+            DiffNyxt = Math.Abs(DiffTm)
         End If
         If (InHr And DiffTm > 0) Or (Not InHr And DiffTm < 0) Then
             If DiffTm < 0 Then DiffTm = DiffTm * -1
