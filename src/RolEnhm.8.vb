@@ -316,6 +316,7 @@ Partial Public Class RolEnhm
         ' Wdate is passed by reference, so this also clears the caller's start date.
         Asthdays = 0
         Wdate = ""
+        LongAsth = False
 
     End Sub
 
