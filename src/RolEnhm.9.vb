@@ -244,6 +244,7 @@ Partial Public Class RolEnhm
         Exit Sub
 ' Any runtime error ends the report with a message showing the error text.
 err_:
+        If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
     End Sub
@@ -254,6 +255,7 @@ err_:
         Dim ErgVal As String
         Dim EndVal(2) As String
         Dim Rec As New ADODB.Recordset
+        On Error GoTo err_
 
         OneFnd = False
 
@@ -409,6 +411,12 @@ err_:
 
         End If
 
+        Exit Sub
+' Any runtime error ends the report with a message showing the error text.
+err_:
+        If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
+        On Error GoTo 0
     End Sub
 
     Private Sub HlpImg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles HlpImg.Click
