@@ -211,7 +211,7 @@ Public Class StatsErg
 CalcErr:
         MsgBox("Λανθασμένα στοιχεία στον εργαζόμενο " & Oerg, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 CalcEnd:
-        RstRslt.Close()
+        If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt.Close()
         Progbar.Value = 0
     End Sub
 	
