@@ -131,8 +131,10 @@ Public Class SqlEkt
 		' This is reached only after the file is written. Any error jumps straight to ErrHandle and
 		' leaves the flag as it was.
 		KeimChng = False
+		Exit Sub
 		
 ErrHandle: 
+		MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 	End Sub
 	
 	Private Sub LoadFl()
@@ -168,8 +170,10 @@ ErrHandle:
 			Rsql.LoadFile(SqlFlName, System.Windows.Forms.RichTextBoxStreamType.RichText)
 		End If
 		KeimChng = False
+		Exit Sub
 		
 ErrHandle: 
+		MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 	End Sub
 	
 	
@@ -234,7 +238,7 @@ ErrHandle:
 								If Len(Sql.Fields(ccount).Name) > 10 Then mscharend = Len(Sql.Fields(ccount).Name)
 								' Stored in hundredths, e.g. 12345 prints as "123.45". A value
 								' wider than the column prints as asterisks instead.
-								txtFld = Format(Sql.Fields(ccount).Value / 100, "###,##0.00")
+								txtFld = If(IsDBNull(Sql.Fields(ccount).Value), "", Format(Sql.Fields(ccount).Value / 100, "###,##0.00"))
 								If Len(txtFld) <= mscharend Then
 									txtFld = New String(" ", mscharend - Len(txtFld)) & txtFld
 								Else 
@@ -284,9 +288,9 @@ ErrHandle:
 									' Width is the defined size (40 for 255) or the name's length
 									' if longer, plus one separator space.
 									If Len(Sql.Fields(ccount).Name) < IIf(Sql.Fields(ccount).DefinedSize = 255, 40, Sql.Fields(ccount).DefinedSize) Then
-										txtFld = Sql.Fields(ccount).Value & New String(" ", IIf(Sql.Fields(ccount).DefinedSize = 255, 40, Sql.Fields(ccount).DefinedSize) + 1 - Len(Sql.Fields(ccount).Value))
+										txtFld = Sql.Fields(ccount).Value & New String(" ", Math.Max(0, IIf(Sql.Fields(ccount).DefinedSize = 255, 40, Sql.Fields(ccount).DefinedSize) + 1 - Len(Sql.Fields(ccount).Value)))
 									Else 
-										txtFld = Sql.Fields(ccount).Value & New String(" ", Len(Sql.Fields(ccount).Name) + 1 - Len(Sql.Fields(ccount).Value))
+										txtFld = Sql.Fields(ccount).Value & New String(" ", Math.Max(0, Len(Sql.Fields(ccount).Name) + 1 - Len(Sql.Fields(ccount).Value)))
 									End If
 								Else 
 									txtFld = New String(" ", Len(Sql.Fields(ccount).Name) + 1)
@@ -316,6 +320,7 @@ ErrHandle:
 errorhand:
 		MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 ExitHere:
+		If Sql.State <> ADODB.ObjectStateEnum.adStateClosed Then Sql.Close()
 		Sql = Nothing
 
 	End Sub
