@@ -4,7 +4,8 @@ Friend Class SumOikAna
     Inherits System.Windows.Forms.Form
     Private RstRslt As New ADODB.Recordset
     ''' <summary>
-    ''' This holds the last key handled by SumOikAna_KeyDown, and Activated reads it.
+    ''' This holds the last key handled by SumOikAna_KeyDown, or -1 once Activated has used an F3,
+    ''' and Activated reads it.
     ''' </summary>
     Dim KeyPr As Short
     Dim FldCnt As Short
@@ -78,6 +79,7 @@ Friend Class SumOikAna
             Else
                 Ccode(2).Focus()
             End If
+            KeyPr = -1
         End If
         ' KeyPr is 0 on first load and after Enter, Up, Down or F10, because those set KeyCode to
         ' False before it is stored.
@@ -248,6 +250,7 @@ Friend Class SumOikAna
         Dim RstX As New ADODB.Recordset
         Dim RstA As New ADODB.Recordset
         Dim Xroma As Byte
+        Dim RsltOpen As Boolean
 
         If Not Demo() Then Exit Sub
         Call Kin.Initialize()
@@ -278,6 +281,7 @@ Friend Class SumOikAna
                 If Val(Etos.Text) > RstX.Fields(2).Value Or Val(Etos.Text) = RstX.Fields(2).Value And Val(Mon.Text) > RstX.Fields(3).Value Then
                     Lcodos = "Select * From Ergaz Where Eoikodom=1 And Ccode='" & SqlStr(RstX.Fields(0).Value) & "' Order By Ccode,Ecode"
                     RstRslt.Open(Lcodos, MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                    RsltOpen = True
                     If RstRslt.RecordCount > 0 Then
                         RstRslt.MoveFirst()
                         ' The progress bar is sized per company and reset to 0 after each one.
@@ -312,6 +316,9 @@ Friend Class SumOikAna
                                 PinOld = Kin
                                 Call CalcAPI(Kin, False, False, False)
                                 Call CalcKinSums(Kin)
+                                PinOld.KergazAx = Kin.KergazAx.Clone()
+                                PinOld.KergodAx = Kin.KergodAx.Clone()
+                                PinOld.Kfmy = Kin.Kfmy.Clone()
                                 ' Nothing is written for an employee with no days, contributions
                                 ' or deductions.
                                 If Kin.Khmeres <> 0 Or Kin.Sapod <> 0 Or Kin.Skrat <> 0 Then
@@ -327,8 +334,8 @@ Friend Class SumOikAna
                                     ' plus (Oprasth1+Oprasth2)*100, taken from Oapod=0 rows
                                     ' between KanEt(0)/KanMon(0) and KanEt(1)/KanMon(1).
                                     RstA.Open("Select Pcode,Sum(Ohmeres1+Ohmeres2+Ohmeres3+Ohmeres4+(Oprasth1+Oprasth2)*100) From Oik Where Ccode='" & _
-                                        SqlStr(Kin.Ccode) & "' And Ecode='" & SqlStr(Kin.Ecode) & "' And ((Oetos=" & CStr(Kin.KanEt(0)) & " And Omonth>=" & _
-                                        CStr(Kin.KanMon(0)) & ") Or (Oetos=" & CStr(Kin.KanEt(1)) & " And Omonth <=" & CStr(Kin.KanMon(1)) & ")) And Oapod=0 Group By Pcode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                                        SqlStr(Kin.Ccode) & "' And Ecode='" & SqlStr(Kin.Ecode) & "' And (Oetos>" & CStr(Kin.KanEt(0)) & " Or (Oetos=" & CStr(Kin.KanEt(0)) & " And Omonth>=" & _
+                                        CStr(Kin.KanMon(0)) & ")) And (Oetos<" & CStr(Kin.KanEt(1)) & " Or (Oetos=" & CStr(Kin.KanEt(1)) & " And Omonth <=" & CStr(Kin.KanMon(1)) & ")) And Oapod=0 Group By Pcode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                                     If RstA.RecordCount > 0 Then
                                         Dim Sumaod As Integer = 0
                                         RstA.MoveFirst()
@@ -336,31 +343,33 @@ Friend Class SumOikAna
                                             Sumaod += RstA.Fields(1).Value
                                             RstA.MoveNext()
                                         Loop Until RstA.EOF
-                                        RstA.MoveFirst()
-                                        Do
-                                            PinOld.Pcode = RstA.Fields(0).Value
-                                            ' Each project gets the employee's amount times its
-                                            ' share of the weight. For example, Kanadrom 1000 with
-                                            ' weights 30 and 70 gives 300 and 700. Every share is
-                                            ' rounded to whole units on its own, so three equal
-                                            ' shares of 100 give 33 each, and the parts can differ
-                                            ' from the total by the rounding.
-                                            PinOld.Kanadrom = RoundNum(Kin.Kanadrom * (RstA.Fields(1).Value / Sumaod), 0)
-                                            For Xroma = 0 To 1
-                                                PinOld.KergazAx(Xroma, 0) = RoundNum(Kin.KergazAx(Xroma, 0) * (RstA.Fields(1).Value / Sumaod), 0)
-                                                PinOld.KergodAx(Xroma, 0) = RoundNum(Kin.KergodAx(Xroma, 0) * (RstA.Fields(1).Value / Sumaod), 0)
-                                            Next
-                                            PinOld.KergazXart = RoundNum(Kin.KergazXart * (RstA.Fields(1).Value / Sumaod), 0)
-                                            PinOld.KergazOga = RoundNum(Kin.KergazOga * (RstA.Fields(1).Value / Sumaod), 0)
-                                            PinOld.KergodXart = RoundNum(Kin.KergodXart * (RstA.Fields(1).Value / Sumaod), 0)
-                                            PinOld.KergodOga = RoundNum(Kin.KergodOga * (RstA.Fields(1).Value / Sumaod), 0)
-                                            PinOld.Kfmy(0) = RoundNum(Kin.Kfmy(0) * (RstA.Fields(1).Value / Sumaod), 0)
-                                            Call CalcMis(PinOld, CShort(1), False, True, True)
-                                            Call InsertOikBasics(PinOld)
-                                            Call UpdateOikKins(PinOld)
-                                            Call UpdateOikKinsApd(PinOld)
-                                            RstA.MoveNext()
-                                        Loop Until RstA.EOF
+                                        If Sumaod <> 0 Then
+                                            RstA.MoveFirst()
+                                            Do
+                                                PinOld.Pcode = RstA.Fields(0).Value
+                                                ' Each project gets the employee's amount times its
+                                                ' share of the weight. For example, Kanadrom 1000 with
+                                                ' weights 30 and 70 gives 300 and 700. Every share is
+                                                ' rounded to whole units on its own, so three equal
+                                                ' shares of 100 give 33 each, and the parts can differ
+                                                ' from the total by the rounding.
+                                                PinOld.Kanadrom = RoundNum(Kin.Kanadrom * (RstA.Fields(1).Value / Sumaod), 0)
+                                                For Xroma = 0 To 1
+                                                    PinOld.KergazAx(Xroma, 0) = RoundNum(Kin.KergazAx(Xroma, 0) * (RstA.Fields(1).Value / Sumaod), 0)
+                                                    PinOld.KergodAx(Xroma, 0) = RoundNum(Kin.KergodAx(Xroma, 0) * (RstA.Fields(1).Value / Sumaod), 0)
+                                                Next
+                                                PinOld.KergazXart = RoundNum(Kin.KergazXart * (RstA.Fields(1).Value / Sumaod), 0)
+                                                PinOld.KergazOga = RoundNum(Kin.KergazOga * (RstA.Fields(1).Value / Sumaod), 0)
+                                                PinOld.KergodXart = RoundNum(Kin.KergodXart * (RstA.Fields(1).Value / Sumaod), 0)
+                                                PinOld.KergodOga = RoundNum(Kin.KergodOga * (RstA.Fields(1).Value / Sumaod), 0)
+                                                PinOld.Kfmy(0) = RoundNum(Kin.Kfmy(0) * (RstA.Fields(1).Value / Sumaod), 0)
+                                                Call CalcMis(PinOld, CShort(1), False, True, True)
+                                                Call InsertOikBasics(PinOld)
+                                                Call UpdateOikKins(PinOld)
+                                                Call UpdateOikKinsApd(PinOld)
+                                                RstA.MoveNext()
+                                            Loop Until RstA.EOF
+                                        End If
                                     End If
                                     RstA.Close()
                                 End If
@@ -373,6 +382,7 @@ Friend Class SumOikAna
                         Loop Until RstRslt.EOF
                     End If
                     RstRslt.Close()
+                    RsltOpen = False
                 Else
                     MsgBox("Δεν επιτρέπονται μεταβολές στο επιλεγμένο διάστημα." & ControlChars.NewLine & _
                     "Εταιρεία: " & RstX.Fields(0).Value & " " & RstX.Fields(1).Value, MsgBoxStyle.Exclamation, "ΠΡΟΣΟΧΗ")
@@ -392,6 +402,7 @@ L0:
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         End If
+        If RsltOpen AndAlso Not IsNothing(RstRslt) Then RstRslt.Close()
         On Error GoTo 0
 ende:
     End Sub
