@@ -44,6 +44,7 @@ Partial Public Class SymbAnal
 			AdoRslt.MoveFirst()
 			Prline.PutLine(AdoRslt.Fields(0).Value & New String(" ", 8 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & New String(" ", 8 - Len(AdoRslt.Fields(1).Value)) & CStr(AdoRslt.Fields(2).Value) & " " & CStr(AdoRslt.Fields(3).Value) & New String(" ", 6 - Len(CStr(AdoRslt.Fields(3).Value))) & Sper.Text & New String(" ", 70 - Len(Sper.Text)) & "1    ", "")
 			Do 
+				LineOut(0) = ""
 				' Only columns with a caption print, using the same test as the title loop below,
 				' so values line up under their titles. Each column takes 10 characters.
 				For I = 4 To 33
@@ -117,7 +118,7 @@ Partial Public Class SymbAnal
 	
     Private Sub Smon_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Smon.Leave
         Call FixNumTxt(Smon)
-        If Smon.Text > "12" Then Smon.Text = "0"
+        If Val(Smon.Text) > 12 Then Smon.Text = "0"
     End Sub
 	
     Private Sub Vscr_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Vscr.ValueChanged
