@@ -93,11 +93,12 @@ Public Class SymbRst
 	
 	Private Sub SymbRst_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-        ' Errors are skipped one statement at a time. On the first activation, Close runs on a
-        ' recordset that has never been opened.
+        ' Any error is reported, and the activation right after the message skips the reload, as
+        ' in KadSrch. On the first activation the recordset has never been opened, so Close is
+        ' skipped.
         On Error GoTo L0
         If Reload Then
-			AdoRslt.Close()
+			If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 			If SymbSel = 1 Then
 				' Gcode(8) is read as a 4-character code followed by a 2-character table. Only
 				' years from Sdate's year minus 10 onward are loaded. Single quotes are doubled
@@ -114,7 +115,9 @@ Public Class SymbRst
         On Error GoTo 0
         Exit Sub
 L0:
-        Resume Next
+        Reload = False
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        Exit Sub
     End Sub
 	
 	Private Sub SymbRst_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -168,13 +171,13 @@ L0:
                     NextPage()
                 Case System.Windows.Forms.Keys.F2
                     eventArgs.Handled = True
-                    Delete()
+                    If SymbSel <> 1 Then Delete()
                 Case System.Windows.Forms.Keys.F4
                     eventArgs.Handled = True
-                    Metabolh()
+                    If SymbSel <> 1 Then Metabolh()
                 Case System.Windows.Forms.Keys.F5
                     eventArgs.Handled = True
-                    Antigrafh()
+                    If SymbSel <> 1 Then Antigrafh()
                 Case System.Windows.Forms.Keys.F7
                     eventArgs.Handled = True
                     PrtData()
@@ -325,7 +328,13 @@ L0:
             Me.Top = (MainClHei - Me.Height) / 2
             Loaded = True
         End If
-        If Not AdoRslt.BOF And Not AdoRslt.EOF Then GetNext()
+        If Not AdoRslt.BOF And Not AdoRslt.EOF Then
+            GetNext()
+        Else
+            For I = 0 To 13
+                RecNos(I) = 0
+            Next I
+        End If
     End Sub
 	
 	Private Sub GetNext()
@@ -538,6 +547,7 @@ L0:
                 Next I
                 AdoRslt.MoveNext()
             End While
+            RestorePos()
             PrtForm.FixTitles("Ευρετήριο Συμβάσεων / Επιδομάτων", 0, False)
             PrtForm.FixTitles("Σύμβαση|Πίνακας|Ετος|Μήνας|Περιγραφή                                                            |", 1, True)
             PrtForm.FixTitles("       |Επιδόματα Σύμβασης / Τρόπος Υπολογισμού                                             |", 2, True)
@@ -547,6 +557,16 @@ L0:
             ErrMess(18, "", "", 0)
         End If
 
+    End Sub
+
+    Private Sub RestorePos()
+        ' Puts the recordset back just past the last record shown, or at EOF.
+        If RecNos(13) <> 0 Then
+            AdoRslt.Bookmark = RecNos(13)
+        Else
+            AdoRslt.MoveLast()
+        End If
+        AdoRslt.MoveNext()
     End Sub
 
     Private Sub PrtAnal()
@@ -579,9 +599,10 @@ L0:
                 Next I
 
                 Anal.MoveFirst()
-                PrtForm.PutLine(Anal.Fields(0).Value & New String(" ", 8 - Len(Anal.Fields(0).Value)) & Anal.Fields(1).Value & New String(" ", 8 - Len(Anal.Fields(1).Value)) & CStr(Anal.Fields(2).Value) & " " & New String(" ", 5 - Len(CStr(Anal.Fields(3).Value))) & CStr(Anal.Fields(3).Value) & " " & Trim(AdoRslt.Fields(4).Value) & New String(" ", 70 - Len(Trim(Anal.Fields(4).Value))) & "1    ", "")
+                PrtForm.PutLine(Anal.Fields(0).Value & New String(" ", 8 - Len(Anal.Fields(0).Value)) & Anal.Fields(1).Value & New String(" ", 8 - Len(Anal.Fields(1).Value)) & CStr(Anal.Fields(2).Value) & " " & New String(" ", 5 - Len(CStr(Anal.Fields(3).Value))) & CStr(Anal.Fields(3).Value) & " " & Trim(AdoRslt.Fields(4).Value) & New String(" ", 70 - Len(Trim(AdoRslt.Fields(4).Value))) & "1    ", "")
                 Dim Poso As Integer
                 While Not Anal.EOF
+                    TempStr(0) = ""
                     ' Anal columns 4 to 33 line up with AxiesDat rows 0 to 29. A column whose
                     ' three header parts are all blank is skipped.
                     For I = 4 To 33
@@ -633,6 +654,7 @@ L0:
             End If
             Anal.Close()
             Anal = Nothing
+            RestorePos()
         End If
 
     End Sub
