@@ -318,7 +318,7 @@ L0:
 	Private Sub SrchTxt_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles SrchTxt.KeyUp
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then Exit Sub
+		If Shift <> 0 Or (Index <= 1 And AdoRslt.RecordCount <= 0) Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then Exit Sub
 		' For code or description order, moves to the first record whose prefix is at or past the
 		' typed text, ignoring case. This works only because the recordset is sorted on that same
 		' field. If no record qualifies, EOF leaves a blank page.
@@ -441,7 +441,12 @@ L0:
 		End If
 		
 		' An empty recordset leaves only the header row.
-		If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
+		If AdoRslt.BOF And AdoRslt.EOF Then
+			For I = 0 To 13
+				RecNos(I) = 0
+			Next I
+			Exit Sub
+		End If
 		GetNext()
 	End Sub
 	
