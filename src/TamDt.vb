@@ -359,7 +359,9 @@ ErrHnd:
 			Case 3
 				MisCon.Execute("Delete From Tam Where Tcode='" & SqlText(Tcode.Text) & "'", , CommandTypeEnum.adCmdText)
 				' History rows keyed by the same code are removed together with the fund.
-				MisCon.Execute("Delete From TamIst Where Icode='" & SqlText(Tcode.Text) & "'", , CommandTypeEnum.adCmdText)
+				If RecInv = False Then
+					MisCon.Execute("Delete From TamIst Where Icode='" & SqlText(Tcode.Text) & "'", , CommandTypeEnum.adCmdText)
+				End If
 		End Select
 		On Error GoTo 0
 		If RecInv = False Then
@@ -368,12 +370,13 @@ ErrHnd:
 		Exit Sub
 ErrHnd:
 		' For this error number message 7 is shown and RecInv keeps the form open for correction.
-		' Any other error is reported, execution resumes, and the form still closes.
+		' Any other error is reported, execution resumes, and the form also stays open.
 		If Err.Number = -2147217900 Then
 			ErrMess(7, "", "", 0)
 			RecInv = True
 		Else
 			MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+			RecInv = True
 		End If
 		Resume Next
 	End Sub
