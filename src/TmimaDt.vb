@@ -166,7 +166,7 @@ Public Class TmimaDt
                 TmAuto.CheckState = AdoRslt.Fields(17).Value
                 TmEnhm.CheckState = AdoRslt.Fields(18).Value
                 TmEnerg.CheckState = AdoRslt.Fields(21).Value
-                AdoRsl2.Open("Select TmimaDet.*,Ergaz.Eepon,Ergaz.Eonoma From TmimaDet Inner Join Ergaz On TmimaDet.Ccode=Ergaz.Ccode And TmimaDet.Ecode=Ergaz.Ecode Where TmimaDet.Ccode='" & SqlText(Ccode.Text) & "' And TmimaDet.Tmcod='" & SqlText(Tmcod.Text) & "' Order By TmimaDet.Ccode,TmimaDet.Tmcod,TmimaDet.TmBardNo,TmimaDet.Ecode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                AdoRsl2.Open("Select TmimaDet.*,Ergaz.Eepon,Ergaz.Eonoma From TmimaDet Inner Join Ergaz On TmimaDet.Ccode=Ergaz.Ccode And TmimaDet.Ecode=Ergaz.Ecode Where TmimaDet.Ccode='" & SqlText(Ccode.Text) & "' And TmimaDet.Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "' Order By TmimaDet.Ccode,TmimaDet.Tmcod,TmimaDet.TmBardNo,TmimaDet.Ecode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 If AdoRsl2.RecordCount > 0 Then
                     TmNo(0) = 0
                     TmNo(1) = 0
@@ -188,9 +188,9 @@ Public Class TmimaDt
                             If Month(Sdate) > 1 Then
                                 ' This reads the previous month's column, e.g. month 3 reads
                                 ' Kprg02. January reads Kprg12 of the previous year instead.
-                                AdoRsl3.Open("Select Kprg" & CStr(IIf(Month(Sdate) - 1 <= 9, "0" & CStr(Month(Sdate) - 1), CStr(Month(Sdate) - 1))) & " From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & Year(Sdate), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                                AdoRsl3.Open("Select Kprg" & CStr(IIf(Month(Sdate) - 1 <= 9, "0" & CStr(Month(Sdate) - 1), CStr(Month(Sdate) - 1))) & " From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & Year(Sdate), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                             Else
-                                AdoRsl3.Open("Select Kprg12 From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & CStr(Year(Sdate) - 1), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                                AdoRsl3.Open("Select Kprg12 From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & CStr(Year(Sdate) - 1), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                             End If
                             If AdoRsl3.RecordCount > 0 Then
                                 Kyliom(AdoRsl2.Fields(2).Value, TmNo(AdoRsl2.Fields(2).Value)).Eodays = RTrim(AdoRsl3.Fields(0).Value)
@@ -198,7 +198,7 @@ Public Class TmimaDt
                             AdoRsl3.Close()
                             ' This reads the current month's column of the current year, e.g.
                             ' month 11 reads Kprg11.
-                            AdoRsl3.Open("Select Kprg" & IIf(Month(Sdate) <= 9, "0" & CStr(Month(Sdate)), CStr(Month(Sdate))) & " From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & Year(Sdate), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                            AdoRsl3.Open("Select Kprg" & IIf(Month(Sdate) <= 9, "0" & CStr(Month(Sdate)), CStr(Month(Sdate))) & " From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & Year(Sdate), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                             If AdoRsl3.RecordCount > 0 Then
                                 Kyliom(AdoRsl2.Fields(2).Value, TmNo(AdoRsl2.Fields(2).Value)).Endays = RTrim(AdoRsl3.Fields(0).Value)
                             End If
@@ -449,7 +449,7 @@ err_:
                 ' Insert and copy share this statement. For a copy, the code box was left empty at
                 ' load, so a new code must be typed.
                 MisCon.Execute("Insert Into Tmima (Ccode,TmCod,Tmper,TmcDays,TmeDays,TmBard,TmEpil,TmaOra1,TmaOra2,TmaOra3,TmaOra4,TmaOra5,TmeOra1,TmeOra2,TmeOra3,TmeOra4,TmeOra5,TmAuto,TmEnhm,TmdCom,TmdErg,TmEnerg) Values ('" & SqlText(Ccode.Text) & "','" & SqlText(Tmcod.Text) & "','" & SqlText(TmPer.Text) & "'," & SqlNum(TmcDays.Text) & "," & SqlNum(TmeDays.Text) & "," & SqlNum(TmBard.Text) & "," & CStr(TmEpil.SelectedIndex) & ",'" & SqlText(TmaOra(0).Text) & "','" & SqlText(TmaOra(1).Text) & "','" & SqlText(TmaOra(2).Text) & "','" & SqlText(TmaOra(3).Text) & "','" & SqlText(TmaOra(4).Text) & "','" & SqlText(TmeOra(0).Text) & "','" & SqlText(TmeOra(1).Text) & "','" & SqlText(TmeOra(2).Text) & "','" & SqlText(TmeOra(3).Text) & "','" & SqlText(TmeOra(4).Text) & "'," & CStr(TmAuto.CheckState) & "," & CStr(TmEnhm.CheckState) & ",'" & StrDays(0) & "','" & StrDays(1) & "'," & CStr(TmEnerg.CheckState) & ")", , CommandTypeEnum.adCmdText)
-                Call InsertRest(BardCn)
+                If Not Exist Then Call InsertRest(BardCn)
             Case 2
                 MisCon.Execute("Update Tmima Set Tmper='" & SqlText(TmPer.Text) & "',TmcDays=" & SqlNum(TmcDays.Text) & ",TmeDays=" & SqlNum(TmeDays.Text) & ",TmBard=" & SqlNum(TmBard.Text) & ",TmEpil=" & CStr(TmEpil.SelectedIndex) & ",TmaOra1='" & SqlText(TmaOra(0).Text) & "',TmaOra2='" & SqlText(TmaOra(1).Text) & "',TmaOra3='" & SqlText(TmaOra(2).Text) & "',TmaOra4='" & SqlText(TmaOra(3).Text) & "',TmaOra5='" & SqlText(TmaOra(4).Text) & "',TmeOra1='" & SqlText(TmeOra(0).Text) & "',TmeOra2='" & SqlText(TmeOra(1).Text) & "',TmeOra3='" & SqlText(TmeOra(2).Text) & "',TmeOra4='" & SqlText(TmeOra(3).Text) & "',TmeOra5='" & SqlText(TmeOra(4).Text) & "',TmAuto=" & CStr(TmAuto.CheckState) & ",TmEnhm=" & CStr(TmEnhm.CheckState) & ",TmdCom='" & StrDays(0) & "',TmdErg='" & StrDays(1) & "',TmEnerg=" & CStr(TmEnerg.CheckState) & " Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "'", , CommandTypeEnum.adCmdText)
                 ' While locked, the existing detail rows are kept; InsertRest then adds only the
@@ -562,8 +562,8 @@ err_:
         Next Cnt
         TmcDays.Text = CStr(CtCd)
         If Val(TmcDays.Text) <> 7 Or Val(TmeDays.Text) <> 5 Or TmAuto.CheckState = 0 Then TmEpil.SelectedIndex = 0
-        ' For a 7-day company with 5-day employees, the blank option defaults to option 2.
-        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 Then TmEpil.SelectedIndex = 2
+        ' In automatic mode, for a 7-day company with 5-day employees, the blank option defaults to option 2.
+        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = 1 Then TmEpil.SelectedIndex = 2
     End Sub
 
     Private Sub TmeDays_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmeDays.Enter
@@ -575,7 +575,7 @@ err_:
         ' Only 5 or 6 are accepted; anything else becomes 5.
         If Val(TmeDays.Text) <> 5 And Val(TmeDays.Text) <> 6 Then TmeDays.Text = "5"
         If Val(TmcDays.Text) <> 7 Or Val(TmeDays.Text) <> 5 Then TmEpil.SelectedIndex = 0
-        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 Then TmEpil.SelectedIndex = 2
+        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = 1 Then TmEpil.SelectedIndex = 2
     End Sub
 
     Private Sub TmEnhm_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmEnhm.CheckStateChanged
