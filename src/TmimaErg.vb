@@ -79,9 +79,9 @@ Partial Public Class TmimaErg
             Coraria(Index).Text = ""
         End If
         For cstar = 1 To Len(Coraria(Index).Text)
-            ' Only Α, Β, Γ, Δ, Ε, Ρ and space are accepted; any other character clears the whole
-            ' field.
-            If Mid(Coraria(Index).Text, cstar, 1) <> "Α" And Mid(Coraria(Index).Text, cstar, 1) <> "Β" And Mid(Coraria(Index).Text, cstar, 1) <> "Γ" And Mid(Coraria(Index).Text, cstar, 1) <> "Δ" And Mid(Coraria(Index).Text, cstar, 1) <> "Ε" And Mid(Coraria(Index).Text, cstar, 1) <> "Ρ" And Mid(Coraria(Index).Text, cstar, 1) <> " " Then
+            ' Only Α, Β, Γ, Δ, Ε, Ρ, space and, while stars are shown, "*" are accepted; any other
+            ' character clears the whole field.
+            If Mid(Coraria(Index).Text, cstar, 1) <> "Α" And Mid(Coraria(Index).Text, cstar, 1) <> "Β" And Mid(Coraria(Index).Text, cstar, 1) <> "Γ" And Mid(Coraria(Index).Text, cstar, 1) <> "Δ" And Mid(Coraria(Index).Text, cstar, 1) <> "Ε" And Mid(Coraria(Index).Text, cstar, 1) <> "Ρ" And Mid(Coraria(Index).Text, cstar, 1) <> " " And (ShowStar Or Mid(Coraria(Index).Text, cstar, 1) <> "*") Then
                 Coraria(Index).Text = ""
                 Exit For
             End If
