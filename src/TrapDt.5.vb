@@ -44,6 +44,7 @@ Partial Public Class TrapDt
 			End If 
 		End If 
 		On Error GoTo ErrLabel
+		MisCon.BeginTrans()
 		If Ergasia <> 3 Then
 			Na(0) = ""
 			Na(1) = ""
@@ -111,6 +112,7 @@ Partial Public Class TrapDt
 				MisCon.Execute("Delete From Trap Where Tcode='" & Replace(Tcode.Text, "'", "''") & "'", , 1)
 				MisCon.Execute("Delete From Trap1 Where Tcode='" & Replace(Tcode.Text, "'", "''") & "'", , 1)
 		End Select 
+		MisCon.CommitTrans()
 		InitData()
 		On Error GoTo 0
 		Exit Sub
@@ -123,9 +125,9 @@ ErrLabel:
 		Else
 			MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
 		End If 
-		' Resume Next carries on after the failing statement, so a failed first Execute still runs
-		' the second one, and InitData still clears the form.
-		Resume Next
+		' The pending changes to both tables are rolled back and the form keeps its data.
+		MisCon.RollbackTrans()
+		Exit Sub
 	End Sub
 	
 	
@@ -285,6 +287,8 @@ ErrLabel:
 		Tcode.Enabled = True
 		Tcode.Focus()
 		SaveBut.Enabled = False
+		PrtBut.Enabled = False
+		FlBut.Enabled = False
 		DelBut.Enabled = False
 		Ergasia = 0
 	End Sub
