@@ -31,9 +31,9 @@ Partial Public Class WrtTrap20022
         If Microsoft.VisualBasic.Right(Appl.SerialNo, 5) = "50538" Then PopStr = PopStr & "ProCredit|"
         PopStr = PopStr & "Εξοδος|"
         LbPopUp.ShowDialog()
-        ' 0 means the menu was closed and 6 is Εξοδος. The bank is kept by its menu position (1 to
-        ' 5).
-        If PopSelected = 6 Or PopSelected = 0 Then
+        ' 0 means the menu was closed and 6 is Εξοδος, or 5 when ProCredit is not listed. The bank
+        ' is kept by its menu position (1 to 5).
+        If PopSelected = 6 Or PopSelected = 0 Or (PopSelected = 5 And Microsoft.VisualBasic.Right(Appl.SerialNo, 5) <> "50538") Then
             Exit Sub
         Else
             TrapNo = PopSelected
@@ -324,7 +324,7 @@ GetOut:
         Call PrintLine(1, "<GrpHdr>") ' Group Header
         Call PrintLine(1, "<MsgId>" & CodeAnaf(0) & "</MsgId>")
 
-        Call PrintLine(1, "<CreDtTm>" & Format(Credt, "yyyy-MM-ddThh:mm:ss") & "</CreDtTm>")
+        Call PrintLine(1, "<CreDtTm>" & Format(Credt, "yyyy-MM-ddTHH:mm:ss") & "</CreDtTm>")
 
         Call PrintLine(1, "<NbOfTxs>" & Serg & "</NbOfTxs>")
         ' Splhr still holds the grand total in cents here. Mid overwrites whatever decimal
