@@ -148,6 +148,10 @@ Public Class XenodDt
                 ExitBut_Click(ExitBut, New System.EventArgs())
             Case System.Windows.Forms.Keys.F10
                 eventArgs.Handled = True
+                Dim K As Short
+                For K = 0 To 19
+                    If Me.ActiveControl Is Coraria(K) Then Coraria_Leave(Coraria(K), New System.EventArgs())
+                Next
                 SaveBut_Click(SaveBut, New System.EventArgs())
                 KeyCode = 0
         End Select
