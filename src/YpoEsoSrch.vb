@@ -74,7 +74,7 @@ Partial Public Class YpoEsoSrch
             WinPos(0, Pos).Left = 0
         End If
         '------------------------------------
-        AdoRslt.Close()
+        If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
         AdoRslt = Nothing
         '---------
         If Ergasia(5) <> 0 Then YpoDt.Close()
@@ -85,7 +85,7 @@ Partial Public Class YpoEsoSrch
         '-------------------------------------------------------------------------------
         On Error GoTo L0
         If Reload Then
-            AdoRslt.Close()
+            If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
             ' Quotes in the company code are doubled so the value stays inside the SQL literal.
             ' Cursor type 3 (adOpenStatic) provides the bookmarks and MovePrevious that paging
             ' needs.
@@ -96,7 +96,8 @@ Partial Public Class YpoEsoSrch
         On Error GoTo 0
         Exit Sub
 L0:
-        Resume Next
+        Reload = False
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub YpoEsoSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
