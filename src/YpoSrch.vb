@@ -113,7 +113,7 @@ Partial Public Class YpoSrch
 
         End If
 
-        AdoRslt.Close()
+        If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
         AdoRslt = Nothing
 
         ' A nonzero Ergasia(5) means the detail form was opened from here, so it is closed
@@ -146,7 +146,14 @@ Partial Public Class YpoSrch
             ' rely on.
             LinStr = LinStr & "Order By Ypo.Ccode,Ycode"
 
+            On Error Resume Next
             AdoRslt.Open(LinStr, MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                On Error GoTo 0
+                Exit Sub
+            End If
+            On Error GoTo Err_
 
             ' After an edit (2) or delete (3), the recordset has just been reopened and the
             ' bookmark saved for the selected grid row is applied to it. The page then starts at
@@ -686,25 +693,25 @@ Err_:
                     'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.Fields.Count. Click for more: 'ms-help://MS.VSCC.7.1.1033/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                     LinStr = LinStr + AdoRslt.Fields(AdoRslt.Fields.Count - 1).Value
 
-                    LinStr = LinStr & vbTab
-
                 End If
+
+                LinStr = LinStr & vbTab
 
                 If AdoRslt.Fields(1).Value <> "" Then
 
                     LinStr = LinStr + AdoRslt.Fields(1).Value
 
-                    LinStr = LinStr & vbTab
-
                 End If
+
+                LinStr = LinStr & vbTab
 
                 If AdoRslt.Fields(2).Value <> "" Then
 
                     LinStr = LinStr + AdoRslt.Fields(2).Value
 
-                    LinStr = LinStr & vbTab
-
                 End If
+
+                LinStr = LinStr & vbTab
 
                 ' Clip spreads tab-separated text across the selected range, row Cnt from column 0
                 ' to Cols - 1. The trailing tab is dropped first.
