@@ -9,6 +9,7 @@ Public Class YpolMis
     Dim KeyPr As Short
     Dim FldCnt As Short
     Dim KeysEnable As Boolean
+    Dim Running As Boolean
     ''' <summary>
     ''' The form becomes an MDI child of Main, and Main is shown.
     ''' </summary>
@@ -93,7 +94,7 @@ Public Class YpolMis
             Case 0, 1
                 ' An empty code only clears the name, with no query.
                 If Trim(Ccode(Index).Text) = "" Then Cepon(Index).Text = "" : Exit Sub
-                If IsNothing(RstRslt) Then Exit Sub
+                If IsNothing(RstRslt) Or Running Then Exit Sub
                 OpenQuery(RstRslt, "Select Cepon From Company Where Ccode=?", New Object() {Trim(Ccode(Index).Text)})
                 ' An unknown code clears both the code box and the company name. Both statements
                 ' belong to the Else.
@@ -107,6 +108,7 @@ Public Class YpolMis
         End Select
     End Sub
     Private Sub YpolMis_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Running Then eventArgs.Cancel = True : Exit Sub
         CompSel = True
         RstRslt = Nothing
     End Sub
@@ -337,6 +339,7 @@ Public Class YpolMis
         ' A mask of ten "*" means no Like filter.
         If Ccode(2).Text <> New String("*", 10) Then Dose = Dose & " And Ccode Like ?" : Params.Add(ArrErgas(2))
         Dose = Dose + " Order By Cepon"
+        Running = True
 
         OpenQuery(RstRslt2, Dose, Params.ToArray())  'Anoigei mia eteria
         If RstRslt2.RecordCount > 0 Then
@@ -444,7 +447,7 @@ Public Class YpolMis
                                             Call LoadKinErg(m1Kinrec, RstRslt, True, False, True, True, False)
                                             ' The advance is stored in hundredths, e.g. "12,50"
                                             ' becomes 1250. CDbl parses using the current culture.
-                                            If Val(Prokat.Text) <> 0 Then m1Kinrec.Kprokat(0) = CDbl(Prokat.Text) * 100
+                                            If Val(Replace(Prokat.Text, ",", ".")) <> 0 Then m1Kinrec.Kprokat(0) = CDbl(Prokat.Text) * 100
 
                                             'Prosumwsh meros κινησης αν ειναι απο 2020 previous Hmeres   
                                             Dim NewKin As Lbprog.Kinrec : h1 = 0 : h2 = 0
@@ -524,6 +527,7 @@ Public Class YpolMis
         End If
         RstRslt2.Close()
         RstRslt2 = Nothing : RstDates = Nothing
+        Running = False
         Exit Sub
 
 ErrHnd:
@@ -533,6 +537,8 @@ ErrHnd:
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         End If
+        If RstRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then RstRslt.Close()
+        Running = False
         On Error GoTo 0
     End Sub
     Private Sub Prokat_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Prokat.Enter
