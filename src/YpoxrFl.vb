@@ -249,11 +249,12 @@ Public Class YpoxrFl
         End If
         GoTo GetOut
 Err_Renamed:
+        FileClose(1)
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 GetOut:
         Rslts(1).Close()
         Rslts(1) = Nothing
-        Rslts(0).Close()
+        If Rslts(0).State <> ObjectStateEnum.adStateClosed Then Rslts(0).Close()
         On Error GoTo 0
     End Sub
     Private Sub Transfer(ByRef Rslt() As ADODB.Recordset)
@@ -318,6 +319,9 @@ GetOut:
                     Exit For
                 End If
             Next Cnt
+            If Cnt = 0 Then
+                Out = Out + Mid(Rslt(1).Fields(1).Value, 1, 18) + New String(" ", 18 - Len(Mid(Rslt(1).Fields(1).Value, 1, 18))) + New String(" ", 9)
+            End If
             Out = Out + Mid(Rslt(1).Fields(13).Value, 1, 3) + New String(" ", 3 - Len(Mid(Rslt(1).Fields(13).Value, 1, 3))) + "1"
         End If
         Out = Out + Mid(Rslt(1).Fields(0).Value, 1, 9) + New String(" ", 9 - Len(Mid(Rslt(1).Fields(0).Value, 1, 9)))
@@ -338,6 +342,7 @@ GetOut:
                 Exit For
             End If
         Next Cnt
+        If Cnt = 0 Then Out = Out + New String(" ", 16)
         Out = Out + Out1 + New String(" ", 5 - Len(Out1))
         Out = Out & Rslt(1).Fields(5).Value & New String(" ", 5 - Len(Rslt(1).Fields(5).Value))
         Out = Out + New String(" ", 148 - Len(Out))
