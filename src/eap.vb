@@ -325,6 +325,8 @@ Public Class Eap
                         Erg = Trim(CStr(Rslt.Fields(0).Value))
                         If Amkae(0) <> 0 Then
                             WrtOne(Kin, Totals, ErgAa, AnaFnd, Kae, KaeCod, Amkae, KrKae, KrCode, KrPoso, AnEtos, AnMon, Foros, EisfAll, Plhr, Prokat, Xart, Oga, KaeVal, GrTot, EtTot, AnaAr)
+                        Else
+                            InitVal(AnaFnd, Kae, KaeCod, Amkae, KrKae, KrCode, KrPoso, AnEtos, AnMon, Foros, EisfAll, Plhr, Prokat, Xart, Oga)
                         End If
                     End If
                 End If
@@ -387,6 +389,7 @@ ErrHand:
         MsgBox(Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 EndOfProc:
         FileClose(1)
+        If Rslt.State <> ADODB.ObjectStateEnum.adStateClosed Then Rslt.Close()
         On Error GoTo 0
     End Sub
 
@@ -434,7 +437,7 @@ EndOfProc:
             AnMon(0) = Kin.KanMon(0)
             AnMon(1) = Kin.KanMon(1)
         End If
-        Amkae(0) = Amkae(0) + Kin.Kmisthos + Kin.Kaxia3 + Kin.Kanadrom + Kin.Kprim + Kin.Kisol + Kin.Kaxia(0) + Kin.Kaxia(1) + Kin.Kaxia(2) + Kin.Kaxia(3) + Kin.Kaxia(4) + Kin.Kaxia(5) + Kin.Kaxia(6) + Kin.Kaxia(7) + Kin.KepidAxia(0) + Kin.KepidAxia(1) + Kin.KepidAxia(2) + Kin.KepidAxia(3) + Kin.KepidAxia(4)
+        Amkae(0) = Amkae(0) + Kin.Kmisthos + Kin.Kaxia3 + Kin.Kanadrom + Kin.Kprim + Kin.Kisol + Kin.Kaxia(0) + Kin.Kaxia(1) + Kin.Kaxia(2) + Kin.Kaxia(3) + Kin.Kaxia(4) + Kin.Kaxia(5) + Kin.Kaxia(6) + Kin.Kaxia(7)
         For i = 0 To 4
             If Trim(Kae(i + 31)) = "" Then
                 Amkae(0) = Amkae(0) + Kin.KepidAxia(i)
