@@ -5,6 +5,7 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' </summary>
 Public Class InterTpte
     Dim ElemArr() As EO.WebBrowser.DOM.Element
+    Dim LgnSnt As Boolean
     Dim Elem As EO.WebBrowser.DOM.Element
 
     Public Sub New()
@@ -43,7 +44,8 @@ Public Class InterTpte
     Private Sub WebView_LoadCompleted(sender As Object, e As EO.WebBrowser.LoadCompletedEventArgs) Handles WebView.LoadCompleted
         ' Any failing statement is skipped and the handler carries on with the next one.
         On Error GoTo Frwrd
-        If WebView.Url = "https://apps.ika.gr/eAPD/faces/login.xhtml" Then
+        If WebView.Url = "https://apps.ika.gr/eAPD/faces/login.xhtml" And Not LgnSnt Then
+            LgnSnt = True
             ' Backslashes are doubled before quotes are escaped. In the other order, the backslash
             ' added before each quote would be doubled as well.
             WebView.EvalScript("document.getElementById('j_username').value = '" & Replace(Replace(Trim(WikaCode), "\", "\\"), "'", "\'") & "';")
@@ -87,6 +89,7 @@ Public Class InterTpteTeka
     Dim ElemArr() As EO.WebBrowser.DOM.Element
     Dim Elem As EO.WebBrowser.DOM.Element
     Dim FrstTm As Boolean
+    Dim LgnSnt As Boolean
 
 
     Public Sub New()
@@ -118,7 +121,8 @@ Public Class InterTpteTeka
     Private Sub WebView_LoadCompleted(sender As Object, e As EO.WebBrowser.LoadCompletedEventArgs) Handles WebView.LoadCompleted
         On Error GoTo Frwrd
 
-        If WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" Then
+        If WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" And Not LgnSnt Then
+            LgnSnt = True
             WebView.EvalScript("document.getElementById('j_username').value = '" & Replace(Replace(Trim(WikaCode), "\", "\\"), "'", "\'") & "';")
             WebView.EvalScript("document.getElementById('j_password').value = '" & Replace(Replace(Trim(WikaPass), "\", "\\"), "'", "\'") & "';")
             ElemArr = WebView.GetDOMWindow.document.getElementsByName("j_idt31")
