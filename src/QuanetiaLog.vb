@@ -174,7 +174,7 @@ Public Class QuanetiaLog
         Dim i As Byte
         Dim ErgApodes, Prts As String
         Dim Qr As String
-        Dim GoOn As Boolean
+        Dim GoOn, Anyrow As Boolean
         Dim Oapod As Byte
         Dim Orec() As Object = New Object(1) {}
         Prtkin.Initialize()
@@ -240,10 +240,11 @@ Public Class QuanetiaLog
                 If GoOn Then
                     ' Group break is checked before the current row is added, so PrtOne prints and
                     ' clears the previous group's totals. Rows skipped by the cost-centre filter
-                    ' never trigger a break.
-                    If (Oapod <> Rslt.Fields(4).Value And (EktTyp.SelectedIndex <> 2)) Or (EktTyp.SelectedIndex = 3 And Prts <> Rslt.Fields(Rslt.Fields.Count - 1).Value) Then
+                    ' never trigger a break, and no break comes before the first counted row.
+                    If Anyrow And ((Oapod <> Rslt.Fields(4).Value And (EktTyp.SelectedIndex <> 2)) Or (EktTyp.SelectedIndex = 3 And Prts <> Rslt.Fields(Rslt.Fields.Count - 1).Value)) Then
                         PrtOne(GoOn, PrtPrt, Rslt, QuanetiaRslt, Prtkin, Oapod, Prts, Orec)
                     End If
+                    Anyrow = True
                     Oapod = Rslt.Fields(4).Value
                     If EktTyp.SelectedIndex = 3 Then Prts = CStr(Rslt.Fields(Rslt.Fields.Count - 1).Value)
                     Prtkin.Ccode = CStr(Rslt.Fields(0).Value)
