@@ -452,7 +452,13 @@ L0:
             Me.Width = Grd.Width + 20
         End If
         ' False only when the recordset is empty, that is, both BOF and EOF are true.
-        If Not AdoRslt.BOF Or Not AdoRslt.EOF Then GetNext()  'Αν ειν΄αι empty η λέμε και τιποτα
+        If Not AdoRslt.BOF Or Not AdoRslt.EOF Then
+            GetNext()  'Αν ειν΄αι empty η λέμε και τιποτα
+        Else
+            For I = 0 To 13
+                RecNos(I) = 0
+            Next I
+        End If
     End Sub
 
     ''' <summary>
