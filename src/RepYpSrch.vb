@@ -514,8 +514,13 @@ L0:     MsgBox(VB.Err.Number & " " & VB.Err.Description, MsgBoxStyle.Critical, "
         Next I
         If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
 
-        ' An empty recordset leaves only the header row and every RecNos entry unchanged.
-        If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
+        ' An empty recordset leaves only the header row and clears every RecNos entry.
+        If AdoRslt.BOF And AdoRslt.EOF Then
+            For I = 0 To 13
+                RecNos(I) = 0
+            Next
+            Exit Sub
+        End If
         GetNext()
     End Sub
 
