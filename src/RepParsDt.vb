@@ -38,8 +38,10 @@ Public Class RepParsDt
 			' of each. ScrSel is 1-based, so ScrSel = 3 reads Mid(FldEpil, 52, 20).
 			Fld = Mid(FldEpil, ((Lbprog.ScrSel - 1) * 24) + 4, 20)
 			Lbreport.FindFld(Fld, FileID, FldID)
+			CrPos = Ptype.SelectionStart - (Len(Ptype.Text) - Len(LTrim(Ptype.Text)))
 			Ptype.Text = Trim(Ptype.Text)
-			CrPos = Ptype.SelectionStart
+			If CrPos < 0 Then CrPos = 0
+			If CrPos > Len(Ptype.Text) Then CrPos = Len(Ptype.Text)
 			' Only fields of type 1 are inserted, and only when the trimmed name still fits within
 			' Ptype's 320-character limit.
 			If Lbreport.Rep(FileID).FldType(FldID) = 1 And Len(Ptype.Text) + Len(Trim(Fld)) <= Ptype.MaxLength Then
