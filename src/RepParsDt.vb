@@ -48,6 +48,8 @@ Public Class RepParsDt
 				Ptype.Text = Strings.Left(Ptype.Text, CrPos) & Trim(Fld) & Strings.Right(Ptype.Text, Len(Ptype.Text) - CrPos)
 				Ptype.SelectionStart = CrPos + Len(Trim(Fld))
 			End If
+			' The pick has been used, so a later activation does not insert it again.
+			KeyPr = -1
 		End If
 		
 		' KeyPr is 0 only on first activation, so focus goes to the first editable field.
