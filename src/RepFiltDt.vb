@@ -71,6 +71,8 @@ Public Class RepFiltDt
 				Ftype.Text = Microsoft.VisualBasic.Left(Ftype.Text, CurrPos) & Trim(TmpQuery) & Microsoft.VisualBasic.Right(Ftype.Text, Len(Ftype.Text) - CurrPos)
 				Ftype.SelectionStart = CurrPos + Len(Trim(TmpQuery))
 			End If
+			' The pick has been used, so a later activation does not insert it again.
+			KeyPr = -1
 		End If
 		' KeyPr is 0 on first activation and after the Enter, arrow and F10 keys. Focus goes to
 		' the first editable field, and Fcode is disabled when modifying or deleting.
