@@ -203,6 +203,8 @@ Partial Public Class RepYpDt
                         Rper.Focus()
                     End If
             End Select
+            ' The pick has been used, so a later activation leaves the fields and focus as they are.
+            KeyPr = -1
         End If
         ' KeyPr 0 is the first activation: focus goes to Rcode when it is editable, otherwise to
         ' Rper.
