@@ -3,6 +3,7 @@
 ''' daily-wage employee made through J01 and J14, whose hiring date and pay history are typed into
 ''' the employee's own forms (ErgDatesDt, ErgApodDt). Also FixOria, which turns the form's company
 ''' range into the bounds of its query, and CalcDays, which works out the days of a bonus or leave record.
+''' Also the payroll update from the ΔΕΗ day sheets (QuanetiaEnhm).
 ''' </summary>
 Public Class PayrollTests
     ''' <summary>
@@ -238,6 +239,25 @@ Public Class PayrollTests
                 F.ActiveControl = F.KasthDt(1)
                 Assert.Empty(Shown)
                 Assert.Equal("20/12/2021", F.KasthDt(0).Text)
+            End Sub)
+    End Sub
+
+    ' Δευτεροβάθμιας Εκπαίδευσης/Ενημέρωση Εργαζομένων of 3/2022 from a day sheet with 8 hours on
+    ' the 1st to the 27th and a sick-leave mark on the 28th to the 31st.
+    <Fact>
+    Public Sub QuanetiaUpdateFilesASickLeaveUpToTheMonthsEnd()
+        Run(Sub()
+                Hire("Q4E", "25,00", "50,00")
+                EmployeeTests.AddRow("Quanetia", "Ccode='Q4E'", "Ecode='1'", "Dyear=2022", "Dmon=3",
+                                     "L1='" & String.Concat(Enumerable.Repeat(" 8", 27)) & "'",
+                                     "L8='" & Space(54) & String.Concat(Enumerable.Repeat(" *", 4)) & "'")
+                Scomp = "Q4E"
+                ProgramMenu(751)
+                Shown.Clear()
+                Forms.QuanetiaEnhm.Button1.PerformClick()
+                Assert.Contains(Shown, Function(M) M.StartsWith("Το πρόγραμμα θα ενημερώσει τις κινήσεις μισθοδοσίας."))
+                ' The period as the day sheet shows it: from 28/03/2022 to 31/03/2022.
+                Assert.Equal("2803202231032022", Trim(Kins("Q4E", "KasthDt1")))
             End Sub)
     End Sub
 End Class
