@@ -6,7 +6,8 @@
 ''' open, as Lbprint takes the focus.
 ''' Also J42's tax differences (CheckFOR) over companies whose employees share a code, and J57's
 ''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date, and J25's earnings statement
-''' (PrtKatApod) over a period across the year end.
+''' (PrtKatApod) over a period across the year end, and a report definition (RepYpDt) entered
+''' under a code already saved.
 ''' </summary>
 Public Class ReportTests
     ''' <summary>A company saved through J01 with employee 1, as the reports below read them.</summary>
@@ -261,6 +262,29 @@ Public Class ReportTests
                 Press(F, Keys.F3)
                 NoneUnhandled()
                 Assert.False(Application.OpenForms.OfType(Of LbCompSrch)().Any())
+            End Sub)
+    End Sub
+
+    ' Υπολογιζόμενα Reports, Εισαγωγή (RepYpDt) under the code of a report already saved: message 7,
+    ' and that report keeps its columns.
+    <Fact>
+    Public Sub RepYpDtKeepsTheColumnsOfTheReportWhoseCodeIsEnteredAgain()
+        Run(Sub()
+                EmployeeTests.AddRow("Rep", "Rcode='Q4R'", "Rper='ΚΑΤΑΣΤΑΣΗ Q4'", "Rtit='ΚΑΤΑΣΤΑΣΗ Q4'")
+                EmployeeTests.AddRow("RepDet", "Rcode='Q4R'", "Rline=1", "RfileNo=1", "RfldNo=1", "RfldTit='ΚΩΔΙΚΟΣ'", "RfldLen=10")
+                Ergasia(20) = 1 : Gcode(20) = ""
+                Forms.RepYpDt.MdiParent = Forms.Main : Forms.RepYpDt.Show()
+                Dim F As RepYpDt = Forms.RepYpDt
+                TypeInto(F, F.Rcode, "Q4R")
+                TypeInto(F, F.Rper, "ΑΛΛΗ ΚΑΤΑΣΤΑΣΗ")
+                F.ActiveControl = F.Rfile
+                F.Rfile.SelectedIndex = 0
+                F.ActiveControl = Nothing
+                TypeInto(F, F.Rtit, "ΑΛΛΗ ΚΑΤΑΣΤΑΣΗ")
+                Shown.Clear()
+                F.SaveBut.PerformClick()
+                Assert.Equal({"Η εγγραφή υπάρχει ήδη."}, Shown)
+                Assert.Equal(1, CInt(Scalar("Select Count(*) From RepDet Where Rcode='Q4R'")))
             End Sub)
     End Sub
 End Class
