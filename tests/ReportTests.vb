@@ -6,8 +6,8 @@
 ''' open, as Lbprint takes the focus.
 ''' Also J42's tax differences (CheckFOR) over companies whose employees share a code, and J57's
 ''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date, and J25's earnings statement
-''' (PrtKatApod) over a period across the year end, and a report definition (RepYpDt) entered
-''' under a code already saved.
+''' (PrtKatApod) over a period across the year end, the detailed ΠΥΣΔΕ declaration (QuanetiaApd),
+''' and a report definition (RepYpDt) entered under a code already saved.
 ''' </summary>
 Public Class ReportTests
     ''' <summary>A company saved through J01 with employee 1, as the reports below read them.</summary>
@@ -285,6 +285,27 @@ Public Class ReportTests
                 F.SaveBut.PerformClick()
                 Assert.Equal({"Η εγγραφή υπάρχει ήδη."}, Shown)
                 Assert.Equal(1, CInt(Scalar("Select Count(*) From RepDet Where Rcode='Q4R'")))
+            End Sub)
+    End Sub
+
+    ' Δευτεροβάθμιας Εκπαίδευσης/Ενημέρωση Αποδοχών ΠΥΣΔΕ (QuanetiaApd) of 3/2022 on the screen,
+    ' Αναλυτική, after J20.
+    <Fact>
+    Public Sub QuanetiaApdPrintsTheDetailedDeclaration()
+        Run(Sub()
+                PayrollTests.Hire("Q4A", "25,00", "50,00")
+                PayrollTests.Calculate("Q4A", 3)
+                EmployeeTests.AddRow("Ika", "Icode='Q4IK'", "Iper='ΠΕΙΡΑΙΑ'")
+                MisCon.Execute("Update Company Set CypokIka='Q4IK' Where Ccode='Q4A'")
+                Scomp = "Q4A"
+                ProgramMenu(756)
+                FileTests.Answer("", 2)
+                Shown.Clear()
+                Forms.QuanetiaApd.Button1.PerformClick()
+                NoneUnhandled()
+                ' Only Lbprint's own message 10 (see NoneUnhandled), no error of the report.
+                Assert.All(Shown, Sub(M) Assert.Equal("To αρχείο δεν υπάρχει.", M))
+                Assert.Contains(Report("PrtLines"), Function(L) L.Contains("ΑΝΑΛΥΤΙΚΗ ΚΑΤΑΣΤΑΣΗ ΑΠΟΔΟΧΩΝ"))
             End Sub)
     End Sub
 End Class
