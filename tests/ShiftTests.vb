@@ -2,7 +2,8 @@
 ''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J48's Ε3
 ''' file of a company whose accountant is one word, J76's payroll update of shifts starting at
 ''' 06:00 and its roster from August, and J92's user tool bar after changes of user (Main's
-''' toolbar 13), each run from its menu or button as the program opens it.
+''' toolbar 13), and the day sheet of ΔΕΗ hours (QuanetiaKat), each run from its menu or button as
+''' the program opens it.
 ''' </summary>
 Public Class ShiftTests
     ''' <summary>Company's part-time employees 1 and 2 (StatementTests.Hire) with their other data (ErgRest).</summary>
@@ -181,6 +182,26 @@ Public Class ShiftTests
                 X.XlsFile.Text = Sheet
                 X.UpdBut.PerformClick()
                 Assert.Equal(0, CInt(Scalar("Select Count(*) From KinsYper Where Ccode='H4A3'")))
+            End Sub)
+    End Sub
+
+    ' Δευτεροβάθμιας Εκπαίδευσης/ΔΕΗ Κατάσταση (QuanetiaKat) of 3/2022 after J14: 8 hours on the
+    ' 1st and the 3rd, then the 2nd emptied and F10 pressed in it; each day keeps its two places.
+    <Fact>
+    Public Sub QuanetiaKatKeepsTheDaysAfterAnEmptiedDay()
+        Run(Sub()
+                PayrollTests.Hire("Q4K", "25,00", "50,00")
+                Scomp = "Q4K"
+                ProgramMenu(750)
+                Dim F As QuanetiaKat = Forms.QuanetiaKat
+                Assert.Equal("1", Trim(F.Ecode.Text))
+                TypeInto(F, F.L1(0), "8")
+                TypeInto(F, F.L1(2), "8")
+                F.ActiveControl = F.L1(1)
+                F.L1(1).Text = ""
+                Press(F, Keys.F10)
+                Dim L1 As String = Scalar("Select L1 From Quanetia Where Ccode='Q4K' And Ecode='1' And Dyear=2022 And Dmon=3")
+                Assert.Equal(" 8   8 0", Strings.Left(L1, 8))
             End Sub)
     End Sub
 End Class
