@@ -394,7 +394,7 @@ err_:
             If Rec.RfileNo(Xx) <> 0 Then
                 Ip = Ip + 1
                 MisCon.Execute("Insert Into RepDet " & _
-                               "(Rcode,Rline,RfileNo,RfldNo,RfldTit,RfldLen,RfldDec,RfldRep,RfldTot,RfldFilt,RfldPars,RfldAttr) " & _
+                               "(Rcode,Rline,RfileNo,RfldNo,RfldTit,RfldLen,RfldDec,RflRep,RflTot,RfldFilt,RfldPars,RflAttr) " & _
                                "Values " & _
                                "('" & Replace(Rcode, "'", "''") & "'," & _
                                Ip & "," & _
