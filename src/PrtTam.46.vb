@@ -85,7 +85,7 @@ Partial Public Class PrtTam
         If RstRslt.RecordCount > 0 Then 'ΕΠΙΛΕΓΗΚΑΝ  ΕΓΓΡΑΦΕΣ
             RstRslt.MoveFirst()
             Do While True
-                If CcodeCur <> "" And (CcodeCur <> RstRslt.Fields(1).Value Or CcodeFl <> RstRslt.Fields(0).Value) And TamFnd = True Then
+                If CcodeCur <> "" And (CcodeCur <> RstRslt.Fields(1).Value Or CcodeFl <> RstRslt.Fields(0).Value) And ComFnd = True Then
                     WrtOne_WrtOldEDOEAP(RstRslt, L, Asf, AAsf, Day, Pos)
                 End If
                 ' A file opens on the first record and at every company change. The previous
