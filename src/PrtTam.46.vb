@@ -196,6 +196,8 @@ out:    If RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
                 If (M >= 1 And M <= 4) Or (M >= 8 And M <= 11) Then Misthos += Prtkin.Kaxia(M)
                 If M <= 4 Then Epid += Prtkin.KepidAxia(M)
             Next
+            Dim SumAp As Integer = Apods(17) + Apods(18) + Apods(19)
+            Dim SumEi As Integer = Eisf(17) + Eisf(18) + Eisf(19)
             If Prtkin.Kprim <> 0 Then 'ΠΡΩΤΟΚ. ΣΤΑ ΕΠΙΔΟΜΑΤΙΚΕΣ ΤΗΣ ΓΕΝΙΚΗΣ
                 Apods(17) = Apods(17) + Prtkin.Kprim
                 ' Contributions are split in proportion to earnings: contributions of 200 with
@@ -214,11 +216,11 @@ out:    If RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
                                 * (Misthos / Epid), 0)
             End If
 
-            ' The general slot keeps the earnings left after slots 17 to 19. For a first record
-            ' with Epid 1000, Kprim 100 and Misthos 600, slot K gets 300.
-            Apods(K) = Apods(K) + Epid - Apods(17) - Apods(18) - Apods(19)
+            ' The general slot keeps the earnings left after this record's shares in slots 17 to 19.
+            ' For a record with Epid 1000, Kprim 100 and Misthos 600, slot K gets 300.
+            Apods(K) = Apods(K) + Epid - (Apods(17) + Apods(18) + Apods(19) - SumAp)
             Eisf(K) = Eisf(K) + Prtkin.KergazAx(I, 0) + Prtkin.KergazAx(I, 1) _
-                - Eisf(17) - Eisf(18) - Eisf(19)
+                - (Eisf(17) + Eisf(18) + Eisf(19) - SumEi)
 
         Else
             ' Kapod 8 assigns instead of adding, so a later record for the same employee replaces
