@@ -39,7 +39,7 @@ Partial Public Class PrtTam
             If Apods(M, 0) = 0 Or (M <> 0 And M < 6) Then Continue For
             ' Entries 1 to 5 are skipped here. An entry whose full contribution still fits in the
             ' pool is taken whole.
-            If (Apods(M, 0) * (Posost(0) + Posost(1))) / 1000000 <= Ypoloip Then
+            If CDbl(Apods(M, 0)) * (Posost(0) + Posost(1)) / 1000000 <= Ypoloip Then
                 Apods(M, 1) = Apods(M, 0)
                 Eisf(M, 0) = RoundNum(Apods(M, 0) * (Posost(0) / 1000000), 0)
                 Eisf(M, 1) = RoundNum(Apods(M, 0) * (Posost(1) / 1000000), 0)
