@@ -231,18 +231,22 @@ Partial Public Class PrtTam
         RstAno.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstAno.RecordCount > 0 Then
             RstAno.MoveFirst()
-            For M = 0 To 9
-                ' Camt holds fixed 24-character slots. Slot M has a 4-character code at M*24+1 and
-                ' 8 characters at M*24+5, so M=2 reads 49–52 and 53–60.
-                If EidTam.Text = Mid(RstAno.Fields(5).Value, M * 24 + 1, 4) Then
-                    EarMhtr = Trim(Mid(RstAno.Fields(5).Value, M * 24 + 5, 8))
-                    Exit For
-                End If
-            Next M
             Do
                 ' The previous employee is written before the next one is loaded. TamPos = -1
                 ' means that employee matched no fund and is not written.
                 If LastEcode <> "" And (LastEcode <> RstAno.Fields(1).Value Or LastCcode <> RstAno.Fields(0).Value) And Not Me.TamPos = -1 Then Call WrtOne_WrtNewTEAPEP(LinArtxt, Mnainio, SumSif, KanP, Posotos, Anor, Eisfer, Apodho, PosParT, Anarithm, Posost, SumCnt, RstAno, Artype, Days, EarMhtr, Kr)
+                ' Each company's employer number for the fund, for its file name and lines. Camt holds
+                ' fixed 24-character slots. Slot M has a 4-character code at M*24+1 and 8 characters
+                ' at M*24+5, so M=2 reads 49–52 and 53–60.
+                If LastCcode <> RstAno.Fields(0).Value Then
+                    EarMhtr = ""
+                    For M = 0 To 9
+                        If EidTam.Text = Mid(RstAno.Fields(5).Value, M * 24 + 1, 4) Then
+                            EarMhtr = Trim(Mid(RstAno.Fields(5).Value, M * 24 + 5, 8))
+                            Exit For
+                        End If
+                    Next M
+                End If
                 ' New files are started on the first row, or when the company changes after output
                 ' was found.
                 If LastCcode = "" Or (LastCcode <> RstAno.Fields(0).Value And ComFnd) Then
