@@ -247,10 +247,17 @@ Partial Public Class PrtTam
                         End If
                     Next M
                 End If
-                ' New files are started on the first row, or when the company changes after output
-                ' was found.
-                If LastCcode = "" Or (LastCcode <> RstAno.Fields(0).Value And ComFnd) Then
-                    If ComFnd Then Call Transfer_WrtNewTEAPEP(LinArtxt, ComFnd)
+                ' New files are started on the first row and at every change of company. The previous
+                ' company's files are deleted when it wrote no row, as at the end.
+                If LastCcode = "" Or LastCcode <> RstAno.Fields(0).Value Then
+                    If ComFnd Then
+                        Call Transfer_WrtNewTEAPEP(LinArtxt, ComFnd)
+                    ElseIf LastCcode <> "" Then
+                        FileClose(1) : FileClose(2) : FileClose(3)
+                        Kill(FlExtName)
+                        Mid(FlExtName, Len(FlExtName) - 4, 1) = "3" : Kill(FlExtName)
+                        Mid(FlExtName, Len(FlExtName) - 4, 1) = "4" : Kill(FlExtName)
+                    End If
                     ' Names follow C:\<EarMhtr>_<year><MM>_3.xml.
                     FlExtName = "C:\" & EarMhtr & "_" & Etos.Text & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), CStr(Val(Mon(0).Text))) & "_3.xml"
                     If Dir(FlExtName, vbNormal) <> "" Then Kill(FlExtName)
