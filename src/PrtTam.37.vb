@@ -235,6 +235,7 @@ Partial Public Class PrtTam
                 ' The previous employee is written before the next one is loaded. TamPos = -1
                 ' means that employee matched no fund and is not written.
                 If LastEcode <> "" And (LastEcode <> RstAno.Fields(1).Value Or LastCcode <> RstAno.Fields(0).Value) And Not Me.TamPos = -1 Then Call WrtOne_WrtNewTEAPEP(LinArtxt, Mnainio, SumSif, KanP, Posotos, Anor, Eisfer, Apodho, PosParT, Anarithm, Posost, SumCnt, RstAno, Artype, Days, EarMhtr, Kr)
+                If LastEcode <> RstAno.Fields(1).Value Or LastCcode <> RstAno.Fields(0).Value Then Me.TamPos = -1
                 ' Each company's employer number for the fund, for its file name and lines. Camt holds
                 ' fixed 24-character slots. Slot M has a 4-character code at M*24+1 and 8 characters
                 ' at M*24+5, so M=2 reads 49–52 and 53–60.
@@ -285,7 +286,6 @@ Partial Public Class PrtTam
                 Kr.kmonth = RstAno.Fields(3).Value
                 Kr.kapod = RstAno.Fields(4).Value
                 LoadKinKin(Kr, False, True, True, False, False, False, False, False)
-                Me.TamPos = -1
                 For I = 0 To 11
                     For J = 0 To 99
                         If Kr.KtamCod(I) = Ccodes(J) And Trim(Kr.KtamCod(I)) <> "" And Kr.KergazAx(I, 0) + Kr.KergodAx(I, 0) + Kr.KergazAx(I, 1) + Kr.KergodAx(I, 1) <> 0 Then
