@@ -31,8 +31,9 @@ Partial Public Class PrtTam
         Dim O1 As Integer = Eisf(0, 0, 0) + Eisf(0, 0, 1) + Eisf(10, 0, 0) + Eisf(10, 0, 1)
 
 
-        ' Categories 0, 1 and 6 to 10 draw their contributions from the pool O1, in index order.
-        ' Categories 2 to 5 are skipped. When a category's base would cost more than what is left,
+        ' Categories 0 and 6 to 10 draw their contributions from the pool O1, in index order.
+        ' Categories 1 to 5 keep their own contributions, which O1 does not hold (1 is Kapod 8's
+        ' back pay), and are skipped. When a category's base would cost more than what is left,
         ' its base is cut to what the pool covers and the loop stops.
         For M = 0 To 10
             If Apods(M) Then
