@@ -106,6 +106,20 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' Κατάσταση ΤΑΙΣΥΤ for two companies: each company's statement numbers its rows from 1.
+    <Fact>
+    Public Sub J34NumbersTheTaisytRowsOfEachCompanyFrom1()
+        Run(Sub()
+                Insure("Q1T", "0022")
+                Insure("Q1U", "0022")
+                Scomp = "Q1T"
+                Dim P As PrtTam = Statement(421)
+                TypeInto(P, P.Ccode(1), "Q1U")
+                P.Button1.PerformClick()
+                Assert.Equal({"   1", "   2", "   1", "   2"}, Printed().Where(Function(L) L.Contains("ΕΡΓΑΖΟΜΕΝΟΣ")).Select(Function(L) L.Substring(0, 4)))
+            End Sub)
+    End Sub
+
     ' The same fund's file (Αρχείο): each employee's lines of wages and contributions.
     <Fact>
     Public Sub J34WritesTheTeayfeFile()
