@@ -204,6 +204,35 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' Αρχείο ΤΕΑΠΕΠ for two companies with employer numbers 11111111 and 22222222 for the fund:
+    ' each company's files are offered under its own number and carry it in their records.
+    <Fact>
+    Public Sub J34WritesTheTeapepFilesOfEachCompanyUnderItsEmployerNumber()
+        Run(Sub()
+                Insure("Q1P", "0035")
+                Insure("Q1R", "0035")
+                MisCon.Execute("Update Company Set Camt='003511111111' Where Ccode='Q1P'")
+                MisCon.Execute("Update Company Set Camt='003522222222' Where Ccode='Q1R'")
+                Dim Offered As New List(Of String)
+                AnswerForm = Function(D As Form)
+                                 If Not TypeOf D Is DumFrm Then Return False
+                                 Offered.Add(FlExtName)
+                                 FlExtName = Path.Combine(ProgDir, Path.GetFileName(FlExtName.Replace("\", "/")))
+                                 File.Delete(FlExtName)
+                                 D.Close()
+                                 Return True
+                             End Function
+                Scomp = "Q1P"
+                Dim P As PrtTam = Statement(420)
+                TypeInto(P, P.Ccode(1), "Q1R")
+                P.Button2.PerformClick()
+                Assert.Equal({"C:\11111111_202203_3.xml", "C:\22222222_202203_3.xml"}, Offered)
+                Dim X As New Xml.XmlDocument
+                X.LoadXml(File.ReadAllText(Path.Combine(ProgDir, "22222222_202203_3.xml")))
+                Assert.Equal({"22222222", "22222222"}, X.GetElementsByTagName("CompanyRegNo").Cast(Of Xml.XmlNode)().Select(Function(N) N.InnerText))
+            End Sub)
+    End Sub
+
     ' Εκτυπώσεις/Μισθοδοσία/Αρχεία ΕΤΕΑ of a ΤΕΑΧ fund, all funds picked: the file of the other
     ' funds, then the ΤΕΑΥΕΚ one.
     <Fact>
