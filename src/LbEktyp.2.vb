@@ -148,7 +148,7 @@ Partial Module LbEktyp
                     FlPos = True
                     If ShKinRec.KposDec = 0 Then
                         PosEisf = 0
-                        If ShKinRec.Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then PosEisf = 1 - ((GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth) - DateAndTime.Day(GlComp.CsynApo)) / GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth))
+                        If ShKinRec.Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then PosEisf = 1 - ((GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth))
                         If ShKinRec.Kmonth = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth) Then PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos) / GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth))
                     End If
                 End If
