@@ -89,8 +89,8 @@ Partial Module LbEktyp
                             PosEisf = 0
                             If .Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then
                                 ' A mid-month start keeps the days before it. In a 30-day month
-                                ' starting on day 11: 1 - (30 - 11) / 30 = 11/30.
-                                PosEisf = 1 - ((GetMaxMonthDay(.Ketos, .Kmonth) - DateAndTime.Day(GlComp.CsynApo)) / GetMaxMonthDay(.Ketos, .Kmonth))
+                                ' starting on day 11: 1 - (30 - 11 + 1) / 30 = 10/30.
+                                PosEisf = 1 - ((GetMaxMonthDay(.Ketos, .Kmonth) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(.Ketos, .Kmonth))
                             End If
                             If .Kmonth = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(.Ketos, .Kmonth) Then
                                 ' A mid-month end keeps the days after it. Ending on day 20 of 30
