@@ -34,8 +34,8 @@ Partial Module LbEktyp
                     PosEisf = 0
                     If (Prtkin.Kmonth = Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1) Then
                         ' A period starting mid-month keeps the days before the start, e.g. a
-                        ' 30-day month starting on day 11 gives 1 - 19/30 = 11/30.
-                        PosEisf = 1 - (GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - VB.Day(GlComp.CsynApo)) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
+                        ' 30-day month starting on day 11 gives 1 - 20/30 = 10/30.
+                        PosEisf = 1 - (GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - VB.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
                     End If
                     If (Prtkin.Kmonth = Month(GlComp.CsynEos) And VB.Day(GlComp.CsynEos) <> GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)) Then
                         ' A period ending mid-month keeps the days after the end, e.g. ending on
