@@ -155,8 +155,8 @@ Partial Module LbEktyp
                 PosEisf = 0
                 If Prtkin.Kmonth = Month(GlComp.CsynApo) And Not VB.Day(GlComp.CsynApo) = 1 Then
                     ' In a start month that begins mid-month, the days before the start day count.
-                    ' For example, a start on the 11th of a 30-day month gives 1 - 19/30 ≈ 0.367.
-                    PosEisf = 1 - ((GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - VB.Day(GlComp.CsynApo)) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth))
+                    ' For example, a start on the 11th of a 30-day month gives 1 - 20/30 ≈ 0.333.
+                    PosEisf = 1 - ((GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - VB.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth))
                 End If
                 If Prtkin.Kmonth = Month(GlComp.CsynEos) And Not VB.Day(GlComp.CsynEos) = GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) Then
                     ' In an end month that ends early, the days after the end day count. For
