@@ -70,8 +70,8 @@ Partial Module LbEktyp
                             BrPar = True
                             If MKinep.KposDec = 0 Then
                                 PosEisf = 0
-                                ' For a start on day 10 of a 30-day month: 1 - (30-10)/30 = 1/3.
-                                If MKinep.Kmonth = Month(GlComp.CsynApo) And Not DateAndTime.Day(GlComp.CsynApo) = 1 Then PosEisf = 1 - (GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth) - DateAndTime.Day(GlComp.CsynApo)) / GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth)
+                                ' For a start on day 10 of a 30-day month: 1 - (30-10+1)/30 = 9/30.
+                                If MKinep.Kmonth = Month(GlComp.CsynApo) And Not DateAndTime.Day(GlComp.CsynApo) = 1 Then PosEisf = 1 - (GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth)
                                 ' For an end on day 20 of a 30-day month: 1 - 20/30 = 1/3.
                                 If MKinep.Kmonth = Month(GlComp.CsynEos) And Not DateAndTime.Day(GlComp.CsynEos) = GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth) Then PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos) / GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth))
                             End If
