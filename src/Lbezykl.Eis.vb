@@ -79,9 +79,9 @@ Partial Module LbEktyp
                             If Rs(0).Fields(249).Value = 0 Then
                                 PosEisf = 0
                                 If Rs(0).Fields(3).Value = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then
-                                    ' For a start on day 11 of a 30-day month, PosEisf = 1 - 19/30
-                                    ' = 11/30.
-                                    PosEisf = 1 - (GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value) - DateAndTime.Day(GlComp.CsynApo)) / GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value)
+                                    ' For a start on day 11 of a 30-day month, PosEisf = 1 - 20/30
+                                    ' = 10/30.
+                                    PosEisf = 1 - (GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value)
                                 End If
                                 If Rs(0).Fields(3).Value = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value) Then
                                     ' For an end on day 20 of a 31-day month, PosEisf = 1 - 20/31
