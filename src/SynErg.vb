@@ -35,7 +35,7 @@ Public Class SynErg
     Private Sub DelBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DelBut.Click
         'Delete the cooperation dates of the company's employees
 
-        If Trim(Ccode.Text) = "" Then Exit Sub
+        If Trim(Ccode.Text) = "" Or Trim(HmDat0.Text) = "" Then Exit Sub
         If MsgBox("Το πρόγραμμα θα διαγράψει τις ημερομηνίες συνεργασίας των εργαζόμένων της επιλεγμένης εταιρείας της " & HmDat0.Text & ".", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ") = MsgBoxResult.Yes Then
             ' Removes only type 1 records that start exactly on the From date.
             MisCon.Execute("Delete From ErgEnerg Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Dapenerg='" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "' And Dtype=1")
