@@ -97,7 +97,7 @@ Public Class SynErg
 
         'Setting the Employees Names and Dates for Scroll Selection List
         Temp = ""
-        Sql = "Select Eepon,Eonoma,(Select Top 1 Dapenerg From ErgEnerg Where ErgEnerg.Ccode=Ergaz.Ccode And ErgEnerg.Ecode=Ergaz.Ecode And Left(Dapenerg,6)>='" & Format(Sdate, "yyyyMM") & "' And Dtype=1) From Ergaz Where Efull=1 And Eplhres=1 And Rtrim(EtamCod)<>'' And EypalOrom<=3 And Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) Order By Eepon"
+        Sql = "Select Eepon,Eonoma,(Select Top 1 Dapenerg From ErgEnerg Where ErgEnerg.Ccode=Ergaz.Ccode And ErgEnerg.Ecode=Ergaz.Ecode And Left(Dapenerg,6)>='" & Format(Sdate, "yyyyMM") & "' And Dtype=1 Order By Dapenerg DESC) From Ergaz Where Efull=1 And Eplhres=1 And Rtrim(EtamCod)<>'' And EypalOrom<=3 And Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) Order By Eepon"
         RstRslt.Open(Sql, MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
