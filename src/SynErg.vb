@@ -301,9 +301,9 @@ Public Class SynErg
                            & Rst2.Fields(4).Value & New String(" ", 16 - Len(Rst2.Fields(4).Value)) _
                            & IIf(Trim(Rst2.Fields(5).Value) = "", New String(" ", 10), Mid(Rst2.Fields(5).Value, 7, 2) & "/" & Mid(Rst2.Fields(5).Value, 5, 2) & "/" & Mid(Rst2.Fields(5).Value, 1, 4)) & "   "
 
-                ' Leave dates inside this fixed range print as a departure instead of the
+                ' Leave dates inside the chosen period print as a departure instead of the
                 ' selection flag.
-                If Rst2.Fields(5).Value >= "20200301" And Rst2.Fields(5).Value <= "20200315" Then
+                If Rst2.Fields(5).Value >= Format(CDate(HmDat0.Text), "yyyyMMdd") And Rst2.Fields(5).Value <= Format(CDate(HmDat1.Text), "yyyyMMdd") Then
                     Temp = Temp & "Αποχώρηση"
                 Else
                     ' ScrStr holds one character per listed row. When ScrStr is empty, Mid returns
