@@ -338,35 +338,38 @@ Public Class SynErg
         ' means the employee has no such record yet.
         Sql = "Select Ccode,Ecode,EypalOrom,(Select Top 1 Dapenerg From ErgEnerg Where ErgEnerg.Ccode=Ergaz.Ccode And ErgEnerg.Ecode=Ergaz.Ecode And Left(Dapenerg,6)>='" & Format(Sdate, "yyyyMM") & "' And Dtype=1 Order By Dapenerg DESC) From Ergaz Where Efull=1 And Eplhres=1 And Rtrim(EtamCod)<>'' And EypalOrom<=3 And Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) Order By Eepon"
         RstRslt.Open(Sql, MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
-        If RstRslt.RecordCount > 0 Then
-            RowNo = 0                                      'Row number in the selection list
-            ProBar.Minimum = 0
-            ' One step per row, so the bar ends exactly at Maximum.
-            ProBar.Maximum = RstRslt.RecordCount
-            ProBar.Value = 0
-            RstRslt.MoveFirst()
-            Do
-                RowNo = RowNo + 1
-                ProBar.Value = ProBar.Value + 1
-                ' Only selected Employees
-                If Mid(ScrStr, RowNo, 1) = "1" Or ScrStr = "" Then
-                    If IsDBNull(RstRslt.Fields(3).Value) Then
-                        ' The percentage is stored times 100 in DpHours, e.g. "12,50" becomes
-                        ' 1250.
-                        MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & RstRslt.Fields(0).Value & "','" & RstRslt.Fields(1).Value & "','" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "','" & Format(CDate(HmDat1.Text), "yyyyMMdd") & "',0,0," & CLng(CDbl(Posost.Text) * 100) & ",0,1,0)")
-                    Else
-                        ' Dates are stored as yyyyMMdd text, so string order is date order. A row
-                        ' is added only when the employee's latest type 1 record starts before the
-                        ' new start date, so saving the same period twice adds nothing.
-                        If RstRslt.Fields(3).Value < Format(CDate(HmDat0.Text), "yyyyMMdd") Then
+        Try
+            If RstRslt.RecordCount > 0 Then
+                RowNo = 0                                      'Row number in the selection list
+                ProBar.Minimum = 0
+                ' One step per row, so the bar ends exactly at Maximum.
+                ProBar.Maximum = RstRslt.RecordCount
+                ProBar.Value = 0
+                RstRslt.MoveFirst()
+                Do
+                    RowNo = RowNo + 1
+                    ProBar.Value = ProBar.Value + 1
+                    ' Only selected Employees
+                    If Mid(ScrStr, RowNo, 1) = "1" Or ScrStr = "" Then
+                        If IsDBNull(RstRslt.Fields(3).Value) Then
+                            ' The percentage is stored times 100 in DpHours, e.g. "12,50" becomes
+                            ' 1250.
                             MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & RstRslt.Fields(0).Value & "','" & RstRslt.Fields(1).Value & "','" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "','" & Format(CDate(HmDat1.Text), "yyyyMMdd") & "',0,0," & CLng(CDbl(Posost.Text) * 100) & ",0,1,0)")
+                        Else
+                            ' Dates are stored as yyyyMMdd text, so string order is date order. A row
+                            ' is added only when the employee's latest type 1 record starts before the
+                            ' new start date, so saving the same period twice adds nothing.
+                            If RstRslt.Fields(3).Value < Format(CDate(HmDat0.Text), "yyyyMMdd") Then
+                                MisCon.Execute("Insert Into ErgEnerg (Ccode,Ecode,Dapenerg,Denerg,DpDays,DxDays,DpHours,DxHours,Dtype,Depan) Values ('" & RstRslt.Fields(0).Value & "','" & RstRslt.Fields(1).Value & "','" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "','" & Format(CDate(HmDat1.Text), "yyyyMMdd") & "',0,0," & CLng(CDbl(Posost.Text) * 100) & ",0,1,0)")
+                            End If
                         End If
                     End If
-                End If
-                RstRslt.MoveNext()
-            Loop While Not RstRslt.EOF
-        End If
-        RstRslt.Close()
+                    RstRslt.MoveNext()
+                Loop While Not RstRslt.EOF
+            End If
+        Finally
+            RstRslt.Close()
+        End Try
     End Sub
 
 End Class
