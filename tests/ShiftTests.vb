@@ -2,8 +2,8 @@
 ''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J48's Ε3
 ''' file of a company whose accountant is one word, J76's payroll update of shifts starting at
 ''' 06:00 and its roster from August, and J92's user tool bar after changes of user (Main's
-''' toolbar 13), and the day sheet of ΔΕΗ hours (QuanetiaKat), each run from its menu or button as
-''' the program opens it.
+''' toolbar 13), the day sheet of ΔΕΗ hours (QuanetiaKat), and the time clock's attendance list
+''' (RolEnhm) of 12-hour punches, each run from its menu or button as the program opens it.
 ''' </summary>
 Public Class ShiftTests
     ''' <summary>Company's part-time employees 1 and 2 (StatementTests.Hire) with their other data (ErgRest).</summary>
@@ -202,6 +202,33 @@ Public Class ShiftTests
                 Press(F, Keys.F10)
                 Dim L1 As String = Scalar("Select L1 From Quanetia Where Ccode='Q4K' And Ecode='1' And Dyear=2022 And Dmon=3")
                 Assert.Equal(" 8   8 0", Strings.Left(L1, 8))
+            End Sub)
+    End Sub
+
+    ' Ρολόι › Εισαγωγή Μισθοδοσίας, Εκτυπώσεις › Προσέλευση, of a clock file with 12-hour times
+    ' ("HH:mm μμ", marker PM): a punch out at 12:30 PM lists as 12:30 and one in at 12:15 AM as 00:15.
+    <Fact>
+    Public Sub RolEnhmListsTwelveHourPunchesAroundNoonAndMidnight()
+        Run(Sub()
+                HirePartTime("Q51")
+                MisCon.Execute("Update Ergaz Set ErolCod=Ecode Where Ccode='Q51'")
+                ' Code at 1, date (dd/mm/yyyy) at 3, time at 14 with its marker at 20; the clock's
+                ' terminal number ends each line.
+                Dim Clock As String = Path.Combine(Path.GetTempPath(), "q51.txt")
+                File.WriteAllLines(Clock, {"1 01/03/2022 08:00 AM 1", "1 01/03/2022 12:30 PM 1", "1 02/03/2022 12:15 AM 1", "1 02/03/2022 06:00 AM 1"})
+                EmployeeTests.AddRow("Import", "Iaa=1", "Iname='" & Clock & "'", "Itime=5", "I12Hour=1", "Istart01=1", "Istart02=3", "Istart03=14", "Ilen01=1", "Ilen02=10", "Ilen03=8")
+                AnswerForm = Function(D As Form)
+                                 If Not TypeOf D Is LbPopUp Then Return False
+                                 PopSelected = 3
+                                 D.DialogResult = DialogResult.OK
+                                 Return True
+                             End Function
+                ProgramMenu(470)
+                Forms.RolEnhm.Tools.Items(1).PerformClick()
+                MisCon.Execute("Delete From Import Where Iaa=1")
+                Dim Lines As String() = CType(Preview("PrtLines"), String())
+                Assert.Contains(Lines, Function(L) L.Contains("01/03/2022 08:00   12:30"))
+                Assert.Contains(Lines, Function(L) L.Contains("02/03/2022 00:15   06:00"))
             End Sub)
     End Sub
 End Class
