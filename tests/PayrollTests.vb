@@ -3,7 +3,8 @@
 ''' daily-wage employee made through J01 and J14, whose hiring date and pay history are typed into
 ''' the employee's own forms (ErgDatesDt, ErgApodDt). Also FixOria, which turns the form's company
 ''' range into the bounds of its query, and CalcDays, which works out the days of a bonus or leave record.
-''' Also the payroll update from the ΔΕΗ day sheets (QuanetiaEnhm).
+''' Also the payroll update from the ΔΕΗ day sheets (QuanetiaEnhm), and the copy of a contract's
+''' lines to another month (SymbAnal).
 ''' </summary>
 Public Class PayrollTests
     ''' <summary>
@@ -258,6 +259,28 @@ Public Class PayrollTests
                 Assert.Contains(Shown, Function(M) M.StartsWith("Το πρόγραμμα θα ενημερώσει τις κινήσεις μισθοδοσίας."))
                 ' The period as the day sheet shows it: from 28/03/2022 to 31/03/2022.
                 Assert.Equal("2803202231032022", Trim(Kins("Q4E", "KasthDt1")))
+            End Sub)
+    End Sub
+
+    ' Συμβάσεις › Αναλυτικές Γραμμές, Αντιγραφή (as SymbRst's F5 opens it) of contract Q5S1's lines of
+    ' 01/2022 to month 5 of 2022: the copied line is stored under 05/2022.
+    <Fact>
+    Public Sub SymbAnalCopiesTheLinesToASingleDigitMonth()
+        Run(Sub()
+                EmployeeTests.AddRow("Symb", "Scode='Q5S1'", "Spin='01'", "Setos=2022", "Smon=1", "Sper='ΣΥΜΒΑΣΗ Q5'", "Sepid01='ΘΕΣΗ'", "Sepid02='ΒΑΣΙΚΟΣ'")
+                EmployeeTests.AddRow("SymbRst", "Scode='Q5S1'", "Spin='01'", "Setos=2022", "Smon=1", "Saxia01=1", "Saxia02=100000")
+                Gcode(8) = "Q5S1" & "01" & "2022" & "1"
+                Ergasia(8) = 4
+                Forms.SymbAnal.MdiParent = Forms.Main
+                Forms.SymbAnal.Show()
+                Dim F As SymbAnal = Forms.SymbAnal
+                F.Setos.Text = "2022"
+                Raise(F.Setos, "OnLeave", EventArgs.Empty)
+                F.Smon.Text = "5"
+                Raise(F.Smon, "OnLeave", EventArgs.Empty)
+                F.SaveBut.PerformClick()
+                Assert.Empty(Shown)
+                Assert.Equal(1, CInt(Scalar("Select Count(*) From SymbRst Where Scode='Q5S1' And Setos=2022 And Smon=5")))
             End Sub)
     End Sub
 End Class
