@@ -74,6 +74,7 @@ Public Class SumOik
             Else
                 Ccode(2).Focus()
             End If
+            KeyPr = -1
         End If
         ' KeyPr is 0 after Load and after any key whose KeyCode was reset below (Enter, arrows,
         ' F10), so activation then returns focus to the first code box.
