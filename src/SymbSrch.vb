@@ -88,13 +88,15 @@ Public Class SymbSrch
 		If WindowState = System.Windows.Forms.FormWindowState.Minimized Then
 			Exit Sub
 		End If
-        ' Errors during the query and grid refill are skipped line by line.
+        ' Any error is reported, and the activation right after the message skips the reload, as
+        ' in SymbRst. On the first activation the recordset has never been opened, so Close is
+        ' skipped.
         On Error GoTo L0
 		' Reload is False only after PrtData or KeimBut, so coming back from the print or text
 		' window keeps the list and its position. Any other activation queries again, for example
 		' after an entry is edited elsewhere.
 		If Reload = True Then
-			AdoRslt.Close()
+			If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 			Select Case Index
 				Case 0
 					' Only contracts from the last ten years are listed. If Sdate is in 2024, rows
@@ -118,7 +120,9 @@ Public Class SymbSrch
 		On Error GoTo 0
 		Exit Sub
 L0:
-		Resume Next
+		Reload = False
+		MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+		Exit Sub
     End Sub
 
     Private Sub SymbSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
