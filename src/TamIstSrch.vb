@@ -369,9 +369,14 @@ Private Sub FixGrd()
         Grd.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Grd.Width) + Grd.ColWidth(I) + Grd.GridLineWidth * VB6.TwipsPerPixelY())
     Next I
 	If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
-	' With an empty recordset, only the headers are drawn and every RecNos entry keeps its
-	' previous value.
-	If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
+	' With an empty recordset, only the headers are drawn and every RecNos entry is set to
+	' 0.
+	If AdoRslt.BOF And AdoRslt.EOF Then
+		For I = 0 To 13
+			RecNos(I) = 0
+		Next I
+		Exit Sub
+	End If
 	GetNext()
 End Sub
 ''' <summary>
