@@ -403,8 +403,8 @@ Private Sub GetNext()
                         LinStr = LinStr & AdoRslt.Fields(2).Value
                     Case 2
                         ' Each half of a grid cell is 8 characters wide. Here a value longer than
-                        ' 8 makes the pad count negative, and New String throws. Only the limit
-                        ' column below trims to the rightmost 8 instead.
+                        ' 8 makes the pad count negative, and New String throws. The amount
+                        ' columns below trim to the rightmost 8 instead.
                         SomeNo = Format((AdoRslt.Fields(9).Value) / 10000, "#0.0000")
                         SomeNo = New String(" ", 8 - Len(SomeNo)) & SomeNo
                         LinStr = LinStr & SomeNo & " "
@@ -424,18 +424,22 @@ Private Sub GetNext()
                         LinStr = LinStr & SomeNo
                     Case 4
                         SomeNo = Format((AdoRslt.Fields(3).Value) / 100, "##0.00")
+                        If Len(SomeNo) > 8 Then SomeNo = Strings.Right(SomeNo, 8)
                         SomeNo = New String(" ", 8 - Len(SomeNo)) & SomeNo
                         LinStr = LinStr & SomeNo & " "
 
                         SomeNo = Format((AdoRslt.Fields(4).Value) / 100, "##0.00")
+                        If Len(SomeNo) > 8 Then SomeNo = Strings.Right(SomeNo, 8)
                         SomeNo = New String(" ", 8 - Len(SomeNo)) & SomeNo
                         LinStr = LinStr & SomeNo
                     Case 5
                         SomeNo = Format((AdoRslt.Fields(5).Value) / 100, "##0.00")
+                        If Len(SomeNo) > 8 Then SomeNo = Strings.Right(SomeNo, 8)
                         SomeNo = New String(" ", 8 - Len(SomeNo)) & SomeNo
                         LinStr = LinStr & SomeNo & " "
 
                         SomeNo = Format((AdoRslt.Fields(6).Value) / 100, "##0.00")
+                        If Len(SomeNo) > 8 Then SomeNo = Strings.Right(SomeNo, 8)
                         SomeNo = New String(" ", 8 - Len(SomeNo)) & SomeNo
                         LinStr = LinStr & SomeNo
                 End Select
