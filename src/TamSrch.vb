@@ -590,7 +590,7 @@ L0:
                             If Not IsDBNull(AdoRslt.Fields(AdoRslt.Fields.Count - 1).Value) AndAlso AdoRslt.Fields(AdoRslt.Fields.Count - 1).Value <> "" Then LinStr = LinStr + Mid(AdoRslt.Fields(AdoRslt.Fields.Count - 1).Value, Codes(10).FldStart(0), Codes(10).FldLen(0))
                         Case 3
                             'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.Fields(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                            If AdoRslt.Fields(7).Value <> "" Then LinStr = LinStr + Mid(AdoRslt.Fields(7).Value, Codes(10).FldStart(0), Codes(10).FldLen(0))
+                            If AdoRslt.Fields(7).Value <> "" Then LinStr = LinStr + AdoRslt.Fields(7).Value
                     End Select
                     LinStr = LinStr + Chr(9)
                 Next I
