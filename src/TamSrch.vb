@@ -93,7 +93,7 @@ Partial Public Class TamSrch
             WinPos(0, Pos).Top = 0
             WinPos(0, Pos).Left = 0
         End If
-        AdoRslt.Close()
+        If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
         AdoRslt = Nothing
         If Ergasia(9) <> 0 Then
             TamDt.Close()
@@ -127,6 +127,11 @@ Partial Public Class TamSrch
                     'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.Open. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                     AdoRslt.Open("Select Tam.*,Codes.Cline From Tam Left Outer Join Codes On '10'+Tam.Ttameio=Codes.Ccode Order By Tpaket", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly, -1)
             End Select
+            If AdoRslt.State = ADODB.ObjectStateEnum.adStateClosed Then
+                Gcode(9) = ""
+                Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf Exodos))
+                Exit Sub
+            End If
             SrchTxt.Text = ""
             ' After an edit (2) or a delete (3), the reopened recordset is positioned by the
             ' bookmark saved for the selected row, so FixGrd shows that record at the top.
