@@ -1,9 +1,10 @@
 ''' <summary>
 ''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J48's Ε3
 ''' file of a company whose accountant is one word, J76's payroll update of shifts starting at
-''' 06:00 and its roster from August, and J92's user tool bar after changes of user (Main's
-''' toolbar 13), the day sheet of ΔΕΗ hours (QuanetiaKat), and the time clock's attendance list
-''' (RolEnhm) of 12-hour punches, each run from its menu or button as the program opens it.
+''' 06:00 and its roster from August, J75's department copy, and J92's user tool bar after changes
+''' of user (Main's toolbar 13), the day sheet of ΔΕΗ hours (QuanetiaKat), and the time clock's
+''' attendance list (RolEnhm) of 12-hour punches, each run from its menu or button as the program
+''' opens it.
 ''' </summary>
 Public Class ShiftTests
     ''' <summary>Company's part-time employees 1 and 2 (StatementTests.Hire) with their other data (ErgRest).</summary>
@@ -118,6 +119,34 @@ Public Class ShiftTests
                 F.ActiveControl = F.Mon(1)
                 Press(F, Keys.F10)
                 Assert.Equal(153, CInt(Scalar("Select Count(*) From Kyliom1 Where Ccode='V5A' And TmCod='0001' And Kdate>='20220801' And Kdate<='20221231'")))
+            End Sub)
+    End Sub
+
+    ' Κυλιόμενα Ωράρια › Τμήματα Εταιρείας, copy of department Q6A (employee 1): under the code of
+    ' department Q6B the insert fails and Q6B keeps no employees; under the new code Q6C the copy has
+    ' employee 1.
+    <Fact>
+    Public Sub J75CopiesADepartmentsEmployeesOnlyUnderANewCode()
+        Run(Sub()
+                CompanyTests.NewCompany("Q6T", "ΤΜΗΜΑΤΑ Q6T")
+                Scomp = "Q6T"
+                EmployeeTests.AddRow("Ergaz", "Ccode='Q6T'", "Ecode='1'", "Eepon='ΒΑΡΔΙΑΣ'", "Eonoma='ΝΙΚΟΣ'")
+                For Each Code As String In {"Q6A", "Q6B"}
+                    EmployeeTests.AddRow("Tmima", "Ccode='Q6T'", "TmCod='" & Code & "'", "TmPer='ΤΜΗΜΑ " & Code & "'", "TmcDays=5", "TmeDays=5", "TmdCom='1111100'", "TmdErg='1111100'", "TmaOra1='06:00'", "TmeOra1='14:00'", "TmaOra2='14:00'", "TmeOra2='22:00'", "TmEnerg=1")
+                Next
+                EmployeeTests.AddRow("TmimaDet", "Ccode='Q6T'", "TmCod='Q6A'", "TmBardNo=0", "Ecode='1'")
+                ' As TmimaSrch's copy button opens it for the row of Q6A.
+                Ergasia(24) = 4
+                Gcode(24) = "Q6T".PadRight(10) & "Q6A"
+                Forms.TmimaDt.MdiParent = Forms.Main
+                Forms.TmimaDt.Show()
+                Dim F As TmimaDt = Forms.TmimaDt
+                TypeInto(F, F.Tmcod, "Q6B")
+                F.SaveBut.PerformClick()
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From TmimaDet Where Ccode='Q6T' And TmCod='Q6B'")))
+                TypeInto(F, F.Tmcod, "Q6C")
+                F.SaveBut.PerformClick()
+                Assert.Equal("1", Trim(Scalar("Select Ecode From TmimaDet Where Ccode='Q6T' And TmCod='Q6C'")))
             End Sub)
     End Sub
 
