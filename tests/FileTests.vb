@@ -86,6 +86,29 @@ Public Class FileTests
             End Sub)
     End Sub
 
+    ' J30's bank menu on an install whose serial lists no ProCredit: its fifth entry, Εξοδος,
+    ' leaves without writing a file.
+    <Fact>
+    Public Sub J30LeavesOnTheBankMenusExitWithoutProCredit()
+        Run(Sub()
+                PayrollTests.Hire("Q6P", "25,00", "50,00")
+                PayrollTests.Calculate("Q6P", 3)
+                EmployeeTests.AddRow("Codes", "Ccode='090066'", "Cline='ΤΡΑΠΕΖΑ Q6P'")
+                MisCon.Execute("Update Company Set Ctrap='0066',Ckrypt='0066' Where Ccode='Q6P'")
+                MisCon.Execute("Update CompRest Set TrapPelCod='12345',TrapKxp='99' Where Ccode='Q6P'")
+                MisCon.Execute("Update Ergaz Set Etrap='0066',EtrapLog='GR1601101250000000012300695' Where Ccode='Q6P'")
+                Scomp = "Q6P"
+                Dim W As WrtTrap20022 = Forms.WrtTrap20022
+                W.MdiParent = Forms.Main
+                W.Show()
+                W.Pperiod(0).CheckState = CheckState.Checked
+                Answer("", 5, 1)
+                Shown.Clear()
+                W.Button1.PerformClick()
+                Assert.Empty(Shown)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub J31WritesTheApdFileWithRecordsOfTheLayoutsBytes()
         Run(Sub()
