@@ -1,8 +1,9 @@
 ''' <summary>
 ''' The program's pick forms reaching their callers: the pick list (Lbscroll) and the codes search on
 ''' TrapDt's F3, the calendar (Lbcalendar) on ErgDatesDt's date pictures, the company search
-''' (LbCompSrch) grid, and the time clock's payroll update (RolEnhm) left free of a pick made in Ε9;
-''' J06's change form (LbCodesDt) as the codes search's Μεταβολή opens it.
+''' (LbCompSrch) and fund history (TamIstSrch) grids, and the time clock's payroll update (RolEnhm)
+''' left free of a pick made in Ε9; J06's change form (LbCodesDt) as the codes search's Μεταβολή
+''' opens it.
 ''' </summary>
 Public Class PickTests
     ' Μισθοδοσία/Εντ.Εισφορών/Παράμετροι Ταμείων: bank 0001's file layout, field picked with F3.
@@ -121,6 +122,27 @@ Public Class PickTests
                 Assert.Equal("ΑΝΑΖΗΤΗΣΗ Ε.Π.Ε.", Trim(S.Grd.Text))
                 S.Grd.Col = 3
                 Assert.Equal("Ναι", S.Grd.Text)
+            End Sub)
+    End Sub
+
+    ' Ταμεία › Ιστορικό, as TamDt's button opens it: a fund whose drachma amount of January 1995 is
+    ' 100.000,00 lists that month and the next.
+    <Fact>
+    Public Sub TamIstSrchListsADrachmaAmountOf100000()
+        Run(Sub()
+                EmployeeTests.AddRow("Tam", "Tcode='Q6Y'", "Tper='ΤΑΜΕΙΟ Q6Y'", "Ttameio='0001'")
+                EmployeeTests.AddRow("TamIst", "Icode='Q6Y'", "Ietos=1995", "Imonth=1", "Ieisf1=10000000")
+                EmployeeTests.AddRow("TamIst", "Icode='Q6Y'", "Ietos=1995", "Imonth=2")
+                Gcode(9) = "Q6Y"
+                Forms.TamIstSrch.MdiParent = Forms.Main
+                Forms.TamIstSrch.Show()
+                Application.DoEvents()
+                Dim S As TamIstSrch = Forms.TamIstSrch
+                S.Grd.Col = 1
+                S.Grd.Row = 1
+                Assert.Equal("1", S.Grd.Text)
+                S.Grd.Row = 2
+                Assert.Equal("2", S.Grd.Text)
             End Sub)
     End Sub
 
