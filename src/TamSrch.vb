@@ -553,6 +553,10 @@ L0:
             If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
             'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.BOF. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             If AdoRslt.BOF And AdoRslt.EOF Then
+                ' With no records every row's bookmark is set to 0, so no action uses an old one.
+                For I = 0 To 13
+                    RecNos(I) = 0
+                Next I
             Else
                 ' With no records GetNext is skipped and the grid shows only the headers.
                 GetNext()
