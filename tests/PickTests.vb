@@ -146,6 +146,31 @@ Public Class PickTests
             End Sub)
     End Sub
 
+    ' The same list after its only month is deleted there: Μεταβολή on the empty list opens nothing.
+    <Fact>
+    Public Sub TamIstSrchChangesNothingOnceItsOnlyMonthIsDeleted()
+        Run(Sub()
+                EmployeeTests.AddRow("Tam", "Tcode='Q6V'", "Tper='ΤΑΜΕΙΟ Q6V'", "Ttameio='0001'")
+                EmployeeTests.AddRow("TamIst", "Icode='Q6V'", "Ietos=1995", "Imonth=1")
+                Gcode(9) = "Q6V"
+                Forms.TamIstSrch.MdiParent = Forms.Main
+                Forms.TamIstSrch.Show()
+                Application.DoEvents()
+                Dim S As TamIstSrch = Forms.TamIstSrch
+                S.Grd.Row = 1
+                S.Tools.Items(3).PerformClick()
+                Forms.TamIstDt.SaveBut.PerformClick()
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From TamIst Where Icode='Q6V'")))
+                ' Back to the list, as closing TamIstDt activates it.
+                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S, {EventArgs.Empty})
+                Shown.Clear()
+                S.Grd.Row = 1
+                S.Tools.Items(2).PerformClick()
+                Assert.Empty(Shown)
+                Assert.DoesNotContain("TamIstDt", Application.OpenForms.Cast(Of Form).Select(Function(F) F.Name))
+            End Sub)
+    End Sub
+
     ' Ρολόι › Εισαγωγή Μισθοδοσίας, Ενημέρωση with no pick of its own, after Ε9 for January with
     ' employee 2 picked: both fixed-pay employees (Eroloi flag 1) punched in March.
     <Fact>
