@@ -1,10 +1,10 @@
 ''' <summary>
 ''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J48's Ε3
 ''' file of a company whose accountant is one word, J76's payroll update of shifts starting at
-''' 06:00 and its roster from August, J75's department copy, and J92's user tool bar after changes
-''' of user (Main's toolbar 13), the day sheet of ΔΕΗ hours (QuanetiaKat), and the time clock's
-''' attendance list (RolEnhm) of 12-hour punches, each run from its menu or button as the program
-''' opens it.
+''' 06:00 and its roster from August, J75's department copy, J64's hotel-staff programme saved
+''' with F10, and J92's user tool bar after changes of user (Main's toolbar 13), the day sheet of
+''' ΔΕΗ hours (QuanetiaKat), and the time clock's attendance list (RolEnhm) of 12-hour punches,
+''' each run from its menu or button as the program opens it.
 ''' </summary>
 Public Class ShiftTests
     ''' <summary>Company's part-time employees 1 and 2 (StatementTests.Hire) with their other data (ErgRest).</summary>
@@ -147,6 +147,26 @@ Public Class ShiftTests
                 TypeInto(F, F.Tmcod, "Q6C")
                 F.SaveBut.PerformClick()
                 Assert.Equal("1", Trim(Scalar("Select Ecode From TmimaDet Where Ccode='Q6T' And TmCod='Q6C'")))
+            End Sub)
+    End Sub
+
+    ' M.I.S. › Πρόγραμμα Εργασίας Ξενοδ/λων: "ΑΧ" typed into the first employee's programme and F10
+    ' pressed there; Χ is no shift letter, so the entry is cleared before it is stored.
+    <Fact>
+    Public Sub J64SavesNoProgrammeWithAWrongLetterOnF10()
+        Run(Sub()
+                CompanyTests.NewCompany("Q6H", "ΞΕΝΟΔΟΧΕΙΟ Q6H")
+                Scomp = "Q6H"
+                EmployeeTests.AddRow("Codes", "Ccode='01Q6H'", "Cline='ΡΕΣΕΨΙΟΝ'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='Q6H'", "Ecode='1'", "Eepon='ΥΠΑΛΛΗΛΟΣ'", "Eonoma='ΓΙΩΡΓΟΣ'", "Eeidik='Q6H'")
+                EmployeeTests.AddRow("ErgDates", "Ccode='Q6H'", "Ecode='1'", "Dpros='20210101'")
+                ProgramMenu(315)
+                Dim F As XenodDt = Forms.XenodDt
+                Application.DoEvents()
+                F.ActiveControl = F.Coraria(0)
+                F.Coraria(0).Text = "ΑΧ"
+                Press(F, Keys.F10)
+                Assert.Equal("", Trim(Scalar("Select ExOraria From Ergaz Where Ccode='Q6H' And Ecode='1'")))
             End Sub)
     End Sub
 
