@@ -120,6 +120,16 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' Κατάσταση ΤΣΑΥ: the employees' lines numbered from 1.
+    <Fact>
+    Public Sub J34NumbersTheTsayStatementsEmployees()
+        Run(Sub()
+                Insure("Q2A", "0008")
+                Statement(424).Button1.PerformClick()
+                Assert.Equal({"  1", "  2"}, Printed().Where(Function(L) L.Contains("ΕΡΓΑΖΟΜΕΝΟΣ")).Select(Function(L) L.Substring(0, 3)))
+            End Sub)
+    End Sub
+
     ' The same fund's file (Αρχείο): each employee's lines of wages and contributions.
     <Fact>
     Public Sub J34WritesTheTeayfeFile()
