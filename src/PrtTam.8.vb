@@ -115,8 +115,8 @@ Partial Public Class PrtTam
             Select Case Prtkin.IypalOrom
                 Case 0, 1
                     If Prtkin.Kdays <> 0 And (Prtkin.Kapod = 0 Or Prtkin.Kapod > 3) Then
-                        ' Kdays is scaled by 100 and Khmeres by 100000. For example, Iklash 4000
-                        ' and Kdays 2500 give 1,000.00.
+                        ' Iklash is a day's pay in cents, Kdays whole days and Khmeres thousandths of a
+                        ' day. For example, Iklash 4000 and Kdays 25 give 1,000.00.
                         Wstr = Format(Prtkin.Iklash * (Prtkin.Kdays / 100), "###,##0.00")
                     Else
                         Wstr = Format(Prtkin.Iklash * (Prtkin.Khmeres / 100000), "###,##0.00")
