@@ -250,9 +250,10 @@ Partial Public Class PrtTam
         GoTo GoOut
 ErrOut:
         VB.MsgBox(Err.Description, VB.MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
-        ' After an error the message is shown and execution continues with the next statement, so
-        ' a failure does not stop the run.
-        Resume Next
+        ' An error is shown and the export ends, closing the output file and the recordset.
+        FileClose(1)
+        If FsrcRec IsNot Nothing AndAlso FsrcRec.State <> ADODB.ObjectStateEnum.adStateClosed Then FsrcRec.Close()
+        Resume GoOut
 GoOut:
         FsrcRec = Nothing
         On Error GoTo 0
