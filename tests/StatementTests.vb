@@ -130,6 +130,21 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' Κατάσταση ΕΔΟΕΑΠ of a fund none of the paid employees has: the no-data message, and no
+    ' preview left open.
+    <Fact>
+    Public Sub J34EdoeapStatementWithoutFundLinesOpensNoPreview()
+        Run(Sub()
+                Insure("Q2B", "0014")
+                EmployeeTests.AddRow("Codes", "Ccode='10Q2E1'", "Cline='ΤΑΜΕΙΟ Q2E1'")
+                Dim P As PrtTam = Statement(423)
+                TypeInto(P, P.EidTam, "Q2E1")
+                P.Button1.PerformClick()
+                Assert.Equal({"Δεν υπάρχουν εγγραφές."}, Shown)
+                Assert.False(Application.OpenForms.OfType(Of Lbprint)().Any())
+            End Sub)
+    End Sub
+
     ' The same fund's file (Αρχείο): each employee's lines of wages and contributions.
     <Fact>
     Public Sub J34WritesTheTeayfeFile()
