@@ -145,6 +145,31 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' The same statement of an employee paid twice for March, ordinary pay with 100,00 of an
+    ' item declared under its own type (011), then leave pay: type 001 holds both payments less
+    ' that item, taken off once.
+    <Fact>
+    Public Sub J34EdoeapStatementTakesAnItemOfItsOwnTypeOffOnce()
+        Run(Sub()
+                Insure("Q2C", "0014")
+                MisCon.Execute("Delete From Kins Where Ccode='Q2C' And Ecode='2'")
+                ' The leave pay (Kapod 6), a copy of the ordinary pay.
+                MisCon.Execute("Create Table Q2K As Select * From Kins Where Ccode='Q2C'")
+                MisCon.Execute("Update Q2K Set Kapod=6")
+                MisCon.Execute("Insert Into Kins Select * From Q2K")
+                MisCon.Execute("Drop Table Q2K")
+                MisCon.Execute("Update Kins Set Kaxia02=10000 Where Ccode='Q2C' And Kapod=0")
+                Scomp = "Q2C"
+                Dim P As PrtTam = Statement(423)
+                TypeInto(P, P.EidTam, "0014")
+                P.Button1.PerformClick()
+                Dim Lines As String() = Printed()
+                Dim At As Integer = Array.FindIndex(Lines, Function(L) L.StartsWith("ΤΥΠΟΣ ΑΠΟΔΟΧΩΝ:      001"))
+                Assert.StartsWith("ΑΠΟΔΟΧΕΣ:                   2.700,00", Lines(At + 3))
+                Assert.StartsWith("ΕΙΣΦΟΡΕΣ ΑΣΦΑΛΙΣΜ.:            78,21", Lines(At + 4))
+            End Sub)
+    End Sub
+
     ' The same fund's file (Αρχείο): each employee's lines of wages and contributions.
     <Fact>
     Public Sub J34WritesTheTeayfeFile()
