@@ -170,6 +170,26 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' Αρχείο ΤΕΑ-ΕΑΠΑΕ-ΝΠΙΔ of an employee paid in March 100,00 of back pay for January with an
+    ' extra amount of 5,00: January's records hold 105,00 of pay.
+    <Fact>
+    Public Sub J34TeaFileAddsABackPaysExtraAmountOnce()
+        Run(Sub()
+                Insure("Q2D", "0014")
+                MisCon.Execute("Update Kins Set Kprim=10000 Where Ccode='Q2D' And Ecode='1'")
+                EmployeeTests.AddRow("KinsAna", "Ccode='Q2D'", "Ecode='1'", "Aetos=2022", "Amonth=3", "Atype=2", "Yapod=0", "Yetos=2022", "Ymonth=1", "Ymisthos=10000", "Ysposo=500", "YergazAx1=300", "YergodAx1=300")
+                Scomp = "Q2D"
+                Dim F As String = SaveAs("tea.xml")
+                Dim P As PrtTam = Statement(425)
+                TypeInto(P, P.EidTam, "0014")
+                P.Button2.PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                Dim X As New Xml.XmlDocument
+                X.LoadXml(File.ReadAllText(F))
+                Assert.Equal({"105,00", "105,00"}, X.SelectNodes("//SalaryContributionRecord[ContributionYearMonth='2022-01']/TotalSalary").Cast(Of Xml.XmlNode)().Select(Function(N) N.InnerText))
+            End Sub)
+    End Sub
+
     ' The same fund's file (Αρχείο): each employee's lines of wages and contributions.
     <Fact>
     Public Sub J34WritesTheTeayfeFile()
