@@ -157,7 +157,8 @@ Partial Public Class PrtTam
                 Wstr = Format$(Snum / 100, "##,##0.00")
                 If Len(Wstr) > 10 Then Wstr = New String("*", 10)
                 Wstr = New String(" ", 10 - Len(Wstr)) & Wstr
-                Lin = Lin & Wstr & New String(" ", 186 - Len(Lin))
+                Lin = Lin & Wstr
+                Lin = Lin & New String(" ", 186 - Len(Lin))
                 Prt.PutLine(Lin & "0    ", "")
             End If
             Prt.PutLine(New String(" ", 125) & New String(".", 10) & CStr(Val((Etos.Text))) & New String(" ", 10) & "0    ", "")
