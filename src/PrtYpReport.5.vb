@@ -85,7 +85,7 @@ Partial Public Class PrtYpReport
             ' when it has decimals.
             If Trim(Lbreport.Rep(FileNo - 1).FldLekt(FldNo - 1, 0)) <> "" Then
                 If Lbreport.Rep(FileNo - 1).FldDec(FldNo - 1) <> 0 Then
-                    Fnum = New String(" ", 10 - Len(Fnum)) & Fnum
+                    Fnum = New String(" ", Math.Max(0, 10 - Len(Fnum))) & Fnum
                 Else
                     Fnum = " " & Fnum
                 End If
