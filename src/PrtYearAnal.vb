@@ -567,6 +567,7 @@ Partial Public Class PrtYearAnal
         Else
             ' Message 18 is shown when no rows match.
             ErrMess(18, "", "", 0)
+            RstRslt.Close()
         End If
 
     End Sub
