@@ -92,6 +92,8 @@ Partial Public Class PrtTapit
                     End If
                     '*******************************END OF WRITE SUMS FOR NOT BROKEN LEVELS*****************
                     '********************************GET LAST transfer EIDIKOTISTIRIO***********************
+                    ' A company with no slot for the fund gets a zero number, not the previous one.
+                    ArMhtrCom = New String("0", 9)
                     For A = 0 To 9
                         ' Company.Camt, the last column, holds ten 24-character slots. Characters
                         ' 1 to 4 hold the fund code and 5 to 13 the company number; for slot 2
