@@ -193,12 +193,13 @@ Partial Public Class PrtTapit
                         For J = 0 To 99
                             If NewKin.KtamCod(I) = TamApod(J) And Trim(NewKin.KtamCod(I)) <> "" And (NewKin.KergazAx(I, 0) + NewKin.KergodAx(I, 0) + NewKin.KergazAx(I, 1) + NewKin.KergodAx(I, 1) <> 0) Then
                                 Call SumOne_WrtTAPIT(FoundRow, FoundCom, NewKin, RstRslt, BankErg, BankAsf, Bank, ArMhtrErg, Posost)
+                                PrevI = I
                             End If
                         Next J
                     Next I
 
-                    ' Kept so that a later row whose own entry fails to load writes this type-6
-                    ' entry instead.
+                    ' Kept, with its fund slot in PrevI, so that a later row whose own entry fails to
+                    ' load writes this type-6 entry instead.
                     PrevPrtKin = NewKin
 PrevCont:
                 End If
