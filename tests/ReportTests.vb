@@ -156,6 +156,22 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ' Εκτυπώσεις/Μισθοδοσία/Ετήσια Ανάλυση Αποδοχών (J27) of a year without payroll, printed twice:
+    ' message 18 each time.
+    <Fact>
+    Public Sub J27PrintsAYearWithoutPayrollTwice()
+        Run(Sub()
+                Scomp = ""
+                ProgramMenu(232)
+                Dim F As PrtYearAnal = Forms.PrtYearAnal
+                F.Etos.Text = "1999"
+                F.Button1.PerformClick()
+                F.Button1.PerformClick()
+                NoneUnhandled()
+                Assert.Equal({"Δεν υπάρχουν εγγραφές.", "Δεν υπάρχουν εγγραφές."}, Shown)
+            End Sub)
+    End Sub
+
     ' J72's Μισθοδοτική Κατάσταση of an employee with one earnings item (overtime) and an advance in
     ' the fourth slot, more advances than lines: the advance gets a line of its own and is summed
     ' for the employee and the project.
