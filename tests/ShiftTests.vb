@@ -171,6 +171,29 @@ Public Class ShiftTests
     End Sub
 
     ''' <summary>The login (Lbenter) that Main's activation opens, answered with the password Pass.</summary>
+    ' Κυλιόμενα Ωράρια › Εκτύπωση Προγράμματος from August: the end month proposed is December (not
+    ' March, the working date's, before the start), so the roster prints the days of August to
+    ' December.
+    <Fact>
+    Public Sub J76PrintsARosterFromAugustToDecember()
+        Run(Sub()
+                CompanyTests.NewCompany("Q3T", "ΒΑΡΔΙΕΣ Q3T")
+                EmployeeTests.AddRow("Ergaz", "Ccode='Q3T'", "Ecode='1'", "Eepon='ΕΠΩΝΥΜΟ'", "Eonoma='ΟΝΟΜΑ'")
+                EmployeeTests.AddRow("Tmima", "Ccode='Q3T'", "TmCod='0001'", "TmPer='ΠΡΩΙΝΗ'", "TmaOra1='06:00'", "TmeOra1='14:00'", "TmEnerg=1")
+                EmployeeTests.AddRow("TmimaDet", "Ccode='Q3T'", "TmCod='0001'", "TmBardNo=0", "Ecode='1'")
+                EmployeeTests.AddRow("Kyliom2", "Ccode='Q3T'", "TmCod='0001'", "Ecode='1'", "Kyear=2022", "Kprg12='" & New String("Α"c, 31) & "'")
+                Scomp = "Q3T"
+                ProgramMenu(702)
+                Dim F As PrtTm = Forms.PrtTm
+                TypeInto(F, F.Mon(0), "8")
+                F.ActiveControl = F.Mon(1)
+                F.Button1.PerformClick()
+                Dim Lines() As String = CType(Preview("PrtLines"), String())
+                Assert.Contains(Lines, Function(L) L IsNot Nothing AndAlso L.Contains("Δεκέμβριος"))
+                Assert.Contains(Lines, Function(L) L IsNot Nothing AndAlso L.StartsWith("ΕΠΩΝΥΜΟ ΟΝΟΜΑ") And L.Contains("Α Α Α"))
+            End Sub)
+    End Sub
+
     Friend Shared Function Login(ByVal Pass As String) As Func(Of Form, Boolean)
         Return Function(D As Form)
                    Dim L As Lbenter = TryCast(D, Lbenter)
