@@ -109,6 +109,29 @@ Public Class FileTests
             End Sub)
     End Sub
 
+    ' Εργασίες Τραπεζών › Αρχείο Μισθοδοσίας (J29) with a layout whose header holds the sequence
+    ' number, 123, in a 2-character slot, then a line of each employee's amount: the header holds
+    ' the number's last two digits.
+    <Fact>
+    Public Sub J29WritesTheLastDigitsOfALongSequenceNumber()
+        Run(Sub()
+                PayrollTests.Hire("Q3B", "25,00", "50,00")
+                PayrollTests.Calculate("Q3B", 3)
+                EmployeeTests.AddRow("Codes", "Ccode='09Q3BK'", "Cline='ΤΡΑΠΕΖΑ Q3B'")
+                EmployeeTests.AddRow("Trap", "Tcode='Q3BK'", "Tfile='Q3B.TXT'", "Taano=123", "Tline11='04000102'", "Tline21='12000110'")
+                EmployeeTests.AddRow("Trap1", "Tcode='Q3BK'")
+                MisCon.Execute("Update Ergaz Set Etrap='Q3BK' Where Ccode='Q3B'")
+                Scomp = "Q3B"
+                ProgramMenu(451)
+                Dim T As PrtTrapApod = Forms.PrtTrapApod
+                T.Pperiod(0).CheckState = CheckState.Checked
+                Answer("", 1)
+                File.Delete(Path.Combine(Folder, "Q3B.TXT"))
+                T.Button1.PerformClick()
+                Assert.Equal("23", Lines("Q3B.TXT")(0))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub J31WritesTheApdFileWithRecordsOfTheLayoutsBytes()
         Run(Sub()
