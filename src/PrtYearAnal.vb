@@ -437,9 +437,9 @@ Partial Public Class PrtYearAnal
                     If Kin.KposDec = 0 Then
                         PosEisf = 0
                         ' In a partial first month, for a start on day 11 of a 30-day month, the
-                        ' factor is 1 - (30 - 11) / 30 = 11/30.
+                        ' factor is 1 - (30 - 11 + 1) / 30 = 10/30.
                         If Kin.Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then
-                            PosEisf = 1 - (GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) - DateAndTime.Day(GlComp.CsynApo)) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
+                            PosEisf = 1 - (GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
                         End If
                         ' In a partial last month, for an end on day 20 of a 30-day month, the
                         ' factor is 1 - 20/30 = 1/3.
