@@ -117,11 +117,12 @@ Partial Public Class PrtTam
                         WrtSums_WrtTAISYT(ApodTyp, ArMhtrCom, L, AdDays, AdApods, AdEisf)
                         Transfer_WrtTAISYT(NewKin)
                     End If
+                    ' A company with no slot for the fund gets a zero number, not the previous one.
+                    ArMhtrCom = New String("0", 9)
                     For K = 0 To 9
                         ' The last field (Camt) holds up to 10 slots of 24 characters. The first 4
                         ' characters of a slot are compared with the fund code, and the next 9 are
                         ' the company's number, zero-padded, e.g. "12345" becomes "000012345".
-                        ' With no match the previous value stays.
                         If EidTam.Text = Mid(RstRslt.Fields(RstRslt.Fields.Count - 1).Value, K * 24 + 1, 4) Then
                             ArMhtrCom = Trim(Mid(RstRslt.Fields(RstRslt.Fields.Count - 1).Value, K * 24 + 5, 9))
                             ArMhtrCom = New String("0", 9 - Len(ArMhtrCom)) & ArMhtrCom
