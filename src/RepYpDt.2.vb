@@ -116,7 +116,7 @@ Partial Public Class RepYpDt
         ' F3 in KeyPr marks a return from a lookup window; ScrSel 0 or a blank Gcode entry means
         ' nothing was picked and the current value stays.
         If KeyPr = System.Windows.Forms.Keys.F3 Then
-            Select Case Me.ActiveControl.Name
+            Select Case Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)
                 Case "Rfilt"
                     If Trim(Gcode(21)) <> "" Then
                         Rfilt.Text = Trim(Gcode(21))

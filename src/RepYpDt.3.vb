@@ -56,7 +56,7 @@ Partial Public Class RepYpDt
             Case System.Windows.Forms.Keys.Insert
                 eventArgs.Handled = True
                 Dim ICur As Short
-                If Me.ActiveControl.Name = "Oflds" And Trim(Oflds(2).Text) = "" Then
+                If VB.Left(Me.ActiveControl.Name, 5) = "Oflds" And Trim(Oflds(2).Text) = "" Then
                     ICur = Oflds.GetIndex(Me.ActiveControl)
                     ' Runs only while the third order field is empty. Copies from the cursor
                     ' towards index 2, walking downward so nothing is overwritten before it is
@@ -67,7 +67,7 @@ Partial Public Class RepYpDt
                     Next
                     Oflds(ICur).Text = ""
                 End If
-                If Me.ActiveControl.Name = "Fflds" And DtRep.RfileNo(29) = 0 Then
+                If VB.Left(Me.ActiveControl.Name, 5) = "Fflds" And DtRep.RfileNo(29) = 0 Then
                     ICur = Fflds.GetIndex(Me.ActiveControl)
                     Dim ICurAbs As Byte
                     ' Writes the visible page into DtRep first, so edits not yet saved are shifted
@@ -106,7 +106,7 @@ Partial Public Class RepYpDt
             Case System.Windows.Forms.Keys.Delete
                 eventArgs.Handled = True
                 Dim ICur As Short
-                If Me.ActiveControl.Name = "Oflds" Then
+                If VB.Left(Me.ActiveControl.Name, 5) = "Oflds" Then
                     ICur = Oflds.GetIndex(Me.ActiveControl)
                     If ICur <> 2 Then
                         ' Pulls later order fields up over the deleted one. The third field is
@@ -117,7 +117,7 @@ Partial Public Class RepYpDt
                     End If
                     Oflds(2).Text = ""
                 End If
-                If Me.ActiveControl.Name = "Fflds" Then
+                If VB.Left(Me.ActiveControl.Name, 5) = "Fflds" Then
                     ICur = Fflds.GetIndex(Me.ActiveControl)
                     Dim ICurAbs As Byte
                     SaveDets()
@@ -159,7 +159,7 @@ Partial Public Class RepYpDt
                 If Rfile.SelectedIndex = -1 Then Exit Sub
                 Dim L, T As Short
                 Dim ICur As Short
-                Select Case Me.ActiveControl.Name
+                Select Case VB.Left(Me.ActiveControl.Name, 5)
                     Case "Rfilt"
                         RepFiltSrch.MdiParent = Main
                         RepFiltSrch.Show()
