@@ -67,7 +67,7 @@ Partial Public Class YpOaed
     End Sub
 
     Private Sub YpOaed_FormClosing(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        AdoRslt.Close()
+        If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
         AdoRslt = Nothing
     End Sub
 	
@@ -79,11 +79,11 @@ Partial Public Class YpOaed
         If Me.WindowState = FormWindowState.Minimized Then
             Exit Sub
         End If
-        ' The first Close runs before the recordset was ever opened and errors; Resume Next skips
-        ' that line and continues.
+        ' Close is skipped while the recordset is not open, as on the first activation. An error
+        ' is shown, and the activation right after the message skips the reload.
         On Error GoTo L0
         If Reload Then
-            AdoRslt.Close()
+            If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
             AdoRslt.Open("Select * From YpOaed Order By OaedCode", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
             FixGrd()
         End If
@@ -93,7 +93,8 @@ Partial Public Class YpOaed
         On Error GoTo 0
         Exit Sub
 L0:
-        Resume Next
+        Reload = False
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 	
 	Private Sub YpOaed_KeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
