@@ -66,27 +66,28 @@ Public Class YpSepe
     End Sub
 
 	Private Sub YpSepe_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-		AdoRslt.Close()
+		If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 		AdoRslt = Nothing
 	End Sub
 	Private Sub YpSepe_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-		' Errors are skipped: on the first activation the recordset has never been opened, so
-		' Close fails.
+		' Close is skipped while the recordset is not open, as on the first activation. An error
+		' is shown, and the activation right after the message skips the reload.
 		On Error GoTo L0
         If Reload Then
-			AdoRslt.Close()
+			If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
             AdoRslt.Open("Select * From YpSepe Order By SepeCode", Lbmodule.MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
 			FixGrd()
 		End If
-		' Reload is set back to True, so only the activation right after printing skips the
-		' refresh.
+		' Reload is set back to True, so only the activation right after printing or after an
+		' error message skips the refresh.
 		Reload = True
 		SrchTxt.Focus()
 		On Error GoTo 0
 		Exit Sub
 L0: 
-		Resume Next
+		Reload = False
+		MsgBox(Err.Description, MsgBoxStyle.Exclamation)
 	End Sub
 	
 	Private Sub YpSepe_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
