@@ -125,7 +125,7 @@ Public Class YpoxrSrch
                 Strsql = Strsql & "Order By Ypoxr.Yafm"
             End If
             '# Open recordset
-            Lbl.Item(0).Text = "Επώνυμο:"
+            If Index = 0 Then Lbl.Item(0).Text = "Επώνυμο:" Else Lbl.Item(0).Text = "Α.Φ.Μ.:"
 
             AdoRslt.Open(Strsql, MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
             SrchTxt.Text = ""
