@@ -234,6 +234,7 @@ L0:
         '# Check for records
         If AdoRslt.RecordCount <= 0 Then
             Call ErrMess(18, "", "", 0)
+            Reload = True
             Exit Sub
         End If
         Lb.MdiParent = Main
