@@ -619,7 +619,8 @@ L0:
                     Call PrtData()
                 Case 5
                     Call Antigrafh()
-                ' This also catches 0 (popup dismissed), so dismissing the menu closes the form.
+                ' 0 means the popup was dismissed, so nothing happens.
+                Case 0
                 Case Else  ' Quit
                     Gcode(43) = ""
                     Call Exodos()
