@@ -179,6 +179,26 @@ Public Class FileTests
             End Sub)
     End Sub
 
+    ' Μερίσματα › Αρχείο Βεβαιώσεων Αποδοχών (YpoxrFl) for a company with a one-word name, a
+    ' father's name and no street: record 1 keeps the name's 27 columns and the street's 16, so
+    ' the postcode stays at column 93.
+    <Fact>
+    Public Sub J44WritesTheCompanyRecordOfAOneWordNameWithNoStreet()
+        Run(Sub()
+                CompanyTests.NewCompany("Q71", "ΜΕΡΙΣΜΑΤΑ")
+                MisCon.Execute("Update Company Set Cpateras='ΓΕΩΡΓΙΟΣ',Codos='',Ctk='18531' Where Ccode='Q71'")
+                EmployeeTests.AddRow("Ypoxr", "Ccode='Q71'", "Yafm='123456783'", "Yepon='ΜΕΤΟΧΟΣ'", "Yposo=100000")
+                Scomp = "Q71"
+                Answer(Path.Combine(Folder, "Q71.JL10"))
+                File.Delete(Path.Combine(Folder, "Q71.JL10"))
+                Forms.YpoxrFl.MdiParent = Forms.Main
+                Forms.YpoxrFl.Show()
+                Forms.YpoxrFl.Button1.PerformClick()
+                Dim Jl10 As String() = Lines("Q71.JL10")
+                Assert.Equal("18531", Mid(Jl10(1), 93, 5))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub J50WritesTheWorkingStatusChangesAsUtf8Xml()
         Run(Sub()
