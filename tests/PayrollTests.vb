@@ -82,6 +82,24 @@ Public Class PayrollTests
             End Sub)
     End Sub
 
+    ' An advance below one, typed with the decimal comma, goes into the new entry.
+    <Fact>
+    Public Sub J20StoresAnAdvanceBelowOne()
+        Run(Sub()
+                Hire("Q72", "25,00", "50,00")
+                Dim Y As YpolMis = Forms.YpolMis
+                Y.Show()
+                TypeInto(Y, Y.Ccode(0), "Q72")
+                TypeInto(Y, Y.Ccode(1), "Q72")
+                TypeInto(Y, Y.Etos, "2022")
+                TypeInto(Y, Y.Mon, "3")
+                TypeInto(Y, Y.Prokat, "0,50")
+                Y.Button1.PerformClick()
+                Y.Close()
+                Assert.Equal(50, CInt(Kins("Q72", "Kprokat1")))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub J20RecalculatesAnEntryAfterARaise()
         Run(Sub()
