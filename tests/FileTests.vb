@@ -1,8 +1,8 @@
 ''' <summary>
 ''' The text files the program writes and reads with FileOpen, in the code page of Greek Windows
 ''' (1253), as TextFiles.FileOpen gives them under Mono: J30's SEPA file, J31's ΑΠΔ file, J50's
-''' ΕΡΓΑΝΗ XML, J42's earnings certificates file, J12's bank layout export and import, J09's agreement
-''' text.
+''' ΕΡΓΑΝΗ XML, J42's earnings certificates file, J44's dividends' certificates file, J38's
+''' single payment authority XML, J12's bank layout export and import, J09's agreement text.
 ''' </summary>
 Public Class FileTests
     Private Shared ReadOnly Greek As Text.Encoding = Text.Encoding.GetEncoding(1253)
@@ -196,6 +196,26 @@ Public Class FileTests
                 Forms.YpoxrFl.Button1.PerformClick()
                 Dim Jl10 As String() = Lines("Q71.JL10")
                 Assert.Equal("18531", Mid(Jl10(1), 93, 5))
+            End Sub)
+    End Sub
+
+    ' Αρχείο Ενιαίας Αρχής Πληρωμών (Eap) for March 2022 of an employee paid 1250,00 and an
+    ' allowance of 100,00 with no ΚΑΕ of its own: the allowance is counted once in the gross.
+    <Fact>
+    Public Sub J38CountsAnAllowanceOnceInTheGross()
+        Run(Sub()
+                PayrollTests.Hire("Q73", "25,00", "50,00")
+                PayrollTests.Calculate("Q73", 3)
+                MisCon.Execute("Update Kins Set KepidAxia1=10000 Where Ccode='Q73'")
+                EmployeeTests.AddRow("ErgRest", "Ccode='Q73'", "Ecode='1'")
+                Scomp = "Q73"
+                ProgramMenu(256)
+                Dim E As Eap = Forms.Eap
+                TypeInto(E, E.Mon, "3")
+                Answer(Path.Combine(Folder, "Q73.xml"))
+                File.Delete(Path.Combine(Folder, "Q73.xml"))
+                E.Tools.Items(0).PerformClick()
+                Assert.Contains("<gr amount=""1350.00"" kae=""0211"" code=""1""/>", Utf8Xml("Q73.xml"))
             End Sub)
     End Sub
 
