@@ -1,7 +1,7 @@
 Public Class InterApdIka
     Private ApdType As Byte, ApoMhn As Short, EosMhn As Short
     Private Etos As Short, Zord As Byte, Buffer As String
-    Private CntNo As Byte, FrstPg As Boolean, FrstTm As Boolean
+    Private CntNo As Byte, FrstPg As Boolean, FrstTm As Boolean, LgnSnt As Boolean
     Private ElemArr() As EO.WebBrowser.DOM.Element, Elem As EO.WebBrowser.DOM.Element
     '**************************************************************
     '** Diataksi toy Z order ton WebControls
@@ -58,7 +58,7 @@ Public Class InterApdIka
         ' The form is 4/5 of Main's height, plus one button height, plus 40 twips.
         Me.Height = VB6.TwipsToPixelsY(4 * VB6.PixelsToTwipsY(Main.Height) / 5 + VB6.PixelsToTwipsY(ExitBut.Height) + 40)
         '** Arxikopoiisi metavlitwn
-        FrstPg = False : FrstTm = True : CntNo = 0
+        FrstPg = False : FrstTm = True : CntNo = 0 : LgnSnt = False
         Zord = 0 : FixOrder()
         '** Anadiksi trexontos web control
         WebCtrl.Focus()
@@ -128,7 +128,8 @@ FileNotFound:
     '***************************************************************************************
     Private Sub WebView_LoadCompleted(ByVal sender As Object, ByVal e As EO.WebBrowser.LoadCompletedEventArgs) Handles WebView.LoadCompleted
         On Error GoTo ElemNotFound
-        If WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" Then
+        If WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" And Not LgnSnt Then
+            LgnSnt = True
             ' Backslashes are escaped before quotes so the inserted value stays inside the
             ' single-quoted script string. Escaping quotes first would double the backslash added
             ' for each quote.
