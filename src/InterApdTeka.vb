@@ -8,7 +8,7 @@ Partial Friend Class InterApdTeka
 	Dim Zord As Byte
 	Dim Buffer As String
 	Dim CntNo As Byte
-	Dim FrstPg, FrstTm As Boolean
+	Dim FrstPg, FrstTm, LgnSnt As Boolean
     Dim ElemArr() As EO.WebBrowser.DOM.Element
     Dim Elem As EO.WebBrowser.DOM.Element
 	
@@ -66,6 +66,7 @@ Partial Friend Class InterApdTeka
 		Me.Height = VB6.TwipsToPixelsY(4 * (VB6.PixelsToTwipsY(Norneto.Main.Height)) / 5 + VB6.PixelsToTwipsY(ExitBut.Height) + 40)
 		FrstPg = False
 		FrstTm = True
+		LgnSnt = False
 		CntNo = 0
 		Zord = 0
 		FixOrder()
@@ -131,7 +132,8 @@ trylooopend:
 
         On Error GoTo errTry
 
-        If Me.WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" Then
+        If Me.WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" And Not LgnSnt Then
+            LgnSnt = True
             ' Backslashes are escaped before quotes, so the backslashes added in front of quotes
             ' are not doubled again. This keeps the value intact inside the single-quoted script
             ' string.
