@@ -8,6 +8,7 @@ Public Class InterTekaIka
 	Dim CntNo As Byte 'Counter for Fngrs
 	Dim FrstPg As Boolean 'First time function executed
 	Dim FrstTm As Boolean 'checking if it is the firs Time of function execution
+	Dim LgnSnt As Boolean
     Dim ElemArr() As EO.WebBrowser.DOM.Element 'Diff Input items
     Dim Elem As EO.WebBrowser.DOM.Element 'A single input item
 
@@ -66,6 +67,7 @@ Public Class InterTekaIka
         Me.Height = VB6.TwipsToPixelsY(4 * VB6.PixelsToTwipsY(Main.Height) / 5 + VB6.PixelsToTwipsY(ExitBut.Height) + 40)
         FrstPg = False
         FrstTm = True
+        LgnSnt = False
         CntNo = 0
         Zord = 0
         FixOrder()
@@ -135,7 +137,8 @@ Err_Handler:
     Private Sub WebView_LoadCompleted(ByVal sender As Object, ByVal e As EO.WebBrowser.LoadCompletedEventArgs) Handles WebView.LoadCompleted
         On Error GoTo Err_Handler
         'Make the javascript calls to fill the User and Password and submit
-        If WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" Then
+        If WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" And Not LgnSnt Then
+            LgnSnt = True
             ' Backslashes must be escaped before quotes; reversing the order would double the
             ' backslash added for each quote and break the script string.
             WebView.EvalScript("document.getElementsByName('j_username')[0].value = '" & Trim(IIf(Not OikApd, IkaCode, OikIcode)).Replace("\", "\\").Replace("'", "\'") & "';")
