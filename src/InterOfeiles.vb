@@ -17,6 +17,7 @@ Partial Public Class InterOfeiles
     Dim KeyPr As Short
 
     Dim CapsLock As Boolean
+    Dim LgnSnt As Boolean
 
     Private ElemArr() As Element
 
@@ -130,6 +131,7 @@ Partial Public Class InterOfeiles
     End Sub
     Private Sub SendData()
         On Error GoTo Err_Handler
+        LgnSnt = False
         WebView.LoadUrl("https://apps.ika.gr/eDebtor/faces/secure/index.xhtml")
         GoTo Exit_Handler
 Err_Handler:
@@ -154,8 +156,9 @@ Exit_Handler:
         On Error GoTo Err_Handler
 
         ' Credentials are filled in only when the loaded page is the login page, not the debt page
-        ' requested by SendData.
-        If WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" Then
+        ' requested by SendData, and once a send, so a rejected sign-in is not sent again.
+        If WebView.Url = "https://apps.ika.gr/eAccess/login.xhtml" And Not LgnSnt Then
+            LgnSnt = True
             ' Backslashes are doubled before quotes are escaped, so the value stays inside the
             ' single-quoted script string. Reversing the order would double the backslash added in
             ' front of each quote.
