@@ -1,8 +1,9 @@
 ''' <summary>
 ''' The text files the program writes and reads with FileOpen, in the code page of Greek Windows
-''' (1253), as TextFiles.FileOpen gives them under Mono: J30's SEPA file, J31's ΑΠΔ file, J50's
-''' ΕΡΓΑΝΗ XML, J42's earnings certificates file, J44's dividends' certificates file, J38's
-''' single payment authority XML, J12's bank layout export and import, J09's agreement text.
+''' (1253), as TextFiles.FileOpen gives them under Mono: J30's SEPA file and its bank menu's
+''' Εξοδος, J29's bank file, J31's ΑΠΔ file, J50's ΕΡΓΑΝΗ XML, J42's earnings certificates file,
+''' J44's dividends' certificates file, J38's single payment authority XML, J12's bank layout
+''' export and import, J09's agreement text.
 ''' </summary>
 Public Class FileTests
     Private Shared ReadOnly Greek As Text.Encoding = Text.Encoding.GetEncoding(1253)

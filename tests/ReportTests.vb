@@ -7,7 +7,8 @@
 ''' Also J42's tax differences (CheckFOR) over companies whose employees share a code, and J57's
 ''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date, and J25's earnings statement
 ''' (PrtKatApod) over a period across the year end, the detailed ΠΥΣΔΕ declaration (QuanetiaApd),
-''' and a report definition (RepYpDt) entered under a code already saved.
+''' a report definition (RepYpDt) entered under a code already saved, and J27's yearly analysis
+''' (PrtYearAnal) printed twice for a year without payroll.
 ''' </summary>
 Public Class ReportTests
     ''' <summary>A company saved through J01 with employee 1, as the reports below read them.</summary>
