@@ -14,7 +14,6 @@ Public Class QuanetiaApd
     Private OneCnt As Byte             'για ελεγχο εκτυπωσης
     Private FldCnt As Short            'ελεγχος πεδιων
     Private KeysEnable As Boolean      'enable/disable ελεγχου πλήκτρων
-    Private ExpOpen As Boolean         'file number 1 opened by PutFrstPg
     Private Sub Etos_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Etos.Enter
         Etos.SelectionStart = 0
         Etos.SelectionLength = Etos.MaxLength
@@ -968,8 +967,7 @@ lab10:
             ' Back to the first row: PutFrstPg reads the employer columns from it, and the group
             ' loop starts there.
             Rslt.MoveFirst()
-            Call PutFrstPg(Rslt, Sums)
-            If ExpOpen = False Then
+            If Not PutFrstPg(Rslt, Sums) Then
                 Rslt.Close()
                 Exit Sub
             End If
@@ -1133,13 +1131,12 @@ lab10:
         FileClose(1)
         If Rslt.State <> 0 Then Rslt.Close()
     End Sub
-    Private Sub PutFrstPg(ByRef Rslt As ADODB.Recordset, ByRef Sums() As Integer)
+    Private Function PutFrstPg(ByRef Rslt As ADODB.Recordset, ByRef Sums() As Integer) As Boolean
         Dim s, r As String
         ' FlExtName is set before GetFile is called. When GetFile returns False, this record is
-        ' not written.
+        ' not written and False is returned.
         FlExtName = "C:\CSL01"
-        ExpOpen = GetFile(LbEktyp.CompCode, "")
-        If ExpOpen = False Then Exit Sub
+        If GetFile(LbEktyp.CompCode, "") = False Then Return False
         ' File number 1 stays open across all PutOne calls and is closed only by PutLastPg, after
         ' the EOF line. LockWrite keeps other writers out while it is open.
         FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite, -1)
@@ -1208,8 +1205,8 @@ lab10:
         s = s & Format(Sdate, "ddMMyyyy")
         s = s & Space(414 - Len(s))
         PrintLine(1, s)
-
-    End Sub
+        Return True
+    End Function
     Private Sub PutLastPg()
         ' This is the closing line of the file. It is followed by closing file number 1, which
         ' PutFrstPg opened.
