@@ -331,10 +331,6 @@ L0:
                 Next I
                 AdoRslt.MoveNext()
             Loop Until AdoRslt.EOF
-            If RecNos(13) <> 0 Then
-                AdoRslt.Bookmark = RecNos(13)
-                AdoRslt.MoveNext()
-            End If
             Prt.FixTitles("Ευρετήριο Reports", 0, False)
             Prt.FixTitles("Κωδικός|Περιγραφή                     |Τίτλος                                            |Πεδίο Ταξινόμησης     |", 1, True)
             Prt.FixTitles("       |Πεδία Εκτύπωσης                                                                                         |", 2, True)

@@ -385,7 +385,6 @@ L0:     MsgBox(VB.Err.Number & " " & VB.Err.Description, MsgBoxStyle.Critical, "
                 AdoRslt.MoveNext()
                 If AdoRslt.EOF Then Exit Do
             Loop
-            If RecNos(13) <> 0 Then AdoRslt.Bookmark = RecNos(13) : AdoRslt.MoveNext()
             Eyret.FixTitles("Ευρετήριο Υπολογιζόμενων Reports", 0, False)
             Eyret.FixTitles("Κωδικός|Περιγραφή                     |Τίτλος                                            |Αρχείο          |Φίλτρο|", 1, True)
             Eyret.FixTitles("       |Πάγια Ταξινόμηση    |Υποσ.|Προσωρινή Ταξινόμηση                                          |Υποσ.|Σειρά    |", 2, True)

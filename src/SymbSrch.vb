@@ -290,10 +290,6 @@ L0:
 				Prt.PutLine(AdoRslt.Fields(0).Value & New String(" "c, 8 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(2).Value & New String(" "c, 8 - Len(AdoRslt.Fields(2).Value)) & AdoRslt.Fields(1).Value & New String(" "c, 70 - Len(AdoRslt.Fields(1).Value)) & "1    ", "")
 				AdoRslt.MoveNext()
 			Loop Until AdoRslt.EOF
-			If RecNos(13) <> 0 Then
-				AdoRslt.Bookmark = RecNos(13)
-				AdoRslt.MoveNext()
-			End If
 			Prt.FixTitles("Ευρετήριο Συμβάσεων", 0, False)
 			Prt.FixTitles("Σύμβαση|Πίνακας|Περιγραφή                                                            |", 1, True)
 			Prt.Initprint(86, 2, 0, 0, True, True, False, "", "Demo Company Ltd", "")

@@ -442,10 +442,6 @@ Err_:
                 AdoRslt.MoveNext()
 
             Loop Until AdoRslt.EOF
-            If RecNos(13) <> 0 Then
-                AdoRslt.Bookmark = RecNos(13)
-                AdoRslt.MoveNext()
-            End If
 
             Dim T1 As String = "Ευρετήριο Υποκαταστημάτων Εταιρειών"
 
