@@ -149,9 +149,9 @@ DtlErr: MsgBox(Err.Number & " " & Err.Description, vbCritical, "ΠΡΟΣΟΧΗ !
                 If Vscr.Value - 15 >= 0 Then Vscr.Value = Vscr.Value - 15 Else Vscr.Value = 0
             Case System.Windows.Forms.Keys.PageDown
                 eventArgs.Handled = True
-                ' Value stays within 0..15. An overshoot goes to 15, which is Maximum -
-                ' LargeChange + 1, the last position the bar itself reaches.
-                If Vscr.Value + 15 <= 15 Then Vscr.Value = Vscr.Value + 15 Else Vscr.Value = 15
+                ' The bar goes to 15, which is Maximum - LargeChange + 1, the last position the bar
+                ' itself reaches.
+                Vscr.Value = 15
             Case System.Windows.Forms.Keys.Escape
                 eventArgs.Handled = True
                 ExitBut_Click(ExitBut, New System.EventArgs())
