@@ -250,7 +250,6 @@ Friend Class SumOikAna
         Dim RstX As New ADODB.Recordset
         Dim RstA As New ADODB.Recordset
         Dim Xroma As Byte
-        Dim RsltOpen As Boolean
 
         If Not Demo() Then Exit Sub
         Call Kin.Initialize()
@@ -281,7 +280,6 @@ Friend Class SumOikAna
                 If Val(Etos.Text) > RstX.Fields(2).Value Or Val(Etos.Text) = RstX.Fields(2).Value And Val(Mon.Text) > RstX.Fields(3).Value Then
                     Lcodos = "Select * From Ergaz Where Eoikodom=1 And Ccode='" & SqlStr(RstX.Fields(0).Value) & "' Order By Ccode,Ecode"
                     RstRslt.Open(Lcodos, MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
-                    RsltOpen = True
                     If RstRslt.RecordCount > 0 Then
                         RstRslt.MoveFirst()
                         ' The progress bar is sized per company and reset to 0 after each one.
@@ -382,7 +380,6 @@ Friend Class SumOikAna
                         Loop Until RstRslt.EOF
                     End If
                     RstRslt.Close()
-                    RsltOpen = False
                 Else
                     MsgBox("Δεν επιτρέπονται μεταβολές στο επιλεγμένο διάστημα." & ControlChars.NewLine & _
                     "Εταιρεία: " & RstX.Fields(0).Value & " " & RstX.Fields(1).Value, MsgBoxStyle.Exclamation, "ΠΡΟΣΟΧΗ")
@@ -402,7 +399,7 @@ L0:
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         End If
-        If RsltOpen AndAlso Not IsNothing(RstRslt) Then RstRslt.Close()
+        If Not IsNothing(RstRslt) AndAlso RstRslt.State <> ObjectStateEnum.adStateClosed Then RstRslt.Close()
         On Error GoTo 0
 ende:
     End Sub
