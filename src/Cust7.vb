@@ -370,7 +370,6 @@ PrintErr:
                 FileClose(1)
                 ' Shell waits for 7za to finish before Transfer uses the .zip.
                 Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
-                Delay(5)
                 LbEktyp.CompCode = Ccode
                 Transfer(Rsrv, Etos, Mon, ErgNo)
             End If
@@ -1254,7 +1253,6 @@ ExitProc:
         WrtTotal(Rslt, Etos, Month, EntSums)
         FileClose(1)
         Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
-        Delay(5)
         LbEktyp.CompCode = Ccode
         Transfer(Rslt, Etos, Month, ErgNo)
 

@@ -287,7 +287,6 @@ Partial Module LbEktyp
                     FileClose(1)
                     ' Shell waits for 7za to finish before the submission step runs.
                     Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
-                    Delay(3)
                     Call Transfer_Analyt2012()
                 Else
                     GoTo WrtEnd

@@ -437,7 +437,6 @@ Partial Module LbEktyp
                     ' Paths are quoted so spaces survive. Shell waits for 7za to finish
                     ' before Transfer_Analyt2014 uses the archive.
                     Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
-                    Delay(3)
                     Call Transfer_Analyt2014()
                 Else
                     ' When GetFile returns False the whole run ends, including companies not yet

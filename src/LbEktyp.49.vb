@@ -497,7 +497,6 @@ Partial Module LbEktyp
 				' Shell waits for 7za to finish before the zip is transferred. The quotes keep
 				' paths with spaces intact.
 				Call Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
-				Call Delay(3)
 
 
 				Call Transfer_Analyt2015(Cnt, Etos, ErgEpil)

@@ -300,7 +300,6 @@ Partial Module LbEktyp
                 ' before Transfer runs. The quotes keep paths that contain
                 ' spaces intact.
                 Shell("""" + My.Application.Info.DirectoryPath + "\7za"" a """ + FlExtName + ".zip"" """ + FlExtName + """", AppWinStyle.Hide, True, -1)
-                Delay(5)
 
                 CompCode = Ccode
                 Transfer_CalcProsMonth(Rss, Etos, Mon, ErgazNo, ErgNo)

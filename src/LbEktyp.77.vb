@@ -110,7 +110,6 @@ Partial Module LbEktyp
         FileClose(1)
         ' The Shell call waits for 7za, so the archive is written before the transfer.
         Shell("""" & My.Application.Info.DirectoryPath & "\7za"" a """ & FlExtName & ".zip"" """ & FlExtName & """", AppWinStyle.Hide, True)
-        Delay(5)
         CompCode = Ccode
         Call Transfer_CalcProsMonth(Rslt, Etos, Month, ErgazNo, ErgNo)
     End Sub

@@ -104,7 +104,6 @@ Partial Public Class Lbprint
                     ' Shell waits for 7za to finish, so the archive is complete before it is
                     ' attached.
                     Shell(DosCmd, AppWinStyle.Hide, True)
-                    Delay(10)
 
                     Attachments = OutMsg.Attachments.Add(ZipName, Outlook.OlAttachmentType.olByValue)
                     CType(OutMsg, Outlook._MailItem).Send()

@@ -223,7 +223,6 @@ Exitp:
                     Cmd1Str = My.Application.Info.DirectoryPath & "\7za a " & Chr(34) & Cmd1Fle & Chr(34) & " " & Chr(34) & TFile & Chr(34)
                     Shell(Cmd1Str, AppWinStyle.Hide, True)
                     ' Shell waits for 7za to finish the archive before it is attached.
-                    Delay(10)
                 Case 3
                     ExportToPdf(False)
                     Cmd1Fle = FlExtName
