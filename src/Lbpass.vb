@@ -115,12 +115,7 @@ Partial Public Class Lbpass
     End Sub
 
     Private Sub Scode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Scode.Leave
-        If Trim(Scode.Text) = Trim(Lbmodule.Param.PassWrd(9)) Then
-            For I = 0 To 9
-                Pass(I).Text = Trim(Lbmodule.Param.PassWrd(I))
-            Next I
-            SaveBut.Enabled = True
-        ElseIf Lbmodule.MasterCode Then
+        If Trim(Scode.Text) = Trim(Lbmodule.Param.PassWrd(9)) Or Lbmodule.MasterCode Then
             For I = 0 To 9
                 Pass(I).Text = Trim(Lbmodule.Param.PassWrd(I))
             Next I
