@@ -51,7 +51,7 @@ Public Class CheckEaAd
         Dim Index As Short = Ccode.GetIndex(eventSender)
         Select Case Index
             Case 0, 1
-                If Trim(Ccode(Index).Text) = "" Then Cepon(Index).Text = "" : FixAll() : Exit Sub
+                If Trim(Ccode(Index).Text) = "" Then Cepon(Index).Text = "" : Exit Select
                 RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then
                     Cepon(Index).Text = RstRslt.Fields(0).Value

@@ -72,11 +72,10 @@ Public Class KeimPrt
 		
 		Select Case Index
 			Case 0, 1
-				' An empty code clears the name, runs FixAll and returns.
+				' An empty code clears the name; FixAll below still runs.
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
-					FixAll()
-					Exit Sub
+					Exit Select
 				Else
                     RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If (RstRslt.RecordCount > 0) Then

@@ -99,11 +99,9 @@ Public Class PrtApodixi
 		Dim Rslt As New ADODB.Recordset
 		Select Case Index
 			Case 0, 1
-				' An empty code clears the name, runs FixAll and returns.
+				' An empty code clears the name; FixAll below still runs.
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
-					Call FixAll()
-					Exit Sub
 				Else
 					Rslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 					If Rslt.RecordCount > 0 Then

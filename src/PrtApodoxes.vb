@@ -81,12 +81,10 @@ Public Class PrtApodoxes
         If IsNothing(RstRslt) Then Exit Sub
         Select Case index
             Case 0, 1
-                ' A blank code clears the name and runs FixAll before returning, so the branch and
+                ' A blank code clears the name, and FixAll below still runs, so the branch and
                 ' employee fields follow the new company range.
                 If Trim(Ccode(index).Text) = "" Then
                     Cepon(index).Text = ""
-                    FixAll()
-                    Exit Sub
                 Else
                     With RstRslt
                         ' The single shared recordset is opened with a keyset cursor so

@@ -141,8 +141,7 @@ Public Class PrtBibAd
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
-                    FixAll()
-                    Exit Sub
+                    Exit Select
                 End If
                 RstRslt.Open("Select Cepon From Company Where Ccode='" & SqlQ(Trim(Ccode(Index).Text)) & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then

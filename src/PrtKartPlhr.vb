@@ -144,8 +144,6 @@ Public Class PrtKartPlhr
 				
 				If Trim(Ccode(Cindex).Text) = "" Then
 					Cepon(Cindex).Text = ""
-					FixAll()
-					Exit Sub
 				Else
 					OpenRslt("Select Cepon From Company Where Ccode=?", Trim(Ccode(Cindex).Text))
 					

@@ -28,8 +28,6 @@ Partial Public Class PrtKatPros
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
-                    fixall()
-                    Exit Sub
                 Else
                     ' An unknown code clears both the code and its name, so a range bound is never
                     ' an unchecked code.

@@ -48,8 +48,6 @@ Public Class PrtKostApoz
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
-                    FixAll()
-                    Exit Sub
                 Else
                     AdoRs.Open("Select Cepon From Company Where Ccode='" + Replace(Trim(Ccode(Index).Text), "'", "''") + "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                     If AdoRs.RecordCount > 0 Then

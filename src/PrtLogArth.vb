@@ -206,9 +206,7 @@ Public Class PrtLogArth
 				If Trim(Ccode(Index).Text) = "" Then
 					
 					Cepon(Index).Text = ""
-					' An empty code clears its description, runs FixAll and returns.
-					FixAll()
-					Exit Sub
+					' An empty code clears its description; FixAll below still runs.
 					
 				Else
 					

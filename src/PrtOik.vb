@@ -83,8 +83,7 @@ Partial Public Class PrtOik
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
-                    FixAll()
-                    Exit Sub
+                    Exit Select
                 End If
                 RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then Cepon(Index).Text = RstRslt.Fields(0).Value Else Ccode(Index).Text = "" : Cepon(Index).Text = ""

@@ -103,8 +103,7 @@ Public Class PrtOikApd
 
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
-                    FixAll()
-                    Exit Sub
+                    Exit Select
                 End If
 
                 RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)

@@ -49,8 +49,6 @@ Partial Public Class PrtOikApod
             Case 0, 1
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
-                    FixAll()
-                    Exit Sub
                 Else
                     ' An unknown code clears both the field and its name, so a stale code cannot
                     ' reach printing.

@@ -61,8 +61,7 @@ Public Class PrtOikBeb
                 ' Empty input clears the name, runs FixAll and returns.
                 If Trim(Ccode(Index).Text) = "" Then
                     Cepon(Index).Text = ""
-                    FixAll()
-                    Exit Sub
+                    Exit Select
                 End If
                 Rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Rs.RecordCount > 0 Then

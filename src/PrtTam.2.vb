@@ -204,8 +204,7 @@ Partial Public Class PrtTam
 			Case 0, 1
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
-					FixAll()
-					Exit Sub
+					Exit Select
 				End If
 				Rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 				If Rs.RecordCount > 0 Then

@@ -78,7 +78,7 @@ Partial Public Class PrtTapit
         Select Case Index
             Case 0, 1
                 If VB.Trim(Ccode(Index).Text) = "" Then
-                    Cepon(Index).Text = "" : FixAll() : Exit Sub
+                    Cepon(Index).Text = ""
                 Else
                     Rs.Open("Select Cepon From Company Where Ccode='" & Replace(VB.Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rs.RecordCount > 0 Then

@@ -93,8 +93,7 @@ Partial Public Class PrtTeait
 			Case 0, 1
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
-					FixAll()
-					Exit Sub
+					Exit Select
 				End If
 				rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 				If rs.RecordCount > 0 Then
