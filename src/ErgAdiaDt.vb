@@ -205,11 +205,10 @@ ErrorHandler:
 		' open.
 		If Err.Number = -2147217900 Then
 			ErrMess(7, "", "", 0)
-			Bypass = True
 		Else
 			MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-			Bypass = True
 		End If
+		Bypass = True
 		Resume Next
 L99999: 
 	End Sub

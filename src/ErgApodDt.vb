@@ -354,11 +354,10 @@ RoutineErr:
         ' way ExitSub keeps the form open.
         If Err.Number = -2147217900 Then
             Lbmodule.ErrMess(7, "", "", 0)
-            ExitSub = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "ΠΡΟΣΟΧΗ !!!")
-            ExitSub = True
         End If
+        ExitSub = True
 
         Resume Next
 

@@ -349,11 +349,10 @@ err_:
         ' the window stays open.
         If Err.Number = -2147217900 Then
             Call ErrMess(7, "", "", 0)
-            ErrFound = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-            ErrFound = True
         End If
+        ErrFound = True
         Resume Next
     End Sub
 

@@ -215,11 +215,11 @@ L0:
         ' This error number shows message 7; any other error shows its number and text. Either
         ' way the form stays open.
         If Err.Number = -2147217900 Then
-            Call ErrMess(7, "", "", 0) : DoClose = True
+            Call ErrMess(7, "", "", 0)
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-            DoClose = True
         End If
+        DoClose = True
         Resume Next
     End Sub
 

@@ -438,11 +438,10 @@ ERR0:
         ' keeps the form open.
         If Err.Number = -2147217900 Then
             Call ErrMess(7, "", "", 0)
-            SBol = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-            SBol = True
         End If
+        SBol = True
         Resume Next
     End Sub
 End Class

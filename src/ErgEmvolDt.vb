@@ -276,11 +276,10 @@ Err_Save:
         ' After either message, Resume Next continues with the statement following the failed one.
         If Err.Number = -2147217900 Then
             ErrMess(7)
-            EntryOk = True
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-            EntryOk = True
         End If
+        EntryOk = True
         Resume Next
 
     End Sub

@@ -187,8 +187,8 @@ ErgSynDt_Load_Error:
 SaveBut_Click_Error:
         ' This error number shows message 7; any other error is shown. Either way HasErr keeps
         ' the dialog open.
-        If Err.Number = -2147217900 Then : ErrMess(7, "", "", 0) : HasErr = True
-        Else : MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!") : HasErr = True : End If : Resume Next
+        If Err.Number = -2147217900 Then : ErrMess(7, "", "", 0)
+        Else : MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!") : End If : HasErr = True : Resume Next
     End Sub
 
     Public Sub ErgSynDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown

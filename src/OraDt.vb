@@ -467,11 +467,10 @@ L0:
 		' be corrected.
 		If Err.Number = -2147217900 Then
 			ErrMess(7, "", "", 0)
-			SndErr = True
 		Else
 			MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-			SndErr = True
 		End If
+		SndErr = True
 		Resume Next
 	End Sub
 	

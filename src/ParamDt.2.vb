@@ -511,11 +511,11 @@ ErrorHandler:
         ' keeps the form open. Because of Resume Next, LoadParam also runs after a failed
         ' Execute.
         If Err.Number = -2147217900 Then
-            ErrMess(7, "", "", 0) : StopIt = True
+            ErrMess(7, "", "", 0)
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!")
-            StopIt = True
         End If
+        StopIt = True
         Resume Next
     End Sub
     ''' <summary>

@@ -386,7 +386,7 @@ ERR_LOAD:
 SAVE_ERR:
         ' For error -2147217900, ErrMess(7) is shown. For any other error the message is
         ' shown. In both cases IsErr keeps the form open.
-        If Err.Number = -2147217900 Then ErrMess(7, "", "", 0) : IsErr = True Else MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+        If Err.Number = -2147217900 Then ErrMess(7, "", "", 0) Else MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         IsErr = True
         Resume Next
     End Sub

@@ -373,11 +373,10 @@ ErrHnd:
 		' Any other error is reported, execution resumes, and the form also stays open.
 		If Err.Number = -2147217900 Then
 			ErrMess(7, "", "", 0)
-			RecInv = True
 		Else
 			MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-			RecInv = True
 		End If
+		RecInv = True
 		Resume Next
 	End Sub
 	Private Sub FindTab()
