@@ -203,7 +203,7 @@ Partial Public Class EnhmTm
         Else
             ErrMess(18, "", "", 0)
         End If
-        RstRslt.Close() : GoTo Telos
+        GoTo Telos
 Errs:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
 Telos:

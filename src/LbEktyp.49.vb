@@ -521,7 +521,6 @@ ErrHandl:
 		Else
 			MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 		End If
-		FileClose(1)
 
 
 Continue1:

@@ -247,7 +247,6 @@ Exitp:
         Else
             ErrMess(37, "", "", 0)
         End If
-        Rs.Close()
         GoTo Exitp
 ErrHand:
         MsgBox(Err.Description, MsgBoxStyle.Critical)

@@ -179,7 +179,6 @@ Partial Public Class PrtTam
                         FlExtName = "C:\Tsmede" & IIf(Val(Mon(0).Text) <= 9, "0" & Trim(Mon(0).Text), Mon(0).Text) & VB.Right(Etos.Text, 2) & FsrcRec.Fields(4).Value & ".Txt"
                         ' If GetFile returns False, the whole run stops.
                         If GetFile(FsrcRec.Fields(0).Value, "") = False Then
-                            FileClose(1)
                             FsrcRec.Close()
                             GoTo GoOut
                         End If

@@ -464,10 +464,10 @@ PrtExit:
                         Next
                     Next
                     ErgNo = ErgNo + 1
-                    ' Kyl2 holds at most 100 employees per department.
-                    If ErgNo > 99 Then KylRslt.Close() : Exit Do
                 End If
                 KylRslt.Close()
+                ' Kyl2 holds at most 100 employees per department.
+                If ErgNo > 99 Then Exit Do
                 RstEtr.MoveNext()
             Loop While Not RstEtr.EOF
             ' ErgNo is reused as the page size. With two bands each employee takes two rows, so a
