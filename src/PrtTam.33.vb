@@ -435,7 +435,7 @@ Partial Public Class PrtTam
                     ' follow use the same rules as the charge line for that M.
                     Lin = Lin & "07"
                     Select Case M
-                        Case 0
+                        Case 0, 5
                             If Val(Mid(Prtkin.Iproslipsi(0), 1, 4)) = Prtkin.Ketos And Val(Mid(Prtkin.Iproslipsi(0), 5, 2)) = Prtkin.Kmonth Then
                                 Lin = Lin & Prtkin.Iproslipsi(0)
                             Else
@@ -516,25 +516,6 @@ Partial Public Class PrtTam
                         Case 4
                             Lin = Lin & Prtkin.Ketos & IIf(Prtkin.Kmonth <= 9, "0" & Prtkin.Kmonth, Prtkin.Kmonth) & "01"
                             Lin = Lin & Prtkin.Ketos & IIf(Prtkin.Kmonth <= 9, "0" & Prtkin.Kmonth, Prtkin.Kmonth) & GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
-                        Case 5
-                            If Val(Mid(Prtkin.Iproslipsi(0), 1, 4)) = Prtkin.Ketos And Val(Mid(Prtkin.Iproslipsi(0), 5, 2)) = Prtkin.Kmonth Then
-                                Lin = Lin & Prtkin.Iproslipsi(0)
-                            Else
-                                Lin = Lin & Prtkin.Ketos & IIf(Prtkin.Kmonth <= 9, "0" & Prtkin.Kmonth, Prtkin.Kmonth) & "01"
-                            End If
-                            Trace6xhISD = False
-                            For I = 9 To 0 Step -1
-                                If Prtkin.Iproslipsi(I) <> "" Then
-                                    If Val(Mid(Prtkin.Iapoxorisi(I), 1, 4)) = Prtkin.Ketos And Val(Mid(Prtkin.Iapoxorisi(I), 5, 2)) = Prtkin.Kmonth Then
-                                        Lin = Lin & Prtkin.Iapoxorisi(I)
-                                        Trace6xhISD = True
-                                    End If
-                                    Exit For
-                                End If
-                            Next I
-                            If Trace6xhISD = False Then
-                                Lin = Lin & Prtkin.Ketos & IIf(Prtkin.Kmonth <= 9, "0" & Prtkin.Kmonth, Prtkin.Kmonth) & GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
-                            End If
                     End Select
                     Lin = Lin & Trim(Compatibility.VB6.GetItemString(Plhr, Plhr.SelectedIndex))
                     Lin = Lin & New String(" ", 23 + 8 + 8 + 300 - Len(Lin))
