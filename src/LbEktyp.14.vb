@@ -365,9 +365,9 @@ Partial Module LbEktyp
         End If
 
         If Dya1B(0) <> 0 Then
-            ' This is the same test as TrimeraMEE. Portion 0's contribution becomes Dya3B(0) at
-            ' rate 100 and is taken off the totals; otherwise portion 0 gets Eeee and Epos.
-            If InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
+            ' Under TrimeraMEE, portion 0's contribution becomes Dya3B(0) at rate 100 and is
+            ' taken off the totals; otherwise portion 0 gets Eeee and Epos.
+            If TrimeraMEE Then
                 '---Arxegetos & Microtero
                 MeeDp1B(0) = Dya3B(0)
                 mmee1B(0) = 100

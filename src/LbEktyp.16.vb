@@ -235,8 +235,7 @@ Partial Module LbEktyp
         End If
 
         If Dapod(0) <> 0 Then
-            ' This repeats the condition that set teka, so both must change together.
-            If InSynPeriod(RstRslt.Fields(2).Value, RstRslt.Fields(3).Value) And RstRslt.Fields(RstRslt.Fields.Count - 46).Value = 1 Then
+            If teka Then
                 NmeeT(0) = EnergodAx(0) : NPos(0) = 100
             Else
                 NEee(0) = Eeee : NPos(0) = Epos
