@@ -147,7 +147,7 @@ Partial Module LbEktyp
                 Exit For
             End If
         Next I
-        If Len(Wstr) = Len(Trim$(RstRslt.Fields(RstRslt.Fields.Count - 11).Value)) Then Lin(0) = Lin(0) & New String(" ", 16)
+        If I = 0 Then Lin(0) = Lin(0) & New String(" ", 16)
         Lin(0) = Lin(0) & Wstr & New String(" ", 5 - Len(Wstr))
         ' Field Count-9 is padded but not cut, so it must be at most 5 characters.
         Lin(0) = Lin(0) & RstRslt.Fields(RstRslt.Fields.Count - 9).Value & New String(" ", 5 - Len(RstRslt.Fields(RstRslt.Fields.Count - 9).Value))
