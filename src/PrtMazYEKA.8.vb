@@ -44,7 +44,6 @@ BL0:
                             ' with a detail row is found, so an empty selection produces no file.
                             FlHeader(Rslt, OneFnd)
                             If Not OneFnd Then GoTo EndHere
-                            OneFnd = True
                         End If
                         IkaCode = Rslt(0).Fields(Rslt(0).Fields.Count - 6).Value
                         IkaPass = Rslt(0).Fields(Rslt(0).Fields.Count - 5).Value
