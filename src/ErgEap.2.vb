@@ -231,16 +231,12 @@ L0:
                 Trim(ErgDt.Ccode.Text), _
                 Trim(ErgDt.Ecode.Text))
         Lbmodule.MisCon.CommitTrans()
-        InTrans = False
         On Error GoTo 0
         Me.Close()
         Exit Sub
 L0:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
-        If InTrans Then
-            InTrans = False
-            Lbmodule.MisCon.RollbackTrans()
-        End If
+        If InTrans Then Lbmodule.MisCon.RollbackTrans()
         Exit Sub
 	End Sub
     ''' <summary>
