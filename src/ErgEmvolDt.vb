@@ -177,11 +177,8 @@ ERR0:
         Dim ChkErgEnerg As New ADODB.Recordset
         Dim EntryOk As Boolean
 
-        If Ergasia(33) = 1 Then ' EISAGWGH
-            If Trim(Dapenerg.Text) = "" Then
-                ErrMess(11)
-                Exit Sub
-            End If
+        ' An insert with no start date goes on to the check below, which shows message 11.
+        If Ergasia(33) = 1 AndAlso Trim(Dapenerg.Text) <> "" Then ' EISAGWGH
             ' Insert only: an employee may have one suspension (Dtype=2) starting in a given
             ' month. Left(Dapenerg,6) is the yyyyMM part of the stored start date.
             ChkErgEnerg.Open("Select * From ErgEnerg Where Ccode='" & _
