@@ -38,13 +38,10 @@ Partial Module LbEktyp
             "From ((Ergaz Inner Join Company On Ergaz.Ccode=Company.Ccode) Inner Join Ypo On Ergaz.Ccode=Ypo.Ccode And Ergaz.Eypo=Ypo.Ycode) Inner Join ErgRest On Ergaz.Ccode=ErgRest.Ccode And Ergaz.Ecode=ErgRest.Ecode " &
             "Where Company.Cactive=1 And Ergaz.EapodType2<>2 And Ergaz.Eoikodom=0 And Ergaz.EypalOrom<=2 And Exists " &
             "(Select Ccode From ErgDates Where ((Ltrim(Dapol)='' Or Dapol>='" & Replace(Mdate, "'", "''") & "') And Dpros<='" & Replace(Mdate, "'", "''") & "') And ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode) "
-        ' And binds before Or. The company filter is added when either range bound is given, or
-        ' when a mask other than all asterisks is given.
-        If Acomp <> "" Or Ecomp <> "" Or Mcomp <> "" And Mcomp <> New String("*", 10) Then
-            If Acomp <> "" Then Sql = Sql & "And Ergaz.Ccode>='" & Replace(Trim(Acomp), "'", "''") & "'"
-            If Ecomp <> "" Then Sql = Sql & " And Ergaz.Ccode<='" & Replace(Trim(Ecomp), "'", "''") & "'"
-            If Mcomp <> "" And Mcomp <> New String("*", 10) Then Sql = Sql & " And Ergaz.Ccode Like '" & Replace(Trim(Mcomp), "'", "''") & "'"
-        End If
+        ' Each company bound is added when it is given, and the mask when it is not all asterisks.
+        If Acomp <> "" Then Sql = Sql & "And Ergaz.Ccode>='" & Replace(Trim(Acomp), "'", "''") & "'"
+        If Ecomp <> "" Then Sql = Sql & " And Ergaz.Ccode<='" & Replace(Trim(Ecomp), "'", "''") & "'"
+        If Mcomp <> "" And Mcomp <> New String("*", 10) Then Sql = Sql & " And Ergaz.Ccode Like '" & Replace(Trim(Mcomp), "'", "''") & "'"
         If Aerg <> "" Or Eerg <> "" Or Merg <> "" And Merg <> New String("*", 10) Then
             Sql = Sql & " And Ergaz.Ecode>='" & Replace(Trim(Aerg), "'", "''") & "' And Ergaz.Ecode<='" & Replace(Trim(Eerg), "'", "''") & "'"
             If Merg <> "" And Merg <> New String("*", 10) Then Sql = Sql & " And Ergaz.Ecode Like '" & Replace(Trim(Merg), "'", "''") & "'"
