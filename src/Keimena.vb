@@ -104,12 +104,9 @@ ErrLbl:
         strFormat = New StringFormat(StringFormatFlags.LineLimit)
         ' Mid is 1-based, so n + 1 starts at the same character as Substring(n). LineLimit keeps
         ' charsFitted to whole lines that fit the page area.
-        e.Graphics.MeasureString(Mid(KeimTxt.Text, n + 1), theFont, New SizeF(If(ComDlgPrint.Document.DefaultPageSettings.Landscape, vizH, vizW), If(ComDlgPrint.Document.DefaultPageSettings.Landscape, vizW, vizH)), strFormat, charsFitted, linesFilled)
-        If ComDlgPrint.Document.DefaultPageSettings.Landscape Then
-            e.Graphics.DrawString(KeimTxt.Text.Substring(n, charsFitted), theFont, Brushes.Black, _landTRect, strFormat)
-        Else
-            e.Graphics.DrawString(KeimTxt.Text.Substring(n, charsFitted), theFont, Brushes.Black, portTRect, strFormat)
-        End If
+        Dim PageRect As Rectangle = If(ComDlgPrint.Document.DefaultPageSettings.Landscape, _landTRect, portTRect)
+        e.Graphics.MeasureString(Mid(KeimTxt.Text, n + 1), theFont, PageRect.Size, strFormat, charsFitted, linesFilled)
+        e.Graphics.DrawString(KeimTxt.Text.Substring(n, charsFitted), theFont, Brushes.Black, PageRect, strFormat)
         ' n carries over between PrintPage calls, so each page resumes where the last one stopped.
         n += charsFitted
         If n < KeimTxt.Text.Length Then
