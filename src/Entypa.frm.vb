@@ -92,6 +92,7 @@ Partial Public Class Entypa
 	Private Sub PrtBottom(ByRef RstRslt1 As Recordset, ByRef CurrentX As Short, ByRef CurrentY As Short, ByRef Genos() As Short)
 		Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
 		Dim s As String
+		Dim g As Graphics = Graphics.FromImage(Pict0.Image)
 		
 		' The caller has already moved past the record to print, so step back one; at EOF that
 		' record is the last one. The MoveNext at the end returns the cursor to where the caller
@@ -108,15 +109,11 @@ Partial Public Class Entypa
 		If Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value) <> "" Then
             s = Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value, 28) & New String(" ", 28 - Len(Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 6).Value, 28))) & RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value
 			CurrentX = 133
-            Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            g.Dispose()
 		Else
             s = Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 37).Value, 28) & New String(" ", 28 - Len(Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 37).Value, 28))) & RstRslt1.Fields(RstRslt1.Fields.Count - 35).Value
 			CurrentX = 133
-            Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            g.Dispose()
 		End If
 		
 		'ΚΕΝΤΡΟ ΕΠΑΓΓΕΛΜΑΤΙΚΗΣ ΚΑΤΑΡΤΙΣΗΣ (ΚΕΠΕΚ)
@@ -127,57 +124,43 @@ Partial Public Class Entypa
         ' The 28 spaces put the number under the second column; Count-40 is used when Count-41 is
         ' blank.
         s = New String(" ", 28) & "Αρ.ΚΕΠΕΚ:" & IIf(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 41).Value) = "", Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 40).Value), Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 41).Value))
-        Dim g0 As Graphics = Graphics.FromImage(Pict0.Image)
-        g0.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        g0.Dispose()
+        g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 		Dim Sho As Boolean
 		If Sho Then
             'ΚΕΤΑΛΙΞΗ ΟΙΚΕΙΑΣ ΚΑΙ ΑΣΦΑΛΙΣΗΣ 
 			CurrentX = 933
-            Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 31).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            g.Dispose()
 		End If
 		CurrentY = 761
 		If Sho Then
             CurrentX = 933
-            Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 30).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            g.Dispose()
 		End If
 		
 		CurrentY = 775
 		If Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value) <> "" Then
             s = Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 28) & New String(" ", 28 - Len(Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 3).Value, 28))) & RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value
 			CurrentX = 133
-            Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            g.Dispose()
 		Else
             s = Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 34).Value, 28) & New String(" ", 28 - Len(Strings.Left(RstRslt1.Fields(RstRslt1.Fields.Count - 34).Value, 28))) & RstRslt1.Fields(RstRslt1.Fields.Count - 32).Value
 			CurrentX = 133
-            Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            g.Dispose()
 		End If
 		
 		If Sho Then
             'ΚΕΤΑΛΙΞΗ ΟΙΚΕΙΑΣ ΚΑΙ ΑΣΦΑΛΙΣΗΣ 
 			CurrentX = 933
             s = Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value) & " " & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value) & " " & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 7).Value)
-            Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            g.Dispose()
         End If
         CurrentY = 785
         If Sho Then
             'ΚΕΤΑΛΙΞΗ ΟΙΚΕΙΑΣ ΚΑΙ ΑΣΦΑΛΙΣΗΣ 
             CurrentX = 940
             s = "Α.Φ.Μ.:" & RstRslt1.Fields(RstRslt1.Fields.Count - 29).Value & " Δ.O.Y.:" & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 28).Value)
-            Dim g As Graphics = Graphics.FromImage(Pict0.Image)
             g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-            g.Dispose()
 
 		End If
 		
@@ -185,44 +168,33 @@ Partial Public Class Entypa
         CurrentX = 507
         ' Genos needs at least two entries: index 0 men, index 1 women.
         s = "Εργαζόμενοι Ανδρες  :" & Genos(0)
-        Dim g1 As Graphics = Graphics.FromImage(Pict0.Image)
-        g1.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        g1.Dispose()
+        g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		
         CurrentX = 780
 
-        Dim g2 As Graphics = Graphics.FromImage(Pict0.Image)
-        g2.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 17).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        g2.Dispose()
+        g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 17).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 		
         CurrentY = 824
         CurrentX = 507
         s = "Εργαζόμενες Γυναίκες:" & Genos(1)
-        Dim g3 As Graphics = Graphics.FromImage(Pict0.Image)
-        g3.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        g3.Dispose()
+        g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentY = 835
         CurrentX = 737
-        Dim g4 As Graphics = Graphics.FromImage(Pict0.Image)
         ' Skips the first two characters and takes at most 28.
-        g4.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 13).Value, 3, 28), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        g4.Dispose()
+        g.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 13).Value, 3, 28), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentY = 859
         CurrentX = 800
-        Dim g5 As Graphics = Graphics.FromImage(Pict0.Image)
-        g5.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        g5.Dispose()
+        g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentY = 883
 		CurrentX = 720
-        Dim g6 As Graphics = Graphics.FromImage(Pict0.Image)
         ' Pads to 23 characters; a longer value gives a negative count, which New String rejects.
-        g6.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 14).Value & New String(" ", 23 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 14).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 12).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-        g6.Dispose()
+        g.DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 14).Value & New String(" ", 23 - Len(RstRslt1.Fields(RstRslt1.Fields.Count - 14).Value)) & RstRslt1.Fields(RstRslt1.Fields.Count - 12).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
+        g.Dispose()
         RstRslt1.MoveNext()
 	End Sub
 End Class
