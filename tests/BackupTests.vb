@@ -1,8 +1,8 @@
 ''' <summary>
-''' J80-J82, back up and restore: the whole database to a drive (BackRest), one company zipped to a
+''' Back up and restore: the whole database to a drive (BackRest), one company zipped to a
 ''' drive (BackRestCmp) and the vendor backup (BackAna), opened as the menus and the toolbar open
 ''' them. Drive C is the folder C: in the program's folder, started from there as the README says.
-''' Also J105, the obligations calendar, whose rows are found again with Rtrim(Hetos).
+''' Also the obligations calendar, whose rows are found again with Rtrim(Hetos).
 ''' </summary>
 Public Class BackupTests
     ''' <summary>Makes drive C as the README says; the path of its folder.</summary>
@@ -45,7 +45,7 @@ Public Class BackupTests
     End Sub
 
     <Fact>
-    Public Sub J80RestoresTheDatabaseBackedUpToADrive()
+    Public Sub RestoresTheDatabaseBackedUpToADrive()
         Run(Sub()
                 Dim C As String = DriveC()
                 File.Delete(Path.Combine(C, "MisAna.Mdb"))
@@ -75,7 +75,7 @@ Public Class BackupTests
     End Sub
 
     <Fact>
-    Public Sub J81RestoresACompanyZippedToADrive()
+    Public Sub RestoresACompanyZippedToADrive()
         Run(Sub()
                 Dim C As String = DriveC()
                 File.Delete(Path.Combine(C, "B81.zip"))
@@ -102,7 +102,7 @@ Public Class BackupTests
     ' A company's backup holds its own rotating-schedule departments and no other company's, so
     ' loading it back brings in none of those; a load answered with Άκυρο leaves the form free to close.
     <Fact>
-    Public Sub J81KeepsToTheCompanyAndClosesAfterACancelledLoad()
+    Public Sub KeepsToTheCompanyAndClosesAfterACancelledLoad()
         Run(Sub()
                 Dim C As String = DriveC()
                 File.Delete(Path.Combine(C, "B83.zip"))
@@ -133,7 +133,7 @@ Public Class BackupTests
     End Sub
 
     <Fact>
-    Public Sub J82LeavesTheProgramConnected()
+    Public Sub LeavesTheProgramConnected()
         Run(Sub()
                 CompanyTests.NewCompany("B82", "ΜΕΤΑ ΤΗ ΦΥΛΑΞΗ")
                 ' The message box shown while disconnected asks to wait for 7za, which runs apart.
@@ -185,7 +185,7 @@ Public Class BackupTests
     ' Ημερολόγιο Υποχρεώσεων: the form finds its row by Rtrim(Hetos)='<year>', which for an
     ' obligation whose year is left empty compares '' with '    '.
     <Fact>
-    Public Sub J105ReopensChangesAndDeletesObligationsWithAndWithoutAYear()
+    Public Sub ReopensChangesAndDeletesObligationsWithAndWithoutAYear()
         Run(Sub()
                 For Each Etos As String In {"", "2022"}
                     Dim F As LbHmerDt = OpenObligation(1)

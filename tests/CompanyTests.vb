@@ -1,5 +1,5 @@
 ''' <summary>
-''' J01, company master data: the company form (LbCompDt) opened as the company search opens it,
+''' Company master data: the company form (LbCompDt) opened as the company search opens it,
 ''' typed into and saved with its Save button; the Company table read back through MisCon.
 ''' </summary>
 Public Class CompanyTests
@@ -22,7 +22,7 @@ Public Class CompanyTests
     End Function
 
     <Fact>
-    Public Sub J01SavesANewCompany()
+    Public Sub SavesANewCompany()
         Run(Sub()
                 Dim F As LbCompDt = NewCompany("C01", "ΔΟΚΙΜΗ Α.Ε.")
                 Assert.Empty(Shown)
@@ -34,7 +34,7 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
-    Public Sub J01RefusesACompanyWithoutACode()
+    Public Sub RefusesACompanyWithoutACode()
         Run(Sub()
                 Dim F As LbCompDt = OpenCompany(1)
                 TypeInto(F, F.Cepon, "ΧΩΡΙΣ ΚΩΔΙΚΟ")
@@ -47,7 +47,7 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
-    Public Sub J01RefusesACodeThatExists()
+    Public Sub RefusesACodeThatExists()
         Run(Sub()
                 NewCompany("C02", "ΠΡΩΤΗ")
                 Dim F As LbCompDt = NewCompany("C02", "ΔΕΥΤΕΡΗ")
@@ -59,7 +59,7 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
-    Public Sub J01ChangesACompany()
+    Public Sub ChangesACompany()
         Run(Sub()
                 NewCompany("C03", "ΠΑΛΙΟ ΟΝΟΜΑ")
                 Dim F As LbCompDt = OpenCompany(2, "C03")
@@ -72,7 +72,7 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
-    Public Sub J01RefusesAChangeOverAnotherUsersSave()
+    Public Sub RefusesAChangeOverAnotherUsersSave()
         Run(Sub()
                 NewCompany("C04", "ΠΡΙΝ")
                 Dim F As LbCompDt = OpenCompany(2, "C04")
@@ -90,7 +90,7 @@ Public Class CompanyTests
     ' one-digit cost account typed before its cost code (0937) is stored with its zero on the left,
     ' as its own Leave pads it, and so shown again.
     <Fact>
-    Public Sub J01StoresAOneDigitCostAccountPaddedOnTheLeft()
+    Public Sub StoresAOneDigitCostAccountPaddedOnTheLeft()
         Run(Sub()
                 EmployeeTests.AddRow("Codes", "Ccode='050937'", "Cline='ΚΕΝΤΡΟ ΚΟΣΤΟΥΣ'")
                 Forms.DefLogsDt.MdiParent = Forms.Main : Forms.DefLogsDt.Show()
@@ -107,7 +107,7 @@ Public Class CompanyTests
 
     ' The company's accounting accounts (LogsDt): F10 saves them, as the save button does.
     <Fact>
-    Public Sub J01SavesTheCompanyAccountsWithF10()
+    Public Sub SavesTheCompanyAccountsWithF10()
         Run(Sub()
                 Ergasia(0) = 2 : Gcode(0) = "V5B"
                 Forms.LogsDt.MdiParent = Forms.Main : Forms.LogsDt.Show()
@@ -122,7 +122,7 @@ Public Class CompanyTests
     ' Bank keys (Tcode/TkryptKey) in the second pair only: the empty first pair keeps its place, so
     ' the key comes back in the second pair when the company is opened again.
     <Fact>
-    Public Sub J01KeepsABankKeyInItsPair()
+    Public Sub KeepsABankKeyInItsPair()
         Run(Sub()
                 EmployeeTests.AddRow("Codes", "Ccode='09H301'", "Cline='ΤΡΑΠΕΖΑ H3'")
                 Dim F As LbCompDt = OpenCompany(1)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J14, the employee file: the employee form (ErgDt) opened as the employee search opens it for the
+''' The employee file: the employee form (ErgDt) opened as the employee search opens it for the
 ''' selected company, typed into and saved; the Ergaz table read back through MisCon.
 ''' </summary>
 Public Class EmployeeTests
@@ -73,7 +73,7 @@ Public Class EmployeeTests
 
 
     <Fact>
-    Public Sub J14SavesANewEmployee()
+    Public Sub SavesANewEmployee()
         Run(Sub()
                 CompanyTests.NewCompany("E01", "ΕΡΓΟΔΟΤΗΣ Α.Ε.")
                 AddReferences("E01")
@@ -93,7 +93,7 @@ Public Class EmployeeTests
     End Sub
 
     <Fact>
-    Public Sub J14RefusesATaxNumberTheCompanyHasAlready()
+    Public Sub RefusesATaxNumberTheCompanyHasAlready()
         Run(Sub()
                 CompanyTests.NewCompany("E02", "ΕΡΓΟΔΟΤΗΣ Β Α.Ε.")
                 AddReferences("E02")
@@ -111,7 +111,7 @@ Public Class EmployeeTests
     End Sub
 
     <Fact>
-    Public Sub J14ChangesAnEmployee()
+    Public Sub ChangesAnEmployee()
         Run(Sub()
                 CompanyTests.NewCompany("E03", "ΕΡΓΟΔΟΤΗΣ Γ Α.Ε.")
                 AddReferences("E03")
@@ -132,7 +132,7 @@ Public Class EmployeeTests
     ' Στοιχεία Ενιαίας Αρχής Πληρωμών (ErgEap, from the employee form): the code typed beside the
     ' 16th ΚΑΕ (the right column's first row) is stored with that ΚΑΕ, in slot 15.
     <Fact>
-    Public Sub J14StoresAPaymentCodeWithTheKaeOnItsRow()
+    Public Sub StoresAPaymentCodeWithTheKaeOnItsRow()
         Run(Sub()
                 CompanyTests.NewCompany("H3E1", "ΕΡΓΟΔΟΤΗΣ H3")
                 Scomp = "H3E1"
@@ -155,7 +155,7 @@ Public Class EmployeeTests
     ' Ημερομηνίες Αναστολής Ανεμβολίαστων (ErgEmvolDt), insert: a start date cleared before saving
     ' is refused with the form's message.
     <Fact>
-    Public Sub J14RefusesASuspensionWithoutAStartDate()
+    Public Sub RefusesASuspensionWithoutAStartDate()
         Run(Sub()
                 Ergasia(33) = 1
                 Gcode(11) = "H3E2".PadRight(10) & "1"
@@ -171,10 +171,10 @@ Public Class EmployeeTests
             End Sub)
     End Sub
 
-    ' J14's dates (ErgDatesDt, as ErgDatesSrch's Μεταβολή opens it): a leaving date another period
+    ' The employee's dates (ErgDatesDt, as ErgDatesSrch's Μεταβολή opens it): a leaving date another period
     ' of the employee has already is refused with message 46 and the stored one is put back.
     <Fact>
-    Public Sub J14PutsBackALeavingDateAnotherPeriodHas()
+    Public Sub PutsBackALeavingDateAnotherPeriodHas()
         Run(Sub()
                 AddRow("ErgDates", "Ccode='H2B1'", "Ecode='1'", "Dpros='20200101'", "Dapol='20211231'", "ApolTyp=1")
                 AddRow("ErgDates", "Ccode='H2B1'", "Ecode='1'", "Dpros='20210101'", "Dapol='20210630'", "ApolTyp=1")
@@ -194,10 +194,10 @@ Public Class EmployeeTests
             End Sub)
     End Sub
 
-    ' J14, an employee changed and saved while a required field is empty: the save is refused, and
+    ' An employee changed and saved while a required field is empty: the save is refused, and
     ' closing the form afterwards still asks about the unsaved changes.
     <Fact>
-    Public Sub J14AsksBeforeClosingAfterARefusedSave()
+    Public Sub AsksBeforeClosingAfterARefusedSave()
         Run(Sub()
                 CompanyTests.NewCompany("H2C1", "ΕΡΓΟΔΟΤΗΣ Δ Α.Ε.")
                 AddReferences("H2C1")

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J109, the exit: Main's close (as Έξοδος closes it) raises its MDI children's closing, then
+''' The exit: Main's close (as Έξοδος closes it) raises its MDI children's closing, then
 ''' Main_FormClosing (Disconnect, AddUsed, Appl.Bt saved). Main itself is kept for the other tests:
 ''' its close is cancelled after Main_FormClosing, and the connection and Appl.Bt are put back. The
 ''' MDI children other tests left (forms made and never shown) are let go before and after, so the
@@ -7,7 +7,7 @@
 ''' </summary>
 Public Class ExitTests
     <Fact>
-    Public Sub J109ExitsThroughMainFormClosingWithAnEmployeeOpenFromTheList()
+    Public Sub ExitsThroughMainFormClosingWithAnEmployeeOpenFromTheList()
         Dim LetGo As Action = Sub() Array.ForEach(Forms.Main.MdiChildren, Sub(F) F.Dispose())
         Run(Sub()
                 LetGo()

@@ -1,9 +1,9 @@
 ''' <summary>
 ''' The text files the program writes and reads with FileOpen, in the code page of Greek Windows
-''' (1253), as TextFiles.FileOpen gives them under Mono: J30's SEPA file and its bank menu's
-''' Εξοδος, J29's bank file, J31's ΑΠΔ file, J50's ΕΡΓΑΝΗ XML, J42's earnings certificates file,
-''' J44's dividends' certificates file, J38's single payment authority XML, J12's bank layout
-''' export and import, J09's agreement text.
+''' (1253), as TextFiles.FileOpen gives them under Mono: the SEPA file and its bank menu's
+''' Εξοδος, the bank file, the ΑΠΔ file, the ΕΡΓΑΝΗ XML, the earnings certificates file,
+''' the dividends' certificates file, the single payment authority XML, the bank layout
+''' export and import, the agreement text.
 ''' </summary>
 Public Class FileTests
     Private Shared ReadOnly Greek As Text.Encoding = Text.Encoding.GetEncoding(1253)
@@ -63,7 +63,7 @@ Public Class FileTests
     End Function
 
     <Fact>
-    Public Sub J30WritesThePiraeusFileAsUtf8Xml()
+    Public Sub WritesThePiraeusFileAsUtf8Xml()
         Run(Sub()
                 PayrollTests.Hire("F01", "25,00", "50,00")
                 PayrollTests.Calculate("F01", 3)
@@ -87,10 +87,10 @@ Public Class FileTests
             End Sub)
     End Sub
 
-    ' J30's bank menu on an install whose serial lists no ProCredit: its fifth entry, Εξοδος,
+    ' The SEPA file's bank menu on an install whose serial lists no ProCredit: its fifth entry, Εξοδος,
     ' leaves without writing a file.
     <Fact>
-    Public Sub J30LeavesOnTheBankMenusExitWithoutProCredit()
+    Public Sub LeavesOnTheBankMenusExitWithoutProCredit()
         Run(Sub()
                 PayrollTests.Hire("Q6P", "25,00", "50,00")
                 PayrollTests.Calculate("Q6P", 3)
@@ -110,11 +110,11 @@ Public Class FileTests
             End Sub)
     End Sub
 
-    ' Εργασίες Τραπεζών › Αρχείο Μισθοδοσίας (J29) with a layout whose header holds the sequence
+    ' Εργασίες Τραπεζών › Αρχείο Μισθοδοσίας with a layout whose header holds the sequence
     ' number, 123, in a 2-character slot, then a line of each employee's amount: the header holds
     ' the number's last two digits.
     <Fact>
-    Public Sub J29WritesTheLastDigitsOfALongSequenceNumber()
+    Public Sub WritesTheLastDigitsOfALongSequenceNumber()
         Run(Sub()
                 PayrollTests.Hire("Q3B", "25,00", "50,00")
                 PayrollTests.Calculate("Q3B", 3)
@@ -134,7 +134,7 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub J31WritesTheApdFileWithRecordsOfTheLayoutsBytes()
+    Public Sub WritesTheApdFileWithRecordsOfTheLayoutsBytes()
         Run(Sub()
                 PayrollTests.Hire("F02", "25,00", "50,00")
                 PayrollTests.Calculate("F02", 3)
@@ -161,7 +161,7 @@ Public Class FileTests
     ' Οριστική Δήλωση Φόρου › Αρχείο Βεβαιώσεων Αποδοχών for 2022 of a company with no street entered:
     ' record 1 keeps the street's 16 columns, so the postcode stays at column 93.
     <Fact>
-    Public Sub J42WritesTheCompanyRecordOfACompanyWithNoStreet()
+    Public Sub WritesTheCompanyRecordOfACompanyWithNoStreet()
         Run(Sub()
                 PayrollTests.Hire("V2B", "25", "50,00")
                 PayrollTests.Calculate("V2B", 3)
@@ -184,7 +184,7 @@ Public Class FileTests
     ' father's name and no street: record 1 keeps the name's 27 columns and the street's 16, so
     ' the postcode stays at column 93.
     <Fact>
-    Public Sub J44WritesTheCompanyRecordOfAOneWordNameWithNoStreet()
+    Public Sub WritesTheCompanyRecordOfAOneWordNameWithNoStreet()
         Run(Sub()
                 CompanyTests.NewCompany("Q71", "ΜΕΡΙΣΜΑΤΑ")
                 MisCon.Execute("Update Company Set Cpateras='ΓΕΩΡΓΙΟΣ',Codos='',Ctk='18531' Where Ccode='Q71'")
@@ -203,7 +203,7 @@ Public Class FileTests
     ' Αρχείο Ενιαίας Αρχής Πληρωμών (Eap) for March 2022 of an employee paid 1250,00 and an
     ' allowance of 100,00 with no ΚΑΕ of its own: the allowance is counted once in the gross.
     <Fact>
-    Public Sub J38CountsAnAllowanceOnceInTheGross()
+    Public Sub CountsAnAllowanceOnceInTheGross()
         Run(Sub()
                 PayrollTests.Hire("Q73", "25,00", "50,00")
                 PayrollTests.Calculate("Q73", 3)
@@ -221,7 +221,7 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub J50WritesTheWorkingStatusChangesAsUtf8Xml()
+    Public Sub WritesTheWorkingStatusChangesAsUtf8Xml()
         Run(Sub()
                 PayrollTests.Hire("F03", "25,00", "50,00")
                 ' The employee's other details as their form stores them with nothing chosen.
@@ -241,7 +241,7 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub J12ExportsALayoutInGreekBytesAndImportsItBack()
+    Public Sub ExportsALayoutInGreekBytesAndImportsItBack()
         Run(Sub()
                 EmployeeTests.AddRow("Codes", "Ccode='090012'", "Cline='ΤΡΑΠΕΖΑ ΜΙΣΘΩΝ'")
                 Dim T As TrapDt = Forms.TrapDt
@@ -275,7 +275,7 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub J09ShowsAnAgreementTextSavedInGreek()
+    Public Sub ShowsAnAgreementTextSavedInGreek()
         Run(Sub()
                 Dim Name As String = Path.Combine(ProgDir, "Keim2022.Asc")
                 File.WriteAllBytes(Name, Greek.GetBytes("0001S" & vbCrLf & "ΣΥΜΒΑΣΗ ΕΡΓΑΣΙΑΣ ΥΠΑΛΛΗΛΩΝ" & vbCrLf & "0001E" & vbCrLf))

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Main's menus: the side menu's 14 top items laid out where they can be clicked, in both
-''' orientations (Επιλογή Μενού), and J92, the user's tool bar (Δημιουργία Μπάρας Εργασίας) made
+''' orientations (Επιλογή Μενού), and the user's tool bar (Δημιουργία Μπάρας Εργασίας) made
 ''' from menu jobs, used, saved in Appl.Bt at the exit and loaded again after the next login.
 ''' </summary>
 Public Class MenuTests
@@ -67,7 +67,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub J92ButtonsMadeInBuildModeOpenTheirJobs()
+    Public Sub ButtonsMadeInBuildModeOpenTheirJobs()
         Run(Sub()
                 Try
                     Dim T As ToolStrip = MakeBar()
@@ -84,7 +84,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub J92TheBarSavedAtTheExitIsLoadedAtTheNextStart()
+    Public Sub TheBarSavedAtTheExitIsLoadedAtTheNextStart()
         Run(Sub()
                 Dim Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
                 Try
@@ -108,10 +108,10 @@ Public Class MenuTests
             End Sub)
     End Sub
 
-    ' J87: user 0, whose rights leave out Εργαζόμενοι (Mn1104) and Κινήσεις (Mn5600), logs in
+    ' Menu rights: user 0, whose rights leave out Εργαζόμενοι (Mn1104) and Κινήσεις (Mn5600), logs in
     ' (toolbar 13): the toolbar's employees button is off, the agreements button beside it on.
     <Fact>
-    Public Sub J87TheToolbarFollowsTheUsersMenuRights()
+    Public Sub TheToolbarFollowsTheUsersMenuRights()
         Run(Sub()
                 Dim Items As New List(Of ToolStripItem)
                 Dim Add As Action(Of ToolStripItemCollection) = Sub(C)
@@ -144,10 +144,10 @@ Public Class MenuTests
             End Sub)
     End Sub
 
-    ' J87 for user 1, saved twice in design mode with nothing unticked: every right stays given.
+    ' Menu rights for user 1, saved twice in design mode with nothing unticked: every right stays given.
     ' Κάρτα Εργασίας's two items, left also in Έντυπα/Βεβαιώσεις under Mono, were stored as 0.
     <Fact>
-    Public Sub J87TwoSavesKeepEveryRightNotUnticked()
+    Public Sub TwoSavesKeepEveryRightNotUnticked()
         Run(Sub()
                 For J As Integer = 0 To UBound(Param.MnuJobs, 2)
                     Param.MnuJobs(1, J) = 1

@@ -1,6 +1,6 @@
 ''' <summary>
-''' J20, the mass payroll calculation (YpolMis, run with its Calculate button) on a company and a
-''' daily-wage employee made through J01 and J14, whose hiring date and pay history are typed into
+''' The mass payroll calculation (YpolMis, run with its Calculate button) on a company and a
+''' daily-wage employee made through the company and employee forms, whose hiring date and pay history are typed into
 ''' the employee's own forms (ErgDatesDt, ErgApodDt). Also FixOria, which turns the form's company
 ''' range into the bounds of its query, and CalcDays, which works out the days of a bonus or leave record.
 ''' Also the payroll update from the ΔΕΗ day sheets (QuanetiaEnhm), and the copy of a contract's
@@ -71,7 +71,7 @@ Public Class PayrollTests
     End Function
 
     <Fact>
-    Public Sub J20PaysADailyWageForTheDaysOfTheMonth()
+    Public Sub PaysADailyWageForTheDaysOfTheMonth()
         Run(Sub()
                 Hire("P01", "25,00", "50,00")
                 Calculate("P01", 3)
@@ -84,7 +84,7 @@ Public Class PayrollTests
 
     ' An advance below one, typed with the decimal comma, goes into the new entry.
     <Fact>
-    Public Sub J20StoresAnAdvanceBelowOne()
+    Public Sub StoresAnAdvanceBelowOne()
         Run(Sub()
                 Hire("Q72", "25,00", "50,00")
                 Dim Y As YpolMis = Forms.YpolMis
@@ -101,7 +101,7 @@ Public Class PayrollTests
     End Sub
 
     <Fact>
-    Public Sub J20RecalculatesAnEntryAfterARaise()
+    Public Sub RecalculatesAnEntryAfterARaise()
         Run(Sub()
                 Hire("P02", "20,00", "50,00")
                 Calculate("P02", 3)
@@ -114,7 +114,7 @@ Public Class PayrollTests
     End Sub
 
     <Fact>
-    Public Sub J20LeavesAPeriodTheCompanyHasLocked()
+    Public Sub LeavesAPeriodTheCompanyHasLocked()
         Run(Sub()
                 Hire("P03", "25,00", "50,00")
                 Dim C As LbCompDt = CompanyTests.OpenCompany(2, "P03")
@@ -128,7 +128,7 @@ Public Class PayrollTests
     End Sub
 
     <Fact>
-    Public Sub J20InADemoStopsPastFortyEntries()
+    Public Sub InADemoStopsPastFortyEntries()
         Run(Sub()
                 Hire("P04", "25,00", "50,00")
                 For I As Integer = 1 To 41
@@ -206,7 +206,7 @@ Public Class PayrollTests
             End Sub)
     End Sub
 
-    ' J19's expenses (KinExoda, opened by KinDt's Έξοδα): F10 saves from inside a box just emptied,
+    ' The movement's expenses (KinExoda, opened by KinDt's Έξοδα): F10 saves from inside a box just emptied,
     ' which counts as 0, as it does once the box is left.
     <Fact>
     Public Sub KinExodaSavesAnEmptiedBoxAsZero()
@@ -222,7 +222,7 @@ Public Class PayrollTests
             End Sub)
     End Sub
 
-    ' J19's overtime (KinsYper, opened by KinDt's Ημ.Υπερ.): a start time typed with its colon out
+    ' The movement's overtime (KinsYper, opened by KinDt's Ημ.Υπερ.): a start time typed with its colon out
     ' of place, as 1:234, is cleared when its box is left.
     <Fact>
     Public Sub KinsYperClearsATimeWithItsColonOutOfPlace()
@@ -239,7 +239,7 @@ Public Class PayrollTests
             End Sub)
     End Sub
 
-    ' J19's movement of March 2022 (KinDt, from the toolbar) for a paid employee: a sick leave that
+    ' The movement of March 2022 (KinDt, from the toolbar) for a paid employee: a sick leave that
     ' began in December 2021 keeps its date.
     <Fact>
     Public Sub KinDtKeepsASickLeaveDateOfTheYearBefore()

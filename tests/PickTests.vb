@@ -2,7 +2,7 @@
 ''' The program's pick forms reaching their callers: the pick list (Lbscroll) and the codes search on
 ''' TrapDt's F3, the calendar (Lbcalendar) on ErgDatesDt's date pictures, the company search
 ''' (LbCompSrch) and fund history (TamIstSrch) grids, and the time clock's payroll update (RolEnhm)
-''' left free of a pick made in Ε9; J06's change form (LbCodesDt) as the codes search's Μεταβολή
+''' left free of a pick made in Ε9; the codes' change form (LbCodesDt) as the codes search's Μεταβολή
 ''' opens it.
 ''' </summary>
 Public Class PickTests
@@ -225,7 +225,7 @@ Public Class PickTests
             End Sub)
     End Sub
 
-    ' J07's allowance (EpiDt, computed type): an allowance picked with F3 in the allowances search
+    ' An allowance (EpiDt, computed type): an allowance picked with F3 in the allowances search
     ' fills the field once; when the form is activated again before a key is pressed, the field
     ' focus moved to keeps what it had.
     <Fact>

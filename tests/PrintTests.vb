@@ -3,7 +3,7 @@ Imports System.Drawing
 ''' <summary>
 ''' The print preview (Lbprint) that the reports open, as a new install draws it: the users'
 ''' settings record it takes its colours from (Param.Bt, shipped beside the program) and the page
-''' of the company index (J02), read from the preview's picture.
+''' of the company index, read from the preview's picture.
 ''' </summary>
 Public Class PrintTests
     ' Param.Bt as shipped is read in full (not taken for an older, shorter file and rewritten):
@@ -37,11 +37,11 @@ Public Class PrintTests
         Return Count
     End Function
 
-    ' J02: the company index, printed from the company search (F7, Ευρετήριο), opens the preview
+    ' The company index, printed from the company search (F7, Ευρετήριο), opens the preview
     ' on its first page: the company, date and page number, the report's title and its column
     ' headings above the rules, then the companies' lines, dark on light.
     <Fact>
-    Public Sub J02CompanyIndexPreviewShowsTitlesHeadingsAndLines()
+    Public Sub CompanyIndexPreviewShowsTitlesHeadingsAndLines()
         Run(Sub()
                 ' The MDI area that Main_Resize measures once Main_Activated has maximized Main (no
                 ' window manager does that here): the preview sizes itself from it.

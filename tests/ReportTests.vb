@@ -1,17 +1,17 @@
 ''' <summary>
-''' Reports shown in Lbprint: J72's movement index (PrtOik) and J21's payroll register (PrtMisthKat)
+''' Reports shown in Lbprint: the movement index (PrtOik) and the payroll register (PrtMisthKat)
 ''' with their code ranges left empty, which FixOria turns into bounds that must take in codes
-''' beginning with a Greek or Latin letter; and J72, J101 (CalcAdXen) and J52 (PrtSynErg) printed
+''' beginning with a Greek or Latin letter; and the movement index, CalcAdXen and PrtSynErg printed
 ''' with the focus in a code field, whose Leave runs while the report holds the form's recordset
 ''' open, as Lbprint takes the focus.
-''' Also J42's tax differences (CheckFOR) over companies whose employees share a code, and J57's
-''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date, and J25's earnings statement
+''' Also the tax differences (CheckFOR) over companies whose employees share a code, and the
+''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date, and the earnings statement
 ''' (PrtKatApod) over a period across the year end, the detailed ΠΥΣΔΕ declaration (QuanetiaApd),
-''' a report definition (RepYpDt) entered under a code already saved, and J27's yearly analysis
+''' a report definition (RepYpDt) entered under a code already saved, and the yearly analysis
 ''' (PrtYearAnal) printed twice for a year without payroll.
 ''' </summary>
 Public Class ReportTests
-    ''' <summary>A company saved through J01 with employee 1, as the reports below read them.</summary>
+    ''' <summary>A company saved through the company form with employee 1, as the reports below read them.</summary>
     Private Shared Sub AddCompany(ByVal Code As String)
         CompanyTests.NewCompany(Code, "ΕΚΤΥΠΩΣΗ " & Code)
         EmployeeTests.AddRow("Ergaz", "Ccode='" & Code & "'", "Ecode='1'", "Eepon='ΕΠΩΝΥΜΟ'", "Eonoma='ΟΝΟΜΑ'", "Eplhres=1", "Efull=1")
@@ -44,7 +44,7 @@ Public Class ReportTests
 
     ' Οικοδομικά/Εκτυπώσεις/Ευρετήριο Κινήσεων with every range empty.
     <Fact>
-    Public Sub J72ListsCompaniesCodedWithLettersAndDigits()
+    Public Sub MovementIndexListsCompaniesCodedWithLettersAndDigits()
         Run(Sub()
                 AddMovement("Ω72") : AddMovement("K72") : AddMovement("7272")
                 Scomp = ""
@@ -58,9 +58,9 @@ Public Class ReportTests
             End Sub)
     End Sub
 
-    ' Μισθοδοσία/Εκτυπώσεις/Μισθοδοτική Κατάσταση of 3/2022 with every range empty, after J20.
+    ' Μισθοδοσία/Εκτυπώσεις/Μισθοδοτική Κατάσταση of 3/2022 with every range empty, after the payroll calculation.
     <Fact>
-    Public Sub J21ListsCompaniesCodedWithLettersAndDigits()
+    Public Sub PayrollRegisterListsCompaniesCodedWithLettersAndDigits()
         Run(Sub()
                 PayrollTests.Hire("Ω21", "25,00", "50,00")
                 PayrollTests.Calculate("Ω21", 3)
@@ -80,9 +80,9 @@ Public Class ReportTests
             End Sub)
     End Sub
 
-    ' J21 of one company without the analysis: the gift increase of an entry gets its own line.
+    ' The payroll register of one company without the analysis: the gift increase of an entry gets its own line.
     <Fact>
-    Public Sub J21SummaryPrintsTheGiftIncrease()
+    Public Sub SummaryPrintsTheGiftIncrease()
         Run(Sub()
                 PayrollTests.Hire("V1A", "25,00", "50,00")
                 PayrollTests.Calculate("V1A", 3)
@@ -100,7 +100,7 @@ Public Class ReportTests
     ' Μισθοδοσία/Εκτυπώσεις/Κατάσταση Αποδοχών (PrtKatApod) from 11/2022 to 2/2023: the December
     ' movement lies inside the period, whose months run across the year end.
     <Fact>
-    Public Sub J25ListsAPeriodAcrossTheYearEnd()
+    Public Sub ListsAPeriodAcrossTheYearEnd()
         Run(Sub()
                 AddCompany("V2A")
                 EmployeeTests.AddRow("Kins", "Ccode='V2A'", "Ecode='1'", "Ketos=2022", "Kmonth=12", "Kapod=0")
@@ -111,9 +111,9 @@ Public Class ReportTests
             End Sub)
     End Sub
 
-    ' J72 printed with the focus left in a project code just typed.
+    ' The movement index printed with the focus left in a project code just typed.
     <Fact>
-    Public Sub J72PrintsWithTheFocusInAProjectCode()
+    Public Sub PrintsWithTheFocusInAProjectCode()
         Run(Sub()
                 AddMovement("L72")
                 Scomp = "L72"
@@ -127,9 +127,9 @@ Public Class ReportTests
             End Sub)
     End Sub
 
-    ' J72 over two companies whose projects share the code P1: each company's heading names its project.
+    ' The movement index over two companies whose projects share the code P1: each company's heading names its project.
     <Fact>
-    Public Sub J72HeadsEachCompanyWithItsProject()
+    Public Sub HeadsEachCompanyWithItsProject()
         Run(Sub()
                 AddMovement("V7A") : AddMovement("V7B")
                 Scomp = ""
@@ -143,9 +143,9 @@ Public Class ReportTests
             End Sub)
     End Sub
 
-    ' Εκτυπώσεις/Μισθοδοσία/Εκτύπωση Μηνιαίων Ωραρίων (J28) printed with the from-date left empty.
+    ' Εκτυπώσεις/Μισθοδοσία/Εκτύπωση Μηνιαίων Ωραρίων printed with the from-date left empty.
     <Fact>
-    Public Sub J28PrintsNothingWithAnEmptyDate()
+    Public Sub PrintsNothingWithAnEmptyDate()
         Run(Sub()
                 Scomp = ""
                 ProgramMenu(234)
@@ -157,10 +157,10 @@ Public Class ReportTests
             End Sub)
     End Sub
 
-    ' Εκτυπώσεις/Μισθοδοσία/Ετήσια Ανάλυση Αποδοχών (J27) of a year without payroll, printed twice:
+    ' Εκτυπώσεις/Μισθοδοσία/Ετήσια Ανάλυση Αποδοχών of a year without payroll, printed twice:
     ' message 18 each time.
     <Fact>
-    Public Sub J27PrintsAYearWithoutPayrollTwice()
+    Public Sub PrintsAYearWithoutPayrollTwice()
         Run(Sub()
                 Scomp = ""
                 ProgramMenu(232)
@@ -173,11 +173,11 @@ Public Class ReportTests
             End Sub)
     End Sub
 
-    ' J72's Μισθοδοτική Κατάσταση of an employee with one earnings item (overtime) and an advance in
+    ' The construction Μισθοδοτική Κατάσταση of an employee with one earnings item (overtime) and an advance in
     ' the fourth slot, more advances than lines: the advance gets a line of its own and is summed
     ' for the employee and the project.
     <Fact>
-    Public Sub J72PayrollRegisterListsAnAdvanceLeftOver()
+    Public Sub PayrollRegisterListsAnAdvanceLeftOver()
         Run(Sub()
                 AddMovement("V3A")
                 MisCon.Execute("Update Oik Set Ohmeres1=5000,Oaxia01=10000,Oprokat4=5000 Where Ccode='V3A'")
@@ -191,7 +191,7 @@ Public Class ReportTests
 
     ' Βοηθητικές/Υπολ/μος Αποζημίωσης Αδείας Ξενοδ/λων printed with the focus in the company code.
     <Fact>
-    Public Sub J101PrintsWithTheFocusInTheCompanyCode()
+    Public Sub LeaveCompensationPrintsWithTheFocusInTheCompanyCode()
         Run(Sub()
                 AddCompany("101")
                 EmployeeTests.AddRow("ErgEnerg", "Ccode='101'", "Ecode='1'", "Dapenerg='20200601'", "Denerg='20200731'")
@@ -210,7 +210,7 @@ Public Class ReportTests
 
     ' Εκτυπώσεις/Έντυπα/Δήλωση Συν-Εργασία, phase B, printed with the focus in the company code.
     <Fact>
-    Public Sub J52PrintsWithTheFocusInTheCompanyCode()
+    Public Sub CoWorkingDeclarationPrintsWithTheFocusInTheCompanyCode()
         Run(Sub()
                 AddCompany("52")
                 EmployeeTests.AddRow("ErgDates", "Ccode='52'", "Ecode='1'", "Dpros='20210101'")
@@ -229,7 +229,7 @@ Public Class ReportTests
     ' Οριστική Δήλωση/Διαφορές Φόρου (CheckFOR) over two companies whose employees share the code 1:
     ' each one's withheld tax is checked on its own, one line each against a computed tax of 0.
     <Fact>
-    Public Sub J42ChecksEachCompanysEmployeeApart()
+    Public Sub ChecksEachCompanysEmployeeApart()
         Run(Sub()
                 For Each C As String In {"F421", "F422"}
                     AddCompany(C)
@@ -252,7 +252,7 @@ Public Class ReportTests
     ' Οριστική Δήλωση/Αναλυτική Κατάσταση Μισθωτών (PrtAnalytMisth) of two companies whose
     ' employees have no payroll in the year, only a company car: each is counted once.
     <Fact>
-    Public Sub J42ListsAnEmployeeWithoutPayrollOnce()
+    Public Sub ListsAnEmployeeWithoutPayrollOnce()
         Run(Sub()
                 For Each C As String In {"V1B", "V1C"}
                     AddCompany(C)
@@ -270,7 +270,7 @@ Public Class ReportTests
 
     ' Ελέγχου/Προθεσμίες ΥΕΚΑ (CheckYEKA): the search key in the reference date opens no search.
     <Fact>
-    Public Sub J57SearchKeyInTheDateFieldDoesNothing()
+    Public Sub SearchKeyInTheDateFieldDoesNothing()
         Run(Sub()
                 Scomp = ""
                 ProgramMenu(265)
@@ -306,7 +306,7 @@ Public Class ReportTests
     End Sub
 
     ' Δευτεροβάθμιας Εκπαίδευσης/Ενημέρωση Αποδοχών ΠΥΣΔΕ (QuanetiaApd) of 3/2022 on the screen,
-    ' Αναλυτική, after J20.
+    ' Αναλυτική, after the payroll calculation.
     <Fact>
     Public Sub QuanetiaApdPrintsTheDetailedDeclaration()
         Run(Sub()

@@ -1,12 +1,12 @@
 ''' <summary>
-''' Electronic sending: J44, the dividends' certificates file (YpoxrFl), and J42, the annual
+''' Electronic sending: the dividends' certificates file (YpoxrFl), and the annual
 ''' earnings certificates (PrtOrist), zipped by 7za and handed to the send form (InterOristRst),
 ''' which loads it into the portal.
 ''' </summary>
 Public Class SendTests
     ' Μερίσματα › Αρχείο Βεβαιώσεων Αποδοχών › Ηλεκτρονική Αποστολή with the accountant's user name.
     <Fact>
-    Public Sub J44HandsTheZipItMadeToTheSend()
+    Public Sub HandsTheZipItMadeToTheSend()
         Run(Sub()
                 CompanyTests.NewCompany("D01", "ΜΕΡΙΣΜΑΤΑ Α.Ε.")
                 EmployeeTests.AddRow("Ypoxr", "Ccode='D01'", "Yafm='123456783'", "Yepon='ΜΕΤΟΧΟΣ'", "Yposo=100000")
@@ -21,9 +21,9 @@ Public Class SendTests
     End Sub
 
     ' Οριστική Δήλωση Φόρου › Αρχείο Βεβαιώσεων Αποδοχών for 2022, Μισθωτές, sent (the printer
-    ' button), after a monthly send (J41 leaves InterMonth at its month): the annual portal.
+    ' button), after a monthly send (which leaves InterMonth at its month): the annual portal.
     <Fact>
-    Public Sub J42SendsToTheAnnualPortalAfterAMonthlySend()
+    Public Sub SendsToTheAnnualPortalAfterAMonthlySend()
         Run(Sub()
                 PayrollTests.Hire("A42", "25", "50,00")
                 PayrollTests.Calculate("A42", 3)
@@ -49,7 +49,7 @@ Public Class SendTests
     ' ΑΠΔ › Ηλεκτρονική Υποβολή for a company whose name holds a comma: the send form shows the
     ' totals of the file's first record.
     <Fact>
-    Public Sub J31ShowsTheApdTotalsOfACompanyWithACommaInItsName()
+    Public Sub ShowsTheApdTotalsOfACompanyWithACommaInItsName()
         Run(Sub()
                 PayrollTests.Hire("H4A1", "25,00", "50,00")
                 PayrollTests.Calculate("H4A1", 3)
@@ -77,7 +77,7 @@ Public Class SendTests
     ' The same annual send, for 2022, goes on from the portal's console (where its sign-in and role
     ' pages lead) to the submission of 2022, the year the certificates are for.
     <Fact>
-    Public Sub J42OpensTheSubmissionOfTheYearSent()
+    Public Sub OpensTheSubmissionOfTheYearSent()
         Run(Sub()
                 PayrollTests.Hire("H5Y", "25", "50,00")
                 PayrollTests.Calculate("H5Y", 3)
@@ -108,7 +108,7 @@ Public Class SendTests
     ' Πίνακας Χρεών Οφειλέτη for a company with a user of the insurance site, then a code that no
     ' company has, then F10 (send): the site's login page is given no user, not the first company's.
     <Fact>
-    Public Sub J33SendsNoUserOfAnotherCompany()
+    Public Sub SendsNoUserOfAnotherCompany()
         Run(Sub()
                 CompanyTests.NewCompany("H5A", "ΟΦΕΙΛΕΣ Α.Ε.")
                 MisCon.Execute("Update Company Set CikaCode='ΧΡΗΣΤΗΣ',CikaPass='ΚΛΕΙΔΙ' Where Ccode='H5A'")

@@ -1,8 +1,8 @@
 ''' <summary>
-''' J48's Ε9 file after a pick on the work card (J50) and J50's file after a pick in Ε9, J48's Ε3
-''' file of a company whose accountant is one word, J76's payroll update of shifts starting at
-''' 06:00 and its roster from August, J75's department copy, J64's hotel-staff programme saved
-''' with F10, and J92's user tool bar after changes of user (Main's toolbar 13), the day sheet of
+''' The Ε9 file after a pick on the work card and the work card's file after a pick in Ε9, the Ε3
+''' file of a company whose accountant is one word, the rotating-shift payroll update of shifts starting at
+''' 06:00 and its roster from August, the department copy, the hotel-staff programme saved
+''' with F10, and the user tool bar after changes of user (Main's toolbar 13), the day sheet of
 ''' ΔΕΗ hours (QuanetiaKat), and the time clock's attendance list (RolEnhm) of 12-hour punches,
 ''' each run from its menu or button as the program opens it.
 ''' </summary>
@@ -32,7 +32,7 @@ Public Class ShiftTests
     ' Κάρτα Εργασίας › Μαζική Μεταβολή Στοιχείων: employee 2 picked; then Μαζικές Προσλήψεις
     ' Μερικής Απασχόλησης, Αποστολή, for the hirings of January.
     <Fact>
-    Public Sub J48E9AfterAWorkCardPickSendsEveryEmployee()
+    Public Sub E9AfterAWorkCardPickSendsEveryEmployee()
         Run(Sub()
                 HirePartTime("Y01")
                 ProgramMenu(287)
@@ -50,7 +50,7 @@ Public Class ShiftTests
     ' Μαζικές Αναγγελίες Πρόσληψης (Ε3), Αποστολή, for the hirings of January (no flags set in Eflags)
     ' of a company whose accountant (Lepon) is one word: the file is written to its end.
     <Fact>
-    Public Sub J48E3WithAOneWordAccountantWritesTheWholeFile()
+    Public Sub E3WithAOneWordAccountantWritesTheWholeFile()
         Run(Sub()
                 HirePartTime("V6C")
                 MisCon.Execute("Update Company Set Lepon='ΛΟΓΙΣΤΗΣ' Where Ccode='V6C'")
@@ -67,10 +67,10 @@ Public Class ShiftTests
             End Sub)
     End Sub
 
-    ' The other way round (J50): Ε9 for January with employee 2 picked, then Κάρτα Εργασίας ›
+    ' The other way round: Ε9 for January with employee 2 picked, then Κάρτα Εργασίας ›
     ' Μαζική Μεταβολή Στοιχείων, Αποστολή, with no pick of its own.
     <Fact>
-    Public Sub J50WorkCardAfterAnE9PickSendsEveryEmployee()
+    Public Sub WorkCardAfterAnE9PickSendsEveryEmployee()
         Run(Sub()
                 HirePartTime("Y02")
                 E9(True)
@@ -85,7 +85,7 @@ Public Class ShiftTests
     ' Κυλιόμενα Ωράρια › Ενημέρωση Μισθοδοσίας: the shift 06:00-14:00 on 8-17 March but Saturday
     ' the 12th; of Sunday/holiday hours only Sunday the 13th's 8.
     <Fact>
-    Public Sub J76ChargesA6OClockShiftToItsOwnDay()
+    Public Sub ChargesA6OClockShiftToItsOwnDay()
         Run(Sub()
                 StatementTests.Hire("K06")
                 EmployeeTests.AddRow("Tmima", "Ccode='K06'", "TmCod='0001'", "TmPer='ΠΡΩΙΝΗ'", "TmeDays=5", "TmBard=1", "TmaOra1='06:00'", "TmeOra1='14:00'", "TmAuto=1", "TmEnhm=1", "TmEnerg=1")
@@ -108,7 +108,7 @@ Public Class ShiftTests
     ' March, the working date's, before the start), so the department's days of August to December
     ' are written.
     <Fact>
-    Public Sub J76BuildsARosterFromAugustToDecember()
+    Public Sub BuildsARosterFromAugustToDecember()
         Run(Sub()
                 CompanyTests.NewCompany("V5A", "ΒΑΡΔΙΕΣ V5A")
                 Scomp = "V5A"
@@ -126,7 +126,7 @@ Public Class ShiftTests
     ' department Q6B the insert fails and Q6B keeps no employees; under the new code Q6C the copy has
     ' employee 1.
     <Fact>
-    Public Sub J75CopiesADepartmentsEmployeesOnlyUnderANewCode()
+    Public Sub CopiesADepartmentsEmployeesOnlyUnderANewCode()
         Run(Sub()
                 CompanyTests.NewCompany("Q6T", "ΤΜΗΜΑΤΑ Q6T")
                 Scomp = "Q6T"
@@ -153,7 +153,7 @@ Public Class ShiftTests
     ' M.I.S. › Πρόγραμμα Εργασίας Ξενοδ/λων: "ΑΧ" typed into the first employee's programme and F10
     ' pressed there; Χ is no shift letter, so the entry is cleared before it is stored.
     <Fact>
-    Public Sub J64SavesNoProgrammeWithAWrongLetterOnF10()
+    Public Sub SavesNoProgrammeWithAWrongLetterOnF10()
         Run(Sub()
                 CompanyTests.NewCompany("Q6H", "ΞΕΝΟΔΟΧΕΙΟ Q6H")
                 Scomp = "Q6H"
@@ -175,7 +175,7 @@ Public Class ShiftTests
     ' March, the working date's, before the start), so the roster prints the days of August to
     ' December.
     <Fact>
-    Public Sub J76PrintsARosterFromAugustToDecember()
+    Public Sub PrintsARosterFromAugustToDecember()
         Run(Sub()
                 CompanyTests.NewCompany("Q3T", "ΒΑΡΔΙΕΣ Q3T")
                 EmployeeTests.AddRow("Ergaz", "Ccode='Q3T'", "Ecode='1'", "Eepon='ΕΠΩΝΥΜΟ'", "Eonoma='ΟΝΟΜΑ'")
@@ -209,7 +209,7 @@ Public Class ShiftTests
     ' Βοηθητικές › Δημιουργία Μπάρας Εργασίας with two jobs, kept as the exit keeps it; then, with the
     ' bar a new start has, the login and two changes of user (Αλλαγή Κωδικού), each logging in.
     <Fact>
-    Public Sub J92TheBarHoldsItsButtonsOnceAfterChangesOfUser()
+    Public Sub TheBarHoldsItsButtonsOnceAfterChangesOfUser()
         Run(Sub()
                 AnswerForm = Login("")
                 Try
@@ -238,10 +238,10 @@ Public Class ShiftTests
             End Sub)
     End Sub
 
-    ' J99, the overtime import, of a sheet whose row for employee 2 holds a time typed as text:
+    ' The overtime import, of a sheet whose row for employee 2 holds a time typed as text:
     ' the sheet is refused as a whole, so employee 1's month gets no overtime from it either.
     <Fact>
-    Public Sub J99RefusesAnOvertimeSheetWithATimeTypedAsText()
+    Public Sub RefusesAnOvertimeSheetWithATimeTypedAsText()
         Run(Sub()
                 StatementTests.Hire("H4A3")
                 MisCon.Execute("Update Ergaz Set Eafm='098765430' Where Ccode='H4A3' And Ecode='2'")
@@ -257,7 +257,7 @@ Public Class ShiftTests
             End Sub)
     End Sub
 
-    ' Δευτεροβάθμιας Εκπαίδευσης/ΔΕΗ Κατάσταση (QuanetiaKat) of 3/2022 after J14: 8 hours on the
+    ' Δευτεροβάθμιας Εκπαίδευσης/ΔΕΗ Κατάσταση (QuanetiaKat) of 3/2022 after the employee file: 8 hours on the
     ' 1st and the 3rd, then the 2nd emptied and F10 pressed in it; each day keeps its two places.
     <Fact>
     Public Sub QuanetiaKatKeepsTheDaysAfterAnEmptiedDay()

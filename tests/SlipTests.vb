@@ -1,8 +1,7 @@
 ''' <summary>
-''' Jobs that ended in a wrong result (issue 26, items 1-6): J11's new year of parameters, J14's
-''' payable amounts list, J22's payslips mailed through Outlook, J50's and J51's employee lists,
-''' and J71's transfer of construction movements into payroll; J22's summary's employment relation
-''' (issue 46).
+''' Jobs that ended in a wrong result: the new year of parameters, the employees'
+''' payable amounts list, the payslips mailed through Outlook, the work card's and the
+''' suspension's employee lists, and the transfer of construction movements into payroll; the payslips summary's employment relation.
 ''' </summary>
 Public Class SlipTests
     ''' <summary>An employee of Company with the rows the lists below read, as AddRow stores them.</summary>
@@ -14,7 +13,7 @@ Public Class SlipTests
 
     ' Βοηθητικές/Γενικές Παράμετροι, Εισαγωγή: a year with no row yet, all fields left as given.
     <Fact>
-    Public Sub J11InsertsTheParametersOfANewYear()
+    Public Sub InsertsTheParametersOfANewYear()
         Run(Sub()
                 Ergasia(12) = 1
                 Dim F As ParamDt = Forms.ParamDt
@@ -31,7 +30,7 @@ Public Class SlipTests
 
     ' Εργαζόμενοι, Πληρωτέες Αποδοχές: the list of a saved employee, opened from the employee form.
     <Fact>
-    Public Sub J14ListsTheEmployeesPayableAmounts()
+    Public Sub ListsTheEmployeesPayableAmounts()
         Run(Sub()
                 CompanyTests.NewCompany("SL2", "ΠΛΗΡΩΤΕΕΣ Α.Ε.")
                 EmployeeTests.AddReferences("SL2")
@@ -58,7 +57,7 @@ Public Class SlipTests
     ' Αποδείξεις Πληρωμών, Αρχείο Pdf › Αποστολή Email Εργ/μενων › OutLook: March's payslip mailed
     ' to the employee, with no SMTP sender set (Outlook uses none).
     <Fact>
-    Public Sub J22MailsThePayslipThroughOutlook()
+    Public Sub MailsThePayslipThroughOutlook()
         Run(Sub()
                 PayrollTests.Hire("SL3", "25,00", "50,00")
                 PayrollTests.Calculate("SL3", 3)
@@ -82,7 +81,7 @@ Public Class SlipTests
                 Dim Mail As String = File.ReadAllText(Directory.GetFiles(Outbox, "*.txt").Single())
                 Assert.StartsWith("To: ergazomenos@example.com", Mail)
                 Assert.Contains("Attachment: ", Mail)
-                ' The mail choice stays for the next caller of Entypa that sets none (J40's statement).
+                ' The mail choice stays for the next caller of Entypa that sets none (the contribution-subsidy statement).
                 EntEmail = 0
             End Sub)
     End Sub
@@ -90,7 +89,7 @@ Public Class SlipTests
     ' Αποδείξεις Πληρωμών, Συγκεντρωτική, on screen: a salaried employee's (EypalOrom 1) employment
     ' relation is printed.
     <Fact>
-    Public Sub J22SummaryPrintsASalariedEmploymentRelation()
+    Public Sub SummaryPrintsASalariedEmploymentRelation()
         Run(Sub()
                 PayrollTests.Hire("V6B", "25,00", "50,00")
                 PayrollTests.Calculate("V6B", 3)
@@ -106,7 +105,7 @@ Public Class SlipTests
 
     ' Κάρτα Εργασίας, Μαζική Μεταβολή, Επιλογή: the company's employees offered for the file.
     <Fact>
-    Public Sub J50OffersTheCompanysEmployees()
+    Public Sub OffersTheCompanysEmployees()
         Run(Sub()
                 CompanyTests.NewCompany("SL4", "ΚΑΡΤΑ Α.Ε.")
                 AddEmployee("SL4", "1", "ΑΛΦΑ", "")
@@ -123,7 +122,7 @@ Public Class SlipTests
     ' Δήλωση Αναστολής Δραστηριότητας, Επιλογή: an employee who left before the working month
     ' (03/2022) is not offered.
     <Fact>
-    Public Sub J51OffersOnlyTheEmployeesStillEmployed()
+    Public Sub OffersOnlyTheEmployeesStillEmployed()
         Run(Sub()
                 CompanyTests.NewCompany("SL5", "ΑΝΑΣΤΟΛΗ Α.Ε.")
                 AddEmployee("SL5", "1", "ΕΡΓΑΖΕΤΑΙ", "")
@@ -140,7 +139,7 @@ Public Class SlipTests
     ' Οικοδομικά/Ενημέρωση Μισθοδοσίας: employee 1 already has a payroll row for 03/2022, so only
     ' employee 2's construction days are written.
     <Fact>
-    Public Sub J71GoesOnPastAnEmployeeWhosePayrollExists()
+    Public Sub GoesOnPastAnEmployeeWhosePayrollExists()
         Run(Sub()
                 CompanyTests.NewCompany("SL6", "ΟΙΚΟΔΟΜΙΚΗ Α.Ε.")
                 Dim C As LbCompDt = CompanyTests.OpenCompany(2, "SL6")

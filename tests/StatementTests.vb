@@ -1,8 +1,8 @@
 ''' <summary>
-''' Statements and files of the payroll: the insurance-fund statements and files of J34 and J37
-''' (PrtTam, PrtETEA) for employees paid by J20, the contribution-subsidy statement (J40), the
-''' construction report of realised day-wages (J72), the rotating-shift payroll update (J76) and
-''' the per-user menu rights (J87), each run from its menu entry (ProgramMenu) or form as the
+''' Statements and files of the payroll: the insurance-fund statements and files
+''' (PrtTam, PrtETEA) for employees paid by the payroll calculation, the contribution-subsidy statement, the
+''' construction report of realised day-wages, the rotating-shift payroll update and
+''' the per-user menu rights, each run from its menu entry (ProgramMenu) or form as the
 ''' program opens it.
 ''' </summary>
 Public Class StatementTests
@@ -27,7 +27,7 @@ Public Class StatementTests
 
     ''' <summary>
     ''' The company's employees 1 and 2 insured with a fund of kind Kind (3% each side) and paid for
-    ''' March 2022 by J20: 27 days, 1.350,00 and 40,50 + 40,50 of contributions each.
+    ''' March 2022 by the payroll calculation: 27 days, 1.350,00 and 40,50 + 40,50 of contributions each.
     ''' </summary>
     Private Shared Sub Insure(ByVal Company As String, ByVal Kind As String)
         If CInt(Scalar("Select Count(*) From Tam Where Tcode='" & Kind & "'")) = 0 Then
@@ -80,7 +80,7 @@ Public Class StatementTests
     ' Εκτυπώσεις/Μισθοδοσία/Κατάσταση Ασφάλισης/Κατάσταση ΤΕΑΥΦΕ, printed for two employees: the
     ' statement heads them once and totals them once, both employees' contributions together.
     <Fact>
-    Public Sub J34PrintsTheTeayfeStatementOfOrdinaryWages()
+    Public Sub PrintsTheTeayfeStatementOfOrdinaryWages()
         Run(Sub()
                 Insure("T01", "0013")
                 Statement(417).Button1.PerformClick()
@@ -95,7 +95,7 @@ Public Class StatementTests
     ' Κατάσταση ΤΑΤΤΑ: one statement of the employees' contributions, then one of the employer's,
     ' each with its heading once and its rows numbered from 1.
     <Fact>
-    Public Sub J34PrintsTheTattaStatementsOncePerCompany()
+    Public Sub PrintsTheTattaStatementsOncePerCompany()
         Run(Sub()
                 Insure("V8T", "0017")
                 Statement(415).Button1.PerformClick()
@@ -108,7 +108,7 @@ Public Class StatementTests
 
     ' Κατάσταση ΤΑΙΣΥΤ for two companies: each company's statement numbers its rows from 1.
     <Fact>
-    Public Sub J34NumbersTheTaisytRowsOfEachCompanyFrom1()
+    Public Sub NumbersTheTaisytRowsOfEachCompanyFrom1()
         Run(Sub()
                 Insure("Q1T", "0022")
                 Insure("Q1U", "0022")
@@ -122,7 +122,7 @@ Public Class StatementTests
 
     ' Κατάσταση ΤΣΑΥ: the employees' lines numbered from 1.
     <Fact>
-    Public Sub J34NumbersTheTsayStatementsEmployees()
+    Public Sub NumbersTheTsayStatementsEmployees()
         Run(Sub()
                 Insure("Q2A", "0008")
                 Statement(424).Button1.PerformClick()
@@ -133,7 +133,7 @@ Public Class StatementTests
     ' Κατάσταση ΕΔΟΕΑΠ of a fund none of the paid employees has: the no-data message, and no
     ' preview left open.
     <Fact>
-    Public Sub J34EdoeapStatementWithoutFundLinesOpensNoPreview()
+    Public Sub EdoeapStatementWithoutFundLinesOpensNoPreview()
         Run(Sub()
                 Insure("Q2B", "0014")
                 EmployeeTests.AddRow("Codes", "Ccode='10Q2E1'", "Cline='ΤΑΜΕΙΟ Q2E1'")
@@ -149,7 +149,7 @@ Public Class StatementTests
     ' item declared under its own type (011), then leave pay: type 001 holds both payments less
     ' that item, taken off once.
     <Fact>
-    Public Sub J34EdoeapStatementTakesAnItemOfItsOwnTypeOffOnce()
+    Public Sub EdoeapStatementTakesAnItemOfItsOwnTypeOffOnce()
         Run(Sub()
                 Insure("Q2C", "0014")
                 MisCon.Execute("Delete From Kins Where Ccode='Q2C' And Ecode='2'")
@@ -173,7 +173,7 @@ Public Class StatementTests
     ' Αρχείο ΤΕΑ-ΕΑΠΑΕ-ΝΠΙΔ of an employee paid in March 100,00 of back pay for January with an
     ' extra amount of 5,00: January's records hold 105,00 of pay.
     <Fact>
-    Public Sub J34TeaFileAddsABackPaysExtraAmountOnce()
+    Public Sub TeaFileAddsABackPaysExtraAmountOnce()
         Run(Sub()
                 Insure("Q2D", "0014")
                 MisCon.Execute("Update Kins Set Kprim=10000 Where Ccode='Q2D' And Ecode='1'")
@@ -192,7 +192,7 @@ Public Class StatementTests
 
     ' The same fund's file (Αρχείο): each employee's lines of wages and contributions.
     <Fact>
-    Public Sub J34WritesTheTeayfeFile()
+    Public Sub WritesTheTeayfeFile()
         Run(Sub()
                 Insure("T02", "0013")
                 Dim F As String = SaveAs("teayfe.txt")
@@ -204,7 +204,7 @@ Public Class StatementTests
 
     ' Αρχείο ΤΕΑΧ.
     <Fact>
-    Public Sub J34WritesTheTeaxFile()
+    Public Sub WritesTheTeaxFile()
         Run(Sub()
                 Insure("T03", "0014")
                 Dim F As String = SaveAs("teax.txt")
@@ -217,7 +217,7 @@ Public Class StatementTests
     ' An error while the ΤΕΑΧ file is written (an employee whose registry numbers were never
     ' stored) is shown, and the file is closed: the next file job can open it.
     <Fact>
-    Public Sub J34TeaxFileErrorLeavesNoFileOpen()
+    Public Sub TeaxFileErrorLeavesNoFileOpen()
         Run(Sub()
                 Insure("T07", "0014")
                 MisCon.Execute("Update Ergaz Set EariMhtr=Null Where Ccode='T07' And Ecode='2'")
@@ -235,7 +235,7 @@ Public Class StatementTests
     ' Αρχείο ΤΕΑΧ for two companies, the second one's first employee paid being 2, as the first
     ' one's last: each company's file, asked for under its own code, holds its own employees.
     <Fact>
-    Public Sub J34WritesATeaxFileForEachCompany()
+    Public Sub WritesATeaxFileForEachCompany()
         Run(Sub()
                 Insure("V8A", "0014")
                 Insure("V8B", "0014")
@@ -261,7 +261,7 @@ Public Class StatementTests
     ' Αρχείο ΤΕΑΠΕΠ: the master file _3.xml of the three it writes, for employees saved through the
     ' employee form alone (no other data in ErgRest, which the insured file reads).
     <Fact>
-    Public Sub J34WritesAWellFormedTeapepMasterFile()
+    Public Sub WritesAWellFormedTeapepMasterFile()
         Run(Sub()
                 Insure("T04", "0035")
                 Dim F As String = SaveAs("T04_202203_3.xml")
@@ -277,7 +277,7 @@ Public Class StatementTests
     ' Αρχείο ΤΕΑΠΕΠ for two companies with employer numbers 11111111 and 22222222 for the fund:
     ' each company's files are offered under its own number and carry it in their records.
     <Fact>
-    Public Sub J34WritesTheTeapepFilesOfEachCompanyUnderItsEmployerNumber()
+    Public Sub WritesTheTeapepFilesOfEachCompanyUnderItsEmployerNumber()
         Run(Sub()
                 Insure("Q1P", "0035")
                 Insure("Q1R", "0035")
@@ -306,7 +306,7 @@ Public Class StatementTests
     ' Εκτυπώσεις/Μισθοδοσία/Αρχεία ΕΤΕΑ of a ΤΕΑΧ fund, all funds picked: the file of the other
     ' funds, then the ΤΕΑΥΕΚ one.
     <Fact>
-    Public Sub J37WritesTheEteaFiles()
+    Public Sub WritesTheEteaFiles()
         Run(Sub()
                 Insure("T06", "0014")
                 ProgramMenu(233)
@@ -333,7 +333,7 @@ Public Class StatementTests
     ' Εκτυπώσεις/Μισθοδοσία/Κατάσταση Επιδοτήσεων Εισφορών of the first quarter, the Christmas
     ' bonus asked for: the employees of a subsidy programme paid for March.
     <Fact>
-    Public Sub J40ListsTheSubsidisedEmployees()
+    Public Sub ListsTheSubsidisedEmployees()
         Run(Sub()
                 ' Subsidy programme (Οργανισμοί Επιδότησης) 0010: 100% of the employer's contributions
                 ' on pay up to 2.000,00.
@@ -355,7 +355,7 @@ Public Class StatementTests
     ' Οικοδομικά/Εκτυπώσεις/Πραγματοποιηθέντα Ημερομίσθια: two projects, the second starting with
     ' the phase the first ends on, each project's phase days under its own heading.
     <Fact>
-    Public Sub J72PrintsEachProjectsPhasesUnderIt()
+    Public Sub PrintsEachProjectsPhasesUnderIt()
         Run(Sub()
                 CompanyTests.NewCompany("O01", "ΟΙΚΟΔΟΜΙΚΗ Α.Ε.")
                 EmployeeTests.AddRow("Jobs", "Jcode='0001'", "Jper='ΘΕΜΕΛΙΑ'")
@@ -383,7 +383,7 @@ Public Class StatementTests
     ' Κυλιόμενα Ωράρια/Ενημέρωση Μισθοδοσίας: a department whose programme gives group 0 the
     ' morning shift on 1-10 March, weekend included, and rest days after.
     <Fact>
-    Public Sub J76PaysTheDaysOfTheProgramme()
+    Public Sub PaysTheDaysOfTheProgramme()
         Run(Sub()
                 Hire("K01")
                 EmployeeTests.AddRow("Tmima", "Ccode='K01'", "TmCod='0001'", "TmPer='ΒΑΡΔΙΕΣ'", "TmeDays=5", "TmBard=1", "TmaOra1='08:00'", "TmeOra1='16:00'", "TmAuto=1", "TmEnhm=1", "TmEnerg=1")
@@ -406,7 +406,7 @@ Public Class StatementTests
 
     ' The same for a department without automatic programme: each employee's own month string.
     <Fact>
-    Public Sub J76PaysTheDaysOfEachEmployeesOwnProgramme()
+    Public Sub PaysTheDaysOfEachEmployeesOwnProgramme()
         Run(Sub()
                 Hire("K02")
                 EmployeeTests.AddRow("Tmima", "Ccode='K02'", "TmCod='0001'", "TmPer='ΕΛΕΥΘΕΡΟ'", "TmeDays=5", "TmBard=1", "TmaOra1='08:00'", "TmeOra1='16:00'", "TmAuto=0", "TmEnhm=1", "TmEnerg=1")
@@ -427,7 +427,7 @@ Public Class StatementTests
     ' Βοηθητικές/Γενικές Εργασίες/Ορισμός Μενού Χρηστών for user 1: the stored rights are ticked,
     ' a click unticks one, and leaving design mode (Exodos) stores it.
     <Fact>
-    Public Sub J87TicksAUsersRightsAndStoresAChange()
+    Public Sub TicksAUsersRightsAndStoresAChange()
         Run(Sub()
                 Param.MnuJobs(1, 101) = 1 : Param.MnuJobs(1, 102) = 0
                 AnswerForm = Function(D As Form)

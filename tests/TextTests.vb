@@ -1,8 +1,8 @@
 ''' <summary>
-''' J111, the text editor (Εκτυπώσεις › Κειμενογράφος, KeimDt): a letter merged with a company's
+''' The text editor (Εκτυπώσεις › Κειμενογράφος, KeimDt): a letter merged with a company's
 ''' employees on the screen (KeimPrt's Οθόνη, KeimScr) and to files (Αρχείο Pdf), and a letter
-''' saved and opened again; J93, a query saved as rich text in the same form, opened again and run;
-''' J14, an employee's notes (Σχόλια) saved with the employee and shown again; J112's list of
+''' saved and opened again; a query saved as rich text in the same form, opened again and run;
+''' an employee's notes (Σχόλια) saved with the employee and shown again; the list of
 ''' templates (KeimenaSrch) paged on after its printout.
 ''' </summary>
 Public Class TextTests
@@ -10,7 +10,7 @@ Public Class TextTests
 
     ' Each marker and the spaces after it give way to the value (FixVar), employees in surname order.
     <Fact>
-    Public Sub J111MergesTheLetterWithEachEmployee()
+    Public Sub MergesTheLetterWithEachEmployee()
         Run(Sub()
                 EmployeeTests.AddRow("Company", "Ccode='T25'", "Cepon='ΑΛΦΑ ΕΜΠΟΡΙΚΗ'")
                 EmployeeTests.AddRow("Ergaz", "Ccode='T25'", "Ecode='0001'", "Eepon='ΠΑΠΑΔΟΠΟΥΛΟΣ'", "Eonoma='ΓΙΩΡΓΟΣ'")
@@ -35,7 +35,7 @@ Public Class TextTests
     ' the editor opens as it opens any letter; the letter's second word in bold. The code goes before
     ' the first dot of the whole path, so the file is named without its folder, as the default C:\Prt.Rtf.
     <Fact>
-    Public Sub J111WritesTheMergedLetterToAFileForEachEmployee()
+    Public Sub WritesTheMergedLetterToAFileForEachEmployee()
         Run(Sub()
                 EmployeeTests.AddRow("Company", "Ccode='M36'", "Cepon='ΒΗΤΑ ΑΕ'")
                 EmployeeTests.AddRow("Ergaz", "Ccode='M36'", "Ecode='0001'", "Eepon='ΠΑΠΑΔΟΠΟΥΛΟΣ'", "Eonoma='ΓΙΩΡΓΟΣ'")
@@ -62,7 +62,7 @@ Public Class TextTests
 
     ' The templates' list printed with F7, then PageDown: the next page starts at the 15th template.
     <Fact>
-    Public Sub J112PagesOnAfterPrintingTheTemplates()
+    Public Sub PagesOnAfterPrintingTheTemplates()
         Run(Sub()
                 For N As Integer = 1 To 15
                     If CInt(Scalar("Select Count(*) From Keimena Where Kcode='H1" & N.ToString("00") & "'")) = 0 Then
@@ -89,7 +89,7 @@ Public Class TextTests
 
     ' Άνοιγμα and Αποθήκευση, the file named in their dialogs; the letter's second word in bold.
     <Fact>
-    Public Sub J111SavesAndOpensAGreekLetter()
+    Public Sub SavesAndOpensAGreekLetter()
         Run(Sub()
                 Dim F As KeimDt = Forms.KeimDt
                 FileNamed("Letter.rtf", F.ComDlgSave, F.ComDlgOpen)
@@ -109,7 +109,7 @@ Public Class TextTests
     ' The employee's notes (ErgDt's Σχόλια), written when the employee is saved and shown when it
     ' opens again; the second word in bold.
     <Fact>
-    Public Sub J14KeepsAnEmployeesGreekNotes()
+    Public Sub KeepsAnEmployeesGreekNotes()
         Run(Sub()
                 CompanyTests.NewCompany("R37", "ΣΗΜΕΙΩΣΕΙΣ Α.Ε.")
                 EmployeeTests.AddReferences("R37")
@@ -129,7 +129,7 @@ Public Class TextTests
 
     ' Βοηθητικές › Γενικές Εργασίες › Οριζόμενες Εκτυπώσεις (SqlEkt): Αποθήκευση, Άνοιγμα, Εκτέλεση.
     <Fact>
-    Public Sub J93SavesOpensAndRunsAGreekQuery()
+    Public Sub SavesOpensAndRunsAGreekQuery()
         Const Query As String = "Select Eepon From Ergaz Where Ccode='T93' And Eepon='ΓΕΩΡΓΙΟΥ'"
         Run(Sub()
                 EmployeeTests.AddRow("Ergaz", "Ccode='T93'", "Ecode='0001'", "Eepon='ΓΕΩΡΓΙΟΥ'")
