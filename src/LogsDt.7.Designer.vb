@@ -1,4 +1,0 @@
-Partial Class LogsDt
-    Inherits System.Windows.Forms.Form
-
-End Class
