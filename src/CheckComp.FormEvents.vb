@@ -16,7 +16,7 @@ Partial Public Class CheckComp
       If WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
       ' KeyPr still holding F3 means the form is regaining focus after the search window, so a
       ' chosen code is copied into the field that was active.
-      If KeyPr = VB6.KeyCodeConstants.vbKeyF3 Then
+      If KeyPr = System.Windows.Forms.Keys.F3 Then
          If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
             If Trim(Gcode(0)) <> "" Then
                Me.Ccode.Item(Me.Ccode.GetIndex(Me.ActiveControl)).Text = Trim(Gcode(0))
@@ -76,29 +76,29 @@ Partial Public Class CheckComp
       Dim Shift As Short = eventArgs.KeyData \ &H10000
       If Shift = 0 Then
          Select Case KeyCode
-            Case VB6.KeyCodeConstants.vbKeyReturn
+            Case System.Windows.Forms.Keys.Return
                eventArgs.Handled = True
                Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                KeyCode = 0
-            Case VB6.KeyCodeConstants.vbKeyUp
+            Case System.Windows.Forms.Keys.Up
                eventArgs.Handled = True
                Call Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                KeyCode = 0
-            Case VB6.KeyCodeConstants.vbKeyDown
+            Case System.Windows.Forms.Keys.Down
                eventArgs.Handled = True
                Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                KeyCode = 0
-            Case VB6.KeyCodeConstants.vbKeyEscape
+            Case System.Windows.Forms.Keys.Escape
                eventArgs.Handled = True
                Call Exodos()
-            Case VB6.KeyCodeConstants.vbKeyF3
+            Case System.Windows.Forms.Keys.F3
                eventArgs.Handled = True
                ' Only the first two code fields open the lookup.
                If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" AndAlso Ccode.GetIndex(CType(Me.ActiveControl, System.Windows.Forms.TextBox)) <= 1 Then
                   LbCompSrch.MdiParent = Main
                   LbCompSrch.Show()
                End If
-            Case VB6.KeyCodeConstants.vbKeyF10
+            Case System.Windows.Forms.Keys.F10
                eventArgs.Handled = True
                Call PrtData()
                KeyCode = 0

@@ -368,19 +368,19 @@ Public Class PrtMisthKat
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         If Shift = 0 Then
             Select Case KeyCode
-                Case VB6.KeyCodeConstants.vbKeyReturn
+                Case Keys.Return
                     eventArgs.Handled = True
                     ' Enter moves to the next field and re-enables the arrow keys after the sort
                     ' drop-down.
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0 : KeysEnable = True
-                Case VB6.KeyCodeConstants.vbKeyUp
+                Case Keys.Up
                     If KeysEnable = True Then eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
-                Case VB6.KeyCodeConstants.vbKeyDown
+                Case Keys.Down
                     If KeysEnable = True Then eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True) : KeyCode = 0
-                Case VB6.KeyCodeConstants.vbKeyEscape
+                Case Keys.Escape
                     eventArgs.Handled = True
                     Exodos()
-                Case VB6.KeyCodeConstants.vbKeyF3
+                Case Keys.F3
                     eventArgs.Handled = True
                     Select Case Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)
                         Case "Ccode"
@@ -399,10 +399,10 @@ Public Class PrtMisthKat
                             CodeSelected = 5
                             LbCodesSrch.MdiParent = Main : LbCodesSrch.Show()
                     End Select
-                Case VB6.KeyCodeConstants.vbKeyF6 '** λιστα εταιρειων 
+                Case Keys.F6 '** λιστα εταιρειων 
                     eventArgs.Handled = True
                     Epilbut_Click(Epilbut, New System.EventArgs())
-                Case VB6.KeyCodeConstants.vbKeyF10
+                Case Keys.F10
                     eventArgs.Handled = True
                     PrtData() : KeyCode = 0
             End Select
