@@ -159,14 +159,4 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         ShiftMask = 1
     End Enum
 
-    Public Enum KeyCodeConstants
-        vbKeyReturn = 13
-        vbKeyEscape = 27
-        vbKeyUp = 38
-        vbKeyDown = 40
-        vbKeyF3 = 114
-        vbKeyF6 = 117
-        vbKeyF10 = 121
-    End Enum
-
 End Namespace
