@@ -14,7 +14,7 @@ Partial Public Class PrtTam
     ''' are zeroed before returning, so the caller can sum the next record into them.
     ''' </summary>
     Private Sub WrtOne_WrtNewTEAPEP(ByRef Buffer() As String, ByRef EisTyp() As Byte, ByRef Yper As Integer, ByRef YpApod() As Integer, ByRef Sapod() As Integer, ByRef AsApod As Integer, ByRef Eisf(,) As Integer, ByRef Aapod() As Integer, ByRef ApoEt() As Short, ByRef ApoMon() As Byte, ByRef Aeisf(,) As Integer,
-                                    ByRef TaApod As Integer, ByRef RstRslt As ADODB.Record, ByRef M As Byte, ByRef Days() As Short, ByRef CarMhtr As String, ByRef Prtkin As Lbprog.Kinrec)
+                                    ByRef TaApod As Integer, ByRef RstRslt As ADODB.Recordset, ByRef M As Byte, ByRef Days() As Short, ByRef CarMhtr As String, ByRef Prtkin As Lbprog.Kinrec)
         Dim Wstr As String
         ' The caller has already moved past the record being written, so the cursor steps back
         ' one. At EOF that record is the last one. The MoveNext at the end restores the position.
