@@ -2,9 +2,8 @@
 ' rows its statement returned (a client-side static cursor: the program only reads them).
 Namespace ADODB
 
-    ' The cursor over the rows and their fields. The program names ADODB.Record once for a
-    ' parameter it handles as a recordset (PrtTam.39.vb), so Recordset builds on it.
-    Public Class Record
+    ' The cursor over the rows and their fields, and the statement that gave them.
+    Public Class Recordset
         Friend Cols As New List(Of Column)
         Friend Rows As New List(Of Object())
         ' The current row, 0-based: -1 is BOF, Rows.Count is EOF.
@@ -66,10 +65,7 @@ Namespace ADODB
             If Pos < 0 OrElse Pos >= Rows.Count Then Throw NoCurrentRecord()
             Return Rows(Pos)(Col)
         End Function
-    End Class
 
-    Public Class Recordset
-        Inherits Record
         Private Conn As Connection
         Private Prms As List(Of Parameter)
         Private Src As String = ""
@@ -163,9 +159,9 @@ Namespace ADODB
     End Class
 
     Public Class Fields
-        Private ReadOnly Owner As Record
+        Private ReadOnly Owner As Recordset
 
-        Friend Sub New(ByVal Owner As Record)
+        Friend Sub New(ByVal Owner As Recordset)
             Me.Owner = Owner
         End Sub
 
@@ -194,10 +190,10 @@ Namespace ADODB
     ' program takes a field for a value, it converts as its Value (ADO's default member).
     Public Class Field
         Implements IConvertible
-        Private ReadOnly Owner As Record
+        Private ReadOnly Owner As Recordset
         Private ReadOnly Col As Integer
 
-        Friend Sub New(ByVal Owner As Record, ByVal Col As Integer)
+        Friend Sub New(ByVal Owner As Recordset, ByVal Col As Integer)
             Me.Owner = Owner
             Me.Col = Col
         End Sub
