@@ -410,6 +410,6 @@ Public Class AnamApox
 
         ' Any value other than 0 or F3 keeps Activated from refocusing or copying Gcode when the
         ' selection list closes.
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
     End Sub
 End Class

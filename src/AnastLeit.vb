@@ -95,7 +95,7 @@ Public Class AnastLeit
 			RowNo = (MainClHei - Lbscroll.Height) / 2
 			Lbscroll.InitScroll(ColNo, RowNo, "Επιλογή Εργαζομένων", OpStr, True)
 		End If
-		KeyPr = 115
+		KeyPr = System.Windows.Forms.Keys.F4
 	End Sub
 	
 	Private Sub AnastLeit_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -114,7 +114,7 @@ Public Class AnastLeit
 	
 	Private Sub AnastLeit_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
-		If KeyPr = 114 Then
+		If KeyPr = System.Windows.Forms.Keys.F3 Then
 			If Trim(Gcode(0)) <> "" Then
 				Ccode.Text = Trim(Gcode(0))
 				Ccode_Leave(Ccode, New System.EventArgs())

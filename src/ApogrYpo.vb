@@ -22,7 +22,7 @@ Public Class ApogrYpo
     Private Sub ApogrYpo_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         ' 114 is the value of Keys.F3. This runs when the form is reactivated after the F3 search
         ' window, and takes the picked code only while Ycode still has focus.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             If VB.Left(Me.ActiveControl.Name, 5) = "Ycode" Then
                 ' Gcode(5) holds the company code in its first 10 characters and the branch code
                 ' in characters 11 to 14. A pick from another company is ignored.

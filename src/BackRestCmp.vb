@@ -55,7 +55,7 @@ Partial Public Class BackRestCmp
     Private Sub BackRestCmp_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         ' 114 is the key code of F3. When the search window opened by F3 closes and this form is
         ' active again with Ccode focused, the code it left in Gcode(0) is taken and looked up.
-        If KeyPr = 114 AndAlso Me.ActiveControl.Name = "Ccode" Then
+        If KeyPr = System.Windows.Forms.Keys.F3 AndAlso Me.ActiveControl.Name = "Ccode" Then
             If VB.Trim(Gcode(0)) <> "" Then
                 Ccode.Text = VB.Trim(Gcode(0)) : Ccode_Leave(Ccode, New System.EventArgs())
             End If

@@ -75,7 +75,7 @@ Public Class CalcEidSkop6
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' 114 is Keys.F3. Back from the company search, the picked code in Gcode(0) is copied in
         ' and looked up, and focus moves on.
-        If KeyPr = 114 Then 'F3
+        If KeyPr = System.Windows.Forms.Keys.F3 Then 'F3
             If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
                 Dim Index As Short = CShort(Mid(Me.ActiveControl.Name, 6, 1))
                 If Trim(Gcode(0)) <> "" Then

@@ -97,7 +97,7 @@ Public Class CheckEaAd
 
     Private Sub CheckEaAd_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
                 ' The pick is copied only when Gcode(0) is not blank. Focus then moves on to the
                 ' next field either way.

@@ -56,7 +56,7 @@ Public Class CheckYEKA
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' 114 is Keys.F3. On return from the company search, the chosen code is taken from
         ' Gcode(0) and focus moves to the next field.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             If Microsoft.VisualBasic.Left((Me.ActiveControl.Name), 5) = "Ccode" Then
                 If Trim(Gcode(0)) <> "" Then
                     Ccode(Ccode.GetIndex(Me.ActiveControl)).Text = Trim(Gcode(0))

@@ -36,7 +36,7 @@ Public Class Cust3
             Lbscroll.InitScroll(Lef, Top, SelStr, UsrStr, True)
         End If
         ' Any value other than 0 or 114 stops Cust3_Activated from moving focus or reading Gcode.
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
     End Sub
     Private Sub Cust3_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         CompSel = True
@@ -119,7 +119,7 @@ Public Class Cust3
         ' 114 is F3. When the form is activated again after a search, the picked value is read
         ' from Gcode. Gcode(11) holds the company code in characters 1 to 10 and the employee code
         ' in characters 11 to 20, and it is used only when the company matches.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             Dim VbStr As String
             VbStr = Strings.Left(Me.ActiveControl.Name, 5)
             Select Case VbStr

@@ -58,7 +58,7 @@ Partial Public Class Cust5
 			Lbscroll.InitScroll(ScrW, ScrH, Titl, LoadStr, True)
 		End If
 		'
-		KeyPr = 115
+		KeyPr = System.Windows.Forms.Keys.F4
 		
 	End Sub
 

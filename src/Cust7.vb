@@ -84,7 +84,7 @@ Public Class Cust7
 
         ' 114 is Keys.F3, left in KeyPr by KeyDown when F3 opened the company search. On return,
         ' Gcode(0) is taken as the chosen code.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
 			If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
 				If Trim(Gcode(0)) <> "" Then
 					Ccode.Text = Trim(Gcode(0))
