@@ -85,7 +85,7 @@ Partial Class DefLogsDt
         ' 114 is Keys.F3. Keypr keeps it when the form reactivates after a search window. The
         ' chosen code is then read from Gcode(9) for tam codes or Gcode(1) for cost and epag
         ' codes. An empty value leaves the field as it was.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             ' Seven characters are used because "LcostCod" and "LepagCod" are cut to "LcostCo" and
             ' "LepagCo", while "LtamCod" fits exactly.
             Select Case Strings.Left(Me.ActiveControl.Name, 7)

@@ -71,7 +71,7 @@ Public Class DelKin
 		
 		' After an F3 search, the chosen code in Gcode(0) is copied in and loaded before focus
 		' moves on to the year.
-		If Keypr = 114 Then
+		If Keypr = System.Windows.Forms.Keys.F3 Then
 			ContrName = VB.Left(Me.ActiveControl.Name, 5)
 			If ContrName = "Ccode" Then
 				If Trim(Gcode(0)) <> "" Then

@@ -156,7 +156,7 @@ Errfil:
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' 114 is Keys.F3. When the form is reactivated after the F3 search, the code in Gcode(0)
         ' is copied into the active range box and validated, and focus moves on.
-        If Keypr = 114 AndAlso VB.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
+        If Keypr = System.Windows.Forms.Keys.F3 AndAlso VB.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
             If Trim(Gcode(0)) <> "" Then
                 Ccode(Ccode.GetIndex(Me.ActiveControl)).Text = Trim(Gcode(0))
                 Ccode_Leave(Ccode(Ccode.GetIndex(Me.ActiveControl)), New System.EventArgs())

@@ -97,7 +97,7 @@ Public Class DiffEisf
         ' 114 is the value of Keys.F3. When the search window closes and this form is activated
         ' again, the chosen code in Gcode(0) goes into the company field that had focus, is
         ' checked, and focus moves on.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
                 If Trim(Gcode(0)) <> "" Then
                     Ccode(Ccode.GetIndex(Me.ActiveControl)).Text = Trim(Gcode(0))

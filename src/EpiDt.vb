@@ -164,7 +164,7 @@ Public Class EpiDt
         If WindowState = 1 Then Exit Sub
         ' Keypr is 114 when F3 was the last key, so this activation is the return from the search
         ' form or from Lbscroll.
-        If Keypr = 114 Then
+        If Keypr = Keys.F3 Then
             Select Case Strings.Left(Me.ActiveControl.Name, 5)
                 Case "Epepi"
                     Dim Index As Short = Epepi.GetIndex(Me.ActiveControl)

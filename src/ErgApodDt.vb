@@ -31,7 +31,7 @@ Public Class ErgApodDt
         End If
         ' 114 is Keys.F3. Once the schedule search form returns, the chosen code in Gcode(4) is
         ' copied in only if Iorario still has focus.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             If VB.Left(Me.ActiveControl.Name, 7) = "Iorario" Then
                 If Trim(Lbprog.Gcode(4)) <> "" Then
                     Iorario.text = Trim(Lbprog.Gcode(4))

@@ -205,18 +205,18 @@ ErrHand:  ErrMess(16, "", "", 0)
   End Sub
   Private Sub Ekad_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ekad.Leave
     ' The lookup is skipped while KeyPr is 114. The same rule applies to the handlers below.
-    If KeyPr <> 114 Then LoadKadEid(0)
+    If KeyPr <> System.Windows.Forms.Keys.F3 Then LoadKadEid(0)
   End Sub
   Private Sub EkadEid_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EkadEid0.Leave, EkadEid1.Leave, EkadEid2.Leave
     ' The fund index 0 to 2 is taken from the last character of the control name, so these
     ' controls must keep names ending in that digit.
-    If KeyPr <> 114 Then LoadKadEid(CShort(VB.Right(eventSender.name, 1)))
+    If KeyPr <> System.Windows.Forms.Keys.F3 Then LoadKadEid(CShort(VB.Right(eventSender.name, 1)))
   End Sub
   Private Sub Tekad_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TeKad.Leave
-    If KeyPr <> 114 Then LoadTekaKadEid()
+    If KeyPr <> System.Windows.Forms.Keys.F3 Then LoadTekaKadEid()
   End Sub
   Private Sub TekadEid_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TeKadEid.Leave
-    If KeyPr <> 114 Then LoadTekaKadEid()
+    If KeyPr <> System.Windows.Forms.Keys.F3 Then LoadTekaKadEid()
   End Sub
   Private Sub Ekathg_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ekathg.Leave
     LoadKathg()
@@ -330,7 +330,7 @@ ErrHand:  ErrMess(16, "", "", 0)
   Private Sub Escode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Escode.Leave
     LoadSymb()
     ' Check25Eton runs only from this field, not from Espin.
-    If KeyPr <> 114 Then Check25Eton()
+    If KeyPr <> System.Windows.Forms.Keys.F3 Then Check25Eton()
     ' The Else belongs to the inner If, so message 105 can only appear when Escode & Espin differ
     ' from Osymb. Message 115 takes priority whenever a previous Oplhres or Ofull of 1 is now
     ' shown as index 0.

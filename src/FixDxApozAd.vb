@@ -45,7 +45,7 @@ Public Class FixDxApozAd
 		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Return
 		' 114 is the value of Keys.F3. On returning from the company search, the code it selected
 		' is copied in.
-		If KeyPr = 114 Then
+		If KeyPr = System.Windows.Forms.Keys.F3 Then
 			SelNew = Strings.Left(Me.ActiveControl.Name, 5) = "Ccode"
 			If SelNew Then
 				If Trim(Gcode(0)) <> "" Then Ccode.Text = Trim(Gcode(0))

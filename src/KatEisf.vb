@@ -110,7 +110,7 @@ Public Class KatEisf
 
         ' Gcode(0) is copied into the active code box and its name is looked up. Focus then moves
         ' to the next box.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
                 Ccode(Ccode.GetIndex(Me.ActiveControl)).Text = Trim(Gcode(0))
                 Call Ccode_Leave(Ccode(Ccode.GetIndex(Me.ActiveControl)), New System.EventArgs())
