@@ -48,7 +48,7 @@ Public Class KeimPrt
 		
 		' 115 matches neither branch of KeimPrt_Activated, so closing the picker neither reads
 		' Gcode nor moves focus back to Ccode(0).
-		Keypr = 115
+		Keypr = System.Windows.Forms.Keys.F4
 		
 	End Sub
 	
@@ -167,7 +167,7 @@ Public Class KeimPrt
 		
 		' 114 is the key code of F3. After a search window closes, reactivation copies the chosen
 		' code from Gcode into the field that had focus.
-		If Keypr = 114 Then
+		If Keypr = System.Windows.Forms.Keys.F3 Then
 			Select Case VB.Left(ActiveControl.Name, 5)
 				Case "Ccode"
 					Ccode(Ccode.GetIndex(ActiveControl)).Text = Trim(Gcode(0))

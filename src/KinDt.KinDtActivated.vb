@@ -66,7 +66,7 @@ Partial Public Class KinDt
 
         ' This block runs only when KeyPr equals 114, the value of Keys.F3. That is the key
         ' Find_Click sends after focusing its target box.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             ' Only the first 8 characters of the name are compared, so "IasfKlash" is matched as
             ' "IasfKlas". For "KepidCod0" to "KepidCod4", the 9th character is the array index.
             Select Case VB.Left(Me.ActiveControl.Name, 8)

@@ -293,7 +293,7 @@ Partial Public Class LbCompDt
         End If
         ' 114 is the key code of F3. This block fills the field that had focus when the lookup
         ' opened, reading the result from Gcode.
-        If keyPr = 114 Then
+        If keyPr = Keys.F3 Then
             ' Five characters tell the arrays apart: "TamCo" covers TamCod and "CkadE" covers
             ' CkadEfor. "Ckad0" and "Ckad1" match the two Ckad boxes by full name.
             Select Case VB.Left(Me.ActiveControl.Name, 5)

@@ -154,7 +154,7 @@ Public Class MisEsoDt
         End If
         ' 114 is Keys.F3. When the form is reactivated after a search window, the chosen value is
         ' taken from Gcode for the field that had focus.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             Select Case VB.Left(ActiveControl.Name, 6)
                 Case "Ccode1"
                     If Trim(Gcode(0)) <> "" Then

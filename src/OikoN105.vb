@@ -77,7 +77,7 @@ Public Class OikoN105
         End If
         ' 114 is the value of Keys.F3. It is left in KeyPr after a search is opened, so
         ' reactivation here picks up the search result.
-        If KeyPr = 114 Then
+        If KeyPr = Keys.F3 Then
             Nam = VB.Left(Me.ActiveControl.Name, 5)
             Select Case Nam
                 Case "Ccode"

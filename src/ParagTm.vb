@@ -107,7 +107,7 @@ Public Class ParagTm
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' 114 is Keys.F3. When it is the last key pressed, the chosen code is read from characters
         ' 11–14 of Gcode(24).
-        If Keypr = 114 Then
+        If Keypr = Keys.F3 Then
             ControlType = Strings.Left(Me.ActiveControl.Name, 5)
             If ControlType = "TmCod" Then
                 Index = TmCod.GetIndex(Me.ActiveControl)

@@ -271,8 +271,8 @@ Partial Public Class PrtApd
 		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
 		' KeyPr still holds the last key seen before the form lost focus. Epilbut_Click sets 115,
 		' so ScrStr now carries the employee picks. 114 is F3, so a search form has just closed.
-		If KeyPr = 115 Then ErgEpil = ScrStr
-		If KeyPr = 114 Then
+		If KeyPr = System.Windows.Forms.Keys.F4 Then ErgEpil = ScrStr
+		If KeyPr = System.Windows.Forms.Keys.F3 Then
 			' The first five letters of the active control's name pick the field group: Ccode,
 			' Ycode, Ecode or Apods.
 			Select Case Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)
@@ -657,7 +657,7 @@ Partial Public Class PrtApd
 			Lbscroll.InitScroll(x, y, "Επιλογή Εργαζομένων", scrollstr, True)
 		End If
 		' Tells Activated to read the employee picks from ScrStr when focus returns.
-		KeyPr = 115
+		KeyPr = System.Windows.Forms.Keys.F4
 	End Sub
 	
 	Private Sub FixApd201606()

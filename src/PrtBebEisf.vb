@@ -34,7 +34,7 @@ Public Class PrtBebEisf
         If Ab = "" Then
             ' Keypr is set to 115 (Keys.F4) so that the next Activated neither fills a field as
             ' after F3 nor moves focus to Ccode.
-            Keypr = 115
+            Keypr = System.Windows.Forms.Keys.F4
             Exit Sub
         End If
         Lbscroll.MdiParent = Main
@@ -43,7 +43,7 @@ Public Class PrtBebEisf
         Wid = (MainClWid - Lbscroll.Width) / 2
         Hei = (MainClHei - Lbscroll.Height) / 2
         Lbscroll.InitScroll(Wid, Hei, "Επιλογή Εργαζομένων", Ab, True)
-        Keypr = 115
+        Keypr = System.Windows.Forms.Keys.F4
     End Sub
     Private Sub Ycode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ycode.Enter
         Dim Index As Short = Ycode.GetIndex(eventSender)
@@ -163,7 +163,7 @@ Public Class PrtBebEisf
         Dim Ind As Short
         ' Keys.F3 is 114, so this runs when the form is reactivated after an F3 search window.
         ' That window leaves its result in Gcode.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             Select Case VB.Left(Me.ActiveControl.Name, 5)
                 Case "Ccode"
                     If Trim(Gcode(0)) <> "" Then

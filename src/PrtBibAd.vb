@@ -108,7 +108,7 @@ Public Class PrtBibAd
         End If
         ' 115 is F4. Any value other than 0 and 114 keeps Activated from moving the focus when the
         ' list form closes.
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
     End Sub
     Private Sub Etos_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Etos.Enter
         With Etos
@@ -203,7 +203,7 @@ Public Class PrtBibAd
         ' After a search form closes, the code it chose is taken from Gcode. Gcode(5) holds the
         ' company in characters 1 to 10 and the branch in 11 to 14; Gcode(11) holds the company
         ' and the employee in 11 to 20. They are used only when the company matches Ccode(0).
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             Select Case Strings.Left(Me.ActiveControl.Name, 5)
                 Case "Ccode"
                     I = Ccode.GetIndex(Me.ActiveControl)

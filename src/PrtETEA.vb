@@ -1029,7 +1029,7 @@ LastOne:
 			Lbscroll.InitScroll(X, Y, Caption, List, True)
 		End If
 		' A nonzero KeyPr keeps Activated from moving focus back to Ccode when the list closes.
-		KeyPr = 115
+		KeyPr = System.Windows.Forms.Keys.F4
 		Rslt = Nothing
 	End Sub
 End Class
