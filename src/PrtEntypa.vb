@@ -39,7 +39,7 @@ Partial Public Class PrtEntypa
             XTop = (MainClHei - Lbscroll.Height) / 2
             Lbscroll.InitScroll(XLeft, XTop, "Επιλογή Εταιρειών", ScrList, True)
         End If
-        Keypr = 115
+        Keypr = System.Windows.Forms.Keys.F4
     End Sub
 
     Private Sub Ccode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ccode.Enter
@@ -99,7 +99,7 @@ Partial Public Class PrtEntypa
     Private Sub PrtEntypa_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
         ' After an F3 search the code picked in Gcode(0) is copied into the active code field.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             If VB.Left(ActiveControl.Name, 5) = "Ccode" Then
                 Dim Index As Short = Ccode.GetIndex(Me.ActiveControl)
                 If Trim(Gcode(0)) <> "" Then

@@ -96,7 +96,7 @@ Partial Public Class PrtEpidEisf
 		End If
 		' A non-zero key other than F3 keeps Activated from refocusing Ccode or copying a search
 		' result.
-		Keypr = 115
+		Keypr = System.Windows.Forms.Keys.F4
 		RstCode = Nothing
 	End Sub
 	
@@ -536,7 +536,7 @@ err_handler:
 			VersHei = (MainClHei - Lbscroll.Height) / 2
 			Lbscroll.InitScroll(Vres, VersHei, Lcapt, EpiStr, True)
 		End If
-		Keypr = 115
+		Keypr = System.Windows.Forms.Keys.F4
 	End Sub
 	
 	Private Sub Ecode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ecode.Enter

@@ -44,7 +44,7 @@ Partial Public Class PrtErgEkt
         End If
         ' 115 matches neither 114 nor 0, so reactivation after the scroll list neither imports a
         ' lookup result nor moves focus to the company.
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
 	End Sub
 	
 	
@@ -209,7 +209,7 @@ Partial Public Class PrtErgEkt
 
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
 
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             Select Case VB.Left(Me.ActiveControl.Name, 5)
                 Case "Ccode"
                     If VB.Trim(Gcode(0)) <> "" Then

@@ -88,7 +88,7 @@ Partial Public Class PrtKatPros
         End If
         ' 115 is neither 114 nor 0, so when the selection window closes, Activated neither takes a
         ' search result nor moves focus.
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
     End Sub
     Private Sub PrtFoto_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtFoto.CheckStateChanged
         ' The A3 option only applies to photographic printing. While it is on, the
@@ -211,7 +211,7 @@ Partial Public Class PrtKatPros
         If Me.WindowState = Windows.Forms.FormWindowState.Minimized Then Exit Sub
         ' 114 is the F3 key code. It means a search window was opened from this form, and its
         ' result is taken from Gcode when the form becomes active again.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             Dim Index As Short
             Dim ErCtl As String
             ErCtl = Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)

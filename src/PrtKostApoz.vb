@@ -136,7 +136,7 @@ Public Class PrtKostApoz
         ' form is activated again the pick in Gcode is applied. Gcode(5) holds the company in
         ' characters 1-10 and the branch in characters 11-14. It is used only if that company
         ' matches the "from" company.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             X = VB.Left(Me.ActiveControl.Name, 5)
             Select Case X
                 Case "Ccode"

@@ -109,7 +109,7 @@ Partial Public Class PrtMaz
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
         ' After an F3 search the pick is copied into the active field: Gcode(0) holds the company,
         ' Gcode(5) the company (10 characters) and the branch.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             If VB.Left(ActiveControl.Name, 5) = "Ccode" Then
                 If Trim(Gcode(0)) <> "" Then
                     Ccode.Text = Trim(Gcode(0))

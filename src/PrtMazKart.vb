@@ -66,7 +66,7 @@ Public Class PrtMazKart
             Lbscroll.InitScroll(xLeft, xTop, "Επιλογή Εργαζομένων", ScrStr, True)
         End If
         ' A non-zero KeyPr stops the next Activated from moving focus back to Ccode.
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
     End Sub
 
     Private Sub PrtMazKart_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -90,7 +90,7 @@ Public Class PrtMazKart
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' 114 is F3: coming back from the company search, the picked code in Gcode(0) is copied in
         ' and validated.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             Lft = VB.Left(Me.ActiveControl.Name, 5)
             Select Case Lft
                 Case "Ccode"

@@ -80,7 +80,7 @@ Public Class PrtMisthKat
         End If
         ' This non-zero, non-114 value stops Activated from taking a search result or moving focus
         ' to Ccode(0) when the list closes.
-        KeyPr = 115
+        KeyPr = Keys.F4
     End Sub
 
     Private Sub Ccode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ccode.Enter
@@ -269,7 +269,7 @@ Public Class PrtMisthKat
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' 114 is the F3 key code that KeyDown stored in KeyPr, so this branch runs only when the
         ' form comes back from a search window opened with F3.
-        If KeyPr = 114 Then
+        If KeyPr = Keys.F3 Then
             Dim Index As Short
             Select Case Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)
                 Case "Ccode"

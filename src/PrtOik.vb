@@ -153,7 +153,7 @@ Partial Public Class PrtOik
         ' 114 is the value of Keys.F3. When the form comes back to the front after a search window
         ' opened by F3, the code picked there is read from Gcode and run through the matching
         ' Leave handler.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             Select Case Strings.Left(Me.ActiveControl.Name, 5)
                 Case "Ccode"
                     Index = Ccode.GetIndex(Me.ActiveControl)

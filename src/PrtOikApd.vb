@@ -74,7 +74,7 @@ Public Class PrtOikApd
 		
         ' 115 is neither 114 nor 0. When this form is reactivated after the selection window,
         ' Activated therefore neither reads a lookup result nor refocuses Ccode(0).
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
 	End Sub
 
 	Private Sub PrtOikApd_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -187,7 +187,7 @@ Public Class PrtOikApd
 		
 		' 114 is the F3 key code stored by KeyDown. Reactivation after a lookup window takes its
 		' result from Gcode.
-		If KeyPr = 114 Then
+		If KeyPr = System.Windows.Forms.Keys.F3 Then
             CtrlName = Strings.Left(Me.ActiveControl.Name, 1)
 
             Select Case CtrlName
