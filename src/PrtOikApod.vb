@@ -127,7 +127,7 @@ Partial Public Class PrtOikApod
 
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         '----Αν υπάρχει επιλεγμένη εταιρεία----
-        If KeyPr = 114 Then
+        If KeyPr = Keys.F3 Then
             Select Case Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5)
                 Case "Ccode"
                     '---- Εταιρείες ----------------------------------

@@ -30,7 +30,7 @@ Partial Public Class PrtOrist
             XTop = (MainClHei - Lbscroll.Height) / 2
             Lbscroll.InitScroll(XLeft, XTop, "Επιλογή Εταιρειών", ScrStr, True)
         End If
-        Keypr = 115
+        Keypr = System.Windows.Forms.Keys.F4
     End Sub
 
     Private Sub Ccode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ccode.Enter
@@ -90,7 +90,7 @@ Partial Public Class PrtOrist
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
         ' After an F3 search, a non-blank Gcode(0) is copied into the active code field and looked
         ' up, and focus then moves to the next field.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             If VB.Left(ActiveControl.Name, 5) = "Ccode" Then
                 Dim Index As Short = Ccode.GetIndex(Me.ActiveControl)
                 If Trim(Gcode(0)) <> "" Then

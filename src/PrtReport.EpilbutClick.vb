@@ -44,7 +44,7 @@ Partial Public Class PrtReport
             y = (MainClHei - Lbscroll.Height) / 2
             Lbscroll.InitScroll(x, y, Onoma, Epln, True)
         End If
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
         Rs = Nothing
     End Sub
 

@@ -178,7 +178,7 @@ Partial Class PrtReport
 
         ' 114 is the value of Keys.F3. KeyPr keeps the last key from KeyDown, so this block runs
         ' when the form is reactivated after an F3 search window.
-        If KeyPr = 114 Then
+        If KeyPr = System.Windows.Forms.Keys.F3 Then
             Select Case VB.Left(Me.ActiveControl.Name, 5)
                 Case "Ccode"
                     Index = Ccode.GetIndex(Me.ActiveControl)

@@ -120,7 +120,7 @@ Public Class PrtSynErg
         End If
         ' 115 is Keys.F4. Any nonzero value other than F3 keeps Activated from moving focus back
         ' to Ccode when the list window closes.
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
     End Sub
     Private Sub Fash_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Fash.DropDown
         ' While the list is open, Up and Down stay with it and no longer move to another

@@ -228,7 +228,7 @@ Partial Public Class PrtTeait
 		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
 		' 114 is Keys.F3. When the form is reactivated after a search window, the value picked
 		' there is read back from Gcode into the field that was active.
-		If KeyPr = 114 Then
+		If KeyPr = System.Windows.Forms.Keys.F3 Then
 			Select Case VB.Left(Me.ActiveControl.Name, 5)
 				Case "Ccode"
 					I = Ccode.GetIndex(Me.ActiveControl)

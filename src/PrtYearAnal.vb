@@ -120,7 +120,7 @@ Partial Public Class PrtYearAnal
 
         ' 114 is Keys.F3, so this runs when the form is reactivated after a search form was
         ' opened.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             Select Case Strings.Left(ActiveControl.Name, 5)
                 Case "Ccode"
                     Index = Ccode.GetIndex(ActiveControl)

@@ -67,7 +67,7 @@ Partial Public Class PrtYpReport
         ' Keypr holds the last key seen by KeyDown. 114 is F3, so this branch runs only when the
         ' form is activated again after an F3 lookup. The selection is then copied back into the
         ' field that had focus.
-        If Keypr = 114 Then
+        If Keypr = System.Windows.Forms.Keys.F3 Then
             Select Case VB.Left(Me.ActiveControl.Name, 5)
                 Case "Ccode"
                     Dim Index As Short = Ccode.GetIndex(Me.ActiveControl)

@@ -295,7 +295,7 @@ Partial Public Class QuanetiaKat
 		' 114 is F3, meaning the form is regaining focus from the search window. Characters 11 to
 		' 20 of Gcode(11) hold the chosen code. When Gcode(11) is blank, the current employee is
 		' simply reloaded.
-		If KeyPr = 114 Then
+		If KeyPr = System.Windows.Forms.Keys.F3 Then
 			If Trim(Gcode(11)) <> "" Then Ecode.Text = Trim(Mid(Gcode(11), 11, 10))
 			Ecode_Leave(Ecode, New System.EventArgs())
 			If L1(0).Enabled Then L1(0).Focus()

@@ -54,7 +54,7 @@ Public Class RepFiltDt
 			Exit Sub
 		End If
 		'Αν επιστρεφεται στη φόρμα απο το πλήκτρο F3 για την επιλογή πεδίου
-		If KeyPr = 114 AndAlso Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ftype" And Lbprog.ScrSel <> 0 Then
+		If KeyPr = System.Windows.Forms.Keys.F3 AndAlso Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ftype" And Lbprog.ScrSel <> 0 Then
 			' Each FldEpil entry is 24 characters wide, with the field name in the 20 characters
 			' from offset 4. For example, ScrSel = 3 reads characters 52 to 71.
 			TmpQuery = Mid(FldEpil, ((Lbprog.ScrSel - 1) * 24) + 4, 20)
