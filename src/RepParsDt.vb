@@ -33,7 +33,7 @@ Public Class RepParsDt
 		
 		' 114 is Keys.F3. KeyPr keeps that value after F3 opens the field list, so the next
 		' activation with Ptype active and ScrSel non-zero inserts the chosen field.
-		If KeyPr = 114 AndAlso Me.ActiveControl.Name = "Ptype" And Lbprog.ScrSel <> 0 Then
+		If KeyPr = System.Windows.Forms.Keys.F3 AndAlso Me.ActiveControl.Name = "Ptype" And Lbprog.ScrSel <> 0 Then
 			' FldEpil holds fixed 24-character entries with the field name in characters 4 to 23
 			' of each. ScrSel is 1-based, so ScrSel = 3 reads Mid(FldEpil, 52, 20).
 			Fld = Mid(FldEpil, ((Lbprog.ScrSel - 1) * 24) + 4, 20)

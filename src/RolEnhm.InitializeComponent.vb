@@ -514,7 +514,7 @@ Partial Public Class RolEnhm
 		
 		Lbscroll.InitScroll(MaxLft, MaxTop, "Επιλογή Εργαζομένων", Base_Renamed, True)
 EmptBase: 
-		KeyPr = 115
+		KeyPr = Keys.F4
 	End Sub
 	
 	Private Sub Ecode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ecode.Enter

@@ -125,7 +125,7 @@ Public Class SynErg
         End If
         ' 115 is Keys.F4. Activated acts only on 0 (focus Ccode) or 114 (F3), so returning from
         ' Lbscroll does neither.
-        KeyPr = 115
+        KeyPr = Keys.F4
 
     End Sub
 
@@ -151,7 +151,7 @@ Public Class SynErg
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         ' 114 is Keys.F3. KeyDown stored it after opening LbCompSrch, so on reactivation the
         ' chosen code is taken from Gcode(0).
-        If KeyPr = 114 Then
+        If KeyPr = Keys.F3 Then
             If Trim(Gcode(0)) <> "" Then
                 Ccode.Text = Trim(Gcode(0))    'Company Code Transfer from LbCompSrch
                 Ccode_Leave(Ccode, New System.EventArgs())

@@ -90,7 +90,7 @@ Public Class TamDt
 		End If
 		' 114 is Keys.F3. When the form is reactivated after the fund-code search, Gcode(1) is
 		' looked up as the fund code.
-		If KeyPr = 114 Then
+		If KeyPr = Keys.F3 Then
 			If Trim(Gcode(1)) <> "" Then
 				Ttameio.Text = Trim(Gcode(1))
 				LoadTamCod()

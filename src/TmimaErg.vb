@@ -100,7 +100,7 @@ Partial Public Class TmimaErg
 
         ' 114 is Keys.F3, stored by TmimaErg_KeyDown, so this runs when the form is reactivated
         ' after the search form.
-        If Keypr = 114 Then
+        If Keypr = Keys.F3 Then
             If Trim(Gcode(11)) <> "" Then
                 ' Characters 11 to 20 of Gcode(11) are taken as the code, which matches the
                 ' 10-character limit of the Ecode boxes.

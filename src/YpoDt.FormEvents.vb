@@ -203,7 +203,7 @@ Partial Public Class YpoDt
 
 		' 114 is the value of Keys.F3. This branch runs when KeyPr holds it: the code in Gcode is
 		' copied into the focused field, and focus moves on to the next field.
-		If KeyPr = 114 Then
+		If KeyPr = Keys.F3 Then
 
 			' Only the first five characters of the name are matched. "YkadE" therefore differs
 			' from "Ykad0" and "Ykad1" only in its fifth character.

@@ -128,7 +128,7 @@ Public Class YpolMis
 
         ' Key code 114 is F3. On return from the search form, the code in Gcode(0) is copied into
         ' the box and focus moves to the next field.
-        If KeyPr = 114 AndAlso Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
+        If KeyPr = System.Windows.Forms.Keys.F3 AndAlso Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
             If Trim(Gcode(0)) <> "" Then Ccode(Ccode.GetIndex(Me.ActiveControl)).Text = Trim(Gcode(0)) : Ccode_Leave(Ccode(Ccode.GetIndex(Me.ActiveControl)), New System.EventArgs())
 
             If Ccode.GetIndex(Me.ActiveControl) = 0 Then Ccode(1).Focus() Else Ccode(2).Focus()

@@ -1047,7 +1047,7 @@ Public Class Ypoxr
         End If
         ' 115 is neither 0 nor Keys.F3. The next Activated therefore neither refocuses Ccode(0)
         ' nor loads a searched code.
-        KeyPr = 115
+        KeyPr = System.Windows.Forms.Keys.F4
     End Sub
 
 End Class
