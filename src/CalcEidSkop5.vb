@@ -80,7 +80,7 @@ Public Class CalcEidSkop5
     Private Sub CalcEidSkop5_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
         Select Case KeyPr
-            Case 114
+            Case System.Windows.Forms.Keys.F3
                 ' After a search opened by F3, the chosen code from Gcode(0) is validated and
                 ' focus moves on.
                 If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
@@ -150,11 +150,11 @@ Public Class CalcEidSkop5
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         If Shift = 0 Then
             Select Case KeyCode
-                Case 13 'ENTER-Επόμενο πεδίο
+                Case System.Windows.Forms.Keys.Return 'ENTER-Επόμενο πεδίο
                     eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
-                Case 38 'UP-Προηγούμενο πεδίο
+                Case System.Windows.Forms.Keys.Up 'UP-Προηγούμενο πεδίο
                     eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
@@ -162,10 +162,10 @@ Public Class CalcEidSkop5
                     eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
-                Case 27 'ESC-Έξοδος
+                Case System.Windows.Forms.Keys.Escape 'ESC-Έξοδος
                     eventArgs.Handled = True
                     Exodos()
-                Case 114 'F3-Αναζήτηση
+                Case System.Windows.Forms.Keys.F3 'F3-Αναζήτηση
                     eventArgs.Handled = True
                     ' Search is offered for the from and to codes only, not the mask.
                     If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" AndAlso Ccode.GetIndex(Me.ActiveControl) <= 1 Then

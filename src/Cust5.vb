@@ -162,7 +162,7 @@ Partial Public Class Cust5
 		
         Select Case KeyPr
 
-            Case 114
+            Case System.Windows.Forms.Keys.F3
                 Dim CIdx As Short
                 Select Case VB.Left(Me.ActiveControl.Name, 5)
                     Case "Ccode"
@@ -265,22 +265,22 @@ Partial Public Class Cust5
             Select Case KeyCode
                 ' Enter and Down both advance to the next field in TabIndex order, and Up moves
                 ' back.
-                Case 13
+                Case System.Windows.Forms.Keys.Return
                     eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
-                Case 38
+                Case System.Windows.Forms.Keys.Up
                     eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
-                Case 40
+                Case System.Windows.Forms.Keys.Down
                     eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
-                Case 27
+                Case System.Windows.Forms.Keys.Escape
                     eventArgs.Handled = True
                     Exodos()
-                Case 114
+                Case System.Windows.Forms.Keys.F3
                     eventArgs.Handled = True
                     Select Case VB.Left(Me.ActiveControl.Name, 5)
                         Case "Ccode"
@@ -293,7 +293,7 @@ Partial Public Class Cust5
                                 ErgSrch.Show()
                             End If
                     End Select
-                Case 121 'F10 GIA EMFANISI
+                Case System.Windows.Forms.Keys.F10 'F10 GIA EMFANISI
                     eventArgs.Handled = True
                     PrtData()
                     KeyCode = 0

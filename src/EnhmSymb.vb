@@ -154,10 +154,10 @@ ExitSymb:
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
-            Case 27
+            Case System.Windows.Forms.Keys.Escape
                 eventArgs.Handled = True
                 Exodos()
-            Case 121 'F10
+            Case System.Windows.Forms.Keys.F10 'F10
                 eventArgs.Handled = True
                 UpdateSymb()
                 KeyCode = 0

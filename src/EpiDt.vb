@@ -404,47 +404,47 @@ ErrorHandler:
 
         SrchFrm = New EpiSrch
         Select Case KeyCode
-            Case 13 'Enter
+            Case Keys.Return 'Enter
                 eventArgs.Handled = True
                 Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 FindTab()
                 KeyCode = 0
                 KeysEnable = True
-            Case 40 'Down
+            Case Keys.Down 'Down
                 If KeysEnable Then
                     eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     FindTab()
                     KeyCode = 0
                 End If
-            Case 38 'Up
+            Case Keys.Up 'Up
                 If KeysEnable Then
                     eventArgs.Handled = True
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     FindTab()
                     KeyCode = 0
                 End If
-            Case 33 ' Pg UP
+            Case Keys.PageUp ' Pg UP
                 eventArgs.Handled = True
                 If EpiTab.SelectedIndex > 0 Then
                     EpiTab.SelectedIndex = EpiTab.SelectedIndex - 1
                 Else
                     EpiTab.SelectedIndex = EpiTab.TabPages.Count - 1
                 End If
-            Case 34 ' Pg DOWN
+            Case Keys.PageDown ' Pg DOWN
                 eventArgs.Handled = True
                 If EpiTab.SelectedIndex < EpiTab.TabPages.Count - 1 Then
                     EpiTab.SelectedIndex = EpiTab.SelectedIndex + 1
                 Else
                     EpiTab.SelectedIndex = 0
                 End If
-            Case 27 ' Esc
+            Case Keys.Escape ' Esc
                 eventArgs.Handled = True
                 ExitBut_Click(ExitBut, New System.EventArgs())
-            Case 112 ' F1
+            Case Keys.F1 ' F1
                 eventArgs.Handled = True
                 LoadHelp()
-            Case 114 ' F3		Select Option
+            Case Keys.F3 ' F3		Select Option
                 eventArgs.Handled = True
                 If EpType.SelectedIndex <> 2 Then Exit Sub
                 Select Case Strings.Left(Me.ActiveControl.Name, 5)
@@ -466,7 +466,7 @@ ErrorHandler:
                         Lbscroll.InitScroll(LeftPos, TopPos, "Πεδίο υπολογισμού", Vars, False)
                 End Select
                 eventArgs.Handled = True
-            Case 121 ' F10
+            Case Keys.F10 ' F10
                 eventArgs.Handled = True
                 SaveBut_Click(SaveBut, New System.EventArgs())
                 KeyCode = 0

@@ -145,7 +145,7 @@ L0:
 			Select Case KeyCode
 				' Enter picks the row when the form was opened for selection. Otherwise it opens
 				' the row for change if Mload(3) is set.
-				Case 13
+				Case System.Windows.Forms.Keys.Return
 					eventArgs.Handled = True
 					If EpiLoaded Then
 						Epilogh()
@@ -156,11 +156,11 @@ L0:
 							Epilogh()
 						End If
 					End If
-				Case 27
+				Case System.Windows.Forms.Keys.Escape
 					eventArgs.Handled = True
 					Gcode(3) = ""
 					Exodos()
-				Case 38
+				Case System.Windows.Forms.Keys.Up
 					eventArgs.Handled = True
 					' Up on the top row scrolls the page back by one record instead of leaving the
 					' grid.
@@ -174,7 +174,7 @@ L0:
 					End If
 					Grd.Col = 0
 					Grd.ColSel = 2
-				Case 40
+				Case System.Windows.Forms.Keys.Down
 					eventArgs.Handled = True
 					' Down on row 14 scrolls the page forward by one record.
 					If Grd.Row < 14 Then
@@ -187,25 +187,25 @@ L0:
 					End If
 					Grd.Col = 0
 					Grd.ColSel = 2
-                Case 33
+                Case System.Windows.Forms.Keys.PageUp
                     eventArgs.Handled = True
                     PrevPage()
-                Case 34
+                Case System.Windows.Forms.Keys.PageDown
                     eventArgs.Handled = True
                     NextPage()
-                Case 113 'F2
+                Case System.Windows.Forms.Keys.F2 'F2
                     eventArgs.Handled = True
                     If Not EpiLoaded Then Delete()
-				Case 115
+				Case System.Windows.Forms.Keys.F4
 					eventArgs.Handled = True
 					If Not EpiLoaded Then Metabolh()
-				Case 116
+				Case System.Windows.Forms.Keys.F5
 					eventArgs.Handled = True
 					If Not EpiLoaded Then Antigrafh()
-				Case 117
+				Case System.Windows.Forms.Keys.F6
 					eventArgs.Handled = True
 					If Not EpiLoaded Then Eisagogh()
-				Case 118
+				Case System.Windows.Forms.Keys.F7
 					eventArgs.Handled = True
 					If Not EpiLoaded Then PrtData()
 			End Select

@@ -193,7 +193,7 @@ ERR0:
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyCode
-			Case 13
+			Case System.Windows.Forms.Keys.Return
 				eventArgs.Handled = True
 				Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
 				KeyCode = 0

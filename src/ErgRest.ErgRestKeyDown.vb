@@ -17,7 +17,7 @@ Partial Public Class ErgRest
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
             'ENTER
-            Case 13
+            Case Keys.Return
                 eventArgs.Handled = True
                 Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 ' The tab is moved after the focus change, so it follows the field now focused.
@@ -25,7 +25,7 @@ Partial Public Class ErgRest
                 KeyCode = 0
                 KeysEnabled = True
                 'ΒΕΛΑΚΙ ΚΑΤΩ
-            Case 40
+            Case Keys.Down
                 ' While KeysEnabled is off (a list dropped down) the arrow keys stay with the list.
                 If KeysEnabled = True Then
                     eventArgs.Handled = True
@@ -34,7 +34,7 @@ Partial Public Class ErgRest
                     KeyCode = 0
                 End If
                 'ΒΕΛΑΚΙ ΑΝΩ
-            Case 38
+            Case Keys.Up
                 'CALL GO UPS
                 If KeysEnabled = True Then
                     eventArgs.Handled = True
@@ -44,7 +44,7 @@ Partial Public Class ErgRest
                     KeyCode = 0
                 End If
                 'PAGE UP
-            Case 33
+            Case Keys.PageUp
                 eventArgs.Handled = True
                 ' Page Up on the first tab wraps around to the last one.
                 If ErgTab.SelectedIndex > 0 Then
@@ -54,7 +54,7 @@ Partial Public Class ErgRest
                 End If
                 KeysEnabled = True
                 'PAGE DOWN
-            Case 34
+            Case Keys.PageDown
                 eventArgs.Handled = True
                 ' Page Down on the last tab wraps around to the first one.
                 If ErgTab.SelectedIndex < ErgTab.TabPages.Count - 1 Then
@@ -64,12 +64,12 @@ Partial Public Class ErgRest
                 End If
                 KeysEnabled = True
                 'ESC
-            Case 27
+            Case Keys.Escape
                 eventArgs.Handled = True
                 ' Esc takes the same path as the Exit button, so Mload(11) is reset here too.
                 ExitBut_Click(ExitBut, New EventArgs())
                 'F3
-            Case 114
+            Case Keys.F3
                 eventArgs.Handled = True
                 Dim IDX As Short
 
@@ -134,7 +134,7 @@ Partial Public Class ErgRest
                         Esrch.MdiParent = Main
                         Esrch.Show()
                 End Select
-            Case 121
+            Case Keys.F10
                 'F10
                 eventArgs.Handled = True
                 SaveBut_Click(SaveBut, New EventArgs())

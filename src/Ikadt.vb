@@ -150,18 +150,18 @@ Errintrap00:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
-            Case Keys.Enter, 40
+            Case Keys.Enter, Keys.Down
                 eventArgs.Handled = True
                 Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
-            Case 38
+            Case Keys.Up
                 eventArgs.Handled = True
                 Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
-            Case 27
+            Case Keys.Escape
                 eventArgs.Handled = True
                 ExitBut_Click(ExitBut, New System.EventArgs())
-            Case 121
+            Case Keys.F10
                 eventArgs.Handled = True
                 SaveBut_Click(SaveBut, New System.EventArgs())
                 KeyCode = 0

@@ -158,12 +158,12 @@ ErrLbl:
         Select Case KeyCode
             ' Enter and Down move to the next field, Up to the previous one, Esc closes and F10
             ' saves. Keypr is cleared after navigation and F10.
-            Case 13, 40 : eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
+            Case System.Windows.Forms.Keys.Return, System.Windows.Forms.Keys.Down : eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
-            Case 38 : eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
+            Case System.Windows.Forms.Keys.Up : eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
-            Case 27 : eventArgs.Handled = True : ExitBut_Click(ExitBut, New System.EventArgs())
-            Case 121 : eventArgs.Handled = True : SaveBut_Click(SaveBut, New System.EventArgs())
+            Case System.Windows.Forms.Keys.Escape : eventArgs.Handled = True : ExitBut_Click(ExitBut, New System.EventArgs())
+            Case System.Windows.Forms.Keys.F10 : eventArgs.Handled = True : SaveBut_Click(SaveBut, New System.EventArgs())
                 KeyCode = 0
         End Select
         Keypr = KeyCode
