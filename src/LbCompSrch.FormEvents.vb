@@ -145,9 +145,9 @@ ErR01:  If Err.Number = -2147217906 Then
         If Shift = 0 Then
             ' The cases are Enter, Esc, Up, Down, PgUp, PgDn, F2, F4, F5, F6 and F7.
             Select Case KeyCode
-                Case 13 : eventArgs.Handled = True : Epilogh()
-                Case 27 : eventArgs.Handled = True : Scomp = "" : Gcode(0) = "" : Exodos()
-                Case 38 : eventArgs.Handled = True
+                Case System.Windows.Forms.Keys.Return : eventArgs.Handled = True : Epilogh()
+                Case System.Windows.Forms.Keys.Escape : eventArgs.Handled = True : Scomp = "" : Gcode(0) = "" : Exodos()
+                Case System.Windows.Forms.Keys.Up : eventArgs.Handled = True
                     ' Row 0 is the header. Moving above row 1 pages back one record and keeps the
                     ' highlight on row 1.
                     If Grd.Row > 1 Then
@@ -157,20 +157,20 @@ ErR01:  If Err.Number = -2147217906 Then
                     End If
                     ' Highlights all five columns of the row.
                     Grd.Col = 0 : Grd.ColSel = 4
-                Case 40 : eventArgs.Handled = True
+                Case System.Windows.Forms.Keys.Down : eventArgs.Handled = True
                     If Grd.Row < 14 Then
                         Grd.Row = Grd.Row + 1 : Grd.RowSel = Grd.Row
                     Else
                         NextRec() : Grd.Row = 14 : Grd.RowSel = Grd.Row
                     End If
                     Grd.Col = 0 : Grd.ColSel = 4
-                Case 33 : eventArgs.Handled = True : PrevPage()
-                Case 34 : eventArgs.Handled = True : NextPage()
-                Case 113 : eventArgs.Handled = True : Delete()
-                Case 115 : eventArgs.Handled = True : Metabolh()
-                Case 116 : eventArgs.Handled = True : Antigrafh()
-                Case 117 : eventArgs.Handled = True : Eisagogh()
-                Case 118 : eventArgs.Handled = True : PrtData()
+                Case System.Windows.Forms.Keys.PageUp : eventArgs.Handled = True : PrevPage()
+                Case System.Windows.Forms.Keys.PageDown : eventArgs.Handled = True : NextPage()
+                Case System.Windows.Forms.Keys.F2 : eventArgs.Handled = True : Delete()
+                Case System.Windows.Forms.Keys.F4 : eventArgs.Handled = True : Metabolh()
+                Case System.Windows.Forms.Keys.F5 : eventArgs.Handled = True : Antigrafh()
+                Case System.Windows.Forms.Keys.F6 : eventArgs.Handled = True : Eisagogh()
+                Case System.Windows.Forms.Keys.F7 : eventArgs.Handled = True : PrtData()
             End Select
         End If
         If Shift = 2 And KeyCode = 80 Then PrtData()

@@ -22,17 +22,17 @@ Partial Public Class Lbprint
         ' Shift to be exactly 2.
         If Shift = 0 Then
             Select Case KeyCode
-                Case 13
+                Case System.Windows.Forms.Keys.Return
                     eventArgs.Handled = True
                     If Me.ActiveControl.Name = "ApoSel" Then
                         If EosSel.Visible = True Then EosSel.Focus()
                     Else
                         If ApoSel.Visible Then ApoSel.Focus()
                     End If
-                Case 27
+                Case System.Windows.Forms.Keys.Escape
                     eventArgs.Handled = True
                     Me.Close()
-                Case 33 'σελ πάνω
+                Case System.Windows.Forms.Keys.PageUp 'σελ πάνω
                     eventArgs.Handled = True
                     If PictPageNo > 1 Then
                         ' PictTitles adds one to PictPageNo each time it draws a page, so the
@@ -49,19 +49,19 @@ Partial Public Class Lbprint
                         Loop Until I > 99
                         PictPages()
                     End If
-                Case 34 'σελ κάτω
+                Case System.Windows.Forms.Keys.PageDown 'σελ κάτω
                     eventArgs.Handled = True
                     ' Goes forward only while records remain at or after PrtIndex.
                     If PrtIndex <= PrtCount - 1 Then PictPages()
-                Case 35 'end
+                Case System.Windows.Forms.Keys.End 'end
                     eventArgs.Handled = True
                     ' Maximum - LargeChange + 1 is the highest value a scroll bar reaches by user
                     ' scrolling, so End moves to the right edge of the page.
                     Oriz.Value = Oriz.Maximum - Oriz.LargeChange + 1
-                Case 36 'home
+                Case System.Windows.Forms.Keys.Home 'home
                     eventArgs.Handled = True
                     Oriz.Value = 0
-                Case 38
+                Case System.Windows.Forms.Keys.Up
                     eventArgs.Handled = True
                     ' Saves the marked line so the mark can be put back when no record line lies
                     ' above it.
@@ -90,7 +90,7 @@ Partial Public Class Lbprint
                     Loop
                     PictOneLine(PlstNo(PictPageNo - 1, MarkLin), True)
                     Pict.Refresh()
-                Case 40
+                Case System.Windows.Forms.Keys.Down
                     eventArgs.Handled = True
                     s = MarkLin
                     If MarkLin <> -1 And MarkLin > 0 Then
@@ -122,27 +122,27 @@ Partial Public Class Lbprint
                     PictOneLine(PlstNo(PictPageNo - 1, MarkLin), True)
                     Pict.Refresh()
                     eventArgs.Handled = True
-                Case 37
+                Case System.Windows.Forms.Keys.Left
                     eventArgs.Handled = True
                     If Oriz.Value > Oriz.SmallChange Then
                         Oriz.Value -= Oriz.SmallChange
                     Else
                         Oriz.Value = 0
                     End If
-                Case 39
+                Case System.Windows.Forms.Keys.Right
                     eventArgs.Handled = True
                     If Not Oriz.Value + Oriz.SmallChange > Oriz.Maximum - Oriz.LargeChange + 1 Then
                         Oriz.Value = Oriz.Value + Oriz.SmallChange
                     Else
                         Oriz.Value = Oriz.Maximum - Oriz.LargeChange + 1
                     End If
-                Case 107 '+
+                Case System.Windows.Forms.Keys.Add '+
                     eventArgs.Handled = True
                     ZoomPlus()
-                Case 109 '-
+                Case System.Windows.Forms.Keys.Subtract '-
                     eventArgs.Handled = True
                     ZoomMinus()
-                Case 121 'F10 = Άμεση εκτύπωση όλης της λίστας
+                Case System.Windows.Forms.Keys.F10 'F10 = Άμεση εκτύπωση όλης της λίστας
                     eventArgs.Handled = True
                     PrtSel = 1
                     PrtPages()
@@ -151,12 +151,12 @@ Partial Public Class Lbprint
         ' Ctrl alone; Ctrl combined with another modifier does not reach here.
         If Shift = 2 Then
             Select Case KeyCode
-                Case 33 'ctrl-page_up
+                Case System.Windows.Forms.Keys.PageUp 'ctrl-page_up
                     eventArgs.Handled = True
                     PictPageNo = 0
                     PrtIndex = 0
                     PictPages()
-                Case 34 'ctrl-page_down
+                Case System.Windows.Forms.Keys.PageDown 'ctrl-page_down
                     eventArgs.Handled = True
                     If PrtIndex <= PrtCount - 1 Then
                         Do
@@ -166,7 +166,7 @@ Partial Public Class Lbprint
                             PictPages()
                         Loop Until PrtIndex >= PrtCount - 1
                     End If
-                Case 38 'up ctrl
+                Case System.Windows.Forms.Keys.Up 'up ctrl
                     eventArgs.Handled = True
                     If Vert.Value > Vert.SmallChange Then
                         Vert.Value = Vert.Value - Vert.SmallChange
@@ -198,7 +198,7 @@ Partial Public Class Lbprint
                     End If
                     PictOneLine(PlstNo(PictPageNo - 1, MarkLin), True)
                     Pict.Refresh()
-                Case 40 'down ctrl
+                Case System.Windows.Forms.Keys.Down 'down ctrl
                     eventArgs.Handled = True
                     If Vert.Value + Vert.SmallChange <= 1 + Vert.Maximum - Vert.LargeChange Then
                         Vert.Value = Vert.Value + Vert.SmallChange
@@ -228,7 +228,7 @@ Partial Public Class Lbprint
                     End If
                     If PlstNo(PictPageNo - 1, MarkLin) <> -1 Then PictOneLine(PlstNo(PictPageNo - 1, MarkLin), True)
                     Pict.Refresh()
-                Case 35 'ctrl-end
+                Case System.Windows.Forms.Keys.End 'ctrl-end
                     eventArgs.Handled = True
                     Vert.Value = Vert.Maximum - Vert.LargeChange + 1
                     If MarkLin <> -1 And MarkLin > 0 Then
@@ -248,7 +248,7 @@ Partial Public Class Lbprint
                     ' stores in PictTitHei.
                     If CurrentY > PictTitHei Then PictOneLine(PlstNo(PictPageNo - 1, MarkLin), True)
                     Pict.Refresh()
-                Case 36 'ctrl-home
+                Case System.Windows.Forms.Keys.Home 'ctrl-home
                     eventArgs.Handled = True
                     Vert.Value = 0
                     If MarkLin <> -1 And MarkLin > 0 Then
@@ -264,12 +264,12 @@ Partial Public Class Lbprint
                     CurrentY = MarkLin * PictChrHei + 37
                     PictOneLine(PlstNo(PictPageNo - 1, MarkLin), True)
                     Pict.Refresh()
-                Case 80 'ctrl-P
+                Case System.Windows.Forms.Keys.P 'ctrl-P
                     eventArgs.Handled = True
                     PrtSel = 1
                     PrtPages()
-                Case 37
-                Case 39
+                Case System.Windows.Forms.Keys.Left
+                Case System.Windows.Forms.Keys.Right
             End Select
         End If
     End Sub

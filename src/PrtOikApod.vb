@@ -218,28 +218,28 @@ Partial Public Class PrtOikApod
 
         If Shift = 0 Then
             Select Case KeyCode
-                Case 13 'Enter και Arrow-down
+                Case Keys.Return 'Enter και Arrow-down
                     eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                     KeysEnable = True
                     Exit Select 'Enter
-                Case 38 ' Arrow Up
+                Case Keys.Up ' Arrow Up
                     If KeysEnable = True Then
                         eventArgs.Handled = True
                         Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
-                Case 40 'Arrow_Down
+                Case Keys.Down 'Arrow_Down
                     If KeysEnable = True Then
                         eventArgs.Handled = True
                         Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                         KeyCode = 0
                     End If
-                Case 27 'Esc
+                Case Keys.Escape 'Esc
                     eventArgs.Handled = True
                     Call Exodos()
-                Case 114 'F3
+                Case Keys.F3 'F3
                     eventArgs.Handled = True
                     If Microsoft.VisualBasic.Left(Me.ActiveControl.Name, 5) = "Ccode" Then 'Αναζήτηση Εταιρειών
                         If Ccode.GetIndex(Me.ActiveControl) <= 1 Then
@@ -253,7 +253,7 @@ Partial Public Class PrtOikApod
                             ProSrch.Show()
                         End If
                     End If
-                Case 121 'F10
+                Case Keys.F10 'F10
                     eventArgs.Handled = True
                     PopSelected = 1 ' F10 runs the first button, the screen.
                     Call PrtData()

@@ -274,18 +274,18 @@ Partial Public Class PrtTapit
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         If Shift = 0 Then
             Select Case KeyCode
-                Case 13
+                Case System.Windows.Forms.Keys.Return
                     eventArgs.Handled = True
                     ' Enter moves to the next field even while the dropdown is open, and turns
                     ' arrow navigation back on.
                     Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0 : KeysEnable = True
-                Case 38
+                Case System.Windows.Forms.Keys.Up
                     If KeysEnable Then eventArgs.Handled = True : Lbmodule.KeyUp(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
-                Case 40
+                Case System.Windows.Forms.Keys.Down
                     If KeysEnable Then eventArgs.Handled = True : Lbmodule.KeyDown(Me, FldCnt, ActiveControl.TabIndex, True) : KeyCode = 0
-                Case 27
+                Case System.Windows.Forms.Keys.Escape
                     eventArgs.Handled = True : Exodos()
-                Case 114
+                Case System.Windows.Forms.Keys.F3
                     eventArgs.Handled = True
                     If Not VB.Left(ActiveControl.Name, 6) = "EidTam" Then
                         Dim Index As Short
@@ -298,7 +298,7 @@ Partial Public Class PrtTapit
                         ' 10 is the same code group that EidTam_Leave queries.
                         CodeSelected = 10 : LbCodesSrch.MdiParent = Main : LbCodesSrch.Show()
                     End If
-                Case 121
+                Case System.Windows.Forms.Keys.F10
                     eventArgs.Handled = True
                     If Tools.Items.Item(0).Visible And Tools.Items.Item(1).Visible Then
                         PopStr = "Εκτύπωση|Αρχείο|Εξοδος|"

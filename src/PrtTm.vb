@@ -196,15 +196,15 @@ Public Class PrtTm
 
         If Shift = 0 Then
             Select Case KeyCode
-                Case 13 'Enter --> +TabKey
+                Case System.Windows.Forms.Keys.Return 'Enter --> +TabKey
                     eventArgs.Handled = True
                     Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
-                Case 38 'Up Arrow --> ShiftTab
+                Case System.Windows.Forms.Keys.Up 'Up Arrow --> ShiftTab
                     eventArgs.Handled = True
                     Call Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
-                Case 40 'Down Arrow --> Tab
+                Case System.Windows.Forms.Keys.Down 'Down Arrow --> Tab
                     eventArgs.Handled = True
                     Call Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0

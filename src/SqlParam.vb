@@ -32,19 +32,19 @@ L0:
         Select Case KeyCode
             ' Enter and Down move to the next field, Up to the previous. KeyPreview lets the form
             ' see keys first.
-            Case 13, 40
+            Case System.Windows.Forms.Keys.Return, System.Windows.Forms.Keys.Down
                 eventArgs.Handled = True
                 Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
-            Case 38
+            Case System.Windows.Forms.Keys.Up
                 eventArgs.Handled = True
                 Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
-            Case 27
+            Case System.Windows.Forms.Keys.Escape
                 eventArgs.Handled = True
                 ExitBut_Click(ExitBut, New System.EventArgs())
             ' F10 saves.
-            Case 121
+            Case System.Windows.Forms.Keys.F10
                 eventArgs.Handled = True
                 SaveBut_Click(SaveBut, New System.EventArgs())
                 KeyCode = 0

@@ -259,12 +259,12 @@ err_:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
-            Case 13, System.Windows.Forms.Keys.Return 'Enter
+            Case System.Windows.Forms.Keys.Return 'Enter
                 eventArgs.Handled = True
                 Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                 KeyCode = 0
                 KeysEnable = True
-            Case 38, System.Windows.Forms.Keys.Up
+            Case System.Windows.Forms.Keys.Up
                 ' Arrows do not move focus while the option list has been dropped; leaving the
                 ' list or pressing Enter turns them back on.
                 If KeysEnable Then
@@ -272,22 +272,22 @@ err_:
                     Lbmodule.KeyUp(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 End If
-            Case 40, System.Windows.Forms.Keys.Down
+            Case System.Windows.Forms.Keys.Down
                 If KeysEnable Then
                     eventArgs.Handled = True
                     Lbmodule.KeyDown(Me, FldCnt, Me.ActiveControl.TabIndex, True)
                     KeyCode = 0
                 End If
-            Case 27, System.Windows.Forms.Keys.Escape
+            Case System.Windows.Forms.Keys.Escape
                 eventArgs.Handled = True
                 ExitBut_Click(ExitBut, New System.EventArgs())
-            Case 112, System.Windows.Forms.Keys.F1
+            Case System.Windows.Forms.Keys.F1
                 eventArgs.Handled = True
                 LoadHelp()
-            Case 117, System.Windows.Forms.Keys.F6
+            Case System.Windows.Forms.Keys.F6
                 eventArgs.Handled = True
                 ErgBut_Click(ErgBut, New System.EventArgs())
-            Case 121, System.Windows.Forms.Keys.F10
+            Case System.Windows.Forms.Keys.F10
                 eventArgs.Handled = True
                 SaveBut_Click(SaveBut, New System.EventArgs())
                 KeyCode = 0

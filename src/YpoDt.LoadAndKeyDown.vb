@@ -259,7 +259,7 @@ ErrHnd:
 				LoadHelp()
 			' Key code 114 is F3. It opens the lookup that matches the first five characters of
 			' the focused control's name.
-			Case 114
+			Case System.Windows.Forms.Keys.F3
 				eventArgs.Handled = True
 				Select Case VB.Left(Me.ActiveControl.Name, 5)
 					Case "Ccode"

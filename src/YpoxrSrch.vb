@@ -160,7 +160,7 @@ L0:
         ' Alt 4.
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
-            Case 13
+            Case System.Windows.Forms.Keys.Return
                 eventArgs.Handled = True
                 ' With Mload(30) set, Enter edits the row. Otherwise it returns the selected key
                 ' and closes the form.
@@ -169,10 +169,10 @@ L0:
                 Else
                     Epilogh()
                 End If
-            Case 27
+            Case System.Windows.Forms.Keys.Escape
                 Gcode(43) = ""
                 Exodos()
-            Case 38
+            Case System.Windows.Forms.Keys.Up
                 eventArgs.Handled = True
                 If Grd.Row > 1 Then
                     Grd.Row -= 1
@@ -186,7 +186,7 @@ L0:
                 End If
                 Grd.Col = 0
                 Grd.ColSel = Grd.Cols - 1
-            Case 40
+            Case System.Windows.Forms.Keys.Down
                 eventArgs.Handled = True
                 If Grd.Row < 14 Then
                     Grd.Row += 1
@@ -198,25 +198,25 @@ L0:
                 End If
                 Grd.Col = 0
                 Grd.ColSel = Grd.Cols - 1
-            Case 33
+            Case System.Windows.Forms.Keys.PageUp
                 eventArgs.Handled = True
                 PrevPage()
-            Case 34
+            Case System.Windows.Forms.Keys.PageDown
                 eventArgs.Handled = True
                 NextPage()
-            Case 113
+            Case System.Windows.Forms.Keys.F2
                 eventArgs.Handled = True
                 Delete()
-            Case 115
+            Case System.Windows.Forms.Keys.F4
                 eventArgs.Handled = True
                 Metabolh()
-            Case 116
+            Case System.Windows.Forms.Keys.F5
                 eventArgs.Handled = True
                 Antigrafh()
-            Case 117
+            Case System.Windows.Forms.Keys.F6
                 eventArgs.Handled = True
                 Eisagogh()
-            Case 118
+            Case System.Windows.Forms.Keys.F7
                 eventArgs.Handled = True
                 PrtData()
         End Select
