@@ -367,7 +367,7 @@ L0:
 
         ' Navigation keys and Escape are handled by the form's KeyDown, so they do not trigger a
         ' search here.
-        If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = 27 Or KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34 Then Exit Sub
+        If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then Exit Sub
 
         ' This is a linear scan to the first record whose prefix sorts at or after the typed text.
         ' It only works because the recordset is ordered by the same column. If no record matches,

@@ -162,7 +162,7 @@ L0:
 						Call PrtData()
 				End Select
 			End If
-			If Shift = 2 And KeyCode = 80 Then Call PrtData()
+			If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then Call PrtData()
 		End With
 	End Sub
 	

@@ -159,7 +159,7 @@ err_:
             End Select
         End If
         ' Ctrl+P (key code 80) prints.
-        If Shift = 2 And KeyCode = 80 Then
+        If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then
             PrtData()
             Exit Sub
         End If

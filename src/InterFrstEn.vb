@@ -76,7 +76,7 @@ Public Class InterFrstEn
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         '------------------------------------/---------------------------
-        If KeyCode = 27 Then
+        If KeyCode = Keys.Escape Then
             eventArgs.Handled = True
             Call Me.Close()
         End If

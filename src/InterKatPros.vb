@@ -88,7 +88,7 @@ Ok:
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
-		If KeyCode = 27 Then
+		If KeyCode = Keys.Escape Then
 			eventArgs.Handled = True
             Me.Close()
 		End If

@@ -55,7 +55,7 @@ Public Class InterOikodom
 	Private Sub InterOikodom_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		If KeyCode = 27 Then
+		If KeyCode = Keys.Escape Then
 			eventArgs.Handled = True
             Me.Close()
 		End If

@@ -48,7 +48,7 @@ Partial Public Class InterOristRst
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' 27 is Escape. KeyPreview is on, so this fires whichever control has focus.
-        If KeyCode = 27 Then
+        If KeyCode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True 'αποφυγη επαναληψης πατηματος του esc
             Me.Close()
         End If

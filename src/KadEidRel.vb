@@ -395,7 +395,7 @@ Errhand:
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		' Esc, Up, Down, PageUp and PageDown are left to the form's KeyDown, which sees them first
 		' through KeyPreview.
-		If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = 27 Or KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34 Then Exit Sub
+		If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then Exit Sub
 		AdoRslt.MoveFirst()
 		Do
 			' Stops at the first row whose EidCode prefix sorts at or after the typed text. This
