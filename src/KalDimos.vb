@@ -363,7 +363,7 @@ L0:
         ' Esc, Up, Down, PgUp and PgDn are left to the form's KeyDown, which sees them through
         ' KeyPreview.
         If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or _
-            KeyCode = 27 Or KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34 Then
+            KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then
             Exit Sub
         End If
 		AdoRslt.MoveFirst()

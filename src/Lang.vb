@@ -153,7 +153,7 @@ L0:
 				Call PrtData()
 				
 		End Select
-        If Shift = 2 And KeyCode = 80 Then Call PrtData()
+        If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then Call PrtData()
 
 	End Sub
 	Private Sub PrtData()
@@ -402,7 +402,7 @@ L0:
 		
 		' Navigation and Escape keys are handled by the form's KeyDown handler, so they do not
 		' trigger a search.
-		If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = 27 Or KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34 Then Exit Sub
+		If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then Exit Sub
 		
 		AdoRslt.MoveFirst()
 		Do

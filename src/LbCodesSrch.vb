@@ -491,7 +491,7 @@ L0:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' Modifier keys and Esc, Up, Down, PageUp and PageDown (27, 38, 40, 33, 34) are left to
         ' the form's KeyDown, so moving through the grid does not rerun the search.
-        If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = 27 Or KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34 Then Exit Sub
+        If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then Exit Sub
         Dim I As Short
         ' Index 0 sorts by description, so field 1 is searched, except for tables 6 and 7, which
         ' sort by code. Index 1 searches field 0, the code.

@@ -190,7 +190,7 @@ L0:     If Err.Number = -2147217906 Then
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		' The navigation keys (Esc, Up, Down, PgUp, PgDn) are left to the form's KeyDown so they
 		' do not restart the search.
-		If (Shift <> 0) Or (AdoRslt.RecordCount <= 0) Or (Trim(SrchTxt.Text) = "") Or (KeyCode = 27) Or (KeyCode = 38) Or (KeyCode = 40) Or (KeyCode = 33) Or (KeyCode = 34) Then Exit Sub
+		If (Shift <> 0) Or (AdoRslt.RecordCount <= 0) Or (Trim(SrchTxt.Text) = "") Or (KeyCode = System.Windows.Forms.Keys.Escape) Or (KeyCode = System.Windows.Forms.Keys.Up) Or (KeyCode = System.Windows.Forms.Keys.Down) Or (KeyCode = System.Windows.Forms.Keys.PageUp) Or (KeyCode = System.Windows.Forms.Keys.PageDown) Then Exit Sub
 		' Linear scan for the first row whose uppercased prefix is >= the typed text; this only
 		' lands on the match because the query is ordered by the same column. With no such row the
 		' cursor ends at EOF and the page shows blank.

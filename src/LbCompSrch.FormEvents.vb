@@ -173,7 +173,7 @@ ErR01:  If Err.Number = -2147217906 Then
                 Case System.Windows.Forms.Keys.F7 : eventArgs.Handled = True : PrtData()
             End Select
         End If
-        If Shift = 2 And KeyCode = 80 Then PrtData()
+        If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then PrtData()
     End Sub
     Private Sub Grd_MouseUpEvent(
     eventSender As Object,

@@ -359,7 +359,7 @@ Partial Public Class Lbprint
     Private Sub Pict_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles Pict.PreviewKeyDown
         ' Key values 37 to 40 are the arrow keys. Marking them as input keys sends them to the
         ' picture's key events instead of letting them move focus.
-        e.IsInputKey = (e.KeyValue = 40 Or e.KeyValue = 38 Or e.KeyValue = 39 Or e.KeyValue = 37)
+        e.IsInputKey = (e.KeyValue = System.Windows.Forms.Keys.Down Or e.KeyValue = System.Windows.Forms.Keys.Up Or e.KeyValue = System.Windows.Forms.Keys.Right Or e.KeyValue = System.Windows.Forms.Keys.Left)
     End Sub
 
 End Class

@@ -17,7 +17,7 @@ Partial Public Class Lbprint
 
         'ΠΑΛΗΟΤΕΡΑ SUBS ΤΩΝ ΚΟΥΜΠΙΩΝ ΤΗΣ ΦΟΡΜΑΣ
 
-        If Not (TypeOf Me.ActiveControl Is Windows.Forms.PictureBox) And KeyCode <> 13 Then Exit Sub
+        If Not (TypeOf Me.ActiveControl Is Windows.Forms.PictureBox) And KeyCode <> System.Windows.Forms.Keys.Return Then Exit Sub
         ' This branch handles keys pressed with no modifier; the Ctrl branch further down needs
         ' Shift to be exactly 2.
         If Shift = 0 Then

@@ -375,7 +375,7 @@ L0:
         If Shift Then Exit Sub
         ' The navigation keys are handled in KeyDown; searching on them would throw away the page
         ' they just moved to.
-        If (AdoRslt.RecordCount <= 0) Or (Trim(SrchTxt.Text) = "") Or (KeyCode = 27) Or (KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34) Then Exit Sub
+        If (AdoRslt.RecordCount <= 0) Or (Trim(SrchTxt.Text) = "") Or (KeyCode = System.Windows.Forms.Keys.Escape) Or (KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown) Then Exit Sub
         AdoRslt.MoveFirst()
         Do Until AdoRslt.EOF
             ' Stops at the first record whose prefix sorts at or after the typed text. If none

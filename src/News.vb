@@ -10,7 +10,7 @@ Public Class News
 
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
-        If KeyCode = 13 And Not NewsLst.SelectedIndex = -1 Then
+        If KeyCode = System.Windows.Forms.Keys.Return And Not NewsLst.SelectedIndex = -1 Then
             NewsLst_DoubleClick(NewsLst, New System.EventArgs())
         End If
 
