@@ -179,7 +179,7 @@ Partial Public Class OikSrch
                     PrtData()
             End Select
         End If
-        If Shift = 2 And KeyCode = 80 Then PrtData()
+        If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then PrtData()
     End Sub
 
     Private Sub Grd_MouseUpEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxMSFlexGridLib.DMSFlexGridEvents_MouseUpEvent) Handles Grd.MouseUpEvent

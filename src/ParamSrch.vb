@@ -136,7 +136,7 @@ L0:     Resume Next
             Metabolh()
             Exit Sub
         End If
-        If KeyCode = 38 Then 'Up
+        If KeyCode = System.Windows.Forms.Keys.Up Then 'Up
             eventArgs.Handled = True
             If Grd.Row > 1 Then
                 Grd.Row = Grd.Row - 1
@@ -153,7 +153,7 @@ L0:     Resume Next
             Grd.Col = 0
             Grd.ColSel = 1
             'Πατημα Κατω Βελους
-        ElseIf KeyCode = 40 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.Down Then
             eventArgs.Handled = True
             If Grd.Row < 14 Then
                 Grd.Row = Grd.Row + 1
@@ -167,36 +167,36 @@ L0:     Resume Next
             Grd.Col = 0
             Grd.ColSel = 1
             'Πατημα Page Up
-        ElseIf KeyCode = 33 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.PageUp Then
             eventArgs.Handled = True
             PrevPage()
             'Πατημα Page Down
-        ElseIf KeyCode = 34 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.PageDown Then
             eventArgs.Handled = True
             NextPage()
             'Πατημα F2 -Διαγραφη
-        ElseIf KeyCode = 113 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.F2 Then
             eventArgs.Handled = True
             Delete()
             'Πατημα F4 - Metabolh
-        ElseIf KeyCode = 115 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.F4 Then
             eventArgs.Handled = True
             Metabolh()
             'Πατημα F5 - Αντιγραφη Εγγραφής
-        ElseIf KeyCode = 116 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.F5 Then
             eventArgs.Handled = True
             Antigrafh()
             'Πατημα F6 - Εισαγωγή
-        ElseIf KeyCode = 117 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.F6 Then
             eventArgs.Handled = True
             Eisagogh()
             'Πατημα F7 - Εκτύπωση
-        ElseIf KeyCode = 118 Then
+        ElseIf KeyCode = System.Windows.Forms.Keys.F7 Then
             eventArgs.Handled = True
             PrtData()
         End If
         'Ctrl+P - Εκτύπωση
-        If Shift = 2 And KeyCode = 80 Then PrtData()
+        If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then PrtData()
     End Sub
     ''' <summary>
     ''' Prints every field of the selected year as a table. Each line is a 40-character label and

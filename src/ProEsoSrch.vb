@@ -318,7 +318,7 @@ L0:
 
         ' Typing with modifiers is ignored, as are Esc, Up, Down, PageUp and PageDown. The form's
         ' KeyDown already handles those keys.
-        If (Shift <> 0) Or (Rslt.RecordCount <= 0) Or (Trim(SrchTxt.Text) = "") Or (KeyCode = 27) Or (KeyCode = 38) Or (KeyCode = 40) Or (KeyCode = 33) Or (KeyCode = 34) Then Exit Sub
+        If (Shift <> 0) Or (Rslt.RecordCount <= 0) Or (Trim(SrchTxt.Text) = "") Or (KeyCode = System.Windows.Forms.Keys.Escape) Or (KeyCode = System.Windows.Forms.Keys.Up) Or (KeyCode = System.Windows.Forms.Keys.Down) Or (KeyCode = System.Windows.Forms.Keys.PageUp) Or (KeyCode = System.Windows.Forms.Keys.PageDown) Then Exit Sub
         Dim Idx As Short
         ' These field positions must match the Order By chosen for each Index, or the search above
         ' stops at the wrong record.

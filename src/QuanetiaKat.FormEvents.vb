@@ -45,7 +45,7 @@ Partial Public Class QuanetiaKat
 		' Numpad digits (96-105) and numpad * (106) lock Ecode, so the employee cannot be switched
 		' while a row is being edited. Top-row digits do not lock it. Next and Previous unlock it
 		' when EggPlhkt is unchecked.
-		If (KeyCode >= 96 And KeyCode <= 105) Or (KeyCode = 106) Then
+		If (KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9) Or (KeyCode = System.Windows.Forms.Keys.Multiply) Then
 			Ecode.Enabled = False
 		End If
 	End Sub
@@ -83,7 +83,7 @@ Partial Public Class QuanetiaKat
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = L2.GetIndex(eventSender)
 
-		If KeyCode >= 96 And KeyCode <= 105 Then
+		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
 		End If
 	End Sub
@@ -109,7 +109,7 @@ Partial Public Class QuanetiaKat
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = L3.GetIndex(eventSender)
 
-		If KeyCode >= 96 And KeyCode <= 105 Then
+		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
 		End If
 	End Sub
@@ -133,7 +133,7 @@ Partial Public Class QuanetiaKat
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = L4.GetIndex(eventSender)
 
-		If KeyCode >= 96 And KeyCode <= 105 Then
+		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
 		End If
 	End Sub
@@ -157,7 +157,7 @@ Partial Public Class QuanetiaKat
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = L5.GetIndex(eventSender)
 
-		If KeyCode >= 96 And KeyCode <= 105 Then
+		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
 		End If
 	End Sub
@@ -181,7 +181,7 @@ Partial Public Class QuanetiaKat
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = L6.GetIndex(eventSender)
 
-		If KeyCode >= 96 And KeyCode <= 105 Then
+		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
 		End If
 	End Sub
@@ -206,7 +206,7 @@ Partial Public Class QuanetiaKat
 		Dim Index As Short = L7.GetIndex(eventSender)
 
 		' Only numpad * locks Ecode here, because L7 keeps nothing but a star.
-		If KeyCode = 106 Then
+		If KeyCode = System.Windows.Forms.Keys.Multiply Then
 			Ecode.Enabled = False
 		End If
 	End Sub
@@ -237,7 +237,7 @@ Partial Public Class QuanetiaKat
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = L8.GetIndex(eventSender)
 
-		If KeyCode = 106 Then
+		If KeyCode = System.Windows.Forms.Keys.Multiply Then
 			Ecode.Enabled = False
 		End If
 	End Sub

@@ -347,7 +347,7 @@ L0:
         ' Escape (27), Up (38), Down (40), PageUp (33) and PageDown (34) are handled by the form's
         ' KeyDown, because KeyPreview is on. They are skipped here so a search does not undo the
         ' navigation.
-        If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = 27 Or KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34 Then
+        If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then
             Exit Sub
         Else
             With AdoRslt

@@ -184,7 +184,7 @@ L0:
             End Select
 
 		End If
-		If Shift = 2 And KeyCode = 80 Then ' Πρινθ
+		If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then ' Πρινθ
 			PrtData()
 		End If
 	End Sub
@@ -438,7 +438,7 @@ L0:
         If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Then Exit Sub
 		' Escape, Up, Down, PageUp and PageDown are navigation keys. The form already handles them
 		' in KeyDown through KeyPreview, so they must not trigger a new search.
-		If KeyCode = 27 Or KeyCode = 38 Or KeyCode = 40 Or KeyCode = 33 Or KeyCode = 34 Then Exit Sub
+		If KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then Exit Sub
 		AdoRslt.MoveFirst()
 		While Not AdoRslt.EOF
             ' Finds the first record whose code prefix, compared case-insensitively, sorts at or

@@ -174,7 +174,7 @@ Private Sub TamIstSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventAr
     End If
     
     ' Ctrl+P (key code 80) prints.
-    If Shift = 2 And KeyCode = 80 Then
+    If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then
         PrtData()
     End If
 End Sub

@@ -139,7 +139,7 @@ L0:
                 PrtData()
         End Select
         
-        If ShiftKey = 2 And KeyCode = 80 Then PrtData() 'Ctrl+P
+        If ShiftKey = 2 And KeyCode = System.Windows.Forms.Keys.P Then PrtData() 'Ctrl+P
     End Sub
 
 

@@ -220,7 +220,7 @@ L0:
                 eventArgs.Handled = True
                 PrtData()
         End Select
-        If Shift = 2 And KeyCode = 80 Then
+        If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then
             PrtData()
         End If
     End Sub
@@ -526,7 +526,7 @@ L0:
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' Navigation keys and Esc are skipped so that moving through the grid does not restart the
         ' search from the typed text.
-        If (Shift <> 0) Or (AdoRslt.RecordCount <= 0) Or (Trim(SrchTxt.Text) = "") Or (KeyCode = 27) Or (KeyCode = 38) Or (KeyCode = 40) Or (KeyCode = 33) Or (KeyCode = 34) Then
+        If (Shift <> 0) Or (AdoRslt.RecordCount <= 0) Or (Trim(SrchTxt.Text) = "") Or (KeyCode = System.Windows.Forms.Keys.Escape) Or (KeyCode = System.Windows.Forms.Keys.Up) Or (KeyCode = System.Windows.Forms.Keys.Down) Or (KeyCode = System.Windows.Forms.Keys.PageUp) Or (KeyCode = System.Windows.Forms.Keys.PageDown) Then
             Exit Sub
         End If
         Dim Field As Short
