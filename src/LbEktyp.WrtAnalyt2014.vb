@@ -452,7 +452,7 @@ Partial Module LbEktyp
 hditer:
         ' Error 71 is disk not ready. Answer 4 is Retry, and Resume repeats the failing statement.
         If Err.Number = 71 Then
-            If MsgBox("Το Drive δεν είναι έτοιμο.", MsgBoxStyle.RetryCancel + MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ") = 4 Then
+            If MsgBox("Το Drive δεν είναι έτοιμο.", MsgBoxStyle.RetryCancel + MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ") = MsgBoxResult.Retry Then
                 Resume
             End If
         Else
