@@ -365,7 +365,7 @@ Public Class CheckYEKA
 
         GoTo fin
 ErrD:
-        MsgBox(Err.Description & CpEpon, 16, "ΠΡΟΣΟΧΗ")
+        MsgBox(Err.Description & CpEpon, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         If (RstRslt.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RstRslt.Close()
 fin:
         On Error GoTo 0

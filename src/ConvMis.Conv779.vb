@@ -57,7 +57,7 @@ EndOfUpd:
         ' This one error number continues at the next statement. Any other shows a message and
         ' ends the sub, skipping the version update.
         If Err.Number <> -2147217900 Then
-            MsgBox(Err.Number & "/" & Err.Description, 48, "ΠΡΟΣΟΧΗ")
+            MsgBox(Err.Number & "/" & Err.Description, MsgBoxStyle.Exclamation, "ΠΡΟΣΟΧΗ")
         Else
             Resume Next
         End If

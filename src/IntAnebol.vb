@@ -131,7 +131,7 @@ Public Class IntAnebol
         On Error GoTo L0
         WebView(0).LoadUrl("https://eservices.yeka.gr")
         GoTo L1
-L0:     Dim EM As Object = MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
+L0:     Dim EM As Object = MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Call Close()
         Exit Sub
 L1:     On Error GoTo 0

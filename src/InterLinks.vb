@@ -41,7 +41,7 @@ Public Class InterLinks
         End Select
         GoTo Ok
 Askhma:
-        MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Me.Close()
 Ok:
         On Error GoTo 0

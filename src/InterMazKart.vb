@@ -63,7 +63,7 @@ Public Class InterMazKart
         WebBr.Navigate("https://eservices.yeka.gr")
         Exit Sub
 ErrorHandler:
-        Call MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
+        Call MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Me.Close()
     End Sub
 

@@ -69,7 +69,7 @@ Public Class InterMazYEKA
 
         Exit Sub
 ErrorHandler:
-        Call MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
+        Call MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Me.Close()
     End Sub
 

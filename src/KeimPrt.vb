@@ -366,7 +366,7 @@ Public Class KeimPrt
 		
 		If Epil = 1 Then 'Εκτυπωτής
             If ComDlgPrint.ShowDialog() = DialogResult.Cancel Then
-                MsgBox("Η ενέργεια ακυρώθηκε.", 0, "Πρόβλημα Εκτύπωσης")
+                MsgBox("Η ενέργεια ακυρώθηκε.", MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
                 Exit Sub
             End If
 		Else 'Αρχείο Pdf
@@ -461,7 +461,7 @@ Public Class KeimPrt
 		
 L1: 
 		
-		If Err.Number <> 0 Then MsgBox(Err.Description, 0, "Πρόβλημα Εκτύπωσης")
+		If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
 		' 1 is the ADO open state. An error jumps here with the recordset possibly still open, and
 		' the next Open on it would fail.
 		If RstRslt.State = 1 Then

@@ -223,7 +223,7 @@ L0:
 		If Err.Number = 438 Then
 			On Error GoTo 0
 		Else
-			MsgBox("Λάθος εκτύπωσης: " & Str(Err.Number) & " " & Err.Description, 0, "Πρόβλημα Εκτύπωσης")
+			MsgBox("Λάθος εκτύπωσης: " & Str(Err.Number) & " " & Err.Description, MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
 		End If
 		Resume Next
 	End Sub
@@ -323,7 +323,7 @@ L0:
 		' the form.
 		Using G As Graphics = Me.CreateGraphics
 			If G.DpiY > 96 Then
-				MsgBox("Απαιτούνται μικρές γραμματοσειρές. Επικοινωνήστε με τη Examplesoft.", 0, "Πρόβλημα Εκτύπωσης")
+				MsgBox("Απαιτούνται μικρές γραμματοσειρές. Επικοινωνήστε με τη Examplesoft.", MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
 				Me.Close()
 			End If
 		End Using
@@ -431,7 +431,7 @@ L0:
                 PrtDlg.Document.Print()
                 RemoveHandler PrtDlg.Document.PrintPage, New System.Drawing.Printing.PrintPageEventHandler(AddressOf PrintPage)
             Else
-                MsgBox("Λάθος εκτύπωσης: Η ενέργεια ακυρώθηκε.", 0, "Πρόβλημα Εκτύπωσης")
+                MsgBox("Λάθος εκτύπωσης: Η ενέργεια ακυρώθηκε.", MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
             End If
 		End If
 		' Every path ends at Eoo, which disposes the document. An error other than 438 skips the
@@ -441,7 +441,7 @@ L0:
 		If Err.Number = 438 Then
 			Resume Next
 		End If
-		MsgBox("Λάθος εκτύπωσης: " & Str(Err.Number) & " " & Err.Description, 0, "Πρόβλημα Εκτύπωσης")
+		MsgBox("Λάθος εκτύπωσης: " & Str(Err.Number) & " " & Err.Description, MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
 Eoo: 
 		PrtDlg.Document.Dispose()
 		

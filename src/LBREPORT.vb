@@ -334,7 +334,7 @@ Module Lbreport
 ' Any error shows its description and resumes at the next statement, so the remaining steps still
 ' run after a failed read.
 err_:
-        MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         Resume Next
 
     End Sub
@@ -694,7 +694,7 @@ err_:
             Case 12
                 S = "Υπέρβαση μέγιστου αριθμού (20) πεδίων."
         End Select
-        MsgBox(S, 16, "ΠΡΟΣΟΧΗ")
+        MsgBox(S, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
     End Sub
     Public Function CheckFilt(ByRef Filt As String, ByRef Rec As GlRec) As Boolean
         Dim OpenPar, ClosePar As Byte
@@ -1040,7 +1040,7 @@ err_:
                 S = "Υπέρβαση αριθμού πεδίων (20)."
 
         End Select
-        MsgBox(S, 16, "ΠΡΟΣΟΧΗ")
+        MsgBox(S, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
     End Sub
 
     ''' <summary>

@@ -270,7 +270,7 @@ Public Class QuanetiaApd
         Prt.PictPages()
         Exit Sub
 lab2:
-        MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
     End Sub
     Private Sub PrtAnal()
@@ -594,7 +594,7 @@ lab2:
         Prt.PictPages()
         Exit Sub
 lab10:
-        MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
     End Sub
     Private Sub PrtOne(ByRef Rslt As ADODB.Recordset, ByRef Prt As Lbprint, ByRef Sdays(,) As Long, ByRef Sapod(,) As Long, ByRef Skata(,,) As Long, ByRef Spak() As String, ByRef Skad() As String, ByRef Seid() As String, ByRef Prtkin As Kinrec)
@@ -1126,7 +1126,7 @@ lab10:
         Rslt.Close()
         Exit Sub
 lab10:
-        MsgBox(Err.Description, 16, "ΠΡΟΣΟΧΗ")
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
         FileClose(1)
         If Rslt.State <> 0 Then Rslt.Close()
