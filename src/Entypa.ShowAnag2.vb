@@ -77,7 +77,7 @@ Partial Public Class Entypa
 
             End If
             Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
-            CurrentY = CInt(147)
+            CurrentY = 147
             CurrentX = 350
             If Not IsDBNull(.Fields(.Fields.Count - 26).Value) Then
                 System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(.Fields(.Fields.Count - 26).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)

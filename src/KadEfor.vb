@@ -171,7 +171,7 @@ L0: Resume Next
 			If Not CurBm Is Nothing Then AdoRslt.Bookmark = CurBm
 			Embros.FixTitles("Ευρετήριο Κ.Α.Δ.", 0, False)
 			Embros.FixTitles("Κωδικός     |Περιγραφή                                                                                           |", 1, True)
-			Embros.Initprint(134, CShort(2), 0, 0, True, True, False,"","Demo Company Ltd","")
+			Embros.Initprint(134, 2, 0, 0, True, True, False,"","Demo Company Ltd","")
 			Embros.PictPages()
 		Else
 			Lbmodule.ErrMess(18,"","",0)

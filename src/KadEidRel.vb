@@ -148,11 +148,11 @@ Errhand:
 			Do
 				' Pads the columns to 7, 9 and 7 characters, so continuation lines indent by 23 to
 				' sit under the description.
-				PrtScr.PutLine(AdoRslt.Fields(0).Value & New String(CStr(" "), 7 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & New String(CStr(" "), 9 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(CStr(" "), 7 - Len(AdoRslt.Fields(2).Value)) & Mid(AdoRslt.Fields(3).Value, 1, 50) & New String(CStr(" "), 50 - Len(Mid(AdoRslt.Fields(3).Value, 1, 50))) & "1    ", "")
+				PrtScr.PutLine(AdoRslt.Fields(0).Value & New String(" ", 7 - Len(AdoRslt.Fields(0).Value)) & AdoRslt.Fields(1).Value & New String(" ", 9 - Len(AdoRslt.Fields(1).Value)) & AdoRslt.Fields(2).Value & New String(" ", 7 - Len(AdoRslt.Fields(2).Value)) & Mid(AdoRslt.Fields(3).Value, 1, 50) & New String(" ", 50 - Len(Mid(AdoRslt.Fields(3).Value, 1, 50))) & "1    ", "")
 				' Prints the description in 50-character pieces, up to 250 characters in all.
 				For I = 1 To 4
 					If Trim(Mid(AdoRslt.Fields(3).Value, (I * 50) + 1, 50)) <> "" Then
-						PrtScr.PutLine(New String(CStr(" "), 23) & Mid(AdoRslt.Fields(3).Value, (I * 50) + 1, 50) & New String(CStr(" "), 50 - Len(Mid(AdoRslt.Fields(3).Value, (I * 50) + 1, 50))) & "1    ", "")
+						PrtScr.PutLine(New String(" ", 23) & Mid(AdoRslt.Fields(3).Value, (I * 50) + 1, 50) & New String(" ", 50 - Len(Mid(AdoRslt.Fields(3).Value, (I * 50) + 1, 50))) & "1    ", "")
 					End If
 				Next 
 				AdoRslt.MoveNext()

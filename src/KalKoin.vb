@@ -204,7 +204,7 @@ L0:
 			
 			P.FixTitles("Ευρετήριο Περιφερειών Ενοτήτων", 0, False)
 			P.FixTitles("Κωδικός |Περιγραφή                                                  |", 1, True)
-			P.Initprint(70, 2, 0, 0, CBool(True), True, CBool(False), "", "Example Company", "")
+			P.Initprint(70, 2, 0, 0, True, True, False, "", "Example Company", "")
 			P.PictPages()
 		Else
 			Lbmodule.ErrMess(18, "", "", 0)

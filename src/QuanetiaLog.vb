@@ -184,7 +184,7 @@ Public Class QuanetiaLog
             Rslt.Open("Select Ccode From Codes Where Left(Ccode,2)='05' Order By Ccode", Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If Rslt.RecordCount > 0 Then
                 Rslt.MoveFirst()
-                Orec(0) = CInt(0)
+                Orec(0) = 0
                 Do
                     ' Orec(0) is borrowed as a 1-based row counter here, before it holds a
                     ' bookmark. Mid past the end of ScrStr returns "", so rows beyond the
@@ -223,7 +223,7 @@ Public Class QuanetiaLog
             ' Bookmark of the first row of the current group, used by PrtOne to replay rows in the
             ' payable analysis.
             Orec(0) = Rslt.Bookmark
-            Orec(1) = CInt(0)
+            Orec(1) = 0
             For i = 0 To 27 : Ltot(i) = 0 : Next
             LtotYp = 0
             Do
