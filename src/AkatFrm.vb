@@ -7,8 +7,8 @@ Public Class AkatFrm
 
         Select Case Index
             Case 2
-                Ccode(CShort(2)).SelectionStart = 0
-                Ccode(CShort(2)).SelectionLength = Ccode(CShort(2)).MaxLength
+                Ccode(2).SelectionStart = 0
+                Ccode(2).SelectionLength = Ccode(2).MaxLength
         End Select
     End Sub
 
@@ -32,10 +32,10 @@ Public Class AkatFrm
                     rsc.Close()
                 End If
             Case 2
-                Ccode(CShort(2)).Text = Trim(Ccode(CShort(2)).Text)
+                Ccode(2).Text = Trim(Ccode(2).Text)
                 ' Pads the mask to 10 characters with "*", so "AB" becomes "AB********". MaxLength
                 ' 10 keeps the pad count from going negative.
-                Ccode(CShort(2)).Text = Ccode(CShort(2)).Text & New String("*", 10 - Len(Ccode(CShort(2)).Text))
+                Ccode(2).Text = Ccode(2).Text & New String("*", 10 - Len(Ccode(2).Text))
         End Select
 
         rsc = Nothing
@@ -97,13 +97,13 @@ Public Class AkatFrm
                     Ccode_Leave(Ccode(Ind), New System.EventArgs())
                 End If
                 If Ind = 0 Then
-                    Ccode(CShort(1)).Focus()
+                    Ccode(1).Focus()
                 Else
-                    Ccode(CShort(2)).Focus()
+                    Ccode(2).Focus()
                 End If
             End If
         ElseIf KeyPr = 0 Then
-            Ccode(CShort(0)).Focus()
+            Ccode(0).Focus()
         End If
     End Sub
 

@@ -235,13 +235,13 @@ Telos:
                         If HrAp >= 22 Then Onyxt(I, 0) = Onyxt(I, 0) + (CByte(Hr1 - HrAp) - Mins1 / 60) * 10 Else Onyxt(I, 0) = Onyxt(I, 0) + CShort((Hr1 - 22) * 10) : Ohour(I, 0) = Ohour(I, 0) + CShort((22 - HrAp) * 10)
                         Onyxt(I, 0) = Onyxt(I, 0) + Mins2 / 60 * 10
                     Else
-                        If HrAp >= 22 Then Onyxt(I, 0) = Onyxt(I, 0) + (24 - HrAp - Mins1 / 60) * 10 Else Onyxt(I, 0) = Onyxt(I, 0) + CShort(20) : Ohour(I, 0) = Ohour(I, 0) + CShort((22 - HrAp) * 10)
+                        If HrAp >= 22 Then Onyxt(I, 0) = Onyxt(I, 0) + (24 - HrAp - Mins1 / 60) * 10 Else Onyxt(I, 0) = Onyxt(I, 0) + 20 : Ohour(I, 0) = Ohour(I, 0) + CShort((22 - HrAp) * 10)
                         If Hr1 = 24 Then Onyxt(I, 0) = Onyxt(I, 0) + Mins2 / 60 * 10
                     End If
                     BlForth = True
                 End If
                 If Hr1 > 24 Then
-                    If Hr1 < 30 Then Onyxt(I, 1) = Onyxt(I, 1) + (Hr1 - 24 + Mins2 / 60) * 10 Else Onyxt(I, 1) = Onyxt(I, 1) + CShort(60) : Ohour(I, 1) = Ohour(I, 1) + (Hr1 - 30) * 10 + Mins2 / 60 * 10
+                    If Hr1 < 30 Then Onyxt(I, 1) = Onyxt(I, 1) + (Hr1 - 24 + Mins2 / 60) * 10 Else Onyxt(I, 1) = Onyxt(I, 1) + 60 : Ohour(I, 1) = Ohour(I, 1) + (Hr1 - 30) * 10 + Mins2 / 60 * 10
                     BlForth = True
                 End If
                 If HrAp < 6 Then

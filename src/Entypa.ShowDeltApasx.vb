@@ -166,7 +166,7 @@ Partial Public Class Entypa
 					
 					' Ten rows of 28 take CurrentY from 390 to 670, which stays above the footer
 					' at 745.
-					CurrentY += CShort(28)
+					CurrentY += 28
 					If (k Mod 10) = 0 Then Exit Do
 				End If
 				Wdate = Date.FromOADate(Wdate.ToOADate + 1)

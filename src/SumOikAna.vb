@@ -323,7 +323,7 @@ Friend Class SumOikAna
                                     Call InsertBasics(Kin)
                                     Call UpdateKins(Kin)
                                     Call UpdateKinsIst(Kin)
-                                    Call UpdateKinsAna(Kin, CShort(1))
+                                    Call UpdateKinsAna(Kin, 1)
                                     ' Oik and OikApd rows for apod 8 are replaced only in this
                                     ' branch, after the employee-level rows are written.
                                     MisCon.Execute("Delete From Oik Where Ccode='" & SqlStr(RstRslt.Fields(0).Value) & "' And Ecode='" & SqlStr(RstRslt.Fields(1).Value) & "' And Oetos=" & CStr(Val(Etos.Text)) & " And Omonth=" & CStr(Val(Mon.Text)) & " And Oapod=8", , CommandTypeEnum.adCmdText)
@@ -361,7 +361,7 @@ Friend Class SumOikAna
                                                 PinOld.KergodXart = RoundNum(Kin.KergodXart * (RstA.Fields(1).Value / Sumaod), 0)
                                                 PinOld.KergodOga = RoundNum(Kin.KergodOga * (RstA.Fields(1).Value / Sumaod), 0)
                                                 PinOld.Kfmy(0) = RoundNum(Kin.Kfmy(0) * (RstA.Fields(1).Value / Sumaod), 0)
-                                                Call CalcMis(PinOld, CShort(1), False, True, True)
+                                                Call CalcMis(PinOld, 1, False, True, True)
                                                 Call InsertOikBasics(PinOld)
                                                 Call UpdateOikKins(PinOld)
                                                 Call UpdateOikKinsApd(PinOld)
