@@ -138,7 +138,7 @@ Partial Public Class Entypa
         CurrentY = 182
         CurrentX = 67
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(CStr(Trim(RstRslt1.Fields(2).Value)) & " " & CStr(Trim(RstRslt1.Fields(3).Value)), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Trim(RstRslt1.Fields(2).Value) & " " & Trim(RstRslt1.Fields(3).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         'ΑΠΟΔΟΧΕΣ:
 
@@ -762,7 +762,7 @@ Partial Public Class Entypa
         CurrentY = 800
         CurrentX = 67
         G = Graphics.FromImage(Pict0.Image)
-        G.DrawString(CStr(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 11).Value)) & " " & CStr(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 10).Value)) & ", " & CStr(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value)) & " " & "Τηλ.:" & CStr(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value)) & " " & "Fax:" & CStr(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 13).Value)) & ", www.dei.gr", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        G.DrawString(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 11).Value) & " " & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 10).Value) & ", " & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value) & " " & "Τηλ.:" & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value) & " " & "Fax:" & Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 13).Value) & ", www.dei.gr", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
     End Sub
 
 End Class

@@ -1078,7 +1078,7 @@ Partial Public Class Entypa
 						CurrentY = CurrentY + (136 / 3) + 20
 						Pict0.Font = FontChangeSize(Pict0.Font, 4)
 						For I = 0 To 11
-							If Mid(Speriod, I + 1, 1) = "1" And Val(CStr(Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value), (I * 12) + 1, 12))) <> 0 Then
+							If Mid(Speriod, I + 1, 1) = "1" And Val(Mid(CStr(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value), (I * 12) + 1, 12)) <> 0 Then
 								CurrentY = CurrentY + (38 / 3) + 20
 								' Even month indexes get an extra gap.
 								If (I Mod 2 = 0) Then

@@ -147,9 +147,9 @@ Partial Public Class ErgAutoDt
                     "And Ecode=?" & " " & _
                     "And Ltrim(AutPer)=?" & " " & _
                     "And AutDat1=?", _
-                    CStr(Trim(VB.Mid(Gcode(25), 1, 10))), _
-                    CStr(Trim(VB.Mid(Gcode(25), 11, 10))), _
-                    CStr(Trim(VB.Mid(Gcode(25), 21, 30))), _
+                    Trim(VB.Mid(Gcode(25), 1, 10)), _
+                    Trim(VB.Mid(Gcode(25), 11, 10)), _
+                    Trim(VB.Mid(Gcode(25), 21, 30)), _
                     VB.Mid(Gcode(25), 51, 8)), , CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
             If AdoRslt.RecordCount > 0 Then
                 AutPer.Text = AdoRslt.Fields(2).Value
@@ -326,9 +326,9 @@ err_:
                       CDbl(AutEisod.Text) * 100, _
                       VB.Mid(AutFrst.Text, 1, 2) & VB.Mid(AutFrst.Text, 4, 2) & VB.Mid(AutFrst.Text, 7, 4), _
                       CDbl(AutKlm.Text) * 100, _
-                      CStr(Trim(VB.Mid(Gcode(25), 1, 10))), _
-                      CStr(Trim(VB.Mid(Gcode(25), 11, 10))), _
-                      CStr(Trim(VB.Mid(Gcode(25), 21, 30))), _
+                      Trim(VB.Mid(Gcode(25), 1, 10)), _
+                      Trim(VB.Mid(Gcode(25), 11, 10)), _
+                      Trim(VB.Mid(Gcode(25), 21, 30)), _
                       VB.Mid(Gcode(25), 51, 8)).Execute()
             Case 3
                 Call SqlCmd("Delete From ErgAuto" & " " & _
@@ -336,9 +336,9 @@ err_:
                       "And Ecode=?" & " " & _
                       "And Ltrim(AutPer)=?" & " " & _
                       "And AutDat1=?", _
-                      CStr(Trim(VB.Mid(Gcode(25), 1, 10))), _
-                      CStr(Trim(VB.Mid(Gcode(25), 11, 10))), _
-                      CStr(Trim(VB.Mid(Gcode(25), 21, 30))), _
+                      Trim(VB.Mid(Gcode(25), 1, 10)), _
+                      Trim(VB.Mid(Gcode(25), 11, 10)), _
+                      Trim(VB.Mid(Gcode(25), 21, 30)), _
                       VB.Mid(Gcode(25), 51, 8)).Execute()
         End Select
         On Error GoTo 0

@@ -430,10 +430,10 @@ AdErr:
 
                         ' Pros is YYYYMMDD. The visible box gets DD/MM/YYYY and the hidden _p
                         ' value gets YYYY-MM-DD-0-0-0-0.
-                        DocElm.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DateProslipsisEdit").item(0).value = CStr(Mid$(Pros, 7, 2) & "/" & Mid$(Pros, 5, 2) & "/" & Mid$(Pros, 1, 4))
+                        DocElm.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DateProslipsisEdit").item(0).value = Mid$(Pros, 7, 2) & "/" & Mid$(Pros, 5, 2) & "/" & Mid$(Pros, 1, 4)
 
-                        DocElm.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$YearHolidayControl$ErgazomenoiYearHolidayTab$ErgazomenosYearHoliday$ErgazomenosYearHolidayView$DateProslipsisEdit").item(0).Value = CStr(Mid$(Pros, 7, 2) & "/" & Mid$(Pros, 5, 2) & "/" & Mid$(Pros, 1, 4))
-                        DocElm.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DateProslipsisEdit_p").item(0).Value = CStr(Mid$(Pros, 1, 4) & "-" & Mid$(Pros, 5, 2) & "-" & Mid$(Pros, 7, 2) & "-0-0-0-0")
+                        DocElm.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$YearHolidayControl$ErgazomenoiYearHolidayTab$ErgazomenosYearHoliday$ErgazomenosYearHolidayView$DateProslipsisEdit").item(0).Value = Mid$(Pros, 7, 2) & "/" & Mid$(Pros, 5, 2) & "/" & Mid$(Pros, 1, 4)
+                        DocElm.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DateProslipsisEdit_p").item(0).Value = Mid$(Pros, 1, 4) & "-" & Mid$(Pros, 5, 2) & "-" & Mid$(Pros, 7, 2) & "-0-0-0-0"
                         DocElm.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_YearHolidayControl_ErgazomenoiYearHolidayTab_ErgazomenosYearHoliday_ErgazomenosYearHolidayView_DateProslipsisEdit").item(0).focus()
                         System.Windows.Forms.Application.DoEvents()
                     End If

@@ -31,7 +31,7 @@ Partial Public Class LbCompSrch
 		' An employee counts as active when some ErgDates row has a blank Dapol or a Dapol month
 		' (yyyyMM) at or after the month of Sdate. Quotes in the code are doubled for the SQL
 		' literal.
-		Rst.Open("Select Cepon,EypalOrom,Egenos,EaaAlod,EdtAlod From Ergaz Inner Join Company On Ergaz.Ccode=Company.Ccode " & "Where Company.Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=" & "Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & CStr(Format(Sdate, "yyyyMM")) & "'))", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
+		Rst.Open("Select Cepon,EypalOrom,Egenos,EaaAlod,EdtAlod From Ergaz Inner Join Company On Ergaz.Ccode=Company.Ccode " & "Where Company.Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=" & "Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "'))", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
 		If Rst.RecordCount > 0 Then
 			W.MdiParent = Main
 			W.Show()

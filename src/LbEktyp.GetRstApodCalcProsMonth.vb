@@ -52,11 +52,11 @@ Partial Module LbEktyp
 
                             Lin(0) = CStr(Rst1.Fields(0).Value & New String(" ", 11 - Len(Rst1.Fields(0).Value)))
 
-                            Lin(0) = Lin(0) & CStr(Left(Rst1.Fields(1).Value, 25)) & New String(" ", 26 - Len(Left(Rst1.Fields(1).Value, 25)))
+                            Lin(0) = Lin(0) & Left(Rst1.Fields(1).Value, 25) & New String(" ", 26 - Len(Left(Rst1.Fields(1).Value, 25)))
 
-                            Lin(0) = Lin(0) & CStr(Left(Rst1.Fields(2).Value, 10)) & New String(" ", 11 - Len(Left(Rst1.Fields(2).Value, 10)))
+                            Lin(0) = Lin(0) & Left(Rst1.Fields(2).Value, 10) & New String(" ", 11 - Len(Left(Rst1.Fields(2).Value, 10)))
 
-                            Lin(0) = Lin(0) & CStr(Mid(Rst1.Fields(4).Value, 1, 9)) & New String(" ", 10 - Len(Mid(Rst1.Fields(4).Value, 1, 9)))
+                            Lin(0) = Lin(0) & Mid(Rst1.Fields(4).Value, 1, 9) & New String(" ", 10 - Len(Mid(Rst1.Fields(4).Value, 1, 9)))
 
                             ' Amounts are stored in hundredths, so 12345 prints as 123.45.
                             ' Anything wider than 10 characters becomes asterisks to keep the

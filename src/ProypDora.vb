@@ -179,7 +179,7 @@ Public Class ProypDora
 			Prt.InitTitles("LbCompDt  YpoDt     ErgDt", "Εταιρεία  Υποκ/μα   Εργ/μενος")
 			' The company name is padded to 115 columns, the width passed to Initprint, and then
 			' followed by a 5-character line marker.
-			Prt.PutLine(CStr(Trim(RstRslt.Fields(RstRslt.Fields.Count - 1).Value) & New String(" ", 115 - Len(Trim(RstRslt.Fields(RstRslt.Fields.Count - 1).Value))) & "1^   "), CStr(RstRslt.Fields(0).Value))
+			Prt.PutLine(Trim(RstRslt.Fields(RstRslt.Fields.Count - 1).Value) & New String(" ", 115 - Len(Trim(RstRslt.Fields(RstRslt.Fields.Count - 1).Value))) & "1^   ", CStr(RstRslt.Fields(0).Value))
 			Do 
 				Dim Valid As Boolean = False
 				' Positions 13, 14 and 15 of this flag string line up with benefit choices 0, 1

@@ -122,7 +122,7 @@ Ton:
                 Next 'J
                 ' The date string is built as day/month/year, so CDate relies on the current
                 ' culture reading that order. Weekday counted from Monday gives 7 only for Sunday.
-                ArgDay = ArgDay Or Weekday(CDate(CStr(Mid(Recs(I).Idate, 7, 2)) & "/" & CStr(Mid(Recs(I).Idate, 5, 2)) & "/" & CStr(Mid(Recs(I).Idate, 1, 4))), vbMonday) = 7 ' Ολα τα Σαββατοκυριακα
+                ArgDay = ArgDay Or Weekday(CDate(Mid(Recs(I).Idate, 7, 2) & "/" & Mid(Recs(I).Idate, 5, 2) & "/" & Mid(Recs(I).Idate, 1, 4)), vbMonday) = 7 ' Ολα τα Σαββατοκυριακα
                 ' Τώρα από τα ωράρια που καταχωρήθηκαν στο πρόγραμμα CompIn στο πεδίο drama του αρχείου Ergas.btr
                 ' Αλλάζει το πεδίο της φύλλο απουσιών,πχ αν Εχει κάνει βραδυνό ωράριο σημαίνει ότι και δουλεύει και το Σαββατοκύριακό
                 ' Αναλαμβάνει 1 βάρδια , αντίθετα αν εχει πρωί , απόγευμα  δεν δουλεύει αναγκαστικά 's Saturday' Σαββατό αυτά τροποποιούνται αν
