@@ -220,9 +220,9 @@ Partial Public Class OikSrch
                     EntApod = AdoRslt.Fields(6).Value
                     ' Codes are padded to 10 characters. EntRst holds the padded Pcode twice,
                     ' followed by ten asterisks.
-                    EntRec = AdoRslt.Fields(7).Value + New String(CStr(Chr(32)), 10 - Len(AdoRslt.Fields(7).Value))
-                    EntRst = AdoRslt.Fields(8).Value + New String(CStr(Chr(32)), 10 - Len(AdoRslt.Fields(8).Value))
-                    EntRst = EntRst & EntRst & New String(CStr(Chr(42)), 10)
+                    EntRec = AdoRslt.Fields(7).Value + New String(Chr(32), 10 - Len(AdoRslt.Fields(7).Value))
+                    EntRst = AdoRslt.Fields(8).Value + New String(Chr(32), 10 - Len(AdoRslt.Fields(8).Value))
+                    EntRst = EntRst & EntRst & New String(Chr(42), 10)
                     EntEtos(0) = AdoRslt.Fields(4).Value
                     EntApo = AdoRslt.Fields(5).Value
                     EntEos = EntApo
@@ -261,7 +261,7 @@ Partial Public Class OikSrch
             ' Ccode, Pcode, Jcode and Ecode are each padded to 10 characters, then come the year,
             ' a two-digit month and Oapod. For example, 2012, 3 and 0 give "2012030". A code
             ' longer than 10 characters makes the padding count negative.
-            Gcode(19) = AdoRslt.Fields(7).Value & New String(CStr(Chr(32)), 10 - Len(AdoRslt.Fields(7).Value)) & AdoRslt.Fields(8).Value & New String(CStr(Chr(32)), 10 - Len(AdoRslt.Fields(8).Value)) & AdoRslt.Fields(9).Value & New String(CStr(Chr(32)), 10 - Len(AdoRslt.Fields(9).Value)) & AdoRslt.Fields(10).Value & New String(CStr(Chr(32)), 10 - Len(AdoRslt.Fields(10).Value)) & CStr(AdoRslt.Fields(4).Value) & IIf(AdoRslt.Fields(5).Value <= 9, "0", "") & CStr(AdoRslt.Fields(5).Value) & CStr(AdoRslt.Fields(6).Value)
+            Gcode(19) = AdoRslt.Fields(7).Value & New String(Chr(32), 10 - Len(AdoRslt.Fields(7).Value)) & AdoRslt.Fields(8).Value & New String(Chr(32), 10 - Len(AdoRslt.Fields(8).Value)) & AdoRslt.Fields(9).Value & New String(Chr(32), 10 - Len(AdoRslt.Fields(9).Value)) & AdoRslt.Fields(10).Value & New String(Chr(32), 10 - Len(AdoRslt.Fields(10).Value)) & CStr(AdoRslt.Fields(4).Value) & IIf(AdoRslt.Fields(5).Value <= 9, "0", "") & CStr(AdoRslt.Fields(5).Value) & CStr(AdoRslt.Fields(6).Value)
 			Exodos()
 		End If
 	End Sub
