@@ -27,7 +27,7 @@ Partial Public Class Entypa
 		' shifts coordinates, hides the column drawn at 987, 1012 and 1033, and allows one extra
 		' vehicle row.
 		Dim Done2020 As Boolean = (Letos(0) >= 2018)
-		' The certificate's figures are the members of Beb (BebeRec, Entypa.57.vb), which ZeroBeb and
+		' The certificate's figures are the members of Beb (BebeRec, Entypa.ShowOikN105.vb), which ZeroBeb and
 		' ShowOneBeb fill. These names are Beb's own arrays, so what this routine changes in them lands
 		' in Beb; Splhr, the net pay, is worked out below.
 		Dim Sapod() As Integer = Beb.Sapod, StamPer() As String = Beb.StamPer, StamEisf(,) As Integer = Beb.StamEisf, Sxart() As Integer = Beb.Sxart, Soga() As Integer = Beb.Soga, Sfmy() As Integer = Beb.Sfmy

@@ -2,7 +2,7 @@ Partial Module Lbmodule
 
     ''' <summary>
     ''' Indexes of the top-level items of Main.MainMnuArray that MainMnu_Click names. The array
-    ''' holds MainMnu1 to MainMnu13 at indexes 1 to 13 (Main.4.Designer.vb), and none of these
+    ''' holds MainMnu1 to MainMnu13 at indexes 1 to 13 (Main.InitializeComponent.Designer.vb), and none of these
     ''' names is among them, so they start after 13 and no header click reaches Exodos.
     ''' </summary>
     Public Enum MainMnuEnum As Short

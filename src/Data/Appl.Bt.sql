@@ -1,6 +1,6 @@
 -- Appl.Bt, the program's settings record, as a new unlicensed install holds it. The build runs
 -- this file through sqlite3 with @out set to $(IntermediateOutputPath)data/Appl.Bt; the file is
--- then copied beside the exe. The layout is the one LoadAppl (Lbmodule.3.vb) reads with FileGet
+-- then copied beside the exe. The layout is the one LoadAppl (Lbmodule.LoadAppl.vb) reads with FileGet
 -- in Binary mode and writes back with FilePut: 1-based byte offsets; Boolean and Short are 2
 -- bytes little-endian (Boolean 0 = False), Byte 1 byte, Date 8 bytes (a Double holding the OLE
 -- date; 0 = 30/12/1899, a day never counted), strings are blank-padded ASCII of the width the

@@ -3,13 +3,13 @@
 --
 -- From MisAna.sql it gets the 70 tables, empty, with MisAna's columns: BackRestCmp copies
 -- Back.Mdb to <company>.Mdb as an empty company backup, compares its tables' column counts with
--- MisAna's (CheckDatabaseVer, BackRestCmp.10.vb) and fills it; the upgrade steps (ConvMis*)
+-- MisAna's (CheckDatabaseVer, BackRestCmp.ToolsButtonClick.vb) and fills it; the upgrade steps (ConvMis*)
 -- read their reference tables (Kad, KadEid, KadEidRel, IkaPak, IkaSpec, ProgOaed, KadEfor,
 -- KalPer, KalPerEnot, KalDimos, KalKoin, Lang, Nationals, YpOaed, YpSepe, EidYEKA) from it.
 -- The two tables below are Back.Mdb's own; the code reads them with Select * by position.
 -- Shipped empty: their rows are the vendor's rate tables.
 
--- Dn_Kpk (ConvMisUpd.vb Conv372, ConvMis.8.vb Conv452): field 0 the insurance package code,
+-- Dn_Kpk (ConvMisUpd.vb Conv372, ConvMis.Conv436To452.vb Conv452): field 0 the insurance package code,
 -- fields 1 and 2 the employee and employer rates as whole numbers.
 CREATE TABLE Dn_Kpk (
   Paket    char(4) NOT NULL,
@@ -17,7 +17,7 @@ CREATE TABLE Dn_Kpk (
   Posost2  int NOT NULL
 );
 
--- Tameia (ConvMis.31.vb Conv787, into TamIst): field 0 "<package> - <name>", field 1 the date
+-- Tameia (ConvMis.Conv787.vb Conv787, into TamIst): field 0 "<package> - <name>", field 1 the date
 -- the rates start (Year/Month of it are used), fields 2 and 3 the two rates, fields 4 and 5 the
 -- two constants, all whole numbers.
 CREATE TABLE Tameia (

@@ -1,4 +1,4 @@
--- ContractsDb: a database on the vendor's SQL Server, reached by NotifyUs (Main.7.vb) through
+-- ContractsDb: a database on the vendor's SQL Server, reached by NotifyUs (Main.UserButAndDownLoad.vb) through
 -- "driver={SQL Server};server=...;database=ContractsDb". The ADODB stand-in opens SQL Server
 -- database D as the SQLite file <D>.db in its server folder (the exe's folder by default), so the
 -- build runs this file through sqlite3 into $(OutDir)ContractsDb.db. Shipped empty: with no row

@@ -1,7 +1,7 @@
 -- EsoAna.mdb: the companion income/expense program's database, as a SQLite file for the ADODB
 -- stand-in. The build runs this file through sqlite3 into $(OutDir)EsoAna.mdb. The code opens it
--- as <EsoPath>\EsoAna.mdb (Lbmodule.10.vb EsoConn; EsoPath comes from GenParam.EsoAppl) for the
--- payroll to accounting export (LbEktyp.33.vb) and the look-ups in MisEsoDt, LbCompEsoSrch,
+-- as <EsoPath>\EsoAna.mdb (Lbmodule.LoadEsoAppl.vb EsoConn; EsoPath comes from GenParam.EsoAppl) for the
+-- payroll to accounting export (LbEktyp.EnhmEsoda.vb) and the look-ups in MisEsoDt, LbCompEsoSrch,
 -- YpoEsoSrch and ProEsoSrch. No code here creates these tables; the columns are those the code
 -- names, in the order it reads them by position. Shipped empty.
 
@@ -23,7 +23,7 @@ CREATE TABLE Company (
 CREATE UNIQUE INDEX IX_EsoCompany ON Company (Ccode);
 
 -- Ypo, the branches (YpoEsoSrch: Select Ypo.* shows field 1, the code, and field 2, the
--- address; LbEktyp.33 tests Left(Yflags,1)='1' for the active one).
+-- address; LbEktyp.EnhmEsoda.vb tests Left(Yflags,1)='1' for the active one).
 CREATE TABLE Ypo (
   Ccode   char(10) NOT NULL,
   Ycode   char(4) NOT NULL,
@@ -32,7 +32,7 @@ CREATE TABLE Ypo (
 );
 CREATE UNIQUE INDEX IX_EsoYpo ON Ypo (Ccode, Ycode);
 
--- Clog, the chart of accounts (LbEktyp.33: Select * ... Where Ccode= And Clcode=, only the
+-- Clog, the chart of accounts (LbEktyp.EnhmEsoda.vb: Select * ... Where Ccode= And Clcode=, only the
 -- row count is used).
 CREATE TABLE Clog (
   Ccode   char(10) NOT NULL,
@@ -56,7 +56,7 @@ CREATE TABLE Pro (
 );
 CREATE UNIQUE INDEX IX_EsoPro ON Pro (Ccode, Pcode);
 
--- Parast, the document types (MisEsoDt: ParCod, ParMax; LbEktyp.33: ParMin).
+-- Parast, the document types (MisEsoDt: ParCod, ParMax; LbEktyp.EnhmEsoda.vb: ParMin).
 CREATE TABLE Parast (
   Ccode   char(10) NOT NULL,
   ParCod  char(2) NOT NULL,
@@ -65,7 +65,7 @@ CREATE TABLE Parast (
 );
 CREATE UNIQUE INDEX IX_EsoParast ON Parast (Ccode, ParCod);
 
--- Kin, the journal entries, and KinDet, their lines: the columns LbEktyp.33 inserts, in its
+-- Kin, the journal entries, and KinDet, their lines: the columns LbEktyp.EnhmEsoda.vb inserts, in its
 -- order. Kaa is Max(Kaa)+1 per company; Kdate and Xdate are yyyyMMdd; amounts are whole numbers.
 CREATE TABLE Kin (
   Ccode     char(10) NOT NULL,

@@ -1,13 +1,13 @@
 -- The rows a new install's MisAna.Mdb holds, run by the build after MisAna.sql.
 --
--- GenParam: one row. CheckConvert (ConvMis.2.vb) ends the program when GenParam is empty or its
+-- GenParam: one row. CheckConvert (ConvMis.CheckConvert.vb) ends the program when GenParam is empty or its
 -- DbVer differs from the program version "7.94"; a blank PrSerNo is stamped with the serial
 -- (the last five characters of Appl.SerialNo) on the first start.
 INSERT INTO GenParam (EsoAppl, DbVer, PrSerNo) VALUES ('', '7.94', '');
 
 -- Params: the yearly payroll parameters. Lbprog.LoadParam(year), run by the login (Lbenter),
 -- reads the last row with Etos <= the year of the working date, and shows message 17 when there
--- is none. One row for 2022 (the latest year the upgrade steps create, ConvMis.26.vb), every
+-- is none. One row for 2022 (the latest year the upgrade steps create, ConvMis.Conv740To745.vb), every
 -- amount 0 and every text blank: the user fills them in through the parameters form (ParamDt).
 INSERT INTO Params (
   Etos, Klimaka1, Klimaka2, Klimaka3, Klimaka4, Klimaka5, KlimSyn1, KlimSyn2, KlimSyn3,

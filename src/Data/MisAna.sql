@@ -1,7 +1,7 @@
 -- MisAna.Mdb: the program's database, as a SQLite file for the ADODB stand-in (stubs/ADODB).
 -- The build runs this file, then MisAna.rows.sql, through sqlite3 into $(OutDir)MisAna.Mdb.
 --
--- Written from RdbmsObj.2.vb, which creates the 7.94 schema on a new SQL Server database:
+-- Written from RdbmsObj.RdbmsObjActivated.vb, which creates the 7.94 schema on a new SQL Server database:
 -- the same 70 tables, in the same order, each with its columns in exactly the order and with
 -- the types RdbmsObj gives them (the code reads fields by position), and the indexes it makes.
 -- Only the T-SQL wording is turned into SQLite's:

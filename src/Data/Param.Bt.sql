@@ -1,8 +1,8 @@
 -- Param.Bt, the users' settings record (colours, passwords, menu rights), as a new install holds
--- it: the values of LoadParam's defaults block (Lbmodule.2.vb), with Filler "11000" as LoadParam
+-- it: the values of LoadParam's defaults block (Lbmodule.LoadParam.vb), with Filler "11000" as LoadParam
 -- writes it. The build runs this file through sqlite3 with @out set to
 -- $(IntermediateOutputPath)data/Param.Bt; the file is then copied beside the exe. The layout is
--- the one LoadParam reads with FileGet in Binary mode and SaveParam (Lbmodule.3.vb) writes with
+-- the one LoadParam reads with FileGet in Binary mode and SaveParam (Lbmodule.LoadAppl.vb) writes with
 -- FilePut: 1-based byte offsets, Integer 4 bytes little-endian, Byte 1 byte, strings blank-padded
 -- ASCII of fixed width.
 --

@@ -1,6 +1,6 @@
 -- Symb.mdb: the collective-agreement file that EnhmSymb reads (Select * From Symb / SymbRst,
 -- fields by position) and merges into MisAna. Built by sqlite3 into $(OutDir)Symb.mdb.
--- The two tables have the columns of MisAna's Symb and SymbRst (RdbmsObj.2.vb), same order.
+-- The two tables have the columns of MisAna's Symb and SymbRst (RdbmsObj.RdbmsObjActivated.vb), same order.
 -- Shipped empty: the real file comes from the Symb.Exe self-extractor on the update disk.
 
 CREATE TABLE Symb (

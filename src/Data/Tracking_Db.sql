@@ -1,4 +1,4 @@
--- Tracking_Db: a database on the vendor's SQL Server, reached by InterReport (Lbmodule.9.vb)
+-- Tracking_Db: a database on the vendor's SQL Server, reached by InterReport (Lbmodule.QuanetiaAndWeb.vb)
 -- through "driver={SQL Server};...;database=Tracking_Db". The ADODB stand-in opens it as the
 -- SQLite file Tracking_Db.db in its server folder (the exe's folder by default); the build runs
 -- this file through sqlite3 into $(OutDir)Tracking_Db.db. Shipped empty.

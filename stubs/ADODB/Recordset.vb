@@ -70,7 +70,7 @@ Namespace ADODB
         Private Prms As List(Of Parameter)
         Private Src As String = ""
 
-        ' rs(i) is the field; typed Object as the program also uses it as its value (Entypa.31.vb).
+        ' rs(i) is the field; typed Object as the program also uses it as its value (Entypa.PrevNextPage.vb).
         Default Public ReadOnly Property Item(ByVal Index As Object) As Object
             Get
                 Return Fields(Index)

@@ -240,7 +240,7 @@ Namespace ADODB
             If W(0) = "CREATE" AndAlso W(1) = "TABLE" Then
                 Dim Open As Integer = T.FindIndex(Function(X) X.Kind = TokKind.Symbol AndAlso X.Text = "(")
                 If Open > 0 Then
-                    ' SQL Server takes a comma after the last column (RdbmsObj.2.vb's Trap); SQLite not.
+                    ' SQL Server takes a comma after the last column (RdbmsObj.RdbmsObjActivated.vb's Trap); SQLite not.
                     Dim Close As Integer = MatchParen(T, Open)
                     If IsSym(T, PrevSig(T, Close), ",") Then T(PrevSig(T, Close)).Blank()
                     AddNoCase(T, Open + 1, Close - 1)
