@@ -43,7 +43,7 @@ Partial Public Class ErgSrch
     End Sub
     Private Sub EnergErg_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnergErg.CheckStateChanged
         SrchTxt.Focus()
-        If EnergErg.CheckState = 1 Then
+        If EnergErg.CheckState = CheckState.Checked Then
             EnergErg.Text = "Ενεργοί"
         Else
             EnergErg.Text = "Ολοι"
@@ -98,7 +98,7 @@ Partial Public Class ErgSrch
         LoadImages(Me, ImgLst, Tools)
         SrchTxt.AutoSize = False 'This lines added due to different
         SrchTxt.Height = 20      'DPI bug with 96DPI (Automatic resize of 
-        SrchTxt.BorderStyle = 1  'windows moves the text box minor 1 pixel down)
+        SrchTxt.BorderStyle = BorderStyle.FixedSingle  'windows moves the text box minor 1 pixel down)
 
         ' The first Activated builds the list. Ergasia(11) = 0 means no detail form has been
         ' opened from here.

@@ -131,8 +131,8 @@ Public Class IntAitEnt
         End If
     End Sub
     Private Sub IntAitEnt_Resize(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Resize
-        ' WindowState 1 is minimised. Sizing then would give zero or negative heights.
-        If Me.WindowState = 1 Then Exit Sub
+        ' Minimised, sizing would give zero or negative heights.
+        If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         WebBr0.Top = 0 : WebBr0.Left = 0 : WebBr0.Width = ClientRectangle.Width : WebBr0.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(ClientRectangle.Height) - VB6.PixelsToTwipsY(PrtBut.Height) - 40)
         WebBr1.Top = 0 : WebBr1.Left = 0 : WebBr1.Width = ClientRectangle.Width : WebBr1.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(ClientRectangle.Height) - VB6.PixelsToTwipsY(PrtBut.Height) - 40)
         PrtBut.Top = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(ClientRectangle.Height) - VB6.PixelsToTwipsY(PrtBut.Height) - 20)

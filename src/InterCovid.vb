@@ -170,8 +170,8 @@ Partial Friend Class InterCovid
     End Sub
 
     Private Sub InterCovid_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
-        ' WindowState 1 is minimized, and layout is skipped because the client area is then empty.
-        If Me.WindowState = 1 Then Exit Sub
+        ' Minimized, layout is skipped because the client area is then empty.
+        If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         WebCtrl0.Top = 0
         WebCtrl0.Left = 0
         WebCtrl0.Width = Me.ClientRectangle.Width

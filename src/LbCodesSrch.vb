@@ -154,7 +154,7 @@ Public Class LbCodesSrch
 
         SrchTxt.AutoSize = False
         SrchTxt.Height = 20
-        SrchTxt.BorderStyle = 1
+        SrchTxt.BorderStyle = BorderStyle.FixedSingle
         Reload = True
 
         Ergasia(1) = 0

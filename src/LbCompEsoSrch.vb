@@ -47,7 +47,7 @@ Public Class LbCompEsoSrch
         LoadImages(Me, ImgLst, Tools)
         SrchTxt.AutoSize = False
         SrchTxt.Height = 20
-        SrchTxt.BorderStyle = 1
+        SrchTxt.BorderStyle = BorderStyle.FixedSingle
         For I = 1 To 5
             Tools.Items(I).Visible = False
         Next

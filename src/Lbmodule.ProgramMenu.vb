@@ -463,7 +463,7 @@ Again:
             Case 523  'Μισθοδοσία/Εντολές/Αριθμομηχανή
                 ' Calc is started by name only, so it must be found through the search path. The 1
                 ' is the normal window style with focus.
-                Shell("Calc", 1)
+                Shell("Calc", AppWinStyle.NormalFocus)
             Case 524
                 ' Each serial test below is a separate If, not ElseIf. A serial matching more than
                 ' one of them would run each matching block in turn.

@@ -19,7 +19,7 @@ Public Class PrtCodErg
 	
 	
     Private Sub PrtCodErg_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated
-		If Me.WindowState = 1 Then
+		If Me.WindowState = FormWindowState.Minimized Then
 		End If
 	End Sub
 	
