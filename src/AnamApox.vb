@@ -307,7 +307,7 @@ Public Class AnamApox
             ' A mask of ten asterisks, the default set in Load, means no mask condition is added.
             If OrCcode(2) <> New String("*", 10) Then Ecode = Ecode & " And Ergaz.Ccode Like '" & OrCcode(2) & "'"
 
-            If OrismChk.CheckState = 1 Then Ecode = Ecode & " And Eorism=1 "
+            If OrismChk.CheckState = System.Windows.Forms.CheckState.Checked Then Ecode = Ecode & " And Eorism=1 "
             Ecode = Ecode & " Order By Ergaz.Ccode,ErgDates.Dapol"
         Else
 

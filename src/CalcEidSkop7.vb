@@ -303,7 +303,7 @@ Partial Public Class CalcEidSkop7
                 LoadDtComp(Rs(0).Fields(0).Value, 2022)
                 ' Ekyliom and Ecalctype filter only the regular run. Bonus runs include those
                 ' employees.
-                SQL = "Select Ergaz.* From Ergaz Where Ccode='" & Rs(0).Fields(0).Value & "' And Eypalorom<=2 And Eoikodom=0" & IIf(DPasxa.CheckState = 0 And DXrist.CheckState = 0, " And Ekyliom=0 And Ecalctype<>3", "") & " Order By Ccode,Ecode"
+                SQL = "Select Ergaz.* From Ergaz Where Ccode='" & Rs(0).Fields(0).Value & "' And Eypalorom<=2 And Eoikodom=0" & IIf(DPasxa.CheckState = CheckState.Unchecked And DXrist.CheckState = CheckState.Unchecked, " And Ekyliom=0 And Ecalctype<>3", "") & " Order By Ccode,Ecode"
                 Rs(1).Open(SQL, MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
                 If Rs(1).RecordCount > 0 Then
                     Rs(1).MoveFirst()

@@ -310,11 +310,11 @@ Public Class EpiDt
             YesNo(5).SelectedIndex = 0
             EpType.SelectedIndex = 1
             EpAll.Checked = True
-            EpThl.CheckState = 0
+            EpThl.CheckState = CheckState.Unchecked
             ' Calls the Leave handlers to format the default numbers and run CheckType.
             Epposo_Leave(EpPoso, New System.EventArgs())
             Eppos_Leave(Eppos, New System.EventArgs())
-            EpBeb.CheckState = 1
+            EpBeb.CheckState = CheckState.Checked
 
         ElseIf Ergasia(3) <> 4 Then
 

@@ -28,7 +28,7 @@ Public Class KinRst
                 ' A "1" at character 15 of the employee's settings is required for the leave
                 ' allowance; characters 16, 13 and 14 play the same role for the other entries
                 ' below.
-                If Kins(1).CheckState = 1 And Mid(RstRslt.Fields(64).Value, 15, 1) = "1" Then
+                If Kins(1).CheckState = CheckState.Checked And Mid(RstRslt.Fields(64).Value, 15, 1) = "1" Then
                     KinRslt.Open("Select * From Kins Where Ecode='" & Replace(KinDt.Ecode.Text, "'", "''") & "' And Ccode='" & Replace(KinDt.Ccode.Text, "'", "''") & "' And Ketos=" & Val(KinDt.Ketos.Text) & " And Kmonth=" & Val(KinDt.Kmonth.Text) & " And Kapod=3", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     ' The keyset cursor gives a real RecordCount. Zero means no entry of this kind
                     ' exists yet for the employee and month, so an entry already recorded is never
@@ -69,7 +69,7 @@ Public Class KinRst
                     End If
                     KinRslt.Close()
                 End If
-                If Kins(0).CheckState = 1 And Mid(RstRslt.Fields(64).Value, 16, 1) = "1" Then
+                If Kins(0).CheckState = CheckState.Checked And Mid(RstRslt.Fields(64).Value, 16, 1) = "1" Then
                     KinRslt.Open("Select * From Kins Where Ecode='" & Replace(KinDt.Ecode.Text, "'", "''") & "' And Ccode='" & Replace(KinDt.Ccode.Text, "'", "''") & "' And Ketos=" & Val(KinDt.Ketos.Text) & " And Kmonth=" & Val(KinDt.Kmonth.Text) & " And Kapod=7", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If KinRslt.RecordCount <= 0 Then
                         Kin.Ccode = KinDt.Ccode.Text
@@ -113,7 +113,7 @@ Public Class KinRst
                     End If
                     KinRslt.Close()
                 End If
-                If Kins(2).CheckState = 1 And ((Val(KinDt.Kmonth.Text) <= 4 And Mid(RstRslt.Fields(64).Value, 13, 1) = "1") Or (Val(KinDt.Kmonth.Text) >= 5 And Mid(RstRslt.Fields(64).Value, 14, 1) = "1")) Then
+                If Kins(2).CheckState = CheckState.Checked And ((Val(KinDt.Kmonth.Text) <= 4 And Mid(RstRslt.Fields(64).Value, 13, 1) = "1") Or (Val(KinDt.Kmonth.Text) >= 5 And Mid(RstRslt.Fields(64).Value, 14, 1) = "1")) Then
                     ' Months 1 to 4 look for kind 1, later months for kind 2; this must agree with
                     ' the kind set when the entry is built.
                     KinRslt.Open("Select * From Kins Where Ecode='" & Replace(KinDt.Ecode.Text, "'", "''") & "' And Ccode='" & Replace(KinDt.Ccode.Text, "'", "''") & "' And Ketos=" & Val(KinDt.Ketos.Text) & " And Kmonth=" & Val(KinDt.Kmonth.Text) & " And Kapod=" & IIf(Val(KinDt.Kmonth.Text) <= 4, 1, 2), MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)

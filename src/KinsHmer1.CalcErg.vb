@@ -5,7 +5,7 @@ Partial Public Class KinsHmer1
 
     Private Sub Xora4_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Xora4.Leave
         Dim Index As Short = Xora4.GetIndex(eventSender)
-        If Xhmer(Index).CheckState = 0 Then
+        If Xhmer(Index).CheckState = CheckState.Unchecked Then
             Xora4(Index).Text = ""
         End If
         FixOra(Xora4(Index), False)
@@ -23,7 +23,7 @@ Partial Public Class KinsHmer1
 
         If MsgBox("Ολα τα στοιχεία θα διαγραφούν; Συνέχεια", vb.MsgBoxStyle.Critical + vb.MsgBoxStyle.YesNo, "ΠΡΟΣΟΧΗ") = vb.MsgBoxResult.No Then Exit Sub
         For I = 0 To 30
-            Xhmer(I).CheckState = 0
+            Xhmer(I).CheckState = CheckState.Unchecked
             Xora1(I).Text = ""
             Xora2(I).Text = ""
             Xora3(I).Text = ""
@@ -89,7 +89,7 @@ Partial Public Class KinsHmer1
         ' The count then becomes days per week: 22 checked days in a 31-day month give 22 / (31 /
         ' 7), about 4.97.
         For I = 0 To 30
-            If Xhmer(I).CheckState = 1 Then Zweek += 1
+            If Xhmer(I).CheckState = CheckState.Checked Then Zweek += 1
         Next I
 
         'Find No of Working days
@@ -100,7 +100,7 @@ Partial Public Class KinsHmer1
 
         For I = 0 To 30
             Now = CDate(Now).AddDays(1)
-            If Xhmer(I).CheckState = 1 Then
+            If Xhmer(I).CheckState = CheckState.Checked Then
                 ' A checked day with any time counts as worked. One with none counts as sick.
                 If Trim(Xora1(I).Text & Xora2(I).Text & Xora3(I).Text & Xora4(I).Text) <> "" Then
                     Xdays(0) += 1

@@ -207,7 +207,7 @@ ErrorHandler:
         ' Sick leave cannot stay checked when the cell has hours in columns 4 or 5, when leave is
         ' marked, or when the day is unchecked; clearing it re-enters this handler, and setting an
         ' already unchecked box raises no further event.
-        If Xhours(Index, 4) + Xhours(Index, 5) <> 0 Or Xadia(Index).CheckState = 1 Or Xhmer(Index).CheckState = 0 Then Xasth(Index).CheckState = 0
+        If Xhours(Index, 4) + Xhours(Index, 5) <> 0 Or Xadia(Index).CheckState = System.Windows.Forms.CheckState.Checked Or Xhmer(Index).CheckState = System.Windows.Forms.CheckState.Unchecked Then Xasth(Index).CheckState = System.Windows.Forms.CheckState.Unchecked
         ' Time entries are editable only while neither leave nor sick leave is marked.
         Xora1(Index).Enabled = (Xasth(Index).CheckState = System.Windows.Forms.CheckState.Unchecked And Xadia(Index).CheckState = System.Windows.Forms.CheckState.Unchecked)
         Xora2(Index).Enabled = (Xasth(Index).CheckState = System.Windows.Forms.CheckState.Unchecked And Xadia(Index).CheckState = System.Windows.Forms.CheckState.Unchecked)
@@ -220,7 +220,7 @@ ErrorHandler:
         Dim Index As Short = Xadia.GetIndex(eventSender)
 
         ' Mirrors the Xasth rule, so leave and sick leave exclude each other on a cell.
-        If Xhours(Index, 4) + Xhours(Index, 5) <> 0 Or Xasth(Index).CheckState = 1 Or Xhmer(Index).CheckState = 0 Then Xadia(Index).CheckState = 0
+        If Xhours(Index, 4) + Xhours(Index, 5) <> 0 Or Xasth(Index).CheckState = System.Windows.Forms.CheckState.Checked Or Xhmer(Index).CheckState = System.Windows.Forms.CheckState.Unchecked Then Xadia(Index).CheckState = System.Windows.Forms.CheckState.Unchecked
         Xora1(Index).Enabled = (Xasth(Index).CheckState = System.Windows.Forms.CheckState.Unchecked And Xadia(Index).CheckState = System.Windows.Forms.CheckState.Unchecked)
         Xora2(Index).Enabled = (Xasth(Index).CheckState = System.Windows.Forms.CheckState.Unchecked And Xadia(Index).CheckState = System.Windows.Forms.CheckState.Unchecked)
         Xora3(Index).Enabled = (Xasth(Index).CheckState = System.Windows.Forms.CheckState.Unchecked And Xadia(Index).CheckState = System.Windows.Forms.CheckState.Unchecked)
@@ -297,7 +297,7 @@ ErrorHandler:
         ' period; each day that changes to unchecked also runs its handler, which clears its leave
         ' mark and recalculates before the final CalcErg.
         For I As Byte = 0 To 41
-            Xhmer(I).CheckState = 0
+            Xhmer(I).CheckState = System.Windows.Forms.CheckState.Unchecked
             Xora1(I).Text = ""
             Xora2(I).Text = ""
             Xora3(I).Text = ""
@@ -396,7 +396,7 @@ ErrorHandler:
                 If Month(Wdate) < Val(KinDt.Kmonth.Text) Then Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate)
                 ' Cells outside the month show their stored times and are checked when any exist,
                 ' otherwise they stay unchecked; they are disabled either way.
-                If Trim(Wores(I, 0)) & Trim(Wores(I, 1)) & Trim(Wores(I, 2)) & Trim(Wores(I, 3)) <> "" Then Xhmer(I).CheckState = 1 : Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate) : Xora1(I).Text = Trim(Wores(I, 0)) : Xora2(I).Text = Trim(Wores(I, 1)) : Xora3(I).Text = Trim(Wores(I, 2)) : Xora4(I).Text = Trim(Wores(I, 3)) Else Xhmer(I).CheckState = 0 : Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate)
+                If Trim(Wores(I, 0)) & Trim(Wores(I, 1)) & Trim(Wores(I, 2)) & Trim(Wores(I, 3)) <> "" Then Xhmer(I).CheckState = System.Windows.Forms.CheckState.Checked : Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate) : Xora1(I).Text = Trim(Wores(I, 0)) : Xora2(I).Text = Trim(Wores(I, 1)) : Xora3(I).Text = Trim(Wores(I, 2)) : Xora4(I).Text = Trim(Wores(I, 3)) Else Xhmer(I).CheckState = System.Windows.Forms.CheckState.Unchecked : Xhmer(I).Text = Strings.Left(Hmera(Wdate), 3) & " " & DateAndTime.Day(Wdate) & "/" & Month(Wdate)
             End If
             ' Whmer, Wadia and Wasth hold one digit per day of month, so day I + 1 maps to cell I
             ' + DatPos. Example: with DatPos 2, day 1 goes to cell 2.

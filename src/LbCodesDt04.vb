@@ -324,12 +324,12 @@ UpdExit:
 		' field length plus one separator space: with a length of 15, "ABC" gets 13 spaces and
 		' takes 16 characters.
 		Cline = Cper.Text & New String(" ", Codes(4).FldLen(0) + 1 - Len(Cper.Text))
-		Cline = Cline & IIf(Epik.CheckState = 1, "N ", "O ")
+		Cline = Cline & IIf(Epik.CheckState = System.Windows.Forms.CheckState.Checked, "N ", "O ")
 		Cline = Cline & Symb.SelectedIndex + 1 & " "
-		Cline = Cline & IIf(UseOld.CheckState = 1, "N ", "O ")
+		Cline = Cline & IIf(UseOld.CheckState = System.Windows.Forms.CheckState.Checked, "N ", "O ")
 		' The gift-subsidy flag is written straight after field 3, while LoadPin reads it from
 		' field 13, so field 13's start must match this position.
-		Cline = Cline & IIf(EpidDor.CheckState = 1, "N", "O")
+		Cline = Cline & IIf(EpidDor.CheckState = System.Windows.Forms.CheckState.Checked, "N", "O")
 		For Ir As Byte = 4 To 11
 			' Pads with spaces up to the field's 1-based start column before each percentage is
 			' appended.

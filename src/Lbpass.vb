@@ -4,7 +4,7 @@ Partial Public Class Lbpass
     Dim FldCnt As Short
 
     Private Sub Enebl_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Enebl.CheckStateChanged
-        If eventSender.CheckState = 1 Then
+        If eventSender.CheckState = CheckState.Checked Then
             eventSender.text = "Ενεργή"
         Else
             eventSender.text = "Ανενεργή"

@@ -17,7 +17,7 @@ Partial Public Class PrtEpidEisf
 	End Function
 	
 	Private Sub EpidEisf_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EpidEisf.CheckStateChanged
-		If EpidEisf.CheckState = 1 Then
+		If EpidEisf.CheckState = System.Windows.Forms.CheckState.Checked Then
 			EpidEisf.Text = "Επιδότηση Εισφορών"
 			Etos1.Enabled = False
 			' Clearing Etos1 makes the report use Etos0 as the end year as well.
@@ -124,7 +124,7 @@ Partial Public Class PrtEpidEisf
 	End Sub
 	
 	Private Sub EpilEteam_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EpilEteam.CheckStateChanged
-		If EpilEteam.CheckState = 1 Then
+		If EpilEteam.CheckState = System.Windows.Forms.CheckState.Checked Then
 			EpilEteam.Text = "Ταμεία με ΕΤΕΑΜ"
 		Else 
 			EpilEteam.Text = "Ταμεία χωρίς ΕΤΕΑΜ"
@@ -319,7 +319,7 @@ Partial Public Class PrtEpidEisf
 		' And binds tighter than Or. In 50% mode the month span must be at most 1: 2023-12 to
 		' 2024-01 gives (1*12) - 12 + 1 = 1 and passes. In subsidy mode at most three months are
 		' allowed (EosMon - ApoMon <= 2). Company and fund are always required.
-		If Math.Abs((Val(Etos1.Text) - Val(Etos0.Text)) * 12 - Val(ApoMon.Text) + Val(EosMon.Text)) > 1 And EpidEisf.CheckState = 0 Or Val(EosMon.Text) - Val(ApoMon.Text) > 2 And EpidEisf.CheckState = 1 Or Trim(Ccode.Text) = "" Or Trim(TamCod.Text) = "" Then
+		If Math.Abs((Val(Etos1.Text) - Val(Etos0.Text)) * 12 - Val(ApoMon.Text) + Val(EosMon.Text)) > 1 And EpidEisf.CheckState = System.Windows.Forms.CheckState.Unchecked Or Val(EosMon.Text) - Val(ApoMon.Text) > 2 And EpidEisf.CheckState = System.Windows.Forms.CheckState.Checked Or Trim(Ccode.Text) = "" Or Trim(TamCod.Text) = "" Then
 			ErrMess(11, "", "", 0)
 			Exit Sub
 		End If
@@ -333,7 +333,7 @@ Partial Public Class PrtEpidEisf
 		
 		PrtStr = ""
 		EpidStr = ""
-		If EpidEisf.CheckState = 1 Then
+		If EpidEisf.CheckState = System.Windows.Forms.CheckState.Checked Then
 			EEStr = "'101','102','105','106','109','110','115','116','117','118','119','120','125','126','129','130','133','481','502','504','506','511','513','515','518','520','522','524','526','528','531','535','536','539','540','543','544','547','548','551','552'"
 			RstRslt.Open("Select Ccode From Codes Where Left(Ccode,2)='04' Order By Ccode", (MisCon), CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
 			If RstRslt.RecordCount > 0 Then
@@ -353,7 +353,7 @@ Partial Public Class PrtEpidEisf
 			RstRslt.Close()
 			If TamCod.Text = "0001" Then
 				'Οι ανταποδοτικοί ΟΑ επιλέγονται από τους ΟΑ με επιδότηση εισφορών
-				RstRslt.Open("Select Tcode From Tam " & "Where Ttameio='0001' And " & IIf(EpilEteam.CheckState = 1, "", " Not ") & "Right(RTrim(Tpaket),3) In (" & EEStr & ") Order By Tcode", (MisCon), CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+				RstRslt.Open("Select Tcode From Tam " & "Where Ttameio='0001' And " & IIf(EpilEteam.CheckState = System.Windows.Forms.CheckState.Checked, "", " Not ") & "Right(RTrim(Tpaket),3) In (" & EEStr & ") Order By Tcode", (MisCon), CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
 				If RstRslt.RecordCount > 0 Then
 					RstRslt.MoveFirst()
 					Do 
@@ -390,7 +390,7 @@ Partial Public Class PrtEpidEisf
 			I = 1
 			Do 
 				If Not IsDBNull(RstRslt.Fields(3).Value) Then
-					If ((Val(Mid(RstRslt.Fields(3).Value, Codes(4).FldStart(4), Codes(4).FldLen(4))) <> 0 Or Val(Mid(RstRslt.Fields(3).Value, Codes(4).FldStart(8), Codes(4).FldLen(8))) <> 0) And EpidEisf.CheckState = 1 Or EpidEisf.CheckState = 0) And (InStr(1, EpidStr, RstRslt.Fields(1).Value, CompareMethod.Text) Mod 4 = 1 Or EpidStr = "") And (ErgStr = "" Or Mid(ErgStr, I, 1) = "1") Then
+					If ((Val(Mid(RstRslt.Fields(3).Value, Codes(4).FldStart(4), Codes(4).FldLen(4))) <> 0 Or Val(Mid(RstRslt.Fields(3).Value, Codes(4).FldStart(8), Codes(4).FldLen(8))) <> 0) And EpidEisf.CheckState = System.Windows.Forms.CheckState.Checked Or EpidEisf.CheckState = System.Windows.Forms.CheckState.Unchecked) And (InStr(1, EpidStr, RstRslt.Fields(1).Value, CompareMethod.Text) Mod 4 = 1 Or EpidStr = "") And (ErgStr = "" Or Mid(ErgStr, I, 1) = "1") Then
 						For J = 0 To 11
 							' EtamCod holds up to 12 fund codes of 4 characters each, starting at
 							' positions 1, 5, ... 45. An empty PrtStr accepts any fund.
@@ -415,7 +415,7 @@ Partial Public Class PrtEpidEisf
 		EntApo = Val(ApoMon.Text)
 		EntEos = Val(EosMon.Text)
 		
-		If EpidEisf.CheckState = 1 Then
+		If EpidEisf.CheckState = System.Windows.Forms.CheckState.Checked Then
 			EntSel = 7
 		Else
 			EntSel = 36

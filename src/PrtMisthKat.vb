@@ -33,7 +33,7 @@ Public Class PrtMisthKat
 
     Private Sub EidSkop_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EidSkop.Click
         ' Ticking EidSkop turns on EidosKin, and EidosKin in turn clears Synola.
-        If EidSkop.CheckState = 1 Then EidosKin.CheckState = 1
+        If EidSkop.CheckState = CheckState.Checked Then EidosKin.CheckState = CheckState.Checked
     End Sub
 
     Private Sub Epilbut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Epilbut.Click
@@ -121,7 +121,7 @@ Public Class PrtMisthKat
     End Sub
 
     Private Sub EidosKin_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EidosKin.CheckStateChanged
-        If EidosKin.CheckState = 1 Then Synola.CheckState = 0
+        If EidosKin.CheckState = CheckState.Checked Then Synola.CheckState = CheckState.Unchecked
     End Sub
     Private Sub Etos_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Etos.Enter
         Etos.SelectionStart = 0
@@ -148,8 +148,8 @@ Public Class PrtMisthKat
     Private Sub Synola_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Synola.CheckStateChanged
         ' Totals-only and per-movement printing exclude each other. Setting the other box to 0
         ' does not loop back, because each handler acts only on a checked state.
-        If Synola.CheckState = 1 Then
-            EidosKin.CheckState = 0
+        If Synola.CheckState = CheckState.Checked Then
+            EidosKin.CheckState = CheckState.Unchecked
             Taxin.SelectedIndex = 1
         End If
     End Sub
@@ -163,7 +163,7 @@ Public Class PrtMisthKat
         ' Cost-centre ranges apply only with sort option 2. Any other sort clears them and resets
         ' the mask to all stars.
         If Taxin.SelectedIndex = 2 Then
-            Synola.CheckState = 0
+            Synola.CheckState = CheckState.Unchecked
         Else
             EcostCod(0).Text = "" : EcostLekt(0).Text = ""
             EcostCod(1).Text = "" : EcostLekt(1).Text = ""
@@ -343,9 +343,9 @@ Public Class PrtMisthKat
         FixColors(Me) : CountCtrls(Me, FldCnt)
         Taxin.SelectedIndex = 1
         Hours.SelectedIndex = 0
-        Synola.CheckState = 0 : Analysh.CheckState = 1
-        EidosKin.CheckState = 0 : AsfHm.CheckState = 1
-        EktParat.CheckState = 0
+        Synola.CheckState = CheckState.Unchecked : Analysh.CheckState = CheckState.Checked
+        EidosKin.CheckState = CheckState.Unchecked : AsfHm.CheckState = CheckState.Checked
+        EktParat.CheckState = CheckState.Unchecked
         Etos.Text = DateAndTime.Year(Sdate)
         Mon(0).Text = DateAndTime.Month(Sdate) : Mon(1).Text = DateAndTime.Month(Sdate)
         Ccode(2).Text = New String("*", Ccode(2).MaxLength)
@@ -435,14 +435,14 @@ Public Class PrtMisthKat
         ' 2.
         Dim StrTmp As String = "("
         For Per = 0 To 8
-            If Pperiod(Per).CheckState = 1 Then StrTmp = StrTmp & Per & ","
+            If Pperiod(Per).CheckState = CheckState.Checked Then StrTmp = StrTmp & Per & ","
         Next Per
-        If Pperiod(0).CheckState = 1 And EidSkop.CheckState = 1 Then StrTmp = StrTmp & "9,"
-        If Pperiod(1).CheckState = 1 And EidSkop.CheckState = 1 Then StrTmp = StrTmp & "10,"
-        If Pperiod(2).CheckState = 1 And EidSkop.CheckState = 1 Then StrTmp = StrTmp & "11,"
+        If Pperiod(0).CheckState = CheckState.Checked And EidSkop.CheckState = CheckState.Checked Then StrTmp = StrTmp & "9,"
+        If Pperiod(1).CheckState = CheckState.Checked And EidSkop.CheckState = CheckState.Checked Then StrTmp = StrTmp & "10,"
+        If Pperiod(2).CheckState = CheckState.Checked And EidSkop.CheckState = CheckState.Checked Then StrTmp = StrTmp & "11,"
         ' If no box is ticked, StrTmp is still "(", and this line turns it into ")".
         StrTmp = Microsoft.VisualBasic.Left(StrTmp, Len(StrTmp) - 1) & ")"
-        If StrTmp = ")" And EidSkop.CheckState = 1 Then StrTmp = "(9,10,11)"
+        If StrTmp = ")" And EidSkop.CheckState = CheckState.Checked Then StrTmp = "(9,10,11)"
 
         If ScrStr <> "" Then
             ' This must use the same single-company test as Epilbut_Click, because that test

@@ -237,8 +237,8 @@ Partial Public Class PrtTeait
         Prt.PutLine(str & "0    ", "")
         ' CheckState 1 is Checked. In that case the address and phone come from the branch columns
         ' instead of the employer columns.
-        str = New String(" "c, 22) & "Δ/ΝΣΗ ΕΡΓΑΣΙΩΝ " & IIf(SumYpo.CheckState = 1, RstRslt.Fields(RstRslt.Fields.Count - 6).Value, RstRslt.Fields(RstRslt.Fields.Count - 11).Value) & " " & IIf(SumYpo.CheckState = 1, RstRslt.Fields(RstRslt.Fields.Count - 5).Value, RstRslt.Fields(RstRslt.Fields.Count - 10).Value) & " " & IIf(SumYpo.CheckState = 1, RstRslt.Fields(RstRslt.Fields.Count - 4).Value, RstRslt.Fields(RstRslt.Fields.Count - 9).Value)
-        str = str & New String(" "c, 90 - Len(str)) & "ΤΗΛ:" & IIf(SumYpo.CheckState = 1, RstRslt.Fields(RstRslt.Fields.Count - 3).Value, RstRslt.Fields(RstRslt.Fields.Count - 8).Value)
+        str = New String(" "c, 22) & "Δ/ΝΣΗ ΕΡΓΑΣΙΩΝ " & IIf(SumYpo.CheckState = CheckState.Checked, RstRslt.Fields(RstRslt.Fields.Count - 6).Value, RstRslt.Fields(RstRslt.Fields.Count - 11).Value) & " " & IIf(SumYpo.CheckState = CheckState.Checked, RstRslt.Fields(RstRslt.Fields.Count - 5).Value, RstRslt.Fields(RstRslt.Fields.Count - 10).Value) & " " & IIf(SumYpo.CheckState = CheckState.Checked, RstRslt.Fields(RstRslt.Fields.Count - 4).Value, RstRslt.Fields(RstRslt.Fields.Count - 9).Value)
+        str = str & New String(" "c, 90 - Len(str)) & "ΤΗΛ:" & IIf(SumYpo.CheckState = CheckState.Checked, RstRslt.Fields(RstRslt.Fields.Count - 3).Value, RstRslt.Fields(RstRslt.Fields.Count - 8).Value)
         str = str & New String(" "c, 132 - Len(str))
         Prt.PutLine(str & "0    ", "")
         str = New String(" "c, 33) & "ΑΦΜ " & RstRslt.Fields(RstRslt.Fields.Count - 12).Value

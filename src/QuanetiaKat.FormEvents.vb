@@ -427,7 +427,7 @@ Partial Public Class QuanetiaKat
         If Not RstRslt.RecordCount > 0 Then Exit Sub
         ' CheckState 1 is Checked, so the current employee is saved before moving on. Otherwise
         ' nothing is saved and Ecode is unlocked.
-        If EggPlhkt.CheckState = 1 Then
+        If EggPlhkt.CheckState = CheckState.Checked Then
             SaveOne()
         Else
             Ecode.Enabled = True
@@ -441,7 +441,7 @@ Partial Public Class QuanetiaKat
 
     Private Sub PrevBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrevBut.Click
         If Not RstRslt.RecordCount > 0 Then Exit Sub
-        If EggPlhkt.CheckState = 1 Then
+        If EggPlhkt.CheckState = CheckState.Checked Then
             SaveOne()
         Else
             Ecode.Enabled = True

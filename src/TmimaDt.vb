@@ -35,7 +35,7 @@ Public Class TmimaDt
         End If
 
         ' With no shifts, the employee screen still opens in manual mode.
-        If KylBard <> 0 Or TmAuto.CheckState = 0 Then
+        If KylBard <> 0 Or TmAuto.CheckState = CheckState.Unchecked Then
             TmimaErg.MdiParent = Main
             TmimaErg.Show()
         End If
@@ -184,7 +184,7 @@ Public Class TmimaDt
                         ' example, a 10-character name gets 15 spaces, so the padding length is
                         ' never negative.
                         Kyliom(AdoRsl2.Fields(2).Value, TmNo(AdoRsl2.Fields(2).Value)).Eergaz = Kyliom(AdoRsl2.Fields(2).Value, TmNo(AdoRsl2.Fields(2).Value)).Eergaz & New String(" ", 25 - Len(Kyliom(AdoRsl2.Fields(2).Value, TmNo(AdoRsl2.Fields(2).Value)).Eergaz))
-                        If TmAuto.CheckState = 0 Then
+                        If TmAuto.CheckState = CheckState.Unchecked Then
                             If Month(Sdate) > 1 Then
                                 ' This reads the previous month's column, e.g. month 3 reads
                                 ' Kprg02. January reads Kprg12 of the previous year instead.
@@ -217,7 +217,7 @@ Public Class TmimaDt
             End If
             AdoRslt.Close()
             If Ergasia(24) = 2 Then
-                If TmAuto.CheckState = 0 Then
+                If TmAuto.CheckState = CheckState.Unchecked Then
                     AdoRslt.Open("Select Count(*) From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 Else
                     AdoRslt.Open("Select Count(*) From Kyliom1 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
@@ -350,7 +350,7 @@ err_:
                 MsgBox("Οι εργάσιμες ημέρες εργαζομένων δεν μπορεί να είναι 7.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
                 Exit Sub
             End If
-            If TmAuto.CheckState = 1 Then
+            If TmAuto.CheckState = CheckState.Checked Then
                 If Val(TmBard.Text) <= 1 Then
                     MsgBox("Η βάρδιες είναι λάθος.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
                     Exit Sub
@@ -459,10 +459,10 @@ err_:
             Case 3
                 ' After confirmation, the department, its employees and its schedule rows are
                 ' removed. Kyliom2 or Kyliom1 is chosen by mode.
-                If MsgBox("ΠΡΟΣΟΧΗ!!!" & Chr(13) & Chr(10) & "Θα διαγραφούν ΟΛΑ τα στοιχεία τού τμήματος (Τμήμα,Εργαζόμενοι,Ανάπτυξη)." & Chr(13) & Chr(10) & IIf(TmEnhm.CheckState = 1, "Δεν θα μπορεί να ενημερωθεί ξανά ή μισθοδοσία.", ""), MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Διαγραφή Τμήματος Κυλιομένων Ωραρίων") = MsgBoxResult.Yes Then
+                If MsgBox("ΠΡΟΣΟΧΗ!!!" & Chr(13) & Chr(10) & "Θα διαγραφούν ΟΛΑ τα στοιχεία τού τμήματος (Τμήμα,Εργαζόμενοι,Ανάπτυξη)." & Chr(13) & Chr(10) & IIf(TmEnhm.CheckState = CheckState.Checked, "Δεν θα μπορεί να ενημερωθεί ξανά ή μισθοδοσία.", ""), MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Διαγραφή Τμήματος Κυλιομένων Ωραρίων") = MsgBoxResult.Yes Then
                     MisCon.Execute("Delete From Tmima Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "'", , CommandTypeEnum.adCmdText)
                     MisCon.Execute("Delete From TmimaDet Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "'", , CommandTypeEnum.adCmdText)
-                    If TmAuto.CheckState = 0 Then
+                    If TmAuto.CheckState = CheckState.Unchecked Then
                         MisCon.Execute("Delete From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "'", , CommandTypeEnum.adCmdText)
                     Else
                         MisCon.Execute("Delete From Kyliom1 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Tmcod.Text) & "'", , CommandTypeEnum.adCmdText)
@@ -498,7 +498,7 @@ err_:
 		' Detail rows are written only when the department is unlocked or in manual mode. The
 		' existence check stops duplicates, because a locked department's rows are not deleted
 		' first.
-		If Not KylLock Or TmAuto.CheckState = 0 Then
+		If Not KylLock Or TmAuto.CheckState = CheckState.Unchecked Then
 			' For evaluates its upper bound once, so reusing j as the inner counter does not
 			' change how many shifts the outer loop visits.
 			j = IIf(BardNo <> 0, BardNo - 1, BardNo)
@@ -517,7 +517,7 @@ err_:
 		
 		' Only shift 0 employees with a current-month value are written to Kyliom2. A year row
 		' with twelve empty months is created first, so the monthly Update always finds a row.
-		If TmAuto.CheckState = 0 Then
+		If TmAuto.CheckState = CheckState.Unchecked Then
 			K = 0
 			Do 
 				If Trim(Kyliom(0, K).Ecode) <> "" And Trim(Kyliom(0, K).Endays) <> "" Then
@@ -537,7 +537,7 @@ err_:
 	End Sub
 	
     Private Sub TmAuto_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmAuto.CheckStateChanged
-        If TmAuto.CheckState = 1 Then
+        If TmAuto.CheckState = CheckState.Checked Then
             TmAuto.Text = "Αυτόματη ανάπτυξη"
             If Val(TmBard.Text) = 0 Then
                 ' Automatic mode needs at least 2 shifts, so an empty count becomes 3.
@@ -558,12 +558,12 @@ err_:
 
         For Cnt = 0 To 6
             ' CtCd starts at 0 and counts the ticked company days.
-            If TmdCom(Cnt).CheckState = 1 Then CtCd = CtCd + 1
+            If TmdCom(Cnt).CheckState = CheckState.Checked Then CtCd = CtCd + 1
         Next Cnt
         TmcDays.Text = CStr(CtCd)
-        If Val(TmcDays.Text) <> 7 Or Val(TmeDays.Text) <> 5 Or TmAuto.CheckState = 0 Then TmEpil.SelectedIndex = 0
+        If Val(TmcDays.Text) <> 7 Or Val(TmeDays.Text) <> 5 Or TmAuto.CheckState = CheckState.Unchecked Then TmEpil.SelectedIndex = 0
         ' In automatic mode, for a 7-day company with 5-day employees, the blank option defaults to option 2.
-        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = 1 Then TmEpil.SelectedIndex = 2
+        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = CheckState.Checked Then TmEpil.SelectedIndex = 2
     End Sub
 
     Private Sub TmeDays_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmeDays.Enter
@@ -575,11 +575,11 @@ err_:
         ' Only 5 or 6 are accepted; anything else becomes 5.
         If Val(TmeDays.Text) <> 5 And Val(TmeDays.Text) <> 6 Then TmeDays.Text = "5"
         If Val(TmcDays.Text) <> 7 Or Val(TmeDays.Text) <> 5 Then TmEpil.SelectedIndex = 0
-        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = 1 Then TmEpil.SelectedIndex = 2
+        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = CheckState.Checked Then TmEpil.SelectedIndex = 2
     End Sub
 
     Private Sub TmEnhm_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmEnhm.CheckStateChanged
-        If TmEnhm.CheckState = 0 Then
+        If TmEnhm.CheckState = CheckState.Unchecked Then
             TmEnhm.Text = "Δεν ενημέρωνει μισθοδοσία"
         Else
             TmEnhm.Text = "Eνημέρωνει μισθοδοσία"
@@ -592,7 +592,7 @@ err_:
     End Sub
 
     Private Sub TmBard_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmBard.Leave
-        If TmAuto.CheckState = 1 Then
+        If TmAuto.CheckState = CheckState.Checked Then
             ' Automatic mode allows 2 or 3 shifts; other values become 3.
             If Val(TmBard.Text) <= 1 Or Val(TmBard.Text) > 3 Then TmBard.Text = "3"
             If Val(TmBard.Text) = 2 And TmEpil.SelectedIndex = 1 Then TmEpil.SelectedIndex = 2
@@ -607,9 +607,9 @@ err_:
 
     Private Sub TmEpil_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmEpil.Leave
         KeysEnable = True
-        If Val(TmcDays.Text) <> 7 Or Val(TmeDays.Text) <> 5 Or TmAuto.CheckState = 0 Then TmEpil.SelectedIndex = 0
+        If Val(TmcDays.Text) <> 7 Or Val(TmeDays.Text) <> 5 Or TmAuto.CheckState = CheckState.Unchecked Then TmEpil.SelectedIndex = 0
         ' The option-2 default applies only in automatic mode here.
-        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = 1 Then TmEpil.SelectedIndex = 2
+        If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = CheckState.Checked Then TmEpil.SelectedIndex = 2
         If Val(TmBard.Text) = 2 And TmEpil.SelectedIndex = 1 Then TmEpil.SelectedIndex = 2
     End Sub
 	Private Sub LoadHelp()

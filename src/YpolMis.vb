@@ -60,9 +60,9 @@ Public Class YpolMis
         ' uncheck.
         NewEgg.Enabled = (Apod.SelectedIndex <> 9)                                  'An dialextei All(9) tote den epitrepetai neas eisagogh
         If Not NewEgg.Enabled Then
-            NewEgg.CheckState = 0
+            NewEgg.CheckState = System.Windows.Forms.CheckState.Unchecked
         Else
-            NewEgg.CheckState = 1                                                   'Alliws me pleres eisagogh
+            NewEgg.CheckState = System.Windows.Forms.CheckState.Checked                                                   'Alliws me pleres eisagogh
         End If
 
         ' Type 4 needs month 12, and YpolData refuses any other month.
@@ -173,8 +173,8 @@ Public Class YpolMis
         CountCtrls(Me, FldCnt)
 
         Apod.SelectedIndex = 0
-        Locked.CheckState = 0                       'True
-        NewEgg.CheckState = 1                       'enabled
+        Locked.CheckState = System.Windows.Forms.CheckState.Unchecked                       'True
+        NewEgg.CheckState = System.Windows.Forms.CheckState.Checked                       'enabled
         Ccode(2).Text = New String("*", Ccode(2).MaxLength)
 
         Etos.Text = Year(Sdate)
@@ -266,7 +266,7 @@ Public Class YpolMis
     End Sub
     Private Sub NewEgg_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles NewEgg.CheckStateChanged
         ' The advance applies only to new entries and is reset to zero when they are off.
-        Prokat.Enabled = (NewEgg.CheckState = 1)
+        Prokat.Enabled = (NewEgg.CheckState = System.Windows.Forms.CheckState.Checked)
 
         If Not Prokat.Enabled Then Prokat.Text = "0,00"
     End Sub
@@ -314,7 +314,7 @@ Public Class YpolMis
         On Error GoTo ErrHnd
         Lockrec = False
 
-        If NewEgg.CheckState = 1 Then                               'An einai kath. nwn eggrafwn
+        If NewEgg.CheckState = System.Windows.Forms.CheckState.Checked Then                               'An einai kath. nwn eggrafwn
             If Apod.SelectedIndex = 4 Or Apod.SelectedIndex = 5 Or Apod.SelectedIndex = 7 Or ((Apod.SelectedIndex = 1 Or Apod.SelectedIndex = 2 Or Apod.SelectedIndex = 3) And ApoxErg.CheckState = System.Windows.Forms.CheckState.Checked) Then
                 If MsgBox("Το πρόγραμμα θα καταχωρήσει κινήσεις μισθοδοσίας σε όσους εργαζόμενους προκείπτει το δικαίωμα αυτό." & vbCrLf & _
                           "Επιβεβαίωση", MsgBoxStyle.Information + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "ΠΡΟΣΟΧΗ") = MsgBoxResult.No Then Exit Sub
@@ -383,7 +383,7 @@ Public Class YpolMis
                                         ' checked, and entries with a nonzero Kflag only when
                                         ' Orist is checked. Both lock fields are cleared before
                                         ' saving, so a recalculated entry comes back unlocked.
-                                        If (m1Kinrec.Klockrec = 0 Or Locked.CheckState = 1) And (m1Kinrec.Kflag = 0 Or Orist.CheckState = 1) Then    'An EINAI KLEIDALLA               
+                                        If (m1Kinrec.Klockrec = 0 Or Locked.CheckState = System.Windows.Forms.CheckState.Checked) And (m1Kinrec.Kflag = 0 Or Orist.CheckState = System.Windows.Forms.CheckState.Checked) Then    'An EINAI KLEIDALLA               
                                             m1Kinrec.Klockrec = 0 : m1Kinrec.KlockApd = 0
                                             ' Type 8 uses CalcAPI only. Other types run CalcAPI
                                             ' first when Kprim or Kisol is nonzero, then CalcMis.
@@ -416,7 +416,7 @@ Public Class YpolMis
                                     ' 4, 6 and 7. Types 5 and 8 always pass. Field 103 equal to 3
                                     ' excludes regular pay.
                                     If ((Mid(RstRslt.Fields(64).Value, Val(Mon.Text), 1) = "1" And Apod.SelectedIndex = 0) Or (Mid(RstRslt.Fields(64).Value, 13, 1) = "1" And Apod.SelectedIndex = 1) Or (Mid(RstRslt.Fields(64).Value, 14, 1) = "1" And Apod.SelectedIndex = 2) Or (Mid(RstRslt.Fields(64).Value, 15, 1) = "1" And Apod.SelectedIndex = 3) Or (Mid(RstRslt.Fields(64).Value, 16, 1) = "1" And (Apod.SelectedIndex = 4 Or Apod.SelectedIndex = 6 Or Apod.SelectedIndex = 7)) Or Apod.SelectedIndex = 5 Or Apod.SelectedIndex = 8) And _
-                                            (RstRslt.Fields(103).Value <> 3 Or Apod.SelectedIndex <> 0) And NewEgg.CheckState = 1 Then
+                                            (RstRslt.Fields(103).Value <> 3 Or Apod.SelectedIndex <> 0) And NewEgg.CheckState = System.Windows.Forms.CheckState.Checked Then
                                         Call LoadOneDates(RstRslt.Fields(0).Value, RstRslt.Fields(1).Value, Val(Etos.Text), Val(Mon.Text), Hdate, OldDate, EndDay)
                                         ' Hdate holds the year in its first four characters and
                                         ' the month in the next two. It must be non-empty and fall
