@@ -59,7 +59,7 @@ Public Class AnamApox
 				If Trim(Ccode(Index).Text) = "" Then
 					Cepon(Index).Text = ""
 				Else
-                    Rst.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, 1, 1)
+                    Rst.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 					If Rst.RecordCount > 0 Then
 						Cepon(Index).Text = Rst.Fields(0).Value
 					Else
@@ -263,7 +263,7 @@ Public Class AnamApox
         If Lbprog.ScrStr <> "" Then
             SqlStr = "("
             If (Ccode(0).Text <> Ccode(1).Text) Or Ccode(0).Text = "" Then
-                RstRslt.Open("Select Ccode From Company Order By Cepon", MisCon, 3, 1)
+                RstRslt.Open("Select Ccode From Company Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then
                     RstRslt.MoveFirst()
                     Y = 1
@@ -325,7 +325,7 @@ Public Class AnamApox
 
         End If
 
-        RstRslt.Open(Ecode, MisCon, 3, 1)
+        RstRslt.Open(Ecode, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             LbPrn.MdiParent = Main
             LbPrn.Show()
@@ -389,7 +389,7 @@ Public Class AnamApox
         Dim X, Y As Short
         Dim Scroll As String = ""
 
-        RstRslt.Open("Select Cepon From Company Order By Cepon", MisCon, 3, 1)
+        RstRslt.Open("Select Cepon From Company Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
             Do While Not RstRslt.EOF

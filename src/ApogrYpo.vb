@@ -118,7 +118,7 @@ Public Class ApogrYpo
         If Trim(Ycode.Text) = "" Then Yaddr.Text = "" : Exit Sub
         ' Quotes are doubled for the SQL literals. A keyset, read-only cursor (1, 1) makes
         ' RecordCount a real count.
-        MR.Open("Select Yaddr From Ypo Where Ccode='" & Replace(EntRec, "'", "''") & "' And Ycode='" & Replace(Trim(Ycode.Text), "'", "''") & "'", MisCon, 1, 1)
+        MR.Open("Select Yaddr From Ypo Where Ccode='" & Replace(EntRec, "'", "''") & "' And Ycode='" & Replace(Trim(Ycode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If MR.RecordCount > 0 Then
             Yaddr.Text = MR.Fields(0).Value
         Else

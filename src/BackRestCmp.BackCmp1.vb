@@ -24,7 +24,7 @@ Partial Public Class BackRestCmp
         ' Cursor type 1 with lock type 1 opens a keyset, read-only recordset. A keyset cursor
         ' reports a real RecordCount, which the count and the empty check below rely on; a
         ' forward-only cursor would report -1.
-        RstRslt(0).Open("Select * From Codes", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Codes", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         ' Do ... Loop Until tests EOF only after the first pass. Without this check an empty table
         ' would read Fields on an empty recordset and fail.
         If RstRslt(0).RecordCount > 0 Then
@@ -52,7 +52,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value = ProgBar.Value + 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά επιδομάτων..."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From Epi", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Epi", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -66,7 +66,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value = ProgBar.Value + 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά ωραρίων..."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From Orario", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Orario", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -80,7 +80,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value = ProgBar.Value + 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά ταμείων..."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From Tam", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Tam", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -94,7 +94,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value = ProgBar.Value + 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά ιστορικών ταμείων..."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From TamIst", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From TamIst", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -110,7 +110,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Refresh()
         ' From here on each table is filtered by the trimmed company code in Ccode, quoted with
         ' SqlQuote, so only that company's rows are copied.
-        RstRslt(0).Open("Select * From Company Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Company Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -122,7 +122,7 @@ Partial Public Class BackRestCmp
         RstRslt(0).Close()
         ' CompRest is read under the same progress step and label as Company, with the same
         ' company filter.
-        RstRslt(0).Open("Select * From CompRest Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From CompRest Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -136,7 +136,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value = ProgBar.Value + 1 : System.Windows.Forms.Application.DoEvents()
         ' No label is set for ProsFor, so the label still shows the company message while these
         ' rows are copied.
-        RstRslt(0).Open("Select * From ProsFor Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From ProsFor Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -150,7 +150,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value = ProgBar.Value + 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά αργιών..."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From Argies Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Argies Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -171,7 +171,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value = ProgBar.Value + 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά υποκαταστημάτων εταιρείας..."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From Ypo Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Ypo Where Ccode='" & SqlQuote(Trim(Ccode.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()

@@ -26,7 +26,7 @@ Partial Public Class BackRestCmp
         ' Cursor type 1 (keyset) and lock type 1 (read-only) give a real RecordCount. A
         ' forward-only cursor would report -1 and the copy below would be skipped. The company
         ' code is trimmed and its quotes doubled so it stays inside the SQL string literal.
-        RstRslt(0).Open("Select * From Logs Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Logs Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         ' Do...Loop While runs its body before testing EOF, and MoveFirst fails on an empty
         ' recordset. This count check is what keeps a company with no rows from breaking the loop.
         If RstRslt(0).RecordCount > 0 Then
@@ -94,7 +94,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά κινήσεων οικοδομικών έργων..."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open("Select * From Oik Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Oik Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -286,7 +286,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά στοιχείων Α.Π.Δ. οικοδομικών έργων..."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open("Select * From OikApd Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From OikApd Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -346,7 +346,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά οικοδομικών έργων..."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open("Select * From Project Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Project Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -440,7 +440,7 @@ Partial Public Class BackRestCmp
 
         ' This insert has no Ccode column, and the query selects the whole Jobs table rather than
         ' one company's rows.
-        RstRslt(0).Open("Select * From Jobs", MisCon, 1, 1)
+        RstRslt(0).Open("Select * From Jobs", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -465,7 +465,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά τμημάτων κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open(CmpRows("Tmima"), , 1, 1)
+        RstRslt(0).Open(CmpRows("Tmima"), , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -533,7 +533,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά details κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open(CmpRows("TmimaDet"), , 1, 1)
+        RstRslt(0).Open(CmpRows("TmimaDet"), , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -564,7 +564,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open(CmpRows("Kyliom1"), , 1, 1)
+        RstRslt(0).Open(CmpRows("Kyliom1"), , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -595,7 +595,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
 
-        RstRslt(0).Open(CmpRows("Kyliom2"), , 1, 1)
+        RstRslt(0).Open(CmpRows("Kyliom2"), , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt = Rowcnt + RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()

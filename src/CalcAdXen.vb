@@ -12,7 +12,7 @@ Public Class CalcAdXen
         If Trim(Ccode.Text) = "" Then Cepon.Text = "" : Exit Sub
         ' Quotes are doubled to keep the code inside the SQL literal. Cursor type 1 is keyset, so
         ' RecordCount gives a real count.
-        Rslt0.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, 1, 1)
+        Rslt0.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt0.RecordCount > 0 Then
             Cepon.Text = Rslt0(0).Value
         Else
@@ -122,7 +122,7 @@ Public Class CalcAdXen
         Sql = "Select Ccode,Ecode,Eepon,Eonoma,Eplhres,Efull,Eorario From Ergaz Where EypalOrom<=2 And Eoikodom=0 And Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Exists (Select Ecode From ErgEnerg Where Left(Dapenerg,4)='2020' And ErgEnerg.Ccode=Ergaz.Ccode And ErgEnerg.Ecode=Ergaz.Ecode And Dtype=0) "
         Sql &= " Order By Ccode,Eepon,Eonoma"
 
-        Rslt0.Open(Sql, MisCon, 1, 1)
+        Rslt0.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         Dim wys As Single, wday As Single
         If Rslt0.RecordCount > 0 Then
             Pr0.MdiParent = Main : Pr0.Show() : Pr0.InitTitles("LbCompDt  ErgDt", "Εταιρεία  Εργ/μενος ")
@@ -173,7 +173,7 @@ DataError:
         Mons = 0
         ' This reads the employee on the current Rslt0 row, so it must run before MoveNext. It
         ' uses the same 2020 and Dtype=0 filter as the employee query.
-        Rslt1.Open("Select Dapenerg,Denerg From ErgEnerg Where Dtype=0 And Left(Dapenerg,4)='2020' And Ccode='" & Replace(Rslt0(0).Value & "", "'", "''") & "' And Ecode='" & Replace(Rslt0(1).Value & "", "'", "''") & "'", MisCon, 1, 1)
+        Rslt1.Open("Select Dapenerg,Denerg From ErgEnerg Where Dtype=0 And Left(Dapenerg,4)='2020' And Ccode='" & Replace(Rslt0(0).Value & "", "'", "''") & "' And Ecode='" & Replace(Rslt0(1).Value & "", "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt1.RecordCount > 0 Then
             Do
                 ' Dapenerg and Denerg hold yyyymmdd text. They are rebuilt as dd/mm/yyyy for

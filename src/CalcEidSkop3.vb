@@ -36,7 +36,7 @@ Public Class CalcEidSkop3
                     Cepon(Index).Text = ""
                     Exit Sub
                 End If
-                Rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, 1, 1)
+                Rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Rs.RecordCount > 0 Then
                     Cepon(Index).Text = Rs.Fields(0).Value
                 Else
@@ -264,7 +264,7 @@ Me.Left = VB6.TwipsToPixelsX(160)
             Command = Command & " And Ccode Like '" & Oria(2) & "'"
         End If
         Command = Command & "Order By Ccode"
-        Rsa(0).Open(Command, MisCon, 3, 1)
+        Rsa(0).Open(Command, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rsa(0).RecordCount > 0 Then
             Probar.Minimum = 0
             ' The maximum is the company count. The value is raised once after each company.
@@ -279,7 +279,7 @@ Me.Left = VB6.TwipsToPixelsX(160)
                 ' '20200501' are taken. The comparison is on the text value.
                 Command = "Select Ergaz.* From Ergaz Where Ccode='" & Rsa(0).Fields(0).Value & "' And Eypalorom<=2 And Eoikodom=0 And Ekyliom=0 And Ecalctype<>3 And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Dapol>='20200501')) "
                 Command = Command & "Order By Ccode,Ecode"
-                Rsa(1).Open(Command, MisCon, 3, 1)
+                Rsa(1).Open(Command, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                 If Rsa(1).RecordCount > 0 Then
                     Rsa(1).MoveFirst()
                     Do
@@ -377,7 +377,7 @@ ErrHnd:
                 If Trim(KinErg2.Iapenerg) <> "" Or Trim(KinErg2.Ienerg) <> "" Then
                     ' With no stored movement, the schedule comes from the KinsIst row with Iapod
                     ' 0 or 6, if there is one.
-                    Rslt2.Open("Select Iorario,Iplhres,Ifull From KinsIst Where Ccode='" & Rslt1.Fields(0).Value & "' And Ecode='" & Rslt1.Fields(1).Value & "' And Ietos=2020 And Imonth=3 And Iapod In (0,6)", MisCon, 3, 1)
+                    Rslt2.Open("Select Iorario,Iplhres,Ifull From KinsIst Where Ccode='" & Rslt1.Fields(0).Value & "' And Ecode='" & Rslt1.Fields(1).Value & "' And Ietos=2020 And Imonth=3 And Iapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rslt2.RecordCount > 0 Then
                         If KinErg2.Iorario <> Trim(Rslt2.Fields(0).Value) Then
                             KinErg2.Iorario = Rslt2.Fields(0).Value : KinErg2.Iplhres = Rslt2.Fields(1).Value : KinErg2.Ifull = Rslt2.Fields(2).Value

@@ -23,7 +23,7 @@ Dim Rstx As New ADODB.Recordset
 					Cepon(Index).Text = ""
 				Else
                     ' Single quotes are doubled so the code can sit inside the SQL literal.
-                    Rstx.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, 1, 1)
+                    Rstx.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rstx.RecordCount > 0 Then
                         Cepon(Index).Text = Rstx.Fields(0).Value
                     Else
@@ -218,7 +218,7 @@ Dim Ind As Short = CShort(Mid(eventSender.name, 5, 1))
 
         ' CursorType 3 (static) keeps RecordCount valid for the progress bar, and LockType 1 is
         ' read-only.
-        Rslt(0).Open(Sqlstr, MisCon, 3, 1)
+        Rslt(0).Open(Sqlstr, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt(0).RecordCount > 0 Then
             Probar.Minimum = 0
             Probar.Maximum = Rslt(0).RecordCount
@@ -229,7 +229,7 @@ Dim Ind As Short = CShort(Mid(eventSender.name, 5, 1))
                 ' Only employees with a blank Dapol or a Dapol on or after 20200501 are selected.
                 Sqlstr = "Select Ergaz.* From Ergaz Where Ccode='" & Rslt(0).Fields(0).Value & "' And Eypalorom<=2 And Eoikodom=0 And Ekyliom=0 And Ecalctype<>3 And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Dapol>='20200501')) " & _
 "Order By Ccode,Ecode"
-                Rslt(1).Open(Sqlstr, MisCon, 3, 1)
+                Rslt(1).Open(Sqlstr, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                 If Rslt(1).RecordCount > 0 Then
                     Rslt(1).MoveFirst()
                     Do
@@ -348,7 +348,7 @@ Errexec:
                 LoadKinErg(CalcKin, Rslt1, True, False, True, False, False)
                 LoadEnergDates(CalcKin.Ccode, CalcKin.Ecode, 2020, 4, CalcKin.Iapenerg, CalcKin.Ienerg, True, CalcKin.Iepan)
                 If Trim(CalcKin.Iapenerg) <> "" Or Trim(CalcKin.Ienerg) <> "" Then
-                    Rsltx.Open("Select Iorario,Iplhres,Ifull,Iweek From KinsIst Where Ccode='" & Rslt1.Fields(0).Value & "' And Ecode='" & Rslt1.Fields(1).Value & "' And Ietos=2020 And Imonth=3 And Iapod In (0,6)", MisCon, 3, 1)
+                    Rsltx.Open("Select Iorario,Iplhres,Ifull,Iweek From KinsIst Where Ccode='" & Rslt1.Fields(0).Value & "' And Ecode='" & Rslt1.Fields(1).Value & "' And Ietos=2020 And Imonth=3 And Iapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rsltx.RecordCount > 0 Then
                         If CalcKin.Iorario <> Trim(Rsltx.Fields(0).Value) Then
                             CalcKin.Iorario = Rsltx.Fields(0).Value

@@ -335,7 +335,7 @@ Partial Public Class CheckComp
 				' Quotes are doubled so a code containing an apostrophe stays inside the SQL
 				' literal. Cursor type 1 (keyset) makes RecordCount a real count; a forward-only
 				' cursor would report -1.
-				Lrs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, 1, 1)
+				Lrs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 				If Lrs.RecordCount > 0 Then
 					Cepon(Index).Text = Lrs.Fields(0).Value
 				Else

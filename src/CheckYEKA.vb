@@ -162,7 +162,7 @@ Public Class CheckYEKA
                 Else
                     ' A keyset cursor gives a real RecordCount. An unknown code clears both the
                     ' code and its name.
-                    RstRslt.Open(NewCmd("Select Cepon From Company Where Ccode=?", Trim(Ccode(Index).Text)), , 1, 1) 'adOpenKeyset, adLockReadOnly
+                    RstRslt.Open(NewCmd("Select Cepon From Company Where Ccode=?", Trim(Ccode(Index).Text)), , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If RstRslt.RecordCount > 0 Then
                         Cepon(Index).Text = RstRslt.Fields(0).Value
                     Else
@@ -251,7 +251,7 @@ Public Class CheckYEKA
         SqlStr = SqlStr & " Order By Ergaz.Ccode,Ergaz.Eepon"
 
         'Opening Rslt
-        RstRslt.Open(NewCmd(SqlStr, SqlPrm.ToArray()), , 3, 1) 'adOpenStatic,adLockReadOnly
+        RstRslt.Open(NewCmd(SqlStr, SqlPrm.ToArray()), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 
         'Checking results
         If RstRslt.RecordCount > 0 Then

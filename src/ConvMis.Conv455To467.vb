@@ -10,13 +10,13 @@ Partial Module ConvMis
 
         ' Cursor type 1 with lock type 1 (keyset, read-only) is used so that RecordCount returns a
         ' real count. The Do loop below runs at least once, so it is entered only when rows exist.
-        RsTam.Open("Select Tcode From Tam Where Ttameio='0001' And Rtrim(Tpaket)='" & Replace(Paket, "'", "''") & "'", MisCon, 1, 1)
+        RsTam.Open("Select Tcode From Tam Where Ttameio='0001' And Rtrim(Tpaket)='" & Replace(Paket, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RsTam.RecordCount > 0 Then
             RsTam.MoveFirst()
             Do
                 ' Appending "" turns a Null field into an empty string before quotes are doubled
                 ' for the SQL literal.
-                RsTamIst.Open("Select * From TamIst Where Icode='" & Replace(RsTam.Fields(0).Value & "", "'", "''") & "' Order By Icode,Ietos,Imonth", MisCon, 1, 1)
+                RsTamIst.Open("Select * From TamIst Where Icode='" & Replace(RsTam.Fields(0).Value & "", "'", "''") & "' Order By Icode,Ietos,Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RsTamIst.RecordCount > 0 Then
                     ' The sort by Ietos and Imonth puts the latest period last.
                     RsTamIst.MoveLast()
@@ -95,13 +95,13 @@ ErrHand:
         Dim RsTamIst As New ADODB.Recordset
 
         On Error GoTo ErrHand
-        RsTam.Open("Select Icode,Max(Ietos) From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Ttameio='0001' Group By Icode", MisCon, 1, 1)
+        RsTam.Open("Select Icode,Max(Ietos) From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Ttameio='0001' Group By Icode", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RsTam.RecordCount > 0 Then
             RsTam.MoveFirst()
             Do
                 ' The query is limited to the code's latest year. MoveLast then picks that year's
                 ' last month as the template for a new 2017/1 row.
-                RsTamIst.Open("Select * From TamIst Where Icode='" & Replace(RsTam.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(RsTam.Fields(1).Value) & " Order By Icode,Ietos,Imonth", MisCon, 1, 1)
+                RsTamIst.Open("Select * From TamIst Where Icode='" & Replace(RsTam.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(RsTam.Fields(1).Value) & " Order By Icode,Ietos,Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RsTamIst.RecordCount > 0 Then
                     RsTamIst.MoveLast()
                     ' Every column is copied except the ceilings (Iplaf1/2, Aplaf1/2), which are
@@ -123,7 +123,7 @@ ErrHand:
             MisCon.Execute("CREATE UNIQUE INDEX Idx ON CompRest (Ccode ASC)", Options:=ADODB.CommandTypeEnum.adCmdText)
         End If
         ' RsTam was closed above and is reused for the company list.
-        RsTam.Open("Select Ccode From Company", MisCon, 1, 1)
+        RsTam.Open("Select Ccode From Company", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RsTam.RecordCount > 0 Then
             RsTam.MoveFirst()
             Do
@@ -158,7 +158,7 @@ ErrHand:
         ' with empty strings instead of Null.
         MisCon.Execute("Update CompRest Set PtaxisCode='',PtaxisPass=''", Options:=ADODB.CommandTypeEnum.adCmdText)
         MisCon.Execute("Update ErgRest Set ThOres=0,ThDays=0", Options:=ADODB.CommandTypeEnum.adCmdText)
-        RsTam.Open("Select CtaxisCode,CtaxisPass,Ccode From Company", MisCon, 1, 1)
+        RsTam.Open("Select CtaxisCode,CtaxisPass,Ccode From Company", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RsTam.RecordCount > 0 Then
             RsTam.MoveFirst()
             Do

@@ -11,7 +11,7 @@ Partial Module ConvMis
     Private Sub Conv554()
         Dim Tam, TamI As New ADODB.Recordset
         On Error GoTo xeris
-        Tam.Open("Select Tcode From Tam", MisCon, 1, 1)
+        Tam.Open("Select Tcode From Tam", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         ' This check keeps MoveFirst off an empty recordset. Keyset cursors, type 1, report
         ' RecordCount.
         If Tam.RecordCount > 0 Then
@@ -20,7 +20,7 @@ Partial Module ConvMis
                 ' Ietos and Imonth are read as Fields(1) and Fields(2) of Select *, and the insert
                 ' below copies Fields(3) to Fields(18) by position, so TamIst's column order must
                 ' match the insert's column list.
-                TamI.Open("Select * From TamIst Where Icode='" & Replace(Tam.Fields(0).Value & "", "'", "''") & "' And (Iplaf1=586080 Or Iplaf2=586080) Order By Icode,Ietos,Imonth", MisCon, 1, 1)
+                TamI.Open("Select * From TamIst Where Icode='" & Replace(Tam.Fields(0).Value & "", "'", "''") & "' And (Iplaf1=586080 Or Iplaf2=586080) Order By Icode,Ietos,Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If TamI.RecordCount > 0 Then
                     TamI.MoveLast()
                     Do
@@ -63,7 +63,7 @@ xeris: 'xeiristis sfalmatwn
     Private Sub Conv556()
         Dim Erg As New ADODB.Recordset
         On Error GoTo xeris
-        Erg.Open("Select Ccode,Ecode,EhmGenDt,EypalOrom From Ergaz", MisCon, 1, 1)
+        Erg.Open("Select Ccode,Ecode,EhmGenDt,EypalOrom From Ergaz", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Erg.RecordCount > 0 Then
             Erg.MoveFirst()
             Do
@@ -128,7 +128,7 @@ xeris: 'xeiristis sfalmatwn
     Private Sub Conv563()
         Dim Erg As New ADODB.Recordset
         On Error GoTo xeris
-        Erg.Open("Select Ccode,Ecode,EhmGenDt,EypalOrom From Ergaz", MisCon, 1, 1)
+        Erg.Open("Select Ccode,Ecode,EhmGenDt,EypalOrom From Ergaz", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Erg.RecordCount > 0 Then
             Erg.MoveFirst()
             Do

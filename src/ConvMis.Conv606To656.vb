@@ -22,14 +22,14 @@ Partial Module ConvMis
             Call Connect()
         End If
         J = 0
-        myDa.Open("Select EpCode,Eptakt From Epi Where EpBeb=0", MisCon,  1, 1)
+        myDa.Open("Select EpCode,Eptakt From Epi Where EpBeb=0", MisCon,  ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If myDa.RecordCount > 0 Then
             ' Only the first allowance with EpBeb=0 is handled; the flag is set to regular whether
             ' or not the message was shown.
             If myDa.Fields(1).Value = 0 Then MsgBox("Το επίδομα διανομέων ήταν ορισμένο ως μη τακτικό, ενώ έπρεπε να ήταν τακτικό. Γιά αυτό πρέπει να ξαναστείλετε τις μηνιαίες βεβαιώσεις αποδοχών ΟΛΩΝ των μηνών που το επίδομα χρησιμοποιείται.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
             MisCon.Execute("Update Epi Set EpTakt=1 Where EpCode='" & myDa.Fields(0).Value & "'",  , 1)
             mS = "Select Ccode,Ecode,Ketos,Kmonth,Kapod,KepidCod,Ktakt From Kins Where Ketos>=2019"
-            myDa4.Open(mS, MisCon, 1, 1)
+            myDa4.Open(mS, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If myDa4.RecordCount > 0 Then
                 ' The body runs before EOF is tested, so the RecordCount check must guard the
                 ' loop. The same holds for the other Do loops here.
@@ -74,11 +74,11 @@ Xeir:
 
         On Error GoTo Xeir
         ' Keeps only the latest year per code; the month within that year is chosen below.
-        myDa.Open("Select Icode,Max(Ietos) From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Tpaket In ('101','102','105','106','109','110','115','116','117','118','119','120','125','126','129','130','133','136','137','080','081','063','064','218','219','221','222') Group By Icode", MisCon, 1, 1)
+        myDa.Open("Select Icode,Max(Ietos) From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Tpaket In ('101','102','105','106','109','110','115','116','117','118','119','120','125','126','129','130','133','136','137','080','081','063','064','218','219','221','222') Group By Icode", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If myDa.RecordCount > 0 Then
             myDa.MoveFirst()
             Do
-                myDa5.Open("Select TamIst.*,Tpaket From TamIst Inner Join Tam On TamIst.Icode=Tam.Tcode Where Icode='" & myDa.Fields(0).Value & "' And Ietos=" & CStr(myDa.Fields(1).Value) & " Order By Icode,Ietos,Imonth", MisCon, 1, 1)
+                myDa5.Open("Select TamIst.*,Tpaket From TamIst Inner Join Tam On TamIst.Icode=Tam.Tcode Where Icode='" & myDa.Fields(0).Value & "' And Ietos=" & CStr(myDa.Fields(1).Value) & " Order By Icode,Ietos,Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If myDa5.RecordCount > 0 Then
                     ' Rows are ordered by month, so the last one is the latest month of that year.
                     myDa5.MoveLast()
@@ -137,7 +137,7 @@ Xeir:
         ' driver.
         myCon.ConnectionString = "DBQ=" & My.Application.Info.DirectoryPath & "\Back.Mdb;Driver={Driver do Microsoft Access (*.mdb)};DriverId=25;"
         myCon.Open()
-        myDa.Open("Select * From IkaPak", myCon, 1, 1)
+        myDa.Open("Select * From IkaPak", myCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If myDa.RecordCount > 0 Then
             myDa.MoveFirst()
             Do

@@ -4,13 +4,13 @@ Partial Module ConvMis
         Dim Tmp1 As New ADODB.Recordset
         On Error GoTo EndOfUpd
 
-        MisTmp.Open("Select Icode,Max(Ietos) From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Tpaket In (Select FullPak From IkaPak) Group By Icode", MisCon, 1, 1)
+        MisTmp.Open("Select Icode,Max(Ietos) From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Tpaket In (Select FullPak From IkaPak) Group By Icode", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If MisTmp.RecordCount > 0 Then
             MisTmp.MoveFirst()
             Do
                 ' The latest year's rows for this code are ordered by month, so the last row is
                 ' the newest entry.
-                Tmp1.Open("Select * From TamIst Where Icode='" & MisTmp.Fields(0).Value & "' And Ietos=" & MisTmp.Fields(1).Value & " Order By Icode,Ietos,Imonth", MisCon, 1, 1)
+                Tmp1.Open("Select * From TamIst Where Icode='" & MisTmp.Fields(0).Value & "' And Ietos=" & MisTmp.Fields(1).Value & " Order By Icode,Ietos,Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Tmp1.RecordCount > 0 Then
                     Tmp1.MoveLast()
                     ' The row is skipped when the newest row is already June 2022, so a rerun adds
@@ -29,13 +29,13 @@ Partial Module ConvMis
 
         ' This runs after the package loop, so a code already given a June 2022 row there is
         ' skipped here and keeps the 2500 cut only.
-        MisTmp.Open("Select EtamCod From Ergaz Where EergTyp=1", MisCon, 1, 1)
+        MisTmp.Open("Select EtamCod From Ergaz Where EergTyp=1", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If MisTmp.RecordCount > 0 Then
             MisTmp.MoveFirst()
             Do
                 ' The first four characters of EtamCod serve as Icode, and only rows from 2002 on
                 ' are read.
-                Tmp1.Open("Select * From TamIst Where Icode='" & Mid(MisTmp.Fields(0).Value, 1, 4) & "' And Ietos>=2002 Order By Icode,Ietos,Imonth", MisCon, 1, 1)
+                Tmp1.Open("Select * From TamIst Where Icode='" & Mid(MisTmp.Fields(0).Value, 1, 4) & "' And Ietos>=2002 Order By Icode,Ietos,Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Tmp1.RecordCount > 0 Then
                     Tmp1.MoveLast()
                     If Tmp1.Fields(1).Value <> 2022 Or Tmp1.Fields(2).Value <> 6 Then

@@ -63,13 +63,13 @@ Partial Module ConvMis
 
         ' Cursor type 1 (keyset) gives a real RecordCount; a forward-only cursor would report -1
         ' and skip the loop.
-        Opt.Open("Select Tcode From Tam Where Tpaket='781'", MisCon, 1, 1)
+        Opt.Open("Select Tcode From Tam Where Tpaket='781'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Opt.RecordCount > 0 Then
             Opt.MoveFirst()
             Do While Not Opt.EOF
                 ' The & "" turns a Null field into an empty string before Replace doubles any
                 ' quotes.
-                OptIst.Open("Select * From TamIst Where Icode='" & Replace(Opt(0).Value & "", "'", "''") & "' And Ietos=2022 And Imonth=6", MisCon, 1, 1)
+                OptIst.Open("Select * From TamIst Where Icode='" & Replace(Opt(0).Value & "", "'", "''") & "' And Ietos=2022 And Imonth=6", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 ' An existing June 2022 row is updated, otherwise one is inserted, so each '781'
                 ' package ends with exactly these June rates.
                 If OptIst.RecordCount > 0 Then
@@ -235,7 +235,7 @@ Final1:
         Dim Opt As New ADODB.Recordset
         ' The join returns one row per TamIst row, so a code can repeat. Repeated deletes then
         ' match nothing and do no harm.
-        Opt.Open("Select Icode From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Tpaket In ('103','104','107','108','111','112','113','114') ", MisCon, 1, 1)
+        Opt.Open("Select Icode From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Tpaket In ('103','104','107','108','111','112','113','114') ", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Opt.RecordCount > 0 Then
             Opt.MoveFirst()
             Do While Not Opt.EOF

@@ -22,7 +22,7 @@ Partial Module ConvMis
         DbCon.Open()
 
         'UPDATE TAMIST TABLE
-        RsMis.Open("Select * From Tameia", DbCon, 1, 1)
+        RsMis.Open("Select * From Tameia", DbCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RsMis.RecordCount > 0 Then
             RsMis.MoveFirst()
             Do
@@ -30,11 +30,11 @@ Partial Module ConvMis
                 ' and MicPaket "986".
                 MyInd = InStr(1, RsMis.Fields(0).Value, "-")
                 MicPaket = Trim(Mid(RsMis.Fields(0).Value, 1, IIf(MyInd > 0, MyInd - 1, Len(RsMis.Fields(0).Value))))
-                Trs.Open("Select * From Tam Where Tpaket='" & Replace(MicPaket, "'", "''") & "' Order By Tcode", MisCon, 1, 1)
+                Trs.Open("Select * From Tam Where Tpaket='" & Replace(MicPaket, "'", "''") & "' Order By Tcode", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Trs.RecordCount > 0 Then
                     Trs.MoveFirst()
                     Do
-                        RsIst.Open("Select * From TamIst Where Icode='" & Replace(CStr(Trs.Fields(0).Value), "'", "''") & "' And Ietos=" & Year(RsMis.Fields(1).Value) & " And Imonth=" & Month(RsMis.Fields(1).Value), MisCon, 1, 1)
+                        RsIst.Open("Select * From TamIst Where Icode='" & Replace(CStr(Trs.Fields(0).Value), "'", "''") & "' And Ietos=" & Year(RsMis.Fields(1).Value) & " And Imonth=" & Month(RsMis.Fields(1).Value), MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                         If RsIst.RecordCount > 0 Then
                             ' The rates are rewritten only when a backup value differs from the
                             ' fund's current values in Tam.
@@ -64,12 +64,12 @@ Partial Module ConvMis
 
 
         'TAMIST 081  02-2022
-        Trs.Open("Select * From Tam Where Tpaket='986' Order By Tcode", MisCon, 1, 1)
+        Trs.Open("Select * From Tam Where Tpaket='986' Order By Tcode", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Trs.RecordCount > 0 Then
             Trs.MoveFirst()
             Do
                 ' Top 1 means the inner loop runs at most once per fund.
-                RsIst.Open("Select Top 1 * From Ergaz Where EkadEid='000494' And EergTyp=2 And EtamCod Like '%" & Replace(CStr(Trs.Fields(0).Value), "'", "''") & "%'", MisCon, 1, 1)
+                RsIst.Open("Select Top 1 * From Ergaz Where EkadEid='000494' And EergTyp=2 And EtamCod Like '%" & Replace(CStr(Trs.Fields(0).Value), "'", "''") & "%'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RsIst.RecordCount > 0 Then
                     Do
                         ' The June 2022 row is deleted first so the insert below replaces it

@@ -49,7 +49,7 @@ Public Class CopyErg
 			Exit Sub
 		End If
 		
-		RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Indx).Text), "'", "''") & "'", MisCon, 1, 1)
+		RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Indx).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 		
 		If RstRslt.RecordCount > 0 Then
 			Cepon(Indx).Text = RstRslt.Fields(0).Value
@@ -239,7 +239,7 @@ Public Class CopyErg
             Exit Sub
         End If
 
-        RstRslt.Open("Select Count(*) From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "'", MisCon, 1, 1)
+        RstRslt.Open("Select Count(*) From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         ErgCnt = RstRslt.Fields(0).Value
         RstRslt.Close()
 
@@ -249,9 +249,9 @@ Public Class CopyErg
         End If
 
         If ErgTyp.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-            RstRslt.Open("Select * From Ergaz Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, 1, 1)
+            RstRslt.Open("Select * From Ergaz Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         Else
-            RstRslt.Open("Select * From Ergaz Where  Ccode='" & Trim(Ccode(0).Text) & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode " & "And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "'))", MisCon, 1, 1)
+            RstRslt.Open("Select * From Ergaz Where  Ccode='" & Trim(Ccode(0).Text) & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode " & "And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "'))", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         End If
 
         If RstRslt.RecordCount > 0 Then
@@ -261,7 +261,7 @@ Public Class CopyErg
         RstRslt.Close()
 
         If CopyApod.CheckState = System.Windows.Forms.CheckState.Checked Then
-            RstRslt.Open("Select * From ErgIst Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, 1, 1)
+            RstRslt.Open("Select * From ErgIst Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertErgIst()
@@ -271,7 +271,7 @@ Public Class CopyErg
         End If
 
         If CopyDate.CheckState = System.Windows.Forms.CheckState.Checked Then
-            RstRslt.Open("Select * From ErgDates Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, 1, 1)
+            RstRslt.Open("Select * From ErgDates Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertErgDates()
@@ -279,7 +279,7 @@ Public Class CopyErg
 
             RstRslt.Close()
 
-            RstRslt.Open("Select * From ErgEnerg Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, 1, 1)
+            RstRslt.Open("Select * From ErgEnerg Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertErgEnerg()
@@ -287,7 +287,7 @@ Public Class CopyErg
 
             RstRslt.Close()
 
-            RstRslt.Open("Select * From ErgRest Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, 1, 1)
+            RstRslt.Open("Select * From ErgRest Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertErgRest()
@@ -295,7 +295,7 @@ Public Class CopyErg
 
             RstRslt.Close()
 
-            RstRslt.Open("Select * From ErgPlhr Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, 1, 1)
+            RstRslt.Open("Select * From ErgPlhr Where Ccode='" & Trim(Ccode(0).Text) & "' And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertErgPlhr()
@@ -305,7 +305,7 @@ Public Class CopyErg
         End If
 
         If CopyKin.CheckState = System.Windows.Forms.CheckState.Checked Then
-            RstRslt.Open("Select Ccode,Ecode,Ketos,Kmonth,Kapod From Kins Where Ccode='" & Trim(Ccode(0).Text) & "' And Ketos>=" & Val(Etos(0).Text) & " And Ketos<=" & Val(Etos(1).Text) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, 1, 1)
+            RstRslt.Open("Select Ccode,Ecode,Ketos,Kmonth,Kapod From Kins Where Ccode='" & Trim(Ccode(0).Text) & "' And Ketos>=" & Val(Etos(0).Text) & " And Ketos<=" & Val(Etos(1).Text) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Lbl(2).Text = "Κινήσεις Εργαζομένων..."
@@ -354,7 +354,7 @@ Public Class CopyErg
 
             RstRslt.Close()
 
-            RstRslt.Open("Select * From Project Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, 1, 1)
+            RstRslt.Open("Select * From Project Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertProject()
@@ -362,7 +362,7 @@ Public Class CopyErg
 
             RstRslt.Close()
 
-            RstRslt.Open("Select Ccode,Pcode,Jcode,Ecode,Oetos,Omonth,Oapod From Oik Where Ccode='" & Trim(Ccode(0).Text) & "' And Oetos>=" & Val(Etos(0).Text) & "  And Oetos<=" & Val(Etos(1).Text) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, 1, 1)
+            RstRslt.Open("Select Ccode,Pcode,Jcode,Ecode,Oetos,Omonth,Oapod From Oik Where Ccode='" & Trim(Ccode(0).Text) & "' And Oetos>=" & Val(Etos(0).Text) & "  And Oetos<=" & Val(Etos(1).Text) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Trim(Ccode(1).Text) & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Lbl(2).Text = "Κινήσεις Οικοδομικών..."
@@ -381,7 +381,7 @@ Public Class CopyErg
                     CurKin.Kmonth = RstRslt.Fields(5).Value
                     CurKin.Kapod = RstRslt.Fields(6).Value
 
-                    NeoRst.Open("Select * From Ergaz Where Ccode='" & RstRslt.Fields(0).Value & "' And Ecode='" & RstRslt.Fields(3).Value & "'", MisCon, 1, 1)
+                    NeoRst.Open("Select * From Ergaz Where Ccode='" & RstRslt.Fields(0).Value & "' And Ecode='" & RstRslt.Fields(3).Value & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
                     If NeoRst.RecordCount > 0 Then
                         Call LoadKinErg(CurKin, NeoRst, True, False, True, True, False)
@@ -404,7 +404,7 @@ Public Class CopyErg
         End If
 
         If CopyKyl.CheckState = System.Windows.Forms.CheckState.Checked Then
-            RstRslt.Open("Select * From Tmima Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, 1, 1)
+            RstRslt.Open("Select * From Tmima Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertTmima()
@@ -412,7 +412,7 @@ Public Class CopyErg
 
             RstRslt.Close()
 
-            RstRslt.Open("Select * From TmimaDet Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, 1, 1)
+            RstRslt.Open("Select * From TmimaDet Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertTmimaDet()
@@ -420,7 +420,7 @@ Public Class CopyErg
 
             RstRslt.Close()
 
-            RstRslt.Open("Select * From Kyliom1 Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, 1, 1)
+            RstRslt.Open("Select * From Kyliom1 Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertKyliom1()
@@ -428,7 +428,7 @@ Public Class CopyErg
 
             RstRslt.Close()
 
-            RstRslt.Open("Select * From Kyliom2 Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, 1, 1)
+            RstRslt.Open("Select * From Kyliom2 Where Ccode='" & Trim(Ccode(0).Text) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If RstRslt.RecordCount > 0 Then
                 Call InsertKyliom2()

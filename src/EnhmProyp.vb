@@ -22,7 +22,7 @@ Public Class EnhmProyp
 			Cepon.Text = ""
 		Else
 			' Single quotes in the code are doubled so they stay inside the SQL literal.
-			RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, 1, 1)
+			RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 			If RstRslt.RecordCount > 0 Then
 				Cepon.Text = RstRslt.Fields(0).Value
 			Else
@@ -239,7 +239,7 @@ Public Class EnhmProyp
 		
 		' Select All Ergazomenous from Ergaz
 		' for the Employers Ergaz.Ccode,Ergaz.Ecode
-		RstErg.Open("Select Eepon,Eonoma,EonomPat,EgenProyp,EkladProyp,EsumDays,Ccode,Ecode,EsymbStart,EorMhn,EorEtos From Ergaz Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Eepox=1 Order By Eepon", MisCon, 1, 1)
+		RstErg.Open("Select Eepon,Eonoma,EonomPat,EgenProyp,EkladProyp,EsumDays,Ccode,Ecode,EsymbStart,EorMhn,EorEtos From Ergaz Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Eepox=1 Order By Eepon", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 		
 		If RstErg.RecordCount > 0 Then
 			ProBar.Minimum = 0
@@ -330,7 +330,7 @@ Public Class EnhmProyp
 
         ' Select All Ergazomenous from Ergaz
         ' for the Employers Ergaz.Ccode,Ergaz.Ecode
-        RstErg.Open("Select Eepon,Eonoma,EonomPat,EgenProyp,EkladProyp,EsumDays,Ccode,Ecode,EsymbStart,EorMhn,EorEtos From Ergaz Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Eepox=1 Order By Eepon", MisCon, 1, 1)
+        RstErg.Open("Select Eepon,Eonoma,EonomPat,EgenProyp,EkladProyp,EsumDays,Ccode,Ecode,EsymbStart,EorMhn,EorEtos From Ergaz Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Eepox=1 Order By Eepon", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstErg.RecordCount > 0 Then
             RstErg.MoveFirst()
             Do

@@ -30,7 +30,7 @@ Partial Public Class Entypa
         ' Single quotes are doubled so the code stays inside the SQL literal. The correlated count
         ' becomes the last column, which is drawn further down. A keyset cursor (1) gives a real
         ' RecordCount, where a forward-only cursor would report -1.
-        RstRslt2.Open("Select Company.*,(Select Count(*) From Ypo Where Ypo.Ccode=Company.Ccode And Yenerg=1) From Company Where Ccode='" & Replace(Trim(Mid(Lrec, 1, 10)), "'", "''") & "'", MisCon, 1, 1)
+        RstRslt2.Open("Select Company.*,(Select Count(*) From Ypo Where Ypo.Ccode=Company.Ccode And Yenerg=1) From Company Where Ccode='" & Replace(Trim(Mid(Lrec, 1, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt2.RecordCount > 0 Then
             LoadDtComp(Trim(Mid(Lrec, 1, 10)), Year(Sdate))
             CurrentY = 191
@@ -116,7 +116,7 @@ Partial Public Class Entypa
 
                     ' RstRslt3 is opened and closed on every pass. It must be closed before it is
                     ' reopened for the Ypo lookup after the loop.
-                    RstRslt3.Open("Select KadPer1+KadPer2 From KadEfor Where KadCode='" & Replace(Trim(Mid(RstRslt2.Fields(72).Value, 12 * I + 1, 5)), "'", "''") & "'", MisCon, 1, 1)
+                    RstRslt3.Open("Select KadPer1+KadPer2 From KadEfor Where KadCode='" & Replace(Trim(Mid(RstRslt2.Fields(72).Value, 12 * I + 1, 5)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If RstRslt3.RecordCount > 0 Then
                         CurrentX = 260
                         ' The description is drawn at size 4 and cut to 80 characters. The size is
@@ -135,7 +135,7 @@ Partial Public Class Entypa
             Next
             ' The Ypo row is chosen by RstRslt1 field 0 as Ccode and field 40 as Ycode. RstRslt1
             ' must already be open and positioned.
-            RstRslt3.Open("Select * From Ypo Where Ccode='" & Replace(Trim(RstRslt1.Fields(0).Value), "'", "''") & "' And Ycode='" & Replace(Trim(RstRslt1.Fields(40).Value), "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select * From Ypo Where Ccode='" & Replace(Trim(RstRslt1.Fields(0).Value), "'", "''") & "' And Ycode='" & Replace(Trim(RstRslt1.Fields(40).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt3.RecordCount > 0 Then
                 CurrentY = 703
                 If RstRslt3.Fields(7).Value = 1 Then
@@ -157,7 +157,7 @@ Partial Public Class Entypa
                 CurrentY = 727
                 ' RstRslt4 is opened only inside this branch. It is closed further down whether or
                 ' not the Ika row was found.
-                RstRslt4.Open("Select Iper From Ika Where Icode='" & Replace(Trim(RstRslt3.Fields(6).Value), "'", "''") & "'", MisCon, 1, 1)
+                RstRslt4.Open("Select Iper From Ika Where Icode='" & Replace(Trim(RstRslt3.Fields(6).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt4.RecordCount > 0 Then
                     Pict0.Font = VB6.FontChangeSize(Pict0.Font(), 6)
                     CurrentX = 233

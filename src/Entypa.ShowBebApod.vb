@@ -405,7 +405,7 @@ Partial Public Class Entypa
 				AutoTim = 0
 
 				'Αν έχει ηλεκτρικά αμάξια που του παραχωρήθηκαν
-				RstRslt4.Open("Select * From ErgAuto Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Right(AutDat1,4)=" & Letos(0) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "') Order By AutPer,AutDat1", MisCon, 1, 1)
+				RstRslt4.Open("Select * From ErgAuto Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Right(AutDat1,4)=" & Letos(0) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "') Order By AutPer,AutDat1", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 				If RstRslt4.RecordCount > 0 Then
 					Do
 						CurrentY = CurrentY + (23 / 1.5)
@@ -497,7 +497,7 @@ Partial Public Class Entypa
 
 				'Αν έχει καταβληθέισες αποδοχες για ένα η περισότερα μήνα του προηγούμενου έτους
 				RecOk = False
-				RstRslt4.Open("Select Sum(Pplhr) From ErgPlhr Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Petos=" & Letos(0) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "')", MisCon, 1, 1)
+				RstRslt4.Open("Select Sum(Pplhr) From ErgPlhr Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Petos=" & Letos(0) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 				' Sum returns Null when no rows match. RecOk is then left False and the
 				' paid/unpaid section is skipped.
 				If Not IsDBNull(RstRslt4.Fields(0).Value) Then RecOk = RstRslt4.Fields(0).Value > 0
@@ -511,7 +511,7 @@ Partial Public Class Entypa
 					' result is returned in MySplhr. Kapod code 10 is included only when the year
 					' is 2020.
 					For Mon = 1 To 12
-						RstRslt4.Open("Select Ccode,Ecode,Pplhr From ErgPlhr Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Petos=" & Letos(0) & " And Pmon=" & Mon & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "')", MisCon, 1, 1)
+						RstRslt4.Open("Select Ccode,Ecode,Pplhr From ErgPlhr Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Petos=" & Letos(0) & " And Pmon=" & Mon & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 						If RstRslt4.RecordCount > 0 Then
 							RstRslt4.MoveFirst()
 							Do
@@ -650,7 +650,7 @@ Partial Public Class Entypa
 				KeepCum(5) = 0
 
 				'Σύνολο Αποδοχών Προηγόυμενου Έτους-Σύνολο Παρούσας περιόδου
-				RstRslt4.Open("Select Sum(PproPlhr) From ErgPlhr Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Petos=" & Letos(0) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "')", MisCon, 1, 1)
+				RstRslt4.Open("Select Sum(PproPlhr) From ErgPlhr Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Petos=" & Letos(0) & " And Ecode In (Select Ecode From Ergaz Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "')", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
 				If RstRslt4.RecordCount > 0 And Not IsDBNull(RstRslt4.Fields(0).Value) Then
 					If RstRslt4.Fields(0).Value > 0 Then
@@ -950,7 +950,7 @@ Partial Public Class Entypa
 				'Αν βρέθηκαν αυτοκίνητα τα οποία και παραχωρήθηκαν
 				EkMikt = 0
 				' At most 3 rows are drawn here, because EkMikt > 2 ends the loop.
-				RstRslt4.Open("Select * From ErgAuto Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Ecode='" & Replace(Oecode, "'", "''") & "' And Right(AutDat1,4)=" & Letos(0), MisCon, 1, 1)
+				RstRslt4.Open("Select * From ErgAuto Where Ccode='" & Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Ecode='" & Replace(Oecode, "'", "''") & "' And Right(AutDat1,4)=" & Letos(0), MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 				If RstRslt4.RecordCount > 0 Then
 
 					Pict0.Font = FontChangeSize(Pict0.Font, 4)

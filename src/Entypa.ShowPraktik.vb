@@ -33,7 +33,7 @@ Partial Public Class Entypa
             ' Fields.Count - n counts back from the last column, so adding or removing a trailing
             ' column of RstRslt1 shifts every such index on both pages. Quotes are doubled so the
             ' value stays inside the SQL literal.
-            RstRslt3.Open("Select OaedPer From YpOaed Where OaedCode='" & Replace(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 21).Value), "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select OaedPer From YpOaed Where OaedCode='" & Replace(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 21).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             ' CursorType 1 and LockType 1 are adOpenKeyset and adLockReadOnly, which give a real
             ' RecordCount; with no matching row the description is left blank.
             If RstRslt3.RecordCount > 0 Then
@@ -46,7 +46,7 @@ Partial Public Class Entypa
 
             CurrentY = 201
             CurrentX = 320
-            RstRslt3.Open("Select SepePer From YpSepe Where SepeCode='" & Replace(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 20).Value), "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select SepePer From YpSepe Where SepeCode='" & Replace(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 20).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt3.RecordCount > 0 Then
                 Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -97,7 +97,7 @@ Partial Public Class Entypa
             CurrentY = 484
             CurrentX = 720
             ' Count(*) always returns exactly one row, so no RecordCount test is needed.
-            RstRslt3.Open("Select Count(*) From Ypo Where Yenerg=1 And Ccode='" & Replace(Trim(Lrec), "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select Count(*) From Ypo Where Yenerg=1 And Ccode='" & Replace(Trim(Lrec), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Not IsDBNull(RstRslt3.Fields(0).Value) Then Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             RstRslt3.Close()
@@ -115,7 +115,7 @@ Partial Public Class Entypa
                     CurrentX = 37
                     Graphics.FromImage(Pict0.Image).DrawString(Trim(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, I * 12 + 1, 12)), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                     CurrentX = 264
-                    RstRslt3.Open("Select KadPer1+Kadper2 From KadEfor Where KadCode='" & Replace(Trim(Trim(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, I * 12 + 1, 12))), "'", "''") & "'", MisCon, 1, 1)
+                    RstRslt3.Open("Select KadPer1+Kadper2 From KadEfor Where KadCode='" & Replace(Trim(Trim(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, I * 12 + 1, 12))), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If RstRslt3.RecordCount > 0 Then
                         ' Long descriptions are cut to 100 characters so they fit the row.
                         Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt3.Fields(0).Value, 100), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
@@ -144,13 +144,13 @@ Partial Public Class Entypa
             ' whose first six characters are not earlier than Sdate's yyyymm. The comparison is
             ' text, so it orders correctly only while Dapol starts with a six-digit year and
             ' month.
-            RstRslt3.Open("Select Count(*) From Ergaz Where EypalOrom<=2 And Ccode='" & Replace(Trim(Lrec), "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) ", MisCon, 1, 1)
+            RstRslt3.Open("Select Count(*) From Ergaz Where EypalOrom<=2 And Ccode='" & Replace(Trim(Lrec), "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) ", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Not IsDBNull(RstRslt3.Fields(0).Value) Then Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             RstRslt3.Close()
             CurrentY = 833
             CurrentX = 233
-            RstRslt3.Open("Select Iper From Ika Where Icode='" & Replace(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value), "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select Iper From Ika Where Icode='" & Replace(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 16).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt3.RecordCount > 0 Then
                 Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -168,7 +168,7 @@ Partial Public Class Entypa
             ' Field Count-10 is the code here and the parent key in the KalKoin lookup below, so
             ' the two lookups must use the same column. Appending "" turns a DBNull into an empty
             ' string before Replace.
-            RstRslt3.Open("Select DimPer From KalDimos Where DimSynd='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 11).Value & "", "'", "''") & "' And DimCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 10).Value & "", "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select DimPer From KalDimos Where DimSynd='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 11).Value & "", "'", "''") & "' And DimCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 10).Value & "", "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt3.RecordCount > 0 Then
                 Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -176,7 +176,7 @@ Partial Public Class Entypa
             RstRslt3.Close()
             CurrentY = 947
             CurrentX = 303
-            RstRslt3.Open("Select KoinPer From KalKoin Where KoinSynd='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 10).Value & "", "'", "''") & "' And KoinCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value & "", "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select KoinPer From KalKoin Where KoinSynd='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 10).Value & "", "'", "''") & "' And KoinCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 9).Value & "", "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt3.RecordCount > 0 Then
                 Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
@@ -215,7 +215,7 @@ Partial Public Class Entypa
             ' A value of 0 prints the male term and any other value the female term.
             Graphics.FromImage(Pict0.Image).DrawString(IIf(RstRslt1.Fields(20).Value = 0, "ΑΡΡΕΝ", "ΘΗΛΥ"), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             CurrentX = 547
-            RstRslt3.Open("Select NatPer From Nationals Where NatCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 24).Value & "", "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select NatPer From Nationals Where NatCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 24).Value & "", "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt3.RecordCount > 0 Then Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             RstRslt3.Close()
@@ -330,7 +330,7 @@ Partial Public Class Entypa
             End Select
             CurrentY = 413
             CurrentX = 223
-            RstRslt3.Open("Select NatPer From Nationals Where NatCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 46).Value & "", "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select NatPer From Nationals Where NatCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 46).Value & "", "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt3.RecordCount > 0 Then Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             RstRslt3.Close()
@@ -360,7 +360,7 @@ Partial Public Class Entypa
             ' Oores is read as seven fixed 10-character slots: slot k (0-based) has its start time
             ' in chars k*10+1 to k*10+5 and its end in k*10+6 to k*10+10. The first four slots go
             ' on one line and the last three, up to char 70, on the next.
-            RstRslt3.Open("Select Oores,odial From Orario Where Ocode='" & Replace(Trim(RstRslt1.Fields(65).Value), "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select Oores,odial From Orario Where Ocode='" & Replace(Trim(RstRslt1.Fields(65).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt3.RecordCount > 0 Then
                 Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
                 CurrentY = 629
@@ -389,7 +389,7 @@ Partial Public Class Entypa
             ' Set again outside the Orario branch, so the fields below are also small when the
             ' schedule row is missing.
             Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
-            RstRslt3.Open("Select EidPer From EidYEKA Where EidCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 32).Value & "", "'", "''") & "'", MisCon, 1, 1)
+            RstRslt3.Open("Select EidPer From EidYEKA Where EidCode='" & Replace(RstRslt1.Fields(RstRslt1.Fields.Count - 32).Value & "", "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             ' Cut to 50 characters to fit the column.
             If RstRslt3.RecordCount > 0 Then Graphics.FromImage(Pict0.Image).DrawString(Microsoft.VisualBasic.Left(RstRslt3.Fields(0).Value, 50), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 

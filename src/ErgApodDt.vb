@@ -96,7 +96,7 @@ Public Class ErgApodDt
             ' Gcode(13) holds the selected record's key as fixed-width text: characters 1-10
             ' Ccode, 11-20 Ecode, 21-24 year, 25-26 month. Changing that layout breaks this query
             ' and the Update and Delete keys.
-            AdoRslt.Open("Select * From ErgIst Where Ccode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 1, 10)), "'", "''") & "' And Ecode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 11, 10)), "'", "''") & "' And Ietos=" & VB.Mid(Lbprog.Gcode(13), 21, 4) & " And Imon=" & VB.Mid(Lbprog.Gcode(13), 25, 2), Lbmodule.MisCon, 1, 1)
+            AdoRslt.Open("Select * From ErgIst Where Ccode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 1, 10)), "'", "''") & "' And Ecode='" & Replace(VB.Trim(VB.Mid(Lbprog.Gcode(13), 11, 10)), "'", "''") & "' And Ietos=" & VB.Mid(Lbprog.Gcode(13), 21, 4) & " And Imon=" & VB.Mid(Lbprog.Gcode(13), 25, 2), Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If AdoRslt.RecordCount > 0 Then
                 If Lbprog.Ergasia(13) <> 4 Then
                     Ietos.text = AdoRslt.Fields(2).Value
@@ -370,7 +370,7 @@ RoutineErr:
             IorarioLekt.Text = ""
             Exit Sub
         End If
-        RsO.Open("Select Oper From Orario Where Ocode='" + Replace(Iorario.Text, "'", "''") + "'", Lbmodule.MisCon, 1, 1)
+        RsO.Open("Select Oper From Orario Where Ocode='" + Replace(Iorario.Text, "'", "''") + "'", Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RsO.RecordCount > 0 Then
             IorarioLekt.Text = RsO.Fields(0).Value
         Else

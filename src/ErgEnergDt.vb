@@ -94,7 +94,7 @@ Public Class ErgEnergDt
 		If Lbprog.Ergasia(32) <> 1 Then
 			' Gcode(44) holds the selected row's key at fixed positions: 1-10 Ccode, 11-20 Ecode,
 			' 21-28 the stored Dapenerg. Only Dtype=0 rows belong to this screen.
-			AdoRslt.Open("Select * From ErgEnerg Where Ccode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 1, 10))) & "' And Ecode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 11, 10))) & "' And Dapenerg='" & SqlText(Mid(Lbprog.Gcode(44), 21, 8)) & "' And Dtype=0", MisCon, 1, 1)
+			AdoRslt.Open("Select * From ErgEnerg Where Ccode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 1, 10))) & "' And Ecode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 11, 10))) & "' And Dapenerg='" & SqlText(Mid(Lbprog.Gcode(44), 21, 8)) & "' And Dtype=0", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 			If AdoRslt.RecordCount > 0 Then
 
 				' Stored dates are yyyyMMdd and are rearranged to ddMMyyyy, e.g. "20200315"
@@ -226,7 +226,7 @@ ErrorHandler:
 				' Insert and copy take the key from Gcode(11), not Gcode(44). The typed dd/MM/yyyy
 				' date is turned into the stored form, e.g. "15/03/2020" becomes "20200315". A
 				' count of exactly 1 means that start date already exists, so nothing is inserted.
-				AdoRslt.Open("Select Count(*) From ErgEnerg Where Ccode='" & SqlText(Trim(Mid(Lbprog.Gcode(11), 1, 10))) & "' And Ecode='" & SqlText(Trim(Mid(Lbprog.Gcode(11), 11, 10))) & "' And Ltrim(Dapenerg)='" & SqlText(Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2)) & "' And Dtype=0", MisCon, 3, 1)
+				AdoRslt.Open("Select Count(*) From ErgEnerg Where Ccode='" & SqlText(Trim(Mid(Lbprog.Gcode(11), 1, 10))) & "' And Ecode='" & SqlText(Trim(Mid(Lbprog.Gcode(11), 11, 10))) & "' And Ltrim(Dapenerg)='" & SqlText(Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2)) & "' And Dtype=0", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 				If AdoRslt.Fields(0).Value = 1 Then
 					ErrMess(124, "", "", 0)
 				Else

@@ -107,7 +107,7 @@ Partial Public Class InterEmvol
         ' Gcode(11) holds the company code in characters 1-10 and the employee code in 11-20, with
         ' quotes doubled. Code below reads the fields by index 0-4, so the column order must stay
         ' as it is.
-        Rslt.Open("Select Eafm,Ypo.Ypar,CikaCode,CikaPass,Lmemo From (Ergaz Inner Join Company On Ergaz.Ccode=Company.Ccode) Inner Join Ypo On Ypo.Ccode=Ergaz.Ccode And Ypo.Ycode=Ergaz.Eypo Where EypalOrom<=2 And Ergaz.Ccode='" & Replace(Mid(Gcode(11), 1, 10), "'", "''") & "' And Ecode='" & Replace(Mid(Gcode(11), 11, 10), "'", "''") & "'", MisCon, 3, 1)
+        Rslt.Open("Select Eafm,Ypo.Ypar,CikaCode,CikaPass,Lmemo From (Ergaz Inner Join Company On Ergaz.Ccode=Company.Ccode) Inner Join Ypo On Ypo.Ccode=Ergaz.Ccode And Ypo.Ycode=Ergaz.Eypo Where EypalOrom<=2 And Ergaz.Ccode='" & Replace(Mid(Gcode(11), 1, 10), "'", "''") & "' And Ecode='" & Replace(Mid(Gcode(11), 11, 10), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             LoadEmvolDates(Mid(Gcode(11), 1, 10), Mid(Gcode(11), 11, 10), VB.Year(Sdate), VB.Month(Sdate), Apenerg, Energ, False, I)
             SendData()

@@ -147,7 +147,7 @@ Public Class InterMath
 		' Gcode(11) holds the company code in characters 1-10 and the employee code in 11-20.
 		' Cursor 3 (static) and lock 1 (read-only) give a RecordCount that the rest of the form
 		' relies on.
-		Rslt.Open("Select ErgRest.*,Orario.Ocode,Orario.OdialOres,Company.Lmemo,Ergaz.E45,Ergaz.EcalcType,Ergaz.Eorism," & "(Select Top 1 Dapol From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Apox," & "Ergaz.EamoibTekm,Ergaz.Efull,Ergaz.Eplhres,Ergaz.Phmeres,Ergaz.Eweek,Ergaz.EypalOrom,Ergaz.EaaAlod,Ergaz.EdtAlod," & "Company.Lepon,Company.Lodos,Company.Lafm,Company.Yafm,(Select Top 1 Dpros From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Pros," & "Orario.Odial,Orario.Oores," & "Ergaz.EkadEid,Ergaz.EkladProyp,Ergaz.EgenProyp,Ergaz.Ethl1,Ergaz.Etk,Ergaz.Eodos,Ergaz.Earithm,Ergaz.EaaAnhl,Ergaz.Eamk,Ergaz.EariMhtr,Ergaz.Etekna,Ergaz.Eoikokat,Ergaz.Eepon,Ergaz.Eonoma+Ergaz.Eonoma1,Ergaz.EeponPat,Ergaz.EonomPat,Ergaz.EeponMht,Ergaz.EonomMht,Ergaz.EtoposGen,Ergaz.EhmgenDt,Ergaz.Egenos,Ergaz.Etaft,Ergaz.Eafm," & "Ypo.Ypar,Ypo.YkadEfor,Company.CkadEfor,Company.CergOrg,Company.CikaCode,Company.CikaPass" & " " & "From (((ErgRest Inner Join Ergaz On ErgRest.Ccode=Ergaz.Ccode And ErgRest.Ecode=Ergaz.Ecode) Inner Join Company On ErgRest.Ccode=Company.Ccode) Inner Join Ypo On Ergaz.Ccode=Ypo.Ccode And Ergaz.Eypo=Ypo.Ycode) Inner Join Orario On Ergaz.Eorario=Orario.Ocode Where ErgRest.Ccode='" & Replace(Trim(Mid(Gcode(11), 1, 10)), "'", "''") & "' And ErgRest.Ecode='" & Replace(Trim(Mid(Gcode(11), 11, 10)), "'", "''") & "'", MisCon, 3, 1)
+		Rslt.Open("Select ErgRest.*,Orario.Ocode,Orario.OdialOres,Company.Lmemo,Ergaz.E45,Ergaz.EcalcType,Ergaz.Eorism," & "(Select Top 1 Dapol From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Apox," & "Ergaz.EamoibTekm,Ergaz.Efull,Ergaz.Eplhres,Ergaz.Phmeres,Ergaz.Eweek,Ergaz.EypalOrom,Ergaz.EaaAlod,Ergaz.EdtAlod," & "Company.Lepon,Company.Lodos,Company.Lafm,Company.Yafm,(Select Top 1 Dpros From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Pros," & "Orario.Odial,Orario.Oores," & "Ergaz.EkadEid,Ergaz.EkladProyp,Ergaz.EgenProyp,Ergaz.Ethl1,Ergaz.Etk,Ergaz.Eodos,Ergaz.Earithm,Ergaz.EaaAnhl,Ergaz.Eamk,Ergaz.EariMhtr,Ergaz.Etekna,Ergaz.Eoikokat,Ergaz.Eepon,Ergaz.Eonoma+Ergaz.Eonoma1,Ergaz.EeponPat,Ergaz.EonomPat,Ergaz.EeponMht,Ergaz.EonomMht,Ergaz.EtoposGen,Ergaz.EhmgenDt,Ergaz.Egenos,Ergaz.Etaft,Ergaz.Eafm," & "Ypo.Ypar,Ypo.YkadEfor,Company.CkadEfor,Company.CergOrg,Company.CikaCode,Company.CikaPass" & " " & "From (((ErgRest Inner Join Ergaz On ErgRest.Ccode=Ergaz.Ccode And ErgRest.Ecode=Ergaz.Ecode) Inner Join Company On ErgRest.Ccode=Company.Ccode) Inner Join Ypo On Ergaz.Ccode=Ypo.Ccode And Ergaz.Eypo=Ypo.Ycode) Inner Join Orario On Ergaz.Eorario=Orario.Ocode Where ErgRest.Ccode='" & Replace(Trim(Mid(Gcode(11), 1, 10)), "'", "''") & "' And ErgRest.Ecode='" & Replace(Trim(Mid(Gcode(11), 11, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 		If Rslt.RecordCount > 0 Then
 			SendData()
 		Else
@@ -672,7 +672,7 @@ L1:
 					' separators following the current culture. Fields 0 and 1 of Rslt are the
 					' company and employee codes, and Rslt1 field 58 is read by position in Ergaz.
 					sum = 0
-					Rslt1.Open("Select * From Ergaz Where Ccode='" & Replace(Trim(Rslt.Fields.Item(0).Value), "'", "''") & "' And Ecode='" & Replace(Trim(Rslt.Fields.Item(1).Value), "'", "''") & "'", MisCon, 3, 1)
+					Rslt1.Open("Select * From Ergaz Where Ccode='" & Replace(Trim(Rslt.Fields.Item(0).Value), "'", "''") & "' And Ecode='" & Replace(Trim(Rslt.Fields.Item(1).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 					If Rslt.RecordCount > 0 Then
 						GetApodoxes(Rslt1, Year(Sdate), 0, Month(Sdate), 0, Rslt1.Fields.Item(58).Value, "", "", 0, 0, 0, "", "", sum)
 					End If
@@ -700,7 +700,7 @@ L1:
 					' A prefecture can be chosen only when both the region code (23) and its own
 					' code (24) are present.
 					If Trim(Rslt.Fields.Item(23).Value) <> "" And Trim(Rslt.Fields.Item(24).Value) <> "" Then
-						Erslt.Open("Select KalCode,KalSynd From KalPerEnot Order By KalSynd,KalCode", MisCon, 3, 1)
+						Erslt.Open("Select KalCode,KalSynd From KalPerEnot Order By KalSynd,KalCode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 						' The site's list value is the 1-based position of the row in this table,
 						' ordered by parent code and then code. If the match is the third row, for
 						' example, 3 is sent. The local table must keep the same rows and order as
@@ -728,7 +728,7 @@ L1:
 					' Same position lookup for the municipality, keyed by the prefecture code (24)
 					' and the municipality code (25).
 					If Trim(Rslt.Fields.Item(24).Value) <> "" And Trim(Rslt.Fields.Item(25).Value) <> "" Then
-						Erslt.Open("Select DimCode,DimSynd From KalDimos Order By DimSynd,DimCode", MisCon, 3, 1)
+						Erslt.Open("Select DimCode,DimSynd From KalDimos Order By DimSynd,DimCode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 						If Erslt.RecordCount Then
 							Erslt.MoveFirst()
 							sum = 0
@@ -752,7 +752,7 @@ L1:
 					' Same position lookup for the community. No onchange is fired here because
 					' this is the last list.
 					If Trim(Rslt.Fields.Item(25).Value) <> "" And Trim(Rslt.Fields.Item(26).Value) <> "" Then
-						Erslt.Open("Select KoinCode,KoinSynd From KalKoin Order By KoinSynd,KoinCode", MisCon, 3, 1)
+						Erslt.Open("Select KoinCode,KoinSynd From KalKoin Order By KoinSynd,KoinCode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 						If Erslt.RecordCount Then
 							Erslt.MoveFirst()
 							sum = 0

@@ -123,7 +123,7 @@ Friend Class InterTheorKat
         Cmd.Parameters.Append(Cmd.CreateParameter("Ecode", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Trim(Mid(Gcode(11), 11, 10))))
         ' Cursor type 3 is static and lock type 1 is read-only. A static cursor is needed because
         ' RecordCount is checked in several places.
-        Rslt.Open(Cmd, , 3, 1)
+        Rslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             Call SendData()
         Else
@@ -688,7 +688,7 @@ exitSub:
                         ' KalPerEnot ordered by KalSynd and then KalCode. That ordering must match
                         ' the site's numbering. If no row matches, the list is left as it is.
                         Cnt = 0
-                        Erslt.Open("Select KalCode,KalSynd From KalPerEnot Order By KalSynd,KalCode", MisCon, 3, 1)
+                        Erslt.Open("Select KalCode,KalSynd From KalPerEnot Order By KalSynd,KalCode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                         If Erslt.RecordCount > 0 Then
                             Erslt.MoveFirst()
                             Do
@@ -715,7 +715,7 @@ exitSub:
                         ' Same position rule as above, using KalDimos ordered by DimSynd and
                         ' DimCode.
                         Cnt = 0
-                        Erslt.Open("Select DimCode,DimSynd From KalDimos Order By DimSynd,DimCode", MisCon, 3, 1)
+                        Erslt.Open("Select DimCode,DimSynd From KalDimos Order By DimSynd,DimCode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                         If Erslt.RecordCount > 0 Then
                             Erslt.MoveFirst()
                             Do
@@ -742,7 +742,7 @@ exitSub:
                         ' Same position rule, using KalKoin ordered by KoinSynd and KoinCode. No
                         ' onchange is fired here because this is the last level.
                         Cnt = 0
-                        Erslt.Open("Select KoinCode,KoinSynd From KalKoin Order By KoinSynd,KoinCode", MisCon, 3, 1)
+                        Erslt.Open("Select KoinCode,KoinSynd From KalKoin Order By KoinSynd,KoinCode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                         If Erslt.RecordCount > 0 Then
                             Erslt.MoveFirst()
                             Do

@@ -97,7 +97,7 @@ Public Class JobDt
             Cmd.ActiveConnection = MisCon
             Cmd.CommandText = "Select * From Jobs Where Jcode=?"
             AddPar(Cmd, Gcode(17))
-            AdoRslt.Open(Cmd, , 1, 1)
+            AdoRslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If AdoRslt.RecordCount > 0 Then
                 ' A copy keeps the description but starts with an empty code, so the user must
                 ' enter a new one.
@@ -122,7 +122,7 @@ Public Class JobDt
             Cmd.ActiveConnection = MisCon
             Cmd.CommandText = "Select Count(*) From Oik Where Jcode=?"
             AddPar(Cmd, Gcode(17))
-            AdoRslt.Open(Cmd, , 1, 1)
+            AdoRslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             RecUsed = (AdoRslt.Fields(0).Value > 0)
             AdoRslt.Close()
 

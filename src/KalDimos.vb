@@ -66,7 +66,7 @@ Public Class KalDimos
 			Cmd.Parameters.Append(Cmd.CreateParameter("DimSynd", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Gcode(31) & ""))
 			' Static cursor, read only (3, 1): RecordCount, bookmarks and MovePrevious all depend
 			' on it.
-			AdoRslt.Open(Cmd, , 3, 1)
+			AdoRslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 			FixGrd()
 		End If
 		Reload = True

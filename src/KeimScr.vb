@@ -42,7 +42,7 @@ Public Class KeimScr
 		End If
 		StrFil = StrFil & " Order By Ergaz.Ccode,Ergaz.Eepon"
 		' A static (3), read-only (1) cursor supplies RecordCount and allows MovePrevious.
-		RstRslt.Open(StrFil, MisCon, 3, 1)
+		RstRslt.Open(StrFil, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 		If RstRslt.RecordCount > 0 Then
 			RstRslt.MoveFirst()
 			' ErgCnt is the 1-based position of the current record, kept in step with every move.

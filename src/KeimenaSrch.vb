@@ -102,7 +102,7 @@ Public Class KeimenaSrch
 		On Error GoTo L0
 		If Reload Then
 			AdoRslt.Close()
-			AdoRslt.Open(("Select * From Keimena Order By Kcode"), MisCon, 3, 1)
+			AdoRslt.Open(("Select * From Keimena Order By Kcode"), MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             SrchTxt.Text = ""
 			' After a change or delete, the list reopens at the record that was selected. A stale
 			' bookmark raises an error that the handler below deals with.

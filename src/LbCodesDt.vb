@@ -144,7 +144,7 @@ ErrLbl:
         Cmd.Parameters.Append(Cmd.CreateParameter(, ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(Value), 1), Value))
         ' Cursor type 1 is a keyset cursor, which gives a real RecordCount. Lock type 1 is
         ' read-only.
-        AdoRslt.Open(Cmd, , 1, 1)
+        AdoRslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
     End Sub
 
     Private Sub ExitBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitBut.Click

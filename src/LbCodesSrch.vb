@@ -208,9 +208,9 @@ Public Class LbCodesSrch
                 ' Ccode is limited to the two-digit table prefix: table 4 gives '04', table 12
                 ' gives '12'. Description order uses only the first five characters of Cline.
                 ' Tables 6 and 7 always sort by code.
-                AdoRslt.Open("Select Ccode,Cline From Codes Where Left(Ccode,2)='" & IIf(CodeSelected <= 9, "0" & CStr(CodeSelected), CStr(CodeSelected)) & "' Order By Left(Cline,5)", MisCon, 3, 1)
+                AdoRslt.Open("Select Ccode,Cline From Codes Where Left(Ccode,2)='" & IIf(CodeSelected <= 9, "0" & CStr(CodeSelected), CStr(CodeSelected)) & "' Order By Left(Cline,5)", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             Else
-                AdoRslt.Open("Select Ccode,Cline From Codes Where Left(Ccode,2)='" & IIf(CodeSelected <= 9, "0" & CStr(CodeSelected), CStr(CodeSelected)) & "' Order By Ccode", MisCon, 3, 1)
+                AdoRslt.Open("Select Ccode,Cline From Codes Where Left(Ccode,2)='" & IIf(CodeSelected <= 9, "0" & CStr(CodeSelected), CStr(CodeSelected)) & "' Order By Ccode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             End If
             ' After an edit or delete, the page restarts at the bookmark stored for the selected
             ' row rather than at the top.
@@ -471,11 +471,11 @@ L0:
             If Index = 0 Then
                 Lbl(0).Text = "Περιγραφή:"
                 SrchTxt.MaxLength = Codes(CodeSelected).FldLen(0)
-                AdoRslt.Open("Select Ccode,Cline From Codes Where Left(Ccode,2)='" & IIf(CodeSelected <= 9, "0" & CStr(CodeSelected), CStr(CodeSelected)) & "' Order By Left(Cline,5)", MisCon, 3, 1)
+                AdoRslt.Open("Select Ccode,Cline From Codes Where Left(Ccode,2)='" & IIf(CodeSelected <= 9, "0" & CStr(CodeSelected), CStr(CodeSelected)) & "' Order By Left(Cline,5)", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             Else
                 Lbl(0).Text = "Κωδικός:"
                 SrchTxt.MaxLength = 6
-                AdoRslt.Open("Select Ccode,Cline From Codes Where Left(Ccode,2)='" & IIf(CodeSelected <= 9, "0" & CStr(CodeSelected), CStr(CodeSelected)) & "' Order By Ccode", MisCon, 3, 1)
+                AdoRslt.Open("Select Ccode,Cline From Codes Where Left(Ccode,2)='" & IIf(CodeSelected <= 9, "0" & CStr(CodeSelected), CStr(CodeSelected)) & "' Order By Ccode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             End If
             Call FixGrd()
             SrchTxt.Text = ""

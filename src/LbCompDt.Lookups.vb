@@ -55,7 +55,7 @@ Partial Public Class LbCompDt
 		If Trim(CypokIka.Text) = "" Then
 			CypokPer.Text = ""
 		Else
-			RstIka.Open("Select Iper From Ika Where Icode='" & Replace(CypokIka.Text, "'", "''") & "'", MisCon, 1, 1)
+			RstIka.Open("Select Iper From Ika Where Icode='" & Replace(CypokIka.Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 			If RstIka.RecordCount > 0 Then
 				CypokPer.Text = RstIka.Fields(0).Value
 			Else
@@ -81,7 +81,7 @@ Partial Public Class LbCompDt
 			' The lookup key is "10" followed by the fund code, with quotes doubled so the code
 			' stays inside the SQL literal; the name is cut from Cline using the field start and
 			' length of Codes(10).
-			RstRslt.Open("Select Cline From Codes Where Ccode='10" & Replace(TamCod(Index).Text, "'", "''") & "'", MisCon, 1, 1)
+			RstRslt.Open("Select Cline From Codes Where Ccode='10" & Replace(TamCod(Index).Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 			If RstRslt.RecordCount > 0 Then
 				TamPer(Index).Text = Mid(RstRslt.Fields(0).Value, Codes(10).FldStart(0), Codes(10).FldLen(0))
 			Else
@@ -246,7 +246,7 @@ L1:
 			CtrapLekt.Text = ""
 		Else
 			' Bank codes use the prefix "09" and the field layout of Codes(9).
-			RstTrap.Open("Select Cline From Codes Where Ccode='09" & Replace(Ctrap.Text, "'", "''") & "'", MisCon, 1, 1)
+			RstTrap.Open("Select Cline From Codes Where Ccode='09" & Replace(Ctrap.Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 			If RstTrap.RecordCount > 0 Then
 				CtrapLekt.Text = Mid(RstTrap.Fields(0).Value, Codes(9).FldStart(0), Codes(9).FldLen(0))
 			Else
@@ -268,7 +268,7 @@ L1:
 			Tper(Index).Text = ""
 			TkryptKey(Index).Text = ""
 		Else
-			RstTrap.Open("Select Cline From Codes Where Ccode='09" & Replace(Tcode(Index).Text, "'", "''") & "'", MisCon, 1, 1)
+			RstTrap.Open("Select Cline From Codes Where Ccode='09" & Replace(Tcode(Index).Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 			If RstTrap.RecordCount > 0 Then
 				Tper(Index).Text = Mid(RstTrap.Fields(0).Value, Codes(9).FldStart(0), Codes(9).FldLen(0))
 			Else

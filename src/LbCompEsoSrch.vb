@@ -79,7 +79,7 @@ Public Class LbCompEsoSrch
             Qry = Qry & " Order By Cepon"
         End If
         ' Cursor type 3 with lock type 1 is a static, read-only ADO cursor.
-        AdoRslt.Open(Qry, EsoCon, 3, 1)
+        AdoRslt.Open(Qry, EsoCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         SrchTxt.Text = ""
         FixGrd()
         Energ.CheckState = EnergComp
@@ -164,7 +164,7 @@ L0:     If Err.Number = -2147217906 Then
             Qry = Qry & " Order By Cepon"
             Lbl(0).Text = "Επωνυμία:"
         End If
-        AdoRslt.Open(Qry, EsoCon, 1, 1)
+        AdoRslt.Open(Qry, EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         FixGrd()
         SrchTxt.Text = ""
         SrchTxt.Focus()

@@ -27,7 +27,7 @@ Partial Public Class LbCompSrch
 			If RecNos(.Row - 1) <> 0 Then
 				AdoRslt.Bookmark = RecNos(.Row - 1)
 				'/*sort data - main query*/
-				Rs.Open("Select Kins.*,Ergaz.Eepon,Ergaz.Eonoma From Kins Inner Join Ergaz " & "On Kins.Ecode=Ergaz.Ecode And Kins.Ccode=Ergaz.Ccode Where Kins.Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "' And Kins.Ketos=" & CStr(Year(Sdate)) & " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod", MisCon, 3, 1)
+				Rs.Open("Select Kins.*,Ergaz.Eepon,Ergaz.Eonoma From Kins Inner Join Ergaz " & "On Kins.Ecode=Ergaz.Ecode And Kins.Ccode=Ergaz.Ccode Where Kins.Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "' And Kins.Ketos=" & CStr(Year(Sdate)) & " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 				
 				' Cursor type 3 is static, which gives ADO a real RecordCount rather than -1.
 				If Rs.RecordCount > 0 Then
@@ -160,7 +160,7 @@ Partial Public Class LbCompSrch
 			If RecNos(.Row - 1) <> 0 Then
 				AdoRslt.Bookmark = RecNos(.Row - 1)
 				'/*sort data - main query*/
-				Rs.Open("Select Kins.Ecode,Kins.Kmonth,Kins.KdieHours,Ergaz.Eepon,Ergaz.Eonoma From Kins Inner Join Ergaz " & "On (Kins.Ecode=Ergaz.Ecode And Kins.Ccode=Ergaz.Ccode) Where Kins.Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "' And Kins.Ketos=" & CStr(Year(Sdate)) & " And Kins.Kapod=0 And Ergaz.EypalOrom<=2 Order By Kins.Ccode," & "Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod", MisCon, 3, 1)
+				Rs.Open("Select Kins.Ecode,Kins.Kmonth,Kins.KdieHours,Ergaz.Eepon,Ergaz.Eonoma From Kins Inner Join Ergaz " & "On (Kins.Ecode=Ergaz.Ecode And Kins.Ccode=Ergaz.Ccode) Where Kins.Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "' And Kins.Ketos=" & CStr(Year(Sdate)) & " And Kins.Kapod=0 And Ergaz.EypalOrom<=2 Order By Kins.Ccode," & "Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 				
 				If Rs.RecordCount > 0 Then
 					

@@ -36,7 +36,7 @@ Partial Module LbEktyp
         ' Only the first MisEso row for the company is used. Cursor type 1 (adOpenKeyset) with
         ' lock type 1 (adLockReadOnly) gives a real RecordCount; a forward-only cursor would
         ' report -1 and break every "> 0" and "<= 0" test in this routine.
-        EsoRs.Open("Select Ccode2,Pcode,ParCod,MisYpo,EsoYpo From MisEso Where Ccode1='" & SqlQ(Trim(MisCmp)) & "'", MisCon, 1, 1) 'Χ
+        EsoRs.Open("Select Ccode2,Pcode,ParCod,MisYpo,EsoYpo From MisEso Where Ccode1='" & SqlQ(Trim(MisCmp)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
         If EsoRs.RecordCount > 0 Then
             KAA_E = Trim(EsoRs.Fields(0).Value)
             Ypo_E = Trim(EsoRs.Fields(1).Value)
@@ -74,7 +74,7 @@ Partial Module LbEktyp
         ' With no branch given, the first Ypo row whose Yflags begins with "1" supplies the
         ' branch.
         If MisYpo = "" Then
-            EsoRs.Open("Select Ycode From Ypo Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Left(Yflags,1)='1'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select Ycode From Ypo Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Left(Yflags,1)='1'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount > 0 Then POSOu = EsoRs.Fields(0).Value
             EsoRs.Close()
         Else
@@ -94,7 +94,7 @@ Partial Module LbEktyp
             ' Every nonzero amount needs its account in Clog for company KAA_E. The first missing
             ' account raises error 113 with DypaDhm and leaves before the header is written, so no
             ' entry is ever half checked.
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(I)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(I)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -104,7 +104,7 @@ Partial Module LbEktyp
         '---Εφαρμογή ΦΠΑ
         If Arth.DypaAxia(I, 10) <> 0 Then
             ' VAT uses the fixed account DypaLogs(10), not one indexed by I.
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(10)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(10)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -115,7 +115,7 @@ Partial Module LbEktyp
         If I = 0 Then
             '---Παρακράτηση για τον ΟΓΑ
             If Arth.DypaAxia(8, 0) <> 0 Then
-                EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(8)) & "'", EsoCon, 1, 1) 'Χ
+                EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(8)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
                 If EsoRs.RecordCount <= 0 Then
                     ErrMess(113, DypaDhm, "", 0)
                     GoTo L1
@@ -124,7 +124,7 @@ Partial Module LbEktyp
             End If
             '---Παρακράτηση για το Εθνικό Κεντρικό Καταστηματικό
             If Arth.DypaAxia(9, 0) <> 0 Then
-                EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(9)) & "'", EsoCon, 1, 1) 'Χ
+                EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(9)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
                 If EsoRs.RecordCount <= 0 Then
                     ErrMess(113, DypaDhm, "", 0)
                     GoTo L1
@@ -136,7 +136,7 @@ Partial Module LbEktyp
         If Arth.DypaAxia(I, 1) <> 0 Then
             ' Columns 1 to 4 of the amounts map to accounts 11 to 14: column 1 to 11, column 2 to
             ' 12, column 3 to 13 and column 4 to 14.
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(11)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(11)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -145,7 +145,7 @@ Partial Module LbEktyp
         End If
         '---Δημοτικός Υγειονομικός Φόρος
         If Arth.DypaAxia(I, 2) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(12)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(12)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -154,7 +154,7 @@ Partial Module LbEktyp
         End If
         '---Τέλος Περίθαλψης ΠΡΟΝΟΙΑΣ
         If Arth.DypaAxia(I, 3) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(13)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(13)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -163,7 +163,7 @@ Partial Module LbEktyp
         End If
         '---Τέλος Προστασίας Εργαζομένων
         If Arth.DypaAxia(I, 4) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(14)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DypaLogs(14)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -175,7 +175,7 @@ Partial Module LbEktyp
             ' The Dhm amounts follow the same index layout as the Dypa amounts above: column 0
             ' uses DhmLogs(I), column 10 uses DhmLogs(10), rows 8 and 9 apply only for I = 0, and
             ' columns 1 to 4 use DhmLogs(11) to DhmLogs(14).
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(I)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(I)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -184,7 +184,7 @@ Partial Module LbEktyp
         End If
         '---Εφαρμογή ΦΠΑ
         If Arth.DhmAxia(I, 10) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(10)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(10)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -195,7 +195,7 @@ Partial Module LbEktyp
         If I = 0 Then
             '---Παρακράτηση για τον ΟΓΑ
             If Arth.DhmAxia(8, 0) <> 0 Then
-                EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(8)) & "'", EsoCon, 1, 1) 'Χ
+                EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(8)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
                 If EsoRs.RecordCount <= 0 Then
                     ErrMess(113, DypaDhm, "", 0)
                     GoTo L1
@@ -204,7 +204,7 @@ Partial Module LbEktyp
             End If
             '---Παρακράτηση για το Εθνικό Κεντρικό Καταστηματικό
             If Arth.DhmAxia(9, 0) <> 0 Then
-                EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(9)) & "'", EsoCon, 1, 1) 'Χ
+                EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(9)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
                 If EsoRs.RecordCount <= 0 Then
                     ErrMess(113, DypaDhm, "", 0)
                     GoTo L1
@@ -214,7 +214,7 @@ Partial Module LbEktyp
         End If
         '---Χαρτοσήμου και παρακράτηση χαρτοσήμου (Υαλοταξίου)
         If Arth.DhmAxia(I, 1) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(11)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(11)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -223,7 +223,7 @@ Partial Module LbEktyp
         End If
         '---Δημοτικός Υγειονομικός Φόρος
         If Arth.DhmAxia(I, 2) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(12)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(12)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -232,7 +232,7 @@ Partial Module LbEktyp
         End If
         '---Τέλος Περίθαλψης ΠΡΟΝΟΙΑΣ
         If Arth.DhmAxia(I, 3) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(13)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(13)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -241,7 +241,7 @@ Partial Module LbEktyp
         End If
         '---Τέλος Προστασίας Εργαζομένων
         If Arth.DhmAxia(I, 4) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(14)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DhmLogs(14)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -252,7 +252,7 @@ Partial Module LbEktyp
         If Arth.DempAxia(I, 0) <> 0 Then
             ' For Demp, column 0 uses DempLogs(I). Columns 1 to 4 use DempLogs(1) to DempLogs(4)
             ' directly, without the offset of 10 used for Dypa and Dhm.
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(I)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(I)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -261,7 +261,7 @@ Partial Module LbEktyp
         End If
         '---Έλεγχος παρμέτρου λογιστικά στοιχεία ιδιοκτήτη δεδουλευμένων εξόδων
         If Arth.DempAxia(I, 1) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(1)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(1)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -270,7 +270,7 @@ Partial Module LbEktyp
         End If
         '---Έλεγχος παρμέτρου λογιστικά στοιχεία χαρτοσήμου δεδουλευμένων εξόδων
         If Arth.DempAxia(I, 2) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(2)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(2)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -279,7 +279,7 @@ Partial Module LbEktyp
         End If
         '---Έλεγχος παρμέτρου λογιστικά στοιχεία ενοικίων-κυμαινόμενων δεδουλευμένων εξόδων
         If Arth.DempAxia(I, 3) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(3)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(3)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -288,7 +288,7 @@ Partial Module LbEktyp
         End If
         '---Έλεγχος παρμέτρου λογιστικά στοιχεία λογαριασμού απαλλοτριώσεων-βαρών δεδουλευμένων εξόδων
         If Arth.DempAxia(I, 4) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(4)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DempLogs(4)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -299,7 +299,7 @@ Partial Module LbEktyp
         If Arth.DtritAxia(I, 0) <> 0 Then
             ' Dtrit uses the same layout as Demp: column 0 uses DtritLogs(I) and columns 1 to 4
             ' use DtritLogs(1) to DtritLogs(4).
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(I)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(I)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -308,7 +308,7 @@ Partial Module LbEktyp
         End If
         '---Έλεγχος παρμέτρου λογιστικά στοιχεία ενοικίων-κυμαινόμενων τρίτου δεδουλευμένων εξόδων
         If Arth.DtritAxia(I, 1) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(1)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(1)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -317,7 +317,7 @@ Partial Module LbEktyp
         End If
         '---Έλεγχος παρμέτρου λογιστικά στοιχεία Παρακράτησης-Χαρτοσήμου τρίτου δεδουλευμένων εξόδων
         If Arth.DtritAxia(I, 2) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(2)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(2)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -326,7 +326,7 @@ Partial Module LbEktyp
         End If
         '---Έλεγχος παρμέτρου λογιστικά στοιχεία Παρακράτησης-Χαρτοσήμου τρίτου δεδουλευμένων εξόδων
         If Arth.DtritAxia(I, 3) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(3)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(3)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -335,7 +335,7 @@ Partial Module LbEktyp
         End If
         '---Έλεγχος παρμέτρου λογιστικά στοιχεία Λογαριασμού-Απαλλοτριώσεων τρίτου δεδουλευμένων εξόδων
         If Arth.DtritAxia(I, 4) <> 0 Then
-            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(4)) & "'", EsoCon, 1, 1) 'Χ
+            EsoRs.Open("Select * From Clog Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And Clcode='" & SqlQ(Arth.DtritLogs(4)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
             If EsoRs.RecordCount <= 0 Then
                 ErrMess(113, DypaDhm, "", 0)
                 GoTo L1
@@ -344,7 +344,7 @@ Partial Module LbEktyp
         End If
 
         ' A missing Parast row does not stop the entry. ParMin_E is then left unassigned.
-        EsoRs.Open("Select ParMin From Parast Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And ParCod='" & SqlQ(ParMis_E) & "'", EsoCon, 1, 1) 'Χ
+        EsoRs.Open("Select ParMin From Parast Where Ccode='" & SqlQ(Trim(KAA_E)) & "' And ParCod='" & SqlQ(ParMis_E) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
         If EsoRs.RecordCount > 0 Then ParMin_E = Trim(EsoRs.Fields(0).Value)
         EsoRs.Close()
 
@@ -358,7 +358,7 @@ Partial Module LbEktyp
 
         ' The next entry number is Max(Kaa)+1 for this company. With no rows the maximum is Null
         ' and MaxKaa keeps its default of 0.
-        EsoRs.Open("Select Max(Kaa) From Kin Where Ccode='" & SqlQ(Trim(KAA_E)) & "'", EsoCon, 1, 1) 'Χ
+        EsoRs.Open("Select Max(Kaa) From Kin Where Ccode='" & SqlQ(Trim(KAA_E)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
         If Not IsDBNull(EsoRs.Fields(0).Value) Then MaxKaa = EsoRs.Fields(0).Value + 1
         EsoRs.Close()
 

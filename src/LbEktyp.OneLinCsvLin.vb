@@ -26,7 +26,7 @@ Partial Module LbEktyp
 
         If Right(Appl.SerialNo, 5) = "51228" Then
             ' Doubling quotes keeps Kk inside the SQL literal.
-            Rs.Open("Select Cline From Codes Where Ccode='05" & Replace(Trim(Kk), "'", "''") & "'", MisCon, 1, 1)
+            Rs.Open("Select Cline From Codes Where Ccode='05" & Replace(Trim(Kk), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rs.RecordCount > 0 Then
                 Llin = DatKin & ";" & Trim(Log) & ";" & Left(CStr(Rs.Fields(0).Value), 10) & ";"
             Else

@@ -92,7 +92,7 @@ Partial Module LbEktyp
         End If
 
         ' A static, read-only cursor (3, 1) makes RecordCount return the real row count.
-        Rs3.Open(PrtStr, MisCon, 3, 1)
+        Rs3.Open(PrtStr, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 
         If Rs3.RecordCount() > 0 Then
             PrtGrp.MdiParent = Main

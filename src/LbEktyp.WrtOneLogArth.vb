@@ -215,7 +215,7 @@ Partial Module LbEktyp
     ''' </summary>
     Private Sub LoadLogs_LogArth(ByRef Arth As LogArth, ByRef Ocomp As String)
         Dim RstRslt2 As New ADODB.Recordset
-        RstRslt2.Open("Select * From Logs Where Ccode='" & Replace(Ocomp, "'", "''") & "'", MisCon, 3, 1)
+        RstRslt2.Open("Select * From Logs Where Ccode='" & Replace(Ocomp, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt2.RecordCount > 0 Then
             For I = 0 To 39
                 ' Field 1 holds 40 fund codes. Fields 2, 3, 15 and 16 hold ten fund labels each,
@@ -257,7 +257,7 @@ Partial Module LbEktyp
             Next
         End If
         RstRslt2.Close()
-        RstRslt2.Open("Select * From Logs1 Where Ccode='" & Replace(Ocomp, "'", "''") & "'", MisCon, 3, 1)
+        RstRslt2.Open("Select * From Logs1 Where Ccode='" & Replace(Ocomp, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt2.RecordCount > 0 Then
             For I = 0 To 4
                 Arth.DexodoLogs(I) = Mid(RstRslt2.Fields(1).Value, I * 16 + 1, 16)

@@ -108,7 +108,7 @@ Partial Public Class LbHmerSrch
             Sql &= "Order By Hdate,Hetos,Hmerol.Ccode"
             ' 3 and 1 are adOpenStatic and adLockReadOnly. A static cursor is what lets Bookmark,
             ' MovePrevious and RecordCount work here.
-            AdoRslt.Open(Sql, MisCon, 3, 1)
+            AdoRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             Call FixGrd()
         End If
 

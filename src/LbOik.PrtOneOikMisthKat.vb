@@ -137,7 +137,7 @@ Partial Module LbOik
                             ' The description is looked up once and stored back in PrtKin, which
                             ' is passed ByRef, so the caller keeps it. Quotes are doubled for the
                             ' SQL literal. Cursor type 3 is static, so RecordCount is filled in.
-                            RstE.Open("Select Epper From Epi Where Epcode='" & Replace(PrtKin.KepidCod(I - 8), "'", "''") & "'", MisCon, 3, 1)
+                            RstE.Open("Select Epper From Epi Where Epcode='" & Replace(PrtKin.KepidCod(I - 8), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                             If RstE.RecordCount > 0 Then
                                 PrtKin.KepidLekt(I - 8) = RstE.Fields(0).Value
                             End If

@@ -77,7 +77,7 @@ Partial Module Lbprog
 
             For J = 0 To 4
                 If Kin.KepidCod(J) <> "" Then
-                    AdoEpi.Open("Select EpBeb From Epi Where Epcode='" & Replace(Kin.KepidCod(J), "'", "''") & "'", MisCon, 1, 1)
+                    AdoEpi.Open("Select EpBeb From Epi Where Epcode='" & Replace(Kin.KepidCod(J), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If AdoEpi.RecordCount > 0 Then
                         If AdoEpi.Fields(0).Value = 0 Then
                             Apodoxes = Apodoxes - Kin.KepidAxia(J)
@@ -98,7 +98,7 @@ Partial Module Lbprog
         ' Zero means the current calculation was skipped or gave nothing, so pay falls back to a
         ' saved month.
         If Apodoxes = 0 Then
-            AdoMis.Open("Select * From Kins Where Ccode='" & Replace(Trim(AdoRslt.Fields(0).Value), "'", "''") & "' And Ecode='" & Replace(Trim(AdoRslt.Fields(1).Value), "'", "''") & "' And Ketos>=" & Ketos - 1 & " And Ketos<=" & Ketos & " And Kapod=0 Order By Ketos,Kins.Kmonth", MisCon, 1, 1)
+            AdoMis.Open("Select * From Kins Where Ccode='" & Replace(Trim(AdoRslt.Fields(0).Value), "'", "''") & "' And Ecode='" & Replace(Trim(AdoRslt.Fields(1).Value), "'", "''") & "' And Ketos>=" & Ketos - 1 & " And Ketos<=" & Ketos & " And Kapod=0 Order By Ketos,Kins.Kmonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             If AdoMis.RecordCount > 0 Then
                 AdoMis.MoveFirst()
@@ -120,7 +120,7 @@ Partial Module Lbprog
                     ' Field 26 holds five 4-character codes at offsets 1, 5, 9, 13 and 17, and
                     ' their amounts are in fields 85 to 89.
                     If Trim(Mid(AdoMis.Fields(26).Value, J * 4 + 1, 4)) <> "" Then
-                        AdoEpi.Open("Select EpBeb From Epi Where Epcode='" & Replace(Trim(Mid(AdoMis.Fields(26).Value, J * 4 + 1, 4)), "'", "''") & "'", MisCon, 1, 1)
+                        AdoEpi.Open("Select EpBeb From Epi Where Epcode='" & Replace(Trim(Mid(AdoMis.Fields(26).Value, J * 4 + 1, 4)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                         If AdoEpi.RecordCount > 0 Then
                             If AdoEpi.Fields(0).Value = 0 Then
                                 Apodoxes = Apodoxes - AdoMis.Fields(J + 85).Value
@@ -152,7 +152,7 @@ Partial Module Lbprog
         Sdays = 0
         Shours = 0
 
-        AdoRslt.Open("Select Oores,OdialOres,Odial,OdialIncl From Orario Where Ocode='" & Replace(Ocode, "'", "''") & "'", MisCon, 1, 1)
+        AdoRslt.Open("Select Oores,OdialOres,Odial,OdialIncl From Orario Where Ocode='" & Replace(Ocode, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If AdoRslt.RecordCount > 0 Then Call CntDaysHours(Sdays, Shours, AdoRslt.Fields(0).Value, H45, Trim(AdoRslt.Fields(1).Value), Trim(AdoRslt.Fields(2).Value), AdoRslt.Fields(3).Value = 1)
 
         AdoRslt.Close()

@@ -87,7 +87,7 @@ Partial Module Lbprog
         Next
         ' Text comparison of the year works because the years are four digits. Sorting by Dpros is
         ' needed for the early exit in the second pass.
-        Tbpo.Open("Select Dpros,Dapol From ErgDates Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Dpros,4)<='" & Etos & "' Order By Ccode,Ecode,Dpros", MisCon, 1, 1)
+        Tbpo.Open("Select Dpros,Dapol From ErgDates Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Dpros,4)<='" & Etos & "' Order By Ccode,Ecode,Dpros", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Tbpo.RecordCount > 0 Then
             Tbpo.MoveFirst()
             Do
@@ -147,7 +147,7 @@ Partial Module Lbprog
         Dim Tbpe As ADODB.Recordset = New ADODB.Recordset
         Dim TtDate(1) As Date
         If (Kin.Ketos = 2020 And Kin.Kmonth >= 6 And Kin.Kmonth <= 12 Or Kin.Ketos = 2021 And Kin.Kmonth <= 12 Or Kin.Ketos = 2022 And Kin.Kmonth <= 5) And (Kin.Kapod >= 0 And Kin.Kapod <= 3 Or Kin.Kapod = 6) And (Kin.IergMonth > 100 Or Kin.Kapod <> 6) Then
-            Tbpe.Open("Select Dapenerg,Denerg,DpHours From ErgEnerg Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Left(Dapenerg,6)='" & Kin.Ketos & IIf(Kin.Kmonth <= 9, "0" & Kin.Kmonth, CStr(Kin.Kmonth)) & "' And Dtype=1", MisCon, 1, 1)
+            Tbpe.Open("Select Dapenerg,Denerg,DpHours From ErgEnerg Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Left(Dapenerg,6)='" & Kin.Ketos & IIf(Kin.Kmonth <= 9, "0" & Kin.Kmonth, CStr(Kin.Kmonth)) & "' And Dtype=1", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Tbpe.RecordCount > 0 Then
                 ' The text is built day first, so the implicit conversion to Date expects a
                 ' day-first regional setting.
@@ -172,7 +172,7 @@ Partial Module Lbprog
         Dim Tbpe As ADODB.Recordset = New ADODB.Recordset
         Dim TtDate(1) As Date
         If Etos = 2020 And Month >= 6 And Month <= 12 Or Etos = 2021 And Month <= 12 Or Etos = 2022 And Month <= 5 Then
-            Tbpe.Open("Select Dapenerg,Denerg,DpHours From ErgEnerg Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Dapenerg,6)='" & Etos & IIf(Month <= 9, "0" & Month, CStr(Month)) & "' And Dtype=1", MisCon, 1, 1)
+            Tbpe.Open("Select Dapenerg,Denerg,DpHours From ErgEnerg Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Dapenerg,6)='" & Etos & IIf(Month <= 9, "0" & Month, CStr(Month)) & "' And Dtype=1", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Tbpe.RecordCount > 0 Then
                 TtDate(0) = Mid(Tbpe.Fields(0).Value, 7, 2) & "/" & Mid(Tbpe.Fields(0).Value, 5, 2) & "/" & Mid(Tbpe.Fields(0).Value, 1, 4)
                 TtDate(1) = Mid(Tbpe.Fields(1).Value, 7, 2) & "/" & Mid(Tbpe.Fields(1).Value, 5, 2) & "/" & Mid(Tbpe.Fields(1).Value, 1, 4)
@@ -197,7 +197,7 @@ Partial Module Lbprog
         If Trim(TamCod) <> "" Then
             If Trim(TamEid) = "" Then
                 ' TamEid is ByVal, so filling it here does not reach the caller.
-                Tbpt.Open("Select Ttameio From Tam Where Tcode='" & Replace(TamCod, "'", "''") & "'", MisCon, 1, 1)
+                Tbpt.Open("Select Ttameio From Tam Where Tcode='" & Replace(TamCod, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Tbpt.RecordCount > 0 Then
                     TamEid = Tbpt.Fields(0).Value
                 End If
@@ -220,7 +220,7 @@ Partial Module Lbprog
     ''' </summary>
     Sub LoadEmvolDates(ByVal Ccode As String, ByVal Ecode As String, ByVal Etos As Integer, ByVal Month As Byte, ByRef Apenerg As String, ByRef Energ As String, ByVal Force As Boolean, ByRef Epan As Byte)
         Dim Tba As ADODB.Recordset = New ADODB.Recordset
-        Tba.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Dapenerg,6)='" & Etos & IIf(Month <= 9, "0" & Month, CStr(Month)) & "' And Dtype=2 Order By Dapenerg", MisCon, 1, 1)
+        Tba.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Dapenerg,6)='" & Etos & IIf(Month <= 9, "0" & Month, CStr(Month)) & "' And Dtype=2 Order By Dapenerg", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Tba.RecordCount > 0 Then
             Apenerg = Tba.Fields(0).Value
             Energ = Tba.Fields(1).Value
@@ -232,9 +232,9 @@ Partial Module Lbprog
         ' earliest period ending in the month, or with Force ending in the month or later.
         If Apenerg = "" Then
             If Force = False Then
-                Tba.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Denerg,6)='" & Etos & IIf(Month <= 9, "0" & Month, CStr(Month)) & "' And Dtype=2 Order By Denerg", MisCon, 1, 1)
+                Tba.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Denerg,6)='" & Etos & IIf(Month <= 9, "0" & Month, CStr(Month)) & "' And Dtype=2 Order By Denerg", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             Else
-                Tba.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Denerg,6)>='" & Etos & IIf(Month <= 9, "0" & Month, CStr(Month)) & "' And Dtype=2 Order By Denerg", MisCon, 1, 1)
+                Tba.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Left(Denerg,6)>='" & Etos & IIf(Month <= 9, "0" & Month, CStr(Month)) & "' And Dtype=2 Order By Denerg", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             End If
             If Tba.RecordCount > 0 Then
                 Apenerg = Tba.Fields(0).Value
@@ -254,7 +254,7 @@ Partial Module Lbprog
         Ead = 0
         AdH = 0
         EaH = 0
-        Tba.Open("Select AdDays,EaDays,AdHour,EaHour From ErgRstAd Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Eetos=" & Etos - 1, MisCon, 1, 1)
+        Tba.Open("Select AdDays,EaDays,AdHour,EaHour From ErgRstAd Where Ccode='" & Replace(Ccode, "'", "''") & "' And Ecode='" & Replace(Ecode, "'", "''") & "' And Eetos=" & Etos - 1, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Tba.RecordCount > 0 Then
             Add = Tba.Fields(0).Value
             Ead = Tba.Fields(1).Value
@@ -278,7 +278,7 @@ Partial Module Lbprog
         GetPrevYpolEaAd(Ccode, Ecode, Etos + 1, Add, Ead, AdH, EaH)
         If Add <> 0 Or Ead <> 0 Then
             Cmd = "Select Ergaz.*,Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod From Kins Inner Join Ergaz On Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode Where Kins.Kapod In (3,4,6,7) And Kins.Ketos=" & Etos + 1 & " And Kins.Kmonth<=3 And Kins.Ccode='" & Replace(Ccode, "'", "''") & "' And Kins.Ecode='" & Replace(Ecode, "'", "''") & "' Order By Kins.Ccode,Kins.Ecode,Kins.Kmonth,Kins.Kapod"
-            Tba.Open(Cmd, MisCon, 1, 1)
+            Tba.Open(Cmd, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Tba.RecordCount > 0 Then
                 ' Switches company data to the next year for the loop. It is put back to Etos
                 ' afterwards, and only loaded when rows exist.

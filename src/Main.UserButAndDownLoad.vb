@@ -125,7 +125,7 @@ Partial Public Class Main
         schk(0) = False
         schk(1) = False
         MaxRst = 0
-        Rs.Open("Select Max(Sver) From Symb", MisCon, 3, 1)
+        Rs.Open("Select Max(Sver) From Symb", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Not IsDBNull(Rs.Fields(0).Value) Then MaxRst = CShort(Rs.Fields(0).Value)
         Rs.Close()
 

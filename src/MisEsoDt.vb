@@ -27,7 +27,7 @@ Public Class MisEsoDt
         Else
             ' Cursor type 1 (keyset) and lock type 1 (read-only) are used here. A forward-only
             ' cursor would report RecordCount as -1.
-            Rslt.Open("Select Cepon From Company Where Ccode='" & SqlTxt(Trim(Ccode1.Text)) & "'", MisCon, 1, 1)
+            Rslt.Open("Select Cepon From Company Where Ccode='" & SqlTxt(Trim(Ccode1.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rslt.RecordCount > 0 Then
                 Cepon1.Text = Rslt.Fields(0).Value
             Else
@@ -47,7 +47,7 @@ Public Class MisEsoDt
         If Trim(Ccode2.Text) = "" Then
             Cepon2.Text = ""
         Else
-            Rslt.Open("Select Rtrim(Cepon) + ' ' + Rtrim(Conoma) From Company Where Ccode='" & SqlTxt(Trim(Ccode2.Text)) & "'", EsoCon, 1, 1)
+            Rslt.Open("Select Rtrim(Cepon) + ' ' + Rtrim(Conoma) From Company Where Ccode='" & SqlTxt(Trim(Ccode2.Text)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rslt.RecordCount > 0 Then
                 Cepon2.Text = Rslt.Fields(0).Value
             Else
@@ -68,7 +68,7 @@ Public Class MisEsoDt
 	
 	Private Sub ParCod_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ParCod.Leave
         If IsNothing(Rslt) Then Exit Sub
-        Rslt.Open("Select ParCod,ParMax From Parast Where Ccode='" & SqlTxt(Ccode2.Text) & "' And ParCod='" & SqlTxt(ParCod.Text) & "'", EsoCon, 1, 1)
+        Rslt.Open("Select ParCod,ParMax From Parast Where Ccode='" & SqlTxt(Ccode2.Text) & "' And ParCod='" & SqlTxt(ParCod.Text) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             ParCod.Text = Rslt.Fields(0).Value
             ParPer.Text = Rslt.Fields(1).Value
@@ -86,7 +86,7 @@ Public Class MisEsoDt
         Else
             ' Suppliers are looked up within the company in Ccode2, so Ccode2 must be filled
             ' first.
-            Rslt.Open("Select Rtrim(Pname1)+' '+Rtrim(Pname2) From Pro Where Ccode='" & SqlTxt(Trim(Ccode2.Text)) & "' And Pcode='" & SqlTxt(Trim(Pcode.Text)) & "'", EsoCon, 1, 1)
+            Rslt.Open("Select Rtrim(Pname1)+' '+Rtrim(Pname2) From Pro Where Ccode='" & SqlTxt(Trim(Ccode2.Text)) & "' And Pcode='" & SqlTxt(Trim(Pcode.Text)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rslt.RecordCount > 0 Then
                 Pname.Text = Rslt.Fields(0).Value
             Else
@@ -103,7 +103,7 @@ Public Class MisEsoDt
         If Trim(Mypo(Index).Text) = "" Then Exit Sub
         ' Mypo codes are checked in the payroll database for Ccode1. Eypo codes are checked in the
         ' other database for Ccode2.
-        Rslt.Open("Select Ycode From Ypo Where Ccode='" & SqlTxt(Trim(Ccode1.Text)) & "' And Ycode='" & SqlTxt(Trim(Mypo(Index).Text)) & "'", MisCon, 1, 1)
+        Rslt.Open("Select Ycode From Ypo Where Ccode='" & SqlTxt(Trim(Ccode1.Text)) & "' And Ycode='" & SqlTxt(Trim(Mypo(Index).Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount <= 0 Then Mypo(Index).Text = ""
         Rslt.Close()
 	End Sub
@@ -112,7 +112,7 @@ Public Class MisEsoDt
         If IsNothing(Rslt) Then Exit Sub
         Dim Index As Short = Eypo.GetIndex(eventSender)
         If Trim(Eypo(Index).Text) = "" Then Exit Sub
-        Rslt.Open("Select Ycode From Ypo Where Ccode='" & SqlTxt(Trim(Ccode2.Text)) & "' And Ycode='" & SqlTxt(Trim(Eypo(Index).Text)) & "'", EsoCon, 1, 1)
+        Rslt.Open("Select Ycode From Ypo Where Ccode='" & SqlTxt(Trim(Ccode2.Text)) & "' And Ycode='" & SqlTxt(Trim(Eypo(Index).Text)) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount <= 0 Then Eypo(Index).Text = ""
         Rslt.Close()
 	End Sub
@@ -278,7 +278,7 @@ ErrorHandler:
                     ProEsoSrch.Show()
                 End If
                 If VB.Left(ActiveControl.Name, 6) = "ParCod" And Trim(Ccode2.Text) <> "" Then
-                    Rslt.Open("Select ParCod,ParMax From Parast Where Ccode='" & SqlTxt(Ccode2.Text) & "'", EsoCon, 1, 1)
+                    Rslt.Open("Select ParCod,ParMax From Parast Where Ccode='" & SqlTxt(Ccode2.Text) & "'", EsoCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rslt.RecordCount > 0 Then
                         PopStr = ""
                         Rslt.MoveFirst()
@@ -351,7 +351,7 @@ ErrorHandler:
         Cmd.ActiveConnection = MisCon
         Cmd.CommandText = "Select Ccode1 From MisEso Where Ccode1=?"
         Cmd.Parameters.Append(Cmd.CreateParameter("Ccode1", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Trim(Ccode1.Text)))
-        Rslt.Open(Cmd, , 1, 1)
+        Rslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         Exists = Rslt.RecordCount > 0
         Rslt.Close()
         If Exists Then
@@ -385,7 +385,7 @@ ErrorHandler:
 	
 	Private Sub LoadRest()
 		Exists = False
-		Rslt.Open("Select Ccode2,Pcode,ParCod,MisYpo,EsoYpo From MisEso Where Ccode1='" & SqlTxt(Trim(Ccode1.Text)) & "'", MisCon, 1, 1)
+		Rslt.Open("Select Ccode2,Pcode,ParCod,MisYpo,EsoYpo From MisEso Where Ccode1='" & SqlTxt(Trim(Ccode1.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             Ccode2.Text = Trim(Rslt.Fields(0).Value)
             Pcode.Text = Trim(Rslt.Fields(1).Value)

@@ -30,7 +30,7 @@ Partial Public Class Oristik
                 End If
                 ' Cursor type 1 (keyset) is used so that RecordCount returns a real count. A
                 ' forward-only cursor can report -1.
-                RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(VB.Trim(Ccode.Item(Index).Text), "'", "''") & "'", MisCon, 1, 1)
+                RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(VB.Trim(Ccode.Item(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
                 If RstRslt.RecordCount > 0 Then
                     Cepon.Item(Index).Text = RstRslt.Fields(0).Value
@@ -300,7 +300,7 @@ Partial Public Class Oristik
             Case 2 ' Αναλυτικη
                 sqlStatmt = sqlStatmt & " And Kflag In (0,1,2,3)"
         End Select
-        RstRslt.Open(sqlStatmt, MisCon, 3, 1)
+        RstRslt.Open(sqlStatmt, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         cx += RstRslt.Fields(0).Value
 
         RstRslt.Close()
@@ -312,7 +312,7 @@ Partial Public Class Oristik
             If Ccode.Item(2).Text <> New String("*"c, 10) Then
                 sqlStatmt = sqlStatmt & " And Ccode Like '" & sOria(2) & "'"
             End If
-            RstRslt.Open(sqlStatmt, MisCon, 3, 1)
+            RstRslt.Open(sqlStatmt, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             cx += RstRslt.Fields(0).Value
 
             RstRslt.Close()

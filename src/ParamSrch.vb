@@ -50,7 +50,7 @@ Public Class ParamSrch
             ' Cursor type 3 and lock type 1 are adOpenStatic and adLockReadOnly. Paging needs a
             ' cursor that supports Bookmark and MovePrevious. The set is read-only, so this form
             ' never writes to Params itself.
-            AdoRslt.Open("Select * From Params Order By Etos", MisCon, 3, 1)
+            AdoRslt.Open("Select * From Params Order By Etos", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             ' Only after an edit (2) or delete (3) is the reopened set moved to the bookmark kept
             ' for the selected row, so the refilled page starts at that record. After insert (1),
             ' copy (4) or no action it starts at the first year. If setting the bookmark raises an

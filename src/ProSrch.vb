@@ -134,7 +134,7 @@ Public Class ProSrch
             End If
             ' Static cursor (3), read-only (1): paging and search depend on bookmarks, RecordCount
             ' and moving backward.
-            AdoRslt.Open(LinSql, MisCon, 3, 1)
+            AdoRslt.Open(LinSql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             SrchTxt.Text = ""
             ' After an edit (2) or a delete (3), the page starts again at the bookmark of the row
             ' that was selected.
@@ -270,7 +270,7 @@ L0:
                 Lbl(0).Text = "Περιγραφή:"
                 SrchTxt.MaxLength = 10
             End If
-            AdoRslt.Open(LinSql, MisCon, 3, 1)
+            AdoRslt.Open(LinSql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             Call FixGrd()
             SrchTxt.Text = ""
             SrchTxt.Focus()
@@ -385,7 +385,7 @@ L0:
                     & AdoRslt.Fields(12).Value & New String(CChar(" "), 16 - Len(AdoRslt.Fields(12).Value))
                 ' One query per project. Rstm is closed each pass so it can be reopened on the
                 ' next.
-                Rstm.Open("Select Iper From Ika Where Icode='" & Replace(Trim(AdoRslt.Fields(8).Value), "'", "''") & "'", MisCon, 3, 1)
+                Rstm.Open("Select Iper From Ika Where Icode='" & Replace(Trim(AdoRslt.Fields(8).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                 If Rstm.RecordCount > 0 Then LinPrt = LinPrt & Rstm.Fields(0).Value
                 Rstm.Close()
                 Lbprint.PutLine(LinPrt & New String(CChar(" "), 95 - Len(LinPrt)) & "4^   " _

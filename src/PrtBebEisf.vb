@@ -20,7 +20,7 @@ Public Class PrtBebEisf
         Sql = "Select Eepon,Eonoma From Ergaz Where (Ergaz.EypalOrom<=2 Or Ergaz.EypalOrom=6) And Ccode="
         Sql = Sql & "'" & SqlTxt(Trim(Ccode.Text)) & "' Order By Ergaz.Eepon"
         ' A static cursor (3), read-only (1), gives a usable RecordCount and allows MoveFirst.
-        RstRslt.Open(Sql, MisCon, 3, 1)
+        RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
             Do Until RstRslt.EOF
@@ -68,7 +68,7 @@ Public Class PrtBebEisf
         If Trim(Ccode.Text) = "" Then
             Cepon.Text = ""
         Else
-            RstRslt.Open("Select Cepon From Company Where Ccode='" & SqlTxt(Trim(Ccode.Text)) & "'", MisCon, 1, 1)
+            RstRslt.Open("Select Cepon From Company Where Ccode='" & SqlTxt(Trim(Ccode.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt.RecordCount > 0 Then
                 Cepon.Text = RstRslt.Fields(0).Value
             Else
@@ -90,7 +90,7 @@ Public Class PrtBebEisf
                     Yaddr(Index).Text = ""
                     Exit Sub
                 End If
-                RstRslt.Open("Select Yaddr From Ypo Where Ccode='" & SqlTxt(Trim(Ccode.Text)) & "' And Ycode='" & SqlTxt(Trim(Ycode(Index).Text)) & "'", MisCon, 1, 1)
+                RstRslt.Open("Select Yaddr From Ypo Where Ccode='" & SqlTxt(Trim(Ccode.Text)) & "' And Ycode='" & SqlTxt(Trim(Ycode(Index).Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then
                     Yaddr(Index).Text = RstRslt.Fields(0).Value
                 Else
@@ -116,7 +116,7 @@ Public Class PrtBebEisf
                     Eepon(Index).Text = ""
                     Exit Sub
                 End If
-                RstRslt.Open("Select Eepon,Eonoma From Ergaz Where Ccode='" & SqlTxt(Trim(Ccode.Text)) & "' And Ecode='" & SqlTxt(Trim(Ecode(Index).Text)) & "'", MisCon, 1, 1)
+                RstRslt.Open("Select Eepon,Eonoma From Ergaz Where Ccode='" & SqlTxt(Trim(Ccode.Text)) & "' And Ecode='" & SqlTxt(Trim(Ecode(Index).Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then
                     Eepon(Index).Text = Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value)
                 Else
@@ -334,7 +334,7 @@ Public Class PrtBebEisf
         If Ycodes(2) <> New String("*", 4) Then Sql = Sql & " And Eypo Like '" & SqlTxt(Trim(Ycodes(2))) & "'"
         Sql = Sql & " Order By Ergaz.Eepon"
         If Trim(ScrStr) <> "" Then
-            RstRslt.Open(Sql, MisCon, 3, 1)
+            RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt.RecordCount > 0 Then
                 RstRslt.MoveFirst()
                 Dim n As Integer = 1

@@ -108,7 +108,7 @@ Public Class PrtCodErg
 		
         ' An employee counts as active when Dapol is blank or its year-month is not before the
         ' month of Sdate. Quotes in Scomp are doubled so the literal stays valid.
-        RstRslt.Open("Select Eepon,Eonoma,Eafm,Eamk,Eemail From Ergaz Inner Join ErgRest On Ergaz.Ccode=ErgRest.Ccode And Ergaz.Ecode=ErgRest.Ecode Where Ergaz.Ccode='" & Replace(Scomp, "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) Order By Eepon", MisCon, 1, 1)
+        RstRslt.Open("Select Eepon,Eonoma,Eafm,Eamk,Eemail From Ergaz Inner Join ErgRest On Ergaz.Ccode=ErgRest.Ccode And Ergaz.Ecode=ErgRest.Ecode Where Ergaz.Ccode='" & Replace(Scomp, "'", "''") & "' And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) Order By Eepon", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 		If RstRslt.RecordCount > 0 Then
 			RstRslt.MoveFirst()
             PrnLine.MdiParent = Main

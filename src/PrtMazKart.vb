@@ -26,7 +26,7 @@ Public Class PrtMazKart
         End If
         ' Single quotes are doubled so the code stays one SQL string literal. An unknown code
         ' clears both Ccode and Cepon.
-        Rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, 1, 1)
+        Rs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rs.RecordCount > 0 Then
             Cepon.Text = Rs.Fields(0).Value
         Else

@@ -37,7 +37,7 @@ Partial Class PrtMazYEKA
         End Select
         ' Static cursor (3) and read-only lock (1): a static cursor gives a real RecordCount
         ' rather than -1, and the test below depends on it.
-        RstRslt.Open(Sql, Lbmodule.MisCon, 3, 1)
+        RstRslt.Open(Sql, Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             XYER.MdiParent = Main
             XYER.Show()

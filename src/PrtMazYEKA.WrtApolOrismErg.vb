@@ -30,7 +30,7 @@ Partial Public Class PrtMazYEKA
         Sql = "Select Ccode,Ecode From Ergaz Where Eorism=1 And Eoikodom=0 And EypalOrom<=2 And Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Exists (Select Ccode From ErgDates Where Dapol>='" & Replace(DtAx(0), "'", "''") & "' And Dapol<='" & Replace(DtAx(1), "'", "''") & "' And ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode) Order By Eepon"
         ' The ADO cursor type 3 (static) and lock type 1 (read-only) make RecordCount return a
         ' real count, which the next line depends on.
-        RstRslt.Open(Sql, MisCon, 3, 1)
+        RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 
         If RstRslt.RecordCount > 0 Then
 
@@ -65,7 +65,7 @@ Partial Public Class PrtMazYEKA
                     ' columns after it are addressed from the end: Count-1 is Yafm, Count-13 is
                     ' Pros, Count-14 is Apox, Count-51 is Symv and Count-52 is Lmemo. Adding or
                     ' moving any listed column shifts every Count-n index below.
-                    MyRecSt(0).Open("Select ErgRest.*,Company.Lmemo,(Select Top 1 SymvDat From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Symv,Ypo.OaedCode,Ypo.SepeCode,Ypo.KoinCode,EcalcType,Eorism,EamoibTekm,Efull,Eplhres,Phmeres,Eweek,EypalOrom,EaaAlod,EdtAlod,EkadEid,EkladProyp,EgenProyp,Ethl1,Etk,Eodos,Earithm,EaaAnhl,Eamk,EariMhtr,Etekna,Eoikokat,Eepon,Eonoma+Eonoma1,EeponPat,EonomPat,EeponMht,EonomMht,EtoposGen,EhmgenDt,Egenos,Etaft,Eafm,(Select Top 1 Dapol From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Apox,(Select Top 1 Dpros From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Pros,Orario.Odial,Orario.Oores,Ypo.Ypar,Ypo.YkadEfor,CkadEfor,CergOrg,CikaCode,CikaPass,Lepon,Lodos,Lafm,Yafm From (((ErgRest Inner Join Ergaz On ErgRest.Ccode=Ergaz.Ccode And ErgRest.Ecode=Ergaz.Ecode) Inner Join Company On ErgRest.Ccode=Company.Ccode) Inner Join Ypo On Ergaz.Ccode=Ypo.Ccode And Ergaz.Eypo=Ypo.Ycode) Inner Join Orario On Ergaz.Eorario=Orario.Ocode Where ErgRest.Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And ErgRest.Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "'", MisCon, 3, 1)
+                    MyRecSt(0).Open("Select ErgRest.*,Company.Lmemo,(Select Top 1 SymvDat From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Symv,Ypo.OaedCode,Ypo.SepeCode,Ypo.KoinCode,EcalcType,Eorism,EamoibTekm,Efull,Eplhres,Phmeres,Eweek,EypalOrom,EaaAlod,EdtAlod,EkadEid,EkladProyp,EgenProyp,Ethl1,Etk,Eodos,Earithm,EaaAnhl,Eamk,EariMhtr,Etekna,Eoikokat,Eepon,Eonoma+Eonoma1,EeponPat,EonomPat,EeponMht,EonomMht,EtoposGen,EhmgenDt,Egenos,Etaft,Eafm,(Select Top 1 Dapol From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Apox,(Select Top 1 Dpros From ErgDates Where ErgDates.Ccode=ErgRest.Ccode And ErgDates.Ecode=ErgRest.Ecode Order By Dpros Desc) As Pros,Orario.Odial,Orario.Oores,Ypo.Ypar,Ypo.YkadEfor,CkadEfor,CergOrg,CikaCode,CikaPass,Lepon,Lodos,Lafm,Yafm From (((ErgRest Inner Join Ergaz On ErgRest.Ccode=Ergaz.Ccode And ErgRest.Ecode=Ergaz.Ecode) Inner Join Company On ErgRest.Ccode=Company.Ccode) Inner Join Ypo On Ergaz.Ccode=Ypo.Ccode And Ergaz.Eypo=Ypo.Ycode) Inner Join Orario On Ergaz.Eorario=Orario.Ocode Where ErgRest.Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And ErgRest.Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 
                     With MyRecSt(0)
                         If .RecordCount > 0 Then
@@ -587,7 +587,7 @@ Partial Public Class PrtMazYEKA
 
                             ' Ergaz is reopened as a whole row because GetApodoxes takes the
                             ' recordset itself. Fields(58) is another positional column of Ergaz.
-                            MyRecSt(1).Open("Select * From Ergaz Where Ccode='" & Replace(Trim(.Fields(0).Value), "'", "''") & "' And Ecode='" & Replace(Trim(.Fields(1).Value), "'", "''") & "'", MisCon, 3, 1)
+                            MyRecSt(1).Open("Select * From Ergaz Where Ccode='" & Replace(Trim(.Fields(0).Value), "'", "''") & "' And Ecode='" & Replace(Trim(.Fields(1).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                             If MyRecSt(1).RecordCount > 0 Then
                                 Lbprog.GetApodoxes(MyRecSt(1), Year(Sdate), 0, Month(Sdate), 0, MyRecSt(1).Fields(58).Value, "", "", 0, 0, 0, "", "", MyYr)
                             End If

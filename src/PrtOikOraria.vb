@@ -138,7 +138,7 @@ Public Class PrtOikOraria
     Private Sub Ccode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ccode.Leave
         Dim rstTmp As New Recordset
         If Trim(Ccode.Text) = "" Then Cepon0.Text = "" : Exit Sub
-        rstTmp.Open("Select Cepon From Company Where Ccode='" & SqlStr(Trim(Ccode.Text)) & "'", MisCon, 1, 1)
+        rstTmp.Open("Select Cepon From Company Where Ccode='" & SqlStr(Trim(Ccode.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If rstTmp.RecordCount > 0 Then
             Cepon0.Text = rstTmp.Fields(0).Value
         Else

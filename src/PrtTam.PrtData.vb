@@ -343,7 +343,7 @@ Partial Public Class PrtTam
         ' a "1" adds that company's code to the filter.
         If CompStr <> "" Then
             SqlComp = " And ("
-            Rs.Open("Select Ccode From Company Order By Cepon", MisCon, 3, 1)
+            Rs.Open("Select Ccode From Company Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If Rs.RecordCount > 0 Then
                 Rs.MoveFirst()
                 KK = 1
@@ -362,7 +362,7 @@ Partial Public Class PrtTam
             SqlErg = " And ("
             ' Character positions in ErgStr match the employees of the first company code only, in
             ' Eepon order.
-            Rs.Open("Select Ecode From Ergaz Where Ccode='" & Replace(Trim(Ccode(0).Text), "'", "''") & "' Order By Eepon", MisCon, 3, 1)
+            Rs.Open("Select Ecode From Ergaz Where Ccode='" & Replace(Trim(Ccode(0).Text), "'", "''") & "' Order By Eepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If Rs.RecordCount > 0 Then
                 Rs.MoveFirst()
                 KK = 1
@@ -514,7 +514,7 @@ Partial Public Class PrtTam
             If T(2) <> StrDup(4, "*") Then Sql = Sql & " And Tcode Like '" & Replace(T(2), "'", "''") & "'"
         End If
         Sql = Sql & " Order By Tper"
-        Rs.Open(Sql, MisCon, 3, 1)
+        Rs.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rs.RecordCount > 0 Then
             Rs.MoveFirst()
             I = 0
@@ -559,7 +559,7 @@ Partial Public Class PrtTam
             ' Each character of TamStr matches one fund code with prefix 10, in this ordering. For
             ' example "0101" selects the second and fourth codes, so the ordering must match the
             ' one TamStr was built against.
-            Rs2.Open("Select Ccode From Codes Where Left(Ccode,2)='10' Order By Left(Cline," & Codes(10).FldLen(0) & ")", MisCon, 3, 1)
+            Rs2.Open("Select Ccode From Codes Where Left(Ccode,2)='10' Order By Left(Cline," & Codes(10).FldLen(0) & ")", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If Rs2.RecordCount > 0 Then
                 Rs2.MoveFirst()
                 Dim Tmf As Integer = 1

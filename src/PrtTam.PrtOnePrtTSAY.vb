@@ -251,7 +251,7 @@ Partial Public Class PrtTam
 
         'Kanei kataxorisi catsay kai password meta apo elegxo arxeioy
 
-        RsTmp.Open("Select CtsayCode,CtsayPass From Company Where Ccode='" & Replace(Trim(Ccode(0).Text), "'", "''") & "'", MisCon, 3, 1)
+        RsTmp.Open("Select CtsayCode,CtsayPass From Company Where Ccode='" & Replace(Trim(Ccode(0).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RsTmp.RecordCount > 0 Then
             TsayCode = RsTmp.Fields(0).Value
             TsayPass = RsTmp.Fields(1).Value
@@ -283,7 +283,7 @@ Partial Public Class PrtTam
                ") And Kins.Ketos=" & Val(Etos.Text) & " And Kins.Kmonth=" & Val(Mon(0).Text) &
                " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod"
 
-        RsTmp.Open(Sql, MisCon, 3, 1)
+        RsTmp.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RsTmp.RecordCount > 0 Then
             RsTmp.MoveFirst()
             Do

@@ -69,7 +69,7 @@ Partial Public Class PrtTam
             ' If any Kins row with Kapod=5 exists for the same Ccode, Ecode, year and month, the
             ' reason is A; otherwise it is P. Quotes are doubled in the keys so they stay inside
             ' the SQL literals.
-            Rslt.Open("Select Count(*) From Kins Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Kapod=5 And Ketos=" & RstRslt.Fields(2).Value & " And Kmonth=" & RstRslt.Fields(3).Value, MisCon, 3, 1)
+            Rslt.Open("Select Count(*) From Kins Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Kapod=5 And Ketos=" & RstRslt.Fields(2).Value & " And Kmonth=" & RstRslt.Fields(3).Value, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If Rslt.Fields(0).Value <> 0 Then
                 PrintLine(1, "<EmplTerminationReason>A</EmplTerminationReason>")
             Else

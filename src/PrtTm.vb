@@ -81,7 +81,7 @@ Public Class PrtTm
                 If Trim(TmCod(Index).Text) = "" Then
                     TmPer(Index).Text = ""
                 Else
-                    RstRslt.Open("Select TmPer From Tmima Where Ccode='" & SqlStr(Trim(Ccode.Text)) & "' And TmCod='" & SqlStr(Trim(TmCod(Index).Text)) & "'", MisCon, 1, 1)
+                    RstRslt.Open("Select TmPer From Tmima Where Ccode='" & SqlStr(Trim(Ccode.Text)) & "' And TmCod='" & SqlStr(Trim(TmCod(Index).Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If RstRslt.RecordCount > 0 Then
                         TmPer(Index).Text = RstRslt.Fields(0).Value
                     Else
@@ -259,13 +259,13 @@ Public Class PrtTm
         Code(2) = TmCod(2).Text
         Call FixOria(Code(0), Code(1), Code(2), 4)
         Call FixTop(AutoNo, XeirNo, More, Titles, Dats)
-        RstEtr.Open("Select Cepon,CeidComp,Codos,Cpolh,Ctk,Cthlef From Company Where Ccode='" & SqlStr(Ccode.Text) & "'", MisCon, 1, 1)
+        RstEtr.Open("Select Cepon,CeidComp,Codos,Cpolh,Ctk,Cthlef From Company Where Ccode='" & SqlStr(Ccode.Text) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstEtr.RecordCount > 0 Then
             Query = "Select TmCod,TmAuto,TmaOra1,TmaOra2,TmaOra3,TmaOra4,TmaOra5,TmeOra1,TmeOra2,TmeOra3,TmeOra4,TmeOra5 From Tmima Where TmEnerg=1 And Ccode='" & SqlStr(Trim(Ccode.Text)) & "' And TmCod>='" & SqlStr(Code(0)) & "' And TmCod<='" & SqlStr(Code(1)) & "'"
             If Code(2) <> New String("*", 4) Then
                 Query = Query & " And TmCod Like '" & SqlStr(Trim(Code(2))) & "'"
             End If
-            RstRslt.Open(Query, MisCon, 1, 1)
+            RstRslt.Open(Query, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt.RecordCount > 0 Then
                 Prt.MdiParent = Main
                 Prt.Show()
@@ -437,12 +437,12 @@ PrtExit:
         '
         For I = 0 To 99 : Call Kyl2(I).Initialize() : Kyl2(I).Ergaz = "" : Kyl2(I).Eprg(0) = "" : Kyl2(I).Eprg(1) = "" : Next
         'Find Ergazomenoy
-        RstEtr.Open("Select TmimaDet.Ecode,Ergaz.Eepon,Ergaz.Eonoma From TmimaDet Inner Join Ergaz On TmimaDet.Ccode=Ergaz.Ccode And TmimaDet.Ecode=Ergaz.Ecode Where TmimaDet.Ccode='" & SqlStr(Ccode.Text) & "' And TmimaDet.TmCod='" & SqlStr(RstRslt.Fields(0).Value) & "'", MisCon, 1, 1)
+        RstEtr.Open("Select TmimaDet.Ecode,Ergaz.Eepon,Ergaz.Eonoma From TmimaDet Inner Join Ergaz On TmimaDet.Ccode=Ergaz.Ccode And TmimaDet.Ecode=Ergaz.Ecode Where TmimaDet.Ccode='" & SqlStr(Ccode.Text) & "' And TmimaDet.TmCod='" & SqlStr(RstRslt.Fields(0).Value) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstEtr.RecordCount > 0 Then
             ErgNo = 0
             RstEtr.MoveFirst()
             Do
-                KylRslt.Open("Select * From Kyliom2 Where Ccode='" & SqlStr(Ccode.Text) & "' And TmCod='" & SqlStr(RstRslt.Fields(0).Value) & "' And Ecode='" & SqlStr(RstEtr.Fields(0).Value) & "' And Kyear=" & Val(Etos.Text), MisCon, 1, 1)
+                KylRslt.Open("Select * From Kyliom2 Where Ccode='" & SqlStr(Ccode.Text) & "' And TmCod='" & SqlStr(RstRslt.Fields(0).Value) & "' And Ecode='" & SqlStr(RstEtr.Fields(0).Value) & "' And Kyear=" & Val(Etos.Text), MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If KylRslt.RecordCount > 0 Then
                     ' The name is cut to 38 characters here and to 35 when printed.
                     Kyl2(ErgNo).Ergaz = Mid(Trim(RstEtr.Fields(1).Value) & " " & Trim(RstEtr.Fields(2).Value), 1, 38) & " "

@@ -36,7 +36,7 @@ Partial Public Class PrtYearAnal
                     Exit Select
                 End If
 
-                Rstr.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, 1, 1)
+                Rstr.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
                 If Rstr.RecordCount > 0 Then
                     Cepon(Index).Text = Rstr.Fields(0).Value
@@ -68,7 +68,7 @@ Partial Public Class PrtYearAnal
 
                 ' The branch lookup uses the company code with the same index. FixAll enables the
                 ' branch fields only when one company is selected.
-                Rstr.Open("Select Yaddr From Ypo Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "' And Ycode='" & Replace(Trim(Ycode(Index).Text), "'", "''") & "'", MisCon, 1, 1)
+                Rstr.Open("Select Yaddr From Ypo Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "' And Ycode='" & Replace(Trim(Ycode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
                 If Rstr.RecordCount > 0 Then
                     Yaddr(Index).Text = Rstr.Fields(0).Value
@@ -386,7 +386,7 @@ Partial Public Class PrtYearAnal
 
         ' Cursor type 3 is a static ADO cursor. RecordCount and the MovePrevious/MoveLast calls in
         ' PrtErg rely on it, and a forward-only cursor would not give them.
-        RstRslt.Open(Tit2, MisCon, 3, 1)
+        RstRslt.Open(Tit2, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 
         If RstRslt.RecordCount > 0 Then
 

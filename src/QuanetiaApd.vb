@@ -44,7 +44,7 @@ Public Class QuanetiaApd
         Else
             ' Cursor type 1 (keyset) makes RecordCount known. Single quotes are doubled to keep
             ' the code inside the SQL literal. An unknown code clears both the code and the name.
-            RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", misCon, 1, 1)
+            RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", misCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt.RecordCount > 0 Then
                 Cepon.Text = RstRslt.Fields(0).Value
             Else
@@ -212,7 +212,7 @@ Public Class QuanetiaApd
         s = s & " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod"
         ' Cursor type 3 (static) and lock type 1 (read-only) give a real RecordCount and allow the
         ' MoveFirst and MoveLast calls that follow.
-        Rslt.Open(s, misCon, 3, 1)
+        Rslt.Open(s, misCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             Prt.MdiParent = Main
             Prt.Show()
@@ -311,7 +311,7 @@ lab2:
             & "Where Kins.Kapod In (0,1,2,3,6) And Kins.Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Kins.Ketos=" & Val(Etos.Text) _
             & " And Kins.Kmonth>=" & Val(Mon(0).Text) & " And Kins.Kmonth<=" & Val(Mon(1).Text)
         s = s & " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod"
-        Rslt.Open(s, misCon, 3, 1)
+        Rslt.Open(s, misCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             Prt.MdiParent = Main
             Prt.Show()
@@ -923,7 +923,7 @@ lab10:
             & "Where Kins.Kapod In (0,1,2,3,4,6) And Kins.Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Kins.Ketos=" & Val(Etos.Text) _
             & " And Kins.Kmonth>=" & Val(Mon(0).Text) & " And Kins.Kmonth<=" & Val(Mon(1).Text)
         s = s & " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod"
-        Rslt.Open(s, misCon, 3, 1)
+        Rslt.Open(s, misCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             Sums(0) = 0
             Sums(1) = 0

@@ -36,7 +36,7 @@ Partial Public Class RepYpDt
         Else
             ' Quotes are doubled to keep the code inside the SQL literal. Options 1, 1 open a
             ' keyset, read-only cursor, so RecordCount holds the real count.
-            Rs.Open("Select Fper,Ffile From RepFilt Where Fcode='" & Replace(Fcode.Text, "'", "''") & "'", MisCon, 1, 1)
+            Rs.Open("Select Fper,Ffile From RepFilt Where Fcode='" & Replace(Fcode.Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rs.RecordCount > 0 Then
                 ' A code defined for a different report file than the selected one is cleared
                 ' along with its description.
@@ -57,7 +57,7 @@ Partial Public Class RepYpDt
         If Trim(Fcode.Text) = "" Then
             Flekt.Text = ""
         Else
-            Rs.Open("Select Pper,Pfile From RepPars Where Pcode='" & Replace(Fcode.Text, "'", "''") & "'", MisCon, 1, 1)
+            Rs.Open("Select Pper,Pfile From RepPars Where Pcode='" & Replace(Fcode.Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rs.RecordCount > 0 Then
                 If Rs.Fields(1).Value = Rfile.SelectedIndex Then
                     Flekt.Text = Rs.Fields(0).Value

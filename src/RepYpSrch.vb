@@ -107,9 +107,9 @@ Partial Public Class RepYpSrch
         If Reload Then
             AdoRslt.Close()
             If Index = 0 Then
-                AdoRslt.Open("Select * From Rep Order By Rcode", MisCon, 3, 1)
+                AdoRslt.Open("Select * From Rep Order By Rcode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             Else
-                AdoRslt.Open("Select * From Rep Order By Rper", MisCon, 3, 1)
+                AdoRslt.Open("Select * From Rep Order By Rper", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             End If
             SrchTxt.Text = ""
             ' After an edit or delete the page is redrawn starting from the row that was selected,
@@ -239,12 +239,12 @@ L0:     'Empty Recordset
             Index = IdxComp.SelectedIndex
             AdoRslt.Close()
             If Index = 0 Then
-                AdoRslt.Open("Select * From Rep Order By Rcode", MisCon, 3, 1)
+                AdoRslt.Open("Select * From Rep Order By Rcode", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                 Lbl(0).Text = "Κωδικός:"
                 ' Code searches are limited to 5 characters and description searches to 10.
                 SrchTxt.MaxLength = 5
             Else
-                AdoRslt.Open("Select * From Rep Order By Rper", MisCon, 3, 1)
+                AdoRslt.Open("Select * From Rep Order By Rper", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                 Lbl(0).Text = "Περιγραφή:"
                 SrchTxt.MaxLength = 10
             End If

@@ -89,7 +89,7 @@ Partial Public Class YpoEsoSrch
             ' Quotes in the company code are doubled so the value stays inside the SQL literal.
             ' Cursor type 3 (adOpenStatic) provides the bookmarks and MovePrevious that paging
             ' needs.
-            AdoRslt.Open("Select Ypo.*,Rtrim(Company.Cepon) + ' ' + Rtrim(Company.Conoma) From Ypo Inner Join Company On Ypo.Ccode = Company.Ccode Where Ypo.Ccode='" & Replace(MisEsoDt.Ccode2.Text, "'", "''") & "' Order By Ypo.Ccode,Ypo.Ycode", EsoCon, 3, 2)
+            AdoRslt.Open("Select Ypo.*,Rtrim(Company.Cepon) + ' ' + Rtrim(Company.Conoma) From Ypo Inner Join Company On Ypo.Ccode = Company.Ccode Where Ypo.Ccode='" & Replace(MisEsoDt.Ccode2.Text, "'", "''") & "' Order By Ypo.Ccode,Ypo.Ycode", EsoCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             Call FixGrd()
         End If
         Reload = True

@@ -61,7 +61,7 @@ Public Class Ypoxr
                     Cepon.Item(Index).Text = "" : Exit Sub
                 End If
                 ' Read-only keyset cursor, so RecordCount is available.
-                Rst1.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Item(Index).Text), "'", "''") & "'", MisCon, 1, 1)
+                Rst1.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Item(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Rst1.RecordCount > 0 Then
                     Cepon.Item(Index).Text = Rst1.Fields(0).Value
                 Else
@@ -219,7 +219,7 @@ Public Class Ypoxr
             ' When both range ends hold the same code, the selection is ignored. SqlStr stays "("
             ' and is cleared below.
             If Ccode.Item(0).Text <> Ccode.Item(1).Text Or Ccode.Item(0).Text = "" Then
-                RstRslt.Open("Select Ccode From Company Order By Cepon", MisCon, 3, 1)
+                RstRslt.Open("Select Ccode From Company Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then
                     RstRslt.MoveFirst()
                     Dim I As Integer = 1
@@ -306,7 +306,7 @@ Public Class Ypoxr
         Rsql = Rsql & " Order By Company.Cepon"
         ' Cursor type 3 is static, which supports RecordCount, MovePrevious and MoveLast as used
         ' by PrtOne_PrtAnal.
-        RstRslt.Open(Rsql, MisCon, 3, 1)
+        RstRslt.Open(Rsql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             EidTam(0) = ""
             EidTam(1) = ""
@@ -589,7 +589,7 @@ Public Class Ypoxr
         For J As Byte = 0 To 1
             For N As Byte = 0 To 4
                 If EidTam(N) <> "" And (Sums(J, N) <> 0 Or J = 0) Then
-                    Rst1.Open("Select Cline From Codes Where Ccode='10" & EidTam(N) & "'", MisCon, 3, 1)
+                    Rst1.Open("Select Cline From Codes Where Ccode='10" & EidTam(N) & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rst1.RecordCount > 0 Then
                         StrD = Trim(Microsoft.VisualBasic.Mid(Rst1.Fields(0).Value, Codes(10).FldStart(0), Codes(10).FldLen(0) - 2))
                         If J = 1 Then StrD = StrD & " TEKA"
@@ -735,7 +735,7 @@ Public Class Ypoxr
              " And Kins.Kmonth=12 And Kins.Kapod=2))"
         If SqlStr <> "" Then Rsql = Rsql & " And " & SqlStr
         Rsql = Rsql & " Order By Company.Cepon"
-        RstRslt.Open(Rsql, MisCon, 3, 1)
+        RstRslt.Open(Rsql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             ADiaf(0, 0) = 0 : ADiaf(0, 1) = 0 : ADiaf(0, 2) = 0
             ADiaf(0, 3) = 0 : ADiaf(0, 4) = 0
@@ -1030,7 +1030,7 @@ Public Class Ypoxr
         Dim XE1 As Short, XE0 As Short
         Dim EidStr As String
         EidStr = ""
-        RstRslt.Open("Select Cepon From Company Order By Cepon", MisCon, 3, 1)
+        RstRslt.Open("Select Cepon From Company Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
             Do

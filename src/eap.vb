@@ -62,7 +62,7 @@ Public Class Eap
             ' Quotes are doubled to keep the code inside the SQL literal. Cursor type 1 (keyset)
             ' with lock type 1 (read-only) gives a usable RecordCount, which the test below relies
             ' on.
-            Rslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", Lbmodule.MisCon, 1, 1)
+            Rslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rslt.RecordCount > 0 Then
                 Cepon.Text = Rslt.Fields(0).Value
             Else
@@ -261,7 +261,7 @@ Public Class Eap
         ' Fields 0 to 19 are read by position here, in InitVal and in WrtOne, so the column order
         ' must stay as listed. Ordering by Ecode then Kapod keeps each employee's rows together,
         ' which the change test in the loop depends on.
-        Rslt.Open("Select Kins.Ecode,Kapod,Eepon,Eonoma,EariMhtr,Eafm,Eamk,Etaft,Emk,Ethl1," & "Eemail,EtrapLog,Eplhres,Cid,AmKae,Ekat,Ebathmos,Ebic,Esymb,AmCode From ((Kins Inner Join Ergaz On Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode) Inner Join ErgRest On Kins.Ccode=ErgRest.Ccode And Kins.Ecode=ErgRest.Ecode) Inner Join CompRest On Kins.Ccode=CompRest.Ccode Where Kins.Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Ketos=" & Val(Etos.Text) & " And Kmonth=" & Val(Mon.Text) & " And Kapod In (0,4,5,6,8) Order By Kins.Ecode,Kapod", Lbmodule.MisCon, 1, 1)
+        Rslt.Open("Select Kins.Ecode,Kapod,Eepon,Eonoma,EariMhtr,Eafm,Eamk,Etaft,Emk,Ethl1," & "Eemail,EtrapLog,Eplhres,Cid,AmKae,Ekat,Ebathmos,Ebic,Esymb,AmCode From ((Kins Inner Join Ergaz On Kins.Ccode=Ergaz.Ccode And Kins.Ecode=Ergaz.Ecode) Inner Join ErgRest On Kins.Ccode=ErgRest.Ccode And Kins.Ecode=ErgRest.Ecode) Inner Join CompRest On Kins.Ccode=CompRest.Ccode Where Kins.Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "' And Ketos=" & Val(Etos.Text) & " And Kmonth=" & Val(Mon.Text) & " And Kapod In (0,4,5,6,8) Order By Kins.Ecode,Kapod", Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             Rslt.MoveFirst()
             Erg = Trim(Rslt.Fields(0).Value)
@@ -303,7 +303,7 @@ Public Class Eap
                             ' Up to five KepidCod codes map through Epi to slots 31-35. Those
                             ' slots keep their values for later rows of the same employee until
                             ' InitVal clears them.
-                            EpiRslt.Open("Select EpKae,EpCod From Epi Where EpCode='" & Replace(Kin.KepidCod(i), "'", "''") & "'", Lbmodule.MisCon, 1, 1)
+                            EpiRslt.Open("Select EpKae,EpCod From Epi Where EpCode='" & Replace(Kin.KepidCod(i), "'", "''") & "'", Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                             If EpiRslt.RecordCount > 0 Then
                                 Kae(i + 31) = EpiRslt.Fields(0).Value
                                 KaeCod(i + 31) = EpiRslt.Fields(1).Value
@@ -467,7 +467,7 @@ EndOfProc:
                     ' Across the employee's rows, KrPoso(i,0) gathers what later feeds the
                     ' deduction total and KrPoso(i,1) what feeds employerTax. KrKae and KrCode
                     ' take the values found for the latest row's Tam code.
-                    TamRslt.Open("Select KrKae,KrCode From Tam Where Tcode='" & Replace(Kin.KtamCod(i), "'", "''") & "'", Lbmodule.MisCon, 1, 1)
+                    TamRslt.Open("Select KrKae,KrCode From Tam Where Tcode='" & Replace(Kin.KtamCod(i), "'", "''") & "'", Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If TamRslt.RecordCount > 0 Then
                         KrKae(i) = TamRslt.Fields(0).Value
                         KrCode(i) = TamRslt.Fields(1).Value

@@ -10,6 +10,7 @@ Namespace ADODB
 
     Public Enum LockTypeEnum
         adLockReadOnly = 1
+        adLockPessimistic = 2
         adLockOptimistic = 3
     End Enum
 
