@@ -160,7 +160,7 @@ Partial Public Class CheckDB
         Exit Sub
 CheckErr:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
-        If BackCon.State <> 0 Then BackCon.Close()
+        If BackCon.State <> ADODB.ObjectStateEnum.adStateClosed Then BackCon.Close()
         ProgBar.Value = 0
         On Error GoTo 0
     End Sub

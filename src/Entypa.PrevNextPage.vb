@@ -346,7 +346,7 @@ Err_:
                         ' For pages 3 and up, the bookmark is kept at RecNos(Pages - 3). A zero
                         ' there means none was stored, and RstRslt3 stays where it is; so does a
                         ' closed RstRslt3, which each of pages 3 to 6 opens and closes itself.
-                        If RecNos(Pages - 3) <> 0 And RstRslt3.State = 1 Then
+                        If RecNos(Pages - 3) <> 0 And RstRslt3.State = ADODB.ObjectStateEnum.adStateOpen Then
                             RstRslt3.Bookmark = RecNos(Pages - 3)
                         End If
                     End If
@@ -462,7 +462,7 @@ Err_:
                     If Pages = 3 Then
                         ' State 1 is adStateOpen. RstRslt3 is only rewound when it is open, as the
                         ' first of pages 3 to 6 is entered.
-                        If RstRslt3.State = 1 Then
+                        If RstRslt3.State = ADODB.ObjectStateEnum.adStateOpen Then
                             RstRslt3.MoveFirst()
                         End If
                     End If

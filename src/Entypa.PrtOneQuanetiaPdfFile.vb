@@ -278,7 +278,7 @@ Partial Public Class Entypa
             ' but places no image on it.
             Pages = 3
             While Pages <= 6
-                If Pages = 3 Then If RstRslt3.State = 1 Then RstRslt3.MoveFirst()
+                If Pages = 3 Then If RstRslt3.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt3.MoveFirst()
                 Pdf.DefaultPageSize = -(Pdf.DefaultPageSize = TxPageSize.PageSize_A3)
                 PdfPage = PdfPage + 1 : Pdf.AddPage(PdfPage) : Pdf.ReleaseBMPHandle = False
                 ShowEntypo()

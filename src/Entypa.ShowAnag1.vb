@@ -26,7 +26,7 @@ Partial Public Class Entypa
 
         ' State 1 means the recordset is open, and opening it again without closing raises an
         ' error.
-        If RstRslt2.State = 1 Then RstRslt2.Close()
+        If RstRslt2.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt2.Close()
         ' Single quotes are doubled so the code stays inside the SQL literal. The correlated count
         ' becomes the last column, which is drawn further down. A keyset cursor (1) gives a real
         ' RecordCount, where a forward-only cursor would report -1.

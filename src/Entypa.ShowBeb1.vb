@@ -23,7 +23,7 @@ Partial Public Class Entypa
         VScroll.Value = 0
 
         '------------Εταιρια-------------------------------------------------------------
-        If RstRslt2.State = 1 Then RstRslt2.Close()
+        If RstRslt2.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt2.Close()
 
         RstRslt2.Open("Select Company.*,(Select Count(*) From Ypo Where Ypo.Ccode=Company.Ccode And Yenerg=1) From Company Where Ccode='" & Replace(Trim(Mid(Lrec, 1, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 

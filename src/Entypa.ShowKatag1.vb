@@ -22,7 +22,7 @@ Partial Public Class Entypa
         VScroll.Minimum = 0
         VScroll.Value = 0
         ' State 1 is adStateOpen. Opening a recordset that is still open raises an error.
-        If RstRslt2.State = 1 Then RstRslt2.Close()
+        If RstRslt2.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt2.Close()
         ' The last column counts the company's Ypo rows with Yenerg=1 and is read by position as
         ' Fields.Count - 1. Quotes in the key are doubled to keep the SQL literal intact.
         RstRslt2.Open("Select Company.*,(Select Count(*) From Ypo Where Ypo.Ccode=Company.Ccode And Yenerg=1) From Company Where Ccode='" & Replace(Trim(Mid(Lrec, 1, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)

@@ -131,7 +131,7 @@ SepEnd:
     End Sub
 
     Private Sub LoadKins()
-        If KinRslt.State = 1 Then KinRslt.Close()
+        If KinRslt.State = ADODB.ObjectStateEnum.adStateOpen Then KinRslt.Close()
         ' Year comes from Etos. The company code is characters 1 to 10 of Gcode(11) and the
         ' employee code is characters 11 to 20, with quotes doubled. Cursor type 3 (static) and
         ' lock type 1 (read-only) give a RecordCount and bookmarks.

@@ -41,7 +41,7 @@ Public Class IntAnebol
                 Delay(3)
             End If
         End If
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing : Call MyBase.Dispose()
     End Sub
 

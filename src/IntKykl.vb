@@ -51,7 +51,7 @@ Public Class IntKykl
             End If
         End If
 
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         MyBase.Dispose()
     End Sub

@@ -37,7 +37,7 @@ Friend Class InterAnagMer
             End If
         End If
         ' State 1 is adStateOpen.
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Me.Dispose()
     End Sub

@@ -142,7 +142,7 @@ Partial Public Class InterAnagPros
                 Delay(3)
             End If
         End If
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Erslt = Nothing
 

@@ -68,7 +68,7 @@ Partial Friend Class InterCovid
                 End If
 			End If
 		End If
-		If Rslt.State = 1 Then Rslt.Close()
+		If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
 		Rslt = Nothing
 		Me.Dispose()
 	End Sub

@@ -41,7 +41,7 @@ Public Class InterFrstEn
             End If
         End If
         ' A State of 1 means the recordset is open. Only an open recordset is closed.
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Call Me.Dispose()
     End Sub

@@ -149,7 +149,7 @@ Imports Norneto.Lbmodule
             End If
         End If
         ' State 1 is adStateOpen; Close is called only on an open recordset.
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         MyBase.Dispose()
     End Sub

@@ -59,7 +59,7 @@ Public Class InterMath
 				Delay(3)
 			End If
 		End If
-		If Rslt.State = 1 Then Rslt.Close()
+		If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
 		
 		Rslt = Nothing
 		Erslt = Nothing

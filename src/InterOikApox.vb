@@ -174,7 +174,7 @@ Partial Public Class InterOikApox
             End If
         End If
         ' State 1 is adStateOpen; closing a recordset that is not open raises an error.
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Erslt = Nothing
         MyBase.Dispose()

@@ -39,7 +39,7 @@ Public Class InterPractice2
                 Delay(3)
             End If
 		End If
-		If Rslt.State = 1 Then Rslt.Close()
+		If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
 		Rslt = Nothing
 		Erslt = Nothing
 		MyBase.Dispose()

@@ -30,7 +30,7 @@ Public Class InterSymplOrar
                 End If
             End If
         End If
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Me.Dispose()
     End Sub

@@ -44,7 +44,7 @@ Public Class InterSynErg
             End If
         End If
         '
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         MyBase.Dispose()
 Payend:

@@ -29,7 +29,7 @@ Friend Class InterTheorKat
                 Call Delay(3)
             End If
         End If
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Erslt = Nothing
         Me.Dispose()

@@ -39,7 +39,7 @@ Public Class InterYperor
                 Delay(3)
             End If
         End If
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Me.Dispose()
     End Sub

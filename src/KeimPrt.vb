@@ -464,7 +464,7 @@ L1:
 		If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
 		' 1 is the ADO open state. An error jumps here with the recordset possibly still open, and
 		' the next Open on it would fail.
-		If RstRslt.State = 1 Then
+		If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then
             RstRslt.Close()
 		End If
 		

@@ -17,7 +17,7 @@ Public Class KeimScr
 		
 		' Activated fires every time the form regains focus. An open recordset (state 1) means the
 		' query has already run for this form.
-		If RstRslt.State = 1 Then Exit Sub
+		If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then Exit Sub
 
 		Komvoi(0) = KeimPrt.Ecode(0).Text
 		Komvoi(1) = KeimPrt.Ecode(1).Text

@@ -109,7 +109,7 @@ Public Class KeimenaDt
 bye:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
         If InRec Then
-            If AdoRslt.State <> 0 Then AdoRslt.Close()
+            If AdoRslt.State <> ADODB.ObjectStateEnum.adStateClosed Then AdoRslt.Close()
             Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf Close))
             Exit Sub
         End If

@@ -98,7 +98,7 @@ Partial Public Class LbCompSrch
 100:    AdoRslt.Close() : AdoRslt = Nothing
         If Ergasia(0) <> 0 Then LbCompDt.Close()
         ' 1 is adStateOpen.
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
     End Sub
     Private Sub LbCompSrch_Activated(eventSender As Object, eventArgs As EventArgs) Handles Me.Activated
         If WindowState = FormWindowState.Minimized Then Exit Sub

@@ -235,7 +235,7 @@ ErrHand:
         End If
         FileClose(1)
 Telos:
-        If ErgRst.State <> 0 Then ErgRst.Close()
+        If ErgRst.State <> ADODB.ObjectStateEnum.adStateClosed Then ErgRst.Close()
         ErgRst = Nothing
         On Error GoTo 0
     End Sub

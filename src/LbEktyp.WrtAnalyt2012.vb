@@ -306,7 +306,7 @@ WrtErr:
         End If
 WrtEnd:
         FileClose(1)
-        If Sqlx.State <> 0 Then Sqlx.Close()
+        If Sqlx.State <> ADODB.ObjectStateEnum.adStateClosed Then Sqlx.Close()
         Sqlx = Nothing
         On Error GoTo 0
     End Sub

@@ -461,7 +461,7 @@ hditer:
         End If
 ex:
         FileClose(1)
-        If rsA.State <> 0 Then rsA.Close()
+        If rsA.State <> ADODB.ObjectStateEnum.adStateClosed Then rsA.Close()
         rsA = Nothing
         On Error GoTo 0
     End Sub

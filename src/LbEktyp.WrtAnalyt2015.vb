@@ -526,7 +526,7 @@ ErrHandl:
 Continue1:
 
 		FileClose(1)
-		If Cnt.State <> 0 Then Cnt.Close()
+		If Cnt.State <> ADODB.ObjectStateEnum.adStateClosed Then Cnt.Close()
 		Cnt = Nothing
 		On Error GoTo 0
 

@@ -261,7 +261,7 @@ leave:
         If HasFormBeenActivatedOnce = True Then Exit Sub
         ' When the connection is not open or AllOk is false, the activation is not marked as done,
         ' so a later activation tries again.
-        If MisCon.State <> 1 Or AllOk = False Then
+        If MisCon.State <> ADODB.ObjectStateEnum.adStateOpen Or AllOk = False Then
             SaveUserBut()
             Exit Sub
         End If

@@ -148,7 +148,7 @@ Public Class MisEsoDt
         If WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
         ' State 1 is the open state of an ADO connection. Without an open connection, the form
         ' closes.
-        If EsoCon.State <> 1 Then
+        If EsoCon.State <> ADODB.ObjectStateEnum.adStateOpen Then
             Call Exodos()
             Exit Sub
         End If

@@ -566,7 +566,7 @@ DbError:
 ErrClose:
         FileClose(1)
         ' State 1 is adStateOpen.
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         On Error GoTo 0
     End Sub
     Private Sub WrtTaktOne()
@@ -1007,7 +1007,7 @@ DbError:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
 ErrClose:
         FileClose(1)
-        If Rslt.State = 1 Then Rslt.Close()
+        If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         On Error GoTo 0
     End Sub
     Private Sub WrtEidSkOne()

@@ -122,8 +122,8 @@ EndHere:
         FileClose(1)
         ' State 1 means open; the detail recordset can still be open after an abort or an error
         ' inside the loop.
-        If Rslt(0).State = 1 Then Rslt(0).Close()
-        If RstRslt.State = 1 Then RstRslt.Close()
+        If Rslt(0).State = ADODB.ObjectStateEnum.adStateOpen Then Rslt(0).Close()
+        If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt.Close()
         Erase Rslt
         On Error GoTo 0
     End Sub

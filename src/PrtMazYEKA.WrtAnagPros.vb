@@ -1479,10 +1479,10 @@ ExitSub:
         ' File number 1 and RstDat(0) are released on every exit path, normal or error.
         FileClose(1)
 
-        If RstDat(0).State = 1 Then RstDat(0).Close()
+        If RstDat(0).State = ADODB.ObjectStateEnum.adStateOpen Then RstDat(0).Close()
 
 
-        If RstRslt.State = 1 Then RstRslt.Close()
+        If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt.Close()
 
         RstDat(0) = Nothing
 

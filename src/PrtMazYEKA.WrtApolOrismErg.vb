@@ -689,14 +689,14 @@ WrtApolOrismErxEx:
 
         ' A GoTo from inside the With block skips the Close above. This check closes the recordset
         ' only if it is still open (state 1).
-        If MyRecSt(0).State = 1 Then
+        If MyRecSt(0).State = ADODB.ObjectStateEnum.adStateOpen Then
             MyRecSt(0).Close()
         End If
 
-        If RstRslt.State = 1 Then
+        If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then
             RstRslt.Close()
         End If
-        If MyRecSt(1).State = 1 Then
+        If MyRecSt(1).State = ADODB.ObjectStateEnum.adStateOpen Then
             MyRecSt(1).Close()
         End If
         MyRecSt(1) = Nothing

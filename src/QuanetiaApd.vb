@@ -1129,7 +1129,7 @@ lab10:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
         On Error GoTo 0
         FileClose(1)
-        If Rslt.State <> 0 Then Rslt.Close()
+        If Rslt.State <> ADODB.ObjectStateEnum.adStateClosed Then Rslt.Close()
     End Sub
     Private Function PutFrstPg(ByRef Rslt As ADODB.Recordset, ByRef Sums() As Integer) As Boolean
         Dim s, r As String
