@@ -305,7 +305,7 @@ L0:
 			ErrMess(7, "", "", 0)
 			ErrFound = True
 		Else
-			MsgBox(Err.Number & " " & ErrorToString, 16 + 0, "ΠΡΟΣΟΧΗ !!!")
+			MsgBox(Err.Number & " " & ErrorToString, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!")
 		End If
 		Resume Next
 	End Sub

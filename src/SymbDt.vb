@@ -224,7 +224,7 @@ DbErr:
         If Err.Number = -2147217900 Then
             ErrMess(7, "", "", 0) : NoErr = True
         Else
-            MsgBox(Err.Number & " " & ErrorToString(), 16 + 0, "ΠΡΟΣΟΧΗ !!!")
+            MsgBox(Err.Number & " " & ErrorToString(), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!")
         End If
         Resume Next
     End Sub

@@ -53,7 +53,7 @@ L0:
             ErrMess(7)
             CallBack = True
         Else
-            MsgBox(CStr(Err.Number) & " " & ErrorToString(), 16 + 0, "ΠΡΟΣΟΧΗ !!!")
+            MsgBox(CStr(Err.Number) & " " & ErrorToString(), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "ΠΡΟΣΟΧΗ !!!")
         End If
         ' Resumes after the failed Execute. Control then drops to On Error GoTo 0 and the CallBack
         ' check, so only the error handled by ErrMess(7) keeps the form open.
