@@ -8,8 +8,6 @@ Namespace PDFBuilderX
     Public Enum TxPageSize
         PageSize_A4 = 1
         PageSize_A3 = 2
-        ps_A4 = 1
-        ps_A3 = 2
     End Enum
 
 End Namespace
