@@ -57,7 +57,7 @@ Namespace ADODB
         adVarWChar = 202
     End Enum
 
-    ' VB6 saw the type library's enum values unqualified; LbEktyp.PutOneSyn.vb still names these two so.
+    ' VB6 saw the type library's enum values unqualified; LbEktyp.PutOneSyn.vb and LbCalcMis.CalcAPI.vb name these two so.
     Public Module EnumValues
         Public Const adOpenKeyset As CursorTypeEnum = CursorTypeEnum.adOpenKeyset
         Public Const adLockReadOnly As LockTypeEnum = LockTypeEnum.adLockReadOnly
