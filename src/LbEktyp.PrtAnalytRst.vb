@@ -50,7 +50,7 @@ Partial Module LbEktyp
         Wstr = Wstr & " Order By Company.Cepon,Kins.Ccode,Ergaz.Eafm,Ergaz.EapodType"
         ' A static cursor is needed so that RecordCount is real and MovePrevious and MoveLast work
         ' in the print helpers.
-        RstRslt.Open(Wstr, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly) '- 3=adOpenStatic,1=adLockReadOnly
+        RstRslt.Open(Wstr, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             Prt.MdiParent = Main
             Prt.Show()

@@ -90,7 +90,7 @@ Partial Public Class PrtKeimena
         ' parts, so later leaves do not reload them.
         If Index = 0 And Gcode(42) <> "" Then
 
-            RstRslt.Open("Select K1,K2,K3,K4,K5 From Keimena Where Kcode='" & Replace(Trim(Gcode(42)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenKeyset, adLockReadOnly
+            RstRslt.Open("Select K1,K2,K3,K4,K5 From Keimena Where Kcode='" & Replace(Trim(Gcode(42)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt.RecordCount > 0 Then
                 Parat(0).Text = RstRslt.Fields(0).Value
                 Parat(1).Text = RstRslt.Fields(1).Value
@@ -183,7 +183,7 @@ Partial Public Class PrtKeimena
 
             HasEpil = 1
             C = ""
-            RstRslt.Open("Select Cepon From Company Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenStatic, adLockReadOnly
+            RstRslt.Open("Select Cepon From Company Order By Cepon", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt.RecordCount > 0 Then
                 RstRslt.MoveFirst()
                 Do
@@ -232,7 +232,7 @@ Partial Public Class PrtKeimena
             If SelKeim.SelectedIndex = 5 Then Sql = Sql & " And (Eplhres=0 Or Efull=0)"
             Sql = Sql & " Order By Eepon"
 
-            RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenStatic, adLockReadOnly
+            RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt.RecordCount > 0 Then
                 RstRslt.MoveFirst()
                 Do
@@ -324,7 +324,7 @@ Partial Public Class PrtKeimena
                     Cepon.Item(Index).Text = ""
                     Exit Sub
                 End If
-                RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Item(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenKeyset, adLockReadOnly
+                RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Item(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then
                     Cepon.Item(Index).Text = RstRslt.Fields(0).Value
                 Else
@@ -352,7 +352,7 @@ Partial Public Class PrtKeimena
                     Yaddr.Item(Index).Text = ""
                     Exit Sub
                 End If
-                RstRslt.Open("Select Yaddr From Ypo Where Ccode='" & Replace(Trim(Ccode.Item(0).Text), "'", "''") & "' And Ycode='" & Replace(Trim(Ycode.Item(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenKeyset, adLockReadOnly
+                RstRslt.Open("Select Yaddr From Ypo Where Ccode='" & Replace(Trim(Ccode.Item(0).Text), "'", "''") & "' And Ycode='" & Replace(Trim(Ycode.Item(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then
                     Yaddr.Item(Index).Text = RstRslt.Fields(0).Value
                 Else
@@ -378,7 +378,7 @@ Partial Public Class PrtKeimena
                     Eepon.Item(Index).Text = ""
                     Exit Sub
                 End If
-                RstRslt.Open("Select Eepon,Eonoma From Ergaz Where Ccode='" & Replace(Trim(Ccode.Item(0).Text), "'", "''") & "' And Ecode='" & Replace(Trim(Ecode.Item(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenKeyset, adLockReadOnly
+                RstRslt.Open("Select Eepon,Eonoma From Ergaz Where Ccode='" & Replace(Trim(Ccode.Item(0).Text), "'", "''") & "' And Ecode='" & Replace(Trim(Ecode.Item(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstRslt.RecordCount > 0 Then
                     Eepon.Item(Index).Text = Trim(RstRslt.Fields(0).Value) & " " & Trim(RstRslt.Fields(1).Value)
                 Else
@@ -779,7 +779,7 @@ Partial Public Class PrtKeimena
         Sql = "Select Ccode From Company Where Ccode>='" & Replace(Trim(C(0)), "'", "''") & "' And Ccode<='" & Replace(Trim(C(1)), "'", "''") & "'"
         If C(2) <> New String("*", 10) Then Sql = Sql & " And Ccode Like '" & Replace(Trim(C(2)), "'", "''") & "'"
         Sql = Sql & " Order By Cepon"
-        CompRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenStatic, adLockReadOnly
+        CompRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If CompRslt.RecordCount > 0 Then
             ReDim Entypo(CompRslt.RecordCount - 1)
             CompRslt.MoveFirst()
@@ -802,7 +802,7 @@ Partial Public Class PrtKeimena
                     If SelKeim.SelectedIndex = 3 Then Sql = Sql & " And Exists (Select Ccode From ErgDates Where ((Ltrim(Dapol)='' Or Dapol>='" & Format(Sdate, "yyyyMMdd") & "') And Dpros<='" & Format(Sdate, "yyyyMMdd") & "') And ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode)"
                     If SelKeim.SelectedIndex = 5 Then Sql = Sql & " And (Eplhres=0 Or Efull=0)"
                     Sql = Sql & " Order By Ergaz.Eepon"
-                    RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenStatic, adLockReadOnly
+                    RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                     If RstRslt.RecordCount > 0 Then
                         RstRslt.MoveFirst()
                         RowNo(1) = 1
@@ -910,7 +910,7 @@ ErrHand:
         If SelKeim.SelectedIndex = 3 Then Sql = Sql & " And Exists (Select Ccode From ErgDates Where ((Ltrim(Dapol)='' Or Dapol>='" & Format(Sdate, "yyyyMMdd") & "') And Dpros<='" & Format(Sdate, "yyyyMMdd") & "') And ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode)"
         If SelKeim.SelectedIndex = 5 Then Sql = Sql & " And (Eplhres=0 Or Efull=0)"
         Sql = Sql & " Order By Ergaz.Eepon"
-        RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly) 'CursorType = adOpenStatic, adLockReadOnly
+        RstRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             RstRslt.MoveFirst()
             RowNo(1) = 1
