@@ -12,7 +12,7 @@ Partial Public Class BackRestCmp
         ProgBar.Minimum = 0
         ProgBar.Value = 0
         ProgBar.Maximum = 30
-        If Appl.AccSql = 1 Then MisCon.Execute("Set Dateformat dmy", , 1)
+        If Appl.AccSql = 1 Then MisCon.Execute("Set Dateformat dmy", , ADODB.CommandTypeEnum.adCmdText)
 
         RestTable(RestCon, "Μεταφορά πινάκων...", "Codes", False, Rowcnt, "Ccode")
         ProgBar.Value += 1 : System.Windows.Forms.Application.DoEvents()
@@ -41,7 +41,7 @@ Partial Public Class BackRestCmp
     ''' MisCon does not hold yet are added.
     ''' </summary>
     Private Sub RestCmp3(ByVal RestCon As ADODB.Connection, ByRef Rowcnt As Integer)
-        If Appl.AccSql = 1 Then MisCon.Execute("Set Dateformat dmy", , 1)
+        If Appl.AccSql = 1 Then MisCon.Execute("Set Dateformat dmy", , ADODB.CommandTypeEnum.adCmdText)
 
         RestTable(RestCon, "Μεταφορά κινήσεων...", "Kins", True, Rowcnt, "Ccode", "Ecode", "Ketos", "Kmonth", "Kapod")
         ProgBar.Value += 1 : System.Windows.Forms.Application.DoEvents()
