@@ -141,7 +141,7 @@ Public Class BackupTests
                                      Sub(F) F.Button1.PerformClick(),
                                      Function(D)
                                          For I As Integer = 1 To 300
-                                             If MisCon.State = 1 OrElse Not Zipping() Then Exit For
+                                             If MisCon.State = ADODB.ObjectStateEnum.adStateOpen OrElse Not Zipping() Then Exit For
                                              Thread.Sleep(100)
                                          Next
                                          Return False

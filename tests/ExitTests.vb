@@ -39,7 +39,7 @@ Public Class ExitTests
                 Finally
                     RemoveHandler Forms.Main.FormClosing, Keep
                     LetGo()
-                    If MisCon.State = 0 Then Connect()
+                    If MisCon.State = ADODB.ObjectStateEnum.adStateClosed Then Connect()
                     Restore("Appl.Bt")
                     LoadAppl(True)
                 End Try

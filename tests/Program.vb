@@ -145,7 +145,7 @@ Public Module Prog
         Global.Norneto.My.MyApplication.KeepActiveControls(Forms.Main)
         Global.Norneto.My.MyApplication.UseWindowsGreek()
         Forms.Main.Show()
-        If MisCon.State <> 1 Or Shown.Count > 0 Then Throw New InvalidOperationException("Main_Load failed: " & String.Join(" | ", Shown))
+        If MisCon.State <> ADODB.ObjectStateEnum.adStateOpen Or Shown.Count > 0 Then Throw New InvalidOperationException("Main_Load failed: " & String.Join(" | ", Shown))
         ' What the login then does for the administrator while no password is set, with the
         ' working date typed as 15/03/2022 (a year the shipped Params and the forms' year lists have).
         Suser = 9
