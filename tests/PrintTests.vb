@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>
 ''' The print preview (Lbprint) that the reports open, as a new install draws it: the users'
 ''' settings record it takes its colours from (Param.Bt, shipped beside the program) and the page

@@ -1,6 +1,5 @@
 ' Stand-in for the control arrays of Microsoft.VisualBasic.Compatibility.VB6 (TextBoxArray, LabelArray, ...):
 ' controls kept by index, and each control's events raised again by the array with the control as sender.
-Imports System.ComponentModel
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

@@ -1,6 +1,5 @@
 ' Stand-in for the support functions, FixedLengthString and constants of Microsoft.VisualBasic.Compatibility.VB6:
 ' twips/pixels from the screen's resolution, font changes, combo box item text, and VB6 Format for numbers and dates.
-Imports System.Globalization
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 
