@@ -5,7 +5,7 @@
 ''' How the tests reach the program. Every call runs on one thread, as the program runs on its UI
 ''' thread (its default form instances are per thread). That thread works in the Greek culture the
 ''' program is written for (decimal comma, dd/MM/yyyy). The message boxes and other modal dialogs
-''' the program opens are answered with <see cref="Answer"/> and their texts kept in
+''' the program opens are answered with <see cref="AnswerForm"/> and their texts kept in
 ''' <see cref="Shown"/>. Before the first call the shipped data beside the program is restored from
 ''' the build's pristine copies and the program is started by showing Main (Main_Load: LoadAppl,
 ''' Connect ...), then given what the login gives it: the user and the working date's Params.
