@@ -123,8 +123,8 @@ Public Class BackAna
         MisCon.Close()
         MisCon.ConnectionString = "uid=" & Trim(Lbmodule.Appl.SqlUser) & ";pwd=" & Trim(Appl.SqlPass) & ";driver={SQL Server};server=" & Trim(Appl.IpAddr1) & Trim(Appl.IpAddr2) & ";database=master;"
         MisCon.Open()
-        MisCon.Execute("Exec sp_addumpdevice 'disk','MisAnaBak','C:\Backup\MisAna.Bak'", , 1)
-        MisCon.Execute("Backup Database MisAna To MisAnaBak WITH INIT", , 1)
+        MisCon.Execute("Exec sp_addumpdevice 'disk','MisAnaBak','C:\Backup\MisAna.Bak'", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Backup Database MisAna To MisAnaBak WITH INIT", , ADODB.CommandTypeEnum.adCmdText)
         If Error_number = 0 Then
             FileCopy("\\" & ComName & "\C\BackUp\MisAna.Bak", Trim(My.Application.Info.DirectoryPath & "\MisAna.Bak"))
         End If

@@ -272,7 +272,7 @@ Partial Public Class BackRestCmp
                                   "Oapod=" & CStr(RstRslt(0).Fields(6).Value)
                 ' Sent as plain SQL text (adCmdText). The statement holds 60 assignments, built
                 ' from both loops.
-                BackCon.Execute(CommSt, , 1)
+                BackCon.Execute(CommSt, , ADODB.CommandTypeEnum.adCmdText)
 
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF

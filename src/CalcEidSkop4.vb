@@ -197,17 +197,17 @@ Dim Ind As Short = CShort(Mid(eventSender.name, 5, 1))
         If Ccode(2).Text <> StrDup(10, "*") Then
             Sqlstr = Sqlstr & " And Ccode Like '" & Ccodice(2) & "'"
         End If
-        MisCon.Execute(Sqlstr, , 1)
+        MisCon.Execute(Sqlstr, , ADODB.CommandTypeEnum.adCmdText)
         Sqlstr = "Delete From KinsIst Where Ietos=2020 And Imonth=4 And Iapod In (9,10,11) And Ccode>='" & Ccodice(0) & "' And Ccode<='" & Ccodice(1) & "'"
         If Ccode(2).Text <> StrDup(10, "*") Then
             Sqlstr = Sqlstr & " And Ccode Like '" & Ccodice(2) & "'"
         End If
-        MisCon.Execute(Sqlstr, , 1)
+        MisCon.Execute(Sqlstr, , ADODB.CommandTypeEnum.adCmdText)
         Sqlstr = "Delete From KinsApd Where Aetos=2020  And Amonth=4 And AapodType In (9,10,11) And Ccode>='" & Ccodice(0) & "' And Ccode<='" & Ccodice(1) & "'"
         If Ccode(2).Text <> StrDup(10, "*") Then
             Sqlstr = Sqlstr & " And Ccode Like '" & Ccodice(2) & "'"
         End If
-        MisCon.Execute(Sqlstr, , 1)
+        MisCon.Execute(Sqlstr, , ADODB.CommandTypeEnum.adCmdText)
         KeyPr = 0
 
         Sqlstr = "Select Ccode From Company Where Cactive=1 And Ccode>='" & Ccodice(0) & "' And Ccode<='" & Ccodice(1) & "'"

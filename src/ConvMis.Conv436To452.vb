@@ -5,26 +5,26 @@ Partial Module ConvMis
         ' AccSql = 0 takes the Access DDL with text, long and byte; any other value takes the SQL
         ' Server DDL with char, int and tinyint.
         If Appl.AccSql = 0 Then
-            MisCon.Execute("ALTER TABLE Params ADD COLUMN ExodLekt text(100)", , 1)
-            MisCon.Execute("ALTER TABLE KinsIst ADD COLUMN Exodo1 long,Exodo2 long,Exodo3 long,Exodo4 long,Exodo5 long", , 1)
-            MisCon.Execute("ALTER TABLE Logs ALTER COLUMN LypaLogs2 text(176)", , 1)
-            MisCon.Execute("ALTER TABLE Logs ALTER COLUMN LhmLogs2 text(176)", , 1)
-            MisCon.Execute("CREATE TABLE Logs1 (Ccode Text(10) NOT NULL ,Lexodo text(160) NOT NULL)", , 1)
+            MisCon.Execute("ALTER TABLE Params ADD COLUMN ExodLekt text(100)", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("ALTER TABLE KinsIst ADD COLUMN Exodo1 long,Exodo2 long,Exodo3 long,Exodo4 long,Exodo5 long", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("ALTER TABLE Logs ALTER COLUMN LypaLogs2 text(176)", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("ALTER TABLE Logs ALTER COLUMN LhmLogs2 text(176)", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("CREATE TABLE Logs1 (Ccode Text(10) NOT NULL ,Lexodo text(160) NOT NULL)", , ADODB.CommandTypeEnum.adCmdText)
             ' Access gets a plain index here while SQL Server gets a unique clustered key, so only
             ' SQL Server rejects two rows with the same Ccode.
-            MisCon.Execute("CREATE INDEX Idx ON Logs1 (Ccode ASC)", , 1)
+            MisCon.Execute("CREATE INDEX Idx ON Logs1 (Ccode ASC)", , ADODB.CommandTypeEnum.adCmdText)
         Else
-            MisCon.Execute("ALTER TABLE Params ADD ExodLekt char(100)", , 1)
-            MisCon.Execute("ALTER TABLE KinsIst ADD Exodo1 int,Exodo2 int,Exodo3 int,Exodo4 int,Exodo5 int", , 1)
-            MisCon.Execute("ALTER TABLE Logs Alter Column LypaLogs2 char(176)", , 1)
-            MisCon.Execute("ALTER TABLE Logs Alter Column LhmLogs2 char(176)", , 1)
-            MisCon.Execute("CREATE TABLE Logs1 (Ccode char(10) NOT NULL ,Lexodo char(160) NOT NULL)", , 1)
-            MisCon.Execute("ALTER TABLE Logs1 WITH NOCHECK ADD CONSTRAINT [IX_Logs1] UNIQUE CLUSTERED (Ccode) ON [PRIMARY]", , 1)
+            MisCon.Execute("ALTER TABLE Params ADD ExodLekt char(100)", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("ALTER TABLE KinsIst ADD Exodo1 int,Exodo2 int,Exodo3 int,Exodo4 int,Exodo5 int", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("ALTER TABLE Logs Alter Column LypaLogs2 char(176)", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("ALTER TABLE Logs Alter Column LhmLogs2 char(176)", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("CREATE TABLE Logs1 (Ccode char(10) NOT NULL ,Lexodo char(160) NOT NULL)", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("ALTER TABLE Logs1 WITH NOCHECK ADD CONSTRAINT [IX_Logs1] UNIQUE CLUSTERED (Ccode) ON [PRIMARY]", , ADODB.CommandTypeEnum.adCmdText)
         End If
         ' The new columns hold Null until these updates, which run for both databases after the
         ' DDL.
-        MisCon.Execute("Update Params Set ExodLekt=''", , 1)
-        MisCon.Execute("Update KinsIst Set Exodo1=0,Exodo2=0,Exodo3=0,Exodo4=0,Exodo5=0", , 1)
+        MisCon.Execute("Update Params Set ExodLekt=''", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Update KinsIst Set Exodo1=0,Exodo2=0,Exodo3=0,Exodo4=0,Exodo5=0", , ADODB.CommandTypeEnum.adCmdText)
         Appl.PrgVer = "4.37"
         Exit Sub
 Err_Conv436:
@@ -36,9 +36,9 @@ Err_Conv436:
     Private Sub Conv437()   'ΕΓΓΡΑΦΗ ΧΡΟΝΙΚΟΥ ΔΙΑΣΤΗΜΑΤΟΣ
         On Error GoTo Err_Conv437
         If Appl.AccSql = 0 Then
-            MisCon.Execute("ALTER TABLE Ergaz ALTER COLUMN Eperiod text(17)", , 1)
+            MisCon.Execute("ALTER TABLE Ergaz ALTER COLUMN Eperiod text(17)", , ADODB.CommandTypeEnum.adCmdText)
         Else
-            MisCon.Execute("ALTER TABLE Ergaz Alter Column Eperiod char(17)", , 1)
+            MisCon.Execute("ALTER TABLE Ergaz Alter Column Eperiod char(17)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         Appl.PrgVer = "4.38"
         Exit Sub
@@ -50,11 +50,11 @@ Err_Conv437:
     Private Sub Conv442()    'ΗΜΕΡΟΛΟΓΙΟ ΕΙΣΠΡΑΞΕΩΝ ΤΟΚΩΝ
         On Error GoTo Err_Conv442
         If Appl.AccSql = 0 Then
-            MisCon.Execute("CREATE TABLE KinsHmer (Ccode Text(10) NOT NULL ,Ecode Text(10) NOT NULL,Xetos int NOT NULL,Xmonth byte NOT NULL,Xhmer Text(31),Xores1 Text(155),Xores2 Text(155),Xores3 Text(155),Xores4 Text(155))", , 1)
-            MisCon.Execute("CREATE Unique INDEX Idx ON KinsHmer (Ccode ASC,Ecode ASC,Xetos ASC,Xmonth ASC)", , 1)
+            MisCon.Execute("CREATE TABLE KinsHmer (Ccode Text(10) NOT NULL ,Ecode Text(10) NOT NULL,Xetos int NOT NULL,Xmonth byte NOT NULL,Xhmer Text(31),Xores1 Text(155),Xores2 Text(155),Xores3 Text(155),Xores4 Text(155))", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("CREATE Unique INDEX Idx ON KinsHmer (Ccode ASC,Ecode ASC,Xetos ASC,Xmonth ASC)", , ADODB.CommandTypeEnum.adCmdText)
         Else
-            MisCon.Execute("CREATE TABLE KinsHmer (Ccode Char(10) NOT NULL ,Ecode Char(10) NOT NULL,Xetos smallint NOT NULL,Xmonth tinyint NOT NULL,Xhmer Char(31),Xores1 Char(155),Xores2 Char(155),Xores3 Char(155),Xores4 Char(155))", , 1)
-            MisCon.Execute("CREATE Unique INDEX IX_KinsHmer ON KinsHmer(Ccode,Ecode,Xetos,Xmonth)", , 1)
+            MisCon.Execute("CREATE TABLE KinsHmer (Ccode Char(10) NOT NULL ,Ecode Char(10) NOT NULL,Xetos smallint NOT NULL,Xmonth tinyint NOT NULL,Xhmer Char(31),Xores1 Char(155),Xores2 Char(155),Xores3 Char(155),Xores4 Char(155))", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("CREATE Unique INDEX IX_KinsHmer ON KinsHmer(Ccode,Ecode,Xetos,Xmonth)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         Appl.PrgVer = "4.43"
         Exit Sub
@@ -64,14 +64,14 @@ Err_Conv442:
     Private Sub Conv446()   'ΒΕΒΑΙΩΣΗ ΑΣΦΑΛΙΣΤΙΚΗΣ ΙΚΑΝΟΤΗΤΑΣ
         On Error GoTo Err_Conv446
         If Appl.AccSql = 0 Then
-            MisCon.Execute("ALTER TABLE Tam ADD COLUMN Tasf byte", , 1)
+            MisCon.Execute("ALTER TABLE Tam ADD COLUMN Tasf byte", , ADODB.CommandTypeEnum.adCmdText)
         Else
-            MisCon.Execute("ALTER TABLE Tam ADD Tasf tinyint", , 1)
+            MisCon.Execute("ALTER TABLE Tam ADD Tasf tinyint", , ADODB.CommandTypeEnum.adCmdText)
         End If
-        MisCon.Execute("Update Tam Set Tasf=1", , 1)
-        MisCon.Execute("Update Ergaz Set Eekath=0", , 1)
+        MisCon.Execute("Update Tam Set Tasf=1", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Update Ergaz Set Eekath=0", , ADODB.CommandTypeEnum.adCmdText)
         '2016
-        MisCon.Execute("Update Params Set Klimaka1=0,Klimaka2=2000000,Klimaka3=3000000,Klimaka4=4000000,Klimaka5=0,Klimaka6=0,Klimaka7=0,Klimaka8=0,KlimSyn1=2200,KlimSyn2=2900,KlimSyn3=3700,KlimSyn4=4500,KlimSyn5=0,KlimSyn6=0,KlimSyn7=0,KlimSyn8=0 Where Etos=2016", , 1)
+        MisCon.Execute("Update Params Set Klimaka1=0,Klimaka2=2000000,Klimaka3=3000000,Klimaka4=4000000,Klimaka5=0,Klimaka6=0,Klimaka7=0,Klimaka8=0,KlimSyn1=2200,KlimSyn2=2900,KlimSyn3=3700,KlimSyn4=4500,KlimSyn5=0,KlimSyn6=0,KlimSyn7=0,KlimSyn8=0 Where Etos=2016", , ADODB.CommandTypeEnum.adCmdText)
         Appl.PrgVer = "4.47"
         Exit Sub
 Err_Conv446:
@@ -82,7 +82,7 @@ Err_Conv446:
         On Error GoTo Err_Conv449
         ' The old 2016 rows are removed first, so each Icode gets exactly one 2016 row below and
         ' Max(Ietos) comes from the remaining years.
-        MisCon.Execute("Delete From TamIst Where Ietos=2016", , 1)
+        MisCon.Execute("Delete From TamIst Where Ietos=2016", , ADODB.CommandTypeEnum.adCmdText)
         Rslt0.Open("Select Icode,Max(Ietos) From Tamist Inner Join Tam On TamIst.Icode=Tam.Tcode Where Ttameio='0001' Or Iplaf1=554355 Or Iplaf1=554680 Group By Icode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
         If Rslt0.RecordCount > 0 Then
             Rslt0.MoveFirst()
@@ -93,7 +93,7 @@ Err_Conv446:
                     Rslt1.MoveLast()
                     ' Fields are read by position, so this relies on TamIst keeping its column
                     ' order; positions 7, 8, 15 and 16 are replaced by the fixed value 586080.
-                    MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & Replace(Rslt1.Fields(0).Value & "", "'", "''") & "',2016,6," & CStr(Rslt1.Fields(3).Value) & "," & CStr(Rslt1.Fields(4).Value) & "," & CStr(Rslt1.Fields(5).Value) & "," & CStr(Rslt1.Fields(6).Value) & ",586080,586080," & CStr(Rslt1.Fields(9).Value) & "," & CStr(Rslt1.Fields(10).Value) & "," & CStr(Rslt1.Fields(11).Value) & "," & CStr(Rslt1.Fields(12).Value) & "," & CStr(Rslt1.Fields(13).Value) & "," & CStr(Rslt1.Fields(14).Value) & ",586080,586080," & CStr(Rslt1.Fields(17).Value) & "," & CStr(Rslt1.Fields(18).Value) & ")", , 1)
+                    MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & Replace(Rslt1.Fields(0).Value & "", "'", "''") & "',2016,6," & CStr(Rslt1.Fields(3).Value) & "," & CStr(Rslt1.Fields(4).Value) & "," & CStr(Rslt1.Fields(5).Value) & "," & CStr(Rslt1.Fields(6).Value) & ",586080,586080," & CStr(Rslt1.Fields(9).Value) & "," & CStr(Rslt1.Fields(10).Value) & "," & CStr(Rslt1.Fields(11).Value) & "," & CStr(Rslt1.Fields(12).Value) & "," & CStr(Rslt1.Fields(13).Value) & "," & CStr(Rslt1.Fields(14).Value) & ",586080,586080," & CStr(Rslt1.Fields(17).Value) & "," & CStr(Rslt1.Fields(18).Value) & ")", , ADODB.CommandTypeEnum.adCmdText)
                 End If
                 Rslt1.Close()
                 Rslt0.MoveNext()
@@ -151,8 +151,8 @@ Err_Conv449:
         On Error GoTo Err_Conv450
         ' Conv451 moves these rows back to month 6, but the Echild change below is not reversed
         ' there.
-        MisCon.Execute("Update TamIst Set Imonth=7 Where Ietos=2016 And Imonth=6 And Icode In (Select Tcode From Tam Where Ttameio='0001')", , 1)
-        MisCon.Execute("Update Ergaz Set Echild=1", , 1)
+        MisCon.Execute("Update TamIst Set Imonth=7 Where Ietos=2016 And Imonth=6 And Icode In (Select Tcode From Tam Where Ttameio='0001')", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Update Ergaz Set Echild=1", , ADODB.CommandTypeEnum.adCmdText)
         Appl.PrgVer = "4.51"
         Exit Sub
 Err_Conv450:
@@ -160,7 +160,7 @@ Err_Conv450:
     End Sub
     Private Sub Conv451() 'ΕΠΑΝΑΦΟΡΑ ΑΛΛΑΓΗΣ ΜΗΝΟΣ ΤΑΜΕΙΟΥ
         On Error GoTo Err_Conv451
-        MisCon.Execute("Update TamIst Set Imonth=6 Where Ietos=2016 And Imonth=7 And Icode In (Select Tcode From Tam Where Ttameio='0001')", , 1)
+        MisCon.Execute("Update TamIst Set Imonth=6 Where Ietos=2016 And Imonth=7 And Icode In (Select Tcode From Tam Where Ttameio='0001')", , ADODB.CommandTypeEnum.adCmdText)
         Appl.PrgVer = "4.52"
         Exit Sub
 Err_Conv451:

@@ -12,7 +12,7 @@ Partial Module ConvMis
         If Appl.AccSql = 1 Then
             ' Only the AccSql = 1 database gets the widened column; the other database type is
             ' left as it is.
-            MisCon.Execute("ALTER TABLE Ergaz ALTER COLUMN DkadEid char(12)", , 1)
+            MisCon.Execute("ALTER TABLE Ergaz ALTER COLUMN DkadEid char(12)", , ADODB.CommandTypeEnum.adCmdText)
         End If
 
         ' The copy runs only when no 2022 row exists and a 2021 row does, so running this again
@@ -38,7 +38,7 @@ Partial Module ConvMis
                 ' ApalFor1 to EEE12 are fields 110-122, in order.
                 Sql1 = Sql1 & "," & CStr(Rs1.Fields(110).Value) & "," & CStr(Rs1.Fields(111).Value) & "," & CStr(Rs1.Fields(112).Value) & "," & CStr(Rs1.Fields(113).Value) & "," & CStr(Rs1.Fields(114).Value) & "," & CStr(Rs1.Fields(115).Value) & "," & CStr(Rs1.Fields(116).Value) & "," & CStr(Rs1.Fields(117).Value) & "," & CStr(Rs1.Fields(118).Value) & "," & CStr(Rs1.Fields(119).Value) & "," & CStr(Rs1.Fields(120).Value) & "," & CStr(Rs1.Fields(121).Value) & "," & CStr(Rs1.Fields(122).Value)
                 Sql1 = Sql1 & ")"
-                MisCon.Execute(Sql1, , 1)
+                MisCon.Execute(Sql1, , ADODB.CommandTypeEnum.adCmdText)
             End If
         End If
         ' This closes whichever recordset is still open.
@@ -46,7 +46,7 @@ Partial Module ConvMis
         TransKadEfor()
         ' PrSerNo keeps the last five characters of the serial, so "AB1234567" is stored as
         ' "34567".
-        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & Microsoft.VisualBasic.Right(Appl.SerialNo, 5) & "'", , 1)
+        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & Microsoft.VisualBasic.Right(Appl.SerialNo, 5) & "'", , ADODB.CommandTypeEnum.adCmdText)
         Appl.PrgVer = "7.41"
         GoTo ex_
 err_:
@@ -59,14 +59,14 @@ ex_:
         If Appl.AccSql = 0 Then
             ' Access DDL needs text/short/long. The other branch uses char/smallint/int for the
             ' same layout.
-            MisCon.Execute("CREATE TABLE ErgRstAd (Ccode text(10) NOT NULL ,Ecode text(10) NOT NULL,Eetos short,AdDays long,EaDays long,AdHour long,EaHour long)", , 1)
+            MisCon.Execute("CREATE TABLE ErgRstAd (Ccode text(10) NOT NULL ,Ecode text(10) NOT NULL,Eetos short,AdDays long,EaDays long,AdHour long,EaHour long)", , ADODB.CommandTypeEnum.adCmdText)
             ' The unique index allows one row per Ccode, Ecode and Eetos.
-            MisCon.Execute("CREATE UNIQUE INDEX Idx ON ErgRstAd (Ccode,Ecode,Eetos ASC)", , 1)
+            MisCon.Execute("CREATE UNIQUE INDEX Idx ON ErgRstAd (Ccode,Ecode,Eetos ASC)", , ADODB.CommandTypeEnum.adCmdText)
         Else
-            MisCon.Execute("CREATE TABLE ErgRstAd (Ccode char(10) NOT NULL ,Ecode char(10) NOT NULL,Eetos smallint,AdDays int,EaDays int,AdHour int,EaHour int)", , 1)
-            MisCon.Execute("CREATE UNIQUE INDEX Idx ON ErgRstAd (Ccode,Ecode,Eetos ASC)", , 1)
+            MisCon.Execute("CREATE TABLE ErgRstAd (Ccode char(10) NOT NULL ,Ecode char(10) NOT NULL,Eetos smallint,AdDays int,EaDays int,AdHour int,EaHour int)", , ADODB.CommandTypeEnum.adCmdText)
+            MisCon.Execute("CREATE UNIQUE INDEX Idx ON ErgRstAd (Ccode,Ecode,Eetos ASC)", , ADODB.CommandTypeEnum.adCmdText)
         End If
-        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & Microsoft.VisualBasic.Right(Appl.SerialNo, 5) & "'", , 1)
+        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & Microsoft.VisualBasic.Right(Appl.SerialNo, 5) & "'", , ADODB.CommandTypeEnum.adCmdText)
         ' This message appears even if the table already existed, because a failed CREATE is
         ' skipped.
         MsgBox("Υπάρχει η δυνατότητα μεταφορά της άδειας των εργαζομένων μέχρι και το πρώτο τρίμηνο του επόμενου έτους." & vbCrLf & "Το πρόγραμμα πρέπει να υπολογίσει τις ημέρες αδειών και Ε.Α. που δεν δόθηκαν στο 2021, ώστε να μεταφερθούν στο 2022," & vbCrLf & "γι' αυτό πρέπει να τρέξετε την εργασία 'Υπολογισμός Υπολοίπου Αδειών' στα βοηθητικά προγράμματα γιά όλες τις εταιρείες.", MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ")
@@ -81,13 +81,13 @@ ex_:
         On Error GoTo err_
         If Appl.AccSql = 0 Then
             ' In Access DDL the keyword COLUMN follows Add. The other branch leaves it out.
-            MisCon.Execute("ALTER TABLE Params Add COLUMN Asfal text(3)", , 1)
+            MisCon.Execute("ALTER TABLE Params Add COLUMN Asfal text(3)", , ADODB.CommandTypeEnum.adCmdText)
         Else
-            MisCon.Execute("ALTER TABLE Params Add Asfal char(3)", , 1)
+            MisCon.Execute("ALTER TABLE Params Add Asfal char(3)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         ' Existing rows get an empty string, so Asfal holds no Nulls after the upgrade.
-        MisCon.Execute("Update Params Set Asfal=''", , 1)
-        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & Microsoft.VisualBasic.Right(Appl.SerialNo, 5) & "'", , 1)
+        MisCon.Execute("Update Params Set Asfal=''", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & Microsoft.VisualBasic.Right(Appl.SerialNo, 5) & "'", , ADODB.CommandTypeEnum.adCmdText)
         Appl.PrgVer = "7.46"
         GoTo ex_
 err_:

@@ -18,7 +18,7 @@ Partial Module ConvMis
                     If Tmp1.Fields(1).Value <> 2022 Or Tmp1.Fields(2).Value <> 6 Then
                         ' The row is copied with columns 9, 10, 17 and 18 lowered by 2500, e.g.
                         ' 10000 becomes 7500.
-                        MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & Tmp1.Fields(0).Value & "',2022,6," & Tmp1.Fields(3).Value & "," & Tmp1.Fields(4).Value & "," & Tmp1.Fields(5).Value & "," & Tmp1.Fields(6).Value & "," & Tmp1.Fields(7).Value & "," & Tmp1.Fields(8).Value & "," & Tmp1.Fields(9).Value - 2500 & "," & Tmp1.Fields(10).Value - 2500 & "," & Tmp1.Fields(11).Value & "," & Tmp1.Fields(12).Value & "," & Tmp1.Fields(13).Value & "," & Tmp1.Fields(14).Value & "," & Tmp1.Fields(15).Value & "," & Tmp1.Fields(16).Value & "," & Tmp1.Fields(17).Value - 2500 & "," & Tmp1.Fields(18).Value - 2500 & ")", , 1)
+                        MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & Tmp1.Fields(0).Value & "',2022,6," & Tmp1.Fields(3).Value & "," & Tmp1.Fields(4).Value & "," & Tmp1.Fields(5).Value & "," & Tmp1.Fields(6).Value & "," & Tmp1.Fields(7).Value & "," & Tmp1.Fields(8).Value & "," & Tmp1.Fields(9).Value - 2500 & "," & Tmp1.Fields(10).Value - 2500 & "," & Tmp1.Fields(11).Value & "," & Tmp1.Fields(12).Value & "," & Tmp1.Fields(13).Value & "," & Tmp1.Fields(14).Value & "," & Tmp1.Fields(15).Value & "," & Tmp1.Fields(16).Value & "," & Tmp1.Fields(17).Value - 2500 & "," & Tmp1.Fields(18).Value - 2500 & ")", , ADODB.CommandTypeEnum.adCmdText)
                     End If
                 End If
                 Tmp1.Close()
@@ -40,7 +40,7 @@ Partial Module ConvMis
                     Tmp1.MoveLast()
                     If Tmp1.Fields(1).Value <> 2022 Or Tmp1.Fields(2).Value <> 6 Then
                         ' Columns 5, 6, 13 and 14 are lowered by 300, e.g. 1500 becomes 1200.
-                        MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & Tmp1.Fields(0).Value & "',2022,6," & Tmp1.Fields(3).Value & "," & Tmp1.Fields(4).Value & "," & Tmp1.Fields(5).Value - 300 & "," & Tmp1.Fields(6).Value - 300 & "," & Tmp1.Fields(7).Value & "," & Tmp1.Fields(8).Value & "," & Tmp1.Fields(9).Value & "," & Tmp1.Fields(10).Value & "," & Tmp1.Fields(11).Value & "," & Tmp1.Fields(12).Value & "," & Tmp1.Fields(13).Value - 300 & "," & Tmp1.Fields(14).Value - 300 & "," & Tmp1.Fields(15).Value & "," & Tmp1.Fields(16).Value & "," & Tmp1.Fields(17).Value & "," & Tmp1.Fields(18).Value & ")", , 1)
+                        MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) Values ('" & Tmp1.Fields(0).Value & "',2022,6," & Tmp1.Fields(3).Value & "," & Tmp1.Fields(4).Value & "," & Tmp1.Fields(5).Value - 300 & "," & Tmp1.Fields(6).Value - 300 & "," & Tmp1.Fields(7).Value & "," & Tmp1.Fields(8).Value & "," & Tmp1.Fields(9).Value & "," & Tmp1.Fields(10).Value & "," & Tmp1.Fields(11).Value & "," & Tmp1.Fields(12).Value & "," & Tmp1.Fields(13).Value - 300 & "," & Tmp1.Fields(14).Value - 300 & "," & Tmp1.Fields(15).Value & "," & Tmp1.Fields(16).Value & "," & Tmp1.Fields(17).Value & "," & Tmp1.Fields(18).Value & ")", , ADODB.CommandTypeEnum.adCmdText)
                     End If
                 End If
                 Tmp1.Close()
@@ -49,7 +49,7 @@ Partial Module ConvMis
         End If
         MisTmp.Close()
 
-        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & Right(Appl.SerialNo, 5) & "'", , 1)
+        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & Right(Appl.SerialNo, 5) & "'", , ADODB.CommandTypeEnum.adCmdText)
         Appl.PrgVer = "7.80"
         GoTo e1
 

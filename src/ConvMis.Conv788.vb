@@ -24,7 +24,7 @@ Partial Module ConvMis
             Do
                 ' Quotes are doubled to keep the code inside the SQL literal, and & "" turns a
                 ' Null code into an empty string.
-                MisCon.Execute("Delete From TamIst Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=2022 And Imonth=6", , 1)
+                MisCon.Execute("Delete From TamIst Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=2022 And Imonth=6", , ADODB.CommandTypeEnum.adCmdText)
                 Rs.MoveNext()
             Loop While Rs.EOF = False
         End If
@@ -43,7 +43,7 @@ Partial Module ConvMis
                     Rs1.MovePrevious()
                     ' Fields(1) and Fields(2) are read by position from Select *, so the column
                     ' order of Tamist must put year then month in those slots.
-                    MisCon.Execute("Update TamIst Set Iconst1=4700,Iconst2=2100,Aconst1=4700,Aconst2=2100 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , 1)
+                    MisCon.Execute("Update TamIst Set Iconst1=4700,Iconst2=2100,Aconst1=4700,Aconst2=2100 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , ADODB.CommandTypeEnum.adCmdText)
                 End If
                 Rs1.Close()
                 Rs.MoveNext()
@@ -59,7 +59,7 @@ Partial Module ConvMis
                 If Rs1.RecordCount > 0 Then
                     Rs1.MoveLast()
                     Rs1.MovePrevious()
-                    MisCon.Execute("Update TamIst Set Iconst1=2600,Aconst1=2600 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , 1)
+                    MisCon.Execute("Update TamIst Set Iconst1=2600,Aconst1=2600 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , ADODB.CommandTypeEnum.adCmdText)
                 End If
                 Rs1.Close()
                 Rs.MoveNext()
@@ -77,9 +77,9 @@ Partial Module ConvMis
                     Rs1.MoveLast()
                     ' Doubles the latest period and then the one before it; a second run would
                     ' make these four times the original, e.g. 3 becomes 12.
-                    MisCon.Execute("Update TamIst Set Iposost1=Iposost1*2,Iposost2=Iposost2*2,Aposost1=Aposost1*2,Aposost2=Aposost2*2 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , 1)
+                    MisCon.Execute("Update TamIst Set Iposost1=Iposost1*2,Iposost2=Iposost2*2,Aposost1=Aposost1*2,Aposost2=Aposost2*2 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , ADODB.CommandTypeEnum.adCmdText)
                     Rs1.MovePrevious()
-                    MisCon.Execute("Update TamIst Set Iposost1=Iposost1*2,Iposost2=Iposost2*2,Aposost1=Aposost1*2,Aposost2=Aposost2*2 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , 1)
+                    MisCon.Execute("Update TamIst Set Iposost1=Iposost1*2,Iposost2=Iposost2*2,Aposost1=Aposost1*2,Aposost2=Aposost2*2 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , ADODB.CommandTypeEnum.adCmdText)
                 End If
                 Rs1.Close()
                 Rs.MoveNext()
@@ -95,9 +95,9 @@ Partial Module ConvMis
                 Rs1.Open("Select * From Tamist Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' Order By Icode,Ietos,Imonth", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 If Rs1.RecordCount > 0 Then
                     Rs1.MoveLast()
-                    MisCon.Execute("Update TamIst Set Iposost1=Iposost1*2,Iposost2=Iposost2*2,Aposost1=Aposost1*2,Aposost2=Aposost2*2 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , 1)
+                    MisCon.Execute("Update TamIst Set Iposost1=Iposost1*2,Iposost2=Iposost2*2,Aposost1=Aposost1*2,Aposost2=Aposost2*2 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , ADODB.CommandTypeEnum.adCmdText)
                     Rs1.MovePrevious()
-                    MisCon.Execute("Update TamIst Set Iposost1=Iposost1*2,Iposost2=Iposost2*2,Aposost1=Aposost1*2,Aposost2=Aposost2*2 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , 1)
+                    MisCon.Execute("Update TamIst Set Iposost1=Iposost1*2,Iposost2=Iposost2*2,Aposost1=Aposost1*2,Aposost2=Aposost2*2 Where Icode='" & Replace(Rs.Fields(0).Value & "", "'", "''") & "' And Ietos=" & CStr(Rs1.Fields(1).Value) & " And Imonth=" & CStr(Rs1.Fields(2).Value), , ADODB.CommandTypeEnum.adCmdText)
                 End If
                 Rs1.Close()
                 Rs.MoveNext()
@@ -106,7 +106,7 @@ Partial Module ConvMis
         Rs.Close()
 
         ' Only the last five characters of the serial number are stored.
-        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & (Right(Appl.SerialNo, 5)) & "'", , 1)
+        MisCon.Execute("Update GenParam Set DbVer='7.94',PrSerNo='" & (Right(Appl.SerialNo, 5)) & "'", , ADODB.CommandTypeEnum.adCmdText)
         Appl.PrgVer = "7.89"
 
         Exit Sub

@@ -346,7 +346,7 @@ Public Class EnhmProyp
                     ' Writes the same max rule as the preview and zeroes EsumDays, because those
                     ' days are now folded into EkladProyp. Example: EgenProyp 300, EkladProyp 200,
                     ' EsumDays 50, SumDays 80 gives EkladProyp 330, EgenProyp 330, EsumDays 0.
-                    MisCon.Execute("Update Ergaz Set EgenProyp=" & Total & ",EkladProyp=" & MyTot & ",EsumDays=0 " & "Where Ccode='" & Replace(RstErg.Fields(6).Value, "'", "''") & "' And Ecode='" & Replace(RstErg.Fields(7).Value, "'", "''") & "'", , 1)
+                    MisCon.Execute("Update Ergaz Set EgenProyp=" & Total & ",EkladProyp=" & MyTot & ",EsumDays=0 " & "Where Ccode='" & Replace(RstErg.Fields(6).Value, "'", "''") & "' And Ecode='" & Replace(RstErg.Fields(7).Value, "'", "''") & "'", , ADODB.CommandTypeEnum.adCmdText)
                 End If
                 RstErg.MoveNext()
             Loop Until RstErg.EOF

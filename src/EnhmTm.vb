@@ -339,10 +339,10 @@ Telos:
         Dim Kins As Kinrec
         Dim Rst1 As New ADODB.Recordset, KinsD(2) As Short, ImIs As Byte, SumYp As Integer
         Kins.Initialize()
-        MisCon.Execute("Delete From KinsIst Where " & "Ccode='" & SqlTxt(Ccode.Text) & "' And " & "Ecode='" & SqlTxt(Kyl(ErgNo).Ergaz) & "' And " & "Ietos=" & Val(Etos.Text) & " And " & "Imonth=" & Val(Mon.Text) & " And Iapod=0", , 1)
-        MisCon.Execute("Delete From KinsApd Where " & "Ccode='" & SqlTxt(Ccode.Text) & "' And " & "Ecode='" & SqlTxt(Kyl(ErgNo).Ergaz) & "' And " & "Aetos=" & Val(Etos.Text) & " And " & "Amonth=" & Val(Mon.Text) & " And AapodType=0", , 1)
-        MisCon.Execute("Delete From Kins Where " & "Ccode='" & SqlTxt(Ccode.Text) & "' And " & "Ecode='" & SqlTxt(Kyl(ErgNo).Ergaz) & "' And " & "Ketos=" & Val(Etos.Text) & " And " & "Kmonth=" & Val(Mon.Text) & " And Kapod=0", , 1)
-        MisCon.Execute("Delete From KinsYper Where " & "Ccode='" & SqlTxt(Ccode.Text) & "' And " & "Ecode='" & SqlTxt(Kyl(ErgNo).Ergaz) & "' And " & "Yetos=" & Val(Etos.Text) & " And " & "Ymonth=" & Val(Mon.Text), , 1)
+        MisCon.Execute("Delete From KinsIst Where " & "Ccode='" & SqlTxt(Ccode.Text) & "' And " & "Ecode='" & SqlTxt(Kyl(ErgNo).Ergaz) & "' And " & "Ietos=" & Val(Etos.Text) & " And " & "Imonth=" & Val(Mon.Text) & " And Iapod=0", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Delete From KinsApd Where " & "Ccode='" & SqlTxt(Ccode.Text) & "' And " & "Ecode='" & SqlTxt(Kyl(ErgNo).Ergaz) & "' And " & "Aetos=" & Val(Etos.Text) & " And " & "Amonth=" & Val(Mon.Text) & " And AapodType=0", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Delete From Kins Where " & "Ccode='" & SqlTxt(Ccode.Text) & "' And " & "Ecode='" & SqlTxt(Kyl(ErgNo).Ergaz) & "' And " & "Ketos=" & Val(Etos.Text) & " And " & "Kmonth=" & Val(Mon.Text) & " And Kapod=0", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Delete From KinsYper Where " & "Ccode='" & SqlTxt(Ccode.Text) & "' And " & "Ecode='" & SqlTxt(Kyl(ErgNo).Ergaz) & "' And " & "Yetos=" & Val(Etos.Text) & " And " & "Ymonth=" & Val(Mon.Text), , ADODB.CommandTypeEnum.adCmdText)
         KinsD(0) = 0 : KinsD(1) = 0 : KinsD(2) = 0
         ' These sums cover earlier months of the same year and are divided by 10 back to SumYp's
         ' unit, so the yearly tier limits below count what is already used.

@@ -256,17 +256,17 @@ ErrPr:
             'Delete all child records
             SQLStr = "Delete From ErgDan Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'"
             ' Option 1 runs the string as plain SQL text.
-            MisCon.Execute(SQLStr, , 1)
+            MisCon.Execute(SQLStr, , ADODB.CommandTypeEnum.adCmdText)
             SQLStr = "Delete From ErgDates Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'"
-            MisCon.Execute(SQLStr, , 1)
+            MisCon.Execute(SQLStr, , ADODB.CommandTypeEnum.adCmdText)
             SQLStr = "Delete From ErgPlhr Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'"
-            MisCon.Execute(SQLStr, , 1)
+            MisCon.Execute(SQLStr, , ADODB.CommandTypeEnum.adCmdText)
             SQLStr = "Delete From ErgIst Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'"
-            MisCon.Execute(SQLStr, , 1)
+            MisCon.Execute(SQLStr, , ADODB.CommandTypeEnum.adCmdText)
             SQLStr = "Delete From ErgAuto Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'"
-            MisCon.Execute(SQLStr, , 1)
+            MisCon.Execute(SQLStr, , ADODB.CommandTypeEnum.adCmdText)
             SQLStr = "Delete From ErgRest Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'"
-            MisCon.Execute(SQLStr, , 1)
+            MisCon.Execute(SQLStr, , ADODB.CommandTypeEnum.adCmdText)
         End If
 
         Me.Close()

@@ -236,9 +236,9 @@ ErrorHandler:
 			Case 2
 				' The start date is part of the Where key and is also updated, so a change can
 				' move the row to a new start date.
-				MisCon.Execute("Update ErgEnerg Set Denerg='" & SqlText(Mid(Denerg.Text, 7, 4) & Mid(Denerg.Text, 4, 2) & Mid(Denerg.Text, 1, 2)) & "',Dapenerg='" & SqlText(Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2)) & "',DpDays=" & SqlNum(Trim(DpDays.Text)) & ",DxDays=" & SqlNum(Trim(DxDays.Text)) & ",DpHours=" & SqlNum(Trim(DpHours.Text)) & ",DxHours=" & SqlNum(Trim(Dxhours.Text)) & ",Depan=" & C4690.CheckState & " Where Ccode='" & SqlText(Mid(Lbprog.Gcode(44), 1, 10)) & "' And Ecode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 11, 10))) & "' And Dapenerg='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 21, 8))) & "' And Dtype=0", , 1)
+				MisCon.Execute("Update ErgEnerg Set Denerg='" & SqlText(Mid(Denerg.Text, 7, 4) & Mid(Denerg.Text, 4, 2) & Mid(Denerg.Text, 1, 2)) & "',Dapenerg='" & SqlText(Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2)) & "',DpDays=" & SqlNum(Trim(DpDays.Text)) & ",DxDays=" & SqlNum(Trim(DxDays.Text)) & ",DpHours=" & SqlNum(Trim(DpHours.Text)) & ",DxHours=" & SqlNum(Trim(Dxhours.Text)) & ",Depan=" & C4690.CheckState & " Where Ccode='" & SqlText(Mid(Lbprog.Gcode(44), 1, 10)) & "' And Ecode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 11, 10))) & "' And Dapenerg='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 21, 8))) & "' And Dtype=0", , ADODB.CommandTypeEnum.adCmdText)
 			Case 3
-				MisCon.Execute("Delete From ErgEnerg Where Ccode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 1, 10))) & "' And Ecode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 11, 10))) & "' And Dapenerg='" & SqlText(Mid(Lbprog.Gcode(44), 21, 8)) & "' And Dtype=0", , 1)
+				MisCon.Execute("Delete From ErgEnerg Where Ccode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 1, 10))) & "' And Ecode='" & SqlText(Trim(Mid(Lbprog.Gcode(44), 11, 10))) & "' And Dapenerg='" & SqlText(Mid(Lbprog.Gcode(44), 21, 8)) & "' And Dtype=0", , ADODB.CommandTypeEnum.adCmdText)
 		End Select
 
         On Error GoTo 0

@@ -1081,11 +1081,11 @@ FOUNDREC:
         Next
         ' Removes this employee's existing rows for the month before the new ones are inserted.
         ' Kins, KinsIst and KinsApd rows are removed only for payment type 0.
-        MisCon.Execute("Delete From Kins Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Ketos=" & Kin.Ketos & " And Kmonth=" & Kin.Kmonth & " And Kapod=0", , 1)
-        MisCon.Execute("Delete From KinsYper Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Yetos=" & Kin.Ketos & " And Ymonth=" & Kin.Kmonth, , 1)
-        MisCon.Execute("Delete From KinsIst Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Ietos=" & Kin.Ketos & " And Imonth=" & Kin.Kmonth & " And Iapod=0", , 1)
-        MisCon.Execute("Delete From KinsApd Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Aetos=" & Kin.Ketos & " And Amonth=" & Kin.Kmonth & " And AapodType=0", , 1)
-        MisCon.Execute("Delete From KinsHmer Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Xetos=" & Kin.Ketos & " And Xmonth=" & Kin.Kmonth, , 1)
+        MisCon.Execute("Delete From Kins Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Ketos=" & Kin.Ketos & " And Kmonth=" & Kin.Kmonth & " And Kapod=0", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Delete From KinsYper Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Yetos=" & Kin.Ketos & " And Ymonth=" & Kin.Kmonth, , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Delete From KinsIst Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Ietos=" & Kin.Ketos & " And Imonth=" & Kin.Kmonth & " And Iapod=0", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Delete From KinsApd Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Aetos=" & Kin.Ketos & " And Amonth=" & Kin.Kmonth & " And AapodType=0", , ADODB.CommandTypeEnum.adCmdText)
+        MisCon.Execute("Delete From KinsHmer Where Ccode='" & Kin.Ccode & "' And Ecode='" & Kin.Ecode & "' And Xetos=" & Kin.Ketos & " And Xmonth=" & Kin.Kmonth, , ADODB.CommandTypeEnum.adCmdText)
         InsertBasics(Kin)
         UpdateKins(Kin)
         UpdateKinsIst(Kin)

@@ -199,7 +199,7 @@ L0:
 
         Cmd.ActiveConnection = MisCon
         Cmd.CommandText = rslt
-        Cmd.Execute(, , 1)
+        Cmd.Execute(, , ADODB.CommandTypeEnum.adCmdText)
         On Error GoTo 0
         If Not ExFl Then Me.Close()
         Exit Sub

@@ -99,7 +99,7 @@ Xtime = "Update Kins Set Khmeres=" & Kin.Khmeres & ",Khour=" & Kin.Khour & ",Kda
 	" Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos & " And Kmonth=" & Kin.Kmonth & " And Kapod=" & Kin.Kapod
 ' The 1 passes adCmdText. The affected-row count is not checked, so if no row matches the key
 ' nothing is written and no error is raised.
-MisCon.Execute(Xtime, , 1)
+MisCon.Execute(Xtime, , ADODB.CommandTypeEnum.adCmdText)
 Xtime = "Update Kins Set Kmisthos=" & Kin.Kmisthos & ",Kaxia01=" & Kin.Kaxia(0) & ",Kaxia02=" & Kin.Kaxia(1) & _
  ",Kaxia03=" & Kin.Kaxia(2) & ",Kaxia04=" & Kin.Kaxia(3) & ",Kaxia05=" & Kin.Kaxia(4) & _
  ",Kaxia06=" & Kin.Kaxia(5) & ",Kaxia07=" & Kin.Kaxia(6) & ",Kaxia08=" & Kin.Kaxia(7) & _
@@ -119,7 +119,7 @@ Xtime = "Update Kins Set Kmisthos=" & Kin.Kmisthos & ",Kaxia01=" & Kin.Kaxia(0) 
  ",KeisfAll=" & Kin.KeisfAll & ",OthPrg=" & Kin.OthPrg & ",KposDec=" & Kin.KposDec & ",KposMon=" & Kin.KposMon & _
  ",Kcovid='" & Replace(Kin.Kcovid(0) & Kin.Kcovid(1) & Kin.Kcovid(2), "'", "''") & "'" & _
  " Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos & " And Kmonth=" & Kin.Kmonth & " And Kapod=" & Kin.Kapod
-MisCon.Execute(Xtime, , 1)
+MisCon.Execute(Xtime, , ADODB.CommandTypeEnum.adCmdText)
 Xtime = "Update Kins Set "
 ' Column names are zero-padded to two digits. CJ = 7 gives Ksposo107 and CJ = 12 gives Ksposo112,
 ' each reading Ksposo(CJ - 1, 0).
@@ -133,6 +133,6 @@ Next CJ
 Xtime = Left(Xtime, Len(Xtime) - 1)
 ' This must use the same key as the two statements above so all three touch the same row.
 Xtime = Xtime & " Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos & " And Kmonth=" & Kin.Kmonth & " And Kapod=" & Kin.Kapod
-MisCon.Execute(Xtime, , 1)
+MisCon.Execute(Xtime, , ADODB.CommandTypeEnum.adCmdText)
 End Sub
 End Module

@@ -74,7 +74,7 @@ Partial Module Lbprog
 
         s = s & " Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ietos=" & Kin.Ketos & " And Imonth=" & Kin.Kmonth & " And Iapod=" & Kin.Kapod
         ' Option 1 is adCmdText, so the string runs as a plain SQL statement.
-        MisCon.Execute(s, , 1)
+        MisCon.Execute(s, , ADODB.CommandTypeEnum.adCmdText)
     End Sub
 
 End Module

@@ -61,7 +61,7 @@ Public Class MisEsoDt
 	Private Sub DelBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DelBut.Click
         If Exists Then
             ' The link is keyed on Ccode1 alone, so each payroll company has at most one link.
-            MisCon.Execute("Delete From MisEso Where Ccode1='" & SqlTxt(Ccode1.Text) & "'", , 1)
+            MisCon.Execute("Delete From MisEso Where Ccode1='" & SqlTxt(Ccode1.Text) & "'", , ADODB.CommandTypeEnum.adCmdText)
             Call ClrAll()
         End If
 	End Sub
@@ -355,9 +355,9 @@ ErrorHandler:
         Exists = Rslt.RecordCount > 0
         Rslt.Close()
         If Exists Then
-            MisCon.Execute("Update MisEso Set Ccode2='" & SqlTxt(Ccode2.Text) & "',Pcode='" & SqlTxt(Pcode.Text) & "',ParCod='" & SqlTxt(ParCod.Text) & "',MisYpo='" & SqlTxt(Mypos) & "',EsoYpo='" & SqlTxt(Eypos) & "' Where Ccode1='" & SqlTxt(Ccode1.Text) & "'", , 1)
+            MisCon.Execute("Update MisEso Set Ccode2='" & SqlTxt(Ccode2.Text) & "',Pcode='" & SqlTxt(Pcode.Text) & "',ParCod='" & SqlTxt(ParCod.Text) & "',MisYpo='" & SqlTxt(Mypos) & "',EsoYpo='" & SqlTxt(Eypos) & "' Where Ccode1='" & SqlTxt(Ccode1.Text) & "'", , ADODB.CommandTypeEnum.adCmdText)
         Else
-            MisCon.Execute("Insert Into MisEso (Ccode1,Ccode2,Pcode,ParCod,MisYpo,EsoYpo) Values ('" & SqlTxt(Ccode1.Text) & "','" & SqlTxt(Ccode2.Text) & "','" & SqlTxt(Pcode.Text) & "','" & SqlTxt(ParCod.Text) & "','" & SqlTxt(Mypos) & "','" & SqlTxt(Eypos) & "')", , 1)
+            MisCon.Execute("Insert Into MisEso (Ccode1,Ccode2,Pcode,ParCod,MisYpo,EsoYpo) Values ('" & SqlTxt(Ccode1.Text) & "','" & SqlTxt(Ccode2.Text) & "','" & SqlTxt(Pcode.Text) & "','" & SqlTxt(ParCod.Text) & "','" & SqlTxt(Mypos) & "','" & SqlTxt(Eypos) & "')", , ADODB.CommandTypeEnum.adCmdText)
         End If
         Call ClrAll()
         On Error GoTo 0

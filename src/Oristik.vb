@@ -350,7 +350,7 @@ Partial Public Class Oristik
         End Select
         ' The Kins and Oik updates run as separate statements, so an error in the Oik update
         ' leaves the Kins update applied.
-        MisCon.Execute(sqlStatmt, , 1)
+        MisCon.Execute(sqlStatmt, , ADODB.CommandTypeEnum.adCmdText)
 
         If OristikSel = 2 Then
             ' Oik gets Oflag set to Ari, not added, and only on rows still at 0.
@@ -361,7 +361,7 @@ Partial Public Class Oristik
                 sqlStatmt = sqlStatmt & " And Ccode Like '" & sOria(2) & "'"
             End If
 
-            MisCon.Execute(sqlStatmt, , 1)
+            MisCon.Execute(sqlStatmt, , ADODB.CommandTypeEnum.adCmdText)
         End If
 
         MsgBox("Η οριστικοποίηση εκτελέστηκε κανονικά.", MsgBoxStyle.Information, "Οριστικοποίηση εγγραφών")

@@ -19,7 +19,7 @@ Partial Public Class ParamDt
                     Sql = Sql & ",Klash" & IIf(I <= 9, "0" & I, CStr(I)) & "=" & CDbl(Klash(I - 1).Text) * 100
                 Next
                 Sql = Sql & " Where Etos=" & Etos.Text
-                MisCon.Execute(Sql, , 1)
+                MisCon.Execute(Sql, , ADODB.CommandTypeEnum.adCmdText)
                 Sql = "Update Params Set ExodLekt='" & VB.Replace(Exd, "'", "''") & "',Smtp='" & VB.Replace(Smtp.Text, "'", "''") & "',Uemail='" & VB.Replace(Uemail.Text, "'", "''") & "',Usr='" & VB.Replace(Usr.Text, "'", "''") & "',Pws='" & VB.Replace(Pws.Text, "'", "''") & "',Port=" & VB.Trim(Port.Text) & ",Asfal='" & VB.Replace(Asfal.Text, "'", "''") & "' Where Etos=" & Etos.Text
             Case 3 ' Delete
                 Sql = "Delete From Params Where Etos=" & Etos.Text

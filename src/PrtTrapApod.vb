@@ -767,7 +767,7 @@ PrtEnd:
         ' a number even if writing later fails.
         If Trap.Tadd Then
             Trap.TaaNo += 1
-            MisCon.Execute("Update Trap Set TaaNo=" & CStr(Trap.TaaNo) & " Where Tcode='" & Replace(RstRslt.Fields(RstRslt.Fields.Count - 4).Value & "", "'", "''") & "'", , 1)
+            MisCon.Execute("Update Trap Set TaaNo=" & CStr(Trap.TaaNo) & " Where Tcode='" & Replace(RstRslt.Fields(RstRslt.Fields.Count - 4).Value & "", "'", "''") & "'", , ADODB.CommandTypeEnum.adCmdText)
         End If
 	End Sub
     Private Sub WrtLin(ByRef DoWrt As Boolean, ByRef Tsum As Integer, ByRef Tlin As Integer, ByRef RstRslt As Recordset, ByRef AaErg As Integer, ByRef I As Byte, ByRef Esum As Integer, ByRef Terg As Integer, ByRef SypoCod() As String, ByRef SypoPlhr() As Integer, ByRef MaxLen As Integer, ByRef K As Byte)

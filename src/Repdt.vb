@@ -347,7 +347,7 @@ L0:
 		
 		On Error GoTo L0
 		FixSql(Sql)
-		MisCon.Execute(Sql, , 1)
+		MisCon.Execute(Sql, , ADODB.CommandTypeEnum.adCmdText)
 		On Error GoTo 0
 		If TbVal = False Then
 			Me.Close()

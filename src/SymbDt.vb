@@ -208,13 +208,13 @@ DtlErr: MsgBox(Err.Number & " " & Err.Description, vbCritical, "ΠΡΟΣΟΧΗ !
         Next Sx
         Select Case Ergasia(8)
             Case 1, 4
-                MisCon.Execute("Insert Into Symb (Scode,Spin,Setos,Smon,Sper,Stype,Swelberex,Sepid01,Sepid02,Sepid03,Sepid04,Sepid05,Sepid06,Sepid07,Sepid08,Sepid09,Sepid10,Sepid11,Sepid12,Sepid13,Sepid14,Sepid15,Sepid16,Sepid17,Sepid18,Sepid19,Sepid20,Sepid21,Sepid22,Sepid23,Sepid24,Sepid25,Sepid26,Sepid27,Sepid28,Sepid29,Sepid30,Sver) Values ('" & SqlStr(Scode.Text) & "','" & SqlStr(Spin.Text) & "'," & CShort(Setos.Text) & "," & CByte(Smon.Text) & ",'" & SqlStr(Sper.Text) & "','" & Mm & "',0,'" & Strings.Left(SI, Len(SI) - 3) & "',0)", , 1)
+                MisCon.Execute("Insert Into Symb (Scode,Spin,Setos,Smon,Sper,Stype,Swelberex,Sepid01,Sepid02,Sepid03,Sepid04,Sepid05,Sepid06,Sepid07,Sepid08,Sepid09,Sepid10,Sepid11,Sepid12,Sepid13,Sepid14,Sepid15,Sepid16,Sepid17,Sepid18,Sepid19,Sepid20,Sepid21,Sepid22,Sepid23,Sepid24,Sepid25,Sepid26,Sepid27,Sepid28,Sepid29,Sepid30,Sver) Values ('" & SqlStr(Scode.Text) & "','" & SqlStr(Spin.Text) & "'," & CShort(Setos.Text) & "," & CByte(Smon.Text) & ",'" & SqlStr(Sper.Text) & "','" & Mm & "',0,'" & Strings.Left(SI, Len(SI) - 3) & "',0)", , ADODB.CommandTypeEnum.adCmdText)
             Case 2
-                MisCon.Execute("Update Symb Set Sper='" & SqlStr(Sper.Text) & "',Stype='" & Mm & "'," & Strings.Left(SI, Len(SI) - 2) & "' Where Scode='" & SqlStr(Mid(Gcode(8), 1, 4)) & "' And Spin='" & SqlStr(Mid(Gcode(8), 5, 2)) & "' And Setos=" & Val(Mid(Gcode(8), 7, 4)) & " And Smon=" & Val(Mid(Gcode(8), 11, 2)), , 1)
+                MisCon.Execute("Update Symb Set Sper='" & SqlStr(Sper.Text) & "',Stype='" & Mm & "'," & Strings.Left(SI, Len(SI) - 2) & "' Where Scode='" & SqlStr(Mid(Gcode(8), 1, 4)) & "' And Spin='" & SqlStr(Mid(Gcode(8), 5, 2)) & "' And Setos=" & Val(Mid(Gcode(8), 7, 4)) & " And Smon=" & Val(Mid(Gcode(8), 11, 2)), , ADODB.CommandTypeEnum.adCmdText)
             Case 3
-                MisCon.Execute("Delete From Symb Where Scode='" & SqlStr(Mid(Gcode(8), 1, 4)) & "' And Spin='" & SqlStr(Mid(Gcode(8), 5, 2)) & "' And Setos=" & Val(Mid(Gcode(8), 7, 4)) & " And Smon=" & Val(Mid(Gcode(8), 11, 2)), , 1)
+                MisCon.Execute("Delete From Symb Where Scode='" & SqlStr(Mid(Gcode(8), 1, 4)) & "' And Spin='" & SqlStr(Mid(Gcode(8), 5, 2)) & "' And Setos=" & Val(Mid(Gcode(8), 7, 4)) & " And Smon=" & Val(Mid(Gcode(8), 11, 2)), , ADODB.CommandTypeEnum.adCmdText)
                 ' Deleting a record also removes the SymbRst rows with the same key.
-                MisCon.Execute("Delete From SymbRst Where Scode='" & SqlStr(Mid(Gcode(8), 1, 4)) & "' And Spin='" & SqlStr(Mid(Gcode(8), 5, 2)) & "' And Setos=" & Val(Mid(Gcode(8), 7, 4)) & " And Smon=" & Val(Mid(Gcode(8), 11, 2)), , 1)
+                MisCon.Execute("Delete From SymbRst Where Scode='" & SqlStr(Mid(Gcode(8), 1, 4)) & "' And Spin='" & SqlStr(Mid(Gcode(8), 5, 2)) & "' And Setos=" & Val(Mid(Gcode(8), 7, 4)) & " And Smon=" & Val(Mid(Gcode(8), 11, 2)), , ADODB.CommandTypeEnum.adCmdText)
         End Select
         On Error GoTo 0
         If Not NoErr Then Me.Close()
