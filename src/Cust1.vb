@@ -17,7 +17,7 @@ Partial Public Class Cust1
             Cepon.Text = ""
             Exit Sub
         End If
-        ' The literal 1, 1 are adOpenKeyset and adLockReadOnly. Doubling single quotes keeps the
+        ' Doubling single quotes keeps the
         ' code inside the SQL string literal.
         RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then

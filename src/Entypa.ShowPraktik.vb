@@ -34,7 +34,7 @@ Partial Public Class Entypa
             ' column of RstRslt1 shifts every such index on both pages. Quotes are doubled so the
             ' value stays inside the SQL literal.
             RstRslt3.Open("Select OaedPer From YpOaed Where OaedCode='" & Replace(Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 21).Value), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
-            ' CursorType 1 and LockType 1 are adOpenKeyset and adLockReadOnly, which give a real
+            ' adOpenKeyset and adLockReadOnly give a real
             ' RecordCount; with no matching row the description is left blank.
             If RstRslt3.RecordCount > 0 Then
                 Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(0).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)

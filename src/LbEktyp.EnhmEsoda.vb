@@ -33,8 +33,8 @@ Partial Module LbEktyp
         ' branch.
         KAA_E = "" : Ypo_E = "" : ParMis_E = "" : POSOu = ""
 
-        ' Only the first MisEso row for the company is used. Cursor type 1 (adOpenKeyset) with
-        ' lock type 1 (adLockReadOnly) gives a real RecordCount; a forward-only cursor would
+        ' Only the first MisEso row for the company is used. adOpenKeyset with
+        ' adLockReadOnly gives a real RecordCount; a forward-only cursor would
         ' report -1 and break every "> 0" and "<= 0" test in this routine.
         EsoRs.Open("Select Ccode2,Pcode,ParCod,MisYpo,EsoYpo From MisEso Where Ccode1='" & SqlQ(Trim(MisCmp)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly) 'Χ
         If EsoRs.RecordCount > 0 Then

@@ -178,7 +178,7 @@ Partial Module LbEktyp
         End If
 
         teliko = False
-        ' 3 and 1 are adOpenStatic and adLockReadOnly. The static cursor provides the RecordCount
+        ' The static cursor provides the RecordCount
         ' and the Bookmark rewinds used below.
         rsA.Open(virtual, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If rsA.RecordCount > 0 Then

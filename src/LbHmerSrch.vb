@@ -106,7 +106,7 @@ Partial Public Class LbHmerSrch
             ' There is no space before Order By. This only parses because every preceding fragment
             ' ends in ')'.
             Sql &= "Order By Hdate,Hetos,Hmerol.Ccode"
-            ' 3 and 1 are adOpenStatic and adLockReadOnly. A static cursor is what lets Bookmark,
+            ' A static cursor is what lets Bookmark,
             ' MovePrevious and RecordCount work here.
             AdoRslt.Open(Sql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
             Call FixGrd()

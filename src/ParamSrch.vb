@@ -47,7 +47,7 @@ Public Class ParamSrch
             ' On the first activation the recordset has never been opened, so Close raises an
             ' error. The Resume Next handler skips it and the Open below still runs.
             AdoRslt.Close()
-            ' Cursor type 3 and lock type 1 are adOpenStatic and adLockReadOnly. Paging needs a
+            ' Paging needs a
             ' cursor that supports Bookmark and MovePrevious. The set is read-only, so this form
             ' never writes to Params itself.
             AdoRslt.Open("Select * From Params Order By Etos", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
