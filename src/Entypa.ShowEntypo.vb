@@ -150,9 +150,9 @@ Partial Public Class Entypa
                    Or (Lsel >= 20 And Lsel <= 24) Or Lsel = 28 Or Lsel = 44 _
                    Or Lsel = 30 Or (Lsel = 31 And Pages <= 3) Or Lsel = 33 _
                    Or Lsel = 34 Or Lsel = 41 Or Lsel = 42 Or Lsel = 46 Then
-                    Pdf.DefaultPageSize = 1
+                    Pdf.DefaultPageSize = PDFBuilderX.TxPageSize.PageSize_A4
                 Else
-                    Pdf.DefaultPageSize = 2
+                    Pdf.DefaultPageSize = PDFBuilderX.TxPageSize.PageSize_A3
                 End If
                 Pdf.AddPage(PdfPage)
                 Pdf.ReleaseBMPHandle = False
