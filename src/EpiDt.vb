@@ -741,14 +741,12 @@ ErrorHandler:
 #Region "YesNo_"
 
     Private Sub YesNo_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YesNo.DropDown
-        Dim Index As Short = YesNo.GetIndex(eventSender)
         ' Disables Up and Down handling in EpiDt_KeyDown while the list is open, so those keys
         ' move through the list. Leave sets KeysEnable back.
         KeysEnable = False
     End Sub
 
     Private Sub YesNo_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YesNo.Leave
-        Dim Index As Short = YesNo.GetIndex(eventSender)
         ' A one-off payment (YesNo(3)) cannot also count as regular pay, so YesNo(2) is forced to
         ' "Οχι".
         If YesNo(3).SelectedIndex = 1 Then YesNo(2).SelectedIndex = 0

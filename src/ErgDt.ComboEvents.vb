@@ -429,15 +429,11 @@ Partial Public Class ErgDt
 	
 	
 	Private Sub EapodType_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EapodType.Leave
-		Dim Index As Short = EapodType.GetIndex(eventSender)
-		
 		KeysEnabled = True
 		
 	End Sub
 	
 	Private Sub EapodType_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EapodType.DropDown
-		Dim Index As Short = EapodType.GetIndex(eventSender)
-		
 		KeysEnabled = False
 		
 	End Sub

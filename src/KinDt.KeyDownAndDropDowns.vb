@@ -387,7 +387,6 @@ InactiveErrorHandler:
 #Region "ApodGroup"
 
     Private Sub Apdtype_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ApdType.DropDown
-        Dim Index As Short = ApdType.GetIndex(eventSender)
         ' While a list is open KeysEnable is False, so Up and Down in KinDt_KeyDown do not move
         ' between fields until Leave or Enter sets it back. The same holds for every
         ' DropDown/Leave pair below.
@@ -425,7 +424,6 @@ InactiveErrorHandler:
     End Sub
 
     Private Sub Aepik_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Aepik.DropDown
-        Dim Index As Short = Aepik.GetIndex(eventSender)
         KeysEnable = False
     End Sub
 

@@ -430,7 +430,6 @@ Partial Public Class KinsYper
 
     Private Sub Types_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Types.DropDown
 
-        Dim Index As Short = Types.GetIndex(eventSender)
 
 
         ' While the list is open, Up and Down must move within it, not between fields. Leaving the
@@ -441,7 +440,6 @@ Partial Public Class KinsYper
 
     Private Sub Types_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Types.Leave
 
-        Dim Index As Short = Types.GetIndex(eventSender)
 
         KeysEnabled = True
 

@@ -96,16 +96,12 @@ Partial Public Class LbCompDt
 	End Sub
 	
 	Private Sub YesNo_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YesNo.DropDown
-		Dim Index As Short = YesNo.GetIndex(eventSender)
-		
 		' KeysEnable stays False from the moment the list drops down until focus leaves the box.
 		KeysEnable = False
 		
 	End Sub
 	
 	Private Sub YesNo_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YesNo.Leave
-		Dim Index As Short = YesNo.GetIndex(eventSender)
-		
 		KeysEnable = True
 		
 	End Sub

@@ -285,8 +285,6 @@ Partial Public Class PrtKeimena
     End Sub
 
     Private Sub Ycode_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ycode.TextChanged
-        Dim Index As Short = Ycode.GetIndex(eventSender)
-
         ' Editing a branch code drops any picklist selection.
         ScrStr = ""
 

@@ -18,14 +18,10 @@ Public Class PrtOikApd
     End Sub
 
 	Private Sub Apod_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Apod.DropDown
-        Dim Index As Short = Apod.GetIndex(eventSender)
-
 		KeysEnable = False
 	End Sub
 	
 	Private Sub Apod_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Apod.Leave
-        Dim Index As Short = Apod.GetIndex(eventSender)
-
 		KeysEnable = True
 	End Sub
 	

@@ -40,7 +40,6 @@ Partial Public Class QuanetiaKat
 	Private Sub L1_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L1.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		Dim Index As Short = L1.GetIndex(eventSender)
 		
 		' Numpad digits (96-105) and numpad * (106) lock Ecode, so the employee cannot be switched
 		' while a row is being edited. Top-row digits do not lock it. Next and Previous unlock it
@@ -81,7 +80,6 @@ Partial Public Class QuanetiaKat
 	Private Sub L2_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L2.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		Dim Index As Short = L2.GetIndex(eventSender)
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -107,7 +105,6 @@ Partial Public Class QuanetiaKat
 	Private Sub L3_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L3.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		Dim Index As Short = L3.GetIndex(eventSender)
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -131,7 +128,6 @@ Partial Public Class QuanetiaKat
 	Private Sub L4_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L4.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		Dim Index As Short = L4.GetIndex(eventSender)
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -155,7 +151,6 @@ Partial Public Class QuanetiaKat
 	Private Sub L5_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L5.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		Dim Index As Short = L5.GetIndex(eventSender)
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -179,7 +174,6 @@ Partial Public Class QuanetiaKat
 	Private Sub L6_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L6.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		Dim Index As Short = L6.GetIndex(eventSender)
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -203,7 +197,6 @@ Partial Public Class QuanetiaKat
 	Private Sub L7_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L7.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		Dim Index As Short = L7.GetIndex(eventSender)
 
 		' Only numpad * locks Ecode here, because L7 keeps nothing but a star.
 		If KeyCode = System.Windows.Forms.Keys.Multiply Then
@@ -235,7 +228,6 @@ Partial Public Class QuanetiaKat
 	Private Sub L8_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L8.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		Dim Index As Short = L8.GetIndex(eventSender)
 
 		If KeyCode = System.Windows.Forms.Keys.Multiply Then
 			Ecode.Enabled = False

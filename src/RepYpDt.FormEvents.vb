@@ -76,7 +76,6 @@ Partial Public Class RepYpDt
     End Sub
     '--------------------------------------------------------------------------------
     Private Sub Frep_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Frep.TextChanged
-        Dim Index As Short = Frep.GetIndex(eventSender)
         RepChng = True
     End Sub
     '--------------------------------------------------------------------------------

@@ -370,11 +370,9 @@ ErrP:
         Resume Next
     End Sub
     Private Sub Fattr_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Fattr.DropDown
-        Dim Index As Short = Fattr.GetIndex(eventSender)
         KeysEnable = False
     End Sub
     Private Sub Fattr_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Fattr.Leave
-        Dim Index As Short = Fattr.GetIndex(eventSender)
         KeysEnable = True
     End Sub
     Private Sub Rfile_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Rfile.DropDown

@@ -259,7 +259,6 @@ DbErr:
         Transfer(True) : LinNo = Vscr.Value : Transfer(False)
     End Sub
     Private Sub Stype_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Stype.DropDown
-        Dim Index As Short = Stype.GetIndex(eventSender)
         ' While the list is open, Up and Down are not used to move between fields. Enter turns
         ' them back on.
         KeysEnable = False

@@ -419,13 +419,11 @@ ErrHnd:
 		LoadTamCod()
 	End Sub
 	Private Sub YesNo_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YesNo.DropDown
-		Dim Index As Short = YesNo.GetIndex(eventSender)
 		' While a list is dropped down, Up and Down keys work inside the list instead of moving
 		' between fields.
 		KeysEnable = False
 	End Sub
 	Private Sub YesNo_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YesNo.Leave
-		Dim Index As Short = YesNo.GetIndex(eventSender)
 		KeysEnable = True
 	End Sub
 	Private Sub LoadHelp()

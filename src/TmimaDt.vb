@@ -552,7 +552,6 @@ err_:
     End Sub
 
     Private Sub TmdCom_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmdCom.CheckStateChanged
-        Dim Index As Short = TmdCom.GetIndex(eventSender)
         Dim Cnt As Byte
         Dim CtCd As Byte
 

@@ -207,13 +207,11 @@ ErrLabel:
 	''' </summary>
 	Private Sub Tleit_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Tleit.DropDown
 		
-		Dim Index As Short = Tleit.GetIndex(eventSender)
 		KeysEnable = False
 	End Sub
 	
 	Private Sub Tleit_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Tleit.Leave
 		
-		Dim Index As Short = Tleit.GetIndex(eventSender)
 		KeysEnable = True
 	End Sub
 	

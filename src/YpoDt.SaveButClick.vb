@@ -80,7 +80,6 @@ L0:
     End Sub
 
     Private Sub YesNo_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YesNo.DropDown
-        Dim Index As Short = YesNo.GetIndex(eventSender)
         ' Key handling is turned off while the list is open and turned back on in Leave.
         KeysEnable = False
     End Sub

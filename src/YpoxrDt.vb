@@ -312,14 +312,10 @@ L0:
 	End Sub
 	
 	Private Sub YeidApod_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YeidApod.Leave
-		Dim Index As Short = YeidApod.GetIndex(eventSender)
-		
 		KeysEnable = True
 	End Sub
 	
 	Private Sub YeidApod_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles YeidApod.DropDown
-		Dim Index As Short = YeidApod.GetIndex(eventSender)
-		
 		' Restored to True when the list loses focus or Enter moves to the next field.
 		KeysEnable = False
 	End Sub
