@@ -247,7 +247,6 @@ L1:
 
     Private Sub BackRest_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim eventReturnValue As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case eventReturnValue
             Case System.Windows.Forms.Keys.Return, System.Windows.Forms.Keys.Enter '*** ENTER
                 eventArgs.Handled = True

@@ -16,7 +16,6 @@ Public Class BackRestSql
   '---------------------------------------KEYS_Event--------------------------------------
 Private Sub BackRestSql_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
  Dim KeyCode As Short = eventArgs.KeyCode
- Dim Shift As Short = eventArgs.KeyData \ &H10000
  If KeyCode = System.Windows.Forms.Keys.Escape Then
   ' KeyPreview is on, so the form sees Escape before the focused control does.
   eventArgs.Handled = True

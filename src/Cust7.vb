@@ -34,7 +34,6 @@ Public Class Cust7
     End Sub
     Private Sub PrtEntypa_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 
         ' PopSelected 1 to 3 is used directly as ErgNo: 1 screen, 2 file, 3 electronic sending. 4
         ' or 0 does nothing.

@@ -188,7 +188,6 @@ LoadErr:
 	
 	Private Sub DefLogsDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Enter

@@ -399,7 +399,6 @@ ErrorHandler:
         Dim KeyCode As Short = eventArgs.KeyCode
         ' The modifier keys sit above the low 16 bits of KeyData. Dividing by &H10000 gives 1 for
         ' Shift, 2 for Ctrl and 4 for Alt, and their sums for combinations.
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim SrchFrm As EpiSrch
 
         SrchFrm = New EpiSrch

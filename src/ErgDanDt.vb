@@ -100,7 +100,6 @@ L0:
 
     Private Sub ErgDanDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Enter, System.Windows.Forms.Keys.Down
                 eventArgs.Handled = True

@@ -191,7 +191,6 @@ ERR0:
 	Private Sub ErgDatesDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Dim ES As Boolean
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Return
 				eventArgs.Handled = True

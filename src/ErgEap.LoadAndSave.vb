@@ -107,7 +107,6 @@ L0:
 	Private Sub ErgEap_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		' The top bits of KeyData hold the modifier keys.
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Enter
                 eventArgs.Handled = True

@@ -62,7 +62,6 @@ Public Class ErgMikta
 	
 	Private Sub ErgMikta_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Return, System.Windows.Forms.Keys.F10
                 eventArgs.Handled = True

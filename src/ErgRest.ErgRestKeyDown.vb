@@ -14,7 +14,6 @@ Partial Public Class ErgRest
         Dim KeyCode As Short = eventArgs.KeyCode
         ' Modifier flags sit above bit 16 of KeyData, so dividing by &H10000 gives 1 for Shift, 2
         ' for Ctrl and 4 for Alt, summed when held together, e.g. Ctrl+Shift gives 3.
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
             'ENTER
             Case Keys.Return

@@ -88,7 +88,6 @@ HndlError:
         Dim KeyCode As Short = eventArgs.KeyCode
         ' Modifier flags sit above the key code (Shift 0x10000, Control 0x20000, Alt 0x40000), so
         ' Control+Shift gives 3.
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Escape

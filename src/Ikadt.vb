@@ -147,7 +147,6 @@ Errintrap00:
     End Sub
     Private Sub IkaDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
             Case Keys.Enter, Keys.Down

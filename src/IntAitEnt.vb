@@ -96,7 +96,6 @@ Public Class IntAitEnt
     End Sub
     Private Sub IntAitEnt_KeyDown(ByVal eventSender As Object, ByVal eventArgs As KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyAscii As Short = CShort(eventArgs.KeyCode)
-        Dim Shift As Short = CShort(eventArgs.KeyData \ &H10000)
         Select Case KeyAscii
             Case Keys.Escape 'ESC Key
                 eventArgs.Handled = 1

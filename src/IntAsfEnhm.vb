@@ -23,7 +23,6 @@ Public Class IntAsfEnhm
 	
 	Private Sub IntAsfEnhm_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		' KeyPreview is set, so the form sees Escape before the web control does.
 		If KeyCode = System.Windows.Forms.Keys.Escape Then
 			eventArgs.Handled = True

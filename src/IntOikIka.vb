@@ -29,7 +29,6 @@ Public Class IntOikIka
 
     Private Sub IntOikIka_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Keycode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         If Keycode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True

@@ -35,7 +35,6 @@ Public Class InterAdiaFl
     End Sub
     Private Sub InterAdiaFl_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         If KeyCode = System.Windows.Forms.Keys.Escape Then eventArgs.Handled = True : Me.Close()
     End Sub
     Private Sub InterAdiaFl_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing

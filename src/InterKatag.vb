@@ -196,7 +196,6 @@ Imports Norneto.Lbmodule
     End Sub
     Private Sub InterKatag_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyAscii As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyAscii
             Case System.Windows.Forms.Keys.Escape
                 eventArgs.Handled = True

@@ -48,7 +48,6 @@ Ok:
     End Sub
     Private Sub InterLinks_KeyDown(ByVal eventSender As Object, ByVal eventArgs As KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         If KeyCode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True
             Me.Close()

@@ -16,7 +16,6 @@ Partial Public Class InterMazSynB
     End Sub
     Private Sub InterMazYEKA_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyAscii As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         If KeyAscii = 27 Then
             eventArgs.Handled = True

@@ -43,7 +43,6 @@ Public Class InterMyLog
 
 	Private Sub InterMyLog_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		If KeyCode = System.Windows.Forms.Keys.Escape Then
 			eventArgs.Handled = True
 			Me.Close()

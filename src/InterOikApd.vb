@@ -26,7 +26,6 @@ Partial Public Class InterOikApd
 	
 	Private Sub InterOikApd_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyAscii As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		If KeyAscii = 27 Then
 			eventArgs.Handled = True
 			Me.Close()

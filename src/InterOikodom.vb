@@ -54,7 +54,6 @@ Public Class InterOikodom
 
 	Private Sub InterOikodom_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		If KeyCode = Keys.Escape Then
 			eventArgs.Handled = True
             Me.Close()

@@ -46,7 +46,6 @@ Partial Public Class InterOristRst
 
     Private Sub InterOristRst_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' 27 is Escape. KeyPreview is on, so this fires whichever control has focus.
         If KeyCode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True 'αποφυγη επαναληψης πατηματος του esc

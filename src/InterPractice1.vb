@@ -91,7 +91,6 @@ Friend Class InterPractice1
     End Sub
     Private Sub InterPractice1_KeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         If KeyCode = System.Windows.Forms.Keys.Escape Then eventArgs.Handled = True : Me.Close()
 

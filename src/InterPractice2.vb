@@ -86,7 +86,6 @@ Public Class InterPractice2
 	
 	Private Sub InterPractice2_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyAscii As Short = CShort(eventArgs.KeyCode)
-        Dim Shift As Short = CShort(eventArgs.KeyData \ &H10000)
         If KeyAscii = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True
             Me.Close()

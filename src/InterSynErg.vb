@@ -92,7 +92,6 @@ Payend:
     '
     Private Sub InterSynErg_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         If KeyCode = Keys.Escape Then
             eventArgs.Handled = True
             Me.Close()

@@ -74,7 +74,6 @@ Friend Class InterTheorKat
 
     Private Sub InterTheorKat_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         If KeyCode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True
             Call Me.Close()

@@ -123,7 +123,6 @@ Errl:
 
     Private Sub Rkeim_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Rkeim.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         If KeyCode = System.Windows.Forms.Keys.F1 Then
             eventArgs.Handled = True
             KeimHlp.MdiParent = Main

@@ -17,7 +17,6 @@ Public Class Keimena
     Private Sub Keimena_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         ' KeyPreview lets Esc close the form even while the text box has focus.
         If KeyCode = System.Windows.Forms.Keys.Escape Then

@@ -125,7 +125,6 @@ bye:
     Private Sub KeimenaDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         ' Modifier bits shifted down, e.g. Shift gives 1, Control 2, Alt 4.
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Enter, System.Windows.Forms.Keys.Down

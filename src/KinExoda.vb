@@ -94,7 +94,6 @@ Partial Public Class KinExoda
 		'================================================================
 		Dim KeyCode As Short = eventArgs.KeyCode
 		' Modifier flags sit from bit 16 up in KeyData, so this gives Shift=1, Control=2, Alt=4.
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Enter

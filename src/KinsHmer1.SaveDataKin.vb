@@ -413,7 +413,6 @@ Partial Public Class KinsHmer1
     
     Private Sub KinsHmer1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 			
         Select Case KeyCode
             ' Return and Down move to the next field, and Up moves to the previous one.

@@ -159,7 +159,6 @@ ErrorHandler:
 
     Private Sub KinsHmer2_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
 

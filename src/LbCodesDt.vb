@@ -153,7 +153,6 @@ ErrLbl:
 
     Private Sub LbCodesDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
             ' Enter and Down move to the next field, Up to the previous one, Esc closes and F10

@@ -182,7 +182,6 @@ LbCodesDt04_Load_Error:
 	
 	Private Sub LbCodesDt04_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Enter, System.Windows.Forms.Keys.Down

@@ -10,7 +10,6 @@ Partial Public Class LbCompDt
         Dim KeyCode As Short = eventArgs.KeyCode
         ' KeyData keeps the modifier flags above the low 16 bits, so dividing by &H10000 gives
         ' Shift = 1, Ctrl = 2 and Alt = 4 (Ctrl+Shift gives 3).
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Dim W As String
 

@@ -60,7 +60,6 @@ ErrorHandler: 'Οποιοδήποτε σφάλμα...
     '
     Private Sub LbScrollBig_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim keycode As Short = eventArgs.KeyCode
-        Dim shift As Short = eventArgs.KeyData \ &H10000
         ' KeyPreview is on, so Enter and Escape reach the form even while the list has focus.
         Select Case keycode
             Case System.Windows.Forms.Keys.Escape

@@ -66,7 +66,6 @@ Partial Public Class Lblock
 	
 	Private Sub Lblock_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Escape
 				eventArgs.Handled = True

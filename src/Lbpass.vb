@@ -18,7 +18,6 @@ Partial Public Class Lbpass
 
     Private Sub Lbpass_KeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 
         Select Case KeyCode

@@ -299,7 +299,6 @@ err_Error:
 	Private Sub LogsDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		
 		Dim KeyAscii As Short = CShort(eventArgs.KeyCode)
-		Dim Shift As Short = CShort(eventArgs.KeyData \ &H10000)
 		
 		Select Case KeyAscii
 			Case System.Windows.Forms.Keys.Enter

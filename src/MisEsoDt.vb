@@ -249,7 +249,6 @@ ErrorHandler:
 	
 	Private Sub MisEsoDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Return
                 eventArgs.Handled = True

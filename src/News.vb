@@ -9,7 +9,6 @@ Public Class News
     Private Sub News_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         If KeyCode = System.Windows.Forms.Keys.Return And Not NewsLst.SelectedIndex = -1 Then
             NewsLst_DoubleClick(NewsLst, New System.EventArgs())
         End If

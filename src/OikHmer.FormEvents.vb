@@ -46,7 +46,6 @@ Partial Public Class OikHmer
 	Private Sub OikHmer_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		' Escape closes the form without saving.
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Enter
 				eventArgs.Handled = True

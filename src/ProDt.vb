@@ -219,7 +219,6 @@ ERR_LOAD:
     End Sub
     Private Sub ProDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
             Case Keys.Enter 'Όπως το κάτω βέλος
                 eventArgs.Handled = True

@@ -255,7 +255,6 @@ Partial Public Class PrtApd
 		' Divides by the button and modifier bit values to get VB6 numbering: right button 2,
 		' Shift 1, Ctrl 2, Alt 4.
 		Dim Button As Short = eventArgs.Button \ &H100000
-		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
 		Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If Button <> 2 Then Exit Sub

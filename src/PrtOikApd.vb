@@ -229,7 +229,6 @@ Public Class PrtOikApd
     Private Sub PrtOikApd_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         ' MouseButtons.Right is &H200000, giving 2.
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
 

@@ -297,7 +297,6 @@ Partial Public Class PrtTam
 		' Button = 2 means a right click.
 		Dim Button As Short = eventArgs.Button \ &H100000
 		' Dividing ModifierKeys by &H10000 gives 1 for Shift, 2 for Control and 4 for Alt.
-		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = eventArgs.X
 		Dim Y As Single = eventArgs.Y
 

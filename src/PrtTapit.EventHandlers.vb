@@ -166,7 +166,6 @@ Partial Public Class PrtTapit
         ' MouseButtons values are multiples of &H100000, so Right (&H200000) becomes 2, matching
         ' the VB6 constant.
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
         Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         ' With both buttons visible, a right click offers the three-way menu. Any other mouse-up

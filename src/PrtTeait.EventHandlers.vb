@@ -205,7 +205,6 @@ Partial Public Class PrtTeait
 		' Dividing by &H100000 maps MouseButtons.Right (&H200000) to 2, so only a right click
 		' prints.
 		Dim Button As Short = eventArgs.Button \ &H100000
-		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
 		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
 		Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
 		

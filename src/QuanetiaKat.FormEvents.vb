@@ -39,7 +39,6 @@ Partial Public Class QuanetiaKat
 	
 	Private Sub L1_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L1.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
 		' Numpad digits (96-105) and numpad * (106) lock Ecode, so the employee cannot be switched
 		' while a row is being edited. Top-row digits do not lock it. Next and Previous unlock it
@@ -79,7 +78,6 @@ Partial Public Class QuanetiaKat
 	
 	Private Sub L2_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L2.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -104,7 +102,6 @@ Partial Public Class QuanetiaKat
 	
 	Private Sub L3_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L3.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -127,7 +124,6 @@ Partial Public Class QuanetiaKat
 	
 	Private Sub L4_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L4.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -150,7 +146,6 @@ Partial Public Class QuanetiaKat
 	
 	Private Sub L5_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L5.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -173,7 +168,6 @@ Partial Public Class QuanetiaKat
 	
 	Private Sub L6_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L6.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 		If KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
 			Ecode.Enabled = False
@@ -196,7 +190,6 @@ Partial Public Class QuanetiaKat
 	
 	Private Sub L7_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L7.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 		' Only numpad * locks Ecode here, because L7 keeps nothing but a star.
 		If KeyCode = System.Windows.Forms.Keys.Multiply Then
@@ -227,7 +220,6 @@ Partial Public Class QuanetiaKat
 	
 	Private Sub L8_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L8.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 
 		If KeyCode = System.Windows.Forms.Keys.Multiply Then
 			Ecode.Enabled = False
@@ -360,7 +352,6 @@ Partial Public Class QuanetiaKat
 
     Private Sub QuanetiaKat_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
 

@@ -195,7 +195,6 @@ L0:
 
 	Private Sub RepFiltDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Dim KeyAsc As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyAsc
 			Case System.Windows.Forms.Keys.Enter 'Enter
 				eventArgs.Handled = True

@@ -7,7 +7,6 @@ Partial Public Class RepYpDt
 	Inherits System.Windows.Forms.Form
     Private Sub RepYpDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Enter
                 eventArgs.Handled = True

@@ -184,7 +184,6 @@ L0:
 	
 	Private Sub RepDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
 		Dim FldPos As Short
 		Dim FldCod As Short

@@ -28,7 +28,6 @@ L0:
 	
 	Private Sub SqlParam_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
             ' Enter and Down move to the next field, Up to the previous. KeyPreview lets the form
             ' see keys first.

@@ -134,7 +134,6 @@ DtlErr: MsgBox(Err.Number & " " & Err.Description, vbCritical, "ΠΡΟΣΟΧΗ !
     End Sub
     Private Sub SymbDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Enter
                 eventArgs.Handled = True

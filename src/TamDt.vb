@@ -262,7 +262,6 @@ ErrHnd:
 	End Sub
 	Private Sub TamDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim shift As Short = eventArgs.KeyData \ &H10000
 		Select Case KeyCode
 			Case Keys.Enter
 				eventArgs.Handled = True

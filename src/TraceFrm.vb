@@ -23,7 +23,6 @@ Public Class TraceFrm
 
     Private Sub TraceFrm_KeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' KeyPreview is on, so Escape closes the form even while a button has focus.
         If KeyCode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True

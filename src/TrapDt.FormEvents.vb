@@ -194,7 +194,6 @@ ErrorHandler:
 
     Private Sub TrapDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Select Case KeyCode
             ' Return always moves to the next field and re-enables Up and Down. Those two act only

@@ -122,7 +122,6 @@ Public Class YpoxrFl
         ' Dividing by &H100000 turns MouseButtons.Right into 2, so only a right click opens the
         ' menu.
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
         Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If Button = 2 Then
