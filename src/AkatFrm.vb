@@ -108,8 +108,6 @@ Public Class AkatFrm
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim c As Control = CType(sender, Control)
-
         ' Clicking any control except the search pictures and buttons re-activates the form.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Windows.Forms.Button Then Me.Activate()
     End Sub

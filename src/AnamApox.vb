@@ -131,7 +131,6 @@ Public Class AnamApox
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = CType(sender, Control)
         If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is System.Windows.Forms.Button) Then
             Me.Activate()
         End If

@@ -34,7 +34,6 @@ Public Class ApogrYpo
         End If
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim ctrl As Control = DirectCast(sender, Control)
         ' Clicks on the Find picture and on buttons are left alone. Any other click reactivates
         ' this MDI child.
         If VB.Left(sender.Name, 4) <> "Find" And Not (TypeOf (sender) Is System.Windows.Forms.Button) Then

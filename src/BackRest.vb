@@ -196,7 +196,6 @@ L1:
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim SendCtrl As Control = sender
         ' Controls named "Find..." and Buttons are left out of the re-activation.
         If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is System.Windows.Forms.Button) Then Activate()
     End Sub

@@ -87,7 +87,6 @@ Public Class CheckApenerg
         End If
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctrl As Control = sender
         ' Να μην τρέξει ο κώδικας αν πατηθεί Recherce κουμπί
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
             Me.Activate()

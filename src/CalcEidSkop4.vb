@@ -93,7 +93,6 @@ Dim Ind As Short = CShort(Mid(eventSender.name, 5, 1))
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim SndCtrl As Control = sender
         ' Clicks on Find pictures and buttons do not reactivate the form, so their own handlers
         ' keep control.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is Button Then Me.Activate()

@@ -94,7 +94,6 @@ Public Class CalcEidSkop6
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = DirectCast(sender, Control)
         ' Clicks anywhere except the Find pictures and buttons reactivate the form.
         If Strings.Left(sender.Name, 4) <> "Find" And TypeOf sender Is Button = False Then Me.Activate()
     End Sub

@@ -136,8 +136,6 @@ Partial Public Class CalcYpolAdEa
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim Ctl As Control = CType(sender, Control)
-		
 		If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Activate()
 		
 	End Sub

@@ -145,7 +145,6 @@ Public Class CheckAnadr
         'Prevents Form Activated event to occur
         'only when  click event is not the results of a find new case search
 
-        Dim Myself As Control = CType(sender, Control)
         ' Clicks on Find pictures and buttons do not reactivate the form, so that a pending search
         ' result is not consumed twice.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is System.Windows.Forms.Button Then

@@ -126,7 +126,6 @@ Public Class CheckApd
 
   Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     'Χειρισμός με ενεργοποίηση φόρμας για όλα τα controls της φόρμας εκτός και αν είναι κουμπί ή εικονίδιο αναζήτησης
-    Dim MyCtrl = CType(sender, System.Windows.Forms.Control)
     If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is Button) Then Activate()
   End Sub
 

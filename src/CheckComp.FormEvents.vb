@@ -35,7 +35,6 @@ Partial Public Class CheckComp
    End Sub
 
    Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-      Dim Frm As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
       ' Find pictures and buttons are left out because they have their own click handling.
       If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Activate()
    End Sub

@@ -131,7 +131,6 @@ Public Class CheckEaAd
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim ctl As Control = CType(sender, Control)
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
             Me.Activate()
         End If

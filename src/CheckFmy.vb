@@ -107,7 +107,6 @@ Public Class CheckFmy
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim ctl As System.Windows.Forms.Control = sender
         ' Clicks on the Find images and buttons are left to their own handlers.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Me.Activate()
     End Sub

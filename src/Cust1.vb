@@ -78,7 +78,6 @@ Partial Public Class Cust1
         End If
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim FC As Control = CType(sender, Control)
         If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is Button) Then
             Me.Activate()
         End If

@@ -100,7 +100,6 @@ Public Class Cust2
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim CLick As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         ' Find boxes are left out because they handle their own click.
         If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is System.Windows.Forms.Button) Then Activate()
     End Sub

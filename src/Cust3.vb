@@ -148,7 +148,6 @@ Public Class Cust3
         End If
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim CtlName As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         ' Clicks on controls other than Find images and buttons bring this form back to the front.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
             Me.Activate()

@@ -97,7 +97,6 @@ Public Class Cust7
 	End Sub
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-		Dim aControl As Control = DirectCast(sender, Control)
 
 		If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
 			Activate()

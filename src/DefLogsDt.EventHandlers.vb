@@ -122,8 +122,6 @@ Partial Class DefLogsDt
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = CType(sender, Control)
-
         ' Clicks anywhere except Find pictures and buttons re-run Activated, which acts on the
         ' current Keypr.
         If Strings.Left(sender.Name, 4) <> "Find" And TypeOf (sender) IsNot System.Windows.Forms.Button Then Me.Activate()

@@ -85,7 +85,6 @@ Public Class DelKin
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim frmctl As Control = sender
         If VB.Left(sender.Name, 4) <> "Find" And Not (TypeOf (sender) Is Button) Then Me.Activate()
     End Sub
 

@@ -174,7 +174,6 @@ Errfil:
     End Sub
 
     Private Sub ForAll_Click(sender As Object, e As EventArgs)
-        Dim ctrl As Control = sender
         ' Clicks on Find pictures are excluded so their own Click handler can run the search
         ' without the form being reactivated first.
         If VB.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is System.Windows.Forms.Button) Then Me.Activate()

@@ -115,7 +115,6 @@ Public Class DiffEisf
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ctlSender As Control = CType(sender, Control)
         If Microsoft.VisualBasic.Left(sender.Name, 4) = "Find" Then
         ElseIf TypeOf sender Is Button Then
         Else

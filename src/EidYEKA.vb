@@ -21,7 +21,6 @@ Public Class EidYEKA
 	Dim Reload As Boolean
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim ctrl As System.Windows.Forms.Control = sender
 		If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
 			Me.Activate()
 		End If

@@ -110,7 +110,6 @@ ExitSymb:
         Me.Close()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Ctrl As Control = sender
         If VB.Left(sender.Name, 4) = "Find" Then Return
         If TypeOf (sender) Is Button Then Return
         Activate()

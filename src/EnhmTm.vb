@@ -111,7 +111,6 @@ Partial Public Class EnhmTm
         If (KeyPr = 0) Then TmCod(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim c As Control = CType(sender, Control)
         If Microsoft.VisualBasic.Left(CStr(sender.Name), 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Me.Activate()
     End Sub
     Private Sub Frm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Click

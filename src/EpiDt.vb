@@ -213,7 +213,6 @@ Public Class EpiDt
 #Region "EpiDt_Load"
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim CntrActivate As Control = sender
         ' Clicking a control brings the form forward. Find icons and buttons are excluded.
         If Strings.Left(sender.Name, 4) <> "Find" Then
             If Not TypeOf sender Is Button Then

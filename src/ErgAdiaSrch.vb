@@ -19,7 +19,6 @@ Public Class ErgAdiaSrch
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ThsForm As System.Windows.Forms.Control = sender
         ' A click on any control except Buttons and those whose name starts with "Find" brings
         ' this MDI child to the front.
         If Strings.Left(sender.Name, 4) <> "Find" And TypeOf sender Is System.Windows.Forms.Button = False Then

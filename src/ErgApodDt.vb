@@ -43,8 +43,6 @@ Public Class ErgApodDt
 
     End Sub
     Private Sub ForAll_Click(sender As Object, e As EventArgs)
-        Dim ctl As Control = CType(sender, Control)
-
         ' Clicks on Find or on buttons don't reactivate the form, so the Activated logic doesn't
         ' run twice around a search or save.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()

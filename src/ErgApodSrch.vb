@@ -42,7 +42,6 @@ Public Class ErgApodSrch
 
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Ctrl As Control = sender
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
             Activate()
         End If

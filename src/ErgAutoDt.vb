@@ -90,7 +90,6 @@ Partial Public Class ErgAutoDt
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = sender
         ' Clicking any control re-activates this window, except buttons and controls named Find….
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
             Me.Activate()

@@ -44,7 +44,6 @@ Public Class ErgAutoSrch
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim MainCtrl = DirectCast(sender, Control)
 
         ' Clicking any control activates the form, except controls whose names start with "Find"
         ' and buttons.

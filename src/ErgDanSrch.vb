@@ -37,7 +37,6 @@ Public Class ErgDanSrch
 
 	
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim ActiveCtl As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
 		If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
 			Me.Activate()
 		End If

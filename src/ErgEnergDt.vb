@@ -41,7 +41,6 @@ Public Class ErgEnergDt
         End If
     End Sub
     Private Sub ForAll_Click(sender As Object, e As System.EventArgs)
-        Dim qControl As Control = sender
         ' Buttons and controls whose names start with "Find" are left alone, so their own click
         ' handling is not disturbed.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then

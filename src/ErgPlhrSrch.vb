@@ -51,7 +51,6 @@ L50:
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim swgon As System.Windows.Forms.Control = sender
         ' Activates the form on a click in any child control, except controls whose name starts
         ' with "Find" and buttons.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Activate()

@@ -238,7 +238,6 @@ ErrHand:
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim ctl As Control = sender
         ' Find pictures and buttons are skipped because their own handlers take care of focus and
         ' actions.
         If VB.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is Button) Then Activate()

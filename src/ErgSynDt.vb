@@ -74,7 +74,6 @@ Partial Public Class ErgSynDt
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ThisControl As Control = CType(sender, Control)
         ' A click on any control except buttons and controls whose names start with "Find"
         ' reactivates the form.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is Button Then Activate()

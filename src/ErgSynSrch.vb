@@ -41,7 +41,6 @@ Public Class ErgSynSrch
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Catch Focus
-        Dim A As System.Windows.Forms.Control = sender
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
             Me.Activate()
         End If

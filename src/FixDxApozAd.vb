@@ -59,7 +59,6 @@ Public Class FixDxApozAd
     End Sub
 
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim sender_Ctrl As Control = CType(sender, Control)
 		If Strings.Left(sender.Name, 4) = "Find" Then Exit Sub
         If TypeOf sender Is System.Windows.Forms.Button Then Exit Sub
         Me.Activate()

@@ -36,7 +36,6 @@ HndlError:
 
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim FromCntrol As Control = sender
         ' Clicks on the Find picture or on a button do not reactivate the form.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is Button) Then Me.Activate()
     End Sub

@@ -74,7 +74,6 @@ L0:
         End If
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim tmp1 As System.Windows.Forms.Control = sender
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is Button Then Activate()
     End Sub
 

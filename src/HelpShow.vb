@@ -21,8 +21,6 @@ Public Class HelpShow
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ActiveCtr As Control = sender
-
         If Strings.Left(sender.Name, 4) <> "Find" And TypeOf sender Is Button = False Then
             Activate()
         End If
@@ -86,7 +84,6 @@ Public Class HelpShow
     End Sub
 
     Private Sub HlpTool_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
-        Dim eventMenuItem As ToolStripItem = eventSender
         Me.Close()
     End Sub
 

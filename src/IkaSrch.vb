@@ -27,8 +27,6 @@ Public Class IkaSrch
         IkaDt.Show()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ActCont As Control = CType(sender, Control)
-
         ' A click anywhere on the form activates this MDI child, except on controls whose names
         ' begin with "Find" and on Button controls.
         If Strings.Left(sender.Name, 4) <> "Find" And TypeOf sender Is Button = False Then

@@ -31,7 +31,6 @@ Partial Public Class JobSrch
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim A As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         ' Clicking any child control activates this MDI child, except buttons and controls whose
         ' names start with Find.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then

@@ -69,7 +69,6 @@ Public Class KadEfor
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim WhatNext As System.Windows.Forms.Control = sender
 		If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Me.Activate()
 	End Sub
 	

@@ -21,7 +21,6 @@ Public Class KadSrch
 	''' </summary>
 	Private Reload As Boolean
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim thisBut As System.Windows.Forms.Control = sender
 		If Strings.Left(sender.Name, 4) <> "Find" And TypeOf sender IsNot System.Windows.Forms.Button Then Activate()
 	End Sub
 	Private Sub Frm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click

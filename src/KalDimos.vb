@@ -12,7 +12,6 @@ Public Class KalDimos
   Dim Cnt As Byte
   Dim Reload As Boolean
   Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Ctl As Control = sender
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And TypeOf sender Is Button = False Then Me.Activate()
     End Sub
 	Private Sub Frm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click

@@ -23,7 +23,6 @@ Public Class KalPer
     ''' </summary>
     Private LinStr As String, RecNos(13) As Object
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim Ctrl As Control = sender
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()
     End Sub
     Private Sub Frm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click

@@ -23,7 +23,6 @@ Public Class KeimHlp
         If KeyAscii = 0 Then eventArgs.Handled = True
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctl As System.Windows.Forms.Control = sender
         ' Clicks on buttons and on controls named "Find…" are left alone; any other control click
         ' reactivates this MDI child.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is System.Windows.Forms.Button Then Activate()

@@ -36,7 +36,6 @@ Public Class KeimenaSrch
 	
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		
-		Dim ctl As Control = sender
 		
 		If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
 			Me.Activate()

@@ -186,7 +186,6 @@ Partial Public Class KinDt
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim wc As Control = DirectCast(sender, Control)
         ' A click on any control except the Find pictures and buttons reactivates the form, which
         ' reruns KinDt_Activated.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Me.Activate()

@@ -12,7 +12,6 @@ Partial Public Class KinExoda
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim tempOcx As System.Windows.Forms.Control = sender
 		If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
 			Me.Activate()
 		End If

@@ -58,7 +58,6 @@ Public Class KinSrch
     ''' plain Buttons.
     ''' </summary>
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim tmp As Control = CType(sender, Control)
         If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is System.Windows.Forms.Button) Then
             Me.Activate()
         End If

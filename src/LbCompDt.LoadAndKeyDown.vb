@@ -135,7 +135,6 @@ Partial Public Class LbCompDt
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim frmInit As Control = CType(sender, Control)
         ' Clicks on Find pictures and on buttons do not reactivate the form.
         If VB.Left(CStr(sender.Name), 4) <> "Find" And Not (TypeOf sender Is Button) Then Call Me.Activate()
     End Sub

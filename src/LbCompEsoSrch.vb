@@ -17,7 +17,6 @@ Public Class LbCompEsoSrch
 	Dim Index As Short
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim Ctl As Control = sender
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Activate()
     End Sub
 

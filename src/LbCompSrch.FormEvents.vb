@@ -44,7 +44,6 @@ Partial Public Class LbCompSrch
         ByVal sender As Object,
         ByVal e As EventArgs)
 
-        Dim ctrl As Control = sender
         If Strings.Left(sender.Name, 4) <> "Find" And TypeOf sender IsNot Button Then Activate()
 
     End Sub

@@ -31,7 +31,6 @@ Partial Public Class LbHmerSrch
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
 
-        Dim ctl As Control = sender
 
         ' Clicks on child controls, other than Find* controls and buttons, activate this form.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then

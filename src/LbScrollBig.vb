@@ -90,7 +90,6 @@ KeySelect:
         Exit Sub
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim b As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is System.Windows.Forms.Button) Then Activate()
     End Sub
 

@@ -65,8 +65,6 @@ Partial Public Class Lbpass
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctrlCont As System.Windows.Forms.Control = sender
-
         If Strings.Left(sender.Name, 4) <> "Find" And TypeOf sender Is System.Windows.Forms.Button = False Then Activate()
     End Sub
 

@@ -142,7 +142,6 @@ ExitLbl:
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim KeysFld As Control = CType(sender, Control)
         ' Buttons and controls named "Find..." are excluded from activating the form.
         If Strings.Left(CStr(sender.Name), 4) <> "Find" And Not TypeOf sender Is Button Then Activate()
     End Sub

@@ -210,8 +210,6 @@ Partial Class LogsDt
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim ctrl As Control = sender
-
         ' Find boxes and buttons are left out and keep only their own handlers.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Activate()
 		

@@ -205,7 +205,6 @@ Public Class MisEsoDt
     ''' Clicking any control other than a Find picture or a button activates the form.
     ''' </summary>
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim c As Control = sender
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()
     End Sub
     Private Sub Frm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click

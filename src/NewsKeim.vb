@@ -15,7 +15,6 @@ Public Class NewsKeim
     End Sub
 
     Private Sub ForAll_Click(sender As Object, e As EventArgs)
-        Dim c As Control = CType(sender, Control)
         ' Buttons and controls whose names start with "Find" do not activate the form.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
             Me.Activate()

@@ -298,7 +298,6 @@ Partial Public Class OikDt
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim mcmd As System.Windows.Forms.Control = sender
         ' Clicks on buttons and Find controls are left to their own handlers. Every other click
         ' re-raises activation.
         If Not (Microsoft.VisualBasic.Left(sender.Name, 4) = "Find" Or TypeOf sender Is System.Windows.Forms.Button) Then Me.Activate()

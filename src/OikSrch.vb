@@ -42,7 +42,6 @@ Partial Public Class OikSrch
 	End Sub
 		
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim ctl As Control = sender
 		If Not VB.Left(sender.Name, 4) = "Find" And Not (TypeOf sender Is System.Windows.Forms.Button) Then
             Activate()
 		End If

@@ -103,7 +103,6 @@ Public Class OikoN105
         End If
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim btn As System.Windows.Forms.Control = sender
         ' Clicking any control except the Find pictures and buttons reactivates the form, which
         ' reruns the Activated logic.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Me.Activate()

@@ -25,7 +25,6 @@ Partial Public Class OraDt
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim c As Control = CType(sender, Control)
 		' Clicking any control brings this form to the front. Buttons and controls whose names
 		' start with "Find" are excluded.
 		If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is Button) Then Me.Activate()

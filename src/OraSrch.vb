@@ -87,7 +87,6 @@ Partial Public Class OraSrch
     End Sub
 	
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim cont As System.Windows.Forms.Control = sender
         ' Για να δουλεύει σαν πλήκτρο
         If (VB.Left(sender.Name, 4) <> "Find") And Not (TypeOf sender Is System.Windows.Forms.Button) Then
             Me.Activate()

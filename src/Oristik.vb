@@ -94,7 +94,6 @@ Partial Public Class Oristik
         ' ------------------------------------------------------------------------
         ' Workaround to Activate in all controls when we use the mode: TAB Key.
         ' ------------------------------------------------------------------------
-        Dim ctrl As Control = CType(sender, Control)
         ' Find pictures are skipped because Find_Click already moves focus and opens the search.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And (Not (TypeOf sender Is System.Windows.Forms.Button)) Then
             Activate()

@@ -44,8 +44,6 @@ Public Class ProSrch
     End Sub
 
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim WithArr As Control = sender
-
         ' Controls named "Find..." and buttons do not activate the form.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
             Me.Activate()

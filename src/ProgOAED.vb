@@ -17,8 +17,6 @@ Public Class ProgOAED
     Dim Reload As Boolean
 
     Private Sub ForAll_Click(sender As System.Object, e As System.EventArgs)
-        Dim Ctrl As Control = sender
-
         If (VB.Left(CType(sender.Name, String), 4) <> "Find" And TypeOf sender IsNot Button) Then Me.Activate()
     End Sub
 

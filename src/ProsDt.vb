@@ -23,7 +23,6 @@ Partial Public Class ProsDt
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim U As Control = sender
         ' Clicking any control that is not a Button and whose name does not start with "Find"
         ' activates the form.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()

@@ -26,7 +26,6 @@ Public Class ProypDora
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-		Dim FrmCtrl As Control = sender
 		If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is Button) Then Me.Activate()
 	End Sub
 	

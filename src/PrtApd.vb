@@ -352,7 +352,6 @@ Partial Public Class PrtApd
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim ctrl As Control = sender
 		If Microsoft.VisualBasic.Left(CStr(sender.Name), 4) = "Find" Then Exit Sub
 		If TypeOf sender Is System.Windows.Forms.Button Then Exit Sub
 		Me.Activate()

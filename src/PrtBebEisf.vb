@@ -203,7 +203,6 @@ Public Class PrtBebEisf
         If Keypr = 0 Then Ccode.Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Frm As Control = sender
         ' Clicks on the Find pictures and on buttons do not reactivate the form.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Me.Activate()
     End Sub

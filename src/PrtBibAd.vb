@@ -232,7 +232,6 @@ Public Class PrtBibAd
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(sender As Object, e As EventArgs)
-        Dim m As Control = CType(sender, Control)
         ' Find boxes and buttons are left out because their own handlers run.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()
     End Sub

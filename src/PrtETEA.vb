@@ -64,7 +64,6 @@ Partial Public Class PrtETEA
 	End Sub
 
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim Reset As Control = CType(sender, Control)
 		If (Strings.Left(sender.Name, 4) <> "Find") And TypeOf sender IsNot Button Then Me.Activate()
 	End Sub
 	Private Sub Frm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click

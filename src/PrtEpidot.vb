@@ -82,7 +82,6 @@ Public Class PrtEpidot
 	
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		
-		Dim frm As Control = CType(sender, Control)
 		If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then _
 	Me.Activate()
 	End Sub

@@ -249,7 +249,6 @@ Partial Public Class PrtKatPros
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctrl As Control = sender
         ' A click on any control activates this MDI child. The search icons and buttons are left
         ' out because their own handlers act on the click.
         If Microsoft.VisualBasic.Left(CType(sender, Object).Name, 4) <> "Find" And TypeOf (sender) IsNot Button Then Activate()

@@ -161,7 +161,6 @@ Public Class PrtKostApoz
         If Keypr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As EventArgs)
-        Dim cont As Control = sender
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is System.Windows.Forms.Button Then Me.Activate()
 
     End Sub

@@ -390,7 +390,6 @@ Public Class PrtLogArth
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctl As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         ' Clicking a field activates the form. Find images and buttons are skipped because they
         ' have their own actions.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()

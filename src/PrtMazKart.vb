@@ -105,8 +105,6 @@ Public Class PrtMazKart
         If KeyPr = 0 Then Ccode.Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim C As Control = CType(sender, Control)
-
         ' A click on anything except a Find* control or a Button reactivates the form.
         If VB.Left(CStr(sender.Name), 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()
     End Sub

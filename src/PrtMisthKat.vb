@@ -313,7 +313,6 @@ Public Class PrtMisthKat
     '   Φόρτωση της Φόρμας και των Controls
     '
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim obj As Control = DirectCast(sender, Control)
         ' Activated moves focus to Ccode(0) when KeyPr is 0. Find icons and buttons are left out
         ' so their clicks keep the focus they set.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()

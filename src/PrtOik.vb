@@ -198,7 +198,6 @@ Partial Public Class PrtOik
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim ob As Control = CType(sender, Control)
         'For Form with MdiParent
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
             Me.Activate()

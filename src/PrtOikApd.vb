@@ -246,7 +246,6 @@ Public Class PrtOikApd
 	End Sub
 
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim c As Control = sender
 		' Find pictures and buttons are excluded because they have their own click handling.
 		If Strings.Left(CStr(sender.Name), 4) <> "Find" And Not TypeOf sender Is Button Then Activate()
 	End Sub

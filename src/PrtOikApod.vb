@@ -157,7 +157,6 @@ Partial Public Class PrtOikApod
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = CType(sender, Control)
         ' Find pictures have their own click handler, so only other controls activate the form.
         If Microsoft.VisualBasic.Left(CStr(sender.Name), 4) <> "Find" And Not TypeOf sender Is Button Then
             Activate()

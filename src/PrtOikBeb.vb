@@ -210,8 +210,6 @@ Public Class PrtOikBeb
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = CType(sender, Control)
-
         ' Clicking any control except the search pictures and buttons activates the form.
         ' Find_Click sets focus on its own.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is Button Then Me.Activate()

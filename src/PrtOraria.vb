@@ -171,7 +171,6 @@ Public Class PrtOraria
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim CC As Control = CType(sender, Control)
         ' Find icons and buttons are left out of this activation.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is Button Then Me.Activate()
     End Sub

@@ -109,7 +109,6 @@ Partial Public Class PrtOrist
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim c As System.Windows.Forms.Control = sender
         ' Any click reactivates the form, except on the Find pictures and on buttons, which have
         ' their own handlers.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Me.Activate()

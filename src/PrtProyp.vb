@@ -97,7 +97,6 @@ Public Class PrtProyp
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim obj As Control = CType(sender, Control)
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
             Me.Activate()
         End If

@@ -226,7 +226,6 @@ Partial Class PrtReport
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim cc = CType(sender, Control)
         ' Find pictures and Buttons are left out, because their own handlers act on the click.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Activate()
     End Sub

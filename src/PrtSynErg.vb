@@ -254,8 +254,6 @@ Public Class PrtSynErg
         If KeyPr = 0 Then Ccode.Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim mycontrol As Control = CType(sender, Control)
-
         ' Picture boxes named Find and buttons are skipped so their own Click handlers are not
         ' preceded by a form activation.
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()

@@ -402,7 +402,6 @@ Partial Public Class PrtTam
 
 	End Sub
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim ctl As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
 		' Find controls and buttons do their own work. A click anywhere else only reactivates the
 		' form.
 		If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And TypeOf sender Is System.Windows.Forms.Button = False Then

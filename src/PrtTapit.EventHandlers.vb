@@ -215,7 +215,6 @@ Partial Public Class PrtTapit
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim EventSender As System.Windows.Forms.Control = sender
         If Not Microsoft.VisualBasic.Left(sender.Name, 4) = "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
             Activate()
         End If

@@ -284,7 +284,6 @@ Partial Public Class PrtTeait
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim ctrl As Control = sender
 		' Clicks on the Find pictures and on buttons do not reactivate the form.
 		If VB.Left(sender.Name, 4) <> "Find" And TypeOf sender Is Button = False Then Activate()
 	End Sub

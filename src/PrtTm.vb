@@ -141,7 +141,6 @@ Public Class PrtTm
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim Cntrl As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         ' Find pictures and buttons are excluded so their own click action runs without
         ' reactivation.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()

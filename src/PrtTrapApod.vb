@@ -100,7 +100,6 @@ Public Class PrtTrapApod
         If Keypr = 0 Then Ccode(0).Focus()
 	End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = sender
         ' Clicks on anything except a Find picture or a button reactivate the form.
         If Not Microsoft.VisualBasic.Left(sender.Name, 4) = "Find" And Not TypeOf sender Is Button Then Me.Activate()
     End Sub

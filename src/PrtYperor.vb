@@ -124,7 +124,6 @@ Public Class PrtYperor
 EdwEnd1:
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Indx As Control = CType(sender, Control)
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Activate()
     End Sub
     Private Sub Frm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click

@@ -89,7 +89,6 @@ Public Class QuanetiaApd
         If (KeyPr = 0) Then Ccode.Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim wControl As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         ' Clicks on the Find picture and on buttons do not activate the form here.
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
             Me.Activate()

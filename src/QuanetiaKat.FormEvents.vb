@@ -291,8 +291,6 @@ Partial Public Class QuanetiaKat
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-		Dim O As Control = sender
-
 
 		If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
             Activate()

@@ -68,7 +68,6 @@ Public Class QuanetiaLog
         If Keypr = 0 Then Etos.Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctr As Control = CType(sender, Control)
         ' Clicks on controls named "Find..." and on Buttons do not reactivate the form.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()
     End Sub

@@ -86,7 +86,6 @@ Public Class RepFiltDt
 	End Sub
 
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim MyControl As Control = sender
 		If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is Button) Then Activate()
 	End Sub
 

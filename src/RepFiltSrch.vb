@@ -27,7 +27,6 @@ Public Class RepFiltSrch
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim AffCntrl As Control = CType(sender, Control)
         If VB.Left(sender.Name, 4) <> "Find" And (Not TypeOf sender Is System.Windows.Forms.Button) Then
             Me.Activate()
         End If

@@ -64,8 +64,6 @@ Public Class RepParsDt
 	
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim BB As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
-		
 		If Strings.Left(sender.Name, 4) = "Find" Then Exit Sub
 		If (TypeOf sender Is System.Windows.Forms.Button) Then Exit Sub
 		

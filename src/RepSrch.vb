@@ -29,7 +29,6 @@ Partial Public Class RepSrch   'Ευρετηριο
     ''' Buttons.
     ''' </summary>
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)    'Active για ολα τα comps εκτος απο Button (focus βαζει μονο του)
-        Dim Obj As Control = CType(sender, Control)
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf (sender) Is Button Then
             Me.Activate()
         End If

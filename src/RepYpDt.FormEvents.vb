@@ -217,7 +217,6 @@ Partial Public Class RepYpDt
     End Sub
     '--------------------------------------------------------------------------------
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim wd As Control = DirectCast(sender, Control)
         ' Clicks on Find pictures and buttons are handled by their own events and do not
         ' re-activate the form.
         If Not Microsoft.VisualBasic.Left(sender.Name, 4) = "Find" And Not TypeOf sender Is Button Then

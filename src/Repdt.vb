@@ -71,8 +71,6 @@ Public Class RepDt
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim acontrol As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
-		
 		If VB.Left(sender.Name, 4) <> "Find" And TypeOf sender Is System.Windows.Forms.Button = False Then
 			Me.Activate()
 		End If

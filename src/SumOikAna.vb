@@ -86,7 +86,6 @@ Friend Class SumOikAna
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ctrl As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         ' Find boxes and buttons do not re-activate the form here.
         If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is System.Windows.Forms.Button) Then Me.Activate()
     End Sub

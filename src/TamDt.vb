@@ -107,7 +107,6 @@ Public Class TamDt
 		End If
 	End Sub
 	Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim Ctrl As Control = CType(sender, Control)
 		' Clicks on any control activate this MDI child, except on the Find image and on buttons.
 		If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Activate()
 	End Sub

@@ -27,7 +27,6 @@ Friend Class TamIstDt
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 		'This is triped when clicking all controls
-		Dim ctl As System.Windows.Forms.Control = sender
 		' Buttons and controls whose name starts with "Find" are clicked without calling Activate.
 		If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then
 			Activate()

@@ -20,7 +20,6 @@ Private Sub Eisagogh()
     TamIstDt.Show()
 End Sub
 Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-	Dim sender_ As Control = sender
 	' Clicking any control re-activates the form, except controls whose name starts with "Find"
 	' and Buttons.
 	If Strings.Left(sender.Name, 4) <> "Find" And (Not (TypeOf sender Is System.Windows.Forms.Button)) Then

@@ -27,7 +27,6 @@ Partial Public Class TmimaSrch
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
         'UPGRADE_WARNING: Couldn't resolve default property of object sender. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-        Dim Ctrl As Control = sender
         ' Clicks on any control activate the form, except on controls whose name starts with
         ' "Find" and on Buttons.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then

@@ -189,7 +189,6 @@ Partial Public Class WrtTrap20022
     End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim cctl As Control = CType(sender, Control)
         ' Clicking a control other than the Find icons or a button brings this form back to the
         ' front. This raises Activated again.
         If Strings.Left(sender.Name, 4) <> "Find" And Not (TypeOf sender Is Button) Then

@@ -20,8 +20,6 @@ Partial Public Class YpOaed
     Dim Reload As Boolean
     
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = CType(sender, Control)
-
         If Microsoft.VisualBasic.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
             Me.Activate()
         End If

@@ -26,7 +26,6 @@ Public Class YpSepe
 	End Sub
 
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Ctr As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Windows.Forms.Button Then Me.Activate()
     End Sub
     Private Sub Frm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click

@@ -269,7 +269,6 @@ Partial Public Class YpoDt
 	End Sub
 
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As EventArgs)
-		Dim IActive As System.Windows.Forms.Control = sender
 		' Clicks on Find picture boxes and on buttons do not reactivate the form.
 		If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is System.Windows.Forms.Button Then Me.Activate()
 	End Sub

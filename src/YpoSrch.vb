@@ -37,7 +37,6 @@ Partial Public Class YpoSrch
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 		
-		Dim ActiveControl As System.Windows.Forms.Control = sender
 		
 		' The expression reads as (Left(Name, 4) = "Find") = False. Controls whose name starts
 		' with "Find" and Button controls do not activate the form on click.

@@ -138,8 +138,6 @@ Public Class YpolMis
         If KeyPr = 0 Then Ccode(0).Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim sender_ As Control = DirectCast(sender, Control)
-
         ' Clicks on Find pictures and Buttons do not activate the form.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then _
                 Me.Activate()               'Gia na yparxei sigxroisthsh otan erxontai eidopoihseis aso8en 

@@ -125,7 +125,6 @@ Public Class Ypoxr
     ''' Clicking any control other than the Find pictures and buttons brings the form forward.
     ''' </summary>
     Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Ctrl As System.Windows.Forms.Control = sender
         If VB.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then Me.Activate()
     End Sub
 

@@ -48,7 +48,6 @@ Public Class YpoxrDt
 	End Sub
 	
 	Private Sub ForAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim ctrl As Control = sender
 		If VB.Left(sender.Name, 4) <> "Find" And Not (TypeOf (sender) Is System.Windows.Forms.Button) Then Me.Activate()
 	End Sub
 	Private Sub Frm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click

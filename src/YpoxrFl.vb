@@ -39,7 +39,6 @@ Public Class YpoxrFl
         If KeyPr = 0 Then Etos.Focus()
     End Sub
     Private Sub ForAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim ctl As Control = DirectCast(sender, Control)
         ' Clicks on controls whose names start with "Find" and on Buttons do not reactivate the
         ' form.
         If Strings.Left(sender.Name, 4) <> "Find" And Not TypeOf sender Is Button Then
