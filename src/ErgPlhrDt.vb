@@ -127,7 +127,6 @@ L1:
 
     Private Sub ErgPlhrDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim keycode As Short = eventArgs.KeyCode
-        Dim KeyShift As Short = eventArgs.KeyData \ &H10000
 
         Select Case keycode
             Case System.Windows.Forms.Keys.Down, System.Windows.Forms.Keys.Enter

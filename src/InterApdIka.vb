@@ -34,7 +34,7 @@ Public Class InterApdIka
     '** Keyboard entoles stin forma
     '**************************************************************
     Private Sub InterApdIka_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim KeyCode As Short = eventArgs.KeyCode, Shift As Short = eventArgs.KeyData \ &H10000
+        Dim KeyCode As Short = eventArgs.KeyCode
         If KeyCode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True
             Me.Close()

@@ -81,7 +81,6 @@ Partial Public Class InterEmvol
 
     Private Sub InterEmvol_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = CShort(eventArgs.KeyCode)
-        Dim Shift As Short = CShort((eventArgs.KeyData \ &H10000))
         If KeyCode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True
             Me.Close()

@@ -142,7 +142,6 @@ Eof_Renamed:
 	
 	Private Sub LbHmerDt_KeyDown(ByVal eventSender As Object, ByVal eventArgs As KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = (eventArgs.KeyData \ &H10000)
 
         Select Case KeyCode
 

@@ -260,7 +260,7 @@ EdwEnd1:
     End Sub
     Private Sub PrtYperor_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         ' MouseButtons.Right is &H200000, so a value of 2 means the right button.
-        Dim Button As Short = eventArgs.Button \ &H100000, Shift As Short = ModifierKeys \ &H10000
+        Dim Button As Short = eventArgs.Button \ &H100000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X), Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If Button = 2 Then
             PopStr = "Οθόνη|Εκτυπωτής|Εξοδος|"
