@@ -164,7 +164,6 @@ ExitSymb:
     End Sub
     Private Sub EnhmSymb_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         FlSys = Nothing
         eventArgs.Cancel = Cancel
     End Sub

@@ -552,7 +552,6 @@ Partial Public Class OikDt
 
     Private Sub OikDt_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         ' Resume Next skips any failing statement, such as closing a recordset that is not open,
         ' so the rest of the cleanup still runs.
         On Error GoTo fLab

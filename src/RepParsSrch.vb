@@ -93,7 +93,6 @@ Public Class RepParsSrch
 
     Private Sub RepParsSrch_FormClosing(ByVal eventSender As Object, ByVal eventArgs As FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         ' Clears the stored position of the slot taken at load.
         If Pos <> &HFF Then
             Lbprog.WinPos(0, Pos).Top = 0
