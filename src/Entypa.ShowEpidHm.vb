@@ -20,8 +20,7 @@ Partial Public Class Entypa
 			Wstr = Trim(Format((Sepid(RecPg, 0) + Sepid(RecPg, 1) + Sepid(RecPg, 2)) / 100, "######0.00"))
 			Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 			Dim g As Graphics = Graphics.FromImage(Pict0.Image)
-			Dim s As String = Wstr
-			g.DrawString(s, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+			g.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 			g.Dispose()
 		End If
 
@@ -29,72 +28,63 @@ Partial Public Class Entypa
 		Wstr = Trim(Format(Sdays(RecPg, 0), "##0"))
 		Wstr = New String(" "c, 6 - Len(Wstr)) & Wstr
 		Dim g2 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s2 As String = Wstr
-		g2.DrawString(s2, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g2.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g2.Dispose()
 
 		CurrentX = 539
 		Wstr = Trim(Format(Sdays(RecPg, 1), "##0"))
 		Wstr = New String(" "c, 6 - Len(Wstr)) & Wstr
 		Dim g3 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s3 As String = Wstr
-		g3.DrawString(s3, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g3.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g3.Dispose()
 
 		CurrentX = 577
 		Wstr = Trim(Format(Sdays(RecPg, 2), "##0"))
 		Wstr = New String(" "c, 6 - Len(Wstr)) & Wstr
 		Dim g4 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s4 As String = Wstr
-		g4.DrawString(s4, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g4.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g4.Dispose()
 
 		CurrentX = 599
 		Wstr = Trim(Format(Sapod(RecPg, 0) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g5 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s5 As String = Wstr
-		g5.DrawString(s5, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g5.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g5.Dispose()
 
 		CurrentX = 645
 		Wstr = Trim(Format(Sapod(RecPg, 1) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g6 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s6 As String = Wstr
-		g6.DrawString(s6, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g6.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g6.Dispose()
 
 		CurrentX = 688
 		Wstr = Trim(Format(Sapod(RecPg, 2) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g7 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s7 As String = Wstr
-		g7.DrawString(s7, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g7.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g7.Dispose()
 
 		CurrentX = 737
 		Wstr = Trim(Format(Seisf(RecPg, 0) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g8 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s8 As String = Wstr
-		g8.DrawString(s8, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g8.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g8.Dispose()
 
 		CurrentX = 780
 		Wstr = Trim(Format(Seisf(RecPg, 1) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g9 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s9 As String = Wstr
-		g9.DrawString(s9, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g9.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g9.Dispose()
 
 		CurrentX = 820
 		Wstr = Trim(Format(Seisf(RecPg, 2) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g10 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s10 As String = Wstr
-		g10.DrawString(s10, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g10.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g10.Dispose()
 
 		CurrentX = 863
@@ -102,56 +92,49 @@ Partial Public Class Entypa
 		Wstr = Trim(Format((Sapod(RecPg, 0) + Seisf(RecPg, 0)) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g11 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s11 As String = Wstr
-		g11.DrawString(s11, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g11.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g11.Dispose()
 
 		CurrentX = 900
 		Wstr = Trim(Format((Sapod(RecPg, 1) + Seisf(RecPg, 1)) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g12 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s12 As String = Wstr
-		g12.DrawString(s12, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g12.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g12.Dispose()
 
 		CurrentX = 947
 		Wstr = Trim(Format((Sapod(RecPg, 2) + Seisf(RecPg, 2)) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g13 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s13 As String = Wstr
-		g13.DrawString(s13, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g13.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g13.Dispose()
 
 		CurrentX = 992
 		Wstr = Trim(Format(Sepid(RecPg, 0) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g14 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s14 As String = Wstr
-		g14.DrawString(s14, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g14.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g14.Dispose()
 
 		CurrentX = 1039
 		Wstr = Trim(Format(Sepid(RecPg, 1) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g15 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s15 As String = Wstr
-		g15.DrawString(s15, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g15.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g15.Dispose()
 
 		CurrentX = 1082
 		Wstr = Trim(Format(Sepid(RecPg, 2) / 100, "#####0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g16 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s16 As String = Wstr
-		g16.DrawString(s16, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g16.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g16.Dispose()
 
 		CurrentX = 1130
 		Wstr = Trim(Format((Sepid(RecPg, 0) + Sepid(RecPg, 1) + Sepid(RecPg, 2)) / 100, "######0.00"))
 		Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
 		Dim g17 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s17 As String = Wstr
-		g17.DrawString(s17, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g17.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 		g17.Dispose()
 
 		If RstRslt1.EOF Or YpoChng Then
@@ -163,22 +146,19 @@ Partial Public Class Entypa
 			If Len(Wstr1) <= 48 Then
 				CurrentX = 190
 				Dim g18 As Graphics = Graphics.FromImage(Pict0.Image)
-				Dim s18 As String = Wstr1
-				g18.DrawString(s18, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+				g18.DrawString(Wstr1, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 				g18.Dispose()
 			Else
 				For I = 48 To 1 Step -1
 					If Mid(Wstr1, I, 1) = " " Then
 						CurrentX = 190
 						Dim g20 As Graphics = Graphics.FromImage(Pict0.Image)
-						Dim s20 As String = Microsoft.VisualBasic.Left(Wstr1, I - 1)
-						g20.DrawString(s20, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+						g20.DrawString(Microsoft.VisualBasic.Left(Wstr1, I - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 						g20.Dispose()
 						CurrentY = 733
 						CurrentX = 190
 						Dim g21 As Graphics = Graphics.FromImage(Pict0.Image)
-						Dim s21 As String = Microsoft.VisualBasic.Right(Wstr1, Len(Wstr1) - I)
-						g21.DrawString(s21, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+						g21.DrawString(Microsoft.VisualBasic.Right(Wstr1, Len(Wstr1) - I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 						g21.Dispose()
 						Exit For
 					End If
@@ -218,21 +198,18 @@ Partial Public Class Entypa
 		Pict0.Font = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeSize(Pict0.Font, 4)
 		CurrentX = 983
 		Dim g1 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s1 As String = Mid(RstRslt3.Fields(0).Value, 1, 30)
-		g1.DrawString(s1, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g1.DrawString(Mid(RstRslt3.Fields(0).Value, 1, 30), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 		CurrentY = 91
 		CurrentX = 983
 		Dim g2 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s2 As String = Mid(RstRslt3.Fields(1).Value, 1, 25)
-		g2.DrawString(s2, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g2.DrawString(Mid(RstRslt3.Fields(1).Value, 1, 25), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 		CurrentY = 111
 		CurrentX = 983
 		Dim g3 As Graphics = Graphics.FromImage(Pict0.Image)
 		' Fields(1) is split into two 25-character lines.
-		Dim s3 As String = Mid(RstRslt3.Fields(1).Value, 26, 25)
-		g3.DrawString(s3, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g3.DrawString(Mid(RstRslt3.Fields(1).Value, 26, 25), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 		CurrentY = 140
 		CurrentX = 669
@@ -370,22 +347,19 @@ Partial Public Class Entypa
 
 		CurrentX = 265
 		Dim g1 As Graphics = Graphics.FromImage(Pict0.Image)
-		Dim s1 As String = Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 7).Value, 1, 16)
-		g1.DrawString(s1, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g1.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 7).Value, 1, 16), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 		Pict0.Font = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeSize(Pict0.Font, 3)
 
 		CurrentX = 383
 		Dim g2 As Graphics = Graphics.FromImage(Pict0.Image)
 		' The first 8 characters are split 2/2/4, e.g. "01021990" prints as "01/02/1990".
-		Dim s2 As String = Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 1, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 3, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 5, 4)
-		g2.DrawString(s2, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g2.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 1, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 3, 2) & "/" & Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 4).Value, 5, 4), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
 		CurrentX = 442
 		Dim g3 As Graphics = Graphics.FromImage(Pict0.Image)
 		' The first 10 characters go here; characters 11 to 20 go on the second line.
-		Dim s3 As String = Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 1, 10)
-		g3.DrawString(s3, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+		g3.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 1, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 516
         For I = 0 To 11
@@ -393,8 +367,7 @@ Partial Public Class Entypa
                 Dim g4 As Graphics = Graphics.FromImage(Pict0.Image)
                 ' This field holds 12 slots of 10 characters. For I = 2 it prints characters 21 to
                 ' 30. Nothing is printed if no Ktameio entry is "0001".
-                Dim s4 As String = Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, I * 10 + 1, 10)
-                g4.DrawString(s4, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                g4.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 2).Value, I * 10 + 1, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 Exit For
             End If
         Next
@@ -414,8 +387,7 @@ Partial Public Class Entypa
 
         CurrentX = 442
         Dim g6 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s6 As String = Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 11, 10)
-        g6.DrawString(s6, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g6.DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 1).Value, 11, 10), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 516
         Dim g7 As Graphics = Graphics.FromImage(Pict0.Image)
@@ -428,22 +400,19 @@ Partial Public Class Entypa
         Wstr = Trim(Format(Edays(0), "##0"))
         Wstr = New String(" "c, 3 - Len(Wstr)) & Wstr
         Dim g8 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s8 As String = Wstr
-        g8.DrawString(s8, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g8.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 623
         Wstr = Trim(Format(Edays(1), "##0"))
         Wstr = New String(" "c, 3 - Len(Wstr)) & Wstr
         Dim g9 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s9 As String = Wstr
-        g9.DrawString(s9, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g9.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 656
         Wstr = Trim(Format(Edays(2), "##0"))
         Wstr = New String(" "c, 3 - Len(Wstr)) & Wstr
         Dim g10 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s10 As String = Wstr
-        g10.DrawString(s10, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g10.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         Pict0.Font = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeSize(Pict0.Font, 3)
 
@@ -451,50 +420,43 @@ Partial Public Class Entypa
         Wstr = Trim(Format(Eapod(0) / 100, "#####0.00"))
         Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
         Dim g11 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s11 As String = Wstr
-        g11.DrawString(s11, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g11.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 711
         Wstr = Trim(Format(Eapod(1) / 100, "#####0.00"))
         Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
         Dim g12 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s12 As String = Wstr
-        g12.DrawString(s12, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g12.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 747
         Wstr = Trim(Format(Eapod(2) / 100, "#####0.00"))
         Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
         Dim g13 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s13 As String = Wstr
-        g13.DrawString(s13, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g13.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 782
         Wstr = Trim(Format(Eepid(0) / 100, "#####0.00"))
         Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
         Dim g14 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s14 As String = Wstr
-        g14.DrawString(s14, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g14.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 823
         Wstr = Trim(Format(Eepid(1) / 100, "#####0.00"))
         Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
         Dim g15 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s15 As String = Wstr
-        g15.DrawString(s15, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g15.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 859
         Wstr = Trim(Format(Eepid(2) / 100, "#####0.00"))
         Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
         Dim g16 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s16 As String = Wstr
-        g16.DrawString(s16, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g16.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         CurrentX = 926
         Wstr = Trim(Format((Eepid(0) + Eepid(1) + Eepid(2)) / 100, "#####0.00"))
         Wstr = New String(" "c, 10 - Len(Wstr)) & Wstr
         Dim g17 As Graphics = Graphics.FromImage(Pict0.Image)
-        Dim s17 As String = Wstr
-        g17.DrawString(s17, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+        g17.DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
         For I = 0 To 3
             If I <= 2 Then
