@@ -69,8 +69,7 @@ Partial Public Class LbCodesDt
             Me.Top = VB6.TwipsToPixelsY(WinPos(1, Pos).Top)
         End If
 
-        Dim y As Form = Me
-        Norneto.FixColors(y)
+        Norneto.FixColors(Me)
 
         Select Case Ergasia(1)
             Case 1

@@ -54,8 +54,7 @@ Public Class SymbDt
         CountCtrls(Me, FldCnt)
         Me.Left = (MainClWid - Me.Width) / 2
         Me.Top = (MainClHei - Me.Height) / 2
-        Dim cfrm As Form = Me
-        FixColors(cfrm)
+        FixColors(Me)
         Select Case Ergasia(8)
             Case 1
                 SaveBut.Text = "Εισαγωγή"
