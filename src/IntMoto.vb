@@ -66,8 +66,7 @@ Exx:
 
     Private Sub PrtBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtBut.Click
         ' Printing works only while the portal view (Zord = 0) is in front.
-        Dim CmdID As Boolean = (Zord = 0)
-        If CmdID Then
+        If Zord = 0 Then
             WebBr(0).Document.Body.insertAdjacentHTML("BeforeEnd", "")
             WebBr(0).ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER, 0, 0)
         End If
