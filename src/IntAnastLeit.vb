@@ -243,16 +243,16 @@ ErrSnd1:
     ''' </summary>
     Private Sub WebBr_DocumentComplete(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_DocumentCompleteEvent) Handles WebBr1.DocumentComplete, WebBr0.DocumentComplete
 
-        Dim aa As String = eventArgs.uRL.ToString
+        Dim URL As String = eventArgs.uRL.ToString
         Dim Rs As New ADODB.Recordset
 
-        If aa = "javascript:false" Then Exit Sub
+        If URL = "javascript:false" Then Exit Sub
 
         ' Any failing DOM step, such as a missing element, falls through to the next line through
         ' Resume Next. A change in the page can therefore skip steps without raising an error.
         On Error GoTo ErrWebB0
 
-        If InStr(1, aa, "SupportErgodotPrintPDF") <> 0 Then GoTo ErrWebB1
+        If InStr(1, URL, "SupportErgodotPrintPDF") <> 0 Then GoTo ErrWebB1
 
         Dim a0 As MSHTML.HTMLDocument
         Dim a1 As MSHTML.HTMLInputElement
@@ -287,7 +287,7 @@ ErrSnd1:
             ' Frames raise their own DocumentComplete. Only the event for the top page is handled,
             ' found by comparing its first 83 characters: 29 for the prefix, 24 for the session,
             ' and 30 for the page path (29 + 24 + 30 = 83).
-            If Strings.Left(WebBr(0).LocationURL, 83) <> Strings.Left(aa, 83) Then Exit Sub
+            If Strings.Left(WebBr(0).LocationURL, 83) <> Strings.Left(URL, 83) Then Exit Sub
             Select Case FrstTm
                 Case 0 To 2
                     a0 = WebBr(0).Document
@@ -406,7 +406,7 @@ ErrSnd1:
 
         ' This checks the event URL, not LocationURL. Landing on the plain login page, for example
         ' after logout, closes the form.
-        If Strings.Left(aa, 29) = "https://eservices.yeka.gr/(S(" And Strings.Right(aa, 13) = "))/login.aspx" Then
+        If Strings.Left(URL, 29) = "https://eservices.yeka.gr/(S(" And Strings.Right(URL, 13) = "))/login.aspx" Then
             Close()
         End If
 
@@ -462,13 +462,13 @@ ErrSndOne0:
 
     Private Sub WebBr_BeforeNavigate2(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_BeforeNavigate2Event) Handles WebBr1.BeforeNavigate2, WebBr0.BeforeNavigate2
 
-        Dim aa As String
+        Dim URL As String
 
-        aa = eventArgs.uRL.ToString
+        URL = eventArgs.uRL.ToString
 
         ' InStr compares case-sensitively here, so only "PrintPDF" or lowercase "pdf" in the URL
         ' switches to the second view.
-        If InStr(1, aa, "PrintPDF") <> 0 Or InStr(1, aa, "pdf") <> 0 Then
+        If InStr(1, URL, "PrintPDF") <> 0 Or InStr(1, URL, "pdf") <> 0 Then
             Zord = 1
             FixOrder()
         End If

@@ -149,12 +149,12 @@ Err_:
     ''' </summary>
     Private Sub WebBr_DocumentComplete(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_DocumentCompleteEvent) Handles WebBr0.DocumentComplete, WebBr1.DocumentComplete
         Dim Zwnhmenos As String
-        Dim Strng As String = eventArgs.uRL.ToString
+        Dim URL As String = eventArgs.uRL.ToString
         ' Documents with this placeholder URL are ignored.
-        If Strng = "javascript:false" Then Exit Sub
+        If URL = "javascript:false" Then Exit Sub
         On Error GoTo Err_
         ' PDF documents are left alone so the form filling does not run on them.
-        If Not (InStr(1, Strng, "PrintPDF") = 0) Then GoTo Exx
+        If Not (InStr(1, URL, "PrintPDF") = 0) Then GoTo Exx
 
         If (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebBr(0).LocationURL, 27) = "))/login.aspx?ReturnUrl=%2f") Then
             ' YekaCod makes the credentials get filled and submitted only once, even if the login
@@ -187,7 +187,7 @@ Err_:
         If (VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebBr(0).LocationURL, 23) = "))/Bikes/BikeUsage.aspx") And FrstTm < 6 Then
             ' Acts only when the completed document matches the browser's location in its first 76
             ' characters; loads of other documents are skipped.
-            If Not (VB.Left(WebBr(0).LocationURL, 76) = VB.Left(Strng, 76)) Then GoTo Exx
+            If Not (VB.Left(WebBr(0).LocationURL, 76) = VB.Left(URL, 76)) Then GoTo Exx
             Dim DHTMLDoc As MSHTML.HTMLDocument = WebBr(0).Document()
             Select Case FrstTm
                 Case 0
@@ -258,7 +258,7 @@ Err_:
             End Select
         End If
         ' Reaching the plain login page again, after logout, closes the window.
-        If (VB.Left(Strng, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(Strng, 13) = "))/login.aspx") Then
+        If (VB.Left(URL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(URL, 13) = "))/login.aspx") Then
             Me.Close()
         End If
         GoTo Exx
@@ -270,9 +270,9 @@ Exx:
     End Sub
 
     Private Sub WebBr_BeforeNavigate2(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_BeforeNavigate2Event) Handles WebBr0.BeforeNavigate2, WebBr1.BeforeNavigate2
-        Dim Strng As String = eventArgs.uRL.ToString
+        Dim URL As String = eventArgs.uRL.ToString
         ' InStr here is case-sensitive, so only a lowercase "pdf" or "PrintPDF" switches views.
-        If InStr(1, Strng, "PrintPDF") <> 0 Or InStr(1, Strng, "pdf") <> 0 Then
+        If InStr(1, URL, "PrintPDF") <> 0 Or InStr(1, URL, "pdf") <> 0 Then
             Zord = 1 : Call FixOrder()
         End If
     End Sub

@@ -219,7 +219,7 @@ Counter_Err:
 	Private Sub WebBr_DocumentComplete(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_DocumentCompleteEvent) Handles WebBr0.DocumentComplete, WebBr1.DocumentComplete
 		
 		On Error GoTo Counter_Err
-		Dim Sss As String
+		Dim URL As String
 		Dim Doc As MSHTML.HTMLDocument
 		Dim Wbs0 As MSHTML.HTMLSelectElement
 		Dim Wbs00 As MSHTML.HTMLSelectElement
@@ -227,14 +227,14 @@ Counter_Err:
 		Dim Wbt0 As MSHTML.HTMLInputElement
 		Dim Wbt1 As MSHTML.HTMLTextElement
 		Dim Hrs As String
-        Sss = eventArgs.uRL.ToString()
+        URL = eventArgs.uRL.ToString()
 		' Pages with javascript:false also raise DocumentComplete and carry no form, so they are
 		' skipped before any URL tests.
-		If Sss = "javascript:false" Then Exit Sub
+		If URL = "javascript:false" Then Exit Sub
 		
 		' Once WebBr(1) shows a URL containing showapodoxes=1, every later DocumentComplete from
 		' either browser is ignored, so no more form filling happens.
-		If InStr(1, Sss, "showapodoxes=0") <> 0 Or InStr(1, WebBr(1).LocationURL, "showapodoxes=1") <> 0 Then
+		If InStr(1, URL, "showapodoxes=0") <> 0 Or InStr(1, WebBr(1).LocationURL, "showapodoxes=1") <> 0 Then
 			Exit Sub
 		End If
 		
@@ -529,7 +529,7 @@ Xarkod:
 		
 		' The plain login page, without ReturnUrl, appears after logout, and reaching it closes
 		' the form.
-		If VB.Left(Sss, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(Sss, 13) = "))/login.aspx" Then
+		If VB.Left(URL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(URL, 13) = "))/login.aspx" Then
 			Me.Close()
 		End If
 		Exit Sub
@@ -539,13 +539,13 @@ Counter_Err:
 	
 	
 	Private Sub WebBr_BeforeNavigate2(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_BeforeNavigate2Event) Handles WebBr0.BeforeNavigate2, WebBr1.BeforeNavigate2
-		Dim Sss As String
+		Dim URL As String
 		
-		Sss = eventArgs.uRL.ToString()
+		URL = eventArgs.uRL.ToString()
 		
 		' A URL containing PrintPDF or pdf switches to the second browser, where the receipt
 		' opens. InStr here is case-sensitive.
-		If InStr(1, Sss, "PrintPDF") <> 0 Or InStr(1, Sss, "pdf") <> 0 Then
+		If InStr(1, URL, "PrintPDF") <> 0 Or InStr(1, URL, "pdf") <> 0 Then
 			Zord = 1
 			Call FixOrder()
 		End If

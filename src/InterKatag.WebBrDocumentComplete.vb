@@ -11,17 +11,17 @@ Partial Public Class InterKatag
     ''' end with GoTo Fin and let the next completion carry on.
     ''' </summary>
     Private Sub WebBr_DocumentComplete(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_DocumentCompleteEvent) Handles WebBr0.DocumentComplete, WebBr1.DocumentComplete
-        Dim Kiklk As String
+        Dim URL As String
         Dim OmdPara As Integer
         Dim RecAdo As New ADODB.Recordset
-        Kiklk = eventArgs.uRL.ToString
-        If Kiklk = "javascript:false" Then Exit Sub
+        URL = eventArgs.uRL.ToString
+        If URL = "javascript:false" Then Exit Sub
         ' Any failing statement jumps to Exe, whose Resume Next carries on with the statement
         ' after it. A missing page element or an empty record field therefore leaves that one
         ' portal field unfilled instead of stopping the fill. Later steps still run and FrstTm
         ' still advances.
         On Error GoTo Exe
-        If InStr(1, Kiklk, "AnaggeliesPrintPDF") Then GoTo Fin
+        If InStr(1, URL, "AnaggeliesPrintPDF") Then GoTo Fin
         Dim Thesi As Integer
         Dim ololo As HTMLDocument
         ' Matches the login page only in its redirected form, with a session prefix and ReturnUrl
@@ -712,8 +712,8 @@ Partial Public Class InterKatag
         End If
         ' This test uses the URL from the event rather than the browser location. Reaching the
         ' plain login page, without ReturnUrl, closes the form.
-        If VB.Left(Kiklk, 29) = "https://eservices.yeka.gr/(S(" And _
-           VB.Right(Kiklk, 13) = "))/login.aspx" Then
+        If VB.Left(URL, 29) = "https://eservices.yeka.gr/(S(" And _
+           VB.Right(URL, 13) = "))/login.aspx" Then
             Me.Close()
         End If
         GoTo Fin

@@ -2,10 +2,10 @@ Partial Public Class InterKatag
     Inherits System.Windows.Forms.Form
 
     Private Sub WebBr_BeforeNavigate2(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_BeforeNavigate2Event) Handles WebBr0.BeforeNavigate2, WebBr1.BeforeNavigate2
-        Dim Kiss As String = eventArgs.uRL.ToString
+        Dim URL As String = eventArgs.uRL.ToString
         ' Any URL containing "PDF" or "pdf" anywhere, not just as an extension, switches the
         ' layout.
-        If InStr(1, Kiss, "PDF") <> 0 Or InStr(1, Kiss, "pdf") <> 0 Then
+        If InStr(1, URL, "PDF") <> 0 Or InStr(1, URL, "pdf") <> 0 Then
             Zord = 1
             FixOrder()
         End If

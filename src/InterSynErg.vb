@@ -196,18 +196,18 @@ ErrLab1:
     End Sub
     '
     Private Sub WebBr_DocumentComplete(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_DocumentCompleteEvent) Handles WebBr0.DocumentComplete, WebBr1.DocumentComplete
-        Dim stema As String = eventArgs.uRL.ToString
+        Dim URL As String = eventArgs.uRL.ToString
         Dim Itmrslt As New ADODB.Recordset
         Dim TmpHt As MSHTML.HTMLDocument
         '
-        If stema = "javascript:false" Then
+        If URL = "javascript:false" Then
             Exit Sub
         End If
         ' Any failing statement below, such as a missing element or a null field, is skipped by
         ' Resume Next. The rest of the step still runs, and the field on the page stays unfilled
         ' without any message.
         On Error GoTo ErrLab1
-        If InStr(1, stema, "Support/SynergasiaPrintPDF") Then GoTo ExitSub
+        If InStr(1, URL, "Support/SynergasiaPrintPDF") Then GoTo ExitSub
         '
         If VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(WebBr(0).LocationURL, 27) = "))/login.aspx?ReturnUrl=%2f" Then
             ' YekaCod lets the login form be filled and submitted only once. When the login page
@@ -361,7 +361,7 @@ ErrLab1:
             End Select
         End If
         '
-        If VB.Left(stema, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(stema, 13) = "))/login.aspx" Then
+        If VB.Left(URL, 29) = "https://eservices.yeka.gr/(S(" And VB.Right(URL, 13) = "))/login.aspx" Then
             Me.Close()
         End If
 ExitSub:
@@ -571,9 +571,9 @@ eglabel:
     End Sub
     '
     Private Sub WebBr_BeforeNavigate2(ByVal eventSender As System.Object, ByVal eventArgs As AxSHDocVw.DWebBrowserEvents2_BeforeNavigate2Event) Handles WebBr1.BeforeNavigate2, WebBr0.BeforeNavigate2
-        Dim stema As String = eventArgs.uRL.ToString
+        Dim URL As String = eventArgs.uRL.ToString
         '
-        If InStr(1, stema, "PrintPDF") <> 0 Or InStr(1, stema, "pdf") <> 0 Then
+        If InStr(1, URL, "PrintPDF") <> 0 Or InStr(1, URL, "pdf") <> 0 Then
             Zord = 1
             FixOrder()
         End If
