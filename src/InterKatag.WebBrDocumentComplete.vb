@@ -23,7 +23,7 @@ Partial Public Class InterKatag
         On Error GoTo Exe
         If InStr(1, URL, "AnaggeliesPrintPDF") Then GoTo Fin
         Dim Thesi As Integer
-        Dim ololo As HTMLDocument
+        Dim HTMLDoc As HTMLDocument
         ' Matches the login page only in its redirected form, with a session prefix and ReturnUrl
         ' suffix. The plain login address without ReturnUrl is handled at the end of the handler
         ' and closes the form.
@@ -38,20 +38,20 @@ Partial Public Class InterKatag
             ' They are kept in UniqeCon so the later navigation stays in the same logged-in
             ' session.
             UniqeCon = VB.Mid(WebBr(0).LocationURL, 30, 24)
-            ololo = WebBr(0).Document
+            HTMLDoc = WebBr(0).Document
             ' The user name and password are the last two fields of Rslt. Fields in this handler
             ' are addressed by offsets from the end or by fixed indexes from the start, so the
             ' column order of Rslt must not change.
-            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName").item(0).value = VB.Trim(Rslt.fields(Rslt.Fields.Count - 2).value)
-            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password").item(0).value = VB.Trim(Rslt.fields(Rslt.Fields.Count - 1).value)
+            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UserName").item(0).value = VB.Trim(Rslt.fields(Rslt.Fields.Count - 2).value)
+            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Password").item(0).value = VB.Trim(Rslt.fields(Rslt.Fields.Count - 1).value)
             Dim Ro As HTMLInputElement
             ' The second character of field Count-38 decides the extra checkbox. A click toggles
             ' the box, so this gives the wanted state only when the page loads with it cleared.
             If Val(Mid(Rslt.fields(Rslt.Fields.Count - 38).value, 2, 1)) = 1 Then
-                Ro = ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UsePararthmaBox").item(0)
+                Ro = HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$UsePararthmaBox").item(0)
                 Ro.click()
             End If
-            Ro = ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Login").item(0)
+            Ro = HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$SiteLogin$Login").item(0)
             Ro.click()
         End If
         If VB.Left(WebBr(0).LocationURL, 29) = "https://eservices.yeka.gr/(S(" And _
@@ -73,19 +73,19 @@ Partial Public Class InterKatag
             ' completions set the same lists, and only step 1 also sets the employee tax number.
             ' GoTo Fin then waits for the next load.
             If FrstTm <= 1 Then
-                ololo = WebBr(0).Document
+                HTMLDoc = WebBr(0).Document
                 If PopSelected = 1 Then
                     ' PopSelected = 1 chooses the notice variant whose fields are prefixed
                     ' Proidopoihsh below. Any other value uses the XwrisProidopoihsh fields.
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$SKYpobolesList").item(0).value = 17
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$SKYpobolesList").item(0).value = 17
                 Else
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$SKYpobolesList").item(0).value = 16
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$SKYpobolesList").item(0).value = 16
                 End If
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$PararthmaSelection$PararthmaListEdit").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$PararthmaSelection$PararthmaListEdit").item(0).value = _
                                 Val(VB.Trim(Rslt.fields(Rslt.Fields.Count - 6).value))
                 If FrstTm = 1 Then
                     ' Only the first 9 characters of field Count-7 are sent.
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$AfmErgazom").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$AfmErgazom").item(0).value = _
                              Trim(VB.Left(Rslt.fields(Rslt.Fields.Count - 7).value, 9))
                 End If
                 FrstTm += 1
@@ -94,124 +94,124 @@ Partial Public Class InterKatag
             ' Step 2 fills the whole form in one pass. After each value the field is focused and
             ' DoEvents is called, so the page's own scripts react before the next field is set.
             If FrstTm = 2 Then
-                ololo = WebBr(0).Document
+                HTMLDoc = WebBr(0).Document
                 ' These four lists are only focused, not given values, so that their page handlers
                 ' run before the dependent fields are typed.
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TaytotitaSelection$ParameterList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TaytotitaSelection$ParameterList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$InsuranceAgencySelection$ParameterList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$InsuranceAgencySelection$ParameterList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EpipedoMorfosisSelection$ParameterList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EpipedoMorfosisSelection$ParameterList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EducationAgencySelection$ParameterList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EducationAgencySelection$ParameterList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OrganizationMerEdit").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OrganizationMerEdit").item(0).value = _
                                 Trim(Rslt.fields(Rslt.Fields.Count - 3).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OrganizationMerEdit").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OrganizationMerEdit").item(0).focus()
                 Application.DoEvents()
                 ' Field Count-4 holds up to three 12-character blocks, one per code field. From
                 ' each block, characters 1-2 and 4-5 are joined and character 3 is dropped, so a
                 ' block starting "ab.cd" sends "abcd". An all-blank block is skipped.
                 If Trim(Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 1, 12)) <> "" Then
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD1Selection$KodikosEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD1Selection$KodikosEdit").item(0).value = _
                                 Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 1, 2) & Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 4, 2)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD1Selection$KodikosEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD1Selection$KodikosEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 If Trim(Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 13, 12)) <> "" Then
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD2Selection$KodikosEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD2Selection$KodikosEdit").item(0).value = _
                              Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 13, 2) & Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 16, 2)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD2Selection$KodikosEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD2Selection$KodikosEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 If Trim(Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 25, 12)) <> "" Then
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD3Selection$KodikosEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD3Selection$KodikosEdit").item(0).value = _
                              Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 25, 2) & Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 28, 2)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD3Selection$KodikosEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KOD3Selection$KodikosEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 ' When field Count-5 is blank, the code is taken from the first block of field
                 ' Count-4 instead, if that block is not blank.
                 If Trim(Rslt.fields(Rslt.Fields.Count - 5).value) <> "" Then
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$StakodIdMpaSelection$KodikosEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$StakodIdMpaSelection$KodikosEdit").item(0).value = _
                              Mid(Rslt.fields(Rslt.Fields.Count - 5).value, 1, 2) &
                              Mid(Rslt.fields(Rslt.Fields.Count - 5).value, 4, 2)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$StakodIdMpaSelection$KodikosEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$StakodIdMpaSelection$KodikosEdit").item(0).focus()
                     Application.DoEvents()
                 Else
                     If Trim(Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 1, 12)) <> "" Then
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$StakodIdMpaSelection$KodikosEdit").item(0).value = _
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$StakodIdMpaSelection$KodikosEdit").item(0).value = _
                                 Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 1, 2) &
                                 Mid(Rslt.fields(Rslt.Fields.Count - 4).value, 4, 2)
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$StakodIdMpaSelection$KodikosEdit").item(0).focus()
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$StakodIdMpaSelection$KodikosEdit").item(0).focus()
                         Application.DoEvents()
                     End If
                 End If
                 FindWebFld(WebBr(0), Rslt, _
                            "ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoBox", _
                            17)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 16).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoPateraBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoPateraBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 15).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoPateraBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoPateraBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaPateraBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaPateraBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 14).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaPateraBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaPateraBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoMiterasBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoMiterasBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 13).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoMiterasBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EponimoMiterasBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaMiterasBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaMiterasBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 12).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaMiterasBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$OnomaMiterasBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$BirthCityBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$BirthCityBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 11).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$BirthCityBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$BirthCityBox").item(0).focus()
                 Application.DoEvents()
                 ' Dates from this record are eight characters in day, month, year order. They are
                 ' sent as "dd/mm/yyyy", so "05031980" becomes "05/03/1980". Blank dates are
                 ' skipped and the page field is left as it was.
                 If Trim(Rslt.fields(Rslt.Fields.Count - 10).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateBirthEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateBirthEdit").item(0).value = _
                                 Mid(Rslt.fields(Rslt.Fields.Count - 10).value, 1, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 10).value, 3, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 10).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateBirthEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateBirthEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 ' A value of 0 gives Male; any other value gives Female.
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$SexList").item(0).value = VB.IIf(Rslt.fields(Rslt.Fields.Count - 9).value = 0, "Male", "Female")
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$SexList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$SexList").item(0).value = VB.IIf(Rslt.fields(Rslt.Fields.Count - 9).value = 0, "Male", "Female")
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$SexList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArTaytotitasBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArTaytotitasBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 8).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArTaytotitasBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArTaytotitasBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EkdousaBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EkdousaBox").item(0).value = _
                              Trim(Rslt.fields(3).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EkdousaBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EkdousaBox").item(0).focus()
                 Application.DoEvents()
                 If Trim(Rslt.fields(4).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateEkdosisEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateEkdosisEdit").item(0).value = _
                                 Mid(Rslt.fields(4).value, 1, 2) & "/" & Mid(Rslt.fields(4).value, 3, 2) & "/" & Mid(Rslt.fields(4).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateEkdosisEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateEkdosisEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 If Trim(Rslt.fields(5).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateEkdosisLixiEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateEkdosisLixiEdit").item(0).value = _
                                 Mid(Rslt.fields(5).value, 1, 2) & "/" & Mid(Rslt.fields(5).value, 3, 2) & "/" & Mid(Rslt.fields(5).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateEkdosisLixiEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DateEkdosisLixiEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 ' Field 2 is a string of one-character flags read by position. Positions 2, 4, 6,
                 ' 10 and 15 are yes/no flags, where only "1" gives "True". Position 3 is a type
                 ' code and position 5 a permit type.
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 2, 1)) = 1, "True", "False")
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 2, 1)) = 1, "True", "False")
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstList").item(0).focus()
                 Application.DoEvents()
                 ' The type code is stored as a character whose character code minus one gives 1 to
                 ' 18. Each value maps to a list index that does not follow code order; for
@@ -219,56 +219,56 @@ Partial Public Class InterKatag
                 ' leaves the list unchanged.
                 Select Case Asc(Mid(Rslt.fields(2).value, 3, 1)) - 1
                     Case 1
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 15
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 15
                     Case 2
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 18
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 18
                     Case 3
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 2
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 2
                     Case 4
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 19
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 19
                     Case 5
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 1
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 1
                     Case 6
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 3
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 3
                     Case 7
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 9
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 9
                     Case 8
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 10
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 10
                     Case 9
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 14
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 14
                     Case 10
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 4
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 4
                     Case 11
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 5
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 5
                     Case 12
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 6
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 6
                     Case 13
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 7
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 7
                     Case 14
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 8
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 8
                     Case 15
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 11
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 11
                     Case 16
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 12
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 12
                     Case 17
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 16
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 16
                     Case 18
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 17
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).selectedIndex = 17
                 End Select
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstTypeList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstArBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstArBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 36).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstArBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitInstArBox").item(0).focus()
                 Application.DoEvents()
                 If Trim(Rslt.fields(Rslt.Fields.Count - 35).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitInstLixiEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitInstLixiEdit").item(0).value = _
                                Mid(Rslt.fields(Rslt.Fields.Count - 35).value, 1, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 35).value, 3, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 35).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitInstLixiEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitInstLixiEdit").item(0).focus()
                     Application.DoEvents()
                 End If
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 4, 1)) = 1, "True", "False")
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 4, 1)) = 1, "True", "False")
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApList").item(0).focus()
                 Application.DoEvents()
                 ' A 0 at position 5 skips the list. Values 1 and 2 map to the same index, while 3
                 ' and 4 map to indexes 4 and 3. Setting selectedIndex from script does not raise
@@ -276,51 +276,51 @@ Partial Public Class InterKatag
                 If Val(Mid(Rslt.fields(2).value, 5, 1)) <> 0 Then
                     Select Case Val(Mid(Rslt.fields(2).value, 5, 1))
                         Case 1, 2
-                            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).selectedIndex = Val(Mid(Rslt.fields(2).value, 5, 1))
+                            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).selectedIndex = Val(Mid(Rslt.fields(2).value, 5, 1))
                         Case 3
-                            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).selectedIndex = 4
+                            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).selectedIndex = 4
                         Case 4
-                            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).selectedIndex = 3
+                            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).selectedIndex = 3
                     End Select
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).focus()
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).fireevent("onchange")
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApTypeList").item(0).fireevent("onchange")
                     Application.DoEvents()
                 End If
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApArBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApArBox").item(0).value = _
                              Trim(Rslt.fields(6).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApArBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitApArBox").item(0).focus()
                 Application.DoEvents()
                 If Trim(Rslt.fields(7).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitApLixiEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitApLixiEdit").item(0).value = _
                                Mid(Rslt.fields(7).value, 1, 2) & "/" & Mid(Rslt.fields(7).value, 3, 2) & "/" & Mid(Rslt.fields(7).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitApLixiEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitApLixiEdit").item(0).focus()
                     Application.DoEvents()
                 End If
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitVisaList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 6, 1)) = 1, "True", "False")
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitVisaList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitVisaList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 6, 1)) = 1, "True", "False")
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitVisaList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitVisaArBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitVisaArBox").item(0).value = _
                              Trim(Rslt.fields(8).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitVisaArBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ResPermitVisaArBox").item(0).focus()
                 Application.DoEvents()
                 If Trim(Rslt.fields(9).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitVisaFromEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitVisaFromEdit").item(0).value = _
                                Mid(Rslt.fields(9).value, 1, 2) & "/" & Mid(Rslt.fields(9).value, 3, 2) & "/" & Mid(Rslt.fields(9).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitVisaFromEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitVisaFromEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 If Trim(Rslt.fields(10).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitVisaToEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitVisaToEdit").item(0).value = _
                                Mid(Rslt.fields(10).value, 1, 2) & "/" & Mid(Rslt.fields(10).value, 3, 2) & "/" & Mid(Rslt.fields(10).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitVisaToEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ResPermitVisaToEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 ' The notice date exists only in the notice variant. It is stored as yyyymmdd and
                 ' reordered to dd/mm/yyyy, so "yyyymmdd" becomes "dd/mm/yyyy".
                 If Trim(Rslt.fields(Rslt.Fields.Count - 37).value) <> "" And PopSelected = 1 Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProidopoihshEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProidopoihshEdit").item(0).value = _
                                 Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 1, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProidopoihshEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProidopoihshEdit").item(0).focus()
                     Application.DoEvents()
                     ' The notice length in months is the month part of the dismissal date, field
                     ' Count-32, minus the month part of the notice date. Only the month digits are
@@ -328,129 +328,129 @@ Partial Public Class InterKatag
                     ' leaves the list unchanged.
                     Select Case Val(Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 5, 2)) - Val(Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 5, 2))
                         Case 1
-                            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "1"
+                            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "1"
                         Case 2
-                            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "2"
+                            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "2"
                         Case 3
-                            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "3"
+                            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "3"
                         Case 4
-                            ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "4"
+                            HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "4"
                     End Select
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).focus()
                     Application.DoEvents()
                 End If
                 If PopSelected = 1 Then
                     ' A value of 1 selects index 1; anything else selects index 2. Field Count-40
                     ' holds the compensation date as yyyymmdd.
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshOmadikiList").item(0).selectedIndex = VB.IIf(Rslt.fields(Rslt.Fields.Count - 39).value = 1, 1, 2)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshOmadikiList").item(0).focus()
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateApozimiosisEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshOmadikiList").item(0).selectedIndex = VB.IIf(Rslt.fields(Rslt.Fields.Count - 39).value = 1, 1, 2)
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshOmadikiList").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateApozimiosisEdit").item(0).value = _
                                 Mid(Rslt.fields(Rslt.Fields.Count - 40).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 40).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 40).value, 1, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateApozimiosisEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateApozimiosisEdit").item(0).focus()
                 Else
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshOmadikiList").item(0).selectedIndex = VB.IIf(Rslt.fields(Rslt.Fields.Count - 39).value = 1, 1, 2)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshOmadikiList").item(0).focus()
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateApozimiosisEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshOmadikiList").item(0).selectedIndex = VB.IIf(Rslt.fields(Rslt.Fields.Count - 39).value = 1, 1, 2)
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshOmadikiList").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateApozimiosisEdit").item(0).value = _
                                 Mid(Rslt.fields(Rslt.Fields.Count - 40).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 40).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 40).value, 1, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateApozimiosisEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateApozimiosisEdit").item(0).focus()
                 End If
                 ' Codes 0 to 3 map to the four marital states. Any other code leaves the list
                 ' unchanged.
                 Select Case Rslt.fields(Rslt.Fields.Count - 18).value
                     Case 0
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).value = "Married"
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).value = "Married"
                     Case 1
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).value = "NotMarried"
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).value = "NotMarried"
                     Case 2
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).value = "Divorced"
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).value = "Divorced"
                     Case 3
-                        ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).value = "Widower"
+                        HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).value = "Widower"
                 End Select
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$MaritalStatusList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArTeknonEdit1").item(0).value = Rslt.fields(Rslt.Fields.Count - 19).value
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArTeknonEdit1").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArTeknonEdit1").item(0).value = Rslt.fields(Rslt.Fields.Count - 19).value
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArTeknonEdit1").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$AmIkaEdit").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$AmIkaEdit").item(0).value = _
                              Trim(Mid(Rslt.fields(Rslt.Fields.Count - 20).value, 1, 10))
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$AmIkaEdit").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$AmIkaEdit").item(0).focus()
                 Application.DoEvents()
                 FindWebFld(WebBr(0), Rslt, _
                            "ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$AmkaEdit", _
                            21)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$CodeAnergiasEdit").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$CodeAnergiasEdit").item(0).value = _
                              Trim(Rslt.fields(11).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$CodeAnergiasEdit").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$CodeAnergiasEdit").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArVivliouAnilikouEdit").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArVivliouAnilikouEdit").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 22).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArVivliouAnilikouEdit").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ArVivliouAnilikouEdit").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$DieythinsiBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$DieythinsiBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 24).value) & " " & Trim(Rslt.fields(Rslt.Fields.Count - 23).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$DieythinsiBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$DieythinsiBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TKBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TKBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 25).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TKBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TKBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TilBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TilBox").item(0).value = _
                              Trim(Rslt.fields(Rslt.Fields.Count - 26).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TilBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$TilBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$FaxBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$FaxBox").item(0).value = _
                              Trim(Rslt.fields(12).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$FaxBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$FaxBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EmailBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EmailBox").item(0).value = _
                              Trim(Rslt.fields(13).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EmailBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EmailBox").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProfessionalEducationList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 10, 1)) = 1, "True", "False")
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProfessionalEducationList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProfessionalEducationList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 10, 1)) = 1, "True", "False")
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProfessionalEducationList").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ExpertiseFieldBox").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ExpertiseFieldBox").item(0).value = _
                              Trim(Rslt.fields(14).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ExpertiseFieldBox").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ExpertiseFieldBox").item(0).focus()
                 Application.DoEvents()
                 If Trim(Rslt.fields(15).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationDateFromEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationDateFromEdit").item(0).value = _
                                Mid(Rslt.fields(15).value, 1, 2) & "/" & Mid(Rslt.fields(15).value, 3, 2) & "/" & Mid(Rslt.fields(15).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationDateFromEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationDateFromEdit").item(0).focus()
                     Application.DoEvents()
                 End If
                 If Trim(Rslt.fields(16).value) <> "" Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationDateToEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationDateToEdit").item(0).value = _
                                Mid(Rslt.fields(16).value, 1, 2) & "/" & Mid(Rslt.fields(16).value, 3, 2) & "/" & Mid(Rslt.fields(16).value, 5, 4)
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationDateToEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationDateToEdit").item(0).focus()
                     Application.DoEvents()
                 End If
-                ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DurationEdit").item(0).value = _
+                HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DurationEdit").item(0).value = _
                             Format(Rslt.Fields(17).value, "###,##0")
-                ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DurationEdit").item(0).focus()
+                HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_DurationEdit").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationYearEdit").item(0).value = _
+                HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationYearEdit").item(0).value = _
                             CStr(Rslt.Fields(18).value)
-                ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationYearEdit").item(0).focus()
+                HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_EducationYearEdit").item(0).focus()
                 Application.DoEvents()
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$PcList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 15, 1)) = 1, "True", "False")
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$PcList").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$PcList").item(0).value = VB.IIf(Val(Mid(Rslt.fields(2).value, 15, 1)) = 1, "True", "False")
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$PcList").item(0).focus()
                 Application.DoEvents()
                 If PopSelected = 1 Then
                     ' A value of 1 gives Ypallhlos and any other value gives Ergatis. The
                     ' employment relation is always sent as Aoristou. These list names use
                     ' underscores rather than the "$" form used elsewhere.
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshXarakthrismosList").item(0).value = VB.IIf(Rslt.fields(Rslt.Fields.Count - 27).value = 1, "Ypallhlos", "Ergatis")
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshXarakthrismosList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshXarakthrismosList").item(0).value = VB.IIf(Rslt.fields(Rslt.Fields.Count - 27).value = 1, "Ypallhlos", "Ergatis")
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshXarakthrismosList").item(0).focus()
                     Application.DoEvents()
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshSxeshApasxolisisList").item(0).value = "Aoristou"
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshSxeshApasxolisisList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshSxeshApasxolisisList").item(0).value = "Aoristou"
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshSxeshApasxolisisList").item(0).focus()
                 Else
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshXarakthrismosList").item(0).value = VB.IIf(Rslt.fields(Rslt.Fields.Count - 27).value = 1, "Ypallhlos", "Ergatis")
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshXarakthrismosList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshXarakthrismosList").item(0).value = VB.IIf(Rslt.fields(Rslt.Fields.Count - 27).value = 1, "Ypallhlos", "Ergatis")
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshXarakthrismosList").item(0).focus()
                     Application.DoEvents()
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshSxeshApasxolisisList").item(0).value = "Aoristou"
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshSxeshApasxolisisList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshSxeshApasxolisisList").item(0).value = "Aoristou"
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshSxeshApasxolisisList").item(0).focus()
                 End If
                 Application.DoEvents()
                 ' Full time needs both field Count-29 and field Count-30 to be 1. Otherwise, 0 in
@@ -459,62 +459,62 @@ Partial Public Class InterKatag
                 If Rslt.fields(Rslt.Fields.Count - 29).value = 1 And _
                    Rslt.fields(Rslt.Fields.Count - 30).value = 1 Then
                     If PopSelected = 1 Then
-                        ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshKathestoApasxolhshsList").item(0).value = "Pliris"
+                        HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshKathestoApasxolhshsList").item(0).value = "Pliris"
                     Else
-                        ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshKathestoApasxolhshsList").item(0).value = "Pliris"
+                        HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshKathestoApasxolhshsList").item(0).value = "Pliris"
                     End If
                 Else
                     If PopSelected = 1 Then
                         If Rslt.fields(Rslt.Fields.Count - 30).value = 0 Then
-                            ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshKathestoApasxolhshsList").item(0).value = "Meriki"
+                            HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshKathestoApasxolhshsList").item(0).value = "Meriki"
                         Else
-                            ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshKathestoApasxolhshsList").item(0).value = "EkPeritropis"
+                            HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshKathestoApasxolhshsList").item(0).value = "EkPeritropis"
                         End If
                     Else
                         If Rslt.fields(Rslt.Fields.Count - 30).value = 0 Then
-                            ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshKathestoApasxolhshsList").item(0).value = "Meriki"
+                            HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshKathestoApasxolhshsList").item(0).value = "Meriki"
                         Else
-                            ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshKathestoApasxolhshsList").item(0).value = "EkPeritropis"
+                            HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshKathestoApasxolhshsList").item(0).value = "EkPeritropis"
                         End If
                     End If
                 End If
                 If PopSelected = 1 Then
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshKathestoApasxolhshsList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshKathestoApasxolhshsList").item(0).focus()
                 Else
-                    ololo.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshKathestoApasxolhshsList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshKathestoApasxolhshsList").item(0).focus()
                 End If
                 Application.DoEvents()
                 If PopSelected = 1 Then
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshStep92Selection$KodikosEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshStep92Selection$KodikosEdit").item(0).value = _
                              Trim(Rslt.fields(41).value)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshStep92Selection$KodikosEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshStep92Selection$KodikosEdit").item(0).focus()
                 Else
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshStep92Selection$KodikosEdit").item(0).value = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshStep92Selection$KodikosEdit").item(0).value = _
                              Trim(Rslt.fields(41).value)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshStep92Selection$KodikosEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshStep92Selection$KodikosEdit").item(0).focus()
                 End If
                 Application.DoEvents()
                 If Trim(Rslt.fields(Rslt.Fields.Count - 31).value) <> "" Then
                     If PopSelected = 1 Then
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProslipsisEdit").item(0).value = _
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProslipsisEdit").item(0).value = _
                             Mid(Rslt.fields(Rslt.Fields.Count - 31).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 31).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 31).value, 1, 4)
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProslipsisEdit").item(0).focus()
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProslipsisEdit").item(0).focus()
                     Else
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateProslipsisEdit").item(0).value = _
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateProslipsisEdit").item(0).value = _
                             Mid(Rslt.fields(Rslt.Fields.Count - 31).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 31).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 31).value, 1, 4)
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateProslipsisEdit").item(0).focus()
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateProslipsisEdit").item(0).focus()
                     End If
                     Application.DoEvents()
                 End If
                 If Trim(Rslt.fields(Rslt.Fields.Count - 32).value) <> "" Then
                     If PopSelected = 1 Then
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateApolysisEdit").item(0).value = _
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateApolysisEdit").item(0).value = _
                             Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 1, 4)
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateApolysisEdit").item(0).focus()
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateApolysisEdit").item(0).focus()
                     Else
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateApolysisEdit").item(0).value = _
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateApolysisEdit").item(0).value = _
                             Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 1, 4)
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateApolysisEdit").item(0).focus()
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateApolysisEdit").item(0).focus()
                     End If
                     Application.DoEvents()
                 End If
@@ -534,24 +534,24 @@ Partial Public Class InterKatag
                 If PopSelected = 1 Then
                     ' Hundredths are shown with two decimals, so 123456 becomes "1,234.56". Group
                     ' and decimal separators follow the current culture.
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshApodoxesEdit").item(0).value = Format(XroniaApodoxwn / 100, "###,##0.00")
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshApodoxesEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshApodoxesEdit").item(0).value = Format(XroniaApodoxwn / 100, "###,##0.00")
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshApodoxesEdit").item(0).focus()
                 Else
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshApodoxesEdit").item(0).value = Format(XroniaApodoxwn / 100, "###,##0.00")
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshApodoxesEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshApodoxesEdit").item(0).value = Format(XroniaApodoxwn / 100, "###,##0.00")
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshApodoxesEdit").item(0).focus()
                 End If
                 Application.DoEvents()
                 ' The last working day is filled from the same field Count-32 as the dismissal
                 ' date.
                 If Trim(Rslt.fields(Rslt.Fields.Count - 32).value) <> "" Then
                     If PopSelected = 1 Then
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateLastDayEdit").item(0).value = _
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateLastDayEdit").item(0).value = _
                             Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 1, 4)
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateLastDayEdit").item(0).focus()
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateLastDayEdit").item(0).focus()
                     Else
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateLastDayEdit").item(0).value = _
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateLastDayEdit").item(0).value = _
                             Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 1, 4)
-                        ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateLastDayEdit").item(0).focus()
+                        HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshDateLastDayEdit").item(0).focus()
                     End If
                     Application.DoEvents()
                 End If
@@ -569,27 +569,27 @@ Partial Public Class InterKatag
                 End If
                 RecAdo.Close()
                 If PopSelected = 1 Then
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshPosoApozimiosisEdit").item(0).value = Format(XroniaApodoxwn / 100, "###,##0.00")
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshPosoApozimiosisEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshPosoApozimiosisEdit").item(0).value = Format(XroniaApodoxwn / 100, "###,##0.00")
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshPosoApozimiosisEdit").item(0).focus()
                 Else
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshPosoApozimiosisEdit").item(0).value = Format(XroniaApodoxwn / 100, "###,##0.00")
-                    ololo.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshPosoApozimiosisEdit").item(0).focus()
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshPosoApozimiosisEdit").item(0).value = Format(XroniaApodoxwn / 100, "###,##0.00")
+                    HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_XwrisProidopoihshPosoApozimiosisEdit").item(0).focus()
                 End If
                 Application.DoEvents()
                 If PopSelected = 1 Then
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshCommentsBox").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshCommentsBox").item(0).focus()
                     ' Unlike the other fields, the comments box is focused before its value is
                     ' set. The text is the five EntPar entries joined with no separator.
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshCommentsBox").item(0).VALUE = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshCommentsBox").item(0).VALUE = _
                                           EntPar(0) & EntPar(1) & EntPar(2) & EntPar(3) & EntPar(4)
                 Else
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshCommentsBox").item(0).focus()
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshCommentsBox").item(0).VALUE = _
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshCommentsBox").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$XwrisProidopoihshCommentsBox").item(0).VALUE = _
                                           EntPar(0) & EntPar(1) & EntPar(2) & EntPar(3) & EntPar(4)
                 End If
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$CheckAfmProswpoyEdit").item(0).value = _
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$CheckAfmProswpoyEdit").item(0).value = _
                         Trim(Rslt.fields(Rslt.Fields.Count - 33).value)
-                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$CheckAfmProswpoyEdit").item(0).focus()
+                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$CheckAfmProswpoyEdit").item(0).focus()
                 Application.DoEvents()
                 ' Setting FrstTm to 3 without GoTo Fin lets the region step below run in this same
                 ' call.
@@ -601,10 +601,10 @@ Partial Public Class InterKatag
                 ' prefecture and municipality lists are skipped, and Tmr is started with a 5000 ms
                 ' interval.
                 If Trim(Rslt.fields(23).value) <> "" Then
-                    ololo = WebBr(0).Document
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).value = Val(Rslt.fields(23).value)
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).focus()
-                    ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).fireevent("onchange")
+                    HTMLDoc = WebBr(0).Document
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).value = Val(Rslt.fields(23).value)
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).focus()
+                    HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$PerifereiaList").item(0).fireevent("onchange")
 
                 Else
                     Tmr.Enabled = True
@@ -633,10 +633,10 @@ Partial Public Class InterKatag
                             Thesi += 1
                             If Trim(RecAdo.Fields(0).Value) = Trim(Rslt.fields(24).value) And _
                                 Trim(RecAdo.Fields(1).Value) = Trim(Rslt.fields(23).value) Then
-                                ololo = WebBr(0).Document
-                                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).value = CStr(Thesi)
-                                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).focus()
-                                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).fireevent("onchange")
+                                HTMLDoc = WebBr(0).Document
+                                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).value = CStr(Thesi)
+                                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).focus()
+                                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$NomosList").item(0).fireevent("onchange")
                                 Exit Do
                             End If
                             RecAdo.MoveNext()
@@ -661,10 +661,10 @@ Partial Public Class InterKatag
                             Thesi += 1
                             If Trim(RecAdo.Fields(0).Value) = Trim(Rslt.fields(25).value) And _
                                 Trim(RecAdo.Fields(1).Value) = Trim(Rslt.fields(24).value) Then
-                                ololo = WebBr(0).Document
-                                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).value = CStr(Thesi)
-                                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).focus()
-                                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).fireevent("onchange")
+                                HTMLDoc = WebBr(0).Document
+                                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).value = CStr(Thesi)
+                                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).focus()
+                                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$DhmosList").item(0).fireevent("onchange")
                                 Exit Do
                             End If
                             RecAdo.MoveNext()
@@ -689,9 +689,9 @@ Partial Public Class InterKatag
                             Thesi += 1
                             If Trim(RecAdo.Fields(0).Value) = Trim(Rslt.fields(26).value) And _
                                 Trim(RecAdo.Fields(1).Value) = Trim(Rslt.fields(25).value) Then
-                                ololo = WebBr(0).Document
-                                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$KoinothtaList").item(0).value = CStr(Thesi)
-                                ololo.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$KoinothtaList").item(0).focus()
+                                HTMLDoc = WebBr(0).Document
+                                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$KoinothtaList").item(0).value = CStr(Thesi)
+                                HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$KallikratisSelectionApografikoErgodotiKallikratisId$KoinothtaList").item(0).focus()
                                 Exit Do
                             End If
                             RecAdo.MoveNext()
