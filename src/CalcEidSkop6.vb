@@ -73,7 +73,7 @@ Public Class CalcEidSkop6
     End Sub
     Private Sub CalcEidSkop6_Activated(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-        ' 114 is Keys.F3. Back from the company search, the picked code in Gcode(0) is copied in
+        ' Back from the company search, the picked code in Gcode(0) is copied in
         ' and looked up, and focus moves on.
         If KeyPr = System.Windows.Forms.Keys.F3 Then 'F3
             If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then

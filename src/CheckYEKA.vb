@@ -54,7 +54,7 @@ Public Class CheckYEKA
 
     Private Sub CheckYEKA_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-        ' 114 is Keys.F3. On return from the company search, the chosen code is taken from
+        ' On return from the company search, the chosen code is taken from
         ' Gcode(0) and focus moves to the next field.
         If KeyPr = System.Windows.Forms.Keys.F3 Then
             If Microsoft.VisualBasic.Left((Me.ActiveControl.Name), 5) = "Ccode" Then

@@ -116,7 +116,7 @@ Public Class Cust3
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then
             Exit Sub
         End If
-        ' 114 is F3. When the form is activated again after a search, the picked value is read
+        ' When the form is activated again after a search, the picked value is read
         ' from Gcode. Gcode(11) holds the company code in characters 1 to 10 and the employee code
         ' in characters 11 to 20, and it is used only when the company matches.
         If KeyPr = System.Windows.Forms.Keys.F3 Then

@@ -154,7 +154,7 @@ Errfil:
 
     Private Sub DelYear_Activated(eventSender As Object, eventArgs As System.EventArgs) Handles Me.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-        ' 114 is Keys.F3. When the form is reactivated after the F3 search, the code in Gcode(0)
+        ' When the form is reactivated after the F3 search, the code in Gcode(0)
         ' is copied into the active range box and validated, and focus moves on.
         If Keypr = System.Windows.Forms.Keys.F3 AndAlso VB.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
             If Trim(Gcode(0)) <> "" Then

@@ -29,7 +29,7 @@ Public Class ErgApodDt
                 Ietos.Focus()
             End If
         End If
-        ' 114 is Keys.F3. Once the schedule search form returns, the chosen code in Gcode(4) is
+        ' Once the schedule search form returns, the chosen code in Gcode(4) is
         ' copied in only if Iorario still has focus.
         If KeyPr = System.Windows.Forms.Keys.F3 Then
             If VB.Left(Me.ActiveControl.Name, 7) = "Iorario" Then

@@ -65,7 +65,7 @@ Partial Public Class InterOfeiles
         KeyPr = KeyCode
     End Sub
     Private Sub InterOfeiles_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-        ' 114 is Keys.F3. After an F3 search, reactivation picks up the first entry of Gcode as
+        ' After an F3 search, reactivation picks up the first entry of Gcode as
         ' the company code.
         If KeyPr = System.Windows.Forms.Keys.F3 AndAlso (Microsoft.VisualBasic.Left(ActiveControl.Name, 5) = "Ccode") Then
             If Trim(Gcode(0)) <> "" Then

@@ -46,7 +46,7 @@ Partial Public Class InterOristRst
 
     Private Sub InterOristRst_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        ' 27 is Escape. KeyPreview is on, so this fires whichever control has focus.
+        ' KeyPreview is on, so this fires whichever control has focus.
         If KeyCode = System.Windows.Forms.Keys.Escape Then
             eventArgs.Handled = True 'αποφυγη επαναληψης πατηματος του esc
             Me.Close()

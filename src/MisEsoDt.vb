@@ -152,7 +152,7 @@ Public Class MisEsoDt
             Call Exodos()
             Exit Sub
         End If
-        ' 114 is Keys.F3. When the form is reactivated after a search window, the chosen value is
+        ' When the form is reactivated after a search window, the chosen value is
         ' taken from Gcode for the field that had focus.
         If Keypr = System.Windows.Forms.Keys.F3 Then
             Select Case VB.Left(ActiveControl.Name, 6)

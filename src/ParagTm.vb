@@ -105,7 +105,7 @@ Public Class ParagTm
         Dim Index As Int16
 
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-        ' 114 is Keys.F3. When it is the last key pressed, the chosen code is read from characters
+        ' When it is the last key pressed, the chosen code is read from characters
         ' 11–14 of Gcode(24).
         If Keypr = Keys.F3 Then
             ControlType = Strings.Left(Me.ActiveControl.Name, 5)

@@ -118,7 +118,7 @@ Public Class PrtSynErg
             CurRow = ((MainClHei - Lbscroll.Height) / 2)
             Lbscroll.InitScroll(CurCol, CurRow, "Επιλογή Εργαζομένων", WPopStr, True)
         End If
-        ' 115 is Keys.F4. Any nonzero value other than F3 keeps Activated from moving focus back
+        ' Any nonzero value other than F3 keeps Activated from moving focus back
         ' to Ccode when the list window closes.
         KeyPr = System.Windows.Forms.Keys.F4
     End Sub

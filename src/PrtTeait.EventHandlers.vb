@@ -225,7 +225,7 @@ Partial Public Class PrtTeait
 		Dim I As Short
 		
 		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
-		' 114 is Keys.F3. When the form is reactivated after a search window, the value picked
+		' When the form is reactivated after a search window, the value picked
 		' there is read back from Gcode into the field that was active.
 		If KeyPr = System.Windows.Forms.Keys.F3 Then
 			Select Case VB.Left(Me.ActiveControl.Name, 5)

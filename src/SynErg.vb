@@ -123,7 +123,7 @@ Public Class SynErg
             LY = (MainClHei - Lbscroll.Height) / 2
             Lbscroll.InitScroll(LX, LY, "Επιλογή Εργαζομένων", Temp, True)
         End If
-        ' 115 is Keys.F4. Activated acts only on 0 (focus Ccode) or 114 (F3), so returning from
+        ' Activated acts only on 0 (focus Ccode) or 114 (F3), so returning from
         ' Lbscroll does neither.
         KeyPr = Keys.F4
 

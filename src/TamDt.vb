@@ -88,7 +88,7 @@ Public Class TamDt
 		If WindowState = FormWindowState.Minimized Then
 			Exit Sub
 		End If
-		' 114 is Keys.F3. When the form is reactivated after the fund-code search, Gcode(1) is
+		' When the form is reactivated after the fund-code search, Gcode(1) is
 		' looked up as the fund code.
 		If KeyPr = Keys.F3 Then
 			If Trim(Gcode(1)) <> "" Then

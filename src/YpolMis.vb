@@ -126,7 +126,7 @@ Public Class YpolMis
     Private Sub YpolMis_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
 
-        ' Key code 114 is F3. On return from the search form, the code in Gcode(0) is copied into
+        ' On return from the search form, the code in Gcode(0) is copied into
         ' the box and focus moves to the next field.
         If KeyPr = System.Windows.Forms.Keys.F3 AndAlso Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then
             If Trim(Gcode(0)) <> "" Then Ccode(Ccode.GetIndex(Me.ActiveControl)).Text = Trim(Gcode(0)) : Ccode_Leave(Ccode(Ccode.GetIndex(Me.ActiveControl)), New System.EventArgs())
