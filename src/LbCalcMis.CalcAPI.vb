@@ -300,7 +300,7 @@ Partial Module LbCalcMis
         End If
         sSql += " Order By Ccode,Ecode,Ketos,Kmonth,Kapod"
         ' A keyset cursor is used so that RecordCount gives the real number of rows.
-        Rs.Open(sSql, MisCon, adOpenKeyset, adLockReadOnly)
+        Rs.Open(sSql, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rs.RecordCount > 0 Then
             RecCnt = CShort(Rs.RecordCount)
             Rs.MoveFirst()
@@ -328,7 +328,7 @@ AxiaLoop:
                 Kin.Ketos = CShort(Rs.Fields(0).Value)
                 Kin.Kmonth = CByte(Rs.Fields(1).Value)
                 Kin.Kapod = CByte(Rs.Fields(2).Value)
-                Rs1.Open("Select * From Ergaz Where Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ccode='" & Replace(Kin.Ccode, "'", "''") & "'", MisCon, adOpenKeyset, adLockReadOnly)
+                Rs1.Open("Select * From Ergaz Where Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ccode='" & Replace(Kin.Ccode, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Rs1.RecordCount > 0 Then LoadKinErg(Kin, Rs1, False, False, False, False, False)
                 Rs1.Close()
                 LoadKinKin(Kin, False, False, False, True, False, False, False, True)

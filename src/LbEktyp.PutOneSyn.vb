@@ -32,7 +32,7 @@ Partial Module LbEktyp
 
         If RstRslt.Fields(5).Value = 0 Then
             ' The month key is yyyymm, so Etos 2020 and Emon 6 give '202006'.
-            RstErgEnerg.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Left(Dapenerg,6)='" & Etos & IIf(Emon <= 9, "0" & Emon, Emon) & "' And Dtype=1", MisCon, adOpenKeyset, adLockReadOnly)
+            RstErgEnerg.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Left(Dapenerg,6)='" & Etos & IIf(Emon <= 9, "0" & Emon, Emon) & "' And Dtype=1", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstErgEnerg.RecordCount > 0 Then
                 ' Dapenerg and Denerg hold yyyymmdd text. They are rebuilt as dd/mm/yyyy and
                 ' converted under the current culture, so a day-first culture is assumed, as it
@@ -44,7 +44,7 @@ Partial Module LbEktyp
         End If
 
         If RstRslt.Fields(5).Value = 3 And Etos = 2020 Then
-            RstErgEnerg.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Left(Dapenerg,6)<='" & Etos & IIf(Emon <= 9, "0" & Emon, Emon) & "' And Dtype=1 Order By Ccode,Ecode,Dapenerg", MisCon, adOpenKeyset, adLockReadOnly)
+            RstErgEnerg.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Left(Dapenerg,6)<='" & Etos & IIf(Emon <= 9, "0" & Emon, Emon) & "' And Dtype=1 Order By Ccode,Ecode,Dapenerg", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstErgEnerg.RecordCount > 0 Then
                 RstErgEnerg.MoveFirst()
                 ' The rows are ordered by Dapenerg, so SumApo is the earliest start and SumEos the
@@ -65,7 +65,7 @@ Partial Module LbEktyp
                 Loop While Not (RstErgEnerg.EOF)
             End If
             RstErgEnerg.Close()
-            RstErgEnerg.Open("Select Count(*) From Kins Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Ketos=" & Etos & " And Kmonth<=" & Emon & " And Kapod In (0,6)", MisCon, adOpenKeyset, adLockReadOnly)
+            RstErgEnerg.Open("Select Count(*) From Kins Where Ccode='" & Replace(RstRslt.Fields(0).Value & "", "'", "''") & "' And Ecode='" & Replace(RstRslt.Fields(1).Value & "", "'", "''") & "' And Ketos=" & Etos & " And Kmonth<=" & Emon & " And Kapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Not (IsDBNull(RstErgEnerg.Fields(0).Value)) Then Pdteka = RstErgEnerg.Fields(0).Value
             RstErgEnerg.Close()
             ' Pfteka counts the 30-day months from the first start to the last end. With no
@@ -96,7 +96,7 @@ Partial Module LbEktyp
             Dapoapt = "" : Napod(0) = 0 : Napod(1) = 0
             'Psarico laxistiko kanoniko oraio
             If RstRslt.Fields(RstRslt.Fields.Count - 44).Value >= 1 And RstRslt.Fields(RstRslt.Fields.Count - 44).Value <= 3 Then
-                RstErgEnerg.Open("Select Ietos,Imonth,Iconst1,Iconst2 From TamIst Inner Join Tam On TamIst.Icode=Tam.Tcode Where Icode='" & Replace(Trim(Mid(RstRslt.Fields(RstRslt.Fields.Count - 34).Value, 1, 4)), "'", "''") & "' And TamIst.Ietos<=" & Etos & " Order By TamIst.Icode,TamIst.Ietos,TamIst.Imonth", MisCon, adOpenKeyset, adLockReadOnly)
+                RstErgEnerg.Open("Select Ietos,Imonth,Iconst1,Iconst2 From TamIst Inner Join Tam On TamIst.Icode=Tam.Tcode Where Icode='" & Replace(Trim(Mid(RstRslt.Fields(RstRslt.Fields.Count - 34).Value, 1, 4)), "'", "''") & "' And TamIst.Ietos<=" & Etos & " Order By TamIst.Icode,TamIst.Ietos,TamIst.Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If RstErgEnerg.RecordCount > 0 Then
                     RstErgEnerg.MoveLast()
                     Do

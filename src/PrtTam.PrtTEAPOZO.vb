@@ -109,7 +109,7 @@ Partial Public Class PrtTam
         ' When SumYpo is checked, Kypo is left out of the sort order so sub-branches print
         ' together.
         If SumYpo.CheckState = System.Windows.Forms.CheckState.Unchecked Then Sql = Sql & " Order By Kins.Ccode,Kins.Kapod,Kins.Kypo,Ergaz.Eepon" Else Sql = Sql & " Order By Kins.Ccode,Kins.Kapod,Ergaz.Eepon"
-        RstRslt.Open(Sql, Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenStatic, adLockReadOnly)
+        RstRslt.Open(Sql, Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             For I3 = 0 To 99
                 ' An empty code ends the fund list.

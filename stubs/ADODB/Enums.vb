@@ -57,10 +57,4 @@ Namespace ADODB
         adVarWChar = 202
     End Enum
 
-    ' VB6 saw the type library's enum values unqualified; LbEktyp.PutOneSyn.vb and LbCalcMis.CalcAPI.vb name these two so.
-    Public Module EnumValues
-        Public Const adOpenKeyset As CursorTypeEnum = CursorTypeEnum.adOpenKeyset
-        Public Const adLockReadOnly As LockTypeEnum = LockTypeEnum.adLockReadOnly
-    End Module
-
 End Namespace
