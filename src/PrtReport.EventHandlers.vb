@@ -86,8 +86,8 @@ Partial Class PrtReport
 
         Select Case Index
             Case 0, 1
-                ' An empty code clears the name, runs FixAll and leaves.
-                If Trim(Ccode(Index).Text) = "" Then Cepon(Index).Text = "" : FixAll() : Exit Sub
+                ' An empty code clears the name; FixAll below still runs.
+                If Trim(Ccode(Index).Text) = "" Then Cepon(Index).Text = "" : Exit Select
                 MisTbl.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 ' An unknown code clears both the code and its name. The range then stays open at
                 ' that end.
