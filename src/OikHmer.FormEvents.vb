@@ -183,14 +183,12 @@ Partial Public Class OikHmer
 		' Whmer is rebuilt with one digit for each of 31 cells from DatPos, so it is always 31
 		' characters long, even in shorter months.
 		W = ""
-		For I = 0 To 41
-			If I <= 30 Then
-				W = W & Xhmer(I + DatPos).CheckState
-				' A ticked day needs both a start and an end time. Otherwise an error is shown and
-				' the form stays open.
-				If Xhmer(I + DatPos).CheckState = System.Windows.Forms.CheckState.Checked And (Trim(Xora1(I + DatPos).Text) = "" Or Trim(Xora2(I + DatPos).Text) = "") Then
-					Call ErrMess(11, "", "", 0) : Exit Sub
-				End If
+		For I = 0 To 30
+			W = W & Xhmer(I + DatPos).CheckState
+			' A ticked day needs both a start and an end time. Otherwise an error is shown and
+			' the form stays open.
+			If Xhmer(I + DatPos).CheckState = System.Windows.Forms.CheckState.Checked And (Trim(Xora1(I + DatPos).Text) = "" Or Trim(Xora2(I + DatPos).Text) = "") Then
+				Call ErrMess(11, "", "", 0) : Exit Sub
 			End If
 		Next
 		For I = 0 To 41
