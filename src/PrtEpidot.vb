@@ -187,7 +187,8 @@ Public Class PrtEpidot
 		' Rejects a span of more than three months or an empty company. Example: 2023/11 to 2024/1
 		' gives (1)*12 + 1 - 11 = 2 and is accepted. An end before the start gives a negative span
 		' and is rejected too.
-		If (Val(EosEtos.Text) - Val(ApoEtos.Text)) * 12 + Val(EosMon.Text) - Val(ApoMon.Text) > 2 Or (Val(EosEtos.Text) - Val(ApoEtos.Text)) * 12 + Val(EosMon.Text) - Val(ApoMon.Text) < 0 Or Trim(Ccode.Text) = "" Then
+		Dim Span As Double = (Val(EosEtos.Text) - Val(ApoEtos.Text)) * 12 + Val(EosMon.Text) - Val(ApoMon.Text)
+		If Span > 2 Or Span < 0 Or Trim(Ccode.Text) = "" Then
 			ErrMess(11, "", "", 0)
 			Exit Sub
 		End If
