@@ -75,7 +75,6 @@ Public Class DateDt
 
 	Public Sub DateDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		' Modifier flags shifted down, so Shift gives 1, Ctrl 2 and Alt 4.
 
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Escape

@@ -396,8 +396,6 @@ ErrorHandler:
 
     Private Sub EpiDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        ' The modifier keys sit above the low 16 bits of KeyData. Dividing by &H10000 gives 1 for
-        ' Shift, 2 for Ctrl and 4 for Alt, and their sums for combinations.
         Dim SrchFrm As EpiSrch
 
         SrchFrm = New EpiSrch

@@ -107,7 +107,6 @@ ErrorHandler:
 	
 	Private Sub ErgAdiaDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		' The modifier bits of KeyData sit above bit 16.
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Return 'Enter key
 				eventArgs.Handled = True

@@ -106,7 +106,6 @@ L0:
 	End Sub
 	Private Sub ErgEap_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		' The top bits of KeyData hold the modifier keys.
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Enter
                 eventArgs.Handled = True

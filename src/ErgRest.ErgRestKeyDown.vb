@@ -12,8 +12,6 @@ Partial Public Class ErgRest
 
     Private Sub ErgRest_KeyDown(eventSender As Object, eventArgs As KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        ' Modifier flags sit above bit 16 of KeyData, so dividing by &H10000 gives 1 for Shift, 2
-        ' for Ctrl and 4 for Alt, summed when held together, e.g. Ctrl+Shift gives 3.
         Select Case KeyCode
             'ENTER
             Case Keys.Return

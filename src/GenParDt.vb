@@ -85,8 +85,6 @@ HndlError:
 
     Private Sub GenParDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        ' Modifier flags sit above the key code (Shift 0x10000, Control 0x20000, Alt 0x40000), so
-        ' Control+Shift gives 3.
 
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Escape

@@ -124,7 +124,6 @@ bye:
     End Sub
     Private Sub KeimenaDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        ' Modifier bits shifted down, e.g. Shift gives 1, Control 2, Alt 4.
 
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Enter, System.Windows.Forms.Keys.Down

@@ -92,7 +92,6 @@ Partial Public Class KinExoda
 		'Keydown της κινήσεων έξοδα εργαζομένων
 		'================================================================
 		Dim KeyCode As Short = eventArgs.KeyCode
-		' Modifier flags sit from bit 16 up in KeyData, so this gives Shift=1, Control=2, Alt=4.
 		
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Enter

@@ -8,8 +8,6 @@ Partial Public Class LbCompDt
 
     Private Sub LbCompDt_KeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        ' KeyData keeps the modifier flags above the low 16 bits, so dividing by &H10000 gives
-        ' Shift = 1, Ctrl = 2 and Alt = 4 (Ctrl+Shift gives 3).
 
         Dim W As String
 

@@ -100,7 +100,6 @@ L0:
 	
     Private Sub ProEsoSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        ' The modifier flags sit above the low 16 bits of KeyData.
 
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Enter

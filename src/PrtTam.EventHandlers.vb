@@ -296,7 +296,6 @@ Partial Public Class PrtTam
 		' MouseButtons values divided by &H100000 give 1 for Left and 2 for Right (&H200000), so
 		' Button = 2 means a right click.
 		Dim Button As Short = eventArgs.Button \ &H100000
-		' Dividing ModifierKeys by &H10000 gives 1 for Shift, 2 for Control and 4 for Alt.
 		Dim X As Single = eventArgs.X
 		Dim Y As Single = eventArgs.Y
 

@@ -255,7 +255,6 @@ err_:
 
     Private Sub TmimaDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        ' The modifier bits of KeyData are shifted down, so Shift gives 1, Ctrl 2 and Alt 4.
 
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Return 'Enter

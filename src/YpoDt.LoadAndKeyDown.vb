@@ -208,7 +208,6 @@ ErrHnd:
 	
 	Private Sub YpoDt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
-		' Modifier bits are shifted down from the upper word of KeyData.
 		Select Case KeyCode
 			Case System.Windows.Forms.Keys.Return
 				eventArgs.Handled = True
