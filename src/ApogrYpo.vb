@@ -20,7 +20,7 @@ Public Class ApogrYpo
         ApogrYpo_KeyDown(Me, New System.Windows.Forms.KeyEventArgs(Keys.F3))
     End Sub
     Private Sub ApogrYpo_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-        ' 114 is the value of Keys.F3. This runs when the form is reactivated after the F3 search
+        ' This runs when the form is reactivated after the F3 search
         ' window, and takes the picked code only while Ycode still has focus.
         If KeyPr = System.Windows.Forms.Keys.F3 Then
             If VB.Left(Me.ActiveControl.Name, 5) = "Ycode" Then
@@ -115,7 +115,7 @@ Public Class ApogrYpo
     Private Sub Ycode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ycode.Leave
         Dim MR As New ADODB.Recordset
         If Trim(Ycode.Text) = "" Then Yaddr.Text = "" : Exit Sub
-        ' Quotes are doubled for the SQL literals. A keyset, read-only cursor (1, 1) makes
+        ' Quotes are doubled for the SQL literals. A keyset, read-only cursor makes
         ' RecordCount a real count.
         MR.Open("Select Yaddr From Ypo Where Ccode='" & Replace(EntRec, "'", "''") & "' And Ycode='" & Replace(Trim(Ycode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If MR.RecordCount > 0 Then

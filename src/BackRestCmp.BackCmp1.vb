@@ -21,7 +21,7 @@ Partial Public Class BackRestCmp
         ' Refresh repaints the label at once. The copy loops run on the UI thread, so the form
         ' would otherwise not redraw until the next DoEvents.
         Lbl(1).Refresh()
-        ' Cursor type 1 with lock type 1 opens a keyset, read-only recordset. A keyset cursor
+        ' A keyset cursor
         ' reports a real RecordCount, which the count and the empty check below rely on; a
         ' forward-only cursor would report -1.
         RstRslt(0).Open("Select * From Codes", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
@@ -38,7 +38,7 @@ Partial Public Class BackRestCmp
                 ' the source table's column order one for one. Reordering or inserting a column in
                 ' the source table shifts every later value. Text values go through SqlQuote and
                 ' sit inside quotes, while numeric and flag values are written bare with CStr. The
-                ' last argument 1 tells Execute that the command is SQL text.
+                ' last argument, adCmdText, tells Execute that the command is SQL text.
                 BackCon.Execute("Insert Into Codes (Ccode,Cline) Values ('" & SqlQuote(RstRslt(0).Fields(0).Value) & "','" & SqlQuote(RstRslt(0).Fields(1).Value) & "')", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop Until RstRslt(0).EOF

@@ -23,7 +23,7 @@ Partial Public Class BackRestCmp
         Lbl(1).Text = "Μεταφορά λογαριασμών εταιρείας..."
         Lbl(1).Refresh()
 
-        ' Cursor type 1 (keyset) and lock type 1 (read-only) give a real RecordCount. A
+        ' A keyset, read-only cursor gives a real RecordCount. A
         ' forward-only cursor would report -1 and the copy below would be skipped. The company
         ' code is trimmed and its quotes doubled so it stays inside the SQL string literal.
         RstRslt(0).Open("Select * From Logs Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)

@@ -53,7 +53,7 @@ Partial Public Class BackRestCmp
     End Sub
 
     Private Sub BackRestCmp_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-        ' 114 is the key code of F3. When the search window opened by F3 closes and this form is
+        ' When the search window opened by F3 closes and this form is
         ' active again with Ccode focused, the code it left in Gcode(0) is taken and looked up.
         If KeyPr = System.Windows.Forms.Keys.F3 AndAlso Me.ActiveControl.Name = "Ccode" Then
             If VB.Trim(Gcode(0)) <> "" Then

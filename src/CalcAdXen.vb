@@ -10,8 +10,8 @@ Public Class CalcAdXen
         ' the report's Lbprint is shown (it takes the focus), when PrtData holds Rslt0 open.
         Dim Rslt0 As New ADODB.Recordset
         If Trim(Ccode.Text) = "" Then Cepon.Text = "" : Exit Sub
-        ' Quotes are doubled to keep the code inside the SQL literal. Cursor type 1 is keyset, so
-        ' RecordCount gives a real count.
+        ' Quotes are doubled to keep the code inside the SQL literal. A keyset cursor
+        ' makes RecordCount a real count.
         Rslt0.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt0.RecordCount > 0 Then
             Cepon.Text = Rslt0(0).Value

@@ -215,8 +215,7 @@ Dim Ind As Short = CShort(Mid(eventSender.name, 5, 1))
         End If
         Sqlstr = Sqlstr & "Order By Ccode"
 
-        ' CursorType 3 (static) keeps RecordCount valid for the progress bar, and LockType 1 is
-        ' read-only.
+        ' A static cursor keeps RecordCount valid for the progress bar.
         Rslt(0).Open(Sqlstr, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt(0).RecordCount > 0 Then
             Probar.Minimum = 0

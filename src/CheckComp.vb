@@ -333,7 +333,7 @@ Partial Public Class CheckComp
 					Exit Sub
 				End If
 				' Quotes are doubled so a code containing an apostrophe stays inside the SQL
-				' literal. Cursor type 1 (keyset) makes RecordCount a real count; a forward-only
+				' literal. A keyset cursor makes RecordCount a real count; a forward-only
 				' cursor would report -1.
 				Lrs.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode(Index).Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 				If Lrs.RecordCount > 0 Then

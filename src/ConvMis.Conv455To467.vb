@@ -8,8 +8,7 @@ Partial Module ConvMis
         Dim RsTam As New ADODB.Recordset
         Dim RsTamIst As New ADODB.Recordset
 
-        ' Cursor type 1 with lock type 1 (keyset, read-only) is used so that RecordCount returns a
-        ' real count. The Do loop below runs at least once, so it is entered only when rows exist.
+        ' A keyset, read-only cursor is used so that RecordCount returns a real count. The Do loop below runs at least once, so it is entered only when rows exist.
         RsTam.Open("Select Tcode From Tam Where Ttameio='0001' And Rtrim(Tpaket)='" & Replace(Paket, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RsTam.RecordCount > 0 Then
             RsTam.MoveFirst()

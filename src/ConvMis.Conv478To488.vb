@@ -6,7 +6,6 @@ Partial Module ConvMis
         ' AccSql = 0 selects Jet DDL (Text, byte, long). Otherwise the SQL Server types (char,
         ' tinyint, int) are used, so both branches must keep the same columns.
         If Appl.AccSql = 0 Then
-            ' The final argument 1 is ADODB adCmdText, so the string is sent as plain SQL.
             MisCon.Execute("CREATE TABLE Ypoxr (Ccode Text(10) NOT NULL ,Yafm Text(14) NOT NULL ,Yepon Text(30) NOT NULL ,Ytekna byte ,Yamka Text(11) ,YeidApod byte ,Yposo long)", , ADODB.CommandTypeEnum.adCmdText)
             ' The unique index allows one Ypoxr row per Ccode/Yafm pair. Inserting a duplicate
             ' pair fails.

@@ -12,7 +12,7 @@ Partial Module ConvMis
         Dim Tam, TamI As New ADODB.Recordset
         On Error GoTo xeris
         Tam.Open("Select Tcode From Tam", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
-        ' This check keeps MoveFirst off an empty recordset. Keyset cursors, type 1, report
+        ' This check keeps MoveFirst off an empty recordset. Keyset cursors report
         ' RecordCount.
         If Tam.RecordCount > 0 Then
             Tam.MoveFirst()

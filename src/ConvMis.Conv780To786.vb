@@ -61,7 +61,7 @@ Partial Module ConvMis
         MisCon.Execute("Insert Into KadEidRel (KadCode,EidCode,Paketo) Values ('0083','000744','1218')")
         MisCon.Execute("Insert Into KadEidRel (KadCode,EidCode,Paketo) Values ('0083','000745','1219')")
 
-        ' Cursor type 1 (keyset) gives a real RecordCount; a forward-only cursor would report -1
+        ' A keyset cursor gives a real RecordCount; a forward-only cursor would report -1
         ' and skip the loop.
         Opt.Open("Select Tcode From Tam Where Tpaket='781'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Opt.RecordCount > 0 Then

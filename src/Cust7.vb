@@ -81,7 +81,7 @@ Public Class Cust7
 
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Return
 
-        ' 114 is Keys.F3, left in KeyPr by KeyDown when F3 opened the company search. On return,
+        ' Keys.F3 is left in KeyPr by KeyDown when F3 opened the company search. On return,
         ' Gcode(0) is taken as the chosen code.
         If KeyPr = System.Windows.Forms.Keys.F3 Then
 			If Strings.Left(Me.ActiveControl.Name, 5) = "Ccode" Then

@@ -82,7 +82,7 @@ Partial Class DefLogsDt
 
         If WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
 
-        ' 114 is Keys.F3. Keypr keeps it when the form reactivates after a search window. The
+        ' Keypr keeps Keys.F3 when the form reactivates after a search window. The
         ' chosen code is then read from Gcode(9) for tam codes or Gcode(1) for cost and epag
         ' codes. An empty value leaves the field as it was.
         If Keypr = System.Windows.Forms.Keys.F3 Then

@@ -94,7 +94,7 @@ Public Class DiffEisf
     End Sub
     Private Sub DiffEisf_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-        ' 114 is the value of Keys.F3. When the search window closes and this form is activated
+        ' When the search window closes and this form is activated
         ' again, the chosen code in Gcode(0) goes into the company field that had focus, is
         ' checked, and focus moves on.
         If KeyPr = System.Windows.Forms.Keys.F3 Then

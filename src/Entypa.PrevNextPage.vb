@@ -459,7 +459,7 @@ Err_:
                 If Pages < 6 Then
                     Pages = Pages + 1
                     If Pages = 3 Then
-                        ' State 1 is adStateOpen. RstRslt3 is only rewound when it is open, as the
+                        ' RstRslt3 is only rewound when it is open, as the
                         ' first of pages 3 to 6 is entered.
                         If RstRslt3.State = ADODB.ObjectStateEnum.adStateOpen Then
                             RstRslt3.MoveFirst()

@@ -24,11 +24,10 @@ Partial Public Class Entypa
         VScroll.Minimum = 0
         VScroll.Value = 0
 
-        ' State 1 means the recordset is open, and opening it again without closing raises an
-        ' error.
+        ' Opening an open recordset again raises an error.
         If RstRslt2.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt2.Close()
         ' Single quotes are doubled so the code stays inside the SQL literal. The correlated count
-        ' becomes the last column, which is drawn further down. A keyset cursor (1) gives a real
+        ' becomes the last column, which is drawn further down. A keyset cursor gives a real
         ' RecordCount, where a forward-only cursor would report -1.
         RstRslt2.Open("Select Company.*,(Select Count(*) From Ypo Where Ypo.Ccode=Company.Ccode And Yenerg=1) From Company Where Ccode='" & Replace(Trim(Mid(Lrec, 1, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt2.RecordCount > 0 Then

@@ -33,8 +33,8 @@ Partial Public Class Entypa
             VScroll.Minimum = 0
             VScroll.Value = 0
             ' Single quotes are doubled so the company code, taken as 10 characters of Lrec from
-            ' RecCnt, stays one literal. Cursor 1 and lock 1 are keyset and read-only, and a
-            ' keyset cursor is what gives RecordCount a real count.
+            ' RecCnt, stays one literal. A keyset cursor
+            ' is what gives RecordCount a real count.
             RstRslt2.Open("Select Cdoy,CafmTayf,Carfak,Cepon,Cpateras,Ceidcomp,Codos,Cpolh,Ctk,Cthlef From Company Where Ccode='" & Replace(VB.Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
             ' Without a matching company row, the first sheet shows the bare template and no

@@ -21,7 +21,7 @@ Partial Public Class Entypa
         VScroll.Maximum = Me.Pict0.Height - Me.Frame.Height + Me.VScroll.LargeChange - 1
         VScroll.Minimum = 0
         VScroll.Value = 0
-        ' State 1 is adStateOpen. Opening a recordset that is still open raises an error.
+        ' Opening a recordset that is still open raises an error.
         If RstRslt2.State = ADODB.ObjectStateEnum.adStateOpen Then RstRslt2.Close()
         ' The last column counts the company's Ypo rows with Yenerg=1 and is read by position as
         ' Fields.Count - 1. Quotes in the key are doubled to keep the SQL literal intact.

@@ -160,9 +160,8 @@ Public Class EpiDt
 
 #Region "EpiDt_Activated"
     Private Sub EpiDt_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-        ' The value 1 is FormWindowState.Minimized.
-        If WindowState = 1 Then Exit Sub
-        ' Keypr is 114 when F3 was the last key, so this activation is the return from the search
+        If WindowState = FormWindowState.Minimized Then Exit Sub
+        ' Keypr is Keys.F3 when F3 was the last key, so this activation is the return from the search
         ' form or from Lbscroll.
         If Keypr = Keys.F3 Then
             Select Case Strings.Left(Me.ActiveControl.Name, 5)

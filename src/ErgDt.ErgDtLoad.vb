@@ -255,7 +255,7 @@ ErrPr:
         If Ergasia(11) = 1 And Trim(Ecode.Text) <> "" And Trim(Ccode.Text) <> "" Then
             'Delete all child records
             SQLStr = "Delete From ErgDan Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'"
-            ' Option 1 runs the string as plain SQL text.
+            ' adCmdText runs the string as plain SQL text.
             MisCon.Execute(SQLStr, , ADODB.CommandTypeEnum.adCmdText)
             SQLStr = "Delete From ErgDates Where Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Ecode='" & Replace(Ecode.Text, "'", "''") & "'"
             MisCon.Execute(SQLStr, , ADODB.CommandTypeEnum.adCmdText)

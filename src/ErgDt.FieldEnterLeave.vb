@@ -204,7 +204,7 @@ ErrHand:  ErrMess(16, "", "", 0)
     LoadEpid()
   End Sub
   Private Sub Ekad_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Ekad.Leave
-    ' The lookup is skipped while KeyPr is 114. The same rule applies to the handlers below.
+    ' The lookup is skipped while KeyPr is Keys.F3. The same rule applies to the handlers below.
     If KeyPr <> System.Windows.Forms.Keys.F3 Then LoadKadEid(0)
   End Sub
   Private Sub EkadEid_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EkadEid0.Leave, EkadEid1.Leave, EkadEid2.Leave

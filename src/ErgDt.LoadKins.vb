@@ -133,8 +133,8 @@ SepEnd:
     Private Sub LoadKins()
         If KinRslt.State = ADODB.ObjectStateEnum.adStateOpen Then KinRslt.Close()
         ' Year comes from Etos. The company code is characters 1 to 10 of Gcode(11) and the
-        ' employee code is characters 11 to 20, with quotes doubled. Cursor type 3 (static) and
-        ' lock type 1 (read-only) give a RecordCount and bookmarks.
+        ' employee code is characters 11 to 20, with quotes doubled. A static, read-only
+        ' cursor gives a RecordCount and bookmarks.
         KinRslt.Open("Select * From Kins Where Ketos=" & Val(VB6.GetItemString(Etos, Etos.SelectedIndex)) & " And Ccode='" & Replace(Trim(Mid(Gcode(11), 1, 10)), "'", "''") & "' And Ecode='" & Replace(Trim(Mid(Gcode(11), 11, 10)), "'", "''") & "' Order By Ccode,Ecode,Ketos,Kmonth,Kapod", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         RecNum = KinRslt.RecordCount
         ' ReDim gives RecNum + 1 slots. A zero slot means no record, and Grd_DblClick skips it.

@@ -157,7 +157,7 @@ err_:
                     PrtData()
             End Select
         End If
-        ' Ctrl+P (key code 80) prints.
+        ' Ctrl+P prints.
         If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then
             PrtData()
             Exit Sub

@@ -43,7 +43,7 @@ Public Class FixDxApozAd
 	Private Sub FixDxApozAd_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 		Dim SelNew As Boolean
 		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Return
-		' 114 is the value of Keys.F3. On returning from the company search, the code it selected
+		' On returning from the company search, the code it selected
 		' is copied in.
 		If KeyPr = System.Windows.Forms.Keys.F3 Then
 			SelNew = Strings.Left(Me.ActiveControl.Name, 5) = "Ccode"

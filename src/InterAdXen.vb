@@ -100,8 +100,8 @@ Partial Public Class InterAdXen
         UniqeCon = ""
         Zord = 0
         FixOrder()
-        ' Quotes are doubled so the company code stays one SQL literal. The static cursor (3) is
-        ' what makes RecordCount valid, and the recordset is read-only (1).
+        ' Quotes are doubled so the company code stays one SQL literal. The static cursor is
+        ' what makes RecordCount valid, and the recordset is read-only.
         Rslt.Open("Select CikaCode,CikaPass,Lmemo,Yafm,ClogTrap,Cmemo From Company Where Ccode='" & Replace(CalcAdXen.Ccode.Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then
             SendData()

@@ -36,7 +36,6 @@ Friend Class InterAnagMer
                 Delay(3)
             End If
         End If
-        ' State 1 is adStateOpen.
         If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Me.Dispose()

@@ -40,7 +40,7 @@ Public Class InterFrstEn
                 Call Delay(3)
             End If
         End If
-        ' A State of 1 means the recordset is open. Only an open recordset is closed.
+        ' Only an open recordset is closed.
         If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Call Me.Dispose()

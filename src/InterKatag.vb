@@ -148,7 +148,7 @@ Imports Norneto.Lbmodule
                 End If
             End If
         End If
-        ' State 1 is adStateOpen; Close is called only on an open recordset.
+        ' Close is called only on an open recordset.
         If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         MyBase.Dispose()

@@ -173,7 +173,7 @@ Partial Public Class InterOikApox
                 Lbmodule.Delay(3)
             End If
         End If
-        ' State 1 is adStateOpen; closing a recordset that is not open raises an error.
+        ' Closing a recordset that is not open raises an error.
         If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
         Rslt = Nothing
         Erslt = Nothing

@@ -120,7 +120,7 @@ Friend Class InterTheorKat
         ' characters 11-20. The parameters bind in order to the two "?" markers.
         Cmd.Parameters.Append(Cmd.CreateParameter("Ccode", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Trim(Mid(Gcode(11), 1, 10))))
         Cmd.Parameters.Append(Cmd.CreateParameter("Ecode", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Trim(Mid(Gcode(11), 11, 10))))
-        ' Cursor type 3 is static and lock type 1 is read-only. A static cursor is needed because
+        ' A static cursor is needed because
         ' RecordCount is checked in several places.
         Rslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then

@@ -63,7 +63,7 @@ Public Class KalDimos
 			Cmd.CommandText = "Select * From KalDimos Where DimSynd=? Order By DimCode"
 			' Appending "" turns a Null Gcode(31) into an empty string.
 			Cmd.Parameters.Append(Cmd.CreateParameter("DimSynd", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, Gcode(31) & ""))
-			' Static cursor, read only (3, 1): RecordCount, bookmarks and MovePrevious all depend
+			' Static cursor, read only: RecordCount, bookmarks and MovePrevious all depend
 			' on it.
 			AdoRslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 			FixGrd()

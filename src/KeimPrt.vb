@@ -46,7 +46,7 @@ Public Class KeimPrt
             Lbscroll.InitScroll(I, J, "Επιλογή Εργαζομένων", Buff, True)
 		End If
 		
-		' 115 matches neither branch of KeimPrt_Activated, so closing the picker neither reads
+		' F4 matches neither branch of KeimPrt_Activated, so closing the picker neither reads
 		' Gcode nor moves focus back to Ccode(0).
 		Keypr = System.Windows.Forms.Keys.F4
 		
@@ -165,7 +165,7 @@ Public Class KeimPrt
 			Exit Sub
 		End If
 		
-		' 114 is the key code of F3. After a search window closes, reactivation copies the chosen
+		' After a search window closes, reactivation copies the chosen
 		' code from Gcode into the field that had focus.
 		If Keypr = System.Windows.Forms.Keys.F3 Then
 			Select Case VB.Left(ActiveControl.Name, 5)
@@ -462,7 +462,7 @@ Public Class KeimPrt
 L1: 
 		
 		If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Πρόβλημα Εκτύπωσης")
-		' 1 is the ADO open state. An error jumps here with the recordset possibly still open, and
+		' An error jumps here with the recordset possibly still open, and
 		' the next Open on it would fail.
 		If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then
             RstRslt.Close()

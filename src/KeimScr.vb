@@ -15,7 +15,7 @@ Public Class KeimScr
         Dim Komvoi1(2) As String
 		Dim StrFil As String
 		
-		' Activated fires every time the form regains focus. An open recordset (state 1) means the
+		' Activated fires every time the form regains focus. An open recordset means the
 		' query has already run for this form.
 		If RstRslt.State = ADODB.ObjectStateEnum.adStateOpen Then Exit Sub
 
@@ -41,7 +41,7 @@ Public Class KeimScr
 			End If
 		End If
 		StrFil = StrFil & " Order By Ergaz.Ccode,Ergaz.Eepon"
-		' A static (3), read-only (1) cursor supplies RecordCount and allows MovePrevious.
+		' A static, read-only cursor supplies RecordCount and allows MovePrevious.
 		RstRslt.Open(StrFil, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 		If RstRslt.RecordCount > 0 Then
 			RstRslt.MoveFirst()

@@ -64,7 +64,7 @@ Partial Public Class KinDt
             ErgView = False
         End If
 
-        ' This block runs only when KeyPr equals 114, the value of Keys.F3. That is the key
+        ' This block runs only when KeyPr is Keys.F3, the key
         ' Find_Click sends after focusing its target box.
         If KeyPr = System.Windows.Forms.Keys.F3 Then
             ' Only the first 8 characters of the name are compared, so "IasfKlash" is matched as

@@ -141,8 +141,7 @@ ErrLbl:
         Cmd.CommandText = Sql
         ' Size is at least 1 so an empty value still gets a valid parameter length.
         Cmd.Parameters.Append(Cmd.CreateParameter(, ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(Value), 1), Value))
-        ' Cursor type 1 is a keyset cursor, which gives a real RecordCount. Lock type 1 is
-        ' read-only.
+        ' A keyset cursor gives a real RecordCount.
         AdoRslt.Open(Cmd, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
     End Sub
 

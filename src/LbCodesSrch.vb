@@ -489,7 +489,7 @@ L0:
         Handles SrchTxt.KeyUp
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
-        ' Modifier keys and Esc, Up, Down, PageUp and PageDown (27, 38, 40, 33, 34) are left to
+        ' Modifier keys and Esc, Up, Down, PageUp and PageDown are left to
         ' the form's KeyDown, so moving through the grid does not rerun the search.
         If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then Exit Sub
         Dim I As Short

@@ -291,7 +291,7 @@ Partial Public Class LbCompDt
             TptePress1 = False
             Exit Sub
         End If
-        ' 114 is the key code of F3. This block fills the field that had focus when the lookup
+        ' This block fills the field that had focus when the lookup
         ' opened, reading the result from Gcode.
         If keyPr = Keys.F3 Then
             ' Five characters tell the arrays apart: "TamCo" covers TamCod and "CkadE" covers

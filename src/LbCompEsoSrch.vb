@@ -77,7 +77,6 @@ Public Class LbCompEsoSrch
         Else
             Qry = Qry & " Order By Cepon"
         End If
-        ' Cursor type 3 with lock type 1 is a static, read-only ADO cursor.
         AdoRslt.Open(Qry, EsoCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         SrchTxt.Text = ""
         FixGrd()

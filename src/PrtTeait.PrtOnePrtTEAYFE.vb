@@ -235,7 +235,7 @@ Partial Public Class PrtTeait
         str = str & "ΤΥΠΟΣ ΕΠΙΧΕΙΡΗΣΗΣ " & Mid(RstRslt.Fields(RstRslt.Fields.Count - 2).Value, 1, 34)
         str = str & New String(" "c, 132 - Len(str))
         Prt.PutLine(str & "0    ", "")
-        ' CheckState 1 is Checked. In that case the address and phone come from the branch columns
+        ' When SumYpo is checked, the address and phone come from the branch columns
         ' instead of the employer columns.
         str = New String(" "c, 22) & "Δ/ΝΣΗ ΕΡΓΑΣΙΩΝ " & IIf(SumYpo.CheckState = CheckState.Checked, RstRslt.Fields(RstRslt.Fields.Count - 6).Value, RstRslt.Fields(RstRslt.Fields.Count - 11).Value) & " " & IIf(SumYpo.CheckState = CheckState.Checked, RstRslt.Fields(RstRslt.Fields.Count - 5).Value, RstRslt.Fields(RstRslt.Fields.Count - 10).Value) & " " & IIf(SumYpo.CheckState = CheckState.Checked, RstRslt.Fields(RstRslt.Fields.Count - 4).Value, RstRslt.Fields(RstRslt.Fields.Count - 9).Value)
         str = str & New String(" "c, 90 - Len(str)) & "ΤΗΛ:" & IIf(SumYpo.CheckState = CheckState.Checked, RstRslt.Fields(RstRslt.Fields.Count - 3).Value, RstRslt.Fields(RstRslt.Fields.Count - 8).Value)

@@ -49,7 +49,8 @@ Public Class PrtTm
             End If
         End If
         ' A start month of 0 or above 12 falls back to the month of Sdate. An end month past
-        ' December is capped at 12, and one below the start month is raised to it.
+        ' December is capped at 12, and one below the start month or more than five past it is set
+        ' to the start month.
         If Val(Mon(0).Text) = 0 Or Val(Mon(0).Text) > 12 Then
             Mon(0).Text = Month(Sdate)
         End If

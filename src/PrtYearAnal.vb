@@ -118,7 +118,7 @@ Partial Public Class PrtYearAnal
 
         If WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
 
-        ' 114 is Keys.F3, so this runs when the form is reactivated after a search form was
+        ' This runs when the form is reactivated after a search form was
         ' opened.
         If Keypr = System.Windows.Forms.Keys.F3 Then
             Select Case Strings.Left(ActiveControl.Name, 5)
@@ -384,8 +384,8 @@ Partial Public Class PrtYearAnal
 
         Tit2 = Tit2 & " Order By Kins.Ccode,Ergaz.Eepon,Kins.Ecode"
 
-        ' Cursor type 3 is a static ADO cursor. RecordCount and the MovePrevious/MoveLast calls in
-        ' PrtErg rely on it, and a forward-only cursor would not give them.
+        ' RecordCount and the MovePrevious/MoveLast calls in PrtErg rely on a static cursor; a
+        ' forward-only cursor would not give them.
         RstRslt.Open(Tit2, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 
         If RstRslt.RecordCount > 0 Then

@@ -64,7 +64,7 @@ Partial Public Class PrtYpReport
 
     Private Sub PrtYpReport_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
-        ' Keypr holds the last key seen by KeyDown. 114 is F3, so this branch runs only when the
+        ' Keypr holds the last key seen by KeyDown, so this branch runs only when the
         ' form is activated again after an F3 lookup. The selection is then copied back into the
         ' field that had focus.
         If Keypr = System.Windows.Forms.Keys.F3 Then

@@ -42,7 +42,7 @@ Public Class QuanetiaApd
         If Trim(Ccode.Text) = "" Then
             Cepon.Text = ""
         Else
-            ' Cursor type 1 (keyset) makes RecordCount known. Single quotes are doubled to keep
+            ' A keyset cursor makes RecordCount known. Single quotes are doubled to keep
             ' the code inside the SQL literal. An unknown code clears both the code and the name.
             RstRslt.Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", misCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstRslt.RecordCount > 0 Then
@@ -209,7 +209,7 @@ Public Class QuanetiaApd
             & "Where Kins.Ccode='" & Replace(Ccode.Text, "'", "''") & "' And Kins.Ketos=" & Val(Etos.Text) _
             & " And Kins.Kmonth>=" & Val(Mon(0).Text) & " And Kins.Kmonth<=" & Val(Mon(1).Text)
         s = s & " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod"
-        ' Cursor type 3 (static) and lock type 1 (read-only) give a real RecordCount and allow the
+        ' A static, read-only cursor gives a real RecordCount and allow the
         ' MoveFirst and MoveLast calls that follow.
         Rslt.Open(s, misCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rslt.RecordCount > 0 Then

@@ -40,7 +40,7 @@ Partial Public Class QuanetiaKat
 	Private Sub L1_KeyDown(eventSender As System.Object, eventArgs As System.Windows.Forms.KeyEventArgs) Handles L1.KeyDown
 		Dim KeyCode As Short = eventArgs.KeyCode
 		
-		' Numpad digits (96-105) and numpad * (106) lock Ecode, so the employee cannot be switched
+		' Numpad digits and numpad * lock Ecode, so the employee cannot be switched
 		' while a row is being edited. Top-row digits do not lock it. Next and Previous unlock it
 		' when EggPlhkt is unchecked.
 		If (KeyCode >= System.Windows.Forms.Keys.NumPad0 And KeyCode <= System.Windows.Forms.Keys.NumPad9) Or (KeyCode = System.Windows.Forms.Keys.Multiply) Then
@@ -276,7 +276,7 @@ Partial Public Class QuanetiaKat
 	End Sub
 	
 	Private Sub QuanetiaKat_Activated(eventSender As System.Object, eventArgs As System.EventArgs) Handles Me.Activated
-		' 114 is F3, meaning the form is regaining focus from the search window. Characters 11 to
+		' Keys.F3 means the form is regaining focus from the search window. Characters 11 to
 		' 20 of Gcode(11) hold the chosen code. When Gcode(11) is blank, the current employee is
 		' simply reloaded.
 		If KeyPr = System.Windows.Forms.Keys.F3 Then
@@ -406,7 +406,7 @@ Partial Public Class QuanetiaKat
 
     Private Sub NextBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles NextBut.Click
         If Not RstRslt.RecordCount > 0 Then Exit Sub
-        ' CheckState 1 is Checked, so the current employee is saved before moving on. Otherwise
+        ' When checked, the current employee is saved before moving on. Otherwise
         ' nothing is saved and Ecode is unlocked.
         If EggPlhkt.CheckState = CheckState.Checked Then
             SaveOne()

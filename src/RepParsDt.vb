@@ -31,7 +31,7 @@ Public Class RepParsDt
 		
 		If Me.WindowState = Windows.Forms.FormWindowState.Minimized Then Exit Sub
 		
-		' 114 is Keys.F3. KeyPr keeps that value after F3 opens the field list, so the next
+		' KeyPr keeps Keys.F3 after F3 opens the field list, so the next
 		' activation with Ptype active and ScrSel non-zero inserts the chosen field.
 		If KeyPr = System.Windows.Forms.Keys.F3 AndAlso Me.ActiveControl.Name = "Ptype" And Lbprog.ScrSel <> 0 Then
 			' FldEpil holds fixed 24-character entries with the field name in characters 4 to 23

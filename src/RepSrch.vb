@@ -343,7 +343,7 @@ L0:
     Private Sub SrchTxt_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles SrchTxt.KeyUp
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
-        ' Escape (27), Up (38), Down (40), PageUp (33) and PageDown (34) are handled by the form's
+        ' Escape, Up, Down, PageUp and PageDown are handled by the form's
         ' KeyDown, because KeyPreview is on. They are skipped here so a search does not undo the
         ' navigation.
         If Shift <> 0 Or AdoRslt.RecordCount <= 0 Or Trim(SrchTxt.Text) = "" Or KeyCode = System.Windows.Forms.Keys.Escape Or KeyCode = System.Windows.Forms.Keys.Up Or KeyCode = System.Windows.Forms.Keys.Down Or KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Then

@@ -34,8 +34,8 @@ Partial Public Class RepYpDt
         If Trim(Fcode.Text) = "" Then
             Flekt.Text = ""
         Else
-            ' Quotes are doubled to keep the code inside the SQL literal. Options 1, 1 open a
-            ' keyset, read-only cursor, so RecordCount holds the real count.
+            ' Quotes are doubled to keep the code inside the SQL literal. A keyset, read-only
+            ' cursor means RecordCount holds the real count.
             Rs.Open("Select Fper,Ffile From RepFilt Where Fcode='" & Replace(Fcode.Text, "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rs.RecordCount > 0 Then
                 ' A code defined for a different report file than the selected one is cleared

@@ -123,7 +123,7 @@ Public Class SynErg
             LY = (MainClHei - Lbscroll.Height) / 2
             Lbscroll.InitScroll(LX, LY, "Επιλογή Εργαζομένων", Temp, True)
         End If
-        ' Activated acts only on 0 (focus Ccode) or 114 (F3), so returning from
+        ' Activated acts only on 0 (focus Ccode) or Keys.F3, so returning from
         ' Lbscroll does neither.
         KeyPr = Keys.F4
 
@@ -149,7 +149,7 @@ Public Class SynErg
 
     Private Sub SynErg_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-        ' 114 is Keys.F3. KeyDown stored it after opening LbCompSrch, so on reactivation the
+        ' KeyDown stored Keys.F3 after opening LbCompSrch, so on reactivation the
         ' chosen code is taken from Gcode(0).
         If KeyPr = Keys.F3 Then
             If Trim(Gcode(0)) <> "" Then

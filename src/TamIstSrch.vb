@@ -172,7 +172,7 @@ Private Sub TamIstSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventAr
         End Select
     End If
     
-    ' Ctrl+P (key code 80) prints.
+    ' Ctrl+P prints.
     If Shift = 2 And KeyCode = System.Windows.Forms.Keys.P Then
         PrtData()
     End If
