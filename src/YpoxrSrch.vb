@@ -121,12 +121,12 @@ Public Class YpoxrSrch
             '# Choose sort method
             If Index = 0 Then
                 Strsql = Strsql & "Order By Ypoxr.Yepon"
+                Lbl.Item(0).Text = "Επώνυμο:"
             Else
                 Strsql = Strsql & "Order By Ypoxr.Yafm"
+                Lbl.Item(0).Text = "Α.Φ.Μ.:"
             End If
             '# Open recordset
-            If Index = 0 Then Lbl.Item(0).Text = "Επώνυμο:" Else Lbl.Item(0).Text = "Α.Φ.Μ.:"
-
             AdoRslt.Open(Strsql, MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
             SrchTxt.Text = ""
 
