@@ -605,7 +605,7 @@ err_:
     Private Sub TmEpil_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TmEpil.Leave
         KeysEnable = True
         If Val(TmcDays.Text) <> 7 Or Val(TmeDays.Text) <> 5 Or TmAuto.CheckState = CheckState.Unchecked Then TmEpil.SelectedIndex = 0
-        ' The option-2 default applies only in automatic mode here.
+        ' The option-2 default applies only in automatic mode.
         If Val(TmcDays.Text) = 7 And Val(TmeDays.Text) = 5 And TmEpil.SelectedIndex = 0 And TmAuto.CheckState = CheckState.Checked Then TmEpil.SelectedIndex = 2
         If Val(TmBard.Text) = 2 And TmEpil.SelectedIndex = 1 Then TmEpil.SelectedIndex = 2
     End Sub

@@ -98,7 +98,7 @@ Partial Public Class TmimaErg
     Private Sub TmimaErg_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         Dim Index As Short
 
-        ' 114 is Keys.F3, stored by TmimaErg_KeyDown, so this runs when the form is reactivated
+        ' Keypr holds the key TmimaErg_KeyDown stored, so this runs when the form is reactivated
         ' after the search form.
         If Keypr = Keys.F3 Then
             If Trim(Gcode(11)) <> "" Then

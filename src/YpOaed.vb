@@ -85,7 +85,8 @@ Partial Public Class YpOaed
             AdoRslt.Open("Select * From YpOaed Order By OaedCode", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
             FixGrd()
         End If
-        ' Restored here so only the activation right after printing is skipped.
+        ' Restored here so only the activation right after printing or after an error message
+        ' skips the reload.
         Reload = True
         SrchTxt.Focus()
         On Error GoTo 0

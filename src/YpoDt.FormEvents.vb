@@ -201,7 +201,7 @@ Partial Public Class YpoDt
 	Private Sub YpoDt_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 		If WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
 
-		' 114 is the value of Keys.F3. This branch runs when KeyPr holds it: the code in Gcode is
+		' This branch runs when KeyPr holds Keys.F3: the code in Gcode is
 		' copied into the focused field, and focus moves on to the next field.
 		If KeyPr = Keys.F3 Then
 

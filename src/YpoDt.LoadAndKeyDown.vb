@@ -255,7 +255,7 @@ ErrHnd:
 			Case System.Windows.Forms.Keys.F1
 				eventArgs.Handled = True
 				LoadHelp()
-			' Key code 114 is F3. It opens the lookup that matches the first five characters of
+			' F3 opens the lookup that matches the first five characters of
 			' the focused control's name.
 			Case System.Windows.Forms.Keys.F3
 				eventArgs.Handled = True

@@ -1044,7 +1044,7 @@ Public Class Ypoxr
             XE0 = (MainClHei - Lbscroll.Height) / 2
             Lbscroll.InitScroll(XE1, XE0, "Επιλογή Εταιρειών", EidStr, True)
         End If
-        ' 115 is neither 0 nor Keys.F3. The next Activated therefore neither refocuses Ccode(0)
+        ' Keys.F4 is neither 0 nor Keys.F3. The next Activated therefore neither refocuses Ccode(0)
         ' nor loads a searched code.
         KeyPr = System.Windows.Forms.Keys.F4
     End Sub
