@@ -146,7 +146,8 @@ Public Class TmimaDt
         If Ergasia(24) <> 1 Then
             ' Gcode(24) holds the company code in characters 1 to 10 and the department code in 11
             ' to 14, matching the MaxLength of both boxes.
-            AdoRslt.Open("Select * From Tmima Where Ccode='" & SqlText(Trim(Mid(Gcode(24), 1, 10))) & "' And Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+            Dim TmKey As String = SqlText(Trim(Mid(Gcode(24), 11, 4)))
+            AdoRslt.Open("Select * From Tmima Where Ccode='" & SqlText(Trim(Mid(Gcode(24), 1, 10))) & "' And Tmcod='" & TmKey & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
             If AdoRslt.RecordCount > 0 Then
                 ' A copy leaves the code empty so the new record cannot reuse the old key.
                 If Ergasia(24) <> 4 Then Tmcod.Text = Trim(AdoRslt.Fields(1).Value)
@@ -166,7 +167,7 @@ Public Class TmimaDt
                 TmAuto.CheckState = AdoRslt.Fields(17).Value
                 TmEnhm.CheckState = AdoRslt.Fields(18).Value
                 TmEnerg.CheckState = AdoRslt.Fields(21).Value
-                AdoRsl2.Open("Select TmimaDet.*,Ergaz.Eepon,Ergaz.Eonoma From TmimaDet Inner Join Ergaz On TmimaDet.Ccode=Ergaz.Ccode And TmimaDet.Ecode=Ergaz.Ecode Where TmimaDet.Ccode='" & SqlText(Ccode.Text) & "' And TmimaDet.Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "' Order By TmimaDet.Ccode,TmimaDet.Tmcod,TmimaDet.TmBardNo,TmimaDet.Ecode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                AdoRsl2.Open("Select TmimaDet.*,Ergaz.Eepon,Ergaz.Eonoma From TmimaDet Inner Join Ergaz On TmimaDet.Ccode=Ergaz.Ccode And TmimaDet.Ecode=Ergaz.Ecode Where TmimaDet.Ccode='" & SqlText(Ccode.Text) & "' And TmimaDet.Tmcod='" & TmKey & "' Order By TmimaDet.Ccode,TmimaDet.Tmcod,TmimaDet.TmBardNo,TmimaDet.Ecode", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                 If AdoRsl2.RecordCount > 0 Then
                     TmNo(0) = 0
                     TmNo(1) = 0
@@ -188,9 +189,9 @@ Public Class TmimaDt
                             If Month(Sdate) > 1 Then
                                 ' This reads the previous month's column, e.g. month 3 reads
                                 ' Kprg02. January reads Kprg12 of the previous year instead.
-                                AdoRsl3.Open("Select Kprg" & CStr(IIf(Month(Sdate) - 1 <= 9, "0" & CStr(Month(Sdate) - 1), CStr(Month(Sdate) - 1))) & " From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & Year(Sdate), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                                AdoRsl3.Open("Select Kprg" & CStr(IIf(Month(Sdate) - 1 <= 9, "0" & CStr(Month(Sdate) - 1), CStr(Month(Sdate) - 1))) & " From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & TmKey & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & Year(Sdate), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                             Else
-                                AdoRsl3.Open("Select Kprg12 From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & CStr(Year(Sdate) - 1), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                                AdoRsl3.Open("Select Kprg12 From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & TmKey & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & CStr(Year(Sdate) - 1), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                             End If
                             If AdoRsl3.RecordCount > 0 Then
                                 Kyliom(AdoRsl2.Fields(2).Value, TmNo(AdoRsl2.Fields(2).Value)).Eodays = RTrim(AdoRsl3.Fields(0).Value)
@@ -198,7 +199,7 @@ Public Class TmimaDt
                             AdoRsl3.Close()
                             ' This reads the current month's column of the current year, e.g.
                             ' month 11 reads Kprg11.
-                            AdoRsl3.Open("Select Kprg" & IIf(Month(Sdate) <= 9, "0" & CStr(Month(Sdate)), CStr(Month(Sdate))) & " From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & SqlText(Trim(Mid(Gcode(24), 11, 4))) & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & Year(Sdate), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+                            AdoRsl3.Open("Select Kprg" & IIf(Month(Sdate) <= 9, "0" & CStr(Month(Sdate)), CStr(Month(Sdate))) & " From Kyliom2 Where Ccode='" & SqlText(Ccode.Text) & "' And Tmcod='" & TmKey & "' And Ecode='" & SqlText(AdoRsl2.Fields(3).Value) & "' And Kyear=" & Year(Sdate), MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
                             If AdoRsl3.RecordCount > 0 Then
                                 Kyliom(AdoRsl2.Fields(2).Value, TmNo(AdoRsl2.Fields(2).Value)).Endays = RTrim(AdoRsl3.Fields(0).Value)
                             End If
