@@ -170,7 +170,6 @@ Public Class ShiftTests
             End Sub)
     End Sub
 
-    ''' <summary>The login (Lbenter) that Main's activation opens, answered with the password Pass.</summary>
     ' Κυλιόμενα Ωράρια › Εκτύπωση Προγράμματος from August: the end month proposed is December (not
     ' March, the working date's, before the start), so the roster prints the days of August to
     ' December.
@@ -194,6 +193,7 @@ Public Class ShiftTests
             End Sub)
     End Sub
 
+    ''' <summary>The login (Lbenter) that Main's activation opens, answered with the password Pass.</summary>
     Friend Shared Function Login(ByVal Pass As String) As Func(Of Form, Boolean)
         Return Function(D As Form)
                    Dim L As Lbenter = TryCast(D, Lbenter)
