@@ -75,7 +75,7 @@ Public Class AnastLeit
 		
 		OpStr = ""
 		Sql = "Select Eepon,Eonoma,(Select Top 1 Dapenerg From ErgEnerg Where ErgEnerg.Ccode=Ergaz.Ccode And ErgEnerg.Ecode=Ergaz.Ecode And Left(Dapenerg,6)>='202101' And Dtype=0 Order By Dapenerg DESC) From Ergaz Where Rtrim(EtamCod)<>'' And EypalOrom<=3 And Ccode=? And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) Order By Eepon"
-		RstRslt.Open(CcodeCmd(Sql), , 3, ADODB.LockTypeEnum.adLockReadOnly)
+		RstRslt.Open(CcodeCmd(Sql), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 		If RstRslt.RecordCount > 0 Then
 			RstRslt.MoveFirst()
 			Do 
@@ -232,7 +232,7 @@ Public Class AnastLeit
 		RowNo = 0
 		If Trim(Ccode.Text) = "" Or IsDate(CDate(HmDat0.Text)) = False Or IsDate(CDate(HmDat1.Text)) = False Then Exit Sub
 		Sql = "Select Ccode,Ecode,Eepon,Eonoma,EonomPat,(Select Top 1 Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "') Order By Dpros DESC) From Ergaz Where Rtrim(EtamCod)<>'' And EypalOrom<=3 And Ccode=? And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) Order By Eepon"
-		RstPr.Open(CcodeCmd(Sql), , 3, ADODB.LockTypeEnum.adLockReadOnly)
+		RstPr.Open(CcodeCmd(Sql), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 		If RstPr.RecordCount > 0 Then
 			PrintObj.MdiParent = Main
 			PrintObj.Show()
@@ -268,7 +268,7 @@ Public Class AnastLeit
 	
 	Private Sub UpdErg()
 		Sql = "Select Ccode,Ecode,EypalOrom,(Select Top 1 Dapenerg From ErgEnerg Where ErgEnerg.Ccode=Ergaz.Ccode And ErgEnerg.Ecode=Ergaz.Ecode And Dapenerg='" & Format(CDate(HmDat0.Text), "yyyyMMdd") & "' And Dtype=0) From Ergaz Where Rtrim(EtamCod)<>'' And EypalOrom<=3 And Ccode=? And Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And (Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "')) Order By Eepon"
-		RstRslt.Open(CcodeCmd(Sql), , 3, ADODB.LockTypeEnum.adLockReadOnly)
+		RstRslt.Open(CcodeCmd(Sql), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 		If RstRslt.RecordCount > 0 Then
 			RowNo = 0
             ProBar.Minimum = 0

@@ -37,8 +37,8 @@ Partial Public Class BackRestCmp
             Do
                 ' Values are taken by ordinal position, Fields(0) to Fields(16), against the 17
                 ' listed columns. If the source Logs table's column order changes, values will
-                ' land in the wrong columns without any error. The final argument 1 is adCmdText,
-                ' so the string is sent as plain SQL. Every column here is written as quoted text.
+                ' land in the wrong columns without any error. The final argument, adCmdText,
+                ' sends the string as plain SQL. Every column here is written as quoted text.
                 BackCon.Execute("Insert Into Logs " & _
                                       "(" & _
                                       "Ccode," & _
@@ -78,7 +78,7 @@ Partial Public Class BackRestCmp
                                       "'" & EscSql(RstRslt(0).Fields(14).Value) & "'," & _
                                       "'" & EscSql(RstRslt(0).Fields(15).Value) & "'," & _
                                       "'" & EscSql(RstRslt(0).Fields(16).Value) & "'" & _
-                                      ")", , 1)
+                                      ")", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF
         End If
@@ -122,7 +122,7 @@ Partial Public Class BackRestCmp
                                       CStr(RstRslt(0).Fields(4).Value) & "," & _
                                       CStr(RstRslt(0).Fields(5).Value) & "," & _
                                       CStr(RstRslt(0).Fields(6).Value) & _
-                                      ")", , 1)
+                                      ")", , ADODB.CommandTypeEnum.adCmdText)
                 ' Source ordinals do not follow the target column order. For example, Ohmeres1 to
                 ' Ohmeres4 come from Fields(76) to Fields(79), while Odays comes from Fields(7),
                 ' and OflAsth comes from Fields(152). Any change to the source Oik layout has to
@@ -187,7 +187,7 @@ Partial Public Class BackRestCmp
                                       "Ecode='" & EscSql(RstRslt(0).Fields(3).Value) & "' And " & _
                                       "Oetos=" & CStr(RstRslt(0).Fields(4).Value) & " And " & _
                                       "Omonth=" & CStr(RstRslt(0).Fields(5).Value) & " And " & _
-                                      "Oapod=" & CStr(RstRslt(0).Fields(6).Value), , 1)
+                                      "Oapod=" & CStr(RstRslt(0).Fields(6).Value), , ADODB.CommandTypeEnum.adCmdText)
                 ' Second part of the same row. It uses the same seven-column Where clause as the
                 ' Update above, so it touches only the row inserted for this record. Indexes again
                 ' jump around, for example Oprokat1 to Oprokat4 from Fields(147) to Fields(150)
@@ -240,7 +240,7 @@ Partial Public Class BackRestCmp
                                       "Ecode='" & EscSql(RstRslt(0).Fields(3).Value) & "' And " & _
                                       "Oetos=" & CStr(RstRslt(0).Fields(4).Value) & " And " & _
                                       "Omonth=" & CStr(RstRslt(0).Fields(5).Value) & " And " & _
-                                      "Oapod=" & CStr(RstRslt(0).Fields(6).Value), , 1)
+                                      "Oapod=" & CStr(RstRslt(0).Fields(6).Value), , ADODB.CommandTypeEnum.adCmdText)
 
                 ' CommSt is reset for each source row, so the text built for one row never carries
                 ' over into the next.
@@ -334,7 +334,7 @@ Partial Public Class BackRestCmp
                                       ",'" & EscSql(RstRslt(0).Fields(13).Value) & "'," & _
                                       "'" & EscSql(RstRslt(0).Fields(14).Value) & "'," & _
                                       "'" & EscSql(RstRslt(0).Fields(15).Value) & "'," & _
-                                      "'" & EscSql(RstRslt(0).Fields(16).Value) & "')", , 1)
+                                      "'" & EscSql(RstRslt(0).Fields(16).Value) & "')", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF
         End If
@@ -426,7 +426,7 @@ Partial Public Class BackRestCmp
                                        RstRslt(0).Fields(29).Value & "," & _
                                        RstRslt(0).Fields(30).Value & ",'" & _
                                        EscSql(RstRslt(0).Fields(31).Value) & "','" & _
-                                       EscSql(RstRslt(0).Fields(32).Value) & "')", , 1)
+                                       EscSql(RstRslt(0).Fields(32).Value) & "')", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF
         End If
@@ -453,7 +453,7 @@ Partial Public Class BackRestCmp
                                       "Values " & _
                                       "(" & _
                                       "'" & EscSql(RstRslt(0).Fields(0).Value) & "'," & _
-                                      "'" & EscSql(RstRslt(0).Fields(1).Value) & "')", , 1)
+                                      "'" & EscSql(RstRslt(0).Fields(1).Value) & "')", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF
         End If
@@ -521,7 +521,7 @@ Partial Public Class BackRestCmp
                                       CStr(RstRslt(0).Fields(18).Value) & ",'" & _
                                       EscSql(RstRslt(0).Fields(19).Value) & "','" & _
                                       EscSql(RstRslt(0).Fields(20).Value) & "'," & _
-                                      CStr(RstRslt(0).Fields(21).Value) & ")", , 1)
+                                      CStr(RstRslt(0).Fields(21).Value) & ")", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF
         End If
@@ -552,7 +552,7 @@ Partial Public Class BackRestCmp
                                       "'" & EscSql(RstRslt(0).Fields(0).Value) & "'," & _
                                       "'" & EscSql(RstRslt(0).Fields(1).Value) & "'," & _
                                       CStr(RstRslt(0).Fields(2).Value) & ",'" & _
-                                      EscSql(RstRslt(0).Fields(3).Value) & "')", , 1)
+                                      EscSql(RstRslt(0).Fields(3).Value) & "')", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF
         End If
@@ -583,7 +583,7 @@ Partial Public Class BackRestCmp
                                       "'" & EscSql(RstRslt(0).Fields(0).Value) & "'," & _
                                       "'" & EscSql(RstRslt(0).Fields(1).Value) & "'," & _
                                       "'" & EscSql(RstRslt(0).Fields(2).Value) & "'," & _
-                                      "'" & EscSql(RstRslt(0).Fields(3).Value) & "')", , 1)
+                                      "'" & EscSql(RstRslt(0).Fields(3).Value) & "')", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF
         End If
@@ -638,7 +638,7 @@ Partial Public Class BackRestCmp
                                       EscSql(RstRslt(0).Fields(12).Value) & "','" & _
                                       EscSql(RstRslt(0).Fields(13).Value) & "','" & _
                                       EscSql(RstRslt(0).Fields(14).Value) & "','" & _
-                                      EscSql(RstRslt(0).Fields(15).Value) & "')", , 1)
+                                      EscSql(RstRslt(0).Fields(15).Value) & "')", , ADODB.CommandTypeEnum.adCmdText)
                 RstRslt(0).MoveNext()
             Loop While Not RstRslt(0).EOF
         End If

@@ -16,9 +16,9 @@ Partial Public Class BackRestCmp
         If (RstRslt0 Is Nothing) Then Exit Sub
         If VB.Trim(Ccode.Text) = "" Then Cepon.Text = "" : Exit Sub
         With RstRslt(0)
-            ' Quotes are doubled so an apostrophe stays part of the code. Cursor type 1 (keyset)
+            ' Quotes are doubled so an apostrophe stays part of the code. A keyset cursor
             ' makes RecordCount usable.
-            .Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, 1, LockTypeEnum.adLockReadOnly)
+            .Open("Select Cepon From Company Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
             If .RecordCount > 0 Then
                 Cepon.Text = .Fields(0).Value
             Else

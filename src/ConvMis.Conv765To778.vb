@@ -11,13 +11,13 @@ Partial Module ConvMis
         On Error GoTo ConvErr
 
         MisCon.Execute("Insert Into Tam (Tcode,Tper,TtamEpag,Tbarea,TtamEpik,Ttameio,TallKin,Tpaket,Ttekm,Tcalc,Tplaf,Tasf,KrKae,KrCode,Dpaket) " &
-                       "Values ('4162','ΤΕΚΑ ΟΙΚΟΔΟΜΟΤΕΧΝΙΚΩΝ ΕΡΓΩΝ',2,0,1,'0001',0,'4162',1,0,1,1,'',0,'')", , 1)
+                       "Values ('4162','ΤΕΚΑ ΟΙΚΟΔΟΜΟΤΕΧΝΙΚΩΝ ΕΡΓΩΝ',2,0,1,'0001',0,'4162',1,0,1,1,'',0,'')", , ADODB.CommandTypeEnum.adCmdText)
         ' The Icode value must equal the Tcode inserted above. The month 6 row of the same year
         ' carries different percentages from the month 1 row.
         MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) " &
-                   "Values ('4162',2022,1,0,0,0,0,650000,650000,45000,50020,0,0,0,0,650000,650000,45000,50020)", , 1)
+                   "Values ('4162',2022,1,0,0,0,0,650000,650000,45000,50020,0,0,0,0,650000,650000,45000,50020)", , ADODB.CommandTypeEnum.adCmdText)
         MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) " &
-                       "Values ('4162',2022,6,0,0,0,0,650000,650000,42500,46900,0,0,0,0,650000,650000,42500,46900)", , 1)
+                       "Values ('4162',2022,6,0,0,0,0,650000,650000,42500,46900,0,0,0,0,650000,650000,42500,46900)", , ADODB.CommandTypeEnum.adCmdText)
         ' A keyset cursor is needed so RecordCount holds the real row count. A forward-only cursor
         ' reports -1, and the loop would be skipped.
         Tl.Open("Select Tcode From Tam Where Ttameio='0001' And Rtrim(Tpaket)='103'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
@@ -32,7 +32,7 @@ Partial Module ConvMis
                 Tp.Open("Select * From TamIst Where Icode='" & SqlCode & "' And Ietos=2020 And Imonth=6", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Tp.RecordCount <= 0 Then
                     MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) " &
-                                   "Values ('" & SqlCode & "',2020,6,0,0,0,0,650000,650000,120800,210800,0,0,0,0,650000,650000,120800,210800)", , 1)
+                                   "Values ('" & SqlCode & "',2020,6,0,0,0,0,650000,650000,120800,210800,0,0,0,0,650000,650000,120800,210800)", , ADODB.CommandTypeEnum.adCmdText)
                 Else
                     MisCon.Execute("Update TamIst Set Iposost1=120800,Iposost2=210800,Aposost1=120800,Aposost2=210800 Where Icode='" & SqlCode & "' And Ietos=2020 And Imonth=6", , ADODB.CommandTypeEnum.adCmdText)
                 End If
@@ -42,7 +42,7 @@ Partial Module ConvMis
                 Tp.Open("Select * From TamIst Where Icode='" & SqlCode & "' And Ietos=2021 And Imonth=1", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Tp.RecordCount <= 0 Then
                     MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) " &
-                                   "Values ('" & SqlCode & "',2021,1,0,0,0,0,650000,650000,108700,192900,0,0,0,0,650000,650000,108700,192900)", , 1)
+                                   "Values ('" & SqlCode & "',2021,1,0,0,0,0,650000,650000,108700,192900,0,0,0,0,650000,650000,108700,192900)", , ADODB.CommandTypeEnum.adCmdText)
                 Else
                     MisCon.Execute("Update TamIst Set Iposost1=108700,Iposost2=192900,Aposost1=108700,Aposost2=192900 Where Icode='" & SqlCode & "' And Ietos=2021 And Imonth=1", , ADODB.CommandTypeEnum.adCmdText)
                 End If
@@ -60,7 +60,7 @@ Partial Module ConvMis
                 Tp.Open("Select * From TamIst Where Icode='" & SqlCode & "' And Ietos=2020 And Imonth=6", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Tp.RecordCount <= 0 Then
                     MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) " &
-                                   "Values ('" & SqlCode & "',2020,6,0,0,0,0,650000,650000,142800,224800,0,0,0,0,650000,650000,142800,224800)", , 1)
+                                   "Values ('" & SqlCode & "',2020,6,0,0,0,0,650000,650000,142800,224800,0,0,0,0,650000,650000,142800,224800)", , ADODB.CommandTypeEnum.adCmdText)
                 Else
                     MisCon.Execute("Update TamIst Set Iposost1=142800,Iposost2=224800,Aposost1=142800,Aposost2=224800 Where Icode='" & SqlCode & "' And Ietos=2020 And Imonth=6", , ADODB.CommandTypeEnum.adCmdText)
                 End If
@@ -68,7 +68,7 @@ Partial Module ConvMis
                 Tp.Open("Select * From TamIst Where Icode='" & SqlCode & "' And Ietos=2021 And Imonth=1", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If Tp.RecordCount <= 0 Then
                     MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) " &
-                                   "Values ('" & SqlCode & "',2021,1,0,0,0,0,650000,650000,130700,206900,0,0,0,0,650000,650000,130700,206900)", , 1)
+                                   "Values ('" & SqlCode & "',2021,1,0,0,0,0,650000,650000,130700,206900,0,0,0,0,650000,650000,130700,206900)", , ADODB.CommandTypeEnum.adCmdText)
                 Else
                     MisCon.Execute("Update TamIst Set Iposost1=130700,Iposost2=206900,Aposost1=130700,Aposost2=206900 Where Icode='" & SqlCode & "' And Ietos=2021 And Imonth=1", , ADODB.CommandTypeEnum.adCmdText)
                 End If
@@ -166,9 +166,9 @@ PrgEnd:
         On Error GoTo ConvErr
         ' The Tam row for 1144 is inserted before the KadEidRel rows, which refer to it as Paketo.
         MisCon.Execute("Insert Into Tam (Tcode,Tper,TtamEpag,Tbarea,TtamEpik,Ttameio,TallKin,Tpaket,Ttekm,Tcalc,Tplaf,Tasf,KrKae,KrCode,Dpaket) " &
-                       "Values ('1144','ΟΙΚΟΔ.ΧΩΡΙΣ ΕΠΙΚ/ΚΉ ΑΣΦΑΛΙΣΗ',0,1,0,'0001',1,'1144',1,0,1,1,'',0,'')", , 1)
+                       "Values ('1144','ΟΙΚΟΔ.ΧΩΡΙΣ ΕΠΙΚ/ΚΉ ΑΣΦΑΛΙΣΗ',0,1,0,'0001',1,'1144',1,0,1,1,'',0,'')", , ADODB.CommandTypeEnum.adCmdText)
         MisCon.Execute("Insert Into TamIst (Icode,Ietos,Imonth,Ieisf1,Ieisf2,Iconst1,Iconst2,Iplaf1,Iplaf2,Iposost1,Iposost2,Aeisf1,Aeisf2,Aconst1,Aconst2,Aplaf1,Aplaf2,Aposost1,Aposost2) " &
-                   "Values ('1144',2022,1,0,0,0,0,650000,650000,130700,533620,0,0,0,0,650000,650000,130700,533620)", , 1)
+                   "Values ('1144',2022,1,0,0,0,0,650000,650000,130700,533620,0,0,0,0,650000,650000,130700,533620)", , ADODB.CommandTypeEnum.adCmdText)
         MisCon.Execute("Insert Into KadEid (EidCode,EidPer) Values ('000738','Τεχνίτες ανασκαφών, συντηρητές αρχαιοτήτων. απασχολούμενοι στην ύπαιθρο')", , ADODB.CommandTypeEnum.adCmdText)
         MisCon.Execute("Insert Into KadEid (EidCode,EidPer) Values ('000739','Βοηθοί τεχνιτών ανασκαφών, συντηρητές αρχαιοτήτων. απασχολούμενοι στην ύπαιθρο')", , ADODB.CommandTypeEnum.adCmdText)
         MisCon.Execute("Insert Into KadEid (EidCode,EidPer) Values ('000740','Εργάτες ανασκαφών, συντηρητές αρχαιοτήτων. απασχολούμενοι στην ύπαιθρο')", , ADODB.CommandTypeEnum.adCmdText)

@@ -137,7 +137,7 @@ Partial Public Class Entypa
 		RstRslt2.Open("Select Eepon,Eonoma,EonomPat,Eafm,Eodos,Earithm,Epolh,Etk," & _
 		"Edoy,(Select Cline From Codes Where Ccode='01'+Ergaz.Eeidik) As Eidik,Ethl1,Eamk,EypalOrom" & _
 		" From Ergaz Where Ccode='" & Replace(Trim(Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Ecode='" & Replace(Oecode, "'", "''") & "'", _
-		MisCon, 1, 1)
+		MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 		If RstRslt2.RecordCount > 0 Then
 
 			' YpalOrom 0 draws the salaried income form. Other values draw the fee certificate in
@@ -524,7 +524,7 @@ Partial Public Class Entypa
 								" Ecode In (Select Ecode From Ergaz Where Ccode='" & _
 								Replace(Trim(VB.Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Left(Eafm,9)='" & _
 								Replace(VB.Left(RstRslt2.Fields(3).Value, 9), "'", "''") & "') And Ketos=" & _
-							Letos(0) & " And Kmonth=" & Mon & " And Kapod In (0,1,2,3,4,5,6,7,8" & IIf(Letos(0) = 2020, ",10)", ")"), MisCon, 1, 1)
+							Letos(0) & " And Kmonth=" & Mon & " And Kapod In (0,1,2,3,4,5,6,7,8" & IIf(Letos(0) = 2020, ",10)", ")"), MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 							If RstRelat.RecordCount > 0 Then
 								RstRelat.MoveFirst()
 

@@ -23,10 +23,10 @@ Partial Public Class Entypa
         VScroll.Maximum = Pict0.Height - Frame.Height + VScroll.LargeChange - 1
         VScroll.Minimum = 0
         VScroll.Value = 0
-        ' The keyset, read-only cursor (1, 1) gives a real RecordCount for the check below. Only
+        ' The keyset, read-only cursor gives a real RecordCount for the check below. Only
         ' the first row is used. Dats and Arth come from the ProsFor row for year Letos(0) and
         ' Ctype = Lkin - 1.
-        RstRslt2.Open("Select Cdoy,CafmTayf,Carfak,Cepon,Cpateras,Ceidcomp,Codos,Cpolh,Ctk,Cthlef,Yepon,Yonoma,Ypateras,Yodos,Ypolh,Ytk,Ythlef,CxarOga,Cstrogg,(Select Ddats From ProsFor Where Company.Ccode=ProsFor.Ccode And ProsFor.Cetos=" & Letos(0) & " And ProsFor.Ctype=" & Lkin - 1 & ") As Dats,Yafm,Lepon,Lodos,Lafm,Ldoy,Lmhtroo,Ladeias,Cmon,(Select Darth From ProsFor Where Company.Ccode=ProsFor.Ccode And ProsFor.Cetos=" & Letos(0) & " And ProsFor.Ctype=" & Lkin - 1 & ") As Arth From Company Where Ccode='" & Replace(Trim(Mid(Lrec, RecCnt, 10)), "'", "''") & "'", MisCon, 1, 1, -1)
+        RstRslt2.Open("Select Cdoy,CafmTayf,Carfak,Cepon,Cpateras,Ceidcomp,Codos,Cpolh,Ctk,Cthlef,Yepon,Yonoma,Ypateras,Yodos,Ypolh,Ytk,Ythlef,CxarOga,Cstrogg,(Select Ddats From ProsFor Where Company.Ccode=ProsFor.Ccode And ProsFor.Cetos=" & Letos(0) & " And ProsFor.Ctype=" & Lkin - 1 & ") As Dats,Yafm,Lepon,Lodos,Lafm,Ldoy,Lmhtroo,Ladeias,Cmon,(Select Darth From ProsFor Where Company.Ccode=ProsFor.Ccode And ProsFor.Cetos=" & Letos(0) & " And ProsFor.Ctype=" & Lkin - 1 & ") As Arth From Company Where Ccode='" & Replace(Trim(Mid(Lrec, RecCnt, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly, -1)
         If RstRslt2.RecordCount > 0 Then
             ' When Cstrogg is 1, columns 2 and 3 of every month are rebuilt from column 0, and
             ' whatever they held before is dropped. XarPos(2) is divided by 10000, so 1500 acts as
@@ -53,9 +53,9 @@ Partial Public Class Entypa
             ' Lkin 2 reads the Pel columns and any other Lkin reads the Pem columns. Both give 24
             ' fields in the same order.
             If Lkin = 2 Then
-                RstRslt3.Open("Select PelAm1,PelFo1,PelXa1,PelOg1,PelAm2,PelFo2,PelXa2,PelOg2,PelAm3,PelFo3,PelXa3,PelOg3,PelAm4,PelFo4,PelXa4,PelOg4,PelAm5,PelFo5,PelXa5,PelOg5,PelAm6,PelFo6,PelXa6,PelOg6 From Argies Where Ccode='" & Replace(Trim(Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Cetos=" & Letos(0), MisCon, 1, 1, -1)
+                RstRslt3.Open("Select PelAm1,PelFo1,PelXa1,PelOg1,PelAm2,PelFo2,PelXa2,PelOg2,PelAm3,PelFo3,PelXa3,PelOg3,PelAm4,PelFo4,PelXa4,PelOg4,PelAm5,PelFo5,PelXa5,PelOg5,PelAm6,PelFo6,PelXa6,PelOg6 From Argies Where Ccode='" & Replace(Trim(Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Cetos=" & Letos(0), MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly, -1)
             Else
-                RstRslt3.Open("Select PemAm1,PemFo1,PemXa1,PemOg1,PemAm2,PemFo2,PemXa2,PemOg2,PemAm3,PemFo3,PemXa3,PemOg3,PemAm4,PemFo4,PemXa4,PemOg4,PemAm5,PemFo5,PemXa5,PemOg5,PemAm6,PemFo6,PemXa6,PemOg6 From Argies Where Ccode='" & Replace(Trim(Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Cetos=" & Letos(0), MisCon, 1, 1, -1)
+                RstRslt3.Open("Select PemAm1,PemFo1,PemXa1,PemOg1,PemAm2,PemFo2,PemXa2,PemOg2,PemAm3,PemFo3,PemXa3,PemOg3,PemAm4,PemFo4,PemXa4,PemOg4,PemAm5,PemFo5,PemXa5,PemOg5,PemAm6,PemFo6,PemXa6,PemOg6 From Argies Where Ccode='" & Replace(Trim(Mid(Lrec, RecCnt, 10)), "'", "''") & "' And Cetos=" & Letos(0), MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly, -1)
             End If
             ' With no Argies row for the company and year, Dimina is left as it was.
             If RstRslt3.RecordCount > 0 Then

@@ -143,7 +143,7 @@ Public Class ErgEmvolDt
             AdoRslt.Open("Select * From ErgEnerg Where Ccode='" & _
                          SqlTxt(Trim(Mid(Gcode(46), 1, 10))) & "' And Ecode='" & _
                          SqlTxt(Trim(Mid(Gcode(46), 11, 10))) & "' And Dapenerg='" & _
-                         SqlTxt(Mid(Gcode(46), 21, 8)) & "' And Dtype=2", MisCon, 1, 1)
+                         SqlTxt(Mid(Gcode(46), 21, 8)) & "' And Dtype=2", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If AdoRslt.RecordCount > 0 Then
                 ' The stored start date is yyyyMMdd text (8 characters), so its pieces are
                 ' rearranged day, month, year: positions 7-8, then 5-6, then 1-4. The Leave call
@@ -184,7 +184,7 @@ ERR0:
             ChkErgEnerg.Open("Select * From ErgEnerg Where Ccode='" & _
                         SqlTxt(Trim(Mid(Gcode(11), 1, 10))) & "' And Ecode='" & _
                         SqlTxt(Trim(Mid(Gcode(11), 11, 10))) & "' And Left(Dapenerg,6)='" & _
-                        Format(CDate(Dapenerg.Text), "yyyyMM") & "' And Dtype=2", MisCon, 1, 1)
+                        Format(CDate(Dapenerg.Text), "yyyyMM") & "' And Dtype=2", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If ChkErgEnerg.RecordCount > 0 Then ' απαγορευεται να ανασταλουν τον ιδιο μηνα 
                 MsgBox("Ο μήνας υπάρχει ΗΔΗ στις ημερομηνίες αναστολής.", MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ")
                 ChkErgEnerg.Close()
@@ -234,7 +234,7 @@ ERR0:
                 AdoRslt.Open("Select Count(*) From ErgEnerg Where Ccode='" & _
                              SqlTxt(Trim(Mid(Gcode(11), 1, 10))) & "' And Ecode='" & _
                              SqlTxt(Trim(Mid(Gcode(11), 11, 10))) & "' And Ltrim(Dapenerg)='" & _
-                             SqlTxt(Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2)) & "' And Dtype=2", MisCon, 3, 1)
+                             SqlTxt(Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2)) & "' And Dtype=2", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                 If AdoRslt.Fields(0).Value = 1 Then ' Duplicate date
                     ErrMess(124, , )
                 Else
@@ -243,7 +243,7 @@ ERR0:
                                    SqlTxt(Trim(Mid(Gcode(11), 1, 10))) & "','" & _
                                    SqlTxt(Trim(Mid(Gcode(11), 11, 10))) & "','" & _
                                    SqlTxt(Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2)) & "','" & _
-                                   SqlTxt(Mid(Denerg.Text, 7, 4) & Mid(Denerg.Text, 4, 2) & Mid(Denerg.Text, 1, 2)) & "',0,0,0,0,2,0)", , 1)
+                                   SqlTxt(Mid(Denerg.Text, 7, 4) & Mid(Denerg.Text, 4, 2) & Mid(Denerg.Text, 1, 2)) & "',0,0,0,0,2,0)", , ADODB.CommandTypeEnum.adCmdText)
                 End If
                 AdoRslt.Close()
             Case 2 ' Μεταβολη
@@ -254,11 +254,11 @@ ERR0:
                                "Dapenerg='" & _
                                SqlTxt(Mid(Dapenerg.Text, 7, 4) & Mid(Dapenerg.Text, 4, 2) & Mid(Dapenerg.Text, 1, 2)) & "' Where " & _
                                "Ccode='" & SqlTxt(Mid(Gcode(46), 1, 10)) & "' And Ecode='" & SqlTxt(Trim(Mid(Gcode(46), 11, 10))) & "' And " & _
-                               "Dapenerg='" & SqlTxt(Trim(Mid(Gcode(46), 21, 8))) & "' And Dtype=2", , 1)
+                               "Dapenerg='" & SqlTxt(Trim(Mid(Gcode(46), 21, 8))) & "' And Dtype=2", , ADODB.CommandTypeEnum.adCmdText)
             Case 3 ' Διαγραφή
                 MisCon.Execute("Delete From ErgEnerg Where Ccode='" & _
                                SqlTxt(Trim(Mid(Gcode(46), 1, 10))) & "' And Ecode='" & _
-                               SqlTxt(Trim(Mid(Gcode(46), 11, 10))) & "' And Dapenerg='" & SqlTxt(Mid(Gcode(46), 21, 8)) & "' And Dtype=2", , 1)
+                               SqlTxt(Trim(Mid(Gcode(46), 11, 10))) & "' And Dapenerg='" & SqlTxt(Mid(Gcode(46), 21, 8)) & "' And Dtype=2", , ADODB.CommandTypeEnum.adCmdText)
         End Select
         ' From here on, errors are no longer caught by Err_Save.
         On Error GoTo 0 ' Ala an pesei perno troma !!!!!!!

@@ -48,7 +48,7 @@ Partial Public Class ErgRest
         Ergasia = 1
         ' Codes are trimmed and single quotes doubled so a quote cannot end the SQL literal.
         ' Keyset cursor (1), read-only lock (1), so RecordCount is a real count rather than -1.
-        AdoRslt.Open("Select * From ErgRest Where Ccode='" & Replace(Trim(ErgDt.Ccode.Text), "'", "''") & "' And Ecode='" & Replace(Trim(ErgDt.Ecode.Text), "'", "''") & "'", MisCon, 1, 1, -1)
+        AdoRslt.Open("Select * From ErgRest Where Ccode='" & Replace(Trim(ErgDt.Ccode.Text), "'", "''") & "' And Ecode='" & Replace(Trim(ErgDt.Ecode.Text), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly, -1)
         If AdoRslt.RecordCount > 0 Then
             Ergasia = 2
             LoadData()

@@ -102,8 +102,8 @@ Public Class IntAnebol
         Rslt.Open("Select CikaCode,CikaPass,Yafm,Ypar From Company " & _
                   "Inner Join Ypo On Company.Ccode=Ypo.Ccode " & _
                   "Where Company.Ccode='" & Replace(Trim(Mid(EntRec, 1, 10)), "'", "''") & "'" & _
-                  " And Ycode='" & Replace(Trim(Mid(EntRec, 11, 4)), "'", "''") & "'", MisCon, 1, 1)
-        ' Cursor type 1 (keyset) makes RecordCount available. The Activated and FormClosing
+                  " And Ycode='" & Replace(Trim(Mid(EntRec, 11, 4)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+        ' A keyset cursor makes RecordCount available. The Activated and FormClosing
         ' handlers rely on it.
         If Rslt.RecordCount > 0 Then Rslt.MoveFirst() : Call SendData() Else Call ErrMess(18, "", "", 0)
     End Sub

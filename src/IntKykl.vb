@@ -123,7 +123,7 @@ Public Class IntKykl
         ' quotes are doubled for the SQL text. Cursor 3 with lock 1 is a static read-only
         ' recordset, which gives a usable RecordCount.
         Rslt.Open("Select Ecode,Eafm,Ypar,CikaCode,CikaPass,(Select Oores From Orario Where Orario.Ocode=Ergaz.Eorario) As Ores,Lmemo,Eodos,Epolh,Etk,Etaft,Earithm From (Ergaz Inner Join Company On Ergaz.Ccode=Company.Ccode) Inner Join Ypo On Ergaz.Ccode=Ypo.Ccode And Ergaz.Eypo=Ypo.Ycode " & _
-            " Where Ergaz.Ccode='" & Replace(Trim(Mid(Gcode(11), 1, 10)), "'", "''") & "' And Ergaz.Ecode='" & Replace(Trim(Mid(Gcode(11), 11, 10)), "'", "''") & "'", MisCon, 3, 1)
+            " Where Ergaz.Ccode='" & Replace(Trim(Mid(Gcode(11), 1, 10)), "'", "''") & "' And Ergaz.Ecode='" & Replace(Trim(Mid(Gcode(11), 11, 10)), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 
         If Rslt.RecordCount > 0 Then
             Rslt.MoveFirst()

@@ -31,7 +31,7 @@ Partial Module LbCalcMis
                     If Kin.Kapod <> 6 Then
                         rs.Open("Select Count(*) From Kins Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" &
                         Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos & " And Kmonth=" & Kin.Kmonth & " And Kapod In (0,6,9)",
-                            Lbmodule.MisCon, 1, 1)
+                            Lbmodule.MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                         Rcount = rs(0).Value : rs.Close()
                         ' If the leave month has no record with Kapod 0, 6 or 9, the routine exits
                         ' before Shmeres or Kin is changed.

@@ -272,11 +272,11 @@ ErrLbl:
                 ' leading zero.
                 MisCon.Execute("Insert Into Codes (Ccode,Cline) Values ('" & _
                                IIf(CodeSelected <= 9, "0" & CodeSelected, CodeSelected) & Replace(CodFld.Text, "'", "''") _
-                               & "','" & Replace(GenFld.Text, "'", "''") & "')", , 1)
+                               & "','" & Replace(GenFld.Text, "'", "''") & "')", , ADODB.CommandTypeEnum.adCmdText)
             Case 2 : MisCon.Execute("Update Codes Set Cline='" & Replace(GenFld.Text, "'", "''") _
-                                   & "' Where Ccode='" & IIf(CodeSelected <= 9, "0" & CodeSelected, CodeSelected) & Replace(CodFld.Text, "'", "''") & "'", , 1)
+                                   & "' Where Ccode='" & IIf(CodeSelected <= 9, "0" & CodeSelected, CodeSelected) & Replace(CodFld.Text, "'", "''") & "'", , ADODB.CommandTypeEnum.adCmdText)
             Case 3 : MisCon.Execute("Delete From Codes Where Ccode='" & IIf(CodeSelected <= 9, "0" & CodeSelected, _
-                                                                            CodeSelected) & Replace(CodFld.Text, "'", "''") & "'", , 1)
+                                                                            CodeSelected) & Replace(CodFld.Text, "'", "''") & "'", , ADODB.CommandTypeEnum.adCmdText)
         End Select
         GoTo LabelEnd
 LabelSubmit:
@@ -304,7 +304,7 @@ LabelEnd:
         For N = 1 To 9999
             NewCode = New String(CChar("0"), 4 - Len(CStr(N))) & CStr(N)
             AdoDum.Open("Select Ccode From Codes Where Ccode='" & IIf(CodeSelected <= 9, "0" & CodeSelected, CodeSelected) _
-                        & NewCode & "'", MisCon, 1, 1)
+                        & NewCode & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If AdoDum.RecordCount > 0 Then
                 AdoDum.Close()
             Else

@@ -364,151 +364,151 @@ Partial Module LbEktyp
 
         ' The header is inserted before its lines, and every KinDet row reuses MaxKaa to link to
         ' it. No transaction groups the header with its lines. Kparnum is "month-type", e.g. Mon 3
-        ' and I 0 give "3-1". The date is written as yyyyMMdd. Option 1 passes the text as a SQL
+        ' and I 0 give "3-1". The date is written as yyyyMMdd. adCmdText passes the text as a SQL
         ' command.
         EsoCon.Execute("Insert Into Kin (Ccode,Kaa,Kdate,Kypo,Kpp,Kaitio,KparCod,Kparast,Kparnum,Kaxia,Kfpa,KtroPlhr,Kflag,Karthro,Kxreosh,Kpistosh,KparNo,Kisot,Kcuren,Kmark,Ksended,Kseira,Keispr,Smark) " _
-        & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & Format(KiniDate, "yyyyMMdd") & "','" & SqlQ(POSOu) & "','" & SqlQ(Ypo_E) & "','" & SqlQ(DypaDhm) & "','" & SqlQ(ParMis_E) & "','" & SqlQ(ParMin_E) & "','" & Mon & "-" & (I + 1) & "'," & Cminetai & ",0,0,1,'',0,0,0,100,'EUR','',0,'',0,'')", , 1)
+        & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & Format(KiniDate, "yyyyMMdd") & "','" & SqlQ(POSOu) & "','" & SqlQ(Ypo_E) & "','" & SqlQ(DypaDhm) & "','" & SqlQ(ParMis_E) & "','" & SqlQ(ParMin_E) & "','" & Mon & "-" & (I + 1) & "'," & Cminetai & ",0,0,1,'',0,0,0,100,'EUR','',0,'',0,'')", , ADODB.CommandTypeEnum.adCmdText)
 
         ' A detail line is written only for a nonzero amount. Zero amounts still add nothing to
         ' Cminetai, so the header total equals the sum of the lines written.
         If Arth.DypaAxia(I, 0) <> 0 Then
             '---Κείμενο
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(I))) & "'," & Arth.DypaAxia(I, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(I))) & "'," & Arth.DypaAxia(I, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---ΦΠΑ
         If Arth.DypaAxia(I, 10) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(10))) & "'," & Arth.DypaAxia(I, 10) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(10))) & "'," & Arth.DypaAxia(I, 10) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         ' Rows 8 and 9 are written only for I = 0, matching the checks above.
         If I = 0 Then
             '---Παρακράτηση για τον ΟΓΑ
             If Arth.DypaAxia(8, 0) <> 0 Then
                 EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-                & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(8))) & "'," & Arth.DypaAxia(8, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+                & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(8))) & "'," & Arth.DypaAxia(8, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
             End If
             '---Παρακράτηση για το Εθνικό Κεντρικό Καταστηματικό
             If Arth.DypaAxia(9, 0) <> 0 Then
                 EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-                & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(9))) & "'," & Arth.DypaAxia(9, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+                & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(9))) & "'," & Arth.DypaAxia(9, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
             End If
         End If
         '---Χαρτοσήμου
         If Arth.DypaAxia(I, 1) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(11))) & "'," & Arth.DypaAxia(I, 1) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(11))) & "'," & Arth.DypaAxia(I, 1) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Δημοτικός Υγειονομικός Φόρος
         If Arth.DypaAxia(I, 2) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(12))) & "'," & Arth.DypaAxia(I, 2) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(12))) & "'," & Arth.DypaAxia(I, 2) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Τέλος Περίθαλψης ΠΡΟΝΟΙΑΣ
         If Arth.DypaAxia(I, 3) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(13))) & "'," & Arth.DypaAxia(I, 3) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(13))) & "'," & Arth.DypaAxia(I, 3) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Τέλος Προστασίας Εργαζομένων
         If Arth.DypaAxia(I, 4) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(14))) & "'," & Arth.DypaAxia(I, 4) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DypaLogs(14))) & "'," & Arth.DypaAxia(I, 4) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
 
         If Arth.DhmAxia(I, 0) <> 0 Then
             '---Κείμενο
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(I))) & "'," & Arth.DhmAxia(I, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(I))) & "'," & Arth.DhmAxia(I, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---ΦΠΑ
         If Arth.DhmAxia(I, 10) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(10))) & "'," & Arth.DhmAxia(I, 10) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(10))) & "'," & Arth.DhmAxia(I, 10) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         If I = 0 Then
             '---Παρακράτηση για τον ΟΓΑ
             If Arth.DhmAxia(8, 0) <> 0 Then
                 EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-                & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(8))) & "'," & Arth.DhmAxia(8, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+                & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(8))) & "'," & Arth.DhmAxia(8, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
             End If
             '---Παρακράτηση για το Εθνικό Κεντρικό Καταστηματικό
             If Arth.DhmAxia(9, 0) <> 0 Then
                 EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-                & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(9))) & "'," & Arth.DhmAxia(9, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+                & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(9))) & "'," & Arth.DhmAxia(9, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
             End If
         End If
         '---Χαρτοσήμου
         If Arth.DhmAxia(I, 1) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(11))) & "'," & Arth.DhmAxia(I, 1) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(11))) & "'," & Arth.DhmAxia(I, 1) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Δημοτικός Υγειονομικός Φόρος
         If Arth.DhmAxia(I, 2) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(12))) & "'," & Arth.DhmAxia(I, 2) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(12))) & "'," & Arth.DhmAxia(I, 2) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Τέλος Περίθαλψης ΠΡΟΝΟΙΑΣ
         If Arth.DhmAxia(I, 3) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(13))) & "'," & Arth.DhmAxia(I, 3) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(13))) & "'," & Arth.DhmAxia(I, 3) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Τέλος Προστασίας Εργαζομένων
         If Arth.DhmAxia(I, 4) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(14))) & "'," & Arth.DhmAxia(I, 4) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DhmLogs(14))) & "'," & Arth.DhmAxia(I, 4) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Δημιουργία εγγραφών στο αρχείο λογιστικών στοιχείων
         If Arth.DempAxia(I, 0) <> 0 Then
             '---Λογαριασμός εσόδων
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(I))) & "'," & Arth.DempAxia(I, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(I))) & "'," & Arth.DempAxia(I, 0) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Λογαριασμός πελάτη
         If Arth.DempAxia(I, 1) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(1))) & "'," & Arth.DempAxia(I, 1) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(1))) & "'," & Arth.DempAxia(I, 1) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Λογαριασμός Χαρτοσήμου Δημοσίου
         If Arth.DempAxia(I, 2) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(2))) & "'," & Arth.DempAxia(I, 2) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(2))) & "'," & Arth.DempAxia(I, 2) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Λογαριασμός ενοικίων κυμαινόμενων υποχρεώσεων (μορφή Ιδιοκτήτη,χαρτοσήμου,Παρακράτησης)
         If Arth.DempAxia(I, 3) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(3))) & "'," & Arth.DempAxia(I, 3) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(3))) & "'," & Arth.DempAxia(I, 3) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Λογαριασμός απαλλοτριώσεων
         If Arth.DempAxia(I, 4) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(4))) & "'," & Arth.DempAxia(I, 4) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DempLogs(4))) & "'," & Arth.DempAxia(I, 4) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
 
         '---Δημιουργία εγγραφών στο αρχείο λογιστικών στοιχείων
         If Arth.DtritAxia(I, 0) <> 0 Then
             '---Λογαριασμός Τρίτου
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(I))) & "'," & (Arth.DtritAxia(I, 0)) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(I))) & "'," & (Arth.DtritAxia(I, 0)) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Λογαριασμός ενοικίων κυμαινόμενων υποχρεώσεων (μορφή Ιδιοκτήτη,χαρτοσήμου,Παρακράτησης)
         If Arth.DtritAxia(I, 1) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(1))) & "'," & Arth.DtritAxia(I, 1) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(1))) & "'," & Arth.DtritAxia(I, 1) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Λογαριασμός  Παρακράτησης
         If Arth.DtritAxia(I, 2) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(2))) & "'," & Arth.DtritAxia(I, 2) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(2))) & "'," & Arth.DtritAxia(I, 2) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Λογαριασμός  Χαρτοσήμου
         If Arth.DtritAxia(I, 3) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(3))) & "'," & Arth.DtritAxia(I, 3) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(3))) & "'," & Arth.DtritAxia(I, 3) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
         '---Λογαριασμός Απαλλοτριώσεων
         If Arth.DtritAxia(I, 4) <> 0 Then
             EsoCon.Execute("Insert Into KinDet (Ccode,Kaa,Klog,Kaxia,Kfpa,Xdate,Kheld,Kotax,Kduty,Kfee,Kdeduc) " _
-            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(4))) & "'," & Arth.DtritAxia(I, 4) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , 1)
+            & "Values ('" & SqlQ(KAA_E) & "'," & Val(MaxKaa) & ",'" & SqlQ(Trim(Arth.DtritLogs(4))) & "'," & Arth.DtritAxia(I, 4) & ",0,'" & Format(KiniDate, "yyyyMMdd") & "',0,0,0,0,0)", , ADODB.CommandTypeEnum.adCmdText)
         End If
 
         ' This jump skips the handler so normal completion does not run the code at L0.

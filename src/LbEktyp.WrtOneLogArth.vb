@@ -152,7 +152,7 @@ Partial Module LbEktyp
         Dim Rstapof As New ADODB.Recordset, RstDK, RstDT As Date, Ea As Byte, Rems As Single
         If Prtkin.Kapod = 3 And Prtkin.Ketos = 2020 And Prtkin.KposMon <> 0 And Prtkin.KposDec <> 0 Then
             Rstapof.Open("Select Dapenerg,Denerg From ErgEnerg Where Ccode='" & Replace(Prtkin.Ccode, "'", "''") & "' And Ecode='" & Replace(Prtkin.Ecode, "'", "''") & "' And Left(Dapenerg,6)<='" & CStr(Etos) & _
-                         IIf(Prtkin.Kmonth <= 9, "0" & Prtkin.Kmonth, CStr(Prtkin.Kmonth)) & "' And Dtype=1 Order By Ccode,Ecode,Dapenerg", MisCon, 1, 1)
+                         IIf(Prtkin.Kmonth <= 9, "0" & Prtkin.Kmonth, CStr(Prtkin.Kmonth)) & "' And Dtype=1 Order By Ccode,Ecode,Dapenerg", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rstapof.RecordCount > 0 Then
                 Rstapof.MoveFirst()
                 ' Stored dates are yyyyMMdd strings and are rebuilt as dd/MM/yyyy before CDate.
@@ -164,7 +164,7 @@ Partial Module LbEktyp
             End If
             Rstapof.Close()
             Rstapof.Open("Select Count(*) From Kins Where Ccode='" & Replace(Prtkin.Ccode, "'", "''") & "' And Ecode='" & Replace(Prtkin.Ecode, "'", "''") & "' And Ketos=" & Prtkin.Ketos & _
-                         " And Kmonth<=" & Prtkin.Kmonth & " And Kapod In (0,6)", MisCon, 1, 1)
+                         " And Kmonth<=" & Prtkin.Kmonth & " And Kapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             ' Ea counts the months up to Kmonth that have Kapod 0 or 6.
             If Not IsDBNull(Rstapof.Fields(0).Value) Then Ea = Rstapof.Fields(0).Value
             Rstapof.Close()
@@ -193,7 +193,7 @@ Partial Module LbEktyp
         If Prtkin.EergTyp >= 1 And Prtkin.EergTyp <= 3 And (Prtkin.Kapod = 0 Or Prtkin.Kapod = 6) Then
             ' The fund code is the first four characters of KtamCod(0), trimmed.
             RstCst.Open("Select Ietos,Imonth,Iconst1,Iconst2 From TamIst Inner Join Tam On TamIst.Icode=Tam.Tcode Where Icode='" & Replace(Trim(Mid(Prtkin.KtamCod(0), 1, 4)), "'", "''") & _
-                        "' And TamIst.Ietos<=" & Prtkin.Ketos & " Order By TamIst.Icode,TamIst.Ietos,TamIst.Imonth", MisCon, 1, 1)
+                        "' And TamIst.Ietos<=" & Prtkin.Ketos & " Order By TamIst.Icode,TamIst.Ietos,TamIst.Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If RstCst.RecordCount > 0 Then
                 RstCst.MoveLast()
                 ' Rows are sorted by year and month. Walking back from the last row finds the

@@ -10,7 +10,7 @@ Partial Module Lbprog
         Rs(0).Open("Select Ecode From Kins Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Kapod=0 And Ketos=" &
                    CStr(Kin.Ketos) & " And Kmonth=" & CStr(Kin.Kmonth) & " And Ecode<>'" & Replace(Kin.Ecode, "'", "''") &
                    "' And Ecode In (Select Ecode From Ergaz Where Left(Eafm,9)=(Select Left(Eafm,9) From Ergaz Where Ccode='" &
-                   Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "'))", MisCon, 1, 1, -1)
+                   Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "'))", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly, -1)
         ' Mode 1 (keyset) is needed for RecordCount and for the MovePrevious walk below. Each
         ' Do...Loop Until EOF assumes at least one row, which this check guarantees.
         If Rs(0).RecordCount > 0 Then
@@ -27,7 +27,7 @@ Partial Module Lbprog
                 If Kin.Iekath = 0 Then
                     Rs(1).Open("Select KapodTakt,Kfmy1,KeisfAll From Kins Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" &
                                Replace(Rs(0).Fields(0).Value & "", "'", "''") & "' And Ketos=" & CStr(Kin.Ketos) _
-                                     & " And Kmonth=" & CStr(Kin.Kmonth) & " And Kapod In (0,6)", MisCon, 1, 1, -1)
+                                     & " And Kmonth=" & CStr(Kin.Kmonth) & " And Kapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly, -1)
                     If Rs(1).RecordCount > 0 Then
                         Rs(1).MoveFirst()
                         Do
@@ -51,7 +51,7 @@ Partial Module Lbprog
                            "KergodAx16+KergodAx26,KergodAx17+KergodAx27,KergodAx18+KergodAx28,KergodAx19+KergodAx29,KergodAx110+KergodAx210,KergodAx111+KergodAx211," &
                            "KergodAx112+KergodAx212 From Kins Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" &
                            Replace(Rs(0).Fields(0).Value & "", "'", "''") & "' And Ketos=" & CStr(Kin.Ketos) _
-                           & " And Kmonth=" & CStr(Kin.Kmonth) & " And Kapod In (0,6)", MisCon, 1, 1, -1)
+                           & " And Kmonth=" & CStr(Kin.Kmonth) & " And Kapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly, -1)
                 If Rs(1).RecordCount > 0 Then
                     Rs(1).MoveFirst()
                     Do
@@ -63,7 +63,7 @@ Partial Module Lbprog
                                 ' Only history up to this year is read. The ordering by year then
                                 ' month makes the last row the most recent.
                                 Rs(2).Open("Select Ietos,Imonth,Iposost1 From TamIst Where Icode='" & Replace(Trim(Mid(Rs(1).Fields(0).Value, i * 4 + 1, 4)), "'", "''") & "' And Ietos<=" &
-                           CStr(Kin.Ketos) & " Order By Icode,Ietos,Imonth", MisCon, 1, 1, -1)
+                           CStr(Kin.Ketos) & " Order By Icode,Ietos,Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly, -1)
                                 If Rs(2).RecordCount > 0 Then
                                     Rs(2).MoveLast()
                                     Do

@@ -79,7 +79,7 @@ Partial Public Class OikDt
         ' Quotes are doubled so the codes stay literal. The filter uses the Kin record, not the
         ' text boxes.
         Rs.Open("Select ODiast1,Odiast2,Odiast3,Odiast4 From Oik Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") _
-        & "' And Oetos=" & Kin.Ketos & " And Omonth=" & Kin.Kmonth & " And Oapod=" & Kin.Kapod, MisCon, 1, 1)
+        & "' And Oetos=" & Kin.Ketos & " And Omonth=" & Kin.Kmonth & " And Oapod=" & Kin.Kapod, MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Rs.RecordCount > 0 Then
             Rs.MoveFirst()
             Do

@@ -77,7 +77,7 @@ Public Class PrtOikOraria
             Case 0, 1
                 If Trim(ecode(Index).Text) = "" Then eepon(Index).Text = "" : Exit Sub
                 rstRslt.Open("Select Eepon,Eonoma From Ergaz Where Ccode='" & SqlStr(Trim(ccode.Text)) & _
-                    "' And Ecode='" & SqlStr(Trim(ecode(Index).Text)) & "'", MisCon, 1, 1)
+                    "' And Ecode='" & SqlStr(Trim(ecode(Index).Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                 If rstRslt.RecordCount > 0 Then
                     eepon(Index).Text = Trim(rstRslt.Fields(0).Value) & " " & Trim(rstRslt.Fields(1).Value)
                 Else
@@ -98,7 +98,7 @@ Public Class PrtOikOraria
         Dim rstTmp As New Recordset
         If Trim(Pcode.Text) = "" Then Pper.Text = "" : Exit Sub
         rstTmp.Open("Select Pper,PikaCode,PikaPass From Project Where Ccode='" & SqlStr(Trim(Ccode.Text)) & _
-            "' And Pcode='" & SqlStr(Trim(Pcode.Text)) & "'", MisCon, 1, 1)
+            "' And Pcode='" & SqlStr(Trim(Pcode.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If rstTmp.RecordCount > 0 Then
             Pper.Text = rstTmp.Fields(0).Value
             ProjCode = rstTmp.Fields(1).Value : ProjPass = rstTmp.Fields(2).Value
@@ -121,7 +121,7 @@ Public Class PrtOikOraria
             ' Shares RstRslt with the lookups and XML writers. Each use opens and closes it,
             ' because Open fails on an already open recordset.
             rstRslt.Open("Select PtaxisCode,PtaxisPass From CompRest Where Ccode='" & SqlStr(Trim(Ccode.Text)) & _
-                "'", MisCon, 1, 1)
+                "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If rstRslt.RecordCount > 0 Then
                 ProjCode = rstRslt.Fields(0).Value : ProjPass = rstRslt.Fields(1).Value
             Else
@@ -364,7 +364,7 @@ Public Class PrtOikOraria
             Val(Mid(Hmer0.Text, 4, 2)) & " And Oapod=0" & _
             " And Oik.Ecode>='" & SqlStr(ecd(0)) & "' And Oik.Ecode<='" & SqlStr(ecd(1)) & "'" & _
             IIf(ecd(2) <> New String("*", 10), " And Oik.Ecode Like '" & SqlStr(ecd(2)) & "' ", "") & _
-            "Order By Oik.Jcode", MisCon, 1, 1)
+            "Order By Oik.Jcode", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             PrintLine(1, Chr(239) & Chr(187) & Chr(191) & "<?xml version=""1.0"" encoding=""utf-8""?>")
             PrintLine(1, "<Amoes xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:xsd=""http://www.w3.org/2001/XMLSchema"" xmlns=""http://www.yeka.gr/Amoe"">")
@@ -422,7 +422,7 @@ Public Class PrtOikOraria
                             ' Reopened for every emitted day. Fields(58) is picked by position in
                             ' Select *, so it depends on the column order of Ergaz.
                             rstTmp.Open("Select * From Ergaz Where Ccode='" & SqlStr(Ccode.Text) & "'" & _
-                                " And Ecode='" & RstRslt.Fields(7).Value & "'", MisCon, 1, 1)
+                                " And Ecode='" & RstRslt.Fields(7).Value & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                             If rstTmp.RecordCount > 0 Then
                                 GetApodoxes(rstTmp, CShort(Val(Mid(Hmer0.Text, 7, 4))), 0, _
                                     CByte(Val(Mid(Hmer0.Text, 4, 2))), 0, rstTmp.Fields(58).Value, "", "", 0, 0, 0, "", "", AxiaOik)
@@ -521,7 +521,7 @@ FoErr1:
             Val(Mid(Hmer0.Text, 4, 2)) & " And Oapod=0 " & _
             " And Oik.Ecode>='" & SqlStr(Ecd(0)) & "' And Oik.Ecode<='" & SqlStr(Ecd(1)) & "'" & _
             IIf(Ecd(2) <> New String("*", 10), " And Oik.Ecode Like '" & SqlStr(Ecd(2)) & "' ", "") & _
-            "Order By Oik.Ecode", MisCon, 1, 1)
+            "Order By Oik.Ecode", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
             axDay = 0 : pros = 0
             PrintLine(1, Chr(239) & Chr(187) & Chr(191) & "<?xml version=""1.0"" encoding=""utf-8""?>")
@@ -560,8 +560,8 @@ FoErr1:
                     Loop While imer = RstRslt.Fields(RstRslt.Fields.Count - 3).Value
                     ' The inner loop leaves the cursor on the next employee's first row, or at
                     ' EOF. Stepping back puts it on this employee's last row so the personal
-                    ' fields below belong to them. MovePrevious and RecordCount need the cursor
-                    ' type 1 (keyset) passed to Open, not a forward-only one.
+                    ' fields below belong to them. MovePrevious and RecordCount need the keyset
+                    ' cursor passed to Open, not a forward-only one.
                     If RstRslt.EOF Then RstRslt.MoveLast() Else RstRslt.MovePrevious()
 
                     PrintLine(1, "<AmoeErgazomenosDate>")

@@ -303,7 +303,7 @@ Public Class Ypoxr
         ' The break test above needs all rows of one company to be adjacent. Sorting by Cepon only
         ' keeps them together while no two companies share a Cepon.
         Rsql = Rsql & " Order By Company.Cepon"
-        ' Cursor type 3 is static, which supports RecordCount, MovePrevious and MoveLast as used
+        ' The static cursor supports RecordCount, MovePrevious and MoveLast as used
         ' by PrtOne_PrtAnal.
         RstRslt.Open(Rsql, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If RstRslt.RecordCount > 0 Then
@@ -347,7 +347,7 @@ Public Class Ypoxr
                               "Left(Dapenerg,4)='" & Replace(Etos.Text, "'", "''") & "' And " & _
                               "Left(Dapenerg,6)<='" & Replace(Etos.Text, "'", "''") & IIf(KinX.Kmonth <= 9, "0" & CStr(KinX.Kmonth), CStr(KinX.Kmonth)) & "' And " & _
                               "Dtype=1 " & _
-                              "Order By Ccode,Ecode,Dapenerg", MisCon, 3, 1)
+                              "Order By Ccode,Ecode,Dapenerg", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rst1.RecordCount > 0 Then
                         Rst1.MoveFirst()
                         ' Dapenerg is read as yyyymmdd and rebuilt as dd/mm/yyyy. CDate parses
@@ -360,7 +360,7 @@ Public Class Ypoxr
                     Rst1.Close()
                     Rst1.Open("Select Count(*) From Kins Where Ccode='" & KinX.Ccode & "' And Ecode='" & KinX.Ecode & "' And " & _
                               "Ketos=" & CStr(KinX.Ketos) & " And Kmonth<=" & CStr(KinX.Kmonth) & " And " & _
-                              "Kapod In (0,6)", MisCon, 3, 1)
+                              "Kapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                     If Not IsDBNull(Rst1.Fields(0).Value) Then KeeErg = Rst1.Fields(0).Value
                     Rst1.Close()
                     Dim Axia As Single
@@ -415,7 +415,7 @@ Public Class Ypoxr
                                         If KinX.EergTyp >= 1 And KinX.EergTyp <= 3 And (KinX.Kapod = 0 Or KinX.Kapod = 6) Then
                                             Rst1.Open("Select Ietos,Imonth,Iconst1,Iconst2 From TamIst Inner Join Tam On " & _
                                             "TamIst.Icode=Tam.Tcode Where Icode='" & Trim(Microsoft.VisualBasic.Mid(KinX.KtamCod(0), 1, 4)) & "' And TamIst.Ietos<=" & CStr(Val(Etos.Text)) & _
-                                            " Order By TamIst.Icode,TamIst.Ietos,TamIst.Imonth", MisCon, 3, 1)
+                                            " Order By TamIst.Icode,TamIst.Ietos,TamIst.Imonth", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                                             If Rst1.RecordCount > 0 Then
                                                 Rst1.MoveLast()
                                                 Do While True
@@ -552,7 +552,7 @@ Public Class Ypoxr
         End If
         Rst1.Open("Select Sum(AergazAx+AergodAx) From KinsApd Where Ccode='" & RstRslt.Fields(0).Value & "' And Aetos=" & CStr(Val(Etos.Text)) & " And " & _
                   "Amonth=" & CStr(Val(Mon.Text)) & " And AapodType=9 And " & _
-                  "(Ltrim(KinsApd.Apaket)='025' Or Ltrim(KinsApd.Apaket)='047')", MisCon, 3, 1)
+                  "(Ltrim(KinsApd.Apaket)='025' Or Ltrim(KinsApd.Apaket)='047')", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Not IsDBNull(Rst1.Fields(0).Value) Then Sums(0, 0) = Sums(0, 0) + Rst1.Fields(0).Value
         Rst1.Close()
 
@@ -561,7 +561,7 @@ Public Class Ypoxr
         ' the form.
         Rst1.Open("Select Count(*) From Ergaz Where Ccode='" & RstRslt.Fields(0).Value & "' And Eypalorom In (0,1,2,4) And " & _
         "Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And " & _
-        "(Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "'))", MisCon, 1, 1)
+        "(Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "'))", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Not IsDBNull(Rst1.Fields(0).Value) Then I = Rst1.Fields(0).Value
         Rst1.Close()
 
@@ -581,7 +581,7 @@ Public Class Ypoxr
         ' row 0 uses them.
         Rst1.Open("Select Sum(Kfmy1+Kfmy2+KergazXart+KergodXart+KergazOga+KergodOga)," & _
         "Sum(KeisfAll) From Kins Where Kins.Ccode='" & RstRslt.Fields(0).Value & "' And " & _
-        "Ketos=" & CStr(Val(Etos.Text)) & " And Kmonth=" & CStr(Val(Mon.Text)), MisCon, 1, 1)
+        "Ketos=" & CStr(Val(Etos.Text)) & " And Kmonth=" & CStr(Val(Mon.Text)), MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Not IsDBNull(Rst1.Fields(0).Value) Then Sums(0, 5) = Rst1.Fields(0).Value
         If Not IsDBNull(Rst1.Fields(1).Value) Then Sums(0, 6) = Rst1.Fields(1).Value
         Rst1.Close()
@@ -763,7 +763,7 @@ Public Class Ypoxr
                               "Ecode='" & RstRslt.Fields(1).Value & "' And " & _
                               "Left(Dapenerg,6)<='" & Replace(Etos.Text, "'", "''") & IIf(KinX.Kmonth <= 9, "0" & CStr(KinX.Kmonth), CStr(KinX.Kmonth)) & "' And " & _
                               "Dtype=1 " & _
-                              "Order By Ccode,Ecode,Dapenerg", MisCon, 1, 1)
+                              "Order By Ccode,Ecode,Dapenerg", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rst1.RecordCount > 0 Then
                         Rst1.MoveFirst()
                         DateDiaf = CDate(Mid(Rst1.Fields(0).Value, 7, 2) & "/" & Mid(Rst1.Fields(0).Value, 5, 2) & "/" & Mid(Rst1.Fields(0).Value, 1, 4))
@@ -773,7 +773,7 @@ Public Class Ypoxr
                     Rst1.Close()
                     Rst1.Open("Select Count(*) From Kins Where Ccode='" & KinX.Ccode & "' And Ecode='" & KinX.Ecode & "' And " & _
                               "Ketos=" & CStr(KinX.Ketos) & " And Kmonth<=" & CStr(KinX.Kmonth) & " And " & _
-                              "Kapod In (0,6)", MisCon, 1, 1)
+                              "Kapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                     If Not IsDBNull(Rst1.Fields(0).Value) Then KeeErg = Rst1.Fields(0).Value
                     Rst1.Close()
                     Dim Axia As Single
@@ -811,7 +811,7 @@ Public Class Ypoxr
                                 If KinX.EergTyp >= 1 And KinX.EergTyp <= 3 And (KinX.Kapod = 0 Or KinX.Kapod = 6) Then
                                     Rst1.Open("Select Ietos,Imonth,Iconst1,Iconst2 From TamIst Inner Join Tam On " & _
                                     "TamIst.Icode=Tam.Tcode Where Icode='" & Trim(Microsoft.VisualBasic.Mid(KinX.KtamCod(0), 1, 4)) & "' And TamIst.Ietos<=" & CStr(Val(Etos.Text)) & _
-                                    " Order By TamIst.Icode,TamIst.Ietos,TamIst.Imonth", MisCon, 1, 1)
+                                    " Order By TamIst.Icode,TamIst.Ietos,TamIst.Imonth", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
                                     If Rst1.RecordCount > 0 Then
                                         Rst1.MoveLast()
                                         Do While True
@@ -931,7 +931,7 @@ Public Class Ypoxr
         End If
         Rst1.Open("Select Sum(AergazAx+AergodAx) From KinsApd Where Ccode='" & RstRslt.Fields(0).Value & "' And Aetos=" & CStr(Val(Etos.Text)) & " And " & _
                   "Amonth=" & CStr(Val(Mon.Text)) & " And AapodType=9 And " & _
-                  "(Ltrim(KinsApd.Apaket)='025' Or Ltrim(KinsApd.Apaket)='047')", MisCon, 3, 1)
+                  "(Ltrim(KinsApd.Apaket)='025' Or Ltrim(KinsApd.Apaket)='047')", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Not IsDBNull(Rst1.Fields(0).Value) Then Sums(0, 0) = Sums(0, 0) + Rst1.Fields(0).Value
         Rst1.Close()
 
@@ -939,7 +939,7 @@ Public Class Ypoxr
         I = 0
         Rst1.Open("Select Count(*) From Ergaz Where Ccode='" & RstRslt.Fields(0).Value & "' And Eypalorom In (0,1,2,4) And " & _
         "Exists (Select Dapol From ErgDates Where ErgDates.Ccode=Ergaz.Ccode And ErgDates.Ecode=Ergaz.Ecode And " & _
-        "(Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "'))", MisCon, 1, 1)
+        "(Rtrim(Dapol)='' Or Left(Dapol,6)>='" & Format(Sdate, "yyyyMM") & "'))", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
         If Not IsDBNull(Rst1.Fields(0).Value) Then I1 = Rst1.Fields(0).Value
         Rst1.Close()
         Dim StrD As String = "", StrP As String
