@@ -96,7 +96,6 @@ Partial Public Class LbCompSrch
         WinPos(0, Pos).Left = 0
 100:    AdoRslt.Close() : AdoRslt = Nothing
         If Ergasia(0) <> 0 Then LbCompDt.Close()
-        ' 1 is adStateOpen.
         If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
     End Sub
     Private Sub LbCompSrch_Activated(eventSender As Object, eventArgs As EventArgs) Handles Me.Activated

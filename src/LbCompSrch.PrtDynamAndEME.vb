@@ -236,7 +236,7 @@ Partial Public Class LbCompSrch
 		If RecNos(Grd.Row - 1) <> 0 Then
 			AdoRslt.Bookmark = RecNos(Grd.Row - 1)
 			If Rslt.State = ADODB.ObjectStateEnum.adStateOpen Then Rslt.Close()
-			' The shared Rslt is closed first if open (State 1), because reopening an open
+			' The shared Rslt is closed first if open, because reopening an open
 			' recordset fails.
 			Rslt.Open("Select PtaxisCode,PtaxisPass From CompRest Where Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "'", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
 			If Rslt.RecordCount > 0 Then

@@ -29,7 +29,7 @@ Partial Public Class LbCompSrch
 				'/*sort data - main query*/
 				Rs.Open("Select Kins.*,Ergaz.Eepon,Ergaz.Eonoma From Kins Inner Join Ergaz " & "On Kins.Ecode=Ergaz.Ecode And Kins.Ccode=Ergaz.Ccode Where Kins.Ccode='" & Replace(AdoRslt.Fields(0).Value & "", "'", "''") & "' And Kins.Ketos=" & CStr(Year(Sdate)) & " Order By Kins.Ccode,Kins.Ecode,Kins.Ketos,Kins.Kmonth,Kins.Kapod", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 				
-				' Cursor type 3 is static, which gives ADO a real RecordCount rather than -1.
+				' The static cursor gives ADO a real RecordCount rather than -1.
 				If Rs.RecordCount > 0 Then
 					
 					PrintForm.MdiParent = Main

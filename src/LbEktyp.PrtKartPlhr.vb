@@ -91,7 +91,7 @@ Partial Module LbEktyp
             End If
         End If
 
-        ' A static, read-only cursor (3, 1) makes RecordCount return the real row count.
+        ' A static, read-only cursor makes RecordCount return the real row count.
         Rs3.Open(PrtStr, MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
 
         If Rs3.RecordCount() > 0 Then

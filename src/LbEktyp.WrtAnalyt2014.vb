@@ -450,7 +450,7 @@ Partial Module LbEktyp
         End If
         GoTo ex
 hditer:
-        ' Error 71 is disk not ready. Answer 4 is Retry, and Resume repeats the failing statement.
+        ' Error 71 is disk not ready. A Retry answer's Resume repeats the failing statement.
         If Err.Number = 71 Then
             If MsgBox("Το Drive δεν είναι έτοιμο.", MsgBoxStyle.RetryCancel + MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ") = MsgBoxResult.Retry Then
                 Resume

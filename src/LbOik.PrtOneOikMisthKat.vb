@@ -136,7 +136,7 @@ Partial Module LbOik
                         If PrtKin.KepidLekt(I - 8) = "" Then
                             ' The description is looked up once and stored back in PrtKin, which
                             ' is passed ByRef, so the caller keeps it. Quotes are doubled for the
-                            ' SQL literal. Cursor type 3 is static, so RecordCount is filled in.
+                            ' SQL literal. The static cursor fills in RecordCount.
                             RstE.Open("Select Epper From Epi Where Epcode='" & Replace(PrtKin.KepidCod(I - 8), "'", "''") & "'", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                             If RstE.RecordCount > 0 Then
                                 PrtKin.KepidLekt(I - 8) = RstE.Fields(0).Value

@@ -101,7 +101,7 @@ Partial Module Lbmodule
         ' Four asterisks in T(2) means no Like filter.
         If T(2) <> New String("*", 4) Then [aS] = [aS] & " And Tcode Like '" & Replace(T(2), "'", "''") & "'"
         [aS] = [aS] & " Order By Tper"
-        ' A static, read-only cursor (3, 1) makes RecordCount usable.
+        ' A static, read-only cursor makes RecordCount usable.
         Rs.Open([aS], MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
         If Rs.RecordCount > 0 Then
             Rs.MoveFirst()

@@ -461,8 +461,7 @@ Again:
             Case 519  'Μισθοδοσία/Εντολές/Διασύνδεση με άλλα Προγράμματα
                 InterLinks.MdiParent = Main : InterLinks.Show()
             Case 523  'Μισθοδοσία/Εντολές/Αριθμομηχανή
-                ' Calc is started by name only, so it must be found through the search path. The 1
-                ' is the normal window style with focus.
+                ' Calc is started by name only, so it must be found through the search path.
                 Shell("Calc", AppWinStyle.NormalFocus)
             Case 524
                 ' Each serial test below is a separate If, not ElseIf. A serial matching more than

@@ -357,7 +357,7 @@ Partial Public Class Lbprint
 
 
     Private Sub Pict_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles Pict.PreviewKeyDown
-        ' Key values 37 to 40 are the arrow keys. Marking them as input keys sends them to the
+        ' Marking the arrow keys as input keys sends them to the
         ' picture's key events instead of letting them move focus.
         e.IsInputKey = (e.KeyValue = System.Windows.Forms.Keys.Down Or e.KeyValue = System.Windows.Forms.Keys.Up Or e.KeyValue = System.Windows.Forms.Keys.Right Or e.KeyValue = System.Windows.Forms.Keys.Left)
     End Sub

@@ -97,7 +97,7 @@ Xtime = "Update Kins Set Khmeres=" & Kin.Khmeres & ",Khour=" & Kin.Khour & ",Kda
 	  ",KergodAx29=" & Kin.KergodAx(8, 1) & _
 	  ",KergodAx210=" & Kin.KergodAx(9, 1) & ",KergodAx211=" & Kin.KergodAx(10, 1) & ",KergodAx212=" & Kin.KergodAx(11, 1) & _
 	" Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ketos=" & Kin.Ketos & " And Kmonth=" & Kin.Kmonth & " And Kapod=" & Kin.Kapod
-' The 1 passes adCmdText. The affected-row count is not checked, so if no row matches the key
+' The affected-row count is not checked, so if no row matches the key
 ' nothing is written and no error is raised.
 MisCon.Execute(Xtime, , ADODB.CommandTypeEnum.adCmdText)
 Xtime = "Update Kins Set Kmisthos=" & Kin.Kmisthos & ",Kaxia01=" & Kin.Kaxia(0) & ",Kaxia02=" & Kin.Kaxia(1) & _

@@ -73,7 +73,7 @@ Partial Module Lbprog
         s = s & ",IadEidSk=" & Kin.IadEidSk
 
         s = s & " Where Ccode='" & Replace(Kin.Ccode, "'", "''") & "' And Ecode='" & Replace(Kin.Ecode, "'", "''") & "' And Ietos=" & Kin.Ketos & " And Imonth=" & Kin.Kmonth & " And Iapod=" & Kin.Kapod
-        ' Option 1 is adCmdText, so the string runs as a plain SQL statement.
+        ' adCmdText runs the string as a plain SQL statement.
         MisCon.Execute(s, , ADODB.CommandTypeEnum.adCmdText)
     End Sub
 

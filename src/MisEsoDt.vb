@@ -25,7 +25,7 @@ Public Class MisEsoDt
         If Trim(Ccode1.Text) = "" Then
             Cepon1.Text = ""
         Else
-            ' Cursor type 1 (keyset) and lock type 1 (read-only) are used here. A forward-only
+            ' A keyset, read-only cursor is used here. A forward-only
             ' cursor would report RecordCount as -1.
             Rslt.Open("Select Cepon From Company Where Ccode='" & SqlTxt(Trim(Ccode1.Text)) & "'", MisCon, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
             If Rslt.RecordCount > 0 Then
@@ -146,7 +146,7 @@ Public Class MisEsoDt
 	Private Sub MisEsoDt_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         Dim Index As Short
         If WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
-        ' State 1 is the open state of an ADO connection. Without an open connection, the form
+        ' Without an open connection, the form
         ' closes.
         If EsoCon.State <> ADODB.ObjectStateEnum.adStateOpen Then
             Call Exodos()
