@@ -33,8 +33,6 @@ Public Class Cust7
 
     End Sub
     Private Sub PrtEntypa_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
-        Dim Button As Short = eventArgs.Button \ &H100000
-
         ' PopSelected 1 to 3 is used directly as ErgNo: 1 screen, 2 file, 3 electronic sending. 4
         ' or 0 does nothing.
         PopStr = "Οθόνη|Αρχείο|Ηλεκτρονική Αποστολή|Εξοδος|"

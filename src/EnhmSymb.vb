@@ -163,9 +163,7 @@ ExitSymb:
         Keypr = KeyCode
     End Sub
     Private Sub EnhmSymb_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim Cancel As Boolean = eventArgs.Cancel
         FlSys = Nothing
-        eventArgs.Cancel = Cancel
     End Sub
     Private Sub Tools_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click, Button2.Click
         Dim Button As System.Windows.Forms.ToolStripItem = eventSender

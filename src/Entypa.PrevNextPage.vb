@@ -81,8 +81,6 @@ Err_:
         ' MouseButtons.Right (&H200000) divides to 2, matching VB6 RightButton. Left (&H100000)
         ' gives 1.
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If Button = VB6.MouseButtonConstants.RightButton Then
             LbPopUp.ShowDialog()
             Select Case PopSelected
