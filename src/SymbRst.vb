@@ -341,7 +341,7 @@ L0:
 		' Εμφανιση συμβασεων
 		Cnt = 0
 		' Fills rows 1 to 14 starting at the current record. Afterwards the recordset sits just
-		' past the last record shown, or at EOF, so NextPage can simply call this again.
+		' past the last record shown, or at EOF.
 		While Cnt <> 14
 			Cnt = Cnt + 1
 			Grd.Row = Cnt
@@ -406,17 +406,22 @@ L0:
     End Sub
 	
 	Private Sub NextPage()
+		If RecNos(13) = 0 Then Exit Sub
+		AdoRslt.Bookmark = RecNos(13)
+		AdoRslt.MoveNext()
 		If Not AdoRslt.EOF Then GetNext()
 	End Sub
 	
 	Private Sub NextRec()
-		If Not AdoRslt.EOF Then
-            ' Scrolls by one record by redrawing from the one after the first shown. The EOF test
-            ' above means nothing is done when the current page already reached the end.
-            AdoRslt.Bookmark = RecNos(0)
-            AdoRslt.MoveNext()
-			If Not AdoRslt.EOF Then GetNext()
-		End If
+		If RecNos(13) = 0 Then Exit Sub
+		AdoRslt.Bookmark = RecNos(13)
+		AdoRslt.MoveNext()
+		' EOF here means the last page is already showing, so there is nothing to scroll in.
+		If AdoRslt.EOF Then Exit Sub
+		' Scrolls by one record by redrawing from the one after the first shown.
+		AdoRslt.Bookmark = RecNos(0)
+		AdoRslt.MoveNext()
+		If Not AdoRslt.EOF Then GetNext()
 	End Sub
 	
 	Private Sub PrevRec()
@@ -547,7 +552,6 @@ L0:
                 Next I
                 AdoRslt.MoveNext()
             End While
-            RestorePos()
             PrtForm.FixTitles("Ευρετήριο Συμβάσεων / Επιδομάτων", 0, False)
             PrtForm.FixTitles("Σύμβαση|Πίνακας|Ετος|Μήνας|Περιγραφή                                                            |", 1, True)
             PrtForm.FixTitles("       |Επιδόματα Σύμβασης / Τρόπος Υπολογισμού                                             |", 2, True)
@@ -557,16 +561,6 @@ L0:
             ErrMess(18, "", "", 0)
         End If
 
-    End Sub
-
-    Private Sub RestorePos()
-        ' Puts the recordset back just past the last record shown, or at EOF.
-        If RecNos(13) <> 0 Then
-            AdoRslt.Bookmark = RecNos(13)
-        Else
-            AdoRslt.MoveLast()
-        End If
-        AdoRslt.MoveNext()
     End Sub
 
     Private Sub PrtAnal()
@@ -654,7 +648,6 @@ L0:
             End If
             Anal.Close()
             Anal = Nothing
-            RestorePos()
         End If
 
     End Sub
