@@ -279,23 +279,19 @@ Partial Public Class PrtTam
         ' amounts out of the next record.
         For I = 0 To 23
 
-            If I <= 23 Then
+            Days(0, I) = 0
+            Sapod(0, I) = 0
+            Aapod(0, I) = 0
+            Eisf(0, I, 0) = 0
+            Eisf(0, I, 1) = 0
+            EisTyp(I) = 0
 
-                Days(0, I) = 0
-                Sapod(0, I) = 0
-                Aapod(0, I) = 0
-                Eisf(0, I, 0) = 0
-                Eisf(0, I, 1) = 0
-                EisTyp(I) = 0
-
-                Days(1, I) = 0
-                Sapod(1, I) = 0
-                Aapod(1, I) = 0
-                Eisf(1, I, 0) = 0
-                Eisf(1, I, 1) = 0
-                EisTyp(I) = 0
-
-            End If
+            Days(1, I) = 0
+            Sapod(1, I) = 0
+            Aapod(1, I) = 0
+            Eisf(1, I, 0) = 0
+            Eisf(1, I, 1) = 0
+            EisTyp(I) = 0
 
             If I <= 14 Then
                 AsApod(0, I) = 0
