@@ -31,7 +31,7 @@ Partial Public Class PrtApd
 		' A year shorter than 4 digits falls back to the year of Sdate.
 		If Len(Trim(Etos.Text)) < 4 Then Etos.Text = CStr(Year(Sdate))
 		FixAll()
-		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606 Else PrtFree.Enabled = True
+		FixApd201606()
 	End Sub
 	
 	Private Sub HlpImg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles HlpImg.Click
@@ -108,9 +108,7 @@ Partial Public Class PrtApd
             Apods(2).Text = ""
             Find(8).Enabled = False
 		End If
-		' The same check runs on leaving the year, the month and the declaration type, so it
-		' applies whichever is edited last. It narrows slot 0 to code 8 and turns off free months.
-		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606 Else PrtFree.Enabled = True
+		FixApd201606()
 	End Sub
 	
 	Private Sub PrtFree_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PrtFree.CheckStateChanged
@@ -134,7 +132,7 @@ Partial Public Class PrtApd
 		' print never receives it.
 		PrtAllEpid.Enabled = Eidos.SelectedIndex = 2
 		If Not PrtAllEpid.Enabled Then PrtAllEpid.CheckState = System.Windows.Forms.CheckState.Unchecked
-		If Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6 Then FixApd201606 Else PrtFree.Enabled = True
+		FixApd201606()
 	End Sub
 	
 	Private Sub Eidos_DropDown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Eidos.DropDown
@@ -658,7 +656,13 @@ Partial Public Class PrtApd
 		KeyPr = System.Windows.Forms.Keys.F4
 	End Sub
 	
+	''' <summary>
+	''' Runs on leaving the year, the month and the declaration type, so it applies whichever is
+	''' edited last. The declaration of 6/2016 narrows slot 0 to code 8 and turns off free months;
+	''' any other one leaves free months on.
+	''' </summary>
 	Private Sub FixApd201606()
+		If Not (Eidos.SelectedIndex = 2 And Val(Etos.Text) = 2016 And Val(Mon(0).Text) = 6) Then PrtFree.Enabled = True : Exit Sub
 		Apod(0) = "8"
 		Apods(0).Text = "ΑΝ"
 		Apod(1) = ""
