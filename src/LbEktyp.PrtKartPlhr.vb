@@ -130,28 +130,10 @@ Partial Module LbEktyp
                 LoadKinKin(ShKinRec, False, False, True, False, False, False, False, False)
 
                 CalcKinSums(ShKinRec)
-                PosEisf = 1
-                ' Reduction factor for the employer's main contribution, where 1 means no
-                ' reduction. It applies when KposDec is nonzero and either the pay type is 0 or 6
-                ' in 6/2020 to 5/2022, or the pay type is 1 to 3 in any period. Example: KposDec
-                ' 5000 and KposMon 10000 give 1 - 0.5 * 1 = 0.5; in 6/2020 the extra 0.6 factor
-                ' gives 1 - 0.3 = 0.7.
-                If ShKinRec.KposDec <> 0 And (((ShKinRec.Kapod = 0 Or ShKinRec.Kapod = 6) And ((ShKinRec.Ketos = 2020 And ShKinRec.Kmonth >= 6 And ShKinRec.Kmonth <= 12) Or (ShKinRec.Ketos = 2021 And ShKinRec.Kmonth <= 12) Or (ShKinRec.Ketos = 2022 And ShKinRec.Kmonth <= 5))) Or (ShKinRec.Kapod >= 1 And ShKinRec.Kapod <= 3)) Then PosEisf = 1 - (ShKinRec.KposDec / 10000 * (ShKinRec.KposMon / 10000) * IIf(ShKinRec.Kmonth = 6 And ShKinRec.Ketos = 2020, 0.6, 1))
+                ' The employer contribution's reduction factor and the subsidy window flag, as the
+                ' accounting entry computes them; field 16 is EsynErg.
                 Dim FlPos As Boolean
-                FlPos = False
-
-                ' The subsidy window applies only when all of these hold: month and year fall
-                ' inside the company's CsynApo to CsynEos limits, the program code is not "0001",
-                ' field 16 (EsynErg) is 1, and either IergMonth exceeds 100 or the pay type is not
-                ' 6.
-                If InSynPeriod(ShKinRec.Ketos, ShKinRec.Kmonth) And ShKinRec.ProgCode <> "0001" And Rs3.Fields(16).Value = 1 And (ShKinRec.IergMonth > 100 Or ShKinRec.Kapod <> 6) Then
-                    FlPos = True
-                    If ShKinRec.KposDec = 0 Then
-                        PosEisf = 0
-                        If ShKinRec.Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then PosEisf = 1 - ((GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth))
-                        If ShKinRec.Kmonth = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth) Then PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos) / GetMaxMonthDay(ShKinRec.Ketos, ShKinRec.Kmonth))
-                    End If
-                End If
+                CalcPosEisf(ShKinRec, PosEisf, FlPos, Rs3.Fields(16).Value)
                 If PopSelected = 1 Then
                     ShSum(0) = ShSum(0) + ShKinRec.Khmeres
                     ShSum(2) = ShSum(2) + ShKinRec.KdtAsth(0) + ShKinRec.KdtAsth(1) + ShKinRec.KdtAsth(2) + ShKinRec.KdtAsth(3) + ShKinRec.KdtAsth(4) + ShKinRec.KdtAsth(5)

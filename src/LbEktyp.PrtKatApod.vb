@@ -69,37 +69,9 @@ Partial Module LbEktyp
                     .Kmonth = Erg1rs("Kmonth").Value
                     .Kapod = Erg1rs("Kapod").Value
                     LoadKinKin(Kin1rec, False, False, True, False, False, False, False, False)
-                    ' PosEisf is reset for every row; 1 means the employer contribution is not
-                    ' reduced.
-                    PosEisf = 1
-                    If .KposDec <> 0 And ((.Kapod = 0 Or .Kapod = 6) And
-                       ((.Ketos = 2020 And .Kmonth >= 6 And .Kmonth <= 12) Or (.Ketos = 2021 And .Kmonth <= 12) Or (.Ketos = 2022 And .Kmonth <= 5)) Or (.Kapod >= 1 And .Kapod <= 3)) Then
-                        ' KposDec and KposMon are scaled by 10000. With KposDec 5000 and KposMon
-                        ' 10000 the factor is 1 - 0.5 * 1 = 0.5; for 6/2020 it is further
-                        ' multiplied by 0.6, giving 1 - 0.3 = 0.7.
-                        PosEisf = 1 - ((.KposDec / 10000) * (.KposMon / 10000) * IIf(.Kmonth = 6 And .Ketos = 2020, 0.6, 1))
-                    End If
-                    B = False
-                    ' B marks a row inside the company's subsidised period, checked as one yyyymm
-                    ' number against the month and year of GlComp.CsynApo and GlComp.CsynEos. When
-                    ' KposDec is 0, PosEisf becomes 0 unless the period starts or ends mid-month.
-                    If InSynPeriod(.Ketos, .Kmonth) And .ProgCode <> "0001" And Erg1rs("EsynErg").Value = 1 And (.IergMonth > 100 Or .Kapod <> 6) Then
-                        B = True
-                        If .KposDec = 0 Then
-                            PosEisf = 0
-                            If .Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then
-                                ' A mid-month start keeps the days before it. In a 30-day month
-                                ' starting on day 11: 1 - (30 - 11 + 1) / 30 = 10/30.
-                                PosEisf = 1 - ((GetMaxMonthDay(.Ketos, .Kmonth) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(.Ketos, .Kmonth))
-                            End If
-                            If .Kmonth = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(.Ketos, .Kmonth) Then
-                                ' A mid-month end keeps the days after it. Ending on day 20 of 30
-                                ' gives 1 - 20/30 = 1/3. If the period starts and ends in the same
-                                ' month, this result replaces the one above.
-                                PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos) / GetMaxMonthDay(.Ketos, .Kmonth))
-                            End If
-                        End If
-                    End If
+                    ' The employer contribution's reduction factor, reset for every row, and B, set
+                    ' for a row inside the company's subsidised period.
+                    CalcPosEisf(Kin1rec, PosEisf, B, Erg1rs("EsynErg").Value)
                     PosKath(0, 0) = PosKath(0, 0) + .Kmisthos
                     For I = 0 To 7
                         PosKath(I + 1, 0) = PosKath(I + 1, 0) + .Kaxia(I)

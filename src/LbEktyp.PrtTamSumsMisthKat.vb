@@ -18,33 +18,8 @@ Partial Module LbEktyp
         ' stay fixed.
         If Lbprog.TamSynErg(Prtkin.KtamCod(TamCnt), Prtkin.Ktameio(TamCnt), (CStr(Rstrslt.Fields(Rstrslt.Fields.Count - 7).Value)), (CStr(Rstrslt.Fields(Rstrslt.Fields.Count - 9).Value))) Then
 
-            If Prtkin.KposDec <> 0 And ((Prtkin.Kapod = 0 Or Prtkin.Kapod = 6) And ((Prtkin.Ketos = 2020 And Prtkin.Kmonth >= 6 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2021 And Prtkin.Kmonth <= 12) Or (Prtkin.Ketos = 2022 And Prtkin.Kmonth <= 5)) Or (Prtkin.Kapod >= 1 And Prtkin.Kapod <= 3)) Then
-                ' Rate is 1 minus both shares in ten-thousandths, e.g. KposDec 5000 and KposMon
-                ' 10000 give 0.5, and in June 2020 give 1 - 0.5*0.6 = 0.7. And binds tighter than
-                ' Or, so Kapod 1 to 3 qualifies for any period, while Kapod 0 or 6 qualifies only
-                ' from June 2020 to May 2022.
-                PosEisf = 1 - (Prtkin.KposDec / 10000) * (Prtkin.KposMon / 10000) * IIf(Prtkin.Kmonth = 6 And Prtkin.Ketos = 2020, 0.6, 1)
-            End If
-
-            AdeiaMh = False
-            If InSynPeriod(Prtkin.Ketos, Prtkin.Kmonth) And (Prtkin.ProgCode <> "0001") And (Rstrslt.Fields(170).Value = 1) And (Prtkin.IergMonth > 100 Or Not Prtkin.Kapod = 6) Then
-                AdeiaMh = True
-
-                If Prtkin.KposDec = 0 Then
-                    PosEisf = 0
-                    If (Prtkin.Kmonth = Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1) Then
-                        ' A period starting mid-month keeps the days before the start, e.g. a
-                        ' 30-day month starting on day 11 gives 1 - 20/30 = 10/30.
-                        PosEisf = 1 - (GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - VB.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
-                    End If
-                    If (Prtkin.Kmonth = Month(GlComp.CsynEos) And VB.Day(GlComp.CsynEos) <> GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)) Then
-                        ' A period ending mid-month keeps the days after the end, e.g. ending on
-                        ' day 10 of 30 gives 20/30. When start and end fall in the same month,
-                        ' this overwrites the start-month value.
-                        PosEisf = 1 - VB.Day(GlComp.CsynEos) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth)
-                    End If
-                End If
-            End If
+            ' Field 170 is EsynErg.
+            CalcPosEisf(Prtkin, PosEisf, AdeiaMh, Rstrslt.Fields(170).Value)
         End If
 
         If Prtkin.KergazAx(TamCnt, Pos) + Prtkin.KergodAx(TamCnt, Pos) <> 0 Then
