@@ -489,18 +489,7 @@ Public Class KatEisf
                     ' PosEisf is the share of the employer part still charged: 1 means in full, 0
                     ' means fully covered inside the support window.
                     If InSynPeriod(Kindat.Ketos, Kindat.Kmonth) And RstRslt.Fields(12).Value = 1 And Kindat.ProgCode <> "0001" And (Kindat.IergMonth > 100 Or Kindat.Kapod <> 6) Then
-                        PosEisf = 0
-                        If Kindat.Kmonth = VB.Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1 Then
-                            ' A start month not beginning on day 1 keeps (startday - 1) / monthdays.
-                            ' Example: the 11th of a 30-day month gives 1 - 20/30 = 0.333. An
-                            ' end-month match below overwrites this value.
-                            PosEisf = 1 - ((GetMaxMonthDay(Kindat.Ketos, Kindat.Kmonth)) - VB.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Kindat.Ketos, Kindat.Kmonth)
-                        End If
-                        If Kindat.Kmonth = VB.Month(GlComp.CsynEos) And VB.Day(GlComp.CsynEos) <> GetMaxMonthDay(Kindat.Ketos, Kindat.Kmonth) Then
-                            ' An end month not ending on the last day gives 1 - endday /
-                            ' monthdays. Example: the 20th of 31 gives 0.355.
-                            PosEisf = 1 - (VB.Day(GlComp.CsynEos) / GetMaxMonthDay(Kindat.Ketos, Kindat.Kmonth))
-                        End If
+                        PosEisf = SynMonthShare(Kindat.Ketos, Kindat.Kmonth)
                     End If
                     ' Kapod 0 from June to September 2020 with E4690 = 1 is not charged the
                     ' employer part at all.

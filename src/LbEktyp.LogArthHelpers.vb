@@ -151,21 +151,7 @@ Partial Module LbEktyp
             InperD = True
             ' With no reduction rate, the month inside the CsynApo to CsynEos range contributes
             ' nothing, except for part-month days.
-            If Prtkin.KposDec = 0 Then
-                PosEisf = 0
-                If Prtkin.Kmonth = Month(GlComp.CsynApo) And Not VB.Day(GlComp.CsynApo) = 1 Then
-                    ' In a start month that begins mid-month, the days before the start day count.
-                    ' For example, a start on the 11th of a 30-day month gives 1 - 20/30 ≈ 0.333.
-                    PosEisf = 1 - ((GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - VB.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth))
-                End If
-                If Prtkin.Kmonth = Month(GlComp.CsynEos) And Not VB.Day(GlComp.CsynEos) = GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) Then
-                    ' In an end month that ends early, the days after the end day count. For
-                    ' example, an end on the 20th of a 30-day month gives 1 - 20/30 ≈ 0.333. When
-                    ' start and end fall in the same month, this value replaces the start-month
-                    ' one.
-                    PosEisf = 1 - (VB.Day(GlComp.CsynEos) / GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth))
-                End If
-            End If
+            If Prtkin.KposDec = 0 Then PosEisf = SynMonthShare(Prtkin.Ketos, Prtkin.Kmonth)
         End If
     End Sub
     ''' <summary>

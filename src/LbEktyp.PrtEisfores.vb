@@ -77,17 +77,7 @@ Partial Module LbEktyp
                         If InSynPeriod(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value) And AdoRslt.Fields(171).Value = 1 And (Rs(0).Fields(Rs(0).Fields.Count - 3).Value > 100 Or Rs(0).Fields(4).Value <> 6) Then
                             ZeroOutl = True
                             If Rs(0).Fields(249).Value = 0 Then
-                                PosEisf = 0
-                                If Rs(0).Fields(3).Value = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then
-                                    ' For a start on day 11 of a 30-day month, PosEisf = 1 - 20/30
-                                    ' = 10/30.
-                                    PosEisf = 1 - (GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value)
-                                End If
-                                If Rs(0).Fields(3).Value = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value) Then
-                                    ' For an end on day 20 of a 31-day month, PosEisf = 1 - 20/31
-                                    ' = 11/31.
-                                    PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos)) / GetMaxMonthDay(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value)
-                                End If
+                                PosEisf = SynMonthShare(Rs(0).Fields(2).Value, Rs(0).Fields(3).Value)
                             End If
                         End If
                         Call CalcAdoSums(Rs(0), False, mTot(0), mTot(1), mTot(2), mTot(3), mTot(4), mTot(5), mTot(6))

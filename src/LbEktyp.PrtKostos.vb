@@ -69,11 +69,7 @@ Partial Module LbEktyp
                         If InSynPeriod(MKinep.Ketos, MKinep.Kmonth) And AdoKinsC.Fields(AdoKinsC.Fields.Count - 3).Value = 1 And (AdoKinsC.Fields(AdoKinsC.Fields.Count - 4).Value > 100 Or Not MKinep.Kapod = 6) Then
                             BrPar = True
                             If MKinep.KposDec = 0 Then
-                                PosEisf = 0
-                                ' For a start on day 10 of a 30-day month: 1 - (30-10+1)/30 = 9/30.
-                                If MKinep.Kmonth = Month(GlComp.CsynApo) And Not DateAndTime.Day(GlComp.CsynApo) = 1 Then PosEisf = 1 - (GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth)
-                                ' For an end on day 20 of a 30-day month: 1 - 20/30 = 1/3.
-                                If MKinep.Kmonth = Month(GlComp.CsynEos) And Not DateAndTime.Day(GlComp.CsynEos) = GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth) Then PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos) / GetMaxMonthDay(MKinep.Ketos, MKinep.Kmonth))
+                                PosEisf = SynMonthShare(MKinep.Ketos, MKinep.Kmonth)
                             End If
                         End If
                         ' When BrPar is set, column 0 of the first eight codes is left out

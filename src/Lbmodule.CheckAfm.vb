@@ -25,6 +25,19 @@ Partial Module Lbmodule
             Etos * 100 + Mon <= Year(Lbprog.GlComp.CsynEos) * 100 + Month(Lbprog.GlComp.CsynEos)
     End Function
 
+    ''' <summary>
+    ''' The share of a month of the support period that lies outside it: 0 for a month wholly
+    ''' inside; in a start month that begins mid-month, the days before the start (the 11th of a
+    ''' 30-day month gives 1 - 20/30); in an end month that ends early, the days after the end (the
+    ''' 20th of a 30-day month gives 1 - 20/30), which wins when both fall in the same month.
+    ''' </summary>
+    Public Function SynMonthShare(ByVal Etos As Integer, ByVal Mon As Integer) As Double
+        Dim MaxDay As Byte = GetMaxMonthDay(Etos, Mon)
+        SynMonthShare = 0
+        If Mon = Month(Lbprog.GlComp.CsynApo) And DateAndTime.Day(Lbprog.GlComp.CsynApo) <> 1 Then SynMonthShare = 1 - (MaxDay - DateAndTime.Day(Lbprog.GlComp.CsynApo) + 1) / MaxDay
+        If Mon = Month(Lbprog.GlComp.CsynEos) And DateAndTime.Day(Lbprog.GlComp.CsynEos) <> MaxDay Then SynMonthShare = 1 - DateAndTime.Day(Lbprog.GlComp.CsynEos) / MaxDay
+    End Function
+
     Public Function GetFldPer(ByVal FldCod As String) As String
 
         Dim fndx As Byte

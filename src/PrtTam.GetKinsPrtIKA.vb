@@ -72,12 +72,7 @@ Partial Public Class PrtTam
                 ' A month wholly inside the CsynApo to CsynEos period scales to zero; only a
                 ' partial first or last month keeps a share.
                 If Prtkin.KposDec = 0 Then
-                    KposDec = 0
-                    ' Example: a 30-day month starting on day 11 gives 1 - 20/30, about 0.33.
-                    If Prtkin.Kmonth = Month(Lbprog.GlComp.CsynApo) And Not Microsoft.VisualBasic.Day(Lbprog.GlComp.CsynApo) = 1 Then KposDec = 1 - ((Lbmodule.GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) - Microsoft.VisualBasic.Day(Lbprog.GlComp.CsynApo) + 1) / Lbmodule.GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth))
-                    ' Example: a 30-day month ending on day 20 gives 1 - 20/30, about 0.33. If
-                    ' both dates fall in the same month, this line overrides the previous one.
-                    If Prtkin.Kmonth = Month(Lbprog.GlComp.CsynEos) And Not Microsoft.VisualBasic.Day(Lbprog.GlComp.CsynEos) = Lbmodule.GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth) Then KposDec = 1 - (Microsoft.VisualBasic.Day(Lbprog.GlComp.CsynEos) / Lbmodule.GetMaxMonthDay(Prtkin.Ketos, Prtkin.Kmonth))
+                    KposDec = SynMonthShare(Prtkin.Ketos, Prtkin.Kmonth)
                 End If
             End If
 

@@ -434,17 +434,7 @@ Partial Public Class PrtYearAnal
                     Kin.ProgCode <> "0001" And RstRslt.Fields(10).Value = 1 And (Kin.IergMonth > 100 Or Kin.Kapod <> 6) Then
                     IsKep = True
                     If Kin.KposDec = 0 Then
-                        PosEisf = 0
-                        ' In a partial first month, for a start on day 11 of a 30-day month, the
-                        ' factor is 1 - (30 - 11 + 1) / 30 = 10/30.
-                        If Kin.Kmonth = Month(GlComp.CsynApo) And DateAndTime.Day(GlComp.CsynApo) <> 1 Then
-                            PosEisf = 1 - (GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) - DateAndTime.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth)
-                        End If
-                        ' In a partial last month, for an end on day 20 of a 30-day month, the
-                        ' factor is 1 - 20/30 = 1/3.
-                        If Kin.Kmonth = Month(GlComp.CsynEos) And DateAndTime.Day(GlComp.CsynEos) <> GetMaxMonthDay(Kin.Ketos, Kin.Kmonth) Then
-                            PosEisf = 1 - (DateAndTime.Day(GlComp.CsynEos) / GetMaxMonthDay(Kin.Ketos, Kin.Kmonth))
-                        End If
+                        PosEisf = SynMonthShare(Kin.Ketos, Kin.Kmonth)
                     End If
                 End If
 

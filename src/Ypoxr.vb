@@ -488,12 +488,8 @@ Public Class Ypoxr
                 Else
                     Dim XmilPan1 As Boolean = InSynPeriod(KinX.Ketos, KinX.Kmonth) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 9).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                     If XmilPan1 Then
-                        PosEisf = 0
-                        ' Prorates the employer share by day. CsynApo on 10 March gives
-                        ' 1-(31-10+1)/31 = 9/31. CsynEos on 20 April gives 1-20/30 = 1/3. If both
-                        ' fall in the same month, the second assignment wins.
-                        If KinX.Kmonth = Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1 Then PosEisf = 1 - CDbl(GetMaxMonthDay(KinX.Ketos, KinX.Kmonth) - VB.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(KinX.Ketos, KinX.Kmonth)
-                        If KinX.Kmonth = Month(GlComp.CsynEos) And VB.Day(GlComp.CsynEos) <> GetMaxMonthDay(KinX.Ketos, KinX.Kmonth) Then PosEisf = 1 - (CDbl((VB.Day(GlComp.CsynEos))) / GetMaxMonthDay(KinX.Ketos, KinX.Kmonth))
+                        ' Prorates the employer share by day.
+                        PosEisf = SynMonthShare(KinX.Ketos, KinX.Kmonth)
                     End If
                     If (KinX.Kapod = 0 And KinX.Kmonth >= 6 And KinX.Kmonth <= 9 And KinX.Ketos = 2020) And RstRslt.Fields(RstRslt.Fields.Count - 7).Value = 1 Then PosEisf = 0
                     ADiafKe = True
@@ -874,9 +870,7 @@ Public Class Ypoxr
                 Else
                     Dim XmilPan1 As Boolean = InSynPeriod(KinX.Ketos, KinX.Kmonth) And KinX.ProgCode <> "0001" And RstRslt.Fields(RstRslt.Fields.Count - 8).Value = 1 And (KinX.IergMonth > 100 Or KinX.Kapod <> 6)
                     If XmilPan1 Then
-                        PosEisf = 0
-                        If KinX.Kmonth = Month(GlComp.CsynApo) And VB.Day(GlComp.CsynApo) <> 1 Then PosEisf = 1 - CDbl(GetMaxMonthDay(KinX.Ketos, KinX.Kmonth) - VB.Day(GlComp.CsynApo) + 1) / GetMaxMonthDay(KinX.Ketos, KinX.Kmonth)
-                        If KinX.Kmonth = Month(GlComp.CsynEos) And VB.Day(GlComp.CsynEos) <> GetMaxMonthDay(KinX.Ketos, KinX.Kmonth) Then PosEisf = 1 - (CDbl((VB.Day(GlComp.CsynEos))) / GetMaxMonthDay(KinX.Ketos, KinX.Kmonth))
+                        PosEisf = SynMonthShare(KinX.Ketos, KinX.Kmonth)
                     End If
                     If (KinX.Kapod = 0 And KinX.Kmonth >= 6 And KinX.Kmonth <= 9 And KinX.Ketos = 2020) And RstRslt.Fields(RstRslt.Fields.Count - 6).Value = 1 Then PosEisf = 0
                     ADiafKe = True
