@@ -255,13 +255,9 @@ PrtBut_Err:
 
         ' With LineLimit, rechDernier gets the count of characters that fit in whole lines only.
         ' Mid is 1-based, so Mid(text, y + 1) starts at the same character as Substring(y).
-        e.Graphics.MeasureString(Mid(NewsTxt.Text, y + 1), f, New SizeF(If(ComDlgPrint.Document.DefaultPageSettings.Landscape, s, w), If(ComDlgPrint.Document.DefaultPageSettings.Landscape, w, s)), crayon, rechDernier, lignesRemplies)
-
-        If ComDlgPrint.Document.DefaultPageSettings.Landscape Then
-            e.Graphics.DrawString(NewsTxt.Text.Substring(y, rechDernier), f, Brushes.Black, rectLandscape, crayon)
-        Else
-            e.Graphics.DrawString(NewsTxt.Text.Substring(y, rechDernier), f, Brushes.Black, rectPortrait, crayon)
-        End If
+        Dim PageRect As Rectangle = If(ComDlgPrint.Document.DefaultPageSettings.Landscape, rectLandscape, rectPortrait)
+        e.Graphics.MeasureString(Mid(NewsTxt.Text, y + 1), f, PageRect.Size, crayon, rechDernier, lignesRemplies)
+        e.Graphics.DrawString(NewsTxt.Text.Substring(y, rechDernier), f, Brushes.Black, PageRect, crayon)
 
         y += rechDernier
 
