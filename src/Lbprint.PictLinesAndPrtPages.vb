@@ -381,12 +381,10 @@ EndPrt:
                 e.HasMorePages = True
             End If
 
+            ' The page's printable height, across the paper when it is landscape.
+            Dim PageHei As Single = If(ComDlgPrint.Document.DefaultPageSettings.Landscape, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Width, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Height)
             Do
-                If ComDlgPrint.Document.DefaultPageSettings.Landscape Then
-                    If (ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Width - 37) <= CurrentY + PrtChSize Then Exit Do
-                Else
-                    If (ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Height - 37) <= CurrentY + PrtChSize Then Exit Do
-                End If
+                If (PageHei - 37) <= CurrentY + PrtChSize Then Exit Do
                 If DoPrt Then
                     PrtOneLine(e)
                 Else
@@ -420,7 +418,7 @@ EndPrt:
                     ' that many rows no longer fit, the page ends here.
                     Case "*"
                         s = Mid(PrtLines(PrtIndex), Len(PrtLines(PrtIndex)) - 2, 2)
-                        If IIf(ComDlgPrint.Document.DefaultPageSettings.Landscape, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Width, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Height) - 37 < CurrentY + s * PrtChSize Then
+                        If PageHei - 37 < CurrentY + s * PrtChSize Then
                             PrtIndex = PrtIndex + 1
                             Exit Do
                         End If
