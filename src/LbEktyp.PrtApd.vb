@@ -349,8 +349,9 @@ Partial Module LbEktyp
                     ' added on top of the row values.
                     If Trim(.Fields(14).Value) = "1720" And Etos = 2014 And Emon = 2 Then
                         Call SumPak1720(EApod, ErgsEpid, EmiPrt, Synol, synEpid, TelT)
-                        SynolApod(If(PrtFree, 0, Eapd - Amon), 1) += EmiPrt 'Eργαζομενου Epikuriki Eisfora Tam. Epik.
-                        SynolApod(If(PrtFree, 0, Eapd - Amon), 2) = SynolApod(If(PrtFree, 0, Eapd - Amon), 2) + Synol + synEpid ' Εργοδοτης Epikuriki Eisfora
+                        Dim Row As Integer = If(PrtFree, 0, Eapd - Amon)
+                        SynolApod(Row, 1) += EmiPrt 'Eργαζομενου Epikuriki Eisfora Tam. Epik.
+                        SynolApod(Row, 2) = SynolApod(Row, 2) + Synol + synEpid ' Εργοδοτης Epikuriki Eisfora
                         SynolEpid(IIf(.Fields(4).Value >= 10, .Fields(4).Value - 9, .Fields(4).Value)) += EmiPrt
                         EpidMikto_Mon(IIf(.Fields(4).Value >= 10, .Fields(4).Value - 9, .Fields(4).Value)) = EpidMikto_Mon(IIf(.Fields(4).Value >= 10, .Fields(4).Value - 9, .Fields(4).Value)) + Synol + synEpid
                     End If
