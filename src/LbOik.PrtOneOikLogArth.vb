@@ -198,14 +198,16 @@ Partial Module LbOik
             ' caller.
             Oerg = RstRslt1.Fields(3).Value
             Do
+                ' The record belongs to the worker being summed: same company, project and worker.
+                Dim SameKey As Boolean = (Ocomp = RstRslt1.Fields(0).Value) _
+                    And (Oproj = RstRslt1.Fields(1).Value) _
+                    And (Oerg = RstRslt1.Fields(3).Value)
                 ' And binds tighter than Or, so this reads (code 0 with I = 0, or code 8 with I =
-                ' 1) and same company, project and worker. VB's And and Or evaluate every operand,
-                ' so all these fields are read even when the first test already fails.
+                ' 1) and the same key. VB's And and Or evaluate every operand, so all these fields
+                ' are read even when the first test already fails.
                 If (RstRslt1.Fields(6).Value = 0 And I = 0 _
                     Or RstRslt1.Fields(6).Value = 8 And I = 1) _
-                    And ((Ocomp = RstRslt1.Fields(0).Value) _
-                    And (Oproj = RstRslt1.Fields(1).Value) _
-                    And (Oerg = RstRslt1.Fields(3).Value)) Then
+                    And SameKey Then
                     PrtKin.Ccode = RstRslt1.Fields(0).Value
                     PrtKin.Pcode = RstRslt1.Fields(1).Value
                     PrtKin.Jcode = RstRslt1.Fields(2).Value
@@ -235,9 +237,7 @@ Partial Module LbOik
                         ' record. The record is then tested again under the new key. Without it,
                         ' the first record of every following worker would be skipped.
                         RstRslt1.MovePrevious()
-                    ElseIf Not ((Ocomp = RstRslt1.Fields(0).Value) _
-                        And (Oproj = RstRslt1.Fields(1).Value) _
-                        And (Oerg = RstRslt1.Fields(3).Value)) Then
+                    ElseIf Not SameKey Then
                         Ocomp = RstRslt1.Fields(0).Value
                         Oproj = RstRslt1.Fields(1).Value
                         Oerg = RstRslt1.Fields(3).Value
