@@ -99,7 +99,15 @@ Partial Public Class PrtTam
     ''' files must already be open under those numbers.
     ''' </summary>
     Private Sub Transfer_WrtNewTEAPEP(ByRef Buffer() As String, ByRef ComFnd As Boolean)
-
+        ' A company that wrote no row has its three files closed and deleted: FlExtName last
+        ' ended in _1, so this deletes _1, then _3, then _4.
+        If Not ComFnd Then
+            FileClose(1) : FileClose(2) : FileClose(3)
+            Kill(FlExtName)
+            Mid(FlExtName, Len(FlExtName) - 4, 1) = "3" : Kill(FlExtName)
+            Mid(FlExtName, Len(FlExtName) - 4, 1) = "4" : Kill(FlExtName)
+            Exit Sub
+        End If
         Buffer(0) = Buffer(0) + "</SalaryContributionsMaster>" & vbCrLf
         FilePut(1, Buffer(0))
         FileClose(1)

@@ -251,14 +251,7 @@ Partial Public Class PrtTam
                 ' New files are started on the first row and at every change of company. The previous
                 ' company's files are deleted when it wrote no row, as at the end.
                 If LastCcode = "" Or LastCcode <> RstAno.Fields(0).Value Then
-                    If ComFnd Then
-                        Call Transfer_WrtNewTEAPEP(LinArtxt, ComFnd)
-                    ElseIf LastCcode <> "" Then
-                        FileClose(1) : FileClose(2) : FileClose(3)
-                        Kill(FlExtName)
-                        Mid(FlExtName, Len(FlExtName) - 4, 1) = "3" : Kill(FlExtName)
-                        Mid(FlExtName, Len(FlExtName) - 4, 1) = "4" : Kill(FlExtName)
-                    End If
+                    If LastCcode <> "" Then Call Transfer_WrtNewTEAPEP(LinArtxt, ComFnd)
                     ' Names follow C:\<EarMhtr>_<year><MM>_3.xml.
                     FlExtName = "C:\" & EarMhtr & "_" & Etos.Text & IIf(Val(Mon(0).Text) <= 9, "0" & Val(Mon(0).Text), CStr(Val(Mon(0).Text))) & "_3.xml"
                     If Dir(FlExtName, vbNormal) <> "" Then Kill(FlExtName)
@@ -297,20 +290,8 @@ Partial Public Class PrtTam
                 Next I
                 RstAno.MoveNext()
             Loop Until RstAno.EOF
-            If ComFnd Then
-                If Me.TamPos <> -1 Then Call WrtOne_WrtNewTEAPEP(LinArtxt, Mnainio, SumSif, KanP, Posotos, Anor, Eisfer, Apodho, PosParT, Anarithm, Posost, SumCnt, RstAno, Artype, Days, EarMhtr, Kr)
-                Call Transfer_WrtNewTEAPEP(LinArtxt, ComFnd)
-            Else
-                FileClose(1)
-                FileClose(2)
-                FileClose(3)
-                ' FlExtName last ended in _1, so this deletes _1, then _3, then _4.
-                Kill(FlExtName)
-                Mid(FlExtName, Len(FlExtName) - 4, 1) = "3"
-                Kill(FlExtName)
-                Mid(FlExtName, Len(FlExtName) - 4, 1) = "4"
-                Kill(FlExtName)
-            End If
+            If ComFnd And Me.TamPos <> -1 Then Call WrtOne_WrtNewTEAPEP(LinArtxt, Mnainio, SumSif, KanP, Posotos, Anor, Eisfer, Apodho, PosParT, Anarithm, Posost, SumCnt, RstAno, Artype, Days, EarMhtr, Kr)
+            Call Transfer_WrtNewTEAPEP(LinArtxt, ComFnd)
         End If
         ' Message 18 is raised only when OneYpk was never set.
         If OneYpk = False Then

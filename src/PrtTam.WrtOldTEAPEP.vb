@@ -209,8 +209,9 @@ NxM_WrtTEAYFE:
     End Sub
 
     Private Sub Transfer_WrtTEAYFE(ByRef Sdays As Integer, ByRef Sapods As Integer, ByRef Seisf(,) As Integer, ByRef ComFnd As Boolean, ByRef M As Byte, ByRef Oapod As Short, ByRef CarMhtr As String)
-        ' The totals are written before file 1 is closed and the sums are cleared for the next
-        ' company.
+        ' A company that summed nothing has its file closed and deleted. Otherwise the totals are
+        ' written before file 1 is closed and the sums are cleared for the next company.
+        If Not ComFnd Then FileClose(1) : Kill(FlExtName) : Exit Sub
         WrtSums_WrtTEAYFE(CarMhtr, Sdays, Sapods, Seisf, M, Oapod)
 
         FileClose(1)

@@ -60,11 +60,7 @@ Partial Public Class PrtTam
                 If ArShmer <> "" And (ArShmer <> Rst1.Fields(1).Value Or ComCod <> Rst1.Fields(0).Value) Then WrtOne_WrtTATTA(ArMhtr, Days, Apods, Eisf, Rst1, Eid, ApodK, Barea, Prtkin)
                 'Check Diafores Etarias
                 If ComCod = "" Or ComCod <> Rst1.Fields(0).Value Then
-                    If ComFnd Then
-                        Transfer_WrtTATTA(ComFnd)
-                    ElseIf ComCod <> "" Then
-                        FileClose(1) : Kill(FlExtName)
-                    End If
+                    If ComCod <> "" Then Transfer_WrtTATTA(ComFnd)
                     FlExtName = "C:\Feisf-El"
                     If Not GetFile(Rst1.Fields(0).Value, "") Then GoTo Leave
                     FileOpen(1, FlExtName, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
@@ -88,13 +84,8 @@ Partial Public Class PrtTam
                 Next I
                 Rst1.MoveNext()
             Loop Until Rst1.EOF
-            If ComFnd Then
-                WrtOne_WrtTATTA(ArMhtr, Days, Apods, Eisf, Rst1, Eid, ApodK, Barea, Prtkin)
-                Transfer_WrtTATTA(ComFnd)
-            Else
-                ' If the last company wrote no fund lines, its file is closed and deleted.
-                FileClose(1) : Kill(FlExtName)
-            End If
+            If ComFnd Then WrtOne_WrtTATTA(ArMhtr, Days, Apods, Eisf, Rst1, Eid, ApodK, Barea, Prtkin)
+            Transfer_WrtTATTA(ComFnd)
         End If
         ' Message 18 means no employee belonged to the fund.
         If Not TamFnd Then
@@ -249,7 +240,9 @@ Other:
         RstRslt.MoveNext()
     End Sub
 
+    ''' <summary>Hands the company's file over, or closes and deletes it if the company wrote no fund lines.</summary>
     Private Sub Transfer_WrtTATTA(ByRef ComFnd As Boolean)
+        If Not ComFnd Then FileClose(1) : Kill(FlExtName) : Exit Sub
         FileClose(1)
         ComFnd = False
         Call ErrMess(43, "", "", 0)

@@ -57,11 +57,7 @@ Partial Public Class PrtTam
                 If YpoCode <> "" And (YpoCode <> Rst.Fields(1).Value Or EcoCode <> Rst.Fields(0).Value) Then WrtOne_WrtTEAX(ArMhtr, Barea, Dayos, Apoos, M, Eispak, Rst, K, Prtkin, Posost)
                 '
                 If EcoCode = "" Or EcoCode <> Rst.Fields(0).Value Then
-                    If ComFnd = True Then
-                        Transfer_WrtTEAX(ComFnd)
-                    ElseIf EcoCode <> "" Then
-                        FileClose(1) : Kill(FlExtName)
-                    End If
+                    If EcoCode <> "" Then Transfer_WrtTEAX(ComFnd)
                     FlExtName = "C:\Feisf"
                     ' If no file is chosen, the whole export stops.
                     If Not GetFile(Rst.Fields(0).Value, "") Then GoTo NoErr
@@ -87,14 +83,8 @@ Partial Public Class PrtTam
                 Loop Until I > 11
                 Rst.MoveNext()
             Loop Until Rst.EOF
-            ' When the last company wrote nothing, its empty file is deleted.
-            If ComFnd = True Then
-                WrtOne_WrtTEAX(ArMhtr, Barea, Dayos, Apoos, M, Eispak, Rst, K, Prtkin, Posost)
-                Transfer_WrtTEAX(ComFnd)
-            Else
-                FileClose(1)
-                Kill(FlExtName)
-            End If
+            If ComFnd = True Then WrtOne_WrtTEAX(ArMhtr, Barea, Dayos, Apoos, M, Eispak, Rst, K, Prtkin, Posost)
+            Transfer_WrtTEAX(ComFnd)
         End If
         If RowFnd = False Then
             FileClose(1)
@@ -261,7 +251,9 @@ NoErr:
         RstRslt.MoveNext()
     End Sub
     '*************************************************************************************
+    ''' <summary>Hands the company's file over, or closes and deletes it if the company wrote nothing.</summary>
     Private Sub Transfer_WrtTEAX(ByRef ComFnd As Boolean)
+        If Not ComFnd Then FileClose(1) : Kill(FlExtName) : Exit Sub
         FileClose(1)
         ComFnd = False
         ErrMess(43, "", "", 0)

@@ -94,11 +94,7 @@ Partial Public Class PrtTam
                     WrtOne_WrtTEAYFE(CompEisf, EarMhtr, Days, Apods, Eisf, PrtRst, Kapod, Prtkin, BarArea, CurrEmp, BarOnom, CompAEpid, CompEpid, CompDhlEisf)
                 End If
                 If Comp = "" Or Comp <> PrtRst.Fields(0).Value Or PrevCom <> PrtRst.Fields(4).Value Then
-                    If FndCom Then
-                        Transfer_WrtTEAYFE(CompAEpid, CompEpid, CompDhlEisf, FndCom, Kapod, PrevCom, BarOnom)
-                    ElseIf Comp <> "" Then
-                        FileClose(1) : Kill(FlExtName)
-                    End If
+                    If Comp <> "" Then Transfer_WrtTEAYFE(CompAEpid, CompEpid, CompDhlEisf, FndCom, Kapod, PrevCom, BarOnom)
                     ' The name is "C:\K", the last two digits of Ketos, then Kmonth padded to two
                     ' digits (7 gives "07"), then the type code, then the employer number.
                     FlExtName = "C:\K" & Microsoft.VisualBasic.Right(PrtRst.Fields(2).Value, 2) & IIf(PrtRst.Fields(3).Value <= 9, "0" & CStr(PrtRst.Fields(3).Value), CStr(PrtRst.Fields(3).Value))
@@ -142,15 +138,9 @@ Partial Public Class PrtTam
                 Next I
                 PrtRst.MoveNext()
             Loop Until PrtRst.EOF = True
-            ' The last employee and file are flushed here. If nothing was summed, the open file is
-            ' closed and deleted.
-            If FndCom Then
-                WrtOne_WrtTEAYFE(CompEisf, EarMhtr, Days, Apods, Eisf, PrtRst, Kapod, Prtkin, BarArea, CurrEmp, BarOnom, CompAEpid, CompEpid, CompDhlEisf)
-                Transfer_WrtTEAYFE(CompAEpid, CompEpid, CompDhlEisf, FndCom, Kapod, PrevCom, BarOnom)
-            Else
-                FileClose(1)
-                Kill(FlExtName)
-            End If
+            ' The last employee and file are flushed here.
+            If FndCom Then WrtOne_WrtTEAYFE(CompEisf, EarMhtr, Days, Apods, Eisf, PrtRst, Kapod, Prtkin, BarArea, CurrEmp, BarOnom, CompAEpid, CompEpid, CompDhlEisf)
+            Transfer_WrtTEAYFE(CompAEpid, CompEpid, CompDhlEisf, FndCom, Kapod, PrevCom, BarOnom)
         End If
         If FndRow = False Then
             FileClose(1)
