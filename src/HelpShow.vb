@@ -98,7 +98,7 @@ Public Class HelpShow
         ' Zero lets the command wait without a time limit.
         Src.CommandTimeout = 0
 
-        Src.ConnectionString = "uid=sa;pwd=<password>;driver={SQL Server};server=203.0.113.10;database=VideoLibrary;"
+        Src.ConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("VideoLibrary").ConnectionString
 
         Src.Open()
 

@@ -155,7 +155,7 @@ Public Sub InterReport()
     ' Zero means commands wait without a time limit.
     IntConn.CommandTimeout = 0
     IntConn.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-    IntConn.ConnectionString = "uid=sa;pwd=<password>;driver={SQL Server};server=203.0.113.10;database=Tracking_Db;"
+    IntConn.ConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("Tracking_Db").ConnectionString
     IntConn.Open()
     Try
 

@@ -240,7 +240,7 @@ Exit_Sub:
         With RsCon
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
             .ConnectionTimeout = 15
-            .ConnectionString = "uid=sa;pwd=<PASSWORD>;driver={SQL Server};server=203.0.113.10;database=ContractsDb;"
+            .ConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("ContractsDb").ConnectionString
             .Open()
             .Execute("Set Dateformat dmy", , ADODB.CommandTypeEnum.adCmdText)
         End With

@@ -182,7 +182,7 @@ Public Class News
 
         Cnx.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Cnx.ConnectionTimeout = 15
-        Cnx.ConnectionString = "uid=sa;pwd=<password>;driver={SQL Server};server=203.0.113.10;database=Fabrikam_Sa;"
+        Cnx.ConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("Fabrikam_Sa").ConnectionString
         Cnx.Open()
 
         Cmd.ActiveConnection = Cnx

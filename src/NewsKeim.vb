@@ -55,7 +55,7 @@ Public Class NewsKeim
         Me.Left = (MainClWid - Me.Width) / 2
         DbLangue.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         DbLangue.ConnectionTimeout = 15
-        DbLangue.ConnectionString = "uid=sa;pwd=<password>;driver={SQL Server};server=203.0.113.10;database=Fabrikam_Sa;"
+        DbLangue.ConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("Fabrikam_Sa").ConnectionString
         DbLangue.Open()
         Try
         Cmd = New ADODB.Command
