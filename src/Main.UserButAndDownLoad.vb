@@ -313,7 +313,7 @@ AftNe:
             If (Len(Res) < 15) AndAlso IsDate(Microsoft.VisualBasic.Left(Res, 10)) Then
                 If CDate(Microsoft.VisualBasic.Left(Res, 10)) > Dte_2 Then
                     ' Downlod it
-                    sUrl = "http://updates.example/norneto/liveupd.exe"
+                    sUrl = "https://updates.example/norneto/liveupd.exe"
                     K = InternetOpenUrl(I, sUrl, vbNullString, 0, INTERNET_FLAG_RELOAD, 0)
                     If K Then
                         Kill(My.Application.Info.DirectoryPath & "\liveupd.exe")
@@ -350,7 +350,7 @@ AftNe:
                 If (Len(Res) < 15) AndAlso IsDate(Microsoft.VisualBasic.Left(Res, 10)) Then
                     If CDate(Microsoft.VisualBasic.Left(Res, 10)) > Dte_2 Then
                         ' Downlod it
-                        sUrl = "http://mirror.example/norneto/liveupd.exe"
+                        sUrl = "https://mirror.example/norneto/liveupd.exe"
                         K = InternetOpenUrl(I, sUrl, vbNullString, 0, INTERNET_FLAG_RELOAD, 0)
                         If K Then
                             Kill(My.Application.Info.DirectoryPath & "\liveupd.exe")
@@ -450,7 +450,7 @@ Exit_Sub:
 
         I = InternetOpen(scUserAgent, 0, vbNullString, vbNullString, 0)
         If I Then
-            sUrl = "http://updates.example/esow/A_Remote.exe"
+            sUrl = "https://updates.example/esow/A_Remote.exe"
             K = InternetOpenUrl(I, sUrl, vbNullString, 0, INTERNET_FLAG_RELOAD, 0)
             If K Then
                 Kill(My.Application.Info.DirectoryPath & "\A_Remote.Exe")
