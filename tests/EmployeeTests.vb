@@ -152,6 +152,42 @@ Public Class EmployeeTests
             End Sub)
     End Sub
 
+    ' Λοιπά στοιχεία (ErgRest, from the employee form): text with an apostrophe, in the screen's
+    ' first part (e-mail, notes) and its second (school), is saved as typed with the numbers beside it.
+    <Fact>
+    Public Sub SavesOtherDataWithAnApostrophe()
+        Run(Sub()
+                CompanyTests.NewCompany("H1R1", "ΕΡΓΟΔΟΤΗΣ H1")
+                AddRow("Nationals", "NatCode='H1N'", "NatPer='ΧΩΡΑ H1'")
+                AddRow("EidYEKA", "EidCode='H1E001'", "EidPer='ΕΙΔΙΚΟΤΗΤΑ H1'")
+                Scomp = "H1R1"
+                Dim F As ErgDt = OpenEmployee(1)
+                TypeInto(F, F.Ecode, "1")
+                F.RestBut.PerformClick()
+                Dim R As ErgRest = Forms.ErgRest
+                R.EtypTaft.SelectedIndex = 3
+                R.Eekped.SelectedIndex = 1
+                TypeInto(R, R.YphkCode, "H1N")
+                TypeInto(R, R.EidCode, "H1E001")
+                TypeInto(R, R.Eemail, "o'neil@example.com")
+                TypeInto(R, R.Eallo, "ΤΟΥ Κ'ΣΤΑ")
+                TypeInto(R, R.EantKatEtos, "2021")
+                TypeInto(R, R.PrSxoli, "ST. MARY'S")
+                TypeInto(R, R.ThDays, "12")
+                Shown.Clear()
+                R.SaveBut.PerformClick()
+                Assert.Empty(Shown)
+                Assert.True(R.IsDisposed)
+                Dim Where As String = " From ErgRest Where Ccode='H1R1' And Ecode='1'"
+                Assert.Equal("o'neil@example.com", Trim(Scalar("Select Eemail" & Where)))
+                Assert.Equal("ΤΟΥ Κ'ΣΤΑ", Trim(Scalar("Select Eallo" & Where)))
+                Assert.Equal(2021, CInt(Scalar("Select EantKatEtos" & Where)))
+                Assert.Equal("ST. MARY'S", Trim(Scalar("Select PrSxoli" & Where)))
+                Assert.Equal(12, CInt(Scalar("Select ThDays" & Where)))
+                Assert.Equal("H1E001", Trim(Scalar("Select EidCode" & Where)))
+            End Sub)
+    End Sub
+
     ' Ημερομηνίες Αναστολής Ανεμβολίαστων (ErgEmvolDt), insert: a start date cleared before saving
     ' is refused with the form's message.
     <Fact>
