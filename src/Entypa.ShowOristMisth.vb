@@ -229,7 +229,7 @@ Partial Public Class Entypa
                 Next
             Else
 
-                CurrentY = CurrentY + 5784
+                CurrentY = CurrentY + 5784 / 15
                 For I = 0 To 11
                     Sum0(0) = Sum0(0) + Dimina(I, 0)
                     Sum0(1) = Sum0(1) + Dimina(I, 1)

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The print preview (Lbprint) that the reports open, as a new install draws it: the users'
 ''' settings record it takes its colours from (Param.Bt, shipped beside the program) and the page
-''' of the company index, read from the preview's picture.
+''' of the company index, read from the preview's picture; and the pictures of the official
+''' forms' preview (Entypa).
 ''' </summary>
 Public Class PrintTests
     ' Param.Bt as shipped is read in full (not taken for an older, shorter file and rewritten):
@@ -78,6 +79,38 @@ Public Class PrintTests
                 Finally
                     MainClWid = Area(0) : MainClHei = Area(1)
                 End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>Pixels of Page between rows Top and Bottom, columns Left and Right, darker than half.</summary>
+    Private Shared Function Dark(ByVal Page As Bitmap, ByVal Top As Integer, ByVal Bottom As Integer, ByVal Left As Integer, ByVal Right As Integer) As Integer
+        Dim Count As Integer = 0
+        For Y As Integer = Math.Max(Top, 0) To Math.Min(Bottom, Page.Height - 1)
+            For X As Integer = Math.Max(Left, 0) To Math.Min(Right, Page.Width - 1)
+                If Page.GetPixel(X, Y).GetBrightness() < 0.5 Then Count += 1
+            Next
+        Next
+        Return Count
+    End Function
+
+    ' Οριστική Δήλωση Φόρου, Πρώτη Σελίδα, Μισθωτές Υπηρ., of the year before, which has no payment
+    ' dates (the company form keeps them for the working year only): one line of yearly sums is
+    ' drawn in the months' table, above the totals line (at 1049).
+    <Fact>
+    Public Sub FinalReturnWithoutPaymentDatesShowsTheYearlySums()
+        Run(Sub()
+                CompanyTests.NewCompany("I03", "ΟΡΙΣΤΙΚΗ Α.Ε.")
+                EntKin = 1 : EntEmp = False
+                EntRec = "I03".PadRight(10)
+                EntAnt = 1 : EntShow = True : EntSel = 1
+                EntProst(0) = 0 : EntProst(1) = 0
+                EntEtos(0) = Year(Sdate) - 1 : EntApo = 0 : EntEos = 0 : EntAnal = False : EntChgPg = False : EntPdf = False : EntOikodom = False
+                Dim E As New Entypa
+                E.MdiParent = Forms.Main
+                E.Show()
+                Assert.Empty(Shown)
+                Dim Page As New Bitmap(E.Pict0.Image)
+                Assert.True(Dark(Page, 960, 1040, 105, 640) > 0, "no yearly sums line")
             End Sub)
     End Sub
 End Class
