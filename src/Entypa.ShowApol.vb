@@ -199,6 +199,7 @@ Partial Public Class Entypa
                     Wstr = VB.Trim(VB.Format(Total(0) / 100, "##,###,##0.00"))
                     Wstr = New String(" ", 13 - Len(Wstr)) & Wstr
                     Graphics.FromImage(Pict0.Image).DrawString(Wstr, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                    CurrentY = CurrentY + 16
                 Else
                     CurrentY = CurrentY + 22.666666666666668
                 End If
