@@ -63,12 +63,12 @@ Partial Public Class Entypa
                 Dim Temp As Graphics = Graphics.FromImage(Pict0.Image)
                 Temp.DrawString(RstRslt2.Fields(1).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
-                ' This branch expects field 1 to contain a space. InStr returns 0 when there is
-                ' none, and Mid with length -1 then raises an error.
+                ' Field 1 is split at its first space. InStr returns 0 when there is none, so
+                ' this line stays empty and the whole of field 1 goes on the line at 250.
                 J = InStr(1, RstRslt2.Fields(1).Value, " ")
                 CurrentX = 313
                 Dim Temp As Graphics = Graphics.FromImage(Pict0.Image)
-                Temp.DrawString(Mid(RstRslt2.Fields(1).Value, 1, J - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Temp.DrawString(Mid(RstRslt2.Fields(1).Value, 1, J), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = 250
                 CurrentX = 313
                 Temp.DrawString(Mid(RstRslt2.Fields(1).Value, J + 1, Len(RstRslt2.Fields(1).Value) - J), Pict0.Font, Brushes.Black, CurrentX, CurrentY)

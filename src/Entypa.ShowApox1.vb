@@ -65,12 +65,12 @@ Partial Public Class Entypa
                 CurrentX = 313    ' ΕΠΩΝΥΜΙΑ
                 Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(1).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
-                ' The name is split at its first space: the part before it goes on row 193, the
-                ' rest on row 237. A name with no space gives J = 0, and Mid then gets a length of
-                ' -1.
+                ' The name is split at its first space: the part up to it goes on row 193, the
+                ' rest on row 237. A name with no space gives J = 0, so row 193 stays empty and
+                ' the whole name goes on row 237.
                 J = InStr(1, RstRslt2.Fields(1).Value, " ")
                 CurrentX = 310
-                Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(1).Value, 1, J - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(1).Value, 1, J), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
                 CurrentY = 237
                 CurrentX = 313

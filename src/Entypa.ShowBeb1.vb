@@ -65,12 +65,12 @@ Partial Public Class Entypa
                 System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(1).Value, Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
             Else
                 ' Field 1 is split at its first space. "AB CD EF" draws "AB" on row 221 and "CD
-                ' EF" on row 261 beside field 19, so the name must contain a space on this path.
+                ' EF" on row 261 beside field 19; a name with no space goes whole on row 261.
                 J = InStr(1, RstRslt2.Fields(1).Value, " ")
 
                 CurrentX = 313
 
-                System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(1).Value, 1, J - 1), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
+                System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(1).Value, 1, J), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
 
                 CurrentY = 261
 

@@ -61,13 +61,12 @@ Partial Public Class Entypa
                 Dim grx4 As Graphics = Graphics.FromImage(Pict0.Image)
                 grx4.DrawString(RstRslt2.Fields(1).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
-                ' Mid with length J - 1 needs J ≥ 1, so field 1 must contain a space on this path.
-                ' The text before the first space is drawn on this line, and the rest plus field
-                ' 19 go on the line at 253.
+                ' The text up to the first space is drawn on this line, and the rest plus field
+                ' 19 go on the line at 253. With no space J is 0 and all of field 1 goes there.
                 J = InStr(1, RstRslt2.Fields(1).Value, " ")
                 CurrentX = 313
                 Dim grx4 As Graphics = Graphics.FromImage(Pict0.Image)
-                grx4.DrawString(Mid(RstRslt2.Fields(1).Value, 1, J - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                grx4.DrawString(Mid(RstRslt2.Fields(1).Value, 1, J), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                 CurrentY = 253
                 CurrentX = 313
                 grx4 = Graphics.FromImage(Pict0.Image)

@@ -74,9 +74,9 @@ Partial Public Class Entypa
             If Trim(RstRslt1.Fields(RstRslt1.Fields.Count - 7).Value) = "" Then
                 Graphics.FromImage(Pict0.Image).DrawString(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
-                ' Here field Count-8 must contain a space: without one the length becomes -1 and
-                ' Mid throws. The first word goes on this line and the rest on the next.
-                Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value, 1, InStr(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value, " ") - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                ' The first word goes on this line and the rest on the next. Without a space
+                ' this line stays empty and the whole of field Count-8 goes on the next.
+                Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value, 1, InStr(RstRslt1.Fields(RstRslt1.Fields.Count - 8).Value, " ")), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If
             CurrentY = 351
             CurrentX = 320
