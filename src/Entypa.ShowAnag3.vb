@@ -100,9 +100,9 @@ Partial Public Class Entypa
 
             Pict0.Font = VB6.FontChangeSize(Pict0.Font, 5)
             CurrentY = 667 : CurrentX = 267 : Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(23).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY) ' QUESITO 3
-            ' This takes the text before the first space. With no space, InStr gives 0 and Left is
-            ' called with -1, which throws.
-            CurrentX = 480 : Graphics.FromImage(Pict0.Image).DrawString(Strings.Left(RstRslt2.Fields(43).Value, InStr(1, RstRslt2.Fields(43).Value, " ") - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            ' This takes the text up to the first space. With no space, InStr gives 0 and nothing
+            ' is drawn here; the whole value goes on the line below.
+            CurrentX = 480 : Graphics.FromImage(Pict0.Image).DrawString(Strings.Left(RstRslt2.Fields(43).Value, InStr(1, RstRslt2.Fields(43).Value, " ")), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 
             CurrentY = 704 : CurrentX = 267 : Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(24).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY) ' QUESITO 4
             ' This takes the text after the first space. With no space, the whole value is

@@ -278,6 +278,7 @@ Partial Public Class Entypa
             CurrentX = 80
             If Trim(RstRslt2.Fields(21).Value) <> "" Then
                 I = InStr(1, RstRslt2.Fields(21).Value, " ")
+                If I = 0 Then I = Len(RstRslt2.Fields(21).Value) + 1
                 Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(21).Value, 1, I - 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
                 Graphics.FromImage(Pict0.Image).DrawString(Chr(32), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
@@ -285,7 +286,7 @@ Partial Public Class Entypa
             CurrentY = CInt(CurrentY - 1.3333333333333333) + 18
             CurrentX = 80
             If Trim(RstRslt2.Fields(21).Value) <> "" Then
-                Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(21).Value, I + 1, Len(RstRslt2.Fields(21).Value) - I), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(21).Value, I + 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Else
                 Graphics.FromImage(Pict0.Image).DrawString(Chr(32), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             End If

@@ -93,6 +93,17 @@ Public Class PrintTests
         Return Count
     End Function
 
+    ''' <summary>Opens the form preview (Entypa) of form Sel for Company and its employee 1, as the employee search does.</summary>
+    Private Shared Function ShowForm(ByVal Sel As Byte, ByVal Company As String) As Entypa
+        EntRec = Company.PadRight(10) : EntRst = "1".PadRight(10)
+        EntAnt = 1 : EntShow = True : EntProst(0) = 0 : EntProst(1) = 0
+        EntSel = Sel : EntEtos(0) = 0 : EntApo = 0 : EntEos = 0 : EntAnal = False : EntChgPg = False : EntPdf = False
+        Dim E As New Entypa
+        E.MdiParent = Forms.Main
+        E.Show()
+        Return E
+    End Function
+
     ' Οριστική Δήλωση Φόρου, Πρώτη Σελίδα, Μισθωτές Υπηρ., of the year before, which has no payment
     ' dates (the company form keeps them for the working year only): one line of yearly sums is
     ' drawn in the months' table, above the totals line (at 1049).
@@ -111,6 +122,28 @@ Public Class PrintTests
                 Assert.Empty(Shown)
                 Dim Page As New Bitmap(E.Pict0.Image)
                 Assert.True(Dark(Page, 960, 1040, 105, 640) > 0, "no yearly sums line")
+            End Sub)
+    End Sub
+
+    ' Αναγγελία Πρόσληψης (pages 1 and 3) and Οικοδομικά Απογραφή (page 1) of an employee, from the
+    ' employee search: the company's name and its accountant's name are one word each.
+    <Fact>
+    Public Sub EmployeeFormsTakeOneWordNames()
+        Run(Sub()
+                CompanyTests.NewCompany("I05", "ΜΟΝΟΛΕΚΤΙΚΗ")
+                MisCon.Execute("Update Company Set Cpateras='ΓΕΩΡΓΙΟΣ',Lepon='ΛΟΓΙΣΤΗΣ' Where Ccode='I05'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='I05'", "Ecode='1'", "Eepon='ΑΛΦΑ'", "Eonoma='ΓΙΩΡΓΟΣ'", "EtamCod='0900'")
+                EmployeeTests.AddRow("ErgRest", "Ccode='I05'", "Ecode='1'")
+                EmployeeTests.AddRow("ErgDates", "Ccode='I05'", "Ecode='1'", "Dpros='20220101'")
+                ' The company's name goes on its second line, beside the father's name.
+                Dim E As Entypa = ShowForm(12, "I05")
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 237, 250, 313, 600) > 0, "no company on the Απογραφή")
+                E = ShowForm(13, "I05")
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 250, 263, 313, 470) > 0, "no company on the Αναγγελία")
+                ' Page 3: the accountant's name on the line of the representative's first name.
+                ClickOn(E.Pg(2))
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 704, 718, 480, 700) > 0, "no accountant")
+                Assert.Empty(Shown)
             End Sub)
     End Sub
 End Class
