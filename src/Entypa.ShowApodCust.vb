@@ -18,8 +18,9 @@ Partial Public Class Entypa
         Dim Ws(0 To 1) As String
         Dim Wl As Integer
 
-        ' The image is cleared first, and the scrollbars reset to the top-left, so nothing from a
-        ' previously shown slip remains.
+        ' A new page of the picture's size is made and cleared first, and the scrollbars reset to
+        ' the top-left, so nothing from a previously shown slip remains.
+        Pict0.Image = New Bitmap(Pict0.Width, Pict0.Height)
         Graphics.FromImage(Pict0.Image).Clear(Color.White)
 
         ' Scrolling can only reach Maximum - LargeChange + 1, so adding LargeChange - 1 lets the
