@@ -60,24 +60,32 @@ Partial Public Class Entypa
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Trim(RstRslt2.Fields(RstRslt2.Fields.Count - 5).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            ' Each row moves down one line of the font, as VB6's Print did; the cost row alone is
+            ' followed on its line by the payable amount.
+            CurrentY = CurrentY + Pict0.Font.Height
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Trim(RstRslt2.Fields(RstRslt2.Fields.Count - 4).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Trim(RstRslt2.Fields(RstRslt2.Fields.Count - 3).Value) & " " &
                             Trim(RstRslt2.Fields(RstRslt2.Fields.Count - 2).Value) & " " &
                             Trim(RstRslt2.Fields(RstRslt2.Fields.Count - 1).Value),
                                                 Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("Α.Φ.Μ.:" & Trim(RstRslt2.Fields(RstRslt2.Fields.Count - 6).Value), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
             ' --------------------------------------- ΑΠΟΔΕΙΞΗ ΠΛΗΡΩΜΗΣ
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, 34) & "ΑΠΟΔΕΙΞΗ ΠΛΗΡΩΜΗΣ  (ΕΚΚΑΘΑΡΙΣΗΣ)", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
             '  --------------------------------------- ΠΕΡΙΟΔΟΙ EK ΕΩΣ
             Wdate = CDate("01/" & Trim(Lapo) & "/" & Letos(0))
@@ -87,19 +95,24 @@ Partial Public Class Entypa
             ' This centres the text in 100 characters. A 12-character text gets 44 leading spaces.
             ' CInt rounds half to even, so a 13-character text also gets 44.
             Graphics.FromImage(Pict0.Image).DrawString(New String(" "c, CInt((100 - Len(Ws(0))) / 2)) & Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
             CurrentX = 50
             Graphics.FromImage(Pict0.Image).DrawString("ΠΕΡΙΟΔΟΙ:" & Trim(Mhnas(Wdate)) & " " & Letos(0) & " (" & Trim(FixApod(RstRslt1.Fields(1).Value)) & ")", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             ' --------------------------------------- ΑΡΜ - ΣΣΕ
             CurrentX = 3
             ' Fields(1) must be at most 25 characters or Space gets a negative count. Left(...,
             ' 44) keeps the Σ.Σ.Ε. padding at one space or more.
             Graphics.FromImage(Pict0.Image).DrawString("ΑΡ.ΜΗΤΡΩΟΥ     :" & RstRslt2.Fields(1).Value & Space(25 - Len(RstRslt2.Fields(1).Value)) & "Σ.Σ.Ε.         :" & Strings.Left(Kin.KsymbLekt, 44) & Space(45 - Len(Strings.Left(Kin.KsymbLekt, 44))), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' --------------------------------------- ΣΥΝΟΛΟ ΑΠΟΔΟΧΩΝ ΣΣΕ
             If Kin.IergApod > Kin.Ksepidomata(0) Then
                 Wl = Kin.IergApod
@@ -118,11 +131,13 @@ Partial Public Class Entypa
             Ws(1) = Space(12 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("ΟΝΟΜΑΤΕΠΩΝΥΜΟ  :" & Strings.Left(Trim(RstRslt2.Fields(2).Value) & " " & Trim(RstRslt2.Fields(3).Value), 24) & Space(25 - Len(Strings.Left(Trim(RstRslt2.Fields(2).Value) & " " & Trim(RstRslt2.Fields(3).Value), 24))) & "ΑΠΟΔΟΧΕΣ Σ.Σ.Ε.:" & Ws(1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' --------------------------------------- ΑΜΚΑ ΣΣΕ
             CurrentX = 3
             ' Fixed ordinals such as 62, 21, 82, 125 and 32 index into Ergaz.* and depend on the
             ' table's column order. A column inserted earlier in Ergaz moves them.
             Graphics.FromImage(Pict0.Image).DrawString("ΑΜΚΑ           :" & RstRslt2.Fields(62).Value & Space(25 - Len(RstRslt2.Fields(62).Value)), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Ws(0) = ""
             ' The key is "05" plus the trimmed first four characters of Fields(21). The name is
             ' the slice of Cline given by Codes(1).FldStart(0) and FldLen(0), and it stays blank
@@ -139,6 +154,7 @@ Partial Public Class Entypa
             Ws(1) = Space(12 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("ΚΕΝΤΡΟ ΚΟΣΤΟΥΣ :" & Strings.Left(Ws(0), 24) & Space(25 - Len(Strings.Left(Ws(0), 24))) & "ΜΙΣΘΟΣ ΣΥΜΦΩΝ. :" & Ws(1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' --------------------------------------- ΕΙΔΙΚΟΤΗΤΑ ΣΣΕ
             Ws(0) = ""
             ' Unlike the cost-centre key, this key uses Fields(125) untrimmed. Prefixing "" turns
@@ -150,8 +166,10 @@ Partial Public Class Entypa
             Codrs.Close()
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("ΕΙΔΙΚΟΤΗΤΑ     :" & Strings.Left(Ws(0), 24) & Space(25 - Len(Strings.Left(Ws(0), 24))), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
             CurrentX = 3
             ' Every row uses the same grid: a 75-character label, a 12-character earnings amount,
@@ -159,13 +177,16 @@ Partial Public Class Entypa
             ' The labels for base pay and the solidarity levy are 26 characters plus 49 spaces,
             ' ΦΟΡΟΣ is 5 plus 70, and the totals row is 68 spaces plus 7 characters.
             Graphics.FromImage(Pict0.Image).DrawString("ΑΝΑΛΥΣΗ ΜΙΣΘΟΔΟΣΊΑΣ                                                            ΑΠΟΔΟΧΈΣ    ΚΡΑΤΗΣΕΙΣ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' --------------------------------------- ΒΑΣΙΚΟΣ ΜΙΣΘΟΣ ΣΣΕ
             Ws(0) = Format(IIf(Kin.IergApod > Kin.Ksepidomata(0), Kin.IergApod, Kin.Ksepidomata(0)) / 100, "#,###,##0.00")
             Ws(0) = Space(12 - Len(Ws(0))) & Ws(0)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("ΒΑΣΙΚΟΣ ΜΙΣΘΟΣ/ΗΜΕΡΟΜΊΣΘΙΟ" & Space(49) & Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' --------------------------------------- ΕΠΙΔΟΜΑΤΑ ΣΣΕ
             I = 1
             Do Until I > 28
@@ -176,11 +197,13 @@ Partial Public Class Entypa
                     Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
                     CurrentX = 3
                     Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                    CurrentY = CurrentY + Pict0.Font.Height
                 End If
                 I += 1
             Loop
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
             '   ---------------------------------------
             '   ΕΡΓΑΣΙΑ ΜΗΝΟΣ
@@ -201,6 +224,7 @@ Partial Public Class Entypa
             Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             '   ---------------------------------------
             '    ΑΣΘΕΝΕΙΑ
             If Kin.Kaxia3 <> 0 Then
@@ -217,6 +241,7 @@ Partial Public Class Entypa
                 Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
                 CurrentX = 3
                 Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                CurrentY = CurrentY + Pict0.Font.Height
                 ' --------------------------------------- ΕΠΙΔΟΤΗΣΗ ΑΣΘΕΝΕΙΑΣ
                 Ws(0) = "ΕΠΙΔΟΤΗΣΗ ΑΣΘΕΝΕΙΑΣ                                                        "
                 Wl = Kin.Kepidoma
@@ -226,6 +251,7 @@ Partial Public Class Entypa
                 Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
                 CurrentX = 3
                 Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                CurrentY = CurrentY + Pict0.Font.Height
             End If
             '   ---------------------------------------
             '    ΠΡΟΣΑΥΞΗΣΗ ΔΩΡΟΥ
@@ -236,6 +262,7 @@ Partial Public Class Entypa
                 Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
                 CurrentX = 3
                 Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                CurrentY = CurrentY + Pict0.Font.Height
             End If
             ' ---------------------------------------
             ' ΥΠΕΡΕΡΓΑΣΙΑ/ΝΥΧΤΕΡΙΝΗ/κλπ
@@ -272,6 +299,7 @@ Partial Public Class Entypa
                     Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
                     CurrentX = 3
                     Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                    CurrentY = CurrentY + Pict0.Font.Height
                 End If
             Next
             '   ---------------------------------------
@@ -283,6 +311,7 @@ Partial Public Class Entypa
                 Ws(0) = Ws(0) & Space(25 - Len(Ws(1))) & Ws(1)
                 CurrentX = 3
                 Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                CurrentY = CurrentY + Pict0.Font.Height
             End If
             ' ---------------------------------------
             'Υπόλοιπο οικειοθελούς παροχής
@@ -292,11 +321,13 @@ Partial Public Class Entypa
             If Kin.IepidAxia(0) <> 0 Then Ws(1) = Format(Kin.KepidAxia(0) / 100, "#,###,##0.00") : Ws(0) = Ws(0) & Space(25 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
 
             '   ---------------------------------------
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             '   ΑΠΟΔΟΧΕΣ ΠΡΟΚΑΤΑΚΡΑΤΗΣΕΙΣ
             For I = 0 To 11
@@ -308,6 +339,7 @@ Partial Public Class Entypa
                     Ws(0) = Ws(0) & Space(13) & Space(12 - Len(Ws(1))) & Ws(1)
                     CurrentX = 3
                     Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                    CurrentY = CurrentY + Pict0.Font.Height
                 End If
             Next
             '   ---------------------------------------
@@ -318,14 +350,17 @@ Partial Public Class Entypa
             Ws(0) = Ws(0) & Space(13) & Space(12 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             '   ΕΙΔΙΚΗ ΕΙΣΦΟΡΑ ΑΛΛΗΛΕΓΓΥΗΣ
             Ws(0) = "ΕΙΔΙΚΗ ΕΙΣΦΟΡΑ ΑΛΛΗΛΕΓΓΥΗΣ" & Space(49)
             Ws(1) = Format(Kin.KeisfAll / 100, "#,###,##0.00")
             Ws(0) = Ws(0) & Space(13) & Space(12 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' ---------------------------------------
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
             ' ΣΥΝΟΛΑ
@@ -336,9 +371,11 @@ Partial Public Class Entypa
             Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             ' ΗΜΕΡΟΜΙΣΘΙΑ ΙΚΑ
             Ws(0) = "ΗΜΕΡΟΜΙΣΘΙΑ ΙΚΑ   " & Space(12 - Len(CStr(Kin.Kdays))) & CStr(Kin.Kdays) & Space(33) & "ΠΡΟΚΑΤΑΒΟΛΗ "
@@ -347,6 +384,7 @@ Partial Public Class Entypa
             Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' ΕΡΓΟΔΟΤΙΚΗ ΕΙΣΦΟΡΑ
             Ws(0) = "ΕΡΓΟΔΟΤΙΚΗ ΕΙΣΦΟΡΑ"
             ' Wl is reset here because it still holds the work total. The employer contribution
@@ -359,6 +397,7 @@ Partial Public Class Entypa
             Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' ΚΟΣΤΟΣ
             Ws(0) = "ΚΟΣΤΟΣ            "
             ' The cost relies on Wl still holding the employer contribution. For example, Sapod
@@ -367,59 +406,81 @@ Partial Public Class Entypa
             Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1) & Space(33)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentX = CurrentX + Graphics.FromImage(Pict0.Image).MeasureString(Ws(0), Pict0.Font).Width
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, True)
             ' ΠΛΗΡΩΤΕΟ
             Ws(0) = "   ΠΛΗΡΩΤΕΟ "
             Ws(1) = Format(Kin.Splhr / 100, "#,###,##0.00")
             Ws(0) = Ws(0) & Space(12 - Len(Ws(1))) & Ws(1)
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Pict0.Font = VB6.FontChangeBold(Pict0.Font, False)
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
             Ws(0) = "ΤΡΑΠΕΖΑ EFG EUROBANK    ΑΡ.ΛΟΓΑΡΙΑΣΜΟΥ " & Trim(RstRslt2.Fields(32).Value)
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' Ο /Η ΛΑΒΩΝ
             Ws(0) = Space(80) & "Ο/Η ΛΑΒΩΝ"
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(Ws(0), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             Graphics.FromImage(Pict0.Image).DrawLine(Pens.Black, 50, CurrentY, 14210, CurrentY)
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             ' -----------------------------------------------------------------
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("ΥΠΕΥΘΥΝΗ ΔΗΛΩΣΗ ΕΡΓΑΖΟΜΕΝΟΥ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("Δηλώνω ανεπιφύλακτα ότι κατά την ανωτέρω Μισθολογική Περίοδο πραγματοποίησα τα ως άνω Ημερομίθια   ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("και τις αντίστοιχες ώρες που αναφέρονται στο παρών εκκαθαριστικό σημείωμα - απόδειξη πληρωμής γιά   ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("κανονική εργασία, Υπερωρία, Νυχτερινή Εργασία, Κυριακές ή Εορτές και Αργίες.                        ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString(" ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("Με την παρούσα Εκκαθάριση και Απόδειξη Πληρωμής δέχομαι ότι εξοφλούνται οι αποδοχές μου γιά         ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("την παραπάνω Μισθολογική Περίοδο και ουδεμία άλλη αξίωση έχω ή διατηρώ απαίτηση εκ του λόγου αυτού  ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("κατά του εργοδότη μου. Η παρούσα της οποίας παρέλαβα όμοιο αντίγραφο αναγνώσθηκε και εφόσον         ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("υπόγραφεται από εμένα καθίσταται έγκυρος για οποιαδήποτε χρήση και ενώπιον παντός Πολιτικού,        ", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
             CurrentX = 3
             Graphics.FromImage(Pict0.Image).DrawString("Διοικητικού και Ποινικού Δικαστηρίου", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+            CurrentY = CurrentY + Pict0.Font.Height
 
         End If
 

@@ -125,6 +125,26 @@ Public Class PrintTests
             End Sub)
     End Sub
 
+    ' Custom payslip (Custom Εφαρμογές, Αποδείξεις Πληρωμών), on screen: March's slip has its rows
+    ' one under another down the page, not all drawn over each other on its top line.
+    <Fact>
+    Public Sub CustomPayslipPrintsEachRowUnderTheLast()
+        Run(Sub()
+                PayrollTests.Hire("I04", "25,00", "50,00")
+                PayrollTests.Calculate("I04", 3)
+                Scomp = "I04"
+                Dim F As Cust3 = Forms.Cust3
+                F.MdiParent = Forms.Main
+                F.Show()
+                Shown.Clear()
+                F.Button1.PerformClick()
+                Assert.Empty(Shown)
+                Dim E As Entypa = Application.OpenForms.OfType(Of Entypa)().Single()
+                Dim Page As New Bitmap(E.Pict0.Image)
+                Assert.True(Dark(Page, 100, Page.Height, 0, Page.Width) > 0, "all rows on one strip")
+            End Sub)
+    End Sub
+
     ' Αναγγελία Πρόσληψης (pages 1 and 3) and Οικοδομικά Απογραφή (page 1) of an employee, from the
     ' employee search: the company's name and its accountant's name are one word each.
     <Fact>
