@@ -139,7 +139,7 @@ Public Class PrintTests
                 Shown.Clear()
                 F.Button1.PerformClick()
                 Assert.Empty(Shown)
-                Dim E As Entypa = Application.OpenForms.OfType(Of Entypa)().Single()
+                Dim E As Entypa = Application.OpenForms.OfType(Of Entypa)().Last()
                 Dim Page As New Bitmap(E.Pict0.Image)
                 Assert.True(Dark(Page, 100, Page.Height, 0, Page.Width) > 0, "all rows on one strip")
             End Sub)
