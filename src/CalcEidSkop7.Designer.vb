@@ -209,6 +209,7 @@ Partial Class CalcEidSkop7
 		Me.Find1.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Find1.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.Find1.Image = CType(resources.GetObject("Find1.Image"), System.Drawing.Image)
+		Me.Find.SetIndex(Me.Find1, CType(1, Short))
 		Me.Find1.Location = New System.Drawing.Point(156, 25)
 		Me.Find1.Name = "Find1"
 		Me.Find1.RightToLeft = System.Windows.Forms.RightToLeft.No
@@ -237,6 +238,7 @@ Partial Class CalcEidSkop7
 		Me.Find0.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Find0.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.Find0.Image = CType(resources.GetObject("Find0.Image"), System.Drawing.Image)
+		Me.Find.SetIndex(Me.Find0, CType(0, Short))
 		Me.Find0.Location = New System.Drawing.Point(156, 4)
 		Me.Find0.Name = "Find0"
 		Me.Find0.RightToLeft = System.Windows.Forms.RightToLeft.No

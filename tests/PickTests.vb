@@ -102,6 +102,22 @@ Public Class PickTests
             End Sub)
     End Sub
 
+    ' Μισθοδοσία/Βοηθητικά, Υπολογισμός Ειδήσεων Ημερολογίου από Μισθοδοσία (CalcEidSkop6, 7): the
+    ' search picture beside a company code opens the company search.
+    <Fact>
+    Public Sub CalcEidSkopSearchPictureOpensTheCompanySearch()
+        Run(Sub()
+                ProgramMenu(456)
+                ClickOn(Forms.CalcEidSkop6.Find0)
+                Assert.True(Application.OpenForms.OfType(Of LbCompSrch)().Any())
+                Forms.LbCompSrch.Close()
+                ProgramMenu(463)
+                ClickOn(Forms.CalcEidSkop7.Find1)
+                Assert.True(Application.OpenForms.OfType(Of LbCompSrch)().Any())
+                Assert.Empty(Shown)
+            End Sub)
+    End Sub
+
     ' Εταιρείες: the search opened from the main toolbar finds a saved company.
     <Fact>
     Public Sub LbCompSrchListsASavedCompany()
