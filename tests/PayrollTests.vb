@@ -301,4 +301,49 @@ Public Class PayrollTests
                 Assert.Equal(1, CInt(Scalar("Select Count(*) From SymbRst Where Scode='Q5S1' And Setos=2022 And Smon=5")))
             End Sub)
     End Sub
+
+    ' Μισθοδοσία/Βοηθητικά/Ενημέρωση Συμβάσεων from drive C, whose Symb.Exe leaves the contracts
+    ' file in the program's folder: contract lines whose descriptions after the first are empty
+    ' (null) are taken, one as a new contract and one over a stored one.
+    <Fact>
+    Public Sub EnhmSymbTakesContractLinesWithEmptyDescriptions()
+        Directory.SetCurrentDirectory(ProgDir)
+        Directory.CreateDirectory(Path.Combine(ProgDir, "C:"))
+        File.WriteAllText(Path.Combine(ProgDir, "C:", "Symb.Exe"), "")
+        ' The extractor C:\Symb, which leaves the file made below as Symb.Mdb. Under Mono, Shell wants
+        ' it as C:/Symb and runs the file named C:\Symb, so both are made.
+        File.WriteAllText(Path.Combine(ProgDir, "C:", "Symb"), "#!/bin/sh" & vbLf & "cp SymbQ6.db Symb.Mdb" & vbLf)
+        Diagnostics.Process.Start("sh", "-c ""chmod +x C:/Symb && cp C:/Symb 'C:\Symb'""").WaitForExit()
+        File.Copy(Path.Combine(ProgDir, "Symb.mdb"), Path.Combine(ProgDir, "SymbQ6.db"), True)
+        Dim Con As New ADODB.Connection
+        Con.Open("DBQ=" & Path.Combine(ProgDir, "SymbQ6.db"))
+        Con.Execute("Drop Table Symb")
+        Con.Execute("Create Table Symb (Scode char(4),Spin char(2),Setos smallint,Smon tinyint,Sper char(70),Stype char(30),Swelberex tinyint," & String.Join(",", Enumerable.Range(1, 30).Select(Function(I) "Sepid" & I.ToString("00") & " char(39)")) & ",Sver smallint)")
+        For Each Code As String In {"Q6S1", "Q6S2"}
+            Con.Execute("Insert Into Symb (Scode,Spin,Setos,Smon,Sper,Stype,Swelberex,Sepid01,Sver) Values ('" & Code & "','01',2022,1,'ΣΥΜΒΑΣΗ " & Code & "','ΣΥΜΒΑΣΗ',0,'ΘΕΣΗ',1)")
+        Next
+        Con.Close()
+        ' The shipped Symb.mdb, which UpdateSymb deletes as Symb.Mdb where names ignore case.
+        File.Delete(Path.Combine(ProgDir, "Symb.mdb"))
+        Try
+            Run(Sub()
+                    EmployeeTests.AddRow("Symb", "Scode='Q6S1'", "Spin='01'", "Setos=2022", "Smon=1", "Sper='ΠΑΛΙΑ'")
+                    Forms.EnhmSymb.MdiParent = Forms.Main
+                    Forms.EnhmSymb.Show()
+                    Forms.EnhmSymb.Disk.SelectedItem = "C"c
+                    Forms.EnhmSymb.Tools.Items(0).PerformClick()
+                    Assert.Equal({"Η ενημέρωση έγινε με επιτυχία."}, Shown)
+                    For Each Code As String In {"Q6S1", "Q6S2"}
+                        Assert.Equal("ΣΥΜΒΑΣΗ " & Code, Trim(Scalar("Select Sper From Symb Where Scode='" & Code & "'")))
+                        Assert.Equal("", Trim(Scalar("Select Sepid02 From Symb Where Scode='" & Code & "'")))
+                    Next
+                End Sub)
+        Finally
+            Diagnostics.Process.Start("sh", "-c ""rm -f C:/Symb 'C:\Symb'""").WaitForExit()
+            File.Delete(Path.Combine(ProgDir, "SymbQ6.db"))
+            File.Delete(Path.Combine(ProgDir, "C:", "Symb.Exe"))
+            File.Delete(Path.Combine(ProgDir, "Symb.Mdb"))
+            Restore("Symb.mdb")
+        End Try
+    End Sub
 End Class
