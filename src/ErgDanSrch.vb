@@ -306,6 +306,7 @@ L0:
         If Grd.Width > ClientRectangle.Width Then
             Me.Width = Grd.Width + 20
         End If
+        For I = 0 To 13 : RecNos(I) = 0 : Next I
         ' BOF and EOF together mean there are no loans, and the grid stays blank.
         If Not (AdoRslt.BOF And AdoRslt.EOF) Then
             GetNext()

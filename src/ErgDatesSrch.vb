@@ -321,6 +321,7 @@ ActivateErr:
         ' Widens the form to fit the grid, with 20 pixels for the border.
         If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
         ' With no records only the headers are drawn.
+        For I = 0 To 13 : RecNos(I) = 0 : Next I
         If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
         Call GetNext()
     End Sub

@@ -502,6 +502,7 @@ ErrHand:
         ' Widens the form when the summed column widths exceed the client area.
         If Grd.Width > ClientRectangle.Width Then Width = Grd.Width + 20
 
+        For I = 0 To 13 : RecNos(I) = 0 : Next I
         ' Read records (if any)
         If Not AdoRslt.BOF And Not AdoRslt.EOF Then GetNext()
 

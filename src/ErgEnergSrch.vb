@@ -340,6 +340,7 @@ L0:
         ' Widens the form when the columns do not fit.
         If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
         ' An empty recordset leaves only the header row.
+        For I = 0 To 13 : RecNos(I) = 0 : Next I
         If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
         Call GetNext()
     End Sub

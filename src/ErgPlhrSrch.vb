@@ -346,6 +346,7 @@ L1:
 
         If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
 
+        For I = 0 To 13 : RecNos(I) = 0 : Next I
         If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
         GetNext()
 

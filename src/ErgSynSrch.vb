@@ -288,6 +288,7 @@ err_:
             Grd.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Grd.Width) + Grd.ColWidth(I) + Grd.GridLineWidth * VB6.TwipsPerPixelY)
         Next
         If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
+        For I = 0 To 13 : RecNos(I) = 0 : Next I
         If AdoRslt.BOF And AdoRslt.EOF Then Exit Sub
         GetNext()
     End Sub

@@ -219,6 +219,7 @@ L0:
 			Grd.FixedAlignment(I) = 0
 			Grd.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Grd.Width) + Grd.ColWidth(I) + (Grd.GridLineWidth * VB6.TwipsPerPixelY))
 		Next 
+		For I = 0 To 13 : RecNos(I) = 0 : Next I
 		If Not AdoRslt.BOF And Not AdoRslt.EOF Then GetNext()
 		Grd.Focus()
 		' The grid can be wider than the form. The scroll bar range is the overflow, and each step

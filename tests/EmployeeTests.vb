@@ -230,6 +230,29 @@ Public Class EmployeeTests
             End Sub)
     End Sub
 
+    ' The employee's dates list (ErgDatesSrch, as ErgDt's F6 opens it): its one period deleted with
+    ' Διαγραφή (F2) leaves the list empty, and Enter on its first row then opens nothing.
+    <Fact>
+    Public Sub DatesListEmptiedByADeleteOpensNothing()
+        Run(Sub()
+                AddRow("ErgDates", "Ccode='H4D1'", "Ecode='1'", "Dpros='20200101'")
+                Gcode(11) = "H4D1".PadRight(10) & "1"
+                Dim S As ErgDatesSrch = Forms.ErgDatesSrch
+                S.MdiParent = Forms.Main
+                S.Show()
+                S.Grd.Row = 1
+                Press(S, Keys.F2)
+                Forms.ErgDatesDt.SaveBut.PerformClick()
+                S.Activate()
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From ErgDates Where Ccode='H4D1'")))
+                Shown.Clear()
+                S.Grd.Row = 1
+                Press(S, Keys.Enter)
+                Assert.Empty(Shown)
+                Assert.False(Application.OpenForms.OfType(Of ErgDatesDt)().Any())
+            End Sub)
+    End Sub
+
     ' An employee changed and saved while a required field is empty: the save is refused, and
     ' closing the form afterwards still asks about the unsaved changes.
     <Fact>
