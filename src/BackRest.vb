@@ -110,8 +110,10 @@ L1:
         End If
 
         FixCtrls(False)
-        If FlSys.FileExists(My.Application.Info.DirectoryPath & "\MisAna.Mdb") Then
-            FlSys.DeleteFile(My.Application.Info.DirectoryPath & "\MisAna.Mdb", True)
+        ' The backup is copied to MisAna.Tmp, which replaces MisAna.Mdb only once it is whole, so a
+        ' backup that can't be read to its end leaves the database as it was.
+        If FlSys.FileExists(My.Application.Info.DirectoryPath & "\MisAna.Tmp") Then
+            FlSys.DeleteFile(My.Application.Info.DirectoryPath & "\MisAna.Tmp", True)
         End If
 
         RecPsn = 1
@@ -121,7 +123,7 @@ L1:
         ProgBar.Maximum = FlBts
         ' The roles are swapped from BackFile: file 1 is the target and file 2 is the backup
         ' source.
-        FileOpen(1, My.Application.Info.DirectoryPath & "\MisAna.Mdb", OpenMode.Binary, OpenAccess.Write, OpenShare.LockReadWrite)
+        FileOpen(1, My.Application.Info.DirectoryPath & "\MisAna.Tmp", OpenMode.Binary, OpenAccess.Write, OpenShare.LockReadWrite)
         FileOpen(2, Trim(Disk.SelectedItem) & ":\MisAna.Mdb", OpenMode.Binary, OpenAccess.Read, OpenShare.LockReadWrite)
 Ag01:
         FileGet(2, RetBts, RecPsn)
@@ -139,6 +141,7 @@ Ag01:
         If FlBts <> 0 Then GoTo Ag01
         FileClose(2)
         FileClose(1)
+        My.Computer.FileSystem.MoveFile(My.Application.Info.DirectoryPath & "\MisAna.Tmp", My.Application.Info.DirectoryPath & "\MisAna.Mdb", True)
         ErrMess(27, "", "", 0)
         ProgBar.Value = 0
 

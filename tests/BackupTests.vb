@@ -74,6 +74,28 @@ Public Class BackupTests
             End Sub)
     End Sub
 
+    ' A backup that can't be read (another program holds it open) is not loaded, and the
+    ' database stays as it was.
+    <Fact>
+    Public Sub KeepsTheDatabaseWhenTheBackupCannotBeRead()
+        Run(Sub()
+                Dim C As String = DriveC()
+                CompanyTests.NewCompany("B85", "ΠΡΙΝ ΤΗ ΦΟΡΤΩΣΗ")
+                InDialog(Of BackRest)(Sub() Forms.BackRest.ShowDialog(),
+                                      Sub(F)
+                                          F.Disk.SelectedItem = "C"c
+                                          F.Button1.PerformClick()
+                                          Using Held As New FileStream(Path.Combine(C, "MisAna.Mdb"), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                                              F.Button2.PerformClick()
+                                          End Using
+                                      End Sub)
+                Assert.Equal(1, MisCon.State)
+                Assert.Equal("ΠΡΙΝ ΤΗ ΦΟΡΤΩΣΗ", Trim(Scalar("Select Cepon From Company Where Ccode='B85'")))
+                Assert.Equal(3, Shown.Count)
+                Assert.Equal("H εργασία εκτελέστηκε κανονικά.", Shown(0))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub RestoresACompanyZippedToADrive()
         Run(Sub()
