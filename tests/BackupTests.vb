@@ -103,6 +103,8 @@ Public Class BackupTests
                 File.Delete(Path.Combine(C, "B81.zip"))
                 CompanyTests.NewCompany("B81", "ΦΥΛΑΞΗ Ε.Π.Ε.")
                 EmployeeTests.AddRow("Ergaz", "Ccode='B81'", "Ecode='0001'", "Eepon='ΠΑΠΑΔΟΠΟΥΛΟΣ'")
+                ' Its ΕΡΓΑΝΗ data: the contract kind (Esymb) and the code beside it (AmCode).
+                EmployeeTests.AddRow("ErgRest", "Ccode='B81'", "Ecode='0001'", "Esymb=1", "AmCode='0052'")
                 ' As ProgramMenu(502) opens it.
                 Forms.BackRestCmp.MdiParent = Forms.Main : Forms.BackRestCmp.Show()
                 Dim F As BackRestCmp = Forms.BackRestCmp
@@ -114,8 +116,11 @@ Public Class BackupTests
                 F.Button1.PerformClick()
                 Assert.True(File.Exists(Path.Combine(C, "B81.zip")))
                 MisCon.Execute("Delete From Ergaz Where Ccode='B81'")
+                MisCon.Execute("Delete From ErgRest Where Ccode='B81'")
                 F.Button2.PerformClick()
                 Assert.Equal("ΠΑΠΑΔΟΠΟΥΛΟΣ", Trim(Scalar("Select Eepon From Ergaz Where Ccode='B81' And Ecode='0001'")))
+                Assert.Equal(1, CInt(Scalar("Select Esymb From ErgRest Where Ccode='B81' And Ecode='0001'")))
+                Assert.Equal("0052", Trim(Scalar("Select AmCode From ErgRest Where Ccode='B81' And Ecode='0001'")))
                 Assert.Equal(2, Shown.Where(Function(S) S.StartsWith("Εγινε μεταφορά ")).Count())
                 Assert.Equal(3, Shown.Count)
             End Sub)
