@@ -136,7 +136,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value += 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά τμημάτων κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From Tmima", RestCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        RstRslt(0).Open("Select * From Tmima Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", RestCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt += RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -153,7 +153,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value += 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά details κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From TmimaDet", RestCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        RstRslt(0).Open("Select * From TmimaDet Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", RestCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt += RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -170,7 +170,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value += 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From Kyliom1", RestCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        RstRslt(0).Open("Select * From Kyliom1 Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", RestCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt += RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()
@@ -187,7 +187,7 @@ Partial Public Class BackRestCmp
         ProgBar.Value += 1 : System.Windows.Forms.Application.DoEvents()
         Lbl(1).Text = "Μεταφορά κυλιομένων ωραρίων...."
         Lbl(1).Refresh()
-        RstRslt(0).Open("Select * From Kyliom2", RestCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
+        RstRslt(0).Open("Select * From Kyliom2 Where Ccode='" & Replace(Trim(Ccode.Text), "'", "''") & "'", RestCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
         If RstRslt(0).RecordCount > 0 Then
             Rowcnt += RstRslt(0).RecordCount
             RstRslt(0).MoveFirst()

@@ -159,6 +159,50 @@ Public Class BackupTests
             End Sub)
     End Sub
 
+    ' A backup made while the backup still copied every company's rotating schedules holds
+    ' another company's departments, details and schedules too; loading one company brings in
+    ' its own alone.
+    <Fact>
+    Public Sub LoadsOnlyTheCompanysSchedulesFromAnOlderBackup()
+        Run(Sub()
+                Dim C As String = DriveC()
+                File.Delete(Path.Combine(C, "B86.zip"))
+                CompanyTests.NewCompany("B86", "ΚΥΛΙΟΜΕΝΑ Α.Ε.")
+                CompanyTests.NewCompany("B87", "ΑΛΛΑ ΚΥΛΙΟΜΕΝΑ Α.Ε.")
+                Forms.BackRestCmp.MdiParent = Forms.Main : Forms.BackRestCmp.Show()
+                Dim F As BackRestCmp = Forms.BackRestCmp
+                TypeInto(F, F.Ccode, "B86")
+                F.ActiveControl = F.Disk
+                F.Disk.SelectedItem = "C"
+                ' The older backup: the program's B86.Mdb, with B87's rows added, zipped again.
+                F.Button1.PerformClick()
+                Dim Older As New ADODB.Connection
+                Older.Open("DBQ=" & Path.Combine(ProgDir, "B86.Mdb"))
+                For Each Table As String In {"Tmima", "TmimaDet", "Kyliom1", "Kyliom2"}
+                    Dim Rs As New ADODB.Recordset
+                    Rs.Open("Select * From " & Table & " Where 1=0", Older, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+                    Dim Vals As New List(Of String)
+                    For I As Integer = 0 To Rs.Fields.Count - 1
+                        Vals.Add(If(I = 0, "'B87'", If(Rs.Fields(I).Type = ADODB.DataTypeEnum.adChar Or Rs.Fields(I).Type = ADODB.DataTypeEnum.adVarWChar, "'01'", "1")))
+                    Next
+                    Rs.Close()
+                    Older.Execute("Insert Into " & Table & " Values (" & String.Join(",", Vals) & ")")
+                Next
+                Older.Close()
+                File.Delete(Path.Combine(C, "B86.zip"))
+                Using Zip As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(Path.Combine(ProgDir, "7za"), "a C:/B86.zip B86.Mdb") With {.WorkingDirectory = ProgDir, .UseShellExecute = False, .RedirectStandardOutput = True})
+                    Zip.StandardOutput.ReadToEnd()
+                    Zip.WaitForExit()
+                End Using
+                F.Button2.PerformClick()
+                For Each Table As String In {"Tmima", "TmimaDet", "Kyliom1", "Kyliom2"}
+                    Assert.Equal(0, CInt(Scalar("Select Count(*) From " & Table & " Where Ccode='B87'")))
+                Next
+                Assert.Equal(2, Shown.Where(Function(S) S.StartsWith("Εγινε μεταφορά ")).Count())
+                Assert.Equal(3, Shown.Count)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub LeavesTheProgramConnected()
         Run(Sub()
