@@ -102,7 +102,9 @@ Public Class BackupTests
                 Dim C As String = DriveC()
                 File.Delete(Path.Combine(C, "B81.zip"))
                 CompanyTests.NewCompany("B81", "ΦΥΛΑΞΗ Ε.Π.Ε.")
-                EmployeeTests.AddRow("Ergaz", "Ccode='B81'", "Ecode='0001'", "Eepon='ΠΑΠΑΔΟΠΟΥΛΟΣ'")
+                ' An address and a department named with an apostrophe, as Γ' and Β' are written.
+                EmployeeTests.AddRow("Ergaz", "Ccode='B81'", "Ecode='0001'", "Eepon='ΠΑΠΑΔΟΠΟΥΛΟΣ'", "Eodos='Γ'' ΣΕΠΤΕΜΒΡΙΟΥ'")
+                EmployeeTests.AddRow("Tmima", "Ccode='B81'", "TmCod='02'", "TmPer='ΒΑΡΔΙΑ Β'''")
                 ' Its ΕΡΓΑΝΗ data: the contract kind (Esymb) and the code beside it (AmCode).
                 EmployeeTests.AddRow("ErgRest", "Ccode='B81'", "Ecode='0001'", "Esymb=1", "AmCode='0052'")
                 ' As ProgramMenu(502) opens it.
@@ -117,8 +119,11 @@ Public Class BackupTests
                 Assert.True(File.Exists(Path.Combine(C, "B81.zip")))
                 MisCon.Execute("Delete From Ergaz Where Ccode='B81'")
                 MisCon.Execute("Delete From ErgRest Where Ccode='B81'")
+                MisCon.Execute("Delete From Tmima Where Ccode='B81'")
                 F.Button2.PerformClick()
                 Assert.Equal("ΠΑΠΑΔΟΠΟΥΛΟΣ", Trim(Scalar("Select Eepon From Ergaz Where Ccode='B81' And Ecode='0001'")))
+                Assert.Equal("Γ' ΣΕΠΤΕΜΒΡΙΟΥ", Trim(Scalar("Select Eodos From Ergaz Where Ccode='B81' And Ecode='0001'")))
+                Assert.Equal("ΒΑΡΔΙΑ Β'", Trim(Scalar("Select TmPer From Tmima Where Ccode='B81' And TmCod='02'")))
                 Assert.Equal(1, CInt(Scalar("Select Esymb From ErgRest Where Ccode='B81' And Ecode='0001'")))
                 Assert.Equal("0052", Trim(Scalar("Select AmCode From ErgRest Where Ccode='B81' And Ecode='0001'")))
                 Assert.Equal(2, Shown.Where(Function(S) S.StartsWith("Εγινε μεταφορά ")).Count())
