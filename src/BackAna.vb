@@ -163,7 +163,7 @@ Texo:
             If hFile Then InternetCloseHandle(hFile)
             Exit Sub
         End If
-        hSession = InternetConnect(hInternet, "203.0.113.10", 21, "<ftp-user>", "<ftp-password>", 1, 0, 0)
+        hSession = InternetConnect(hInternet, "203.0.113.10", 21, System.Configuration.ConfigurationManager.AppSettings("FtpUser"), System.Configuration.ConfigurationManager.AppSettings("FtpPassword"), 1, 0, 0)
         If hSession = 0 Then
             ErrorOut(Err.LastDllError)
             GoTo CloseIntStr
