@@ -11,18 +11,22 @@ Partial Public Class ErgRest
 	'ΔΕΝ ΜΠΟΡΟΎΝ ΝΑ ΑΛΛΑΞΟΥΝ ΚΩΔΙΚΟΊ ΓΙΑ ΤΟ ΙΔΙΟ ΆΤΟΜΟ
 	
     ''' <summary>
-    ''' Builds a command on MisCon for the lookups below. The typed codes are passed as parameters,
-    ''' not joined into the SQL text.
+    ''' Builds a command on MisCon for the lookups below and for SaveBut's saves. The typed values
+    ''' are passed as parameters, not joined into the SQL text: strings as text, numbers as numbers.
     ''' </summary>
-    Private Function LookupCmd(ByVal Sql As String, ByVal ParamArray Values() As String) As ADODB.Command
+    Private Function LookupCmd(ByVal Sql As String, ByVal ParamArray Values() As Object) As ADODB.Command
         Dim Cmd As New ADODB.Command
         Cmd.ActiveConnection = MisCon
         Cmd.CommandText = Sql
-        For Each V As String In Values
+        For Each V As Object In Values
             ' Values bind to the ? markers by position, so the order of the arguments must match
             ' the SQL. Each parameter's size is the value's length but never below 1, so an empty
             ' string still gets a positive size.
-            Cmd.Parameters.Append(Cmd.CreateParameter(, DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(V)), V))
+            If TypeOf V Is String Then
+                Cmd.Parameters.Append(Cmd.CreateParameter(, DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(V)), V))
+            Else
+                Cmd.Parameters.Append(Cmd.CreateParameter(, DataTypeEnum.adDouble, ParameterDirectionEnum.adParamInput, , V))
+            End If
         Next
         Return Cmd
     End Function

@@ -3,26 +3,6 @@ Option Explicit On
 Partial Public Class ErgRest
 		Inherits System.Windows.Forms.Form
 	
-    ''' <summary>
-    ''' A command on MisCon for the saves below. The values bind to the ? marks in order, as
-    ''' parameters rather than joined into the SQL text: strings as text, numbers as numbers.
-    ''' </summary>
-    Private Function SaveCmd(ByVal Sql As String, ByVal ParamArray Values() As Object) As ADODB.Command
-        Dim Cmd As New ADODB.Command
-        Cmd.ActiveConnection = MisCon
-        Cmd.CommandText = Sql
-        Cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        For Each V As Object In Values
-            If TypeOf V Is String Then
-                ' ADO refuses a zero size, so an empty string still gets a size of 1.
-                Cmd.Parameters.Append(Cmd.CreateParameter(, ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(V)), V))
-            Else
-                Cmd.Parameters.Append(Cmd.CreateParameter(, ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , V))
-            End If
-        Next
-        Return Cmd
-    End Function
-
     Private Sub SaveBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveBut.Click
         Dim Flags As String
         Dim Flags1 As String
@@ -70,14 +50,14 @@ Partial Public Class ErgRest
         Flags1 = CStr(Epopt.SelectedIndex) & CStr(Psifiaki.CheckState) & CStr(Kart.CheckState)
 
         If Ergasia = 1 Then
-            SaveCmd("Insert Into ErgRest (Ccode,Ecode,AmKae,Ekat,Ebathmos,Ebic,Esymb,AmCode) " & "Values(?,?,'','','','',0,'')", Trim(ErgDt.Ccode.Text), Trim(ErgDt.Ecode.Text)).Execute()
+            LookupCmd("Insert Into ErgRest (Ccode,Ecode,AmKae,Ekat,Ebathmos,Ebic,Esymb,AmCode) " & "Values(?,?,'','','','',0,'')", Trim(ErgDt.Ccode.Text), Trim(ErgDt.Ecode.Text)).Execute()
         End If
 
-        SaveCmd("Update ErgRest Set Eflags=?,EekdArxi=?,EekdDat=?,ElhxhDat=?,EadDiamNumEgr=?,EadDiamDatEgr=?,EadVisaNum=?,EadVisaApo=?,EadVisaEos=?,EanergNum=?,Efax=?,Eemail=?,EantKat=?,EantKatApo=?,EantKatEos=?,EantKatHour=?,EantKatEtos=?,Eallo=?,EadDiamNum=?,EadDiamDat=?,Especial=?,PerCode=?,KalCode=?,DimCode=?,KoinCode=?,Yphk=?,Nation=?,OaedCode=?,Xen1=?,Xen2=?,ProgCode=?,PerCodeAlli=?,KalCodeAlli=?,DimCodeAlli=?,KoinCodeAlli=?,FlNameAn=?,FlNameAp=?,FlNameTr=?,FlNameNe=?,EidCode=?,EantCode=? Where Ccode=? And Ecode=?", Flags, EekdArxi.Text, Mid(EekdDat.Text, 1, 2) & Mid(EekdDat.Text, 4, 2) & Mid(EekdDat.Text, 7, 4), Mid(ElhxhDat.Text, 1, 2) & Mid(ElhxhDat.Text, 4, 2) & Mid(ElhxhDat.Text, 7, 4), EadDiamNumEgr.Text, Mid(EadDiamDatEgr.Text, 1, 2) & Mid(EadDiamDatEgr.Text, 4, 2) & Mid(EadDiamDatEgr.Text, 7, 4), EadVisaNum.Text, Mid(EadVisaApo.Text, 1, 2) & Mid(EadVisaApo.Text, 4, 2) & Mid(EadVisaApo.Text, 7, 4), Mid(EadVisaEos.Text, 1, 2) & Mid(EadVisaEos.Text, 4, 2) & Mid(EadVisaEos.Text, 7, 4), EanergNum.Text, Efax.Text, Eemail.Text, EantKat.Text, Mid(EantKatApo.Text, 1, 2) & Mid(EantKatApo.Text, 4, 2) & Mid(EantKatApo.Text, 7, 4), Mid(EantKatEos.Text, 1, 2) & Mid(EantKatEos.Text, 4, 2) & Mid(EantKatEos.Text, 7, 4), CDbl(EantKatHour.Text), Val(EantKatEtos.Text), Eallo.Text, EadDiamNum.Text, Mid(EadDiamDat.Text, 1, 2) & Mid(EadDiamDat.Text, 4, 2) & Mid(EadDiamDat.Text, 7, 4), Especial.SelectedIndex, PerCode.Text, KalCode.Text, DimCode.Text, KoinCode.Text, YphkCode.Text, NationCode.Text, OaedCode.Text, XenhCode(0).Text, XenhCode(1).Text, ProgCode.Text, PerCodeAlli.Text, KalCodeAlli.Text, DimCodeAlli.Text, KoinCodeAlli.Text, Efile(0).Text, Efile(1).Text, Efile(2).Text, Efile(3).Text, EidCode.Text, EantCode.Text, Trim(ErgDt.Ccode.Text), Trim(ErgDt.Ecode.Text)).Execute()
+        LookupCmd("Update ErgRest Set Eflags=?,EekdArxi=?,EekdDat=?,ElhxhDat=?,EadDiamNumEgr=?,EadDiamDatEgr=?,EadVisaNum=?,EadVisaApo=?,EadVisaEos=?,EanergNum=?,Efax=?,Eemail=?,EantKat=?,EantKatApo=?,EantKatEos=?,EantKatHour=?,EantKatEtos=?,Eallo=?,EadDiamNum=?,EadDiamDat=?,Especial=?,PerCode=?,KalCode=?,DimCode=?,KoinCode=?,Yphk=?,Nation=?,OaedCode=?,Xen1=?,Xen2=?,ProgCode=?,PerCodeAlli=?,KalCodeAlli=?,DimCodeAlli=?,KoinCodeAlli=?,FlNameAn=?,FlNameAp=?,FlNameTr=?,FlNameNe=?,EidCode=?,EantCode=? Where Ccode=? And Ecode=?", Flags, EekdArxi.Text, Mid(EekdDat.Text, 1, 2) & Mid(EekdDat.Text, 4, 2) & Mid(EekdDat.Text, 7, 4), Mid(ElhxhDat.Text, 1, 2) & Mid(ElhxhDat.Text, 4, 2) & Mid(ElhxhDat.Text, 7, 4), EadDiamNumEgr.Text, Mid(EadDiamDatEgr.Text, 1, 2) & Mid(EadDiamDatEgr.Text, 4, 2) & Mid(EadDiamDatEgr.Text, 7, 4), EadVisaNum.Text, Mid(EadVisaApo.Text, 1, 2) & Mid(EadVisaApo.Text, 4, 2) & Mid(EadVisaApo.Text, 7, 4), Mid(EadVisaEos.Text, 1, 2) & Mid(EadVisaEos.Text, 4, 2) & Mid(EadVisaEos.Text, 7, 4), EanergNum.Text, Efax.Text, Eemail.Text, EantKat.Text, Mid(EantKatApo.Text, 1, 2) & Mid(EantKatApo.Text, 4, 2) & Mid(EantKatApo.Text, 7, 4), Mid(EantKatEos.Text, 1, 2) & Mid(EantKatEos.Text, 4, 2) & Mid(EantKatEos.Text, 7, 4), CDbl(EantKatHour.Text), Val(EantKatEtos.Text), Eallo.Text, EadDiamNum.Text, Mid(EadDiamDat.Text, 1, 2) & Mid(EadDiamDat.Text, 4, 2) & Mid(EadDiamDat.Text, 7, 4), Especial.SelectedIndex, PerCode.Text, KalCode.Text, DimCode.Text, KoinCode.Text, YphkCode.Text, NationCode.Text, OaedCode.Text, XenhCode(0).Text, XenhCode(1).Text, ProgCode.Text, PerCodeAlli.Text, KalCodeAlli.Text, DimCodeAlli.Text, KoinCodeAlli.Text, Efile(0).Text, Efile(1).Text, Efile(2).Text, Efile(3).Text, EidCode.Text, EantCode.Text, Trim(ErgDt.Ccode.Text), Trim(ErgDt.Ecode.Text)).Execute()
 
         Flags = CStr(ThForKat.SelectedIndex) & CStr(ThVoucher.CheckState) & "0" & CStr(ThEkpKat.SelectedIndex) & CStr(ThProgEkp.SelectedIndex) & CStr(ThErgKat1.SelectedIndex) & CStr(ThErgKat2.SelectedIndex)
 
-        SaveCmd("Update ErgRest Set ThCodProg=?,ThCodForea=?,Thflags=?,ThKayas=?,ThantikEkp=?,ThHmlIxIEkp=?,ThMhnAnerg=?,Thepon=?,ThAfm=?,ThOdos=?,ThTk=?,Ththlef=?,ThEmail=?,ThOres=?,ThOres1=?,ThDays=?,ThStart=?,ThEnd=?,ThIka=?,EtopErg=?,PrXora=?,PrSxOnom=?,PrSxoli=?,PrTmhma=?,PrEggr=?,Enflags=?,EprosTm=?,EsymbOr=? Where Ccode=? And Ecode=?", ThCodProg.Text, ThCodForea.Text, Flags, ThKayas.Text, ThAntikEkp.Text, Mid(ThLixiEkp.Text, 1, 2) & Mid(ThLixiEkp.Text, 4, 2) & Mid(ThLixiEkp.Text, 7, 4), Val(ThMhnAnerg.Text), ThEpon.Text, ThAfm.Text, ThOdos.Text, ThTk.Text, ThThlef.Text, ThEmail.Text, Val(ThOres(0).Text), Val(ThOres(1).Text), Val(ThDays.Text), Mid(ThStart.Text, 1, 2) & Mid(ThStart.Text, 4, 2) & Mid(ThStart.Text, 7, 4), Mid(ThEnd.Text, 1, 2) & Mid(ThEnd.Text, 4, 2) & Mid(ThEnd.Text, 7, 4), ThIka.Text, EtopErg.Text, PrXora.Text, PrSxOnom.Text, PrSxoli.Text, PrTmhma.Text, PrEggr.Text, Flags1, Val(EprosTm.Text), Val(EsymbOr.Text), Trim(ErgDt.Ccode.Text), Trim(ErgDt.Ecode.Text)).Execute()
+        LookupCmd("Update ErgRest Set ThCodProg=?,ThCodForea=?,Thflags=?,ThKayas=?,ThantikEkp=?,ThHmlIxIEkp=?,ThMhnAnerg=?,Thepon=?,ThAfm=?,ThOdos=?,ThTk=?,Ththlef=?,ThEmail=?,ThOres=?,ThOres1=?,ThDays=?,ThStart=?,ThEnd=?,ThIka=?,EtopErg=?,PrXora=?,PrSxOnom=?,PrSxoli=?,PrTmhma=?,PrEggr=?,Enflags=?,EprosTm=?,EsymbOr=? Where Ccode=? And Ecode=?", ThCodProg.Text, ThCodForea.Text, Flags, ThKayas.Text, ThAntikEkp.Text, Mid(ThLixiEkp.Text, 1, 2) & Mid(ThLixiEkp.Text, 4, 2) & Mid(ThLixiEkp.Text, 7, 4), Val(ThMhnAnerg.Text), ThEpon.Text, ThAfm.Text, ThOdos.Text, ThTk.Text, ThThlef.Text, ThEmail.Text, Val(ThOres(0).Text), Val(ThOres(1).Text), Val(ThDays.Text), Mid(ThStart.Text, 1, 2) & Mid(ThStart.Text, 4, 2) & Mid(ThStart.Text, 7, 4), Mid(ThEnd.Text, 1, 2) & Mid(ThEnd.Text, 4, 2) & Mid(ThEnd.Text, 7, 4), ThIka.Text, EtopErg.Text, PrXora.Text, PrSxOnom.Text, PrSxoli.Text, PrTmhma.Text, PrEggr.Text, Flags1, Val(EprosTm.Text), Val(EsymbOr.Text), Trim(ErgDt.Ccode.Text), Trim(ErgDt.Ecode.Text)).Execute()
 
 
         On Error GoTo 0
