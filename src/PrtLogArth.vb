@@ -660,10 +660,10 @@ Public Class PrtLogArth
 
             Case 0, 1, 2
 
-                ' Inside this Case the index is 0 to 2, so this comparison is never true here.
-                ToFile = (Button.Owner.Items.IndexOf(Button) = 3)
-                ' The warning below appears only for toolbar item 2.
-                EnhmEso = (Button.Owner.Items.IndexOf(Button) = 2)
+                ' Item 2 (Αρχείο) writes the file, item 1 (Ενημέρωση Εσόδων-Εξόδων) posts the entry.
+                ToFile = (Button.Owner.Items.IndexOf(Button) = 2)
+                ' The warning below appears only for toolbar item 1.
+                EnhmEso = (Button.Owner.Items.IndexOf(Button) = 1)
 
                 If EnhmEso Then
                     If MsgBox("Οι λογαριασμοί ΠΡΕΠΕΙ να υπάρχουν ήδη στο εσωτερικό λογιστικό σχέδιο της εταιρείας " & "των εσόδων-εξόδων.Συνέχεια;", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "ΠΡΟΣΟΧΗ") = MsgBoxResult.No Then Exit Sub

@@ -82,6 +82,26 @@ Public Class PrintTests
             End Sub)
     End Sub
 
+    ' Λογιστικό Άρθρο of March without cost centres, its Αρχείο button: the company's entry is
+    ' written to the file named, not posted to the income-expenses books.
+    <Fact>
+    Public Sub AccountingEntryFileButtonWritesTheFile()
+        Run(Sub()
+                PayrollTests.Hire("I06", "25,00", "50,00")
+                PayrollTests.Calculate("I06", 3)
+                ProgramMenu(224)
+                Dim F As PrtLogArth = Forms.PrtLogArth
+                TypeInto(F, F.Ccode(0), "I06")
+                TypeInto(F, F.Ccode(1), "I06")
+                F.PerCost.CheckState = CheckState.Unchecked
+                Dim Written As String = StatementTests.SaveAs("LogI06")
+                Shown.Clear()
+                F.Button3.PerformClick()
+                Assert.Equal({"Η εγγραφή του αρχείου ολοκληρώθηκε."}, Shown)
+                Assert.True(New FileInfo(Written).Length > 0)
+            End Sub)
+    End Sub
+
     ''' <summary>Pixels of Page between rows Top and Bottom, columns Left and Right, darker than half.</summary>
     Private Shared Function Dark(ByVal Page As Bitmap, ByVal Top As Integer, ByVal Bottom As Integer, ByVal Left As Integer, ByVal Right As Integer) As Integer
         Dim Count As Integer = 0
