@@ -64,8 +64,9 @@ Partial Public Class Lbprint
                 Case System.Windows.Forms.Keys.Up
                     eventArgs.Handled = True
                     ' Saves the marked line so the mark can be put back when no record line lies
-                    ' above it.
+                    ' above it. With no line marked (a click in the top margin) there is none to move.
                     s = MarkLin
+                    If MarkLin = -1 Then Exit Select
                     If MarkLin <> -1 And MarkLin > 0 Then
                         CurrentX = 23
                         CurrentY = MarkLin * PictChrHei + 37
@@ -173,6 +174,7 @@ Partial Public Class Lbprint
                     Else
                         Vert.Value = 0
                     End If
+                    If MarkLin = -1 Then Exit Select
                     If MarkLin <> -1 And MarkLin > 0 Then
                         CurrentX = 23
                         CurrentY = MarkLin * PictChrHei + 37
@@ -205,6 +207,7 @@ Partial Public Class Lbprint
                     Else
                         Vert.Value = 1 + Vert.Maximum - Vert.LargeChange
                     End If
+                    If MarkLin = -1 Then Exit Select
                     If MarkLin > 0 Then
                         CurrentX = 23
                         CurrentY = MarkLin * PictChrHei + 37

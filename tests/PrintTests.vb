@@ -76,6 +76,11 @@ Public Class PrintTests
                     Dim Row As Color = Page.GetPixel(24, Rules(2) + 3)
                     Assert.True(Row.GetBrightness() > 0.8, "row colour " & Row.ToString())
                     Assert.True(Ink(Page, Row, Rules(2) + 1, Rules(3) - 1, 23, W - 24) > 0, "no text on the line")
+                    ' A click in the top margin leaves no line marked; then Up, Ctrl+Up and Ctrl+Down.
+                    Raise(F.Pict, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 100, 10, 0))
+                    For Each Key As Keys In {Keys.Up, Keys.Control Or Keys.Up, Keys.Control Or Keys.Down}
+                        Press(F, Key)
+                    Next
                 Finally
                     MainClWid = Area(0) : MainClHei = Area(1)
                 End Try
