@@ -22,7 +22,7 @@ Public Class HelpEdit
     End Sub
     Private Sub SelColor()
         On Error GoTo L0
-        ComDlgColor.ShowDialog()
+        If ComDlgColor.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then GoTo L0
         Rhelp.SelectionColor = ComDlgColor.Color
         KeimChng = True
 L0:
@@ -31,9 +31,9 @@ L0:
     End Sub
     Private Sub SelFont()
         ' Any error skips the remaining font changes, is shown, and still returns focus to the
-        ' editor.
+        ' editor. Cancel changes nothing.
         On Error GoTo L0
-        ComDlgFont.ShowDialog()
+        If ComDlgFont.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Rhelp.Focus() : Exit Sub
         Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeName(Rhelp.SelectionFont, ComDlgFont.Font.Name)
         Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeBold(Rhelp.SelectionFont, ComDlgFont.Font.Bold)
         Rhelp.SelectionFont = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeSize(Rhelp.SelectionFont, ComDlgFont.Font.SizeInPoints)

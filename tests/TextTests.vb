@@ -3,7 +3,8 @@
 ''' employees on the screen (KeimPrt's Οθόνη, KeimScr) and to files (Αρχείο Pdf), and a letter
 ''' saved and opened again; a query saved as rich text in the same form, opened again and run;
 ''' an employee's notes (Σχόλια) saved with the employee and shown again; the list of
-''' templates (KeimenaSrch) paged on after its printout.
+''' templates (KeimenaSrch) paged on after its printout; the help editor's (HelpEdit) colour and
+''' font dialogs cancelled.
 ''' </summary>
 Public Class TextTests
     Const Letter As String = "Η εταιρεία @19 βεβαιώνει ότι ο/η @31 @32 (κωδ. @30)"
@@ -144,6 +145,25 @@ Public Class TextTests
                 Assert.Equal(Query, F.Rsql.Text.TrimEnd(vbLf))
                 F.Button3.PerformClick()
                 Assert.Equal({"ΓΕΩΡΓΙΟΥ"}, CType(Preview("PrtLines"), String()).Where(Function(L) L <> "").Select(Function(L) L.Split(" "c)(0)))
+            End Sub)
+    End Sub
+
+    ' The help editor (HelpEdit): Χρώματα and Γραμματοσειρές cancelled leave the selection as it was,
+    ' though the dialogs still hold the red and the bold font chosen before.
+    <Fact>
+    Public Sub CancelledColourAndFontLeaveTheHelpText()
+        Run(Sub()
+                Dim F As HelpEdit = Forms.HelpEdit
+                F.MdiParent = Forms.Main : F.Show()
+                F.Rhelp.Text = Letter
+                F.ComDlgColor.Color = Drawing.Color.Red
+                F.ComDlgFont.Font = New Drawing.Font(F.Rhelp.Font, Drawing.FontStyle.Bold)
+                F.Rhelp.Select(2, 8)
+                Dim Before As Integer = F.Rhelp.SelectionColor.ToArgb()
+                F.Button7.PerformClick()
+                Assert.Equal(Before, F.Rhelp.SelectionColor.ToArgb())
+                F.Button3.PerformClick()
+                Assert.False(BoldAt(F.Rhelp, 2))
             End Sub)
     End Sub
 
