@@ -64,7 +64,7 @@ Partial Public Class Main
             ToolbarColor = "#171c30"
             MenuColor = "#0e1224"
         End If
-        If Param.Colors(7) = ColorTranslator.ToOle(ColorTranslator.FromHtml("#010a1b")) Then
+        If Param.Colors(7) = ColorTranslator.ToOle(ColorTranslator.FromHtml("#010a1a")) Then
             ThemeNumber = 12
             ToolbarColor = "#010a1b"
             MenuColor = "#01112b"

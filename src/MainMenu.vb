@@ -102,7 +102,8 @@ Partial Public Class Main
             MenuColor = "#0e1224"
         End If
         If ThemeNumber = 12 Then
-            Param.Colors(7) = ColorTranslator.ToOle(ColorTranslator.FromHtml("#010a1b"))
+            ' One step from theme 16's #010a1b, the same to the eye, so GetTheme tells the two apart.
+            Param.Colors(7) = ColorTranslator.ToOle(ColorTranslator.FromHtml("#010a1a"))
             ToolbarColor = "#010a1b"
             MenuColor = "#01112b"
         End If

@@ -50,6 +50,26 @@ Public Class MenuTests
             End Sub)
     End Sub
 
+    ' Εξατομίκευση › Safety (theme 12) and › Quantum (16), each the theme the next start (GetTheme)
+    ' reads back from the background colour saved.
+    <Fact>
+    Public Sub EachDarkThemeIsTheOneTheNextStartRestores()
+        Run(Sub()
+                Dim Was As Integer = Param.Colors(7)
+                Try
+                    For Each Item As ToolStripMenuItem In {Forms.Main.Mn1012, Forms.Main.Mn1016}
+                        Item.PerformClick()
+                        ThemeNumber = 0
+                        GetType(Main).GetMethod("GetTheme", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.Main, Nothing)
+                        Assert.Equal(CInt(Mid(Item.Name, 5, 2)), CInt(ThemeNumber))
+                    Next
+                Finally
+                    Param.Colors(7) = Was
+                    Restore("Param.Bt")
+                End Try
+            End Sub)
+    End Sub
+
     ' Βοηθητικές › Γενικές Εργασίες › Δημιουργία Μπάρας Εργασίας, then Κύριες Εργασίες › Ταμεία and
     ' › Υποκαταστήματα ΙΚΑ, and Δημιουργία Μπάρας Εργασίας again.
     Private Shared Function MakeBar() As ToolStrip
