@@ -92,22 +92,22 @@ Public Class InterMyLog
 					' otherwise. Slot 1 always gets the Cika pair.
 					If PopSelected <> 12 Then
 						If PopSelected = 13 Or PopSelected = 1 Then
-							Tcode(0) = Trim(CStr(Rslt.Fields(4).Value))
-							Tpass(0) = Trim(CStr(Rslt.Fields(5).Value))
+							Tcode(0) = Trim(Rslt.Fields(4).Value & "")
+							Tpass(0) = Trim(Rslt.Fields(5).Value & "")
 						Else
 							Tcode(0) = Trim(CStr(Rslt.Fields(0).Value))
 							Tpass(0) = Trim(CStr(Rslt.Fields(1).Value))
 						End If
 					Else
-						Tcode(0) = Trim(CStr(Rslt.Fields(7).Value))
-						Tpass(0) = Trim(CStr(Rslt.Fields(8).Value))
+						Tcode(0) = Trim(Rslt.Fields(7).Value & "")
+						Tpass(0) = Trim(Rslt.Fields(8).Value & "")
 					End If
 					Tcode(1) = Trim(CStr(Rslt.Fields(2).Value))
 					Tpass(1) = Trim(CStr(Rslt.Fields(3).Value))
 					' Val of the second character of Lmemo is used, so a non-digit gives 0.
 					CodYeka = Val(Mid(CStr(Rslt.Fields(6).Value), 2, 1))
+					Camka = Trim(Rslt.Fields(9).Value & "")
 				End If
-				Camka = Trim(CStr(Rslt.Fields(9).Value))
 				Rslt.Close()
 			Else
 				' For 15, only slot 1 is filled, and slot 0 stays empty.

@@ -131,4 +131,22 @@ Public Class SendTests
                 Assert.Equal("", User.GetType().GetField("Value", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(User))
             End Sub)
     End Sub
+
+    ' Internet Login › Υ.Ε.Κ.Α. for a company that has no CompRest row (no ΑΜΚΑ or other users
+    ' of its own): the login window goes on to the site.
+    <Fact>
+    Public Sub LogsInForACompanyWithNoRestRow()
+        Run(Sub()
+                EmployeeTests.AddRow("Company", "Ccode='H2L'", "Cepon='ΥΕΚΑ Α.Ε.'", "CikaCode='ΧΡΗΣΤΗΣ'", "CikaPass='ΚΛΕΙΔΙ'")
+                Scomp = "H2L"
+                PopSelected = 2
+                Dim Url As String = ""
+                AnswerForm = Function(D As Form)
+                                 If TypeOf D Is InterMyLog Then Url = CType(D, InterMyLog).WebView0.Url
+                                 Return False
+                             End Function
+                Forms.InterMyLog.ShowDialog()
+                Assert.Equal("https://eservices.yeka.gr", Url)
+            End Sub)
+    End Sub
 End Class
