@@ -388,17 +388,17 @@ L0:
             Select Case Index
                 Case 0
                     'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.Fields(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                    If Strings.Left(UCase(AdoRslt.Fields(0).Value), Len(SrchTxt.Text)) >= UCase(SrchTxt.Text) Then
+                    If Strings.Left(UCase(AdoRslt.Fields(1).Value), Len(SrchTxt.Text)) >= UCase(SrchTxt.Text) Then
                         GoTo Process
                     End If
                 Case 1
                     'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.Fields(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                    If Strings.Left(UCase(AdoRslt.Fields(1).Value), Len(SrchTxt.Text)) >= UCase(SrchTxt.Text) Then
+                    If Strings.Left(UCase(AdoRslt.Fields(2).Value), Len(SrchTxt.Text)) >= UCase(SrchTxt.Text) Then
                         GoTo Process
                     End If
             End Select
             'UPGRADE_WARNING: Couldn't resolve default property of object AdoRslt.Fields(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-            If Strings.Left(UCase(AdoRslt.Fields(Index).Value), Len(SrchTxt.Text)) >= UCase(SrchTxt.Text) Then Exit Do
+            If Strings.Left(UCase(AdoRslt.Fields(Index + 1).Value), Len(SrchTxt.Text)) >= UCase(SrchTxt.Text) Then Exit Do
             AdoRslt.MoveNext()
         Loop Until AdoRslt.EOF
 Process:

@@ -275,4 +275,29 @@ Public Class PickTests
                 Assert.Equal("", F.Epepi(1).Text)
             End Sub)
     End Sub
+
+    ' Κυλιόμενα Ωράρια › Τμήματα Εταιρείας: a department typed into the search box by its
+    ' description, then by its code, starts the page.
+    <Fact>
+    Public Sub TmimaSrchFindsADepartmentByDescriptionAndByCode()
+        Run(Sub()
+                EmployeeTests.AddRow("Company", "Ccode='H2T'", "Cepon='ΤΜΗΜΑΤΑ Α.Ε.'")
+                EmployeeTests.AddRow("Tmima", "Ccode='H2T'", "TmCod='01'", "TmPer='ΑΠΟΘΗΚΗ'")
+                EmployeeTests.AddRow("Tmima", "Ccode='H2T'", "TmCod='02'", "TmPer='ΚΟΥΖΙΝΑ'")
+                EmployeeTests.AddRow("Tmima", "Ccode='H2T'", "TmCod='03'", "TmPer='ΤΑΜΕΙΟ'")
+                Scomp = "H2T"
+                Forms.TmimaSrch.MdiParent = Forms.Main : Forms.TmimaSrch.Show()
+                Dim S As TmimaSrch = Forms.TmimaSrch
+                Application.DoEvents()
+                S.SrchTxt.Text = "ΚΟΥ"
+                Raise(S.SrchTxt, "OnKeyUp", New KeyEventArgs(Keys.Y))
+                S.Grd.Row = 1 : S.Grd.Col = 1
+                Assert.Equal("02", Trim(S.Grd.Text))
+                S.IdxComp.SelectedIndex = 0
+                S.SrchTxt.Text = "03"
+                Raise(S.SrchTxt, "OnKeyUp", New KeyEventArgs(Keys.D3))
+                S.Grd.Row = 1 : S.Grd.Col = 1
+                Assert.Equal("03", Trim(S.Grd.Text))
+            End Sub)
+    End Sub
 End Class
