@@ -116,9 +116,8 @@ Public Class YpoxrDt
 			' the tax number, matching the 10 and 14 MaxLength of Ccode and Yafm.
 			AdoRslt.Open("Select * From Ypoxr Where Ccode='" & SqlTxt(Trim(Mid(Gcode(43), 1, 10))) & "' And Yafm='" & SqlTxt(Mid(Gcode(43), 1 + 10, 14)) & "'", MisCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
 			If AdoRslt.RecordCount > 0 Then
-				' For modes 4 and 5 the record must still exist, or the form closes, but none of
-				' its fields are copied into the form.
-				If Ergasia(31) <> 4 And Ergasia(31) <> 5 Then
+				' Modes 4 and 5 copy the record's fields into the form, all but the tax number, which
+				' is part of the key and is typed anew for the copy.
 					If Ergasia(31) <> 4 And Ergasia(31) <> 5 Then
 						Yafm.Text = Trim(AdoRslt.Fields(1).Value)
 					End If
@@ -147,7 +146,6 @@ Public Class YpoxrDt
 					Next 
 					Yxora.SelectedIndex = AdoRslt.Fields(19).Value
 					Yfmy.Text = Format(AdoRslt.Fields(21).Value / 100, "###,##0.00")
-				End If
 			Else 
 				ErrMess(8, "", "", 0)
 				' Close is deferred until the load handler returns.

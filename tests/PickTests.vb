@@ -300,4 +300,23 @@ Public Class PickTests
                 Assert.Equal("03", Trim(S.Grd.Text))
             End Sub)
     End Sub
+
+    ' Μερίσματα › Διαχείριση Υπόχρεων: a shareholder copied (the search's Αντιγραφή, Ιδια Εταιρεία)
+    ' and saved under a new tax number keeps the name and amounts of the one copied.
+    <Fact>
+    Public Sub YpoxrDtCopiesTheShareholderTheSearchCopies()
+        Run(Sub()
+                CompanyTests.NewCompany("H2Y", "ΜΕΡΙΣΜΑΤΑ Β.Ε.")
+                EmployeeTests.AddRow("Ypoxr", "Ccode='H2Y'", "Yafm='123456783'", "Yepon='ΜΕΤΟΧΟΣ'", "Yposo=100000")
+                Scomp = "H2Y"
+                Ergasia(31) = 4 : Gcode(43) = "H2Y       123456783"
+                Forms.YpoxrDt.MdiParent = Forms.Main : Forms.YpoxrDt.Show()
+                Dim F As YpoxrDt = Forms.YpoxrDt
+                Assert.Equal("ΜΕΤΟΧΟΣ", F.Yepon.Text)
+                TypeInto(F, F.Yafm, "111111114")
+                F.SaveBut.PerformClick()
+                Assert.Empty(Shown)
+                Assert.Equal(100000, CInt(Scalar("Select Yposo From Ypoxr Where Ccode='H2Y' And Yafm='111111114'")))
+            End Sub)
+    End Sub
 End Class
