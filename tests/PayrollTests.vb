@@ -346,4 +346,24 @@ Public Class PayrollTests
             Restore("Symb.mdb")
         End Try
     End Sub
+
+    ' Ταμεία › Ιστορικό (TamIstDt), Εισαγωγή: F10 saves from inside a contribution box typed with a third
+    ' decimal, which is stored in cents, rounded as the box rounds it once left.
+    <Fact>
+    Public Sub TamIstDtSavesAnAmountTypedWithAThirdDecimal()
+        Run(Sub()
+                Ergasia(10) = 1
+                Gcode(10) = "Q7T"
+                Dim F As TamIstDt = Forms.TamIstDt
+                F.Show()
+                TypeInto(F, F.Ietos, "1996")
+                TypeInto(F, F.Imonth, "1")
+                F.ActiveControl = F.Ieisf(0)
+                F.Ieisf(0).Text = "12,345"
+                Press(F, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.Equal(1234, CInt(Scalar("Select Ieisf1 From TamIst Where Icode='Q7T' And Ietos=1996")))
+                MisCon.Execute("Delete From TamIst Where Icode='Q7T'")
+            End Sub)
+    End Sub
 End Class
