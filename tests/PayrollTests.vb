@@ -366,4 +366,23 @@ Public Class PayrollTests
                 MisCon.Execute("Delete From TamIst Where Icode='Q7T'")
             End Sub)
     End Sub
+
+    ' Βοηθητικές/Γενικές Παράμετροι (ParamDt), Εισαγωγή: F10 saves from inside a scale box typed with a
+    ' third decimal, which is stored in cents, rounded as the box rounds it once left.
+    <Fact>
+    Public Sub ParamDtSavesAnAmountTypedWithAThirdDecimal()
+        Run(Sub()
+                Ergasia(12) = 1
+                Dim F As ParamDt = Forms.ParamDt
+                F.MdiParent = Forms.Main
+                F.Show()
+                TypeInto(F, F.Etos, "2033")
+                F.ActiveControl = F.Klash(0)
+                F.Klash(0).Text = "12,345"
+                Press(F, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.Equal(1234, CInt(Scalar("Select Klash01 From Params Where Etos=2033")))
+                MisCon.Execute("Delete From Params Where Etos=2033")
+            End Sub)
+    End Sub
 End Class
