@@ -2,7 +2,8 @@
 ''' Back up and restore: the whole database to a drive (BackRest), one company zipped to a
 ''' drive (BackRestCmp) and the vendor backup (BackAna), opened as the menus and the toolbar open
 ''' them. Drive C is the folder C: in the program's folder, started from there as the README says.
-''' Also the obligations calendar, whose rows are found again with Rtrim(Hetos).
+''' Also the obligations calendar, whose rows are found again with Rtrim(Hetos), and the move of
+''' the database to a SQL Server (RdbmsObj).
 ''' </summary>
 Public Class BackupTests
     ''' <summary>Makes drive C as the README says; the path of its folder.</summary>
@@ -279,6 +280,40 @@ Public Class BackupTests
                     Assert.Equal(0, CInt(Scalar("Select Count(*) From Hmerol Where Hdate='0320'")))
                 Next
                 Assert.Empty(Shown)
+            End Sub)
+    End Sub
+
+    ' SQL Server with no MisAna yet: the new database that RdbmsObj builds is filled from the
+    ' Access file (here the shipped one, as what other tests leave is not the job's), with a company
+    ' whose name holds an apostrophe.
+    <Fact>
+    Public Sub MovesACompanyWithAnApostropheToTheServer()
+        Run(Sub()
+                Dim Live As ADODB.Connection = MisCon
+                Dim Db As String = Path.Combine(ProgDir, "MisAna.Mdb")
+                Dim Server As String = Path.Combine(ProgDir, "B89Server.db")
+                Live.Close()
+                File.Copy(Db, Db & ".B89", True)
+                Restore("MisAna.Mdb")
+                Live.Open()
+                Try
+                    CompanyTests.NewCompany("B89", "Γ' ΣΕΠΤΕΜΒΡΙΟΥ Ο.Ε.")
+                    File.Create(Server).Close()
+                    MisCon = New ADODB.Connection
+                    MisCon.Open("driver={SQL Server};server=.;database=B89Server;")
+                    ' What its ShowDialog runs, once the form is up.
+                    GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.RdbmsObj, {EventArgs.Empty})
+                    Assert.Empty(Shown)
+                    Assert.Equal("Γ' ΣΕΠΤΕΜΒΡΙΟΥ Ο.Ε.", Trim(Scalar("Select Cepon From Company Where Ccode='B89'")))
+                Finally
+                    If MisCon IsNot Live Then MisCon.Close()
+                    MisCon = Live
+                    Live.Close()
+                    File.Copy(Db & ".B89", Db, True)
+                    File.Delete(Db & ".B89")
+                    File.Delete(Server)
+                    Live.Open()
+                End Try
             End Sub)
     End Sub
 End Class
