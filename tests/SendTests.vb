@@ -145,7 +145,12 @@ Public Class SendTests
                                  If TypeOf D Is InterMyLog Then Url = CType(D, InterMyLog).WebView0.Url
                                  Return False
                              End Function
-                Forms.InterMyLog.ShowDialog()
+                Try
+                    Forms.InterMyLog.ShowDialog()
+                Finally
+                    ' Other jobs read every company with its CompRest row.
+                    MisCon.Execute("Delete From Company Where Ccode='H2L'")
+                End Try
                 Assert.Equal("https://eservices.yeka.gr", Url)
             End Sub)
     End Sub
