@@ -577,11 +577,11 @@ Partial Module LbCalcMis
                     (Kin.Kapod <> 1 And Kin.Kapod <> 2 And Kin.Kapod <> 3 And
                      Kin.Kapod <> 10 And Kin.Kapod <> 11)) Then
                             If Anadr = False Then
-                                Kin.KergazAx(I, 0) = RoundNum(Wmere * (Kin.Kposost(I, 0) / 1000000), 0)
-                                Kin.KergodAx(I, 0) = RoundNum(Wmere * (Kin.Kposost(I, 1) / 1000000), 0)
+                                Kin.KergazAx(I, 0) += RoundNum(Wmere * (Kin.Kposost(I, 0) / 1000000), 0)
+                                Kin.KergodAx(I, 0) += RoundNum(Wmere * (Kin.Kposost(I, 1) / 1000000), 0)
                             Else
-                                Kin.KergazAx(I, 0) = RoundNum(Wmere * (Kin.Kposost(I, 2) / 1000000), 0)
-                                Kin.KergodAx(I, 0) = RoundNum(Wmere * (Kin.Kposost(I, 3) / 1000000), 0)
+                                Kin.KergazAx(I, 0) += RoundNum(Wmere * (Kin.Kposost(I, 2) / 1000000), 0)
+                                Kin.KergodAx(I, 0) += RoundNum(Wmere * (Kin.Kposost(I, 3) / 1000000), 0)
                             End If
                         End If
                     End If

@@ -385,4 +385,30 @@ Public Class PayrollTests
                 MisCon.Execute("Delete From Params Where Etos=2033")
             End Sub)
     End Sub
+
+    ' Recalculation of March (Νέες Εγγραφές unchecked) for an employee of a fund computed on the net
+    ' pay (Tcalc 1), whose analysis row holds 5,00 of the employee's share: the 5,00 stays in the total.
+    <Fact>
+    Public Sub RecalculationKeepsTheAnalysisShareOfANetPayFund()
+        Run(Sub()
+                EmployeeTests.AddRow("Tam", "Tcode='Q7N1'", "Tper='ΣΥΝΔΡΟΜΗ'", "Ttameio='Q7N1'", "TallKin=1", "Tcalc=1")
+                EmployeeTests.AddRow("TamIst", "Icode='Q7N1'", "Ietos=2022", "Imonth=1", "Iposost1=10000")
+                Hire("Q7N", "25,00", "50,00")
+                MisCon.Execute("Update Ergaz Set EtamCod='Q7N1' Where Ccode='Q7N'")
+                Calculate("Q7N", 3)
+                Dim Share As Integer = CInt(Kins("Q7N", "KergazAx11"))
+                Assert.NotEqual(0, Share)
+                EmployeeTests.AddRow("KinsAna", "Ccode='Q7N'", "Ecode='1'", "Aetos=2022", "Amonth=3", "Yetos=2022", "Ymonth=3", "YergazAx1=500")
+                Dim Y As YpolMis = Forms.YpolMis
+                Y.Show()
+                Y.NewEgg.CheckState = CheckState.Unchecked
+                TypeInto(Y, Y.Ccode(0), "Q7N")
+                TypeInto(Y, Y.Ccode(1), "Q7N")
+                TypeInto(Y, Y.Etos, "2022")
+                TypeInto(Y, Y.Mon, "3")
+                Y.Button1.PerformClick()
+                Y.Close()
+                Assert.Equal(Share + 500, CInt(Kins("Q7N", "KergazAx11")))
+            End Sub)
+    End Sub
 End Class
