@@ -496,6 +496,7 @@ Public Class PrtBibAd
         LoadDtComp(Ccode(0).Text, Val(Etos.Text))    'Φορτωνει τα ορια του τρεχοντος ΛΧ 
         OneFnd = False
         ShowMess = True
+        AllOk = True
         ' Only employees with movements of types 0, 3, 4, 6, 7 or 9 in the selected year take
         ' part.
         Dim sqlquer As String = "Select Ypo.Ypar,Ypo.OaedCode,Ypo.SepeCode,Ypo.YkadEfor,Ypo.KoinCode,CergOrg,CkadEfor,Yafm,CikaCode,CikaPass,Eamk,EariMhtr,Eepon,Eonoma+Eonoma1,Eafm,Ecode,Ycode,Company.Lmemo From (Ergaz Inner Join Company On Ergaz.Ccode=Company.Ccode) Inner Join Ypo On Ergaz.Ccode=Ypo.Ccode And Ergaz.Eypo=Ypo.Ycode " &
@@ -606,8 +607,6 @@ ErrClose:
         PrintLine(1, "<f_afm_proswpoy>" & Strings.Left(Rslt.Fields(7).Value, 9) & "</f_afm_proswpoy>")
         ' Aa numbers the persons within one branch block.
         Aa = 0
-        ' AllOk is reset for every branch block.
-        AllOk = True
         PrintLine(1, "<Ergazomenoi>")
         ' Rows are ordered by branch and then by tax number, so the rows of one person are
         ' adjacent and each branch forms one YearHolidayEA block.

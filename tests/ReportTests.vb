@@ -8,7 +8,8 @@
 ''' ΥΕΚΑ deadlines (CheckYEKA) with the search key pressed in the date, and the earnings statement
 ''' (PrtKatApod) over a period across the year end, the detailed ΠΥΣΔΕ declaration (QuanetiaApd),
 ''' a report definition (RepYpDt) entered under a code already saved, and the yearly analysis
-''' (PrtYearAnal) printed twice for a year without payroll.
+''' (PrtYearAnal) printed twice for a year without payroll, and the leave file (PrtBibAd) of a
+''' company with two branches.
 ''' </summary>
 Public Class ReportTests
     ''' <summary>A company saved through the company form with employee 1, as the reports below read them.</summary>
@@ -323,6 +324,31 @@ Public Class ReportTests
                 ' Only Lbprint's own message 10 (see NoneUnhandled), no error of the report.
                 Assert.All(Shown, Sub(M) Assert.Equal("To αρχείο δεν υπάρχει.", M))
                 Assert.Contains(Report("PrtLines"), Function(L) L.Contains("ΑΝΑΛΥΤΙΚΗ ΚΑΤΑΣΤΑΣΗ ΑΠΟΔΟΧΩΝ"))
+            End Sub)
+    End Sub
+
+    ' Βεβαίωσης Αποδοχών (PrtBibAd), Δημιουργία Αρχείου of 2022 for a company of two branches: the
+    ' employee of the first has no leave or leave allowance, the one of the second has both; the
+    ' warning before the upload screen is shown.
+    <Fact>
+    Public Sub LeaveFileWarnsOfAnEarlierBranchsEmployeeWithoutLeave()
+        Run(Sub()
+                StatementTests.Hire("V4B")
+                MisCon.Execute("Update Company Set CkadEfor='50.00',Yafm='123456783' Where Ccode='V4B'")
+                MisCon.Execute("Update Ergaz Set Eypo='0002' Where Ccode='V4B' And Ecode='2'")
+                EmployeeTests.AddRow("Ypo", "Ccode='V4B'", "Ycode='0002'")
+                MisCon.Execute("Update Ypo Set Ypar=Ycode,SepeCode='0100',YkadEfor='50.00',KoinCode='0101' Where Ccode='V4B'")
+                For Each K As String() In {({"1", "1", "0", "0", "0"}), ({"2", "1", "0", "0", "0"}), ({"2", "6", "3", "0", "10000"}), ({"2", "12", "4", "5000", "20000"})}
+                    EmployeeTests.AddRow("Kins", "Ccode='V4B'", "Ecode='" & K(0) & "'", "Ketos=2022", "Kmonth=" & K(1), "Kapod=" & K(2), "Khmeres=" & K(3), "Kmisthos=" & K(4))
+                    EmployeeTests.AddRow("KinsIst", "Ccode='V4B'", "Ecode='" & K(0) & "'", "Ietos=2022", "Imonth=" & K(1), "Iapod=" & K(2), "IergMonth=10")
+                Next
+                Scomp = "V4B"
+                ProgramMenu(246)
+                FileTests.Answer("", 1)
+                Shown.Clear()
+                Forms.PrtBibAd.Tools.Items(1).PerformClick()
+                NoneUnhandled()
+                Assert.Contains(Shown, Function(M) M.StartsWith("Δεν έχουν ΟΛΟΙ οι εργαζόμενοι στοιχεία αδειών"))
             End Sub)
     End Sub
 End Class
