@@ -391,6 +391,7 @@ Errexec:
                     CalcKin.Iorario = Kin.Iorario
                     CalcKin.Iplhres = Kin.Iplhres
                     CalcKin.Ifull = Kin.Ifull
+                    CalcKin.Iweek = Kin.Iweek
                     LoadKinOrario(CalcKin, True)
                 End If
                 CalcKin.Iekath = 3

@@ -4,7 +4,8 @@
 ''' the employee's own forms (ErgDatesDt, ErgApodDt). Also FixOria, which turns the form's company
 ''' range into the bounds of its query, and CalcDays, which works out the days of a bonus or leave record.
 ''' Also the payroll update from the ΔΕΗ day sheets (QuanetiaEnhm), and the copy of a contract's
-''' lines to another month (SymbAnal).
+''' lines to another month (SymbAnal), and the April 2020 recalculation for suspended employees
+''' (CalcEidSkop4).
 ''' </summary>
 Public Class PayrollTests
     ''' <summary>
@@ -409,6 +410,40 @@ Public Class PayrollTests
                 Y.Button1.PerformClick()
                 Y.Close()
                 Assert.Equal(Share + 500, CInt(Kins("Q7N", "KergazAx11")))
+            End Sub)
+    End Sub
+
+    ' Υπολογισμός Ειδήσεων Ημερολογίου από Μισθοδοσία of April 2020 (CalcEidSkop4) for an employee
+    ' paid January to April and suspended from the 10th, whose Easter bonus was stored with another
+    ' schedule and week (3): the bonus is recalculated with that schedule and that week.
+    <Fact>
+    Public Sub SuspensionRecalculatesTheBonusOnItsOwnWeek()
+        Run(Sub()
+                Hire("Q8E", "25,00", "50,00")
+                MisCon.Execute("Update ErgDates Set Dpros='20200101' Where Ccode='Q8E'")
+                MisCon.Execute("Update ErgIst Set Ietos=2020 Where Ccode='Q8E'")
+                EmployeeTests.AddRow("ErgEnerg", "Ccode='Q8E'", "Ecode='1'", "Dapenerg='20200410'", "Denerg='20200430'")
+                ' Regular pay of months 1 to 4 (the tens), then April's Easter bonus (kind 1).
+                For Each Kind As Integer In {10, 20, 30, 40, 41}
+                    Dim Y As YpolMis = Forms.YpolMis
+                    Y.Show()
+                    TypeInto(Y, Y.Ccode(0), "Q8E")
+                    TypeInto(Y, Y.Ccode(1), "Q8E")
+                    TypeInto(Y, Y.Etos, "2020")
+                    TypeInto(Y, Y.Mon, CStr(Kind \ 10))
+                    Y.Apod.SelectedIndex = Kind Mod 10
+                    Y.Button1.PerformClick()
+                    Y.Close()
+                Next
+                EmployeeTests.AddRow("Orario", "Ocode='Q8O'", "Oper='ΕΞΑΗΜΕΡΟ'", "Oores='" & String.Concat(Enumerable.Repeat("09:0015:40", 6)) & "'")
+                MisCon.Execute("Update KinsIst Set Iorario='Q8O',Iweek=3 Where Ccode='Q8E' And Iapod=1")
+                Scomp = "Q8E"
+                ProgramMenu(454)
+                Dim F As CalcEidSkop4 = Forms.CalcEidSkop4
+                TypeInto(F, F.Ccode(0), "Q8E")
+                TypeInto(F, F.Ccode(1), "Q8E")
+                F.UpdBut.PerformClick()
+                Assert.Equal(3, CInt(Scalar("Select Iweek From KinsIst Where Ccode='Q8E' And Ietos=2020 And Imonth=4 And Iapod=10")))
             End Sub)
     End Sub
 End Class
