@@ -357,7 +357,7 @@ ErrHnd:
                     ' KinErg2 takes the stored schedule when it differs, so the schedule does not
                     ' add to the difference.
                     If KinErg2.Iorario <> Kin.Iorario Then
-                        KinErg2.Iorario = Kin.Iorario : KinErg2.Iplhres = Kin.Iplhres : KinErg2.Ifull = Kin.Ifull
+                        KinErg2.Iorario = Kin.Iorario : KinErg2.Iplhres = Kin.Iplhres : KinErg2.Ifull = Kin.Ifull : KinErg2.Iweek = Kin.Iweek
                         Call LoadKinOrario(KinErg2, True)
                     End If
 
@@ -377,10 +377,10 @@ ErrHnd:
                 If Trim(KinErg2.Iapenerg) <> "" Or Trim(KinErg2.Ienerg) <> "" Then
                     ' With no stored movement, the schedule comes from the KinsIst row with Iapod
                     ' 0 or 6, if there is one.
-                    Rslt2.Open("Select Iorario,Iplhres,Ifull From KinsIst Where Ccode='" & Rslt1.Fields(0).Value & "' And Ecode='" & Rslt1.Fields(1).Value & "' And Ietos=2020 And Imonth=3 And Iapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
+                    Rslt2.Open("Select Iorario,Iplhres,Ifull,Iweek From KinsIst Where Ccode='" & Rslt1.Fields(0).Value & "' And Ecode='" & Rslt1.Fields(1).Value & "' And Ietos=2020 And Imonth=3 And Iapod In (0,6)", MisCon, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockReadOnly)
                     If Rslt2.RecordCount > 0 Then
                         If KinErg2.Iorario <> Trim(Rslt2.Fields(0).Value) Then
-                            KinErg2.Iorario = Rslt2.Fields(0).Value : KinErg2.Iplhres = Rslt2.Fields(1).Value : KinErg2.Ifull = Rslt2.Fields(2).Value
+                            KinErg2.Iorario = Rslt2.Fields(0).Value : KinErg2.Iplhres = Rslt2.Fields(1).Value : KinErg2.Ifull = Rslt2.Fields(2).Value : KinErg2.Iweek = Rslt2.Fields(3).Value
                             Call LoadKinOrario(KinErg2, True)
                         End If
                     End If
@@ -409,7 +409,7 @@ ErrHnd:
                 Call LoadKinErg(KinErg2, Rslt1, True, False, True, False, False)
                 LoadEnergDates(KinErg2.Ccode, KinErg2.Ecode, 2020, 4, KinErg2.Iapenerg, KinErg2.Ienerg, True, KinErg2.Iepan)
                 If KinErg2.Iorario <> Kin.Iorario Then
-                    KinErg2.Iorario = Kin.Iorario : KinErg2.Iplhres = Kin.Iplhres : KinErg2.Ifull = Kin.Ifull
+                    KinErg2.Iorario = Kin.Iorario : KinErg2.Iplhres = Kin.Iplhres : KinErg2.Ifull = Kin.Ifull : KinErg2.Iweek = Kin.Iweek
                     Call LoadKinOrario(KinErg2, True)
                 End If
                 KinErg2.Iekath = 3

@@ -413,11 +413,12 @@ Public Class PayrollTests
             End Sub)
     End Sub
 
-    ' Υπολογισμός Ειδήσεων Ημερολογίου από Μισθοδοσία of April 2020 (CalcEidSkop4) for an employee
-    ' paid January to April and suspended from the 10th, whose Easter bonus was stored with another
-    ' schedule and week (3): the bonus is recalculated with that schedule and that week.
+    ' Υπολογισμός Ειδήσεων Ημερολογίου από Μισθοδοσία of March 2020 (CalcEidSkop3) and April 2020
+    ' (CalcEidSkop4) for an employee paid January to April and suspended from 20 March and from 10
+    ' April, whose March pay (20 days) and Easter bonus were stored with another schedule and week (3):
+    ' each is recalculated with that schedule and that week.
     <Fact>
-    Public Sub SuspensionRecalculatesTheBonusOnItsOwnWeek()
+    Public Sub SuspensionRecalculatesOnTheStoredWeek()
         Run(Sub()
                 Hire("Q8E", "25,00", "50,00")
                 MisCon.Execute("Update ErgDates Set Dpros='20200101' Where Ccode='Q8E'")
@@ -436,8 +437,15 @@ Public Class PayrollTests
                     Y.Close()
                 Next
                 EmployeeTests.AddRow("Orario", "Ocode='Q8O'", "Oper='ΕΞΑΗΜΕΡΟ'", "Oores='" & String.Concat(Enumerable.Repeat("09:0015:40", 6)) & "'")
-                MisCon.Execute("Update KinsIst Set Iorario='Q8O',Iweek=3 Where Ccode='Q8E' And Iapod=1")
+                MisCon.Execute("Update KinsIst Set Iorario='Q8O',Iweek=3 Where Ccode='Q8E' And (Imonth=3 Or Iapod=1)")
+                MisCon.Execute("Update Kins Set Khmeres=20000 Where Ccode='Q8E' And Kmonth=3")
+                EmployeeTests.AddRow("ErgEnerg", "Ccode='Q8E'", "Ecode='1'", "Dapenerg='20200320'", "Denerg='20200331'")
                 Scomp = "Q8E"
+                ProgramMenu(453)
+                TypeInto(Forms.CalcEidSkop3, Forms.CalcEidSkop3.Ccode(0), "Q8E")
+                TypeInto(Forms.CalcEidSkop3, Forms.CalcEidSkop3.Ccode(1), "Q8E")
+                Forms.CalcEidSkop3.UpdBut.PerformClick()
+                Assert.Equal(3, CInt(Scalar("Select Iweek From KinsIst Where Ccode='Q8E' And Ietos=2020 And Imonth=3 And Iapod=9")))
                 ProgramMenu(454)
                 Dim F As CalcEidSkop4 = Forms.CalcEidSkop4
                 TypeInto(F, F.Ccode(0), "Q8E")
