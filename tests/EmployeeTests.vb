@@ -274,4 +274,24 @@ Public Class EmployeeTests
                 Assert.Contains("Πιθανόν έγιναν αλλαγές στην εγγραφή.Θέλετε να κλείσετε την εργασία;", Shown)
             End Sub)
     End Sub
+
+    ' Νέος εργαζόμενος (ErgDt): F10 saves from inside an amount box typed with a third decimal
+    ' (tax reduction, ΦΜΥ tab), which is stored in cents, rounded as the box rounds it once left.
+    <Fact>
+    Public Sub SavesAnAmountTypedWithAThirdDecimal()
+        Run(Sub()
+                CompanyTests.NewCompany("H6E1", "ΕΡΓΟΔΟΤΗΣ H6")
+                AddReferences("H6E1")
+                Scomp = "H6E1"
+                Dim F As ErgDt = OpenEmployee(1)
+                TypeEmployee(F, "1", "ΔΕΚΑΔΙΚΟΣ")
+                F.ActiveControl = F.EyperTekm
+                F.EyperTekm.Text = "12,345"
+                Shown.Clear()
+                Press(F, Keys.F10)
+                Assert.DoesNotContain("Η εγγραφή υπάρχει ήδη.", Shown)
+                Assert.True(F.IsDisposed)
+                Assert.Equal(1234, CInt(Scalar("Select EyperTekm From Ergaz Where Ccode='H6E1' And Ecode='1'")))
+            End Sub)
+    End Sub
 End Class
