@@ -167,12 +167,12 @@ L1:
                 Else
                     ' The amount text is multiplied with implicit conversion under the current
                     ' culture, so "0,00" parses only where comma is the decimal separator.
-                    MisCon.Execute("Insert Into ErgPlhr (Ccode,Ecode,Petos,Pplhr,PproPlhr,Pmon) " & "Values (" & "'" & SqlTxt(Trim(Mid(Gcode(11), 1, 10))) & "'," & "'" & SqlTxt(Trim(Mid(Gcode(11), 11, 10))) & "'," & Val(Detos.Text) & "," & Dplhr.Text * 100 & "," & DproPlhr.Text * 100 & "," & Val(Trim(Dmon.Text)) & ")", , CommandTypeEnum.adCmdText)
+                    MisCon.Execute("Insert Into ErgPlhr (Ccode,Ecode,Petos,Pplhr,PproPlhr,Pmon) " & "Values (" & "'" & SqlTxt(Trim(Mid(Gcode(11), 1, 10))) & "'," & "'" & SqlTxt(Trim(Mid(Gcode(11), 11, 10))) & "'," & Val(Detos.Text) & "," & CLng(Dplhr.Text * 100) & "," & CLng(DproPlhr.Text * 100) & "," & Val(Trim(Dmon.Text)) & ")", , CommandTypeEnum.adCmdText)
                 End If
                 AdoRslt.Close()
             Case 2
                 ' Only the two amounts change. The key stays as loaded.
-                MisCon.Execute("Update ErgPlhr Set " & "Pplhr=" & Dplhr.Text * 100 & "," & "PproPlhr=" & DproPlhr.Text * 100 & " Where " & "Ccode='" & SqlTxt(Mid(Gcode(27), 1, 10)) & "' And " & "Ecode='" & SqlTxt(Trim(Mid(Gcode(27), 11, 10))) & "' And " & "Petos=" & Val(Trim(Mid(Gcode(27), 21, 4))) & " And Pmon=" & Val(Trim(Mid(Gcode(27), 25, 2))), , CommandTypeEnum.adCmdText)
+                MisCon.Execute("Update ErgPlhr Set " & "Pplhr=" & CLng(Dplhr.Text * 100) & "," & "PproPlhr=" & CLng(DproPlhr.Text * 100) & " Where " & "Ccode='" & SqlTxt(Mid(Gcode(27), 1, 10)) & "' And " & "Ecode='" & SqlTxt(Trim(Mid(Gcode(27), 11, 10))) & "' And " & "Petos=" & Val(Trim(Mid(Gcode(27), 21, 4))) & " And Pmon=" & Val(Trim(Mid(Gcode(27), 25, 2))), , CommandTypeEnum.adCmdText)
             Case 3
                 MisCon.Execute("Delete From ErgPlhr " & "Where " & "Ccode='" & SqlTxt(Trim(Mid(Gcode(27), 1, 10))) & "' And " & "Ecode='" & SqlTxt(Trim(Mid(Gcode(27), 11, 10))) & "' And " & "Petos=" & Val(Mid(Gcode(27), 21, 4)) & " And Pmon=" & Val(Trim(Mid(Gcode(27), 25, 2))), , CommandTypeEnum.adCmdText)
         End Select

@@ -294,4 +294,36 @@ Public Class EmployeeTests
                 Assert.Equal(1234, CInt(Scalar("Select EyperTekm From Ergaz Where Ccode='H6E1' And Ecode='1'")))
             End Sub)
     End Sub
+
+    ' The employee's loans (ErgDanDt) and payables (ErgPlhrDt), Εισαγωγή: F10 saves from inside the
+    ' amount box typed with a third decimal, stored in cents as the box rounds it once left.
+    <Fact>
+    Public Sub LoanAndPayableSaveAnAmountTypedWithAThirdDecimal()
+        Run(Sub()
+                Gcode(11) = "H6D".PadRight(10) & "1"
+                Ergasia(15) = 1
+                Dim D As ErgDanDt = Forms.ErgDanDt
+                D.MdiParent = Forms.Main
+                D.Show()
+                TypeInto(D, D.DstEt, "2022")
+                TypeInto(D, D.DstMon, "1")
+                TypeInto(D, D.DendEt, "2022")
+                TypeInto(D, D.DendMon, "12")
+                TypeInto(D, D.Ddosh, "100")
+                D.ActiveControl = D.Dposo
+                D.Dposo.Text = "1200,004"
+                Press(D, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.Equal(120000, CInt(Scalar("Select Dposo From ErgDan Where Ccode='H6D' And Ecode='1'")))
+                Ergasia(27) = 1
+                Dim P As ErgPlhrDt = Forms.ErgPlhrDt
+                P.MdiParent = Forms.Main
+                P.Show()
+                P.ActiveControl = P.Dplhr
+                P.Dplhr.Text = "1234,567"
+                Press(P, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.Equal(123457, CInt(Scalar("Select Pplhr From ErgPlhr Where Ccode='H6D' And Ecode='1'")))
+            End Sub)
+    End Sub
 End Class
