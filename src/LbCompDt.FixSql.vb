@@ -112,7 +112,7 @@ Partial Public Class LbCompDt
                       Val(ClockEtos.Text) & "," & Val(ClockMon.Text) & "," &
                        YesNo(5).SelectedIndex & "," & YesNo(6).SelectedIndex & ",'" & SqlText(Aloga) & "','" & SqlText(CapoKeim.Text) & "','" & SqlText(Clogo.Text) & "'," &
                       Val(ClogoWid.Text) & "," & Val(ClogoHei.Text) & ",'" & SqlText(ClogTrap(0).Text) & "'," & Cmon.CheckState & ",'" & SqlText(Cmemo.Text) &
-                       "','" & SqlText(Tkepek.Text) & "','" & SqlText(TsayCode.Text) & "','" & SqlText(TsayPass.Text) & "'," & Val(CorMhn.Text) & "," & Val(CorEtos.Text) & ",'" & SqlText(Ctrap.Text) & "','" & SqlText(Mipok) & "','" & SqlText(Mesw) & "','" & SqlText(Trim(CergOrg.Text)) & "','" & SqlText(Trim(Ikepek.Text)) & "','" & SqlText(IIf(Lbprog.Ergasia(0) = 1, Trim(Cfile.Text), "")) & "','" & SqlText(Street) & "'," & Thour.Text * 10 & "," & Ihour.Text * 10 & ",'" & SqlText(Trim(Cemail.Text)) & "','" & SqlText(Trim(Ctpte.Text)) & "'," & Cadia20.CheckState & ",'" & Mapok & "')"
+                       "','" & SqlText(Tkepek.Text) & "','" & SqlText(TsayCode.Text) & "','" & SqlText(TsayPass.Text) & "'," & Val(CorMhn.Text) & "," & Val(CorEtos.Text) & ",'" & SqlText(Ctrap.Text) & "','" & SqlText(Mipok) & "','" & SqlText(Mesw) & "','" & SqlText(Trim(CergOrg.Text)) & "','" & SqlText(Trim(Ikepek.Text)) & "','" & SqlText(IIf(Lbprog.Ergasia(0) = 1, Trim(Cfile.Text), "")) & "','" & SqlText(Street) & "'," & CLng(Thour.Text * 10) & "," & CLng(Ihour.Text * 10) & ",'" & SqlText(Trim(Cemail.Text)) & "','" & SqlText(Trim(Ctpte.Text)) & "'," & Cadia20.CheckState & ",'" & Mapok & "')"
 
             Case 2
                 ' This uses the same field encodings as the insert. Ccode is only matched in the
@@ -194,8 +194,8 @@ Partial Public Class LbCompDt
                 ",Ikepek='" & SqlText(Ikepek.Text) & "'" &
                 ",Cfile='" & SqlText(Cfile.Text) & "'" &
                 ",Ckrypt='" & SqlText(Street) & "'" &
-                ",Thour=" & Thour.Text * 10 &
-                ",Ihour=" & Ihour.Text * 10 &
+                ",Thour=" & CLng(Thour.Text * 10) &
+                ",Ihour=" & CLng(Ihour.Text * 10) &
                 ",Cemail='" & SqlText(Cemail.Text) & "'" &
                 ",Ctpte='" & SqlText(Ctpte.Text) & "'" &
                 ",Cadia20=" & Cadia20.CheckState &

@@ -326,4 +326,34 @@ Public Class EmployeeTests
                 Assert.Equal(123457, CInt(Scalar("Select Pplhr From ErgPlhr Where Ccode='H6D' And Ecode='1'")))
             End Sub)
     End Sub
+
+    ' The employer's company form (LbCompDt) and shareholder form (YpoxrDt), Εισαγωγή: F10 saves from
+    ' inside the weekly hours box typed with a second decimal and from an amount box typed with a
+    ' third, stored in tenths and cents as the boxes round them once left.
+    <Fact>
+    Public Sub CompanyAndShareholderSaveANumberTypedWithAnExtraDecimal()
+        Run(Sub()
+                Dim C As LbCompDt = CompanyTests.OpenCompany(1)
+                TypeInto(C, C.Ccode, "H6C")
+                TypeInto(C, C.Cepon, "ΩΡΑΡΙΟ H6")
+                TypeInto(C, C.CafmTayf, "099999999")
+                C.ActiveControl = C.Thour
+                C.Thour.Text = "37,56"
+                Press(C, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.Equal(376, CInt(Scalar("Select Thour From Company Where Ccode='H6C'")))
+                Scomp = "H6C"
+                Ergasia(31) = 1
+                Dim Y As YpoxrDt = Forms.YpoxrDt
+                Y.MdiParent = Forms.Main
+                Y.Show()
+                TypeInto(Y, Y.Yafm, "123456783")
+                TypeInto(Y, Y.Yepon, "ΜΕΤΟΧΟΣ H6")
+                Y.ActiveControl = Y.Yposo(0)
+                Y.Yposo(0).Text = "1234,567"
+                Press(Y, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.Equal(123457, CInt(Scalar("Select Yposo From Ypoxr Where Ccode='H6C'")))
+            End Sub)
+    End Sub
 End Class
