@@ -691,13 +691,13 @@ ErrorHandler:
         Select Case Ergasia(3)
             Case 1, 4
                 ' An empty Epnomos is written as a single space. Val turns an empty EpMax into 0.
-                Sql = "Insert Into Epi (Epcode,Epper,Epnomos,Epasf,Epfmy,Eptakt,Epefap,Epyper,Eptype,Epvar,Epepi,Epposo,Eppos,EpEidos,EpAll,EpMax,EpBeb,EpKae,EpCod,EpThl)" & " Values ('" & SqlText(Epcode.Text) & "','" & SqlText(Epper.Text) & "','" & IIf(Epnomos.Text <> "", SqlText(Epnomos.Text), " ") & "'," & CStr(YesNo(0).SelectedIndex) & "," & CStr(YesNo(1).SelectedIndex) & "," & CStr(YesNo(2).SelectedIndex) & "," & CStr(YesNo(3).SelectedIndex) & "," & CStr(YesNo(4).SelectedIndex) & "," & CStr(EpType.SelectedIndex) & ",'" & SqlText(Var) & "','" & SqlText(Epi) & "'," & CStr(CDbl(EpPoso.Text) * 100) & "," & CStr(CDbl(Eppos.Text) * 100) & "," & CStr(YesNo(5).SelectedIndex) & "," & CStr(EpAll.CheckState) & "," & CStr(Val(EpMax.Text)) & "," & CStr(EpBeb.CheckState) & ",'" & SqlText(EpKae.Text) & "','" & SqlText(EpCod.Text) & "'," & CStr(EpThl.CheckState) & ")"
+                Sql = "Insert Into Epi (Epcode,Epper,Epnomos,Epasf,Epfmy,Eptakt,Epefap,Epyper,Eptype,Epvar,Epepi,Epposo,Eppos,EpEidos,EpAll,EpMax,EpBeb,EpKae,EpCod,EpThl)" & " Values ('" & SqlText(Epcode.Text) & "','" & SqlText(Epper.Text) & "','" & IIf(Epnomos.Text <> "", SqlText(Epnomos.Text), " ") & "'," & CStr(YesNo(0).SelectedIndex) & "," & CStr(YesNo(1).SelectedIndex) & "," & CStr(YesNo(2).SelectedIndex) & "," & CStr(YesNo(3).SelectedIndex) & "," & CStr(YesNo(4).SelectedIndex) & "," & CStr(EpType.SelectedIndex) & ",'" & SqlText(Var) & "','" & SqlText(Epi) & "'," & CStr(CLng(CDbl(EpPoso.Text) * 100)) & "," & CStr(CLng(CDbl(Eppos.Text) * 100)) & "," & CStr(YesNo(5).SelectedIndex) & "," & CStr(EpAll.CheckState) & "," & CStr(Val(EpMax.Text)) & "," & CStr(EpBeb.CheckState) & ",'" & SqlText(EpKae.Text) & "','" & SqlText(EpCod.Text) & "'," & CStr(EpThl.CheckState) & ")"
             Case 2
                 Sql = "Update Epi Set Epper='" & SqlText(Epper.Text) & "',EpNomos='" & IIf(Epnomos.Text <> "", SqlText(Epnomos.Text), " ") & "',Epasf=" & CStr(YesNo(0).SelectedIndex) & _
                   ",Epfmy=" & CStr(YesNo(1).SelectedIndex) & ",Eptakt=" & CStr(YesNo(2).SelectedIndex) & _
                   ",Epefap=" & CStr(YesNo(3).SelectedIndex) & ",Epyper=" & CStr(YesNo(4).SelectedIndex) & ",Eptype=" & CStr(EpType.SelectedIndex) & _
-                  ",Epvar='" & SqlText(Var) & "',Epepi='" & SqlText(Epi) & "',Epposo=" & CStr(CDbl(EpPoso.Text) * 100) & _
-                  ",Eppos=" & CStr(CDbl(Eppos.Text) * 100) & _
+                  ",Epvar='" & SqlText(Var) & "',Epepi='" & SqlText(Epi) & "',Epposo=" & CStr(CLng(CDbl(EpPoso.Text) * 100)) & _
+                  ",Eppos=" & CStr(CLng(CDbl(Eppos.Text) * 100)) & _
                   ",EpEidos=" & CStr(YesNo(5).SelectedIndex) & _
                   ",EpAll=" & CStr(EpAll.CheckState) & _
                   ",EpMax=" & CStr(Val(EpMax.Text)) & _

@@ -327,11 +327,11 @@ Public Class EmployeeTests
             End Sub)
     End Sub
 
-    ' The employer's company form (LbCompDt) and shareholder form (YpoxrDt), Εισαγωγή: F10 saves from
-    ' inside the weekly hours box typed with a second decimal and from an amount box typed with a
-    ' third, stored in tenths and cents as the boxes round them once left.
+    ' The employer's company (LbCompDt), branch (YpoDt) and shareholder (YpoxrDt) forms, Εισαγωγή: F10
+    ' saves from inside the weekly hours box typed with a second decimal and from an amount box typed
+    ' with a third, stored in tenths and cents as the boxes round them once left.
     <Fact>
-    Public Sub CompanyAndShareholderSaveANumberTypedWithAnExtraDecimal()
+    Public Sub CompanyBranchAndShareholderSaveANumberTypedWithAnExtraDecimal()
         Run(Sub()
                 Dim C As LbCompDt = CompanyTests.OpenCompany(1)
                 TypeInto(C, C.Ccode, "H6C")
@@ -342,6 +342,18 @@ Public Class EmployeeTests
                 Press(C, Keys.F10)
                 Assert.Empty(Shown)
                 Assert.Equal(376, CInt(Scalar("Select Thour From Company Where Ccode='H6C'")))
+                Ergasia(5) = 1 : Gcode(5) = ""
+                Dim B As YpoDt = Forms.YpoDt
+                B.MdiParent = Forms.Main
+                B.Show()
+                TypeInto(B, B.Ccode, "H6C")
+                TypeInto(B, B.Ycode, "0001")
+                TypeInto(B, B.Ypar, "ΑΘΗΝΑ")
+                B.ActiveControl = B.Thour
+                B.Thour.Text = "7,26"
+                Press(B, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.Equal(73, CInt(Scalar("Select Thour From Ypo Where Ccode='H6C'")))
                 Scomp = "H6C"
                 Ergasia(31) = 1
                 Dim Y As YpoxrDt = Forms.YpoxrDt
