@@ -53,7 +53,7 @@ Partial Public Class Entypa
             For I = 0 To 9
                 If Trim(Mid(RstRslt2.Fields(22).Value, I * 24 + 1, 4)) = "0001" Then
                     For J = 0 To 9
-                        CurrentX = 8500 + J * 430 / 15
+                        CurrentX = (8500 + J * 430) / 15
                         Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(22).Value, I * 24 + 5 + J, 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                     Next J
                     Exit For
@@ -85,7 +85,7 @@ Partial Public Class Entypa
             CurrentX = 317
             Graphics.FromImage(Pict0.Image).DrawString(RstRslt2.Fields(11).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             For I = 1 To 9
-                CurrentX = 9600 + I * 400 / 15
+                CurrentX = (9600 + I * 400) / 15
                 Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(10).Value, I, 1), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
             Next I
 

@@ -48,7 +48,7 @@ Partial Public Class Entypa
             For I = 0 To 9
                 If Trim(Mid(RstRslt2.Fields(22).Value, I * 24 + 1, 4)) = "0001" Then
                     For J = 0 To 9
-                        CurrentX = 8500 + J * 430 / 15
+                        CurrentX = (8500 + J * 430) / 15
 
                         System.Drawing.Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt2.Fields(22).Value, I * 24 + 5 + J, 1), Pict0.Font, System.Drawing.Brushes.Black, CurrentX, CurrentY)
                     Next

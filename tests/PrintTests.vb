@@ -191,4 +191,28 @@ Public Class PrintTests
                 Assert.Empty(Shown)
             End Sub)
     End Sub
+
+    ' Βεβαίωση Απόλυσης Ορισμένου Χρόνου (Ε7) and Αναγγελία Οικειοθελούς Αποχώρησης (Ε5), page 1,
+    ' of an employee, from the employee search: the company's ΙΚΑ employer number (its Camt entry
+    ' 0001) goes in the boxes right of the delivery-note marks, and on the Ε5 its tax number beside
+    ' the tax office.
+    <Fact>
+    Public Sub EmployeeFormsDrawTheCompanyNumbersInTheirBoxes()
+        Run(Sub()
+                CompanyTests.NewCompany("I07", "ΑΡΙΘΜΟΙ Α.Ε.")
+                MisCon.Execute("Update Company Set Camt='00011234567890' Where Ccode='I07'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='I07'", "Ecode='1'", "Eepon='ΑΛΦΑ'", "Eonoma='ΓΙΩΡΓΟΣ'", "EtamCod='0900'")
+                EmployeeTests.AddRow("ErgRest", "Ccode='I07'", "Ecode='1'")
+                EmployeeTests.AddRow("ErgDates", "Ccode='I07'", "Ecode='1'", "Dpros='20220101'")
+                Dim E As Entypa = ShowForm(10, "I07")
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 199, 212, 560, 840) > 0, "no ΑΜΕ on the Ε7")
+                E = ShowForm(12, "I07")
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 174, 187, 560, 840) > 0, "no ΑΜΕ on the Ε5")
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 303, 316, 660, 900) > 0, "no ΑΦΜ on the Ε5")
+                Assert.Empty(Shown)
+                For Each T As String In {"Company", "CompRest", "Ypo", "Ergaz", "ErgRest", "ErgDates"}
+                    MisCon.Execute("Delete From " & T & " Where Ccode='I07'")
+                Next
+            End Sub)
+    End Sub
 End Class
