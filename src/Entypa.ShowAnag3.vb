@@ -77,10 +77,10 @@ Partial Public Class Entypa
                     CurrentY = 303 : If Val(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 30).Value, 18, 1)) = 1 Then
                         CurrentX = 89 : Graphics.FromImage(Pict0.Image).DrawString("X", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                         Pict0.Font = VB6.FontChangeSize(Pict0.Font, 4)
-                        ' The text is drawn in 55-character pieces, and characters beyond 110 are
-                        ' never drawn.
+                        ' The text is drawn in 55-character pieces, the second under the first, and
+                        ' characters beyond 110 are never drawn.
                         CurrentX = 505 : Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 34).Value, 1, 55), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
-                        CurrentX = 505 : Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 34).Value, 56, 55), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
+                        CurrentY = CurrentY + 250 / 15 : CurrentX = 505 : Graphics.FromImage(Pict0.Image).DrawString(Mid(RstRslt1.Fields(RstRslt1.Fields.Count - 34).Value, 56, 55), Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                     Else
                         CurrentX = 153 : Graphics.FromImage(Pict0.Image).DrawString("X", Pict0.Font, Brushes.Black, CurrentX, CurrentY)
                     End If

@@ -215,4 +215,25 @@ Public Class PrintTests
                 Next
             End Sub)
     End Sub
+
+    ' Αναγγελία Πρόσληψης, page 3, of an employee in an ΟΑΕΔ programme (flag 18) whose name runs
+    ' past 55 characters: the rest goes on the line under the first 55, not over them.
+    <Fact>
+    Public Sub AnnouncementDrawsALongProgrammeOnTwoLines()
+        Run(Sub()
+                CompanyTests.NewCompany("I08", "ΠΡΟΓΡΑΜΜΑ Α.Ε.")
+                EmployeeTests.AddRow("ProgOAED", "ProgCode='I08'", "ProgPer='" & New String("Α"c, 55) & New String("Β"c, 40) & "'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='I08'", "Ecode='1'", "Eepon='ΑΛΦΑ'", "Eonoma='ΓΙΩΡΓΟΣ'", "EtamCod='0900'")
+                EmployeeTests.AddRow("ErgRest", "Ccode='I08'", "Ecode='1'", "ProgCode='I08'", "Eflags='" & New String("0"c, 17) & "1000'")
+                EmployeeTests.AddRow("ErgDates", "Ccode='I08'", "Ecode='1'", "Dpros='20220101'")
+                Dim E As Entypa = ShowForm(13, "I08")
+                ClickOn(E.Pg(2))
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 316, 330, 505, 900) > 0, "no second line")
+                Assert.Empty(Shown)
+                MisCon.Execute("Delete From ProgOAED Where ProgCode='I08'")
+                For Each T As String In {"Company", "CompRest", "Ypo", "Ergaz", "ErgRest", "ErgDates"}
+                    MisCon.Execute("Delete From " & T & " Where Ccode='I08'")
+                Next
+            End Sub)
+    End Sub
 End Class
