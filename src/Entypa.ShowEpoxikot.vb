@@ -177,7 +177,7 @@ Partial Public Class Entypa
         VScroll.Minimum = 0
         VScroll.Value = 0
 
-        Pict0.Font = VB6.FontChangeSize(Pict0.Font, 2)
+        Pict0.Font = VB6.FontChangeSize(Pict0.Font, 6)
         CurrentY = 157 : CurrentX = 140
         Graphics.FromImage(Pict0.Image).DrawString(RstRslt3.Fields(6).Value, Pict0.Font, Brushes.Black, CurrentX, CurrentY)
 

@@ -236,4 +236,31 @@ Public Class PrintTests
                 Next
             End Sub)
     End Sub
+
+    ' Αίτηση Καταβολής Εισφορών (ΤΑΥΦΕ) of a company's March payroll for its fund: the amount is
+    ' drawn in the size of its twin ΤΕΑΥΦΕ form, tall enough to read, not in a 2-point font.
+    <Fact>
+    Public Sub ContributionSlipDrawsItsAmountReadably()
+        Run(Sub()
+                EmployeeTests.AddRow("Tam", "Tcode='I091'", "Tper='ΤΑΥΦΕ'", "Ttameio='I091'", "TallKin=1", "Tcalc=1")
+                EmployeeTests.AddRow("TamIst", "Icode='I091'", "Ietos=2022", "Imonth=1", "Iposost1=10000")
+                PayrollTests.Hire("I09", "25,00", "50,00")
+                MisCon.Execute("Update Ergaz Set EtamCod='I091' Where Ccode='I09'")
+                PayrollTests.Calculate("I09", 3)
+                Shown.Clear()
+                EntRec = "I09".PadRight(10) : EntYpo = Space(4) & New String(Chr(255), 4) & "****"
+                EntPar(0) = "0000ZZZZ****" : EntPar(1) = "9I091"
+                EntAnt = 1 : EntShow = True : EntSel = 40 : EntEtos(0) = 2022 : EntApo = 3 : EntAnal = False : EntChgPg = False : EntPdf = False
+                Dim E As New Entypa
+                E.MdiParent = Forms.Main
+                E.Show()
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 234, 245, 373, 560) > 0, "no readable amount")
+                Assert.Empty(Shown)
+                For Each T As String In {"Company", "CompRest", "Ypo", "Ergaz", "ErgRest", "ErgDates", "ErgIst", "Kins", "KinsAna", "KinsApd", "KinsIst", "KinsYper", "KinsHmer"}
+                    MisCon.Execute("Delete From " & T & " Where Ccode='I09'")
+                Next
+                MisCon.Execute("Delete From Tam Where Tcode='I091'")
+                MisCon.Execute("Delete From TamIst Where Icode='I091'")
+            End Sub)
+    End Sub
 End Class
