@@ -180,7 +180,7 @@ AddOneErr:
         If RstRslt2.RecordCount > 0 Then
             RstRslt2.MoveFirst()
             Do
-                If Strings.Left(RstRslt2.Fields(0).Value, 4) < CStr(Letos(0)) And (Strings.Left(RstRslt2.Fields(1).Value, 4) = CStr(Letos(0)) Or Trim(Strings.Left(RstRslt2.Fields(1).Value, 4)) = "") Then MinDt = Letos(0) & "0101"
+                If Strings.Left(RstRslt2.Fields(0).Value, 4) < CStr(Letos(0)) And (Strings.Left(RstRslt2.Fields(1).Value, 4) >= CStr(Letos(0)) Or Trim(Strings.Left(RstRslt2.Fields(1).Value, 4)) = "") Then MinDt = Letos(0) & "0101"
                 If Strings.Left(RstRslt2.Fields(0).Value, 4) = CStr(Letos(0)) And RstRslt2.Fields(0).Value < MinDt Then MinDt = RstRslt2.Fields(0).Value
                 If Strings.Left(RstRslt2.Fields(1).Value, 4) = CStr(Letos(0)) And RstRslt2.Fields(1).Value > MaxDt Then MaxDt = RstRslt2.Fields(1).Value
                 ' A period running past the year, or with no end, ends on 31 December.

@@ -234,10 +234,10 @@ Partial Module LbEktyp
             RstRslt2.MoveFirst()
             Do While Not RstRslt2.EOF
                 ' Dates are compared as fixed-width yyyymmdd strings. Hired before Etos and
-                ' leaving in Etos or not at all means the year is counted from 1 January. Example:
+                ' leaving in Etos, later or not at all means the year is counted from 1 January. Example:
                 ' Etos 2021, Dpros 20190310, Dapol blank gives 20210101.
                 If Left(RstRslt2.Fields(0).Value, 4) < CStr(Etos) And _
-                (Left(RstRslt2.Fields(1).Value, 4) = CStr(Etos) Or _
+                (Left(RstRslt2.Fields(1).Value, 4) >= CStr(Etos) Or _
                  Trim(Left(RstRslt2.Fields(1).Value, 4)) = "") Then MinDt = Etos & "0101"
                 If Left(RstRslt2.Fields(0).Value, 4) = CStr(Etos) And RstRslt2.Fields(0).Value < MinDt Then MinDt = RstRslt2.Fields(0).Value
                 If Left(RstRslt2.Fields(1).Value, 4) = CStr(Etos) And RstRslt2.Fields(1).Value > Maxdt Then Maxdt = RstRslt2.Fields(1).Value

@@ -263,4 +263,36 @@ Public Class PrintTests
                 MisCon.Execute("Delete From TamIst Where Icode='I091'")
             End Sub)
     End Sub
+
+    ''' <summary>Opens Βεβαίωση Αποδοχών (form 4) of 2022 for Company's tax number 123456783, as the employee search does.</summary>
+    Private Shared Function ShowCertificate(ByVal Company As String) As Entypa
+        EntKin = 1 : EntRec = Company.PadRight(10) : EntRst = "123456783 "
+        EntAnt = 1 : EntShow = True : EntSel = 4 : EntBebTyp = 0 : EntProst(0) = 0 : EntProst(1) = 0
+        EntEtos(0) = 2022 : EntApo = 1 : EntEos = 12 : EntAnal = False : EntChgPg = False : EntPdf = False : EntOikodom = False
+        Dim E As New Entypa
+        E.MdiParent = Forms.Main
+        Shown.Clear()
+        E.Show()
+        Assert.Empty(Shown)
+        Return E
+    End Function
+
+    ''' <summary>The private field Name of the preview E.</summary>
+    Private Shared Function Field(ByVal E As Entypa, ByVal Name As String) As Object
+        Return GetType(Entypa).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(E)
+    End Function
+
+    ' Βεβαίωση Αποδοχών of 2022 for one tax number under two codes, code 1 employed from 2021 to
+    ' January 2023, code 2 hired 01/02/2022: the period starts on 01/01, not on code 2's hiring.
+    <Fact>
+    Public Sub EarningsCertificateOfAPeriodOverTheYearStartsOnJanuaryFirst()
+        Run(Sub()
+                StatementTests.Hire("I07")
+                PayrollTests.Calculate("I07", 3)
+                MisCon.Execute("Update Ergaz Set Eafm='123456783' Where Ccode='I07'")
+                MisCon.Execute("Update ErgDates Set Dpros='20210101',Dapol='20230131' Where Ccode='I07' And Ecode='1'")
+                MisCon.Execute("Update ErgDates Set Dpros='20220201' Where Ccode='I07' And Ecode='2'")
+                Assert.Equal("20220101", Field(ShowCertificate("I07"), "MinDt"))
+            End Sub)
+    End Sub
 End Class
