@@ -142,8 +142,8 @@ Partial Public Class Entypa
                 Beb.StamEisf(0, Index) = (Beb.StamEisf(0, Index) + RstRslt1.Fields(I + 90).Value + RstRslt1.Fields(I + 102).Value)
             End If
         Next I
-        ' These deductions always come off column 0, whatever Index is.
-        Beb.StamEisf(0, 0) = Beb.StamEisf(0, 0) - RstRslt1.Fields(115).Value - IIf(RstRslt1.Fields(122).Value = 1, RstRslt1.Fields(120).Value + RstRslt1.Fields(121).Value, 0)
+        ' These deductions come off column Index, where this record's contributions went.
+        Beb.StamEisf(0, Index) = Beb.StamEisf(0, Index) - RstRslt1.Fields(115).Value - IIf(RstRslt1.Fields(122).Value = 1, RstRslt1.Fields(120).Value + RstRslt1.Fields(121).Value, 0)
         ' The reduction applies only to periods 6 to 12 of 2020 and every period of 2021, only
         ' when Fields(128) is nonzero, and only for slot 0.
         If ((Letos(0) = 2020 And RstRslt1.Fields(118).Value >= 6 And RstRslt1.Fields(118).Value <= 12) Or (Letos(0) = 2021 And RstRslt1.Fields(118).Value <= 12)) And RstRslt1.Fields(128).Value <> 0 And Index = 0 Then

@@ -295,4 +295,20 @@ Public Class PrintTests
                 Assert.Equal("20220101", Field(ShowCertificate("I07"), "MinDt"))
             End Sub)
     End Sub
+
+    ' Βεβαίωση Αποδοχών of 2022 for one tax number under two codes, code 2's March movement a
+    ' severance (Kapod 5) with 10,00 of ΕΕΕ: that comes off the severance's contributions, and the
+    ' pay's (no fund rates, so none) stay whole.
+    <Fact>
+    Public Sub EarningsCertificateTakesASeverancesDeductionOffItsOwnColumn()
+        Run(Sub()
+                StatementTests.Hire("I08")
+                PayrollTests.Calculate("I08", 3)
+                MisCon.Execute("Update Ergaz Set Eafm='123456783' Where Ccode='I08'")
+                MisCon.Execute("Update Kins Set Kapod=5,Keee=1000 Where Ccode='I08' And Ecode='2'")
+                MisCon.Execute("Update KinsIst Set Iapod=5 Where Ccode='I08' And Ecode='2'")
+                Dim StamEisf As Integer(,) = CType(Field(ShowCertificate("I08"), "Beb"), Entypa.BebeRec).StamEisf
+                Assert.Equal({0, -1000}, {StamEisf(0, 0), StamEisf(0, 1)})
+            End Sub)
+    End Sub
 End Class
