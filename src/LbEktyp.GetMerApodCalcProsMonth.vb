@@ -131,9 +131,9 @@ Partial Module LbEktyp
     Private Sub FixMerApod_CalcProsMonth(ByRef RstErg As ADODB.Recordset, ByVal Etos As Short)
         Dim SiaNo
 
-        SiaNo = IIf(Etos < 2020, RstErg.Fields(18).Value, RstErg.Fields(22).Value)
+        SiaNo = IIf(Etos < 2020, RstErg.Fields(5).Value, RstErg.Fields(18).Value)
         If SiaNo >= 0 AndAlso SiaNo <= 13 Then
-            Lin(0) += StrDup(2 - Len(CStr(IIf(Etos < 2020, RstErg.Fields(18).Value, RstErg.Fields(22).Value) + 1)), "0") + CStr(IIf(Etos < 2020, RstErg.Fields(18).Value, RstErg.Fields(22).Value) + 1)
+            Lin(0) += StrDup(2 - Len(CStr(IIf(Etos < 2020, RstErg.Fields(5).Value, RstErg.Fields(18).Value) + 1)), "0") + CStr(IIf(Etos < 2020, RstErg.Fields(5).Value, RstErg.Fields(18).Value) + 1)
         Else
             If SiaNo = 14 Then
                 Lin(0) += "16"
@@ -142,13 +142,13 @@ Partial Module LbEktyp
                     Lin(0) += "98"
                 Else
                     If SiaNo >= 16 AndAlso SiaNo <= 26 Then
-                        Lin(0) += CStr(IIf(Etos < 2020, RstErg.Fields(18).Value, RstErg.Fields(22).Value) + 3)
+                        Lin(0) += CStr(IIf(Etos < 2020, RstErg.Fields(5).Value, RstErg.Fields(18).Value) + 3)
                     Else
                         If SiaNo = 27 Then
                             Lin(0) += "99"
                         End If
                         If SiaNo >= 28 AndAlso SiaNo <= 30 Then
-                            Lin(0) += CStr(IIf(Etos < 2020, RstErg.Fields(18).Value, RstErg.Fields(22).Value) + 4)
+                            Lin(0) += CStr(IIf(Etos < 2020, RstErg.Fields(5).Value, RstErg.Fields(18).Value) + 4)
                         End If
                     End If
                 End If
