@@ -277,6 +277,13 @@ Public Class PrintTests
         Return E
     End Function
 
+    ''' <summary>Deletes Company and its rows, as the company form's Διαγραφή does.</summary>
+    Private Shared Sub Forget(ByVal Company As String)
+        For Each Tbl As String In {"Company", "CompRest", "ProsFor", "Argies", "Logs", "Logs1", "Ypo", "Ergaz", "ErgRest", "ErgDan", "ErgDates", "ErgEnerg", "ErgPlhr", "ErgIst", "ErgAuto", "ErgAdia", "ErgRstAd", "Kins", "KinsIst", "KinsHmer", "KinsAna", "KinsApd", "KinsYper", "Ypoxr"}
+            MisCon.Execute("Delete From " & Tbl & " Where Ccode='" & Company & "'")
+        Next
+    End Sub
+
     ''' <summary>The private field Name of the preview E.</summary>
     Private Shared Function Field(ByVal E As Entypa, ByVal Name As String) As Object
         Return GetType(Entypa).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(E)
@@ -293,6 +300,7 @@ Public Class PrintTests
                 MisCon.Execute("Update ErgDates Set Dpros='20210101',Dapol='20230131' Where Ccode='I07' And Ecode='1'")
                 MisCon.Execute("Update ErgDates Set Dpros='20220201' Where Ccode='I07' And Ecode='2'")
                 Assert.Equal("20220101", Field(ShowCertificate("I07"), "MinDt"))
+                Forget("I07")
             End Sub)
     End Sub
 
@@ -309,6 +317,7 @@ Public Class PrintTests
                 MisCon.Execute("Update KinsIst Set Iapod=5 Where Ccode='I08' And Ecode='2'")
                 Dim StamEisf As Integer(,) = CType(Field(ShowCertificate("I08"), "Beb"), Entypa.BebeRec).StamEisf
                 Assert.Equal({0, -1000}, {StamEisf(0, 0), StamEisf(0, 1)})
+                Forget("I08")
             End Sub)
     End Sub
 End Class
