@@ -504,7 +504,8 @@ Process:
         Next I
         If Grd.Width > Me.ClientRectangle.Width Then Me.Width = Grd.Width + 20
         ' BOF and EOF together mean an empty recordset. In that case no rows are filled and all
-        ' bookmarks keep their earlier values.
+        ' bookmarks stay 0.
+        For I = 0 To 13 : RecNos(I) = 0 : Next I
         If Not (AdoRslt.BOF And AdoRslt.EOF) Then GetNext()
     End Sub
     Private Sub GetNext()

@@ -319,4 +319,29 @@ Public Class PickTests
                 Assert.Equal(100000, CInt(Scalar("Select Yposo From Ypoxr Where Ccode='H2Y' And Yafm='111111114'")))
             End Sub)
     End Sub
+    ' Κυλιόμενα Ωράρια › Τμήματα Εταιρείας: its one department deleted with Διαγραφή (F2) leaves the
+    ' list empty, and F4 on its first row then opens nothing.
+    <Fact>
+    Public Sub TmimaSrchEmptiedByADeleteOpensNothing()
+        Run(Sub()
+                EmployeeTests.AddRow("Company", "Ccode='H3T'", "Cepon='ΤΜΗΜΑΤΑ H3'")
+                EmployeeTests.AddRow("Tmima", "Ccode='H3T'", "TmCod='01'", "TmPer='ΑΠΟΘΗΚΗ'")
+                Scomp = "H3T"
+                Forms.TmimaSrch.MdiParent = Forms.Main : Forms.TmimaSrch.Show()
+                Dim S As TmimaSrch = Forms.TmimaSrch
+                Application.DoEvents()
+                S.Grd.Row = 1
+                Press(S, Keys.F2)
+                Forms.TmimaDt.SaveBut.PerformClick()
+                S.Activate()
+                Application.DoEvents()
+                Assert.Equal(0, CInt(Scalar("Select Count(*) From Tmima Where Ccode='H3T'")))
+                Shown.Clear()
+                S.Grd.Row = 1
+                Press(S, Keys.F4)
+                Assert.Empty(Shown)
+                Assert.False(Application.OpenForms.OfType(Of TmimaDt)().Any())
+                MisCon.Execute("Delete From Company Where Ccode='H3T'")
+            End Sub)
+    End Sub
 End Class
