@@ -344,4 +344,22 @@ Public Class PickTests
                 MisCon.Execute("Delete From Company Where Ccode='H3T'")
             End Sub)
     End Sub
+
+    ' Μερίσματα › Διαχείριση Υπόχρεων: a shareholder whose income type is stored as 99 (none, as the
+    ' data conversion sets it) opens for change with no error and the list unselected.
+    <Fact>
+    Public Sub YpoxrDtOpensAShareholderWithNoIncomeType()
+        Run(Sub()
+                CompanyTests.NewCompany("H3Y", "ΜΕΡΙΣΜΑΤΑ H3")
+                EmployeeTests.AddRow("Ypoxr", "Ccode='H3Y'", "Yafm='123456783'", "Yepon='ΜΕΤΟΧΟΣ'", "YeidApod=99", "YeidApod2=99")
+                Scomp = "H3Y"
+                Ergasia(31) = 2 : Gcode(43) = "H3Y       123456783"
+                Forms.YpoxrDt.MdiParent = Forms.Main : Forms.YpoxrDt.Show()
+                Dim F As YpoxrDt = Forms.YpoxrDt
+                Assert.Empty(Shown)
+                Assert.Equal(-1, F.YeidApod(0).SelectedIndex)
+                Assert.Equal("ΜΕΤΟΧΟΣ", F.Yepon.Text)
+                MisCon.Execute("Delete From Ypoxr Where Ccode='H3Y'")
+            End Sub)
+    End Sub
 End Class
