@@ -55,16 +55,16 @@ Partial Public Class ErgDt
             ' benefit codes 5×4=20, and Esepid and Esypol 30 digits each.
             For i = 0 To 29
                 If i <= 3 Then
-                    costcodes = costcodes & Trim(EcostCod.Item(i).Text) & New String(" ", 4 - Len(EcostCod.Item(i).Text))
+                    costcodes = costcodes & Trim(EcostCod.Item(i).Text) & New String(" ", 4 - Len(Trim(EcostCod.Item(i).Text)))
                 End If
                 If i <= 11 Then  ' ERG AUTO - 12 FORES
-                    ptamcodes = ptamcodes & Trim(TamCods(i)) & New String(" ", 4 - Len(TamCods(i)))
+                    ptamcodes = ptamcodes & Trim(TamCods(i)) & New String(" ", 4 - Len(Trim(TamCods(i))))
                     ' The first 10 characters of each fund's number go to EariMhtr, giving
                     ' 12×10=120 characters. Characters 11 to 15 go to EariMhtr1, but only for
                     ' the first 10 funds, giving 10×5=50.
-                    arimhtr(0) = arimhtr(0) & Trim(Strings.Left(TamAriMhtr(i), 10)) & New String(" ", 10 - Len(Strings.Left(TamAriMhtr(i), 10)))
+                    arimhtr(0) = arimhtr(0) & Trim(Strings.Left(TamAriMhtr(i), 10)) & New String(" ", 10 - Len(Trim(Strings.Left(TamAriMhtr(i), 10))))
                     If i <= 9 Then
-                        arimhtr(1) = arimhtr(1) & Trim(Mid(TamAriMhtr(i), 11, 5)) & New String(" ", 5 - Len(Mid(TamAriMhtr(i), 11, 5)))
+                        arimhtr(1) = arimhtr(1) & Trim(Mid(TamAriMhtr(i), 11, 5)) & New String(" ", 5 - Len(Trim(Mid(TamAriMhtr(i), 11, 5))))
                     End If
                 End If
                 If i <= 16 Then
@@ -76,7 +76,7 @@ Partial Public Class ErgDt
                     ypoloipo = ypoloipo & CStr(Ptakt(i).CheckState)
                 End If
                 If i <= 4 Then
-                    Epepid = Epepid & Trim(EepidCod.Item(i).Text) & New String(" ", 4 - Len(EepidCod.Item(i).Text))
+                    Epepid = Epepid & Trim(EepidCod.Item(i).Text) & New String(" ", 4 - Len(Trim(EepidCod.Item(i).Text)))
                 End If
                 ' A digit of 2 or more already in Epids at this position is kept. Otherwise
                 ' the checkbox state is written. Val of an empty Mid is 0, so positions past

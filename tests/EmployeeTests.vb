@@ -368,4 +368,26 @@ Public Class EmployeeTests
                 Assert.Equal(123457, CInt(Scalar("Select Yposo From Ypoxr Where Ccode='H6C'")))
             End Sub)
     End Sub
+    ' Νέος εργαζόμενος (ErgDt): a fund number typed with a trailing space is stored in its own 10
+    ' places, so the next fund's number keeps its first digit.
+    <Fact>
+    Public Sub KeepsTheNextFundNumberAfterOneTypedWithASpace()
+        Run(Sub()
+                CompanyTests.NewCompany("H3E5", "ΕΡΓΟΔΟΤΗΣ H3")
+                AddReferences("H3E5")
+                AddRow("Tam", "Tcode='H3T5'", "Tper='ΤΑΜΕΙΟ H3'", "Ttameio='H3T5'", "TallKin=1")
+                Scomp = "H3E5"
+                Dim F As ErgDt = OpenEmployee(1)
+                TypeEmployee(F, "1", "ΤΑΜΕΙΑ")
+                TypeInto(F, F.EariMhtr(0), "1234567 ")
+                TypeInto(F, F.EtamCod(1), "H3T5")
+                TypeInto(F, F.EariMhtr(1), "7654321")
+                F.ActiveControl = F.SaveBut
+                F.SaveBut.PerformClick()
+                Assert.True(F.IsDisposed)
+                Assert.Equal("7654321", Trim(Mid(Scalar("Select EariMhtr From Ergaz Where Ccode='H3E5' And Ecode='1'"), 11, 10)))
+                MisCon.Execute("Delete From Ergaz Where Ccode='H3E5'")
+                MisCon.Execute("Delete From Tam Where Tcode='H3T5'")
+            End Sub)
+    End Sub
 End Class
