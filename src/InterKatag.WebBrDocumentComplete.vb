@@ -322,11 +322,11 @@ Partial Public Class InterKatag
                                 Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 7, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 5, 2) & "/" & Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 1, 4)
                     HTMLDoc.getElementsByName("igtxtctl00_ctl00_ContentHolder_ContentHolder_AnaggeliesControl_AnaggeliesView_ProidopoihshDateProidopoihshEdit").item(0).focus()
                     Application.DoEvents()
-                    ' The notice length in months is the month part of the dismissal date, field
-                    ' Count-32, minus the month part of the notice date. Only the month digits are
-                    ' compared, so month 5 minus month 3 gives "2". A difference outside 1 to 4
-                    ' leaves the list unchanged.
-                    Select Case Val(Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 5, 2)) - Val(Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 5, 2))
+                    ' The notice length in months is the year and month of the dismissal date, field
+                    ' Count-32, less those of the notice date. Only years and months are compared,
+                    ' so month 5 less month 3 gives "2", and 01/2023 less 11/2022 gives "2". A
+                    ' difference outside 1 to 4 leaves the list unchanged.
+                    Select Case (Val(Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 1, 4)) - Val(Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 1, 4))) * 12 + Val(Mid(Rslt.fields(Rslt.Fields.Count - 32).value, 5, 2)) - Val(Mid(Rslt.fields(Rslt.Fields.Count - 37).value, 5, 2))
                         Case 1
                             HTMLDoc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value = "1"
                         Case 2

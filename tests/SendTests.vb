@@ -154,4 +154,38 @@ Public Class SendTests
                 Assert.Equal("https://eservices.yeka.gr", Url)
             End Sub)
     End Sub
+
+    ' Καταγγελία Σύμβασης (InterKatag) with notice, for an employee given notice on 15/11/2022 and
+    ' dismissed on 15/01/2023: the portal's notice page is given a notice of 2 months.
+    <Fact>
+    Public Sub SendsTheNoticeMonthsAcrossTheYear()
+        Run(Sub()
+                EmployeeTests.AddRow("Company", "Ccode='H4K'", "Cepon='ΚΑΤΑΓΓΕΛΙΑ Α.Ε.'")
+                EmployeeTests.AddRow("Ypo", "Ccode='H4K'", "Ycode='0001'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='H4K'", "Ecode='1'", "Eypo='0001'")
+                EmployeeTests.AddRow("ErgRest", "Ccode='H4K'", "Ecode='1'")
+                EmployeeTests.AddRow("ErgDates", "Ccode='H4K'", "Ecode='1'", "Dpros='20200101'", "Dproyp='20221115'", "Dapol='20230115'")
+                Gcode(11) = "H4K".PadRight(10) & "1"
+                PopSelected = 1
+                Dim Months As Object = Nothing
+                Try
+                    Dim K As InterKatag = Forms.InterKatag
+                    K.Show()
+                    ' The notices page, loaded three times: its two lists' postbacks, then the fill.
+                    For Load As Integer = 1 To 3
+                        K.WebBr0.Navigate("https://eservices.yeka.gr/(S(abcdefghijklmnopqrstuvwx))/Anaggelies/Anaggelies.aspx")
+                        For I As Integer = 1 To 20
+                            Thread.Sleep(10)
+                            Application.DoEvents()
+                        Next
+                    Next
+                    Months = K.WebBr0.Document.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value
+                Finally
+                    For Each T As String In {"ErgDates", "ErgRest", "Ergaz", "Ypo", "Company"}
+                        MisCon.Execute("Delete From " & T & " Where Ccode='H4K'")
+                    Next
+                End Try
+                Assert.Equal("2", Months)
+            End Sub)
+    End Sub
 End Class
