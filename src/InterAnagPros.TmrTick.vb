@@ -147,7 +147,7 @@ Partial Public Class InterAnagPros
         ' Positions 13-14 are used as the option index, the same way as positions 8-9.
         If Val(Mid(Rslt.Fields(2).Value, 13, 2)) <> 0 Then
             doc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EducationAgencySelection$ParameterList").item(0).selectedIndex = Val(Mid(Rslt.Fields(2).Value, 13, 2))
-            doc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EducationAgencySelection$ParameterList").item(0)
+            doc.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$EducationAgencySelection$ParameterList").item(0).fireevent("onchange")
             System.Windows.Forms.Application.DoEvents()
         End If
         ' Positions 11-12 map to option values, not indexes. For example, 4 selects value "10".
