@@ -204,9 +204,10 @@ Err_Handler:
 Err_Handler:
         System.Windows.Forms.Application.DoEvents()
         If FrstTm = True Then
-            ' While FrstTm is True, any error pumps messages and retries the same statement, so a
-            ' missing page element is polled until it appears.
-            Resume 'If this is the first execution of function the code fails to Load the proper page.. it should stay idle waiting for this to happen
+            ' While FrstTm is True, any error pumps messages and leaves the handler to wait for the
+            ' next page load, while the user can go on by hand. Retrying the same statement would
+            ' reuse the element already looked up and never end.
+            Exit Sub 'If this is the first execution of function the code fails to Load the proper page.. it should stay idle waiting for this to happen
         Else
             ' Once FrstTm is False, a failing statement is skipped instead of retried.
             Resume Next 'If not it will Ignore the LoadCompleted call of other components.. the web page has been loaded and we are still in function
