@@ -124,6 +124,7 @@ Public Class YpoxrDt
 					Yepon.Text = Trim(AdoRslt.Fields(2).Value)
 					Ytekna.Text = AdoRslt.Fields(3).Value
 					Yamka.Text = Trim(AdoRslt.Fields(4).Value)
+					If AdoRslt.Fields(5).Value <> 99 Then YeidApod(0).SelectedIndex = AdoRslt.Fields(5).Value
 					YeidApod(0).SelectedIndex = -1
 					YeidApod(1).SelectedIndex = -1
 					YeidApod(2).SelectedIndex = -1
