@@ -205,7 +205,7 @@ Public Class PrtMazKart
         ' The fourth character of Cal0 or Cal1 gives 0 or 1.
         Indx = VB.Mid(eventSender.name, 4, 1)
         Lbcalendar.ShowDialog()
-        If Indx Then Exit Sub
+        If Indx Then Dats1.Text = Wdate : Exit Sub
         Dats0.Text = Wdate
         Dats1.Focus()
     End Sub

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The program's pick forms reaching their callers: the pick list (Lbscroll) and the codes search on
-''' TrapDt's F3, the calendar (Lbcalendar) on ErgDatesDt's date pictures, the company search
+''' TrapDt's F3, the calendar (Lbcalendar) on ErgDatesDt's and the work card's date pictures, the company search
 ''' (LbCompSrch) and fund history (TamIstSrch) grids, and the time clock's payroll update (RolEnhm)
 ''' left free of a pick made in Ε9; the codes' change form (LbCodesDt) as the codes search's Μεταβολή
 ''' opens it.
@@ -99,6 +99,24 @@ Public Class PickTests
                 ClickOn(F.Cal0)
                 Assert.Empty(Shown)
                 Assert.Equal("20/03/2022", F.Dpros.Text)
+            End Sub)
+    End Sub
+
+    ' Κάρτα Εργασίας › Οργάνωση Χρόνου Εργασίας: the end date picked in the calendar of its second picture.
+    <Fact>
+    Public Sub PrtMazKartTakesTheEndDatePickedInTheCalendar()
+        Run(Sub()
+                AnswerForm = Function(D As Form)
+                                 Dim C As Lbcalendar = TryCast(D, Lbcalendar)
+                                 If C Is Nothing Then Return False
+                                 C.MonthView.SetDate(#3/20/2022#)
+                                 C.EpilBut.PerformClick()
+                                 Return True
+                             End Function
+                ProgramMenu(288)
+                ClickOn(Forms.PrtMazKart.Cal1)
+                Assert.Empty(Shown)
+                Assert.Equal("20/03/2022", Forms.PrtMazKart.Dats1.Text)
             End Sub)
     End Sub
 
