@@ -138,11 +138,14 @@ Partial Public Class Lbprint
         CurrentY += PrtHei(0)
     End Sub
 
-    Private Sub PrtAllLines()
-        Dim VB6MyPrinter As New Printer
-        ' LastY is the bottom of the last whole row above the 37 bottom margin. With ScaleHeight
+    Private Sub PrtAllLines(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        ' The page's printable width and height, swapped when it is landscape, as in PrintPage.
+        Dim PageWid As Single = If(ComDlgPrint.Document.DefaultPageSettings.Landscape, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Height, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Width)
+        Dim PageHei As Single = If(ComDlgPrint.Document.DefaultPageSettings.Landscape, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Width, ComDlgPrint.Document.DefaultPageSettings.PrintableArea.Height)
+        ' LastY is the bottom of the last whole row above the 37 bottom margin. With PageHei
         ' 1000, PrtTitHei 200 and row height 20, Int(763/20)=38 rows gives 960.
-        Dim LastY As Short = PrtTitHei + Int((VB6MyPrinter.ScaleHeight - PrtTitHei - 37) / PrtHei(0)) * PrtHei(0)
+        Dim LastY As Short = PrtTitHei + Int((PageHei - PrtTitHei - 37) / PrtHei(0)) * PrtHei(0)
+        Dim Y As Single
 
         'Εεκάθεται το κατακόρυφο πλαίσιο
         For I = 0 To 29
@@ -150,24 +153,24 @@ Partial Public Class Lbprint
             ' margin instead. Lines start one row above the body.
             If WinTitles.VerLin(I) <> 0 Or I = 0 Then
                 If WinTitles.VerLin(I + 1) <> 0 Then
-                    VB6MyPrinter.Line(23 + WinTitles.VerLin(I) * PrtChSize,
+                    e.Graphics.DrawLine(Pens.Black, 23 + WinTitles.VerLin(I) * PrtChSize,
                         PrtTitHei - PrtHei(0), 23 + WinTitles.VerLin(I) * PrtChSize, LastY)
                 Else
-                    VB6MyPrinter.Line(VB6MyPrinter.ScaleWidth - 23, PrtTitHei - PrtHei(0), VB6MyPrinter.ScaleWidth - 23, LastY)
+                    e.Graphics.DrawLine(Pens.Black, PageWid - 23, PrtTitHei - PrtHei(0), PageWid - 23, LastY)
                 End If
             End If
         Next I
         If WinTitles.VerLin(30) <> 0 Then
-            VB6MyPrinter.Line(VB6MyPrinter.ScaleWidth - 23, PrtTitHei - PrtHei(0), VB6MyPrinter.ScaleWidth - 23, LastY)
+            e.Graphics.DrawLine(Pens.Black, PageWid - 23, PrtTitHei - PrtHei(0), PageWid - 23, LastY)
         End If
 
         'Εεκάθεται το οριζόντιο πλαίσιο
-        VB6MyPrinter.CurrentY = PrtTitHei
+        Y = PrtTitHei
         ' A rule is drawn under each row until the next row would pass the bottom margin.
         Do
-            VB6MyPrinter.CurrentY += PrtHei(0)
-            VB6MyPrinter.Line(23, VB6MyPrinter.CurrentY, VB6MyPrinter.ScaleWidth - 23, VB6MyPrinter.CurrentY)
-        Loop Until VB6MyPrinter.ScaleHeight - 37 < VB6MyPrinter.CurrentY + PrtHei(0)
+            Y += PrtHei(0)
+            e.Graphics.DrawLine(Pens.Black, 23, Y, PageWid - 23, Y)
+        Loop Until PageHei - 37 < Y + PrtHei(0)
     End Sub
 
     Public Sub ExportToFile()
