@@ -46,7 +46,7 @@ Partial Public Class WrtTrap20022
             PrintLine(1, "<CreDtTm>" & Format(Today, "yyyy-MM-ddTHH:mm:ss") & ".000</CreDtTm>")
         End If
         ' NbOfTxs and CtrlSum take the caller's figures, not the loop below. Employees whose total
-        ' is zero are skipped there, so the caller's count must already leave them out.
+        ' is zero or negative are skipped there, so the caller's count must already leave them out.
         PrintLine(1, "<NbOfTxs>" & Serg & "</NbOfTxs>")
         ' Amounts are in cents, so 123456 formats as 1234.56. Mid overwrites the separator the
         ' culture put there with a dot.
@@ -162,8 +162,9 @@ Partial Public Class WrtTrap20022
             ' The inner loop stops one row past the employee, or at EOF. Stepping back keeps
             ' fields 7, 9 and 10 on that employee's last row.
             If RstRslt.EOF = True Then RstRslt.MoveLast() Else RstRslt.MovePrevious()
-            ' Only a zero total is skipped. Any other sum, negative included, becomes a transfer.
-            If Splhr <> 0 Then
+            ' A zero or negative total is skipped: nothing is owed, and a transfer's amount may
+            ' not be negative.
+            If Splhr > 0 Then
                 PrintLine(1, "<CdtTrfTxInf>")
                 PrintLine(1, "<PmtId>")
                 If PopSelected <> 1 Then

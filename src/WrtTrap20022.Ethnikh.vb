@@ -135,8 +135,8 @@ Partial Public Class WrtTrap20022
 			Else
 				RstRslt.MovePrevious()
 			End If
-			' An employee whose total is zero gets no transfer element.
-			If Splhr = 0 Then GoTo Efelk
+			' An employee whose total is zero or negative gets no transfer element.
+			If Splhr <= 0 Then GoTo Efelk
 			PrintLine(1, "<CdtTrfTxInf>")
 			PrintLine(1, "<PmtId>")
 			PrintLine(1, "<InstrId>" & CodeAnaf(0) & "</InstrId>")

@@ -154,8 +154,8 @@ Partial Public Class WrtTrap20022
             ' MoveNext below then lands on the next group.
             If RstRslt.EOF = True Then RstRslt.MoveLast() Else RstRslt.MovePrevious()
 
-            ' Employees whose total is zero get no transaction.
-            If Splhr <> 0 Then
+            ' Employees whose total is zero or negative get no transaction.
+            If Splhr > 0 Then
 
                 PrintLine(1, "<CdtTrfTxInf>")
                 PrintLine(1, "<PmtId>")

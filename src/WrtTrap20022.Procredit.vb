@@ -118,7 +118,7 @@ Partial Public Class WrtTrap20022
             Loop Until Oerg <> RstRslt.Fields(1).Value
             ' Back onto the employee's last row for the name and IBAN fields.
             If RstRslt.EOF Then RstRslt.MoveLast() Else RstRslt.MovePrevious()
-            If Splhr <> 0 Then
+            If Splhr > 0 Then
                 PrintLine(1, "<CdtTrfTxInf>")
                 PrintLine(1, "<PmtId>")
                 PrintLine(1, "<EndToEndId>" & ConvStrUtf(Lekt) & "</EndToEndId>")

@@ -205,13 +205,13 @@ Partial Public Class WrtTrap20022
                             If RstRslt.EOF Then Exit Do
                         Loop Until Keyer <> RstRslt.Fields(1).Value
                         ' ---------------------------------------------------------------------
-                        ' Αν το ποσο για μεταφορα ειναι διαφορο απο το μηδεν
+                        ' Αν το ποσο για μεταφορα ειναι μεγαλυτερο απο το μηδεν
                         ' Προσθεση στο συνολικο ποσο και στο πλιθος εργαζομενων για μεταφορα
                         ' Στην συνεχεια διαβαζει και τον επομενο
                         ' ---------------------------------------------------------------------
-                        If SumSum <> 0 Then
-                            ' Employees netting zero are not counted, matching the writer, which
-                            ' emits no transfer for a zero amount.
+                        If SumSum > 0 Then
+                            ' Employees netting zero or less are not counted, matching the writer,
+                            ' which emits no transfer for such an amount.
                             i0 = i0 + SumSum
                             i1 = i1 + 1
                         End If
@@ -442,9 +442,9 @@ GetOut:
             ' MoveNext below moves forward again.
             If RstRslt.EOF Then Call RstRslt.MoveLast() Else Call RstRslt.MovePrevious()
             ' ---------------------------------------------------------------------
-            ' Δεν δημιουργηται εγγραφη για ποσο ισο με μηδεν
+            ' Δεν δημιουργηται εγγραφη για ποσο ισο η μικροτερο απο μηδεν
             ' ---------------------------------------------------------------------
-            If Splhr <> 0 Then
+            If Splhr > 0 Then
                 Call PrintLine(1, "<CdtTrfTxInf>")
 
                 Call PrintLine(1, "<PmtId>")

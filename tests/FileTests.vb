@@ -87,6 +87,37 @@ Public Class FileTests
             End Sub)
     End Sub
 
+    ' Alpha Bank's file (Αρχείο, Εξόφληση) for an employee whose advance, 2000,00, is more than
+    ' the month's pay: he is owed nothing, and a transfer's amount may not be negative.
+    <Fact>
+    Public Sub WritesNoNegativeTransferToTheAlphaFile()
+        Run(Sub()
+                PayrollTests.Hire("Q74", "25,00", "50,00")
+                Dim Y As YpolMis = Forms.YpolMis
+                Y.Show()
+                TypeInto(Y, Y.Ccode(0), "Q74")
+                TypeInto(Y, Y.Ccode(1), "Q74")
+                TypeInto(Y, Y.Etos, "2022")
+                TypeInto(Y, Y.Mon, "3")
+                TypeInto(Y, Y.Prokat, "2000,00")
+                Y.Button1.PerformClick()
+                Y.Close()
+                EmployeeTests.AddRow("Codes", "Ccode='090074'", "Cline='ALPHA BANK'")
+                MisCon.Execute("Update Company Set Ctrap='0074',Ckrypt='0074' Where Ccode='Q74'")
+                MisCon.Execute("Update CompRest Set TrapPelCod='12345',TrapKxp='99' Where Ccode='Q74'")
+                MisCon.Execute("Update Ergaz Set Etrap='0074',EtrapLog='GR1601101250000000012300695' Where Ccode='Q74'")
+                Scomp = "Q74"
+                Dim W As WrtTrap20022 = Forms.WrtTrap20022
+                W.MdiParent = Forms.Main
+                W.Show()
+                W.Pperiod(0).CheckState = CheckState.Checked
+                Answer("", 3, 1, 1)
+                W.Button1.PerformClick()
+                Dim Xml As String = Utf8Xml("AMP123459920220315001_pain001.Xml")
+                Assert.DoesNotContain(">-", Xml)
+            End Sub)
+    End Sub
+
     ' The SEPA file's bank menu on an install whose serial lists no ProCredit: its fifth entry, Εξοδος,
     ' leaves without writing a file.
     <Fact>
