@@ -81,17 +81,22 @@ Public Class PickTests
             End Sub)
     End Sub
 
+    ''' <summary>Answers the calendar (Lbcalendar) the program opens with 20/03/2022, as its Επιλογή picks it.</summary>
+    Private Shared Sub PickInCalendar()
+        AnswerForm = Function(D As Form)
+                         Dim C As Lbcalendar = TryCast(D, Lbcalendar)
+                         If C Is Nothing Then Return False
+                         C.MonthView.SetDate(#3/20/2022#)
+                         C.EpilBut.PerformClick()
+                         Return True
+                     End Function
+    End Sub
+
     ' Εργαζόμενοι/Ημερομηνίες: a new row's hiring date picked in the calendar.
     <Fact>
     Public Sub ErgDatesDtTakesTheDatePickedInTheCalendar()
         Run(Sub()
-                AnswerForm = Function(D As Form)
-                                 Dim C As Lbcalendar = TryCast(D, Lbcalendar)
-                                 If C Is Nothing Then Return False
-                                 C.MonthView.SetDate(#3/20/2022#)
-                                 C.EpilBut.PerformClick()
-                                 Return True
-                             End Function
+                PickInCalendar()
                 ' As ErgDatesSrch's Εισαγωγή opens it.
                 Ergasia(14) = 1 : Gcode(14) = ""
                 Forms.ErgDatesDt.MdiParent = Forms.Main : Forms.ErgDatesDt.Show()
@@ -106,13 +111,7 @@ Public Class PickTests
     <Fact>
     Public Sub PrtMazKartTakesTheEndDatePickedInTheCalendar()
         Run(Sub()
-                AnswerForm = Function(D As Form)
-                                 Dim C As Lbcalendar = TryCast(D, Lbcalendar)
-                                 If C Is Nothing Then Return False
-                                 C.MonthView.SetDate(#3/20/2022#)
-                                 C.EpilBut.PerformClick()
-                                 Return True
-                             End Function
+                PickInCalendar()
                 ProgramMenu(288)
                 ClickOn(Forms.PrtMazKart.Cal1)
                 Assert.Empty(Shown)
