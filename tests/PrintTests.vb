@@ -199,20 +199,18 @@ Public Class PrintTests
     <Fact>
     Public Sub EmployeeFormsDrawTheCompanyNumbersInTheirBoxes()
         Run(Sub()
-                CompanyTests.NewCompany("I07", "ΑΡΙΘΜΟΙ Α.Ε.")
-                MisCon.Execute("Update Company Set Camt='00011234567890' Where Ccode='I07'")
-                EmployeeTests.AddRow("Ergaz", "Ccode='I07'", "Ecode='1'", "Eepon='ΑΛΦΑ'", "Eonoma='ΓΙΩΡΓΟΣ'", "EtamCod='0900'")
-                EmployeeTests.AddRow("ErgRest", "Ccode='I07'", "Ecode='1'")
-                EmployeeTests.AddRow("ErgDates", "Ccode='I07'", "Ecode='1'", "Dpros='20220101'")
-                Dim E As Entypa = ShowForm(10, "I07")
+                CompanyTests.NewCompany("I10", "ΑΡΙΘΜΟΙ Α.Ε.")
+                MisCon.Execute("Update Company Set Camt='00011234567890' Where Ccode='I10'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='I10'", "Ecode='1'", "Eepon='ΑΛΦΑ'", "Eonoma='ΓΙΩΡΓΟΣ'", "EtamCod='0900'")
+                EmployeeTests.AddRow("ErgRest", "Ccode='I10'", "Ecode='1'")
+                EmployeeTests.AddRow("ErgDates", "Ccode='I10'", "Ecode='1'", "Dpros='20220101'")
+                Dim E As Entypa = ShowForm(10, "I10")
                 Assert.True(Dark(New Bitmap(E.Pict0.Image), 199, 212, 560, 840) > 0, "no ΑΜΕ on the Ε7")
-                E = ShowForm(12, "I07")
+                E = ShowForm(12, "I10")
                 Assert.True(Dark(New Bitmap(E.Pict0.Image), 174, 187, 560, 840) > 0, "no ΑΜΕ on the Ε5")
                 Assert.True(Dark(New Bitmap(E.Pict0.Image), 303, 316, 660, 900) > 0, "no ΑΦΜ on the Ε5")
                 Assert.Empty(Shown)
-                For Each T As String In {"Company", "CompRest", "Ypo", "Ergaz", "ErgRest", "ErgDates"}
-                    MisCon.Execute("Delete From " & T & " Where Ccode='I07'")
-                Next
+                Forget("I10")
             End Sub)
     End Sub
 
@@ -221,19 +219,17 @@ Public Class PrintTests
     <Fact>
     Public Sub AnnouncementDrawsALongProgrammeOnTwoLines()
         Run(Sub()
-                CompanyTests.NewCompany("I08", "ΠΡΟΓΡΑΜΜΑ Α.Ε.")
-                EmployeeTests.AddRow("ProgOAED", "ProgCode='I08'", "ProgPer='" & New String("Α"c, 55) & New String("Β"c, 40) & "'")
-                EmployeeTests.AddRow("Ergaz", "Ccode='I08'", "Ecode='1'", "Eepon='ΑΛΦΑ'", "Eonoma='ΓΙΩΡΓΟΣ'", "EtamCod='0900'")
-                EmployeeTests.AddRow("ErgRest", "Ccode='I08'", "Ecode='1'", "ProgCode='I08'", "Eflags='" & New String("0"c, 17) & "1000'")
-                EmployeeTests.AddRow("ErgDates", "Ccode='I08'", "Ecode='1'", "Dpros='20220101'")
-                Dim E As Entypa = ShowForm(13, "I08")
+                CompanyTests.NewCompany("I11", "ΠΡΟΓΡΑΜΜΑ Α.Ε.")
+                EmployeeTests.AddRow("ProgOAED", "ProgCode='I11'", "ProgPer='" & New String("Α"c, 55) & New String("Β"c, 40) & "'")
+                EmployeeTests.AddRow("Ergaz", "Ccode='I11'", "Ecode='1'", "Eepon='ΑΛΦΑ'", "Eonoma='ΓΙΩΡΓΟΣ'", "EtamCod='0900'")
+                EmployeeTests.AddRow("ErgRest", "Ccode='I11'", "Ecode='1'", "ProgCode='I11'", "Eflags='" & New String("0"c, 17) & "1000'")
+                EmployeeTests.AddRow("ErgDates", "Ccode='I11'", "Ecode='1'", "Dpros='20220101'")
+                Dim E As Entypa = ShowForm(13, "I11")
                 ClickOn(E.Pg(2))
                 Assert.True(Dark(New Bitmap(E.Pict0.Image), 316, 330, 505, 900) > 0, "no second line")
                 Assert.Empty(Shown)
-                MisCon.Execute("Delete From ProgOAED Where ProgCode='I08'")
-                For Each T As String In {"Company", "CompRest", "Ypo", "Ergaz", "ErgRest", "ErgDates"}
-                    MisCon.Execute("Delete From " & T & " Where Ccode='I08'")
-                Next
+                MisCon.Execute("Delete From ProgOAED Where ProgCode='I11'")
+                Forget("I11")
             End Sub)
     End Sub
 
@@ -256,9 +252,7 @@ Public Class PrintTests
                 E.Show()
                 Assert.True(Dark(New Bitmap(E.Pict0.Image), 234, 245, 373, 560) > 0, "no readable amount")
                 Assert.Empty(Shown)
-                For Each T As String In {"Company", "CompRest", "Ypo", "Ergaz", "ErgRest", "ErgDates", "ErgIst", "Kins", "KinsAna", "KinsApd", "KinsIst", "KinsYper", "KinsHmer"}
-                    MisCon.Execute("Delete From " & T & " Where Ccode='I09'")
-                Next
+                Forget("I09")
                 MisCon.Execute("Delete From Tam Where Tcode='I091'")
                 MisCon.Execute("Delete From TamIst Where Icode='I091'")
             End Sub)
@@ -278,7 +272,7 @@ Public Class PrintTests
     End Function
 
     ''' <summary>Deletes Company and its rows, as the company form's Διαγραφή does.</summary>
-    Private Shared Sub Forget(ByVal Company As String)
+    Friend Shared Sub Forget(ByVal Company As String)
         For Each Tbl As String In {"Company", "CompRest", "ProsFor", "Argies", "Logs", "Logs1", "Ypo", "Ergaz", "ErgRest", "ErgDan", "ErgDates", "ErgEnerg", "ErgPlhr", "ErgIst", "ErgAuto", "ErgAdia", "ErgRstAd", "Kins", "KinsIst", "KinsHmer", "KinsAna", "KinsApd", "KinsYper", "Ypoxr"}
             MisCon.Execute("Delete From " & Tbl & " Where Ccode='" & Company & "'")
         Next

@@ -181,9 +181,7 @@ Public Class SendTests
                     Next
                     Months = K.WebBr0.Document.getElementsByName("ctl00$ctl00$ContentHolder$ContentHolder$AnaggeliesControl$AnaggeliesView$ProidopoihshMinesList").item(0).value
                 Finally
-                    For Each T As String In {"ErgDates", "ErgRest", "Ergaz", "Ypo", "Company"}
-                        MisCon.Execute("Delete From " & T & " Where Ccode='H4K'")
-                    Next
+                    PrintTests.Forget("H4K")
                 End Try
                 Assert.Equal("2", Months)
             End Sub)
