@@ -170,8 +170,9 @@ Public Class PrintTests
             End Sub)
     End Sub
 
-    ' Αναγγελία Πρόσληψης (pages 1 and 3) and Αναγγελία Οικειοθελούς Αποχώρησης (page 1) of an employee,
-    ' from the employee search: the company's name and its accountant's name are one word each.
+    ' Αναγγελία Πρόσληψης (pages 1 and 3), Αναγγελία Οικειοθελούς Αποχώρησης and Βεβαίωση Απόλυσης
+    ' Ορισμένου Χρόνου (Ε7) (page 1) of an employee, from the employee search: the company's name and
+    ' its accountant's name are one word each.
     <Fact>
     Public Sub EmployeeFormsTakeOneWordNames()
         Run(Sub()
@@ -183,6 +184,8 @@ Public Class PrintTests
                 ' The company's name goes on its second line, beside the father's name.
                 Dim E As Entypa = ShowForm(12, "I05")
                 Assert.True(Dark(New Bitmap(E.Pict0.Image), 237, 250, 313, 600) > 0, "no company on the Αποχώρηση")
+                E = ShowForm(10, "I05")
+                Assert.True(Dark(New Bitmap(E.Pict0.Image), 261, 274, 313, 470) > 0, "no company on the Ε7")
                 E = ShowForm(13, "I05")
                 Assert.True(Dark(New Bitmap(E.Pict0.Image), 250, 263, 313, 470) > 0, "no company on the Αναγγελία")
                 ' Page 3: the accountant's name on the line of the representative's first name.
