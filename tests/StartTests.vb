@@ -156,6 +156,22 @@ Public Class StartTests
                 End Try
             End Sub)
     End Sub
+
+    ' The upgrade to 5.51 makes the 2020 parameters from 2019's, whose expense labels hold an apostrophe.
+    <Fact>
+    Public Sub UpgradeTo551CopiesA2019RowWithAnApostrophe()
+        Run(Sub()
+                EmployeeTests.AddRow("Params", "Etos=2019", "ExodLekt='ΕΞΟΔΑ Γ'' ΤΡΙΜΗΝΟΥ'", "HmAxia=3000")
+                Try
+                    Convert("Conv550")
+                    Assert.Equal("ΕΞΟΔΑ Γ' ΤΡΙΜΗΝΟΥ", Trim(Scalar("Select ExodLekt From Params Where Etos=2020")))
+                    Assert.Equal(3000, CInt(Scalar("Select HmAxia From Params Where Etos=2020")))
+                    Assert.Empty(Shown)
+                Finally
+                    MisCon.Execute("Delete From Params Where Etos In (2019,2020)")
+                End Try
+            End Sub)
+    End Sub
 End Class
 
 ''' <summary>
