@@ -212,7 +212,7 @@ Partial Public Class Entypa
                     End If
                     If RstRslt2.RecordCount > 0 Then
                         If Trim(CStr(RstRslt2.Fields(0).Value)) <> "" Then
-                            If Bw And Lsel = 2 Then CryptPdf()
+                            If Lcrypt And Lsel = 2 Then CryptPdf()
                             If EmailTyp = 1 Then
                                 Wstr = "Καλημέρα σας. Σας αποστέλλω τις αποδείξεις πληρωμών του μήνα. Ευχαριστώ"
                                 DosStr = My.Application.Info.DirectoryPath & "\SmtpMail From=" _
