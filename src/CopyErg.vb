@@ -322,6 +322,8 @@ Public Class CopyErg
                     CurKin.Kmonth = RstRslt.Fields(3).Value
                     CurKin.Kapod = RstRslt.Fields(4).Value
 
+                    Call LoadKinKin(CurKin, False, True, True, True, False, CBool(CurKin.Kapod = 0), False, False)
+                    AnaObj = 0
                     If CurKin.Kapod = 8 Then ' έχει απολύσεις
                         AnaObj = 1
                     End If
@@ -332,7 +334,6 @@ Public Class CopyErg
                         AnaObj = 3
                     End If
 
-                    Call LoadKinKin(CurKin, False, True, True, True, False, CBool(CurKin.Kapod = 0), False, False)
                     CurKin.Ccode = Ccode(1).Text
 
                     Call InsertBasics(CurKin)

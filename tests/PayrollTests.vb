@@ -5,7 +5,7 @@
 ''' range into the bounds of its query, and CalcDays, which works out the days of a bonus or leave record.
 ''' Also the payroll update from the ΔΕΗ day sheets (QuanetiaEnhm), and the copy of a contract's
 ''' lines to another month (SymbAnal), and the April 2020 recalculation for suspended employees
-''' (CalcEidSkop4).
+''' (CalcEidSkop4), and the copy of employees and their movements to another company (CopyErg).
 ''' </summary>
 Public Class PayrollTests
     ''' <summary>
@@ -452,6 +452,35 @@ Public Class PayrollTests
                 TypeInto(F, F.Ccode(1), "Q8E")
                 F.UpdBut.PerformClick()
                 Assert.Equal(3, CInt(Scalar("Select Iweek From KinsIst Where Ccode='Q8E' And Ietos=2020 And Imonth=4 And Iapod=10")))
+            End Sub)
+    End Sub
+
+    ' Αντιγραφή Εργαζομένων-Κινήσεων of 2022 for an employee with March's regular pay, a
+    ' dismissal (kind 8) and a kind 9 movement in March, and a kind 1 movement in April with a
+    ' bonus share (Kprim): each movement's analysis is copied under its own type.
+    <Fact>
+    Public Sub CopyErgKeepsEachMovementsAnalysisType()
+        Run(Sub()
+                Hire("J04", "25,00", "50,00")
+                Calculate("J04", 3)
+                CompanyTests.NewCompany("J05", "ΑΝΤΙΓΡΑΦΗ Α.Ε.")
+                EmployeeTests.AddRow("Kins", "Ccode='J04'", "Ecode='1'", "Ketos=2022", "Kmonth=3", "Kapod=8")
+                EmployeeTests.AddRow("Kins", "Ccode='J04'", "Ecode='1'", "Ketos=2022", "Kmonth=3", "Kapod=9")
+                EmployeeTests.AddRow("Kins", "Ccode='J04'", "Ecode='1'", "Ketos=2022", "Kmonth=4", "Kapod=1", "Kprim=100")
+                EmployeeTests.AddRow("KinsAna", "Ccode='J04'", "Ecode='1'", "Aetos=2022", "Amonth=3", "Atype=1", "Yetos=2022", "Ymonth=3", "YergazAx1=500")
+                EmployeeTests.AddRow("KinsAna", "Ccode='J04'", "Ecode='1'", "Aetos=2022", "Amonth=4", "Atype=2", "Yetos=2022", "Ymonth=4", "YergazAx1=700")
+                Dim F As CopyErg = Forms.CopyErg
+                F.MdiParent = Forms.Main
+                F.Show()
+                TypeInto(F, F.Ccode(0), "J04")
+                TypeInto(F, F.Ccode(1), "J05")
+                Shown.Clear()
+                F.Button1.PerformClick()
+                Assert.Equal("Η αντιγραφή εκτελέστηκε κανονικά.", Shown.Last())
+                Assert.Equal(500, CInt(Scalar("Select YergazAx1 From KinsAna Where Ccode='J05' And Amonth=3 And Atype=1")))
+                Assert.Equal(700, CInt(Scalar("Select YergazAx1 From KinsAna Where Ccode='J05' And Amonth=4 And Atype=2")))
+                PrintTests.Forget("J04")
+                PrintTests.Forget("J05")
             End Sub)
     End Sub
 End Class
