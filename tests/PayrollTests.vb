@@ -457,9 +457,10 @@ Public Class PayrollTests
 
     ' Αντιγραφή Εργαζομένων-Κινήσεων of 2022 for an employee with March's regular pay, a
     ' dismissal (kind 8) and a kind 9 movement in March, and a kind 1 movement in April with a
-    ' bonus share (Kprim): each movement's analysis is copied under its own type.
+    ' bonus share (Kprim), and a construction project: each movement's analysis is copied under
+    ' its own type, and the project with its ΙΚΑ password.
     <Fact>
-    Public Sub CopyErgKeepsEachMovementsAnalysisType()
+    Public Sub CopyErgKeepsEachMovementsAnalysisTypeAndTheProjectsPassword()
         Run(Sub()
                 Hire("J04", "25,00", "50,00")
                 Calculate("J04", 3)
@@ -469,6 +470,7 @@ Public Class PayrollTests
                 EmployeeTests.AddRow("Kins", "Ccode='J04'", "Ecode='1'", "Ketos=2022", "Kmonth=4", "Kapod=1", "Kprim=100")
                 EmployeeTests.AddRow("KinsAna", "Ccode='J04'", "Ecode='1'", "Aetos=2022", "Amonth=3", "Atype=1", "Yetos=2022", "Ymonth=3", "YergazAx1=500")
                 EmployeeTests.AddRow("KinsAna", "Ccode='J04'", "Ecode='1'", "Aetos=2022", "Amonth=4", "Atype=2", "Yetos=2022", "Ymonth=4", "YergazAx1=700")
+                EmployeeTests.AddRow("Project", "Ccode='J04'", "Pcode='0001'", "Pper='ΟΙΚΟΔΟΜΗ'", "PikaCode='1234567'", "PikaPass='kodikos'")
                 Dim F As CopyErg = Forms.CopyErg
                 F.MdiParent = Forms.Main
                 F.Show()
@@ -479,6 +481,8 @@ Public Class PayrollTests
                 Assert.Equal("Η αντιγραφή εκτελέστηκε κανονικά.", Shown.Last())
                 Assert.Equal(500, CInt(Scalar("Select YergazAx1 From KinsAna Where Ccode='J05' And Amonth=3 And Atype=1")))
                 Assert.Equal(700, CInt(Scalar("Select YergazAx1 From KinsAna Where Ccode='J05' And Amonth=4 And Atype=2")))
+                Assert.Equal("kodikos", Trim(Scalar("Select PikaPass From Project Where Ccode='J05'")))
+                MisCon.Execute("Delete From Project Where Ccode In ('J04','J05')")
                 PrintTests.Forget("J04")
                 PrintTests.Forget("J05")
             End Sub)
