@@ -73,7 +73,8 @@ Public Class ErgDanSrch
 	
 	Private Sub ErgDanSrch_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If IsDisposed Then Exit Sub
-        AdoRslt.Close()
+        ' A query that failed on activation left the recordset closed.
+        If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 		' A nonzero Ergasia(15) means a detail form was opened from here, and it closes together
 		' with this one.
 		If Ergasia(15) <> 0 Then ErgDanDt.Close()
@@ -84,7 +85,9 @@ Public Class ErgDanSrch
 	Private Sub ErgDanSrch_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 		On Error GoTo L0
 		If Reload Then
-			AdoRslt.Close()
+			' On the first activation the recordset is not open yet, so it is closed only when
+			' open.
+			If AdoRslt.State <> ObjectStateEnum.adStateClosed Then AdoRslt.Close()
 			' Gcode(11) holds Ccode in characters 1-10 and Ecode in 11-20. The static cursor
 			' supplies the bookmarks, backward moves and RecordCount that paging and printing use.
 			AdoRslt.Open("Select * From ErgDan Where Ccode='" & Replace(Trim(Mid(Gcode(11), 1, 10)), "'", "''") & "' And Ecode='" & Replace(Trim(Mid(Gcode(11), 11, 10)), "'", "''") & "' Order By Ccode,Ecode,Daa", MisCon, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockReadOnly)
@@ -94,9 +97,11 @@ Public Class ErgDanSrch
 		On Error GoTo 0
 		Exit Sub
 L0: 
-		' On the first activation the recordset is not open yet, so Close fails and Resume Next
-		' carries on to Open. Any other error here is skipped the same way.
-		Resume Next
+		' A failed query or grid fill is shown, and the activation right after the message skips
+		' the reload.
+		Reload = False
+		MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
+		Exit Sub
 	End Sub
 	
 	Private Sub ErgDanSrch_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown

@@ -390,4 +390,27 @@ Public Class EmployeeTests
                 MisCon.Execute("Delete From Tam Where Tcode='H3T5'")
             End Sub)
     End Sub
+    ' The employee's loans list (ErgDanSrch, F7 of the employee form) opened while the database
+    ' cannot be read: the failed query is shown, and the list then closes without an error.
+    <Fact>
+    Public Sub LoanListShowsAFailedQueryAndCloses()
+        Run(Sub()
+                Gcode(11) = "J01".PadRight(10) & "1"
+                Dim S As ErgDanSrch = Forms.ErgDanSrch
+                Disconnect()
+                Try
+                    S.MdiParent = Forms.Main
+                    S.Show()
+                    Application.DoEvents()
+                Finally
+                    Connect()
+                End Try
+                Assert.Single(Shown)
+                Shown.Clear()
+                S.Close()
+                Application.DoEvents()
+                Assert.Empty(Shown)
+                Assert.True(S.IsDisposed)
+            End Sub)
+    End Sub
 End Class
