@@ -224,13 +224,14 @@ ErrorHandler:
 		If Not NotV Then Me.Close()
 		Exit Sub
 ErrHnd: 
-		' This error number shows message 7 and sets NotV, so the form stays open for correction.
-		' Any other error is only shown.
+		' This error number shows message 7, any other error its own text; either sets NotV, so
+		' the form stays open for correction.
 		If Err.Number = -2147217900 Then
 			ErrMess(7, "", "", 0)
 			NotV = True
 		Else
 			MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "ΠΡΟΣΟΧΗ !!!")
+			NotV = True
 		End If
 		Resume Next
 	End Sub

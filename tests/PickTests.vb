@@ -204,6 +204,34 @@ Public Class PickTests
             End Sub)
     End Sub
 
+    ' The same list's Αντιγραφή saved with the new year typed and the month left blank: the error
+    ' is shown and the copy's form stays open with the year typed, as nothing was saved.
+    <Fact>
+    Public Sub TamIstDtStaysOpenWhenACopyFails()
+        Run(Sub()
+                EmployeeTests.AddRow("Tam", "Tcode='J1T'", "Tper='ΤΑΜΕΙΟ J1T'", "Ttameio='0001'")
+                EmployeeTests.AddRow("TamIst", "Icode='J1T'", "Ietos=1995", "Imonth=1", "Ieisf1=1234")
+                Gcode(9) = "J1T"
+                Forms.TamIstSrch.MdiParent = Forms.Main
+                Forms.TamIstSrch.Show()
+                Application.DoEvents()
+                Dim S As TamIstSrch = Forms.TamIstSrch
+                S.Grd.Row = 1
+                Press(S, Keys.F5)
+                Dim F As TamIstDt = Forms.TamIstDt
+                TypeInto(F, F.Ietos, "1996")
+                F.ActiveControl = F.Imonth
+                Shown.Clear()
+                Press(F, Keys.F10)
+                Assert.Single(Shown)
+                Assert.False(F.IsDisposed)
+                Assert.Equal("1996", F.Ietos.Text)
+                Assert.Equal(1, CInt(Scalar("Select Count(*) From TamIst Where Icode='J1T'")))
+                MisCon.Execute("Delete From TamIst Where Icode='J1T'")
+                MisCon.Execute("Delete From Tam Where Tcode='J1T'")
+            End Sub)
+    End Sub
+
     ' Ρολόι › Εισαγωγή Μισθοδοσίας, Ενημέρωση with no pick of its own, after Ε9 for January with
     ' employee 2 picked: both fixed-pay employees (Eroloi flag 1) punched in March.
     <Fact>
