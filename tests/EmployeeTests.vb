@@ -188,6 +188,39 @@ Public Class EmployeeTests
             End Sub)
     End Sub
 
+    ' The same screen saved with F10 from inside the hours box (EantKatHour) emptied: its first
+    ' part is saved, the hours as 0, and the screen closes with no message.
+    <Fact>
+    Public Sub SavesOtherDataWithTheHoursLeftBlank()
+        Run(Sub()
+                CompanyTests.NewCompany("J02", "ΕΡΓΟΔΟΤΗΣ J02")
+                AddRow("Nationals", "NatCode='J2N'", "NatPer='ΧΩΡΑ J2'")
+                AddRow("EidYEKA", "EidCode='J2E001'", "EidPer='ΕΙΔΙΚΟΤΗΤΑ J2'")
+                Scomp = "J02"
+                Dim F As ErgDt = OpenEmployee(1)
+                TypeInto(F, F.Ecode, "1")
+                F.RestBut.PerformClick()
+                Dim R As ErgRest = Forms.ErgRest
+                R.EtypTaft.SelectedIndex = 3
+                R.Eekped.SelectedIndex = 1
+                TypeInto(R, R.YphkCode, "J2N")
+                TypeInto(R, R.EidCode, "J2E001")
+                TypeInto(R, R.Eemail, "j02@example.com")
+                R.ActiveControl = R.EantKatHour
+                R.EantKatHour.Text = ""
+                Shown.Clear()
+                Press(R, Keys.F10)
+                Assert.Empty(Shown)
+                Assert.True(R.IsDisposed)
+                Dim Where As String = " From ErgRest Where Ccode='J02' And Ecode='1'"
+                Assert.Equal("j02@example.com", Trim(Scalar("Select Eemail" & Where)))
+                Assert.Equal(0, CInt(Scalar("Select EantKatHour" & Where)))
+                MisCon.Execute("Delete From Nationals Where NatCode='J2N'")
+                MisCon.Execute("Delete From EidYEKA Where EidCode='J2E001'")
+                PrintTests.Forget("J02")
+            End Sub)
+    End Sub
+
     ' Ημερομηνίες Αναστολής Ανεμβολίαστων (ErgEmvolDt), insert: a start date cleared before saving
     ' is refused with the form's message.
     <Fact>
