@@ -55,7 +55,13 @@ Partial Public Class Entypa
                     End If
                 Else
                     If Month(Prtkin.Kprog(0)) < 5 Then
-                        Cat = (Prtkin.Kprog(1).ToOADate - CDate("01/05/" & Year(Prtkin.Kprog(1))).ToOADate) / 30 / 8
+                        If Year(Prtkin.Kprog(1)) > Prtkin.Ketos Then
+                            Cat = 1
+                        ElseIf Month(Prtkin.Kprog(1)) < 5 Then
+                            Cat = 0
+                        Else
+                            Cat = (Prtkin.Kprog(1).ToOADate - CDate("01/05/" & Year(Prtkin.Kprog(1))).ToOADate) / 30 / 8
+                        End If
                     Else
                         If Year(Prtkin.Kprog(1)) > Prtkin.Ketos Then
                             Cat = 1

@@ -74,7 +74,13 @@ Partial Public Class PrtTam
                 End If
             Else
                 If DatePart(DateInterval.Month, Prtkin.Kprog(0)) < 5 Then
-                    A(2) = (Prtkin.Kprog(1).ToOADate - CDate("01/05/" & DatePart(DateInterval.Year, Prtkin.Kprog(1))).ToOADate) / 30 / 8
+                    If DatePart(DateInterval.Year, Prtkin.Kprog(1)) > Prtkin.Ketos Then
+                        A(2) = 1
+                    ElseIf DatePart(DateInterval.Month, Prtkin.Kprog(1)) < 5 Then
+                        A(2) = 0
+                    Else
+                        A(2) = (Prtkin.Kprog(1).ToOADate - CDate("01/05/" & DatePart(DateInterval.Year, Prtkin.Kprog(1))).ToOADate) / 30 / 8
+                    End If
                 Else
                     A(2) = (Prtkin.Kprog(1).ToOADate - Prtkin.Kprog(0).ToOADate) / 30 / 8
                 End If
@@ -217,7 +223,13 @@ Partial Public Class PrtTam
                 End If
             Else
                 If DatePart(DateInterval.Month, Prtkin.Kprog(0)) < 5 Then
-                    A(2) = ((Prtkin.Kprog(1).ToOADate - CDate("01/05/" & DatePart(DateInterval.Year, Prtkin.Kprog(1))).ToOADate) / 30) / 8
+                    If DatePart(DateInterval.Year, Prtkin.Kprog(1)) > Prtkin.Ketos Then
+                        A(2) = 1
+                    ElseIf DatePart(DateInterval.Month, Prtkin.Kprog(1)) < 5 Then
+                        A(2) = 0
+                    Else
+                        A(2) = ((Prtkin.Kprog(1).ToOADate - CDate("01/05/" & DatePart(DateInterval.Year, Prtkin.Kprog(1))).ToOADate) / 30) / 8
+                    End If
                 Else
                     A(2) = ((Prtkin.Kprog(1).ToOADate - Prtkin.Kprog(0).ToOADate) / 30) / 8
                 End If

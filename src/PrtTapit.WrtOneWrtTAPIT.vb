@@ -329,8 +329,14 @@ ByRef Sapods As Integer, ByRef Seisf() As Integer, ByRef Eisf(,) As Integer)
                 End If
             Else
                 If Month(Prtkin.Kprog(0)) < 5 Then     'Αν η ισχύς του προγράμματος αρχίζει μέσα στο έτος της εκκαθάρισης, πριν τον Μάιο
-                    'Ποσοστό προσαύξησης του ασφαλίσματος για την τρέχουσα εκκαθάριση
-                    asfpos(1) = (Prtkin.Kprog(1).ToOADate - CDate("01/05/" & Year(Prtkin.Kprog(1))).ToOADate) / 30 / 8
+                    If Year(Prtkin.Kprog(1)) > Prtkin.Ketos Then
+                        asfpos(1) = 1
+                    ElseIf Month(Prtkin.Kprog(1)) < 5 Then
+                        asfpos(1) = 0
+                    Else
+                        'Ποσοστό προσαύξησης του ασφαλίσματος για την τρέχουσα εκκαθάριση
+                        asfpos(1) = (Prtkin.Kprog(1).ToOADate - CDate("01/05/" & Year(Prtkin.Kprog(1))).ToOADate) / 30 / 8
+                    End If
                 Else
                     If Year(Prtkin.Kprog(1)) > Prtkin.Ketos Then
                         asfpos(1) = 1
