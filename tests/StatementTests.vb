@@ -170,6 +170,34 @@ Public Class StatementTests
             End Sub)
     End Sub
 
+    ' The same statement for December, the Christmas bonus asked for, of an employee of programme
+    ' 0001 from 01/03/2022 to 31/05/2023 paid a bonus of 1.350,00: the programme covers all of
+    ' the bonus's months from May, so the whole bonus is declared as subsidised (902), none as 003.
+    <Fact>
+    Public Sub EdoeapStatementDeclaresAWholeChristmasBonusOfAProgrammeEndingNextYearAsSubsidised()
+        Run(Sub()
+                Insure("J17", "0014")
+                MisCon.Execute("Delete From Kins Where Ccode='J17' And Ecode='2'")
+                ' March's pay made December's Christmas bonus (Kapod 2).
+                MisCon.Execute("Update Kins Set Kapod=2,Kmonth=12 Where Ccode='J17'")
+                MisCon.Execute("Update Ergaz Set EstProg='01032022',EendProg='31052023' Where Ccode='J17' And Ecode='1'")
+                MisCon.Execute("Delete From ErgRest Where Ccode='J17'")
+                EmployeeTests.AddRow("ErgRest", "Ccode='J17'", "Ecode='1'", "ProgCode='0001'")
+                Scomp = "J17"
+                Dim P As PrtTam = Statement(423)
+                TypeInto(P, P.Mon(0), "12")
+                TypeInto(P, P.EidTam, "0014")
+                Shown.Clear()
+                P.Button1.PerformClick()
+                Assert.Contains("Να συμπεριληφθούν οι αποδοχές του Δώρου Χριστουγέννων στην ΑΠΔ;", Shown)
+                Dim Lines As String() = Printed()
+                Assert.DoesNotContain(Lines, Function(L) L.StartsWith("ΤΥΠΟΣ ΑΠΟΔΟΧΩΝ:      003"))
+                Dim At As Integer = Array.FindIndex(Lines, Function(L) L.StartsWith("ΤΥΠΟΣ ΑΠΟΔΟΧΩΝ:      902"))
+                Assert.StartsWith("ΑΠΟΔΟΧΕΣ:                   1.350,00", Lines(At + 3))
+                PrintTests.Forget("J17")
+            End Sub)
+    End Sub
+
     ' Αρχείο ΤΕΑ-ΕΑΠΑΕ-ΝΠΙΔ of an employee paid in March 100,00 of back pay for January with an
     ' extra amount of 5,00: January's records hold 105,00 of pay.
     <Fact>
