@@ -36,6 +36,10 @@ Public Class StartTests
     <Fact>
     Public Sub LoadParamWithoutParamBtGivesEveryUserEveryMenu()
         Run(Sub()
+                ' LoadParam marks Mult.Bt as not open, as at a start; in this session it stays open
+                ' (file 99), and the next login (OpenMulti) would end the program opening it again.
+                Dim Opened As Reflection.FieldInfo = GetType(Lbmodule).GetField("MultOpened", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+                Dim Was As Object = Opened.GetValue(Nothing)
                 File.Delete(Path.Combine(ProgDir, "Param.Bt"))
                 Try
                     Lbmodule.LoadParam()
@@ -44,6 +48,7 @@ Public Class StartTests
                 Finally
                     Restore("Param.Bt")
                     Lbmodule.LoadParam()
+                    Opened.SetValue(Nothing, Was)
                 End Try
             End Sub)
     End Sub
