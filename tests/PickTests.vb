@@ -343,6 +343,8 @@ Public Class PickTests
                 Raise(S.SrchTxt, "OnKeyUp", New KeyEventArgs(Keys.D3))
                 S.Grd.Row = 1 : S.Grd.Col = 1
                 Assert.Equal("03", Trim(S.Grd.Text))
+                MisCon.Execute("Delete From Tmima Where Ccode='H2T'")
+                MisCon.Execute("Delete From Company Where Ccode='H2T'")
             End Sub)
     End Sub
 
