@@ -12,12 +12,7 @@ Public Class PrintTests
         Run(Sub()
                 Restore("Param.Bt")
                 Dim Shipped As Byte() = File.ReadAllBytes(Path.Combine(ProgDir, "Param.Bt"))
-                ' LoadParam marks Mult.Bt as not open, as at a start; in this session it stays open
-                ' (file 99), and the next login (OpenMulti) would end the program opening it again.
-                Dim Opened As Reflection.FieldInfo = GetType(Lbmodule).GetField("MultOpened", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-                Dim Was As Object = Opened.GetValue(Nothing)
-                Lbmodule.LoadParam()
-                Opened.SetValue(Nothing, Was)
+                LoadParamKeepingMult()
                 Assert.Equal(Shipped, File.ReadAllBytes(Path.Combine(ProgDir, "Param.Bt")))
                 Assert.All(Param.MnuJobs.Cast(Of Byte), Sub(Right) Assert.Equal(1, CInt(Right)))
                 Assert.All(Param.PassWrd, Sub(Pass) Assert.Equal("", Trim(Pass)))

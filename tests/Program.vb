@@ -161,6 +161,18 @@ Public Module Prog
         File.Copy(Pristine, Path.Combine(ProgDir, Name), True)
     End Sub
 
+    ''' <summary>
+    ''' Runs Lbmodule.LoadParam as the start does. It marks Mult.Bt as not open, as at a start; in
+    ''' this session it stays open (file 99), and the next login (OpenMulti) would end the program
+    ''' opening it again, so the mark is kept.
+    ''' </summary>
+    Public Sub LoadParamKeepingMult()
+        Dim Opened As Reflection.FieldInfo = GetType(Lbmodule).GetField("MultOpened", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim Was As Object = Opened.GetValue(Nothing)
+        Lbmodule.LoadParam()
+        Opened.SetValue(Nothing, Was)
+    End Sub
+
     ''' <summary>Types Text into a control of a shown form as a user does: enter it, type, leave it.</summary>
     Public Sub TypeInto(ByVal Frm As ContainerControl, ByVal Ctl As Control, ByVal Text As String)
         Frm.ActiveControl = Ctl

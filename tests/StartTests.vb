@@ -36,19 +36,14 @@ Public Class StartTests
     <Fact>
     Public Sub LoadParamWithoutParamBtGivesEveryUserEveryMenu()
         Run(Sub()
-                ' LoadParam marks Mult.Bt as not open, as at a start; in this session it stays open
-                ' (file 99), and the next login (OpenMulti) would end the program opening it again.
-                Dim Opened As Reflection.FieldInfo = GetType(Lbmodule).GetField("MultOpened", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-                Dim Was As Object = Opened.GetValue(Nothing)
                 File.Delete(Path.Combine(ProgDir, "Param.Bt"))
                 Try
-                    Lbmodule.LoadParam()
+                    LoadParamKeepingMult()
                     Assert.Equal(1, CInt(Param.MnuJobs(0, 0)))
                     Assert.Equal(12, CInt(Param.Colors(5)))
                 Finally
                     Restore("Param.Bt")
-                    Lbmodule.LoadParam()
-                    Opened.SetValue(Nothing, Was)
+                    LoadParamKeepingMult()
                 End Try
             End Sub)
     End Sub
